@@ -1,0 +1,34 @@
+Module At_Show
+    Public Function InitializeAtShowData() As MyCommandItemCollection
+
+        Dim myCommandItemCollection_ As New MyCommandItemCollection
+        ' Only slot 0 is filled. The other MAX_ITEMS slots keep their default values and the array
+        ' is not trimmed.
+        ReDim myCommandItemCollection_.Item(MAX_ITEMS)
+
+        myCommandItemCollection_.ExtractDataOfSelectedItemOnly = True
+        myCommandItemCollection_.IsEndOfBranch = False
+        myCommandItemCollection_.CurrentlySelectedItemIndex = -1
+
+        Dim objCommandItem As New MyCommandItem
+        Dim index As Int32 = -1
+
+        ' Advances the shared counter by one, and the computer name takes the new value. Builders
+        ' that run later see the higher value.
+        globalNextSyntaxPosition_ += 1
+        With objCommandItem
+            index += 1
+            .Index = index
+            .DisplayName = "\\computername"
+            .Switch = ""
+            .SharedValuesGroupIndex = 49
+            .InputControlType = ControlType.TextBox
+            .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
+            .SyntaxPosition = globalNextSyntaxPosition_
+            myCommandItemCollection_.Item(index).AssignOtherInstanceToCurrent(objCommandItem)
+        End With
+
+        Return myCommandItemCollection_
+
+    End Function
+End Module

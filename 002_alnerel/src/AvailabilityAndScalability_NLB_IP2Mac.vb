@@ -1,0 +1,45 @@
+Module AvailabilityAndScalability_NLB_IP2Mac
+    ''' <summary>
+    ''' Slots 0 and 1 take the shared switches. The required Cluster argument goes in slot 2.
+    ''' </summary>
+    Public Function InitializeAvailabilityAndScalabilityNLBIP2MacData() As MyCommandItemCollection
+        InitializeAvailabilityAndScalabilityNLBIP2MacData = New MyCommandItemCollection
+        With InitializeAvailabilityAndScalabilityNLBIP2MacData
+            .ExtractDataOfSelectedItemOnly = False
+            .IsEndOfBranch = True
+            .CurrentlySelectedItemIndex = -1
+            Dim newItem As MyCommandItem
+            ' Starting at 1 keeps slots 0 and 1 free for the shared switches.
+            Dim itemCounter As Integer = 1, itemPosition As Integer = 2
+
+            newItem = InitializeMyCommandItem()
+            itemCounter += 1
+            itemPosition += 1
+            With newItem
+                .Index = itemCounter
+                .DisplayName = "Cluster"
+                .InputControlType = 1
+                .IsRequired = True
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+                .SyntaxPosition = itemPosition
+            End With
+            ReDim Preserve .Item(itemCounter)
+            .Item(itemCounter) = newItem
+
+            ' This is set after the ReDim so slot 0 exists. Positions are Cluster 3, password 4,
+            ' port 5.
+            itemPosition += 1
+            .Item(0) = InitializeNlbPasswordSharedSwitchData()
+            .Item(0).Index = 0
+            .Item(0).SyntaxPosition = itemPosition
+
+            itemPosition += 1
+            .Item(1) = InitializeNlbPortSharedSwitchData()
+            .Item(1).Index = 1
+            .Item(1).SyntaxPosition = itemPosition
+
+            ' itemCounter ends at 2, so Count is 3.
+            .Count = itemCounter + 1
+        End With
+    End Function
+End Module

@@ -1,0 +1,39 @@
+Module DNSCMD_EnumKSPs
+  ''' <summary>
+  ''' Lists the shared server name, followed only by Help.
+  ''' </summary>
+  Public Function InitializeDNSCMDEnumKSPsData() As MyCommandItemCollection
+    Dim result As MyCommandItemCollection
+  
+    result.ExtractDataOfSelectedItemOnly = false
+    result.IsEndOfBranch = true
+    result.CurrentlySelectedItemIndex = -1
+  
+    Dim i As MyCommandItem
+  
+    Dim commandCount As Integer = -1
+    
+    Dim syntaxPos As Integer = 3
+      
+    ' The shared entry keeps its preset Index 0 and position 2, so it must stay first.
+    commandCount +=1
+    Redim Preserve result.Item(commandCount)
+    result.Item(commandCount) = _DNSCMD_Server_shared_switch.InitializeDNSCMDServerSharedSwitchData
+    
+    Dim helpCommand As MyCommandItem
+    commandCount +=1
+    ' This steps by one from 3, so Help gets position 4.
+    syntaxPos +=1
+    helpCommand.Index = commandCount
+    helpCommand.DisplayName = "Help"
+    helpCommand.Switch = "/?"
+    helpCommand.PermanentBgColor = globalHelpItemBackgroundColoR_
+    helpCommand.IsHelpItem = True
+    helpCommand.SyntaxPosition = syntaxPos
+    Redim Preserve result.Item(commandCount)
+    result.Item(commandCount) = helpCommand
+  
+    result.Count = commandCount+1
+    Return result
+  End Function
+End Module

@@ -1,0 +1,35 @@
+Module Initialize_NTDSUtility_Group_Membership_Set_Account_DC_Data
+    ''' <summary>
+    ''' Leaf list with one required, auto-quoted Domain Controller box. The resource DC entry also
+    ''' uses it, so changes here affect both menus.
+    ''' </summary>
+    Function InitializeNTDSUtilityGroupMembershipSetAccountDCData() As MyCommandItemCollection
+        Dim output As New MyCommandItemCollection
+        output.ExtractDataOfSelectedItemOnly = False
+        output.IsEndOfBranch = True
+        output.CurrentlySelectedItemIndex = -1
+        Dim currentCommandItem As New MyCommandItem
+        Dim myCount As Integer = -1
+
+        With output
+            Dim defaultSyntaxPosition As Integer = globalSyntaxPositioN_
+
+            currentCommandItem = InitializeMyCommandItem()
+            myCount += 1
+            defaultSyntaxPosition += 1
+            currentCommandItem.Index = myCount
+            currentCommandItem.DisplayName = "Domain Controller"
+            currentCommandItem.InputControlType = InputControlTypeStruct.EditBox
+            currentCommandItem.IsRequired = True
+            currentCommandItem.AutoQuote = True
+            currentCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+            currentCommandItem.SyntaxPosition = defaultSyntaxPosition
+            ReDim Preserve .Item(myCount)
+            .Item(myCount) = currentCommandItem
+
+            .Count = myCount + 1
+        End With
+
+        Return output
+    End Function
+End Module

@@ -1,0 +1,36 @@
+Module NSLookup_LookupName
+    ''' <summary>
+    ''' Two items at positions 3 and 4. Only the host or domain name is required; the server may be
+    ''' left empty.
+    ''' </summary>
+    Function InitializeNSLookupLookupNameData() As MyCommandItemCollection
+        Dim ReturnCommandItemCollection As MyCommandItemCollection
+        ReturnCommandItemCollection = New MyCommandItemCollection
+        ' Count 2 goes with upper bound 1.
+        ReturnCommandItemCollection.Count = 2
+        ReDim ReturnCommandItemCollection.Item(1)
+        ReturnCommandItemCollection.ExtractDataOfSelectedItemOnly = False
+        ReturnCommandItemCollection.IsEndOfBranch = True 'This is anend of branch.
+        ReturnCommandItemCollection.CurrentlySelectedItemIndex = -1
+
+        Dim Item As MyCommandItem
+        Item = New MyCommandItem
+        Item.Index = 0
+        Item.DisplayName = "Host/Domain Name"
+        Item.InputControlType = InputControlTypeSTRUCT.Textbox
+        Item.IsRequired = True
+        Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        Item.SyntaxPosition = 3
+        ReturnCommandItemCollection.Item(0) = Item
+
+        Item = New MyCommandItem
+        Item.Index = 1
+        Item.DisplayName = "Server"
+        Item.InputControlType = InputControlTypeSTRUCT.Textbox
+        Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        Item.SyntaxPosition = 4
+        ReturnCommandItemCollection.Item(1) = Item
+
+        Return ReturnCommandItemCollection
+    End Function
+End Module

@@ -1,0 +1,60 @@
+Module Netsh_HTTP_Show_CacheState
+    Public Function InitializeNetshHTTPShowCacheStateData() As MyCommandItemCollection
+        Dim CommandItemCollection As New MyCommandItemCollection
+        Dim card As New MyCommandItem
+        With CommandItemCollection
+
+            ' This is a leaf collection: every field contributes its value, and nothing opens
+            ' below it.
+            .ExtractDataOfSelectedItemOnly = False
+            .IsEndOfBranch = True
+            .CurrentlySelectedItemIndex = -1
+
+            Dim index As Integer = -1
+            ' url takes position 5 and help takes 6, after the parent's 4.
+            Dim syntaxPosition As Integer = 4
+
+            card = InitializeMyCommandItem()
+            index += 1 : syntaxPosition += 1
+            With card
+                .Index = index
+                .DisplayName = "Fully Qualified URL"
+                .Switch = "url="
+                ' IsRequired is not set here, unlike on the url fields of the add and delete
+                ' commands.
+                .InputControlType = InputControlTypeEnum.ITextBox
+
+                .ConcatenateTextValueToPrevText = True
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+                .SyntaxPosition = syntaxPosition
+
+            End With
+            ReDim Preserve .Item(index)
+            .Item(index) = card
+
+
+            Dim HelpItem As New MyCommandItem
+            index += 1 : syntaxPosition += 1
+            With HelpItem
+                .Index = index
+                .DisplayName = "Help"
+                .Switch = "/?"
+                .ExecuteOnDBLClick = True
+                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .IsHelpItem = True
+                .SyntaxPosition = syntaxPosition
+
+            End With
+            ReDim Preserve .Item(index)
+            .Item(index) = HelpItem
+
+
+            ' url and help give index 1 and Count 2.
+            .Count = index + 1
+
+            Return CommandItemCollection
+
+        End With
+    End Function
+
+End Module

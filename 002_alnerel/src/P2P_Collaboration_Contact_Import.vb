@@ -1,0 +1,57 @@
+Module P2P_Collaboration_Contact_Import
+
+    ''' <summary>
+    ''' Leaf form for importing a contact: a required file name at position 6 and Help at 7.
+    ''' </summary>
+    Public Function InitializeNetshP2PCollaborationContactImportData() As MyCommandItemCollection
+        '------------------- P2P Collaboration Contact Import -----------------------------
+        Dim Dat As New MyCommandItemCollection
+        Dat.ExtractDataOfSelectedItemOnly = False
+        Dat.IsEndOfBranch = True
+        Dat.CurrentlySelectedItemIndex = -1
+
+        Dim i As Integer = -1
+        Dim x As New MyCommandItem
+        Dim SyntaxPosition As Integer = 5
+
+        ' Same layout as the export form, differing only in dialog type, so keep both in step when
+        ' changing this field.
+        x = InitializeMyCommandItem()
+        i = i + 1
+        SyntaxPosition = SyntaxPosition + 1
+        x.Index = i
+        x.DisplayName = "File Name"
+        x.Switch = "filename="
+        x.InputControlType = 1
+        ' FileOpen, unlike Export's FileSave, since the file to import has to exist already.
+        x.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
+        x.IsRequired = True
+        x.AutoQuote = True
+        x.ConcatenateTextValueToPrevText = True
+        x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        x.SyntaxPosition = SyntaxPosition
+        ReDim Preserve Dat.Item(i)
+        Dat.Item(i) = x
+
+        Dim help As MyCommandItem
+        help = New MyCommandItem
+        i = i + 1
+        SyntaxPosition = SyntaxPosition + 1
+        help.Index = i
+        help.DisplayName = "Help"
+        help.Switch = "?"
+        help.ExecuteOnDBLClick = True
+        help.PermanentBgColor = globalHelpItemBackgroundColoR_
+        help.IsHelpItem = True
+        help.SyntaxPosition = SyntaxPosition
+        ReDim Preserve Dat.Item(i)
+        Dat.Item(i) = help
+
+        Dat.Count = i + 1
+
+        Return Dat
+        '------------------------------------------------------
+    End Function
+
+
+End Module

@@ -1,0 +1,56 @@
+Module RemoteAccess_AAAA_Set_AuthProvider
+
+    ''' <summary>
+    ''' Options for "set authe": a required provider choice and help.
+    ''' </summary>
+    Public Function InitializeNetshRemoteAccessAAAASetAuthProviderData() As MyCommandItemCollection
+
+        Dim MyCommandItemCollectionVar As New MyCommandItemCollection
+
+        MyCommandItemCollectionVar.Count = 2
+        ReDim MyCommandItemCollectionVar.Item(1)
+
+        MyCommandItemCollectionVar.ExtractDataOfSelectedItemOnly = False
+        MyCommandItemCollectionVar.IsEndOfBranch = True
+        MyCommandItemCollectionVar.CurrentlySelectedItemIndex = -1 'set the value of the currently selected item
+
+        MyCommandItemCollectionVar.ParentName = "Netsh RemoteAccess AAAA Set Authe"
+
+        '0 (Provider/Required)
+        With MyCommandItemCollectionVar.Item(0)
+            .Index = 0
+            .DisplayName = "Provider"
+            .Switch = "provider="
+            .InputControlType = InputControlTypeEnum.ComboBox
+            .AutoQuote = True
+            ' A provider has to be chosen for the command to be complete.
+            .IsRequired = True
+            ' Two choices, so Count is 2 and the ReDim upper bound is 1.
+            .ComboBoxItems.Count = 2
+            ReDim .ComboBoxItems.Item(1)
+            'combo box item 0
+            .ComboBoxItems.Item(0).DisplayName = "Windows" : .ComboBoxItems.Item(0).Switch = "windows"
+            'combo box item 1
+            .ComboBoxItems.Item(1).DisplayName = "Radius" : .ComboBoxItems.Item(1).Switch = "radius"
+            .ConcatenateTextValueToPrevText = True
+            .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+            .SyntaxPosition = 6
+        End With
+
+        '1 (Help)
+        With MyCommandItemCollectionVar.Item(1)
+            .Index = 1
+            .DisplayName = "Help"
+            .Switch = "/?"
+            .ExecuteOnDBLClick = True
+            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .IsHelpItem = True
+            ' Help follows the provider, which is at 6.
+            .SyntaxPosition = 7
+        End With
+
+        Return MyCommandItemCollectionVar
+
+    End Function
+
+End Module

@@ -1,0 +1,121 @@
+Option Strict Off
+Option Explicit On
+''' <summary>
+''' Argument list for show logs. It is the end of a branch and does not extract only the selected
+''' item, so every filled entry is read.
+''' </summary>
+Module RemoteAccess_Diagnostics_Show_Logs
+    ''
+    '' Name:      InitializeNetshRemoteAccessDiagnosticsShowLogsData
+    ''
+    '' Purpose:   Initializes command data.
+    ''
+    '' Input:     None
+    ''
+    '' Returns:   The initialized command item collection
+    ''
+    Public Function InitializeNetshRemoteAccessDiagnosticsShowLogsData() As MyCommandItemCollection
+        With InitializeNetshRemoteAccessDiagnosticsShowLogsData
+            ' The ReDim below sizes the array from Count, so Count must be set first. Count 6
+            ' gives indexes 0 to 5.
+            .Count = 6
+            ReDim .Item(.Count - 1)
+            .ExtractDataOfSelectedItemOnly = False
+            .IsEndOfBranch = True
+            .CurrentlySelectedItemIndex = -1
+            .ParentName = "Netsh RemoteAccess Diagnostics Show Logs"
+
+            Dim iterativeCommand As MyCommandItem
+
+            ' Each entry starts from New, so flags set on the previous entry do not carry over.
+            ' Examples are IsRequired and BrowseDialogType.
+            iterativeCommand = New MyCommandItem
+            iterativeCommand.Index = 0
+            iterativeCommand.DisplayName = "Type"
+            iterativeCommand.Switch = "type="
+            iterativeCommand.InputControlType = InputControlTypeStruct.ComboBox
+            ' Set the count before the ReDim on the next line, which sizes the list from it. Count
+            ' 2 gives indexes 0 and 1, and ReDim without Preserve drops earlier entries.
+            iterativeCommand.ComboBoxItems.Count = 2
+
+            ReDim iterativeCommand.ComboBoxItems.Item(iterativeCommand.ComboBoxItems.Count - 1)
+
+            ' DisplayName is the label in the list. Switch is the text written to the command.
+            iterativeCommand.ComboBoxItems.Item(0).DisplayName = "File"
+            iterativeCommand.ComboBoxItems.Item(0).Switch = "file"
+            iterativeCommand.ComboBoxItems.Item(1).DisplayName = "Email"
+            iterativeCommand.ComboBoxItems.Item(1).Switch = "email"
+            iterativeCommand.AutoQuote = True
+            ' Type and Destination are the only required entries in this list.
+            iterativeCommand.IsRequired = True
+            iterativeCommand.ConcatenateTextValueToPrevText = True
+            iterativeCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+            ' Positions 7 to 11 run in argument order, right after the selector word at 6.
+            iterativeCommand.SyntaxPosition = 7
+            .Item(0) = iterativeCommand
+
+
+            iterativeCommand = New MyCommandItem
+            iterativeCommand.Index = 1
+            iterativeCommand.DisplayName = "Destination"
+            iterativeCommand.Switch = "destination="
+            iterativeCommand.InputControlType = InputControlTypeStruct.Text
+            ' A save-file dialog is used to choose the output path.
+            iterativeCommand.BrowseDialogType = BrowseDialogTypeStruct.FileSave
+            iterativeCommand.AutoQuote = True
+            iterativeCommand.IsRequired = True
+            iterativeCommand.ConcatenateTextValueToPrevText = True
+            iterativeCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+            iterativeCommand.SyntaxPosition = 8
+            .Item(1) = iterativeCommand
+
+            iterativeCommand = New MyCommandItem
+            iterativeCommand.Index = 2
+            iterativeCommand.DisplayName = "Compression"
+            iterativeCommand.Switch = "compression="
+            iterativeCommand.InputControlType = InputControlTypeStruct.ComboBox
+            ' Compression and Verbose both take their choices from enabledDisabledCombo_.
+            iterativeCommand.ComboBoxItems = enabledDisabledCombo_
+            iterativeCommand.AutoQuote = True
+            iterativeCommand.ConcatenateTextValueToPrevText = True
+            iterativeCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+            iterativeCommand.SyntaxPosition = 9
+            .Item(2) = iterativeCommand
+
+            iterativeCommand = New MyCommandItem
+            iterativeCommand.Index = 3
+            iterativeCommand.DisplayName = "Hours"
+            iterativeCommand.Switch = "hours="
+            iterativeCommand.InputControlType = InputControlTypeStruct.Text
+            iterativeCommand.AutoQuote = True
+            iterativeCommand.ConcatenateTextValueToPrevText = True
+            iterativeCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+            iterativeCommand.SyntaxPosition = 10
+            .Item(3) = iterativeCommand
+
+            iterativeCommand = New MyCommandItem
+            iterativeCommand.Index = 4
+            iterativeCommand.DisplayName = "Verbose"
+            iterativeCommand.Switch = "verbose="
+            iterativeCommand.InputControlType = InputControlTypeStruct.ComboBox
+            iterativeCommand.ComboBoxItems = enabledDisabledCombo_
+            iterativeCommand.AutoQuote = True
+            iterativeCommand.ConcatenateTextValueToPrevText = True
+            iterativeCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+            iterativeCommand.SyntaxPosition = 11
+            .Item(4) = iterativeCommand
+
+            iterativeCommand = New MyCommandItem
+            iterativeCommand.Index = 5
+            iterativeCommand.DisplayName = "Help"
+            iterativeCommand.Switch = "/?"
+            iterativeCommand.ExecuteOnDBLClick = True
+            iterativeCommand.PermanentBgColor = globalHelpItemBackgroundColoR_
+            iterativeCommand.IsHelpItem = True
+            ' Help takes position 12, after the last argument.
+            iterativeCommand.SyntaxPosition = 12
+            .Item(5) = iterativeCommand
+
+        End With
+    End Function
+End Module

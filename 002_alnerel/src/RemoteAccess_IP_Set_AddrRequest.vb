@@ -1,0 +1,55 @@
+Option Explicit On
+Friend Module RemoteAccess_IP_Set_AddrRequest
+#Region "Uninitialized Global Variables"
+
+#End Region
+
+    ''' <summary>
+    ''' Parameter level for "addrreq". It holds one required mode= choice, allow or deny, plus Help
+    ''' at syntax positions 7 and 8.
+    ''' </summary>
+    Friend Function InitializeNetshRemoteAccessIPSetAddrRequestData() As MyCommandItemCollection
+        With InitializeNetshRemoteAccessIPSetAddrRequestData
+            'mode= *
+            'Help or -?
+            'REQUIRED: sets size of array-objects.
+            .Count = 2
+            .Item = New MyCommandItem(0 To 1) {}
+            .ExtractDataOfSelectedItemOnly = False
+            .IsEndOfBranch = True
+            .CurrentlySelectedItemIndex = -1
+            .ParentName = "Netsh RemoteAccess Set AddrReq"
+
+            .Item(0).Index = 0
+            .Item(0).DisplayName = "Mode"
+            .Item(0).Switch = "mode="
+            .Item(0).InputControlType = 5  ' ## RA_IP_Set_AddrRequest ##
+            .Item(0).AutoQuote = True
+            ' The choice Count 2 and the 0 To 1 array change together. The Switch strings are the
+            ' keywords, and DisplayName is only the label.
+            .Item(0).ComboBoxItems.Count = 2
+            .Item(0).ComboBoxItems.Item = New MyComboBoxItemStruct(0 To 1) {}
+            .Item(0).ComboBoxItems.Item(0).DisplayName = "Allow"
+            .Item(0).ComboBoxItems.Item(0).Switch = "allow"
+            .Item(0).ComboBoxItems.Item(1).DisplayName = "Deny"
+            .Item(0).ComboBoxItems.Item(1).Switch = "deny"
+            .Item(0).IsRequired = True
+            .Item(0).ConcatenateTextValueToPrevText = True
+            .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+            .Item(0).SyntaxPosition = 7  ' ## RA_IP_Set_AddrRequest ##
+
+            .Item(1).Index = 1
+            .Item(1).DisplayName = "Help"
+            .Item(1).Switch = "/?"
+            .Item(1).ExecuteOnDBLClick = True
+            .Item(1).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(1).IsHelpItem = True
+            .Item(1).SyntaxPosition = 8  ' ## RA_IP_Set_AddrRequest ##
+        End With
+    End Function
+
+
+#Region "Uninitialized"
+
+#End Region
+End Module

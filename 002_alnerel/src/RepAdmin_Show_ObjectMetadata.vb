@@ -1,0 +1,244 @@
+Module RepAdmin_Show_ObjectMetadata
+    ''' <summary>
+    ''' Builds the item list for the object metadata command. Each item's Index equals its slot in
+    ''' the Item array, so an inserted item shifts every later Index.
+    ''' </summary>
+    Function InitializeRepAdminShowObjectMetadataData() As MyCommandItemCollection
+        Dim myItem As New MyCommandItem
+        Dim myCommandItemCollection As New MyCommandItemCollection
+
+        myCommandItemCollection.ExtractDataOfSelectedItemOnly = False
+        myCommandItemCollection.IsEndOfBranch = True
+        myCommandItemCollection.CurrentlySelectedItemIndex = -1 ' We would want the syntax to be constructed based on this item selection
+
+        Dim helpItem As MyCommandItem
+        ' Starts at -1 because every block increments first. The twelve items here take indexes 0
+        ' to 11.
+        Dim My_Item_Number As Integer = -1
+        ' Regular items take base+1 through base+11. The help item uses the base itself.
+        Dim my_current_syntax_position As Integer = globalSyntaxPositioN_
+
+        '========================
+        '********************************* item #
+        myItem = InitializeMyCommandItem() : My_Item_Number += 1 : my_current_syntax_position += 1
+
+        myItem.Index = My_Item_Number
+
+        '*** ITEM DATA
+        myItem.DisplayName = "DSA_List"
+        myItem.InputControlType = InputControlTypeStruct.Combo
+        myItem.AutoQuote = True
+
+        ' Called once with True, True before the entries. Each entry takes its index from its own
+        ' IncrementComboIndex(False, False) call in line order, so reordering lines reorders the
+        ' indexes.
+        IncrementComboIndex(True, True)
+        SetComboBoxData(myItem.ComboBoxItems, "All DSAs in the enterprise/forest/configuration set", "*", IncrementComboIndex(False, False))
+        SetComboBoxData(myItem.ComboBoxItems, "All DSAs in site", "site:", IncrementComboIndex(False, False))
+        SetComboBoxData(myItem.ComboBoxItems, "All GCs in the enterprise", "gc:", IncrementComboIndex(False, False))
+        SetComboBoxData(myItem.ComboBoxItems, "All DSAs hosting NC", "nc:", IncrementComboIndex(False, False))
+        SetComboBoxData(myItem.ComboBoxItems, "All DSAs hosting a partial copy of NC", "pnc:", IncrementComboIndex(False, False))
+        SetComboBoxData(myItem.ComboBoxItems, "All DSAs hosting a master copy of NC", "mnc:", IncrementComboIndex(False, False))
+        SetComboBoxData(myItem.ComboBoxItems, "FSMO PDC", "fsmo_pdc:", IncrementComboIndex(False, False))
+        SetComboBoxData(myItem.ComboBoxItems, "FSMO DNM", "fsmo_dnm:", IncrementComboIndex(False, False))
+        SetComboBoxData(myItem.ComboBoxItems, "FSMO Schema", "fsmo_schema:", IncrementComboIndex(False, False))
+        SetComboBoxData(myItem.ComboBoxItems, "FSMO RID", "fsmo_rid:", IncrementComboIndex(False, False))
+        SetComboBoxData(myItem.ComboBoxItems, "FSMO IM", "fsmo_im:", IncrementComboIndex(False, False))
+        SetComboBoxData(myItem.ComboBoxItems, "FSMO ISTG", "fsmo_istg:", IncrementComboIndex(False, False))
+
+        myItem.ForceTextValueColorToSwitchColor = True
+        '*** ITEM APPEARANCE
+        myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        myItem.SyntaxPosition = my_current_syntax_position
+        ReDim Preserve myCommandItemCollection.Item(My_Item_Number)
+        myCommandItemCollection.Item(My_Item_Number) = myItem
+        '********************************* item #
+        myItem = InitializeMyCommandItem() : My_Item_Number += 1 : my_current_syntax_position += 1
+
+        myItem.Index = My_Item_Number
+
+        '*** ITEM DATA
+        myItem.DisplayName = "Site name"
+        ' The text before ^ must match the "site:" combo value of DSA_List exactly.
+        myItem.DependencyPolicies = "site:^1~2"
+        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.AutoQuote = True
+        myItem.IsRequired = True
+        myItem.ConcatenateTextValueToPrevText = True
+        '*** ITEM APPEARANCE
+        myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        myItem.SyntaxPosition = my_current_syntax_position
+        ReDim Preserve myCommandItemCollection.Item(My_Item_Number)
+        myCommandItemCollection.Item(My_Item_Number) = myItem
+        '********************************* item #
+        myItem = InitializeMyCommandItem() : My_Item_Number += 1 : my_current_syntax_position += 1
+
+        myItem.Index = My_Item_Number
+
+        '*** ITEM DATA
+        myItem.DisplayName = "NC"
+        ' "nc:", "pnc:" and "mnc:" must stay identical to their DSA_List combo values.
+        myItem.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
+        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.AutoQuote = True
+        myItem.IsRequired = True
+        myItem.ConcatenateTextValueToPrevText = True
+        '*** ITEM APPEARANCE
+        myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        myItem.SyntaxPosition = my_current_syntax_position
+        ReDim Preserve myCommandItemCollection.Item(My_Item_Number)
+        myCommandItemCollection.Item(My_Item_Number) = myItem
+        '********************************* item #
+        myItem = InitializeMyCommandItem() : My_Item_Number += 1 : my_current_syntax_position += 1
+
+        myItem.Index = My_Item_Number
+
+        '*** ITEM DATA
+        myItem.DisplayName = "FSMO DN/RDN"
+        ' Only four FSMO values are listed. fsmo_dnm: and fsmo_schema: do not appear here.
+        myItem.DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
+        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.AutoQuote = True
+        myItem.ConcatenateTextValueToPrevText = True
+        '*** ITEM APPEARANCE
+        myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        myItem.SyntaxPosition = my_current_syntax_position
+        ReDim Preserve myCommandItemCollection.Item(My_Item_Number)
+        myCommandItemCollection.Item(My_Item_Number) = myItem
+        '********************************* item #
+        myItem = InitializeMyCommandItem() : My_Item_Number += 1 : my_current_syntax_position += 1
+
+        myItem.Index = My_Item_Number
+
+        '*** ITEM DATA
+        myItem.DisplayName = "Object DN"
+        myItem.AutoQuote = True
+        myItem.IsRequired = True
+        myItem.InputControlType = InputControlTypeStruct.Textbox
+        '*** ITEM APPEARANCE
+        myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        myItem.SyntaxPosition = my_current_syntax_position
+        ReDim Preserve myCommandItemCollection.Item(My_Item_Number)
+        myCommandItemCollection.Item(My_Item_Number) = myItem
+        '********************************* item #
+        myItem = InitializeMyCommandItem() : my_item_number += 1 : my_current_syntax_position += 1
+
+        myItem.Index = my_item_number
+
+        '*** ITEM DATA
+        myItem.DisplayName = "No Cache"
+        ' This and /linked are only in this builder. They use group 4 colouring and take no
+        ' SharedValuesGroupIndex.
+        myItem.Switch = "/nocache"
+        myItem.InputControlType = InputControlTypeStruct.CheckBox
+        '*** ITEM APPEARANCE
+        myItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
+        myItem.SyntaxPosition = my_current_syntax_position
+        ReDim Preserve myCommandItemCollection.Item(My_Item_Number)
+        myCommandItemCollection.Item(My_Item_Number) = myItem
+        '********************************* item #
+        myItem = InitializeMyCommandItem() : my_item_number += 1 : my_current_syntax_position += 1
+
+        myItem.Index = my_item_number
+
+        '*** ITEM DATA
+        myItem.DisplayName = "Linked"
+        myItem.Switch = "/linked"
+        myItem.InputControlType = InputControlTypeStruct.CheckBox
+        '*** ITEM APPEARANCE
+        myItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
+        myItem.SyntaxPosition = my_current_syntax_position
+        ReDim Preserve myCommandItemCollection.Item(My_Item_Number)
+        myCommandItemCollection.Item(My_Item_Number) = myItem
+        '********************************* item #
+        myItem = InitializeMyCommandItem() : My_Item_Number += 1 : my_current_syntax_position += 1
+
+        myItem.Index = My_Item_Number
+
+        '*** ITEM DATA
+        myItem.DisplayName = "Home server DNS name"
+        myItem.Switch = "/homeserver:"
+        myItem.InputControlType = InputControlTypeStruct.DCTextBox
+        myItem.ConcatenateTextValueToPrevText = True
+        '*** ITEM APPEARANCE
+        myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        myItem.SyntaxPosition = my_current_syntax_position
+        ReDim Preserve myCommandItemCollection.Item(My_Item_Number)
+        myCommandItemCollection.Item(My_Item_Number) = myItem
+        '********************************* item #
+        myItem = InitializeMyCommandItem() : My_Item_Number += 1 : my_current_syntax_position += 1
+
+        myItem.Index = My_Item_Number
+
+        '*** ITEM DATA
+        myItem.DisplayName = "Domain\User"
+        myItem.Switch = "/u:"
+        myItem.AutoQuote = True
+        ' Same group number as the /u: item in the other RepAdmin builders here.
+        myItem.SharedValuesGroupIndex = 5 ' 5 reserved for u: switch
+        myItem.ConcatenateTextValueToPrevText = True
+        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.BrowseDialogType = BrowseDialogTypeStruct.Users
+        '*** ITEM APPEARANCE
+        myItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
+        myItem.SyntaxPosition = my_current_syntax_position
+        ReDim Preserve myCommandItemCollection.Item(My_Item_Number)
+        myCommandItemCollection.Item(My_Item_Number) = myItem
+        '********************************* item #
+        myItem = InitializeMyCommandItem() : my_item_number += 1 : my_current_syntax_position += 1
+
+        myItem.Index = my_item_number
+
+        '*** ITEM DATA
+        myItem.DisplayName = "User's password"
+        ' "/u:" points at the Switch of the Domain\User item, not at a combo value.
+        myItem.DependencyPolicies = "/u:^1~2"
+        myItem.Switch = "/pw:"
+        myItem.SharedValuesGroupIndex = 6 ' 6 reserved for pw: switch
+        myItem.IsRequired = True
+        myItem.ConcatenateTextValueToPrevText = True
+        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.IsPassword = True
+        '*** ITEM APPEARANCE
+        myItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
+        myItem.SyntaxPosition = my_current_syntax_position
+        ReDim Preserve myCommandItemCollection.Item(My_Item_Number)
+        myCommandItemCollection.Item(My_Item_Number) = myItem
+        '********************************* item #
+        myItem = InitializeMyCommandItem() : my_item_number += 1 : my_current_syntax_position += 1
+
+        myItem.Index = my_item_number
+
+        '*** ITEM DATA
+        myItem.DisplayName = "Retry failed DC binding"
+        myItem.Switch = "/retry"
+        myItem.InputControlType = InputControlTypeStruct.CheckBox
+        myItem.SharedValuesGroupIndex = 74 ' 74 reserved for /retry switch
+        '*** ITEM APPEARANCE
+        myItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
+        myItem.SyntaxPosition = my_current_syntax_position
+        ReDim Preserve myCommandItemCollection.Item(My_Item_Number)
+        myCommandItemCollection.Item(My_Item_Number) = myItem
+        '********************************* item #
+        helpItem = New MyCommandItem
+        my_item_number += 1 : my_current_syntax_position += 1
+
+        helpItem.Index = my_item_number
+
+        '*** ITEM DATA
+        helpItem.DisplayName = "Help"
+        helpItem.Switch = "/help:showobjmeta"
+        helpItem.ExecuteOnDBLClick = True
+        '*** ITEM APPEARANCE
+        helpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        helpItem.IsHelpItem = True
+        ' Uses the base position rather than the running one.
+        helpItem.SyntaxPosition = globalSyntaxPositioN_
+        ReDim Preserve myCommandItemCollection.Item(My_Item_Number)
+        myCommandItemCollection.Item(My_Item_Number) = helpItem
+        '********************************* item #
+        myCommandItemCollection.Count = my_item_number + 1
+
+        Return myCommandItemCollection
+    End Function
+End Module

@@ -1,0 +1,134 @@
+Module Routing_IP_Show_RTMDestinations
+''' <summary>
+''' Parameter list for the routing-table destinations view. The RTM routes list repeats these
+''' choices, so keep both in step.
+''' </summary>
+Function InitializeNetshRoutingIPShowRTMDestinationsData() As MyCommandItemCollection
+    Dim CommandsList As MyCommandItemCollection = Nothing
+
+    ' Count 6 gives slots 0 to 5. No field here sets IsRequired.
+    CommandsList.Count = 6
+    ReDim CommandsList.Item(CommandsList.Count - 1)
+    CommandsList.ExtractDataOfSelectedItemOnly = False
+    CommandsList.IsEndOfBranch = True
+    ' -1 falls outside 0 to 5, so no field starts selected.
+    CommandsList.CurrentlySelectedItemIndex = -1
+
+    With CommandsList.Item(0)
+        .Index = 0
+        .DisplayName = "Operator"
+        .Switch = "operator="
+        .InputControlType = ControlTypeStruct.MyComboBox
+        .AutoQuote = True
+
+        ' ReDim comes before Count in this block. Upper bound 2 means three slots, and Count 3
+        ' must match it.
+        ReDim .ComboBoxItems.Item(2)
+        .ComboBoxItems.Count = 3
+        .ComboBoxItems.Item(0).DisplayName = "Matching specified destination"
+        .ComboBoxItems.Item(0).Switch = "matching"
+
+        .ComboBoxItems.Item(1).DisplayName = "Shorter than specified destination"
+        .ComboBoxItems.Item(1).Switch = "shorterthan"
+
+        .ComboBoxItems.Item(2).DisplayName = "Longer than specified destination"
+        .ComboBoxItems.Item(2).Switch = "longerthan"
+
+        ' Per its labels, the Operator choice qualifies the destination and mask given in slots 1
+        ' and 2.
+        .ConcatenateTextValueToPrevText = True
+        .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        .SyntaxPosition = 6
+    End With
+
+    With CommandsList.Item(1)
+        .Index = 1
+        .DisplayName = "Destination Address"
+        .Switch = "dest="
+        .InputControlType = ControlTypeStruct.MyTextBox
+        .AutoQuote = True
+        .ConcatenateTextValueToPrevText = True
+        .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        .SyntaxPosition = 7
+    End With
+
+    With CommandsList.Item(2)
+        .Index = 2
+        .DisplayName = "Destination Mask"
+        .Switch = "mask="
+        .InputControlType = ControlTypeStruct.MyTextBox
+        .AutoQuote = True
+        .ConcatenateTextValueToPrevText = True
+        .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        .SyntaxPosition = 8
+    End With
+
+    With CommandsList.Item(3)
+        .Index = 3
+        .DisplayName = "View"
+        .Switch = "view="
+        .InputControlType = ControlTypeStruct.MyComboBox
+
+        ReDim .ComboBoxItems.Item(2)
+        .ComboBoxItems.Count = 3
+        .ComboBoxItems.Item(0).DisplayName = "Unicast"
+        .ComboBoxItems.Item(0).Switch = "unicast"
+
+        .ComboBoxItems.Item(1).DisplayName = "Multicast"
+        .ComboBoxItems.Item(1).Switch = "multicast"
+
+        .ComboBoxItems.Item(2).DisplayName = "Both"
+        .ComboBoxItems.Item(2).Switch = "both"
+
+        .AutoQuote = True
+        .ConcatenateTextValueToPrevText = True
+        ' View alone uses the group 2 background colour, which sets it apart from the other
+        ' fields.
+        .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
+        .SyntaxPosition = 9
+    End With
+
+    With CommandsList.Item(4)
+        .Index = 4
+        .DisplayName = "Protocol"
+        .Switch = "proto="
+        .InputControlType = ControlTypeStruct.MyComboBox
+
+        ' Upper bound 6 gives seven slots, matching Count 7. Entries are kept in alphabetical
+        ' order by label.
+        ReDim .ComboBoxItems.Item(6)
+        .ComboBoxItems.Count = 7
+        .ComboBoxItems.Item(0).DisplayName = "Auto-Static"
+        .ComboBoxItems.Item(0).Switch = "autostatic"
+        .ComboBoxItems.Item(1).DisplayName = "Local"
+        .ComboBoxItems.Item(1).Switch = "local"
+        .ComboBoxItems.Item(2).DisplayName = "Network Management"
+        .ComboBoxItems.Item(2).Switch = "netmgmt"
+        .ComboBoxItems.Item(3).DisplayName = "Non dial on demand"
+        .ComboBoxItems.Item(3).Switch = "nondod"
+        .ComboBoxItems.Item(4).DisplayName = "OSPF"
+        .ComboBoxItems.Item(4).Switch = "ospf"
+        .ComboBoxItems.Item(5).DisplayName = "RIP"
+        .ComboBoxItems.Item(5).Switch = "rip"
+        .ComboBoxItems.Item(6).DisplayName = "Static"
+        .ComboBoxItems.Item(6).Switch = "static"
+
+        .ConcatenateTextValueToPrevText = True
+        .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        .SyntaxPosition = 10
+    End With
+
+    With CommandsList.Item(5)
+        .Index = 5
+        .DisplayName = "Help"
+        .Switch = "/?"
+        .ExecuteOnDBLClick = True
+        .PermanentBgColor = globalHelpItemBackgroundColoR_
+        .IsHelpItem = True
+        ' Help stays last at 11; positions run 6 to 11 in slot order.
+        .SyntaxPosition = 11
+    End With
+
+    Return CommandsList
+End Function
+End Module

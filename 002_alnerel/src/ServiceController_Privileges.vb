@@ -1,0 +1,78 @@
+Module ServiceController_Privileges
+
+     Function InitializeServiceControllerPrivilegesData() As MyCommandItemCollection
+        Dim aCommand As New MyCommandItemCollection, Scratch As New MyCommandItem
+        Dim lDispIndex As Integer = -1, lSyntaxPosition As Integer
+        aCommand.ExtractDataOfSelectedItemOnly = False
+        aCommand.IsEndOfBranch = True
+        aCommand.CurrentlySelectedItemIndex = -1
+
+        ' Each call leaves the shared counter two lower, which shifts the positions of every later
+        ' command built from it.
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 2
+
+        lSyntaxPosition = globalNextSyntaxPosition_
+
+        ' servername
+        Scratch = InitializeMyCommandItem()
+        lDispIndex = lDispIndex + 1
+        lSyntaxPosition = lSyntaxPosition + 1
+        Scratch.Index = lDispIndex
+        Scratch.DisplayName = "Server Name"
+        Scratch.SharedValuesGroupIndex = 57
+        Scratch.InputControlType = 1
+        Scratch.AutoQuote = True
+        Scratch.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
+        Scratch.SyntaxPosition = lSyntaxPosition
+        ReDim Preserve aCommand.Item(lDispIndex)
+        aCommand.Item(lDispIndex) = Scratch
+
+        ' name of service
+        lSyntaxPosition = lSyntaxPosition + 1
+        Scratch = InitializeMyCommandItem()
+        lDispIndex = lDispIndex + 1
+        lSyntaxPosition = lSyntaxPosition + 1
+        Scratch.Index = lDispIndex
+        Scratch.DisplayName = "service name"
+        Scratch.SharedValuesGroupIndex = 58
+        Scratch.InputControlType = 1
+        Scratch.IsRequired = True
+        Scratch.AutoQuote = True
+        Scratch.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        Scratch.SyntaxPosition = lSyntaxPosition
+        ReDim Preserve aCommand.Item(lDispIndex)
+        aCommand.Item(lDispIndex) = Scratch
+
+        ' privileges
+        Scratch = InitializeMyCommandItem()
+        lDispIndex = lDispIndex + 1
+        lSyntaxPosition = lSyntaxPosition + 1
+        Scratch.Index = lDispIndex
+        Scratch.DisplayName = "privileges"
+        Scratch.InputControlType = 1
+        Scratch.IsRequired = True
+        Scratch.AutoQuote = True
+        Scratch.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        Scratch.SyntaxPosition = lSyntaxPosition
+        ReDim Preserve aCommand.Item(lDispIndex)
+        aCommand.Item(lDispIndex) = Scratch
+
+        ' ADD the help item
+        Dim aRec As New MyCommandItem
+        lDispIndex = lDispIndex + 1
+        lSyntaxPosition = lSyntaxPosition + 1
+        aRec.Index = lDispIndex
+        aRec.DisplayName = "Help"
+        aRec.ExecuteOnDBLClick = True
+        aRec.PermanentBgColor = globalHelpItemBackgroundColoR_
+        aRec.IsHelpItem = True
+        aRec.SyntaxPosition = lSyntaxPosition
+        ReDim Preserve aCommand.Item(lDispIndex)
+        aCommand.Item(lDispIndex) = aRec
+
+        ' lDispIndex started at -1 and ends at 3, giving a Count of 4.
+        aCommand.Count = lDispIndex + 1
+        InitializeServiceControllerPrivilegesData = aCommand
+    End Function
+
+End Module

@@ -1,0 +1,107 @@
+Imports System.IO
+Imports System.ComponentModel
+
+''' <summary>
+''' Builds the fields for starting a service: Server Name, a required service name, service
+''' arguments, then Help.
+''' </summary>
+Module ServiceController_Start
+    Function InitializeServiceControllerStartData() As MyCommandItemCollection
+        Dim tempMyCommandItemCollection As MyCommandItemCollection = New MyCommandItemCollection
+
+        tempMyCommandItemCollection.ExtractDataOfSelectedItemOnly = False
+        tempMyCommandItemCollection.IsEndOfBranch = True   '...In other words, a "leaf" (e.g. cannot spring tenure into another branch)
+        tempMyCommandItemCollection.CurrentlySelectedItemIndex = -1     '  No item has been selected between applications startups
+
+        Dim tempMyCommandItem As MyCommandItem = New MyCommandItem        '  ...Create a temporary  MyCommandItem variable that will shortly be 
+        '  copied to one of the MyCommandItem variables in 
+        '  '...'CommandItemCollection.Item() array of MyCommandItem variables.
+        Dim tempCmdItemIndex As Integer = -1            '  ...Initialize variable to specify the Index property,
+        '  and thus the array position, of the item being collected
+
+        globalNextSyntaxPosition_ -= 2 '...For "SC" 
+
+        ' Starts from the shared global, which has already been lowered by 2. Each call lowers it
+        ' again.
+        Dim iSyntaxPosition As Integer = globalNextSyntaxPosition_
+        tempMyCommandItem = InitializeMyCommandItem()     '  REQUIRED
+        tempCmdItemIndex += 1
+        iSyntaxPosition += 1
+
+        tempMyCommandItem.Index = tempCmdItemIndex
+        tempMyCommandItem.DisplayName = "Server Name"
+        tempMyCommandItem.SharedValuesGroupIndex = 57
+        tempMyCommandItem.InputControlType = InputControlTypes.TextBox   'Use TextBox for string data entry
+        tempMyCommandItem.AutoQuote = True      ' server name
+        tempMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_  ' REQUIRED!        
+        tempMyCommandItem.SyntaxPosition = iSyntaxPosition
+        With tempMyCommandItemCollection
+            ReDim Preserve .Item(tempCmdItemIndex)
+            .Item(tempCmdItemIndex) = tempMyCommandItem
+        End With
+
+
+        ' Skips one position. With a global of 10, Server Name gets 11 and service name gets 13.
+        iSyntaxPosition += 1
+        tempMyCommandItem = InitializeMyCommandItem()     '  REQUIRED
+        tempCmdItemIndex += 1
+        iSyntaxPosition += 1
+
+        tempMyCommandItem.Index = tempCmdItemIndex
+        tempMyCommandItem.DisplayName = "service name"
+        tempMyCommandItem.SharedValuesGroupIndex = 58
+        tempMyCommandItem.InputControlType = InputControlTypes.TextBox   'Use TextBox for string data entry
+        tempMyCommandItem.IsRequired = True
+        tempMyCommandItem.AutoQuote = True      ' service name
+        tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_  ' REQUIRED!        
+        tempMyCommandItem.SyntaxPosition = iSyntaxPosition
+        With tempMyCommandItemCollection
+            ReDim Preserve .Item(tempCmdItemIndex)
+            .Item(tempCmdItemIndex) = tempMyCommandItem
+        End With
+
+
+        tempMyCommandItem = InitializeMyCommandItem()     '  REQUIRED
+        tempCmdItemIndex += 1
+        iSyntaxPosition += 1
+
+        tempMyCommandItem.Index = tempCmdItemIndex
+        tempMyCommandItem.DisplayName = "Service Arguments"
+        tempMyCommandItem.InputControlType = InputControlTypes.TextBox   'Use TextBox for string data entry
+        ' All arguments share this one TextBox. It has no Switch and takes the position right
+        ' after the service name.
+        tempMyCommandItem.AutoQuote = True
+        tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_  ' REQUIRED!        
+        tempMyCommandItem.SyntaxPosition = iSyntaxPosition
+        With tempMyCommandItemCollection
+            ReDim Preserve .Item(tempCmdItemIndex)
+            .Item(tempCmdItemIndex) = tempMyCommandItem
+        End With
+
+
+        ' Made with New rather than InitializeMyCommandItem, so it starts from the type's
+        ' defaults.
+        Dim tempMyCommandHelpItem As MyCommandItem = New MyCommandItem    '  REQUIRED                    
+        tempCmdItemIndex += 1
+        iSyntaxPosition += 1
+        tempMyCommandHelpItem.Index = tempCmdItemIndex
+        tempMyCommandHelpItem.DisplayName = "Help"
+        tempMyCommandHelpItem.ExecuteOnDBLClick = True
+        tempMyCommandHelpItem.PermanentBgColor = globalHelpItemBackgroundColoR_  ' * - REQUIRED!
+        tempMyCommandHelpItem.IsHelpItem = True
+        tempMyCommandHelpItem.SyntaxPosition = iSyntaxPosition
+        With tempMyCommandItemCollection
+            ReDim Preserve .Item(tempCmdItemIndex)
+            .Item(tempCmdItemIndex) = tempMyCommandHelpItem
+        End With
+
+
+        '  REQUIRED STATEMENTS
+
+        tempMyCommandItemCollection.Count = tempCmdItemIndex + 1
+
+        ' Four items with indexes 0 to 3. With a global of 10, the positions are 11, 13, 14 and
+        ' 15.
+        Return tempMyCommandItemCollection
+    End Function
+End Module

@@ -1,0 +1,41 @@
+Module WINS_Server_Add_Server
+    Public Function InitializeNetshWINSServerAddServerData() As MyCommandItemCollection
+        With InitializeNetshWINSServerAddServerData
+            ' Two slots: the required server field at position 6 and help at 7.
+            .Count = 2
+            ReDim .Item(1)
+            .ExtractDataOfSelectedItemOnly = False
+            .IsEndOfBranch = True
+            .CurrentlySelectedItemIndex = -1
+            .ParentName = "Netsh WINS Server Add Server"
+
+            Dim ii As New MyCommandItem
+
+            ii.Index = 0
+            ii.DisplayName = "Server Name/IP"
+            ' Uses the same "server=" switch as Add Partner, but no SharedValuesGroupIndex is set
+            ' here.
+            ii.Switch = "server="
+            ii.InputControlType = 1
+            ii.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+            ii.ConcatenateTextValueToPrevText = True
+            ii.AutoQuote = True
+            ii.IsRequired = True
+            ii.SyntaxPosition = 6
+            .Item(0) = ii
+
+            Dim jj As New MyCommandItem
+
+            jj.Index = 1
+            jj.DisplayName = "Help"
+            jj.Switch = "/?"
+            jj.ExecuteOnDBLClick = True
+            jj.PermanentBgColor = globalHelpItemBackgroundColoR_
+            jj.IsHelpItem = True
+            jj.SyntaxPosition = 7
+            .Item(1) = jj
+
+
+        End With
+    End Function
+End Module

@@ -1,0 +1,63 @@
+Option Explicit On
+
+Imports alnerel.Declarations
+Imports alnerel.Functions
+
+Module WMIC_GlobalSwitches_Authority
+''' <summary>
+''' Builds the authority switch items: a required free-text value field, then the help entry.
+''' </summary>
+Public Function InitializeWMICGlobalSwitchesAuthorityData() As alnerel.MyCommandItemCollection
+
+  Dim r_ As New alnerel.MyCommandItemCollection
+  With r_
+    .ExtractDataOfSelectedItemOnly = False
+    .IsEndOfBranch = True
+    .CurrentlySelectedItemIndex = -1
+
+    Dim i_ As Integer = -1
+
+    Dim item_ As alnerel.MyCommandItem
+
+    globalNextSyntaxPosition_ += 1
+    ' The shared counter moves by only one here, while syntaxpos moves once per item. So the items
+    ' start one past the new counter value.
+    Dim syntaxpos As Integer = globalNextSyntaxPosition_
+
+    item_ = InitializeMyCommandItem()
+    i_ += 1 : syntaxpos += 1
+    item_.Index = i_
+    item_.DisplayName = "authority type"
+    item_.Switch = ":"
+    item_.InputControlType = alnerel.Declarations.MyInputControlType.TextBox
+    item_.IsRequired = True
+    item_.AutoQuote = True
+    item_.ConcatenateTextValueToPrevText = True
+    item_.ConcatenateSwitchToPrevText = True
+    item_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+
+    item_.SyntaxPosition = syntaxpos
+    ReDim Preserve .Item(i_)
+    .Item(i_) = item_
+
+    item_ = New MyCommandItem()
+    i_ += 1 : syntaxpos += 1
+    item_.Index = i_
+    item_.DisplayName = "Help"
+    item_.Switch = "/?"
+    item_.ExecuteOnDBLClick = True
+    item_.PermanentBgColor = globalHelpItemBackgroundColoR_
+    item_.IsHelpItem = True
+    item_.SyntaxPosition = syntaxpos
+    ReDim Preserve .Item(i_)
+    .Item(i_) = item_
+
+
+    ' Count is one more than the last index.
+    .Count = i_ + 1
+  End With
+
+  Return r_
+
+End Function
+End Module

@@ -1,0 +1,61 @@
+Option Explicit On
+
+Imports alnerel.Declarations
+Imports alnerel.Functions
+
+Module WMIC_GlobalSwitches_Namespace
+''' <summary>
+''' Builds the namespace switch items: a required free-text field, then the help entry.
+''' </summary>
+Public Function InitializeWMICGlobalSwitchesNamespaceData() As alnerel.MyCommandItemCollection
+
+  Dim r_ As New alnerel.MyCommandItemCollection
+  With r_
+    .ExtractDataOfSelectedItemOnly = False
+    .IsEndOfBranch = True
+    .CurrentlySelectedItemIndex = -1
+
+    Dim i_ As Integer = -1
+
+    Dim item_ As alnerel.MyCommandItem
+
+    globalNextSyntaxPosition_ += 1
+    ' Copied after the shared counter is raised, so later calls start from a higher position.
+    Dim syntaxpos As Integer = globalNextSyntaxPosition_
+
+    item_ = InitializeMyCommandItem()
+    i_ += 1 : syntaxpos += 1
+    item_.Index = i_
+    item_.DisplayName = "name space"
+    item_.Switch = ":"
+    item_.InputControlType = alnerel.Declarations.MyInputControlType.TextBox
+    item_.IsRequired = True
+    item_.AutoQuote = True
+    item_.ConcatenateTextValueToPrevText = True
+    item_.ConcatenateSwitchToPrevText = True
+    item_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+    item_.SyntaxPosition = syntaxpos
+    ' Grows the array one slot per item. Preserve keeps the items stored before.
+    ReDim Preserve .Item(i_)
+    .Item(i_) = item_
+
+    item_ = New MyCommandItem()
+    i_ += 1 : syntaxpos += 1
+    item_.Index = i_
+    item_.DisplayName = "Help"
+    item_.Switch = "/?"
+    item_.ExecuteOnDBLClick = True
+    item_.PermanentBgColor = globalHelpItemBackgroundColoR_
+    item_.IsHelpItem = True
+    item_.SyntaxPosition = syntaxpos
+    ReDim Preserve .Item(i_)
+    .Item(i_) = item_
+
+
+    .Count = i_ + 1
+  End With
+
+  Return r_
+
+End Function
+End Module

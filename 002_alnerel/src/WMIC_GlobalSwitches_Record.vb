@@ -1,0 +1,64 @@
+Option Explicit On
+
+Imports alnerel.Declarations
+Imports alnerel.Functions
+
+Module WMIC_GlobalSwitches_Record
+''' <summary>
+''' Builds the record switch items: a required file path field, then the help entry.
+''' </summary>
+Public Function InitializeWMICGlobalSwitchesRecordData() As alnerel.MyCommandItemCollection
+
+  Dim r_ As New alnerel.MyCommandItemCollection
+  With r_
+    .ExtractDataOfSelectedItemOnly = False
+    .IsEndOfBranch = True
+    .CurrentlySelectedItemIndex = -1
+
+    Dim i_ As Integer = -1
+
+    Dim item_ As alnerel.MyCommandItem
+
+    globalNextSyntaxPosition_ += 1
+    Dim syntaxpos As Integer = globalNextSyntaxPosition_
+
+    item_ = InitializeMyCommandItem()
+    i_ += 1 : syntaxpos += 1
+    item_.Index = i_
+    item_.DisplayName = "file path"
+    item_.Switch = ":"
+    item_.InputControlType = alnerel.Declarations.MyInputControlType.TextBox
+    ' A FileSave browse dialog. The filter string below, in description|pattern form, offers only
+    ' .xml files.
+    item_.BrowseDialogType = alnerel.Declarations.BrowseDialogTypeStruct.FileSave
+    item_.IsRequired = True
+    item_.AutoQuote = True
+    item_.FileFilterString = "XML files(*.xml)|*.xml"
+    item_.ConcatenateTextValueToPrevText = True
+    item_.ConcatenateSwitchToPrevText = True
+    item_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+    item_.SyntaxPosition = syntaxpos
+    ReDim Preserve .Item(i_)
+    .Item(i_) = item_
+
+    ' Built with New rather than InitializeMyCommandItem, as in every help entry.
+    item_ = New MyCommandItem()
+    i_ += 1 : syntaxpos += 1
+    item_.Index = i_
+    item_.DisplayName = "Help"
+    item_.Switch = "/?"
+    item_.ExecuteOnDBLClick = True
+    item_.PermanentBgColor = globalHelpItemBackgroundColoR_
+    item_.IsHelpItem = True
+    item_.SyntaxPosition = syntaxpos
+    ReDim Preserve .Item(i_)
+    .Item(i_) = item_
+
+
+    .Count = i_ + 1
+  End With
+
+  Return r_
+
+End Function
+End Module

@@ -1,0 +1,31 @@
+Module _DHCP_Server_shared_switch
+    Function InitializeDHCPServerSharedSwitchData() As MyCommandItem
+
+        ' Static keeps the flag across calls, so SharedItems.Item(1) is filled only on the first
+        ' call and returned as it stands afterwards.
+        Static isFirstCall As Boolean = True
+
+        If isFirstCall Then
+
+            With MyCommandItem.SharedItems.Item(1)
+
+                .Index = 0
+                .DisplayName = "Server"
+                .Switch = "/s"
+                .SharedValuesGroupIndex = 1
+                .InputControlType = enuCommandItemViewTypes.VTtextbox
+                .AutoQuote = True
+                .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
+                ' Position 2 places this switch ahead of menus that start at 3.
+                .SyntaxPosition = 2
+
+            End With
+
+            isFirstCall = False
+
+        End If
+
+        InitializeDHCPServerSharedSwitchData = MyCommandItem.SharedItems.Item(1)
+
+    End Function
+End Module

@@ -1,0 +1,48 @@
+Module FSUtil_Quota_Enforce
+    ''' <summary>
+    ''' Same shape as quota disable: one required volume at position 4, then Help at 5.
+    ''' </summary>
+    Public Function InitializeFSUtilQuotaEnforceData() As MyCommandItemCollection
+
+        Dim oMyCommandItemCollection As New MyCommandItemCollection
+
+        With oMyCommandItemCollection
+            ' Count drives the ReDim, so both stay at 2 unless an item is added.
+            .Count = 2
+            ReDim .Item(.Count - 1)
+            .ExtractDataOfSelectedItemOnly = False
+            .IsEndOfBranch = True
+            .CurrentlySelectedItemIndex = -1
+
+            Dim a_myCommandItem As New MyCommandItem
+            With a_myCommandItem
+                .Index = 0
+                .DisplayName = "Volume/Path Name"
+                .BrowseDialogType = BrowseDialogTypeStruct.Folder
+                .InputControlType = STDComboOrText
+                .AutoQuote = True
+                .IsRequired = True
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+                .SyntaxPosition = 4
+            End With
+            .Item(0) = a_myCommandItem
+
+            ' A fresh instance keeps the volume item's settings off the Help item.
+            a_myCommandItem = New MyCommandItem
+            With a_myCommandItem
+                .Index = 1
+                .DisplayName = "Help"
+                .Switch = ""
+                .ExecuteOnDBLClick = True
+                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .IsHelpItem = True
+                .SyntaxPosition = 5
+            End With
+            .Item(1) = a_myCommandItem
+
+        End With
+
+        Return oMyCommandItemCollection
+
+    End Function
+End Module

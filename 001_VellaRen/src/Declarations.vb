@@ -5,19 +5,6 @@ Option Compare Text
 ''' </summary>
 Friend Module Declarations
 
-    'Enumerations
-    Public Enum InputControlTypeEnum
-        ''' <summary>
-        ''' Numbering starts at 1, so an unset Integer field holding this enum (0) matches no
-        ''' member.
-        ''' </summary>
-        TextBox = 1
-        CheckBox = 2
-        CheckBoxAndCombobox = 3
-        ComboBox = 4
-        TextAndComboBox = 5
-        TextAndCheckBox = 6
-    End Enum
 
     'Structures
     Public Structure TagStruct
@@ -188,13 +175,6 @@ Friend Module Declarations
         Dim NicName As Short
         Dim Users As Short
     End Structure
-    Public Structure OSKeyStringsStruct
-        Dim WindowsVistaHomeEditions As String
-        Dim WindowsVistaAllEditions As String
-        Dim WindowsServer2003 As String
-        Dim WindowsXP As String
-        Dim WindowsXP_WindowsServer2003 As String
-    End Structure
 
     Public Structure _RECT
         Dim left As Long
@@ -302,11 +282,9 @@ Friend Module Declarations
     Public globalPromptWindowPassworD_ As New Security.SecureString
     Public globalInternalFinalCommandStrinG_ As String
     Public globalExternalFinalCommandStrinG_ As String
-    Public netshParentIndeX_ As Integer
     Public globalCallFromLoginForM_ As Boolean = False
 
     Public procesS_ As New Process
-    Public osKeyStringS_ As OSKeyStringsStruct
     Public processOSKeyStringS_ As Boolean = False
 
     ''' <summary>
@@ -352,8 +330,6 @@ Friend Module Declarations
     Public globalReadOnlyItemForegroundColoR_ As Color = Color.White
     Public globalSelectionForegroundColoR_ As Color = Color.White
     Public globalSelectionBackgroundColoR_ As Color = Color.Blue
-    Public globaldefaultItemForegroundColoR_ As Color = Color.Black
-    Public globaldefaultItemBackgroundColoR_ As Color = Color.White
     Public globalSetItemForegroundColoR_ As Color = Color.Red
     Public globalDisabledItemForegroundColoR_ As Color = Color.Gray
     ''' <summary>
@@ -363,7 +339,6 @@ Friend Module Declarations
     Public globalSetItemBackgroundColoR_ As Color = Color.Empty
     Public globalReadOnlyItemBackgroundColoR_ As Color = Color.FromArgb(0, 90, 0)
     Public globalGUIToolBGColoR_ As Color = Color.FromArgb(215, 235, 169)
-    Public globalHelpItemBackgroundColoR_ As Color = Color.FromArgb(255, 255, 150)
     Public globalHelpItemForegroundColoR_ As Color = Color.FromArgb(0, 0, 0)
     Public globalcommandrootForegroundColoR_ As Color = Color.Cyan
     Public globalHighlightedcommandBackgroundColoR_ As Color = Color.Blue
@@ -371,9 +346,7 @@ Friend Module Declarations
     Public globalcommandswitchForegroundColoR_ As Color = Color.FromArgb(255, 160, 160)
     'User-input variables end
 
-    Public yesNoCombO_ As alnerel.MyComboBoxItemsStruct
     Public globalBrowseDialogTypE_ As Declarations.BrowseDialogTypeStruct
-    Public helpIteM1_ As New alnerel.MyCommandItem
     Public globalDHCPServeR_ As String
     Public globalDHCPMscopE_ As String
     Public globalDHCPScopE_ As String

@@ -154,3 +154,15 @@ Public Structure SharedItemsStruct
     Public Count As Integer
     Public Item() As MyCommandItem
 End Structure
+
+''' <summary>
+''' The type of Declarations.Flags; no flag is read yet.
+''' </summary>
+Public Class MyFlags
+End Class
+
+''' <summary>
+''' The type of MyARPObjStruct.IFaceInfo; nothing fills it yet.
+''' </summary>
+Public Class MyInterfaceInfoCollection
+End Class

@@ -12,7 +12,7 @@ Imports System
 ''' Process-wide state shared by every form and module. Nothing here is synchronised, so a value
 ''' written on one thread is read unguarded on any other.
 ''' </summary>
-Module Declarations
+Public Module Declarations
 
   Public SelectedItemIndex As Integer
   Public AlertIdItemIndex As Integer
@@ -49,21 +49,115 @@ Module Declarations
   Public globalDateFormat As String
 
   ''' <summary>
-  ''' Colours are plain Integers that the command tables copy into each row's PermanentBgColor when
-  ''' the table is built. Assign them before any Initialize...Data call, or those rows keep 0;
-  ''' changing them later does not recolour rows already built.
+  ''' Colours that the command tables copy into each row's PermanentBgColor when the table is
+  ''' built. Class1.Init assigns them before any Initialize...Data call, or those rows keep
+  ''' Color.Empty; changing them later does not recolour rows already built.
   ''' </summary>
-  Public globalItemGroup_1_BackgroundColoR_ As Integer
-  Public globalItemGroup_2_BackgroundColoR_ As Integer
-  Public globalItemGroup_3_BackgroundColoR_ As Integer
-  Public globalItemGroup_4_BackgroundColoR_ As Integer
-  Public globalItemGroup_5_BackgroundColoR_ As Integer
-  Public globalGroupItemTitleBackColoR_ As Integer
-  Public globalItemIsBeingChangedBackColoR_ As Integer
-  Public globalGroupOptionalItemTitleBackColoR_ As Integer
-  Public globalBackColoR_ As Integer
-  Public globalNodeItemBackColoR_ As Integer
-  Public globalHelpItemBackgroundColoR_ As Integer
+  Public globalItemGroup_1_BackgroundColoR_ As Color
+  Public globalItemGroup_2_BackgroundColoR_ As Color
+  Public globalItemGroup_3_BackgroundColoR_ As Color
+  Public globalItemGroup_4_BackgroundColoR_ As Color
+  Public globalItemGroup_5_BackgroundColoR_ As Color
+  Public globalGroupItemTitleBackColoR_ As Color
+  Public globalItemIsBeingChangedBackColoR_ As Color
+  Public globalGroupOptionalItemTitleBackColoR_ As Color
+  Public globalBackColoR_ As Color
+  Public globalNodeItemBackColoR_ As Color
+  Public globalHelpItemBackgroundColoR_ As Color
+
+  'Enumerations
+  Public Enum InputControlTypeEnum
+    ''' <summary>
+    ''' Numbering starts at 1, so an unset Integer field holding this enum (0) matches no
+    ''' member.
+    ''' </summary>
+    TextBox = 1
+    CheckBox = 2
+    CheckBoxAndCombobox = 3
+    ComboBox = 4
+    TextAndComboBox = 5
+    TextAndCheckBox = 6
+  End Enum
+
+  Public Structure OSKeyStringsStruct
+    Dim WindowsVistaHomeEditions As String
+    Dim WindowsVistaAllEditions As String
+    Dim WindowsServer2003 As String
+    Dim WindowsXP As String
+    Dim WindowsXP_WindowsServer2003 As String
+  End Structure
+
+  Public netshParentIndeX_ As Integer
+  Public osKeyStringS_ As OSKeyStringsStruct
+  Public yesNoCombO_ As MyComboBoxItemsStruct
+  Public helpIteM1_ As New MyCommandItem
+  Public globaldefaultItemForegroundColoR_ As Color = Color.Black
+  Public globaldefaultItemBackgroundColoR_ As Color = Color.White
+
+  ''' <summary>
+  ''' The syntax position that the next option of a command takes. Root builders set it before
+  ''' they call a command's builder, and the builders count it up as they add options.
+  ''' </summary>
+  Public globalNextSyntaxPosition_ As Integer
+  Public globalItemGroup_6_BackgroundColoR_ As Color
+
+  ''' <summary>
+  ''' Browse dialog kinds, with the values that the program's Form1_Load gives its own copy.
+  ''' </summary>
+  Public Enum BrowseDialogTypeStruct As Short
+    None = 0
+    FileOpen = 1
+    FileSave = 2
+    Folder = 3
+    NicID = 4
+    NicName = 5
+    FileOpen_Folder = 6
+    FileSave_Folder = 7
+    Users = 20
+  End Enum
+
+  ''' <summary>
+  ''' The characters of the DependencyPolicies grammar that the program parses:
+  ''' subitem+subitem^codes~codes.
+  ''' </summary>
+  Public Const BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR As String = "^"
+  Public Const VALUE_OF_DEPENDENT_ITEM_SEPARATOR As String = "~"
+  Public Const ADD_DEPENDENT_ITEM_SEPARATOR As String = "+"
+
+  ''' <summary>
+  ''' Shared drop-down lists; Class1.Init fills them before any tree is built.
+  ''' </summary>
+  Public enabledDisabledCombo_ As MyComboBoxItemsStruct
+  Public enableDisableCombo_ As MyComboBoxItemsStruct
+  Public onOffCombO_ As MyComboBoxItemsStruct
+  Public trueFalseCombO_ As MyComboBoxItemsStruct
+
+  Private comboIndexSteP_ As Integer
+
+  ''' <summary>
+  ''' Gives the slot of the next drop-down entry. Every entry takes two calls, one for its
+  ''' DisplayName and one for its Switch, so the slot moves on at every second call; SetComboBoxData
+  ''' makes the second call itself. DefaultValue True starts a new list at slot 0 and returns 0.
+  ''' ResetCounter does not change the count.
+  ''' </summary>
+  Public Function IncrementComboIndex(Optional ByVal DefaultValue As Boolean = False, Optional ByVal ResetCounter As Boolean = False) As Integer
+    If DefaultValue Then
+      comboIndexSteP_ = 0
+      Return 0
+    End If
+    IncrementComboIndex = comboIndexSteP_ \ 2
+    comboIndexSteP_ += 1
+  End Function
+
+  ''' <summary>
+  ''' Puts one entry into slot Index of a drop-down list, growing the list to hold it.
+  ''' </summary>
+  Public Sub SetComboBoxData(ByRef ComboBoxItems As MyComboBoxItemsStruct, ByVal DataItem As String, ByVal DataValue As String, ByVal Index As Integer)
+    If ComboBoxItems.Item Is Nothing OrElse ComboBoxItems.Item.Length <= Index Then ReDim Preserve ComboBoxItems.Item(Index)
+    ComboBoxItems.Item(Index).DisplayName = DataItem
+    ComboBoxItems.Item(IncrementComboIndex()).Switch = DataValue
+    If ComboBoxItems.Count <= Index Then ComboBoxItems.Count = Index + 1
+  End Sub
 
   Public globalAllowCurrencyConversion As Boolean
   Public globalDefaultOnLine As String

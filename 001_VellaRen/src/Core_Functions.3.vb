@@ -99,28 +99,28 @@ Partial Module Core_Functions
             'containing control/ textbox. This is done to enable the transfer of combo
             'box selection between this combo box and its combo box with its own text
             'value containing control and vice versa
-            If (destinatioN_.InputControlType = InputControlTypE.COMBOBOX_ _
-            Or destinatioN_.InputControlType = InputControlTypE.RECORD_AND_COMBO_ _
-            Or destinatioN_.InputControlType = InputControlTypE.CHECK_COMBO_OR_DEFAULT_RECORD_And_COMBO_ _
-            Or destinatioN_.InputControlType = InputControlTypE.COMBOBOX_With_DEFAULT_TEXT) _
-            And (sourcE_.InputControlType = InputControlTypE.COMBOBOX_ _
-            Or sourcE_.InputControlType = InputControlTypE.RECORD_AND_COMBO_ _
-            Or sourcE_.InputControlType = InputControlTypE.CHECK_COMBO_OR_DEFAULT_RECORD_And_COMBO_ _
-            Or sourcE_.InputControlType = InputControlTypE.COMBOBOX_With_DEFAULT_TEXT) Then
+            If (destinatioN_.InputControlType = InputControlTypeEnum.ComboBox _
+            Or destinatioN_.InputControlType = InputControlTypeEnum.TextAndComboBox _
+            Or destinatioN_.InputControlType = InputControlTypeEnum.CheckBoxAndCombobox _
+            Or destinatioN_.InputControlType = InputControlTypeEnum.TextAndComboBox) _
+            And (sourcE_.InputControlType = InputControlTypeEnum.ComboBox _
+            Or sourcE_.InputControlType = InputControlTypeEnum.TextAndComboBox _
+            Or sourcE_.InputControlType = InputControlTypeEnum.CheckBoxAndCombobox _
+            Or sourcE_.InputControlType = InputControlTypeEnum.TextAndComboBox) Then
                 .ComboBoxItems.CurrentlySelected = sourcE_.ComboBoxItems.CurrentlySelected
             End If
             ' When the destination is RECORD_AND_COMBO_ with selection 0 and the source is a plain
             ' text type, the source's TextValue becomes the combo text. When both are
             ' combo-with-text types, their combo texts are copied directly.
-            If destinatioN_.InputControlType = InputControlTypE.RECORD_AND_COMBO_ _
-            And sourcE_.InputControlType <> InputControlTypE.COMBOBOX_With_DEFAULT_TEXT _
-            And sourcE_.InputControlType <> InputControlTypE.RECORD_AND_COMBO_ _
+            If destinatioN_.InputControlType = InputControlTypeEnum.TextAndComboBox _
+            And sourcE_.InputControlType <> InputControlTypeEnum.TextAndComboBox _
+            And sourcE_.InputControlType <> InputControlTypeEnum.TextAndComboBox _
             And destinatioN_.ComboBoxItems.CurrentlySelected = 0 Then
                 .TextAndComboTextValue = sourcE_.TextValue
-            ElseIf (destinatioN_.InputControlType = InputControlTypE.RECORD_AND_COMBO_ _
-            Or destinatioN_.InputControlType = InputControlTypE.COMBOBOX_With_DEFAULT_TEXT) _
-            And (sourcE_.InputControlType = InputControlTypE.RECORD_AND_COMBO_ _
-            Or sourcE_.InputControlType = InputControlTypE.COMBOBOX_With_DEFAULT_TEXT) Then
+            ElseIf (destinatioN_.InputControlType = InputControlTypeEnum.TextAndComboBox _
+            Or destinatioN_.InputControlType = InputControlTypeEnum.TextAndComboBox) _
+            And (sourcE_.InputControlType = InputControlTypeEnum.TextAndComboBox _
+            Or sourcE_.InputControlType = InputControlTypeEnum.TextAndComboBox) Then
                 .TextAndComboTextValue = sourcE_.TextAndComboTextValue
             End If
             .TextValue = sourcE_.TextValue

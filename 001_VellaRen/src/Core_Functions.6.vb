@@ -223,7 +223,7 @@ Partial Module Core_Functions
                 ' The list item's Index is used directly as the position in
                 ' globalExecutionHistoryTreE_.Branch, so the history list and Branch must stay in
                 ' the same order.
-                tempCopyTexT = globalExecutionHistoryTreE_.Branch.Item(Form1.ExecutionHistoryListView.SelectedItems(mainListviewItemsCounteR).Index).InternalSyntax
+                tempCopyTexT = globalExecutionHistoryTreE_.Branch(Form1.ExecutionHistoryListView.SelectedItems(mainListviewItemsCounteR).Index).InternalSyntax
                 If mainListviewItemsCounteR = 0 Then
                     mainCopyTexT = mainCopyTexT & Trim(tempCopyTexT)
                 Else

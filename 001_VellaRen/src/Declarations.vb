@@ -6,6 +6,29 @@ Option Compare Text
 Friend Module Declarations
 
 
+    Public Enum OverwriteModeEnum
+        ''' <summary>
+        ''' ExecuteCMD's redirection: none, a new file ( > ) or appended to a file ( >> ).
+        ''' </summary>
+        [Default] = 0
+        New_File_Overwrite = 1
+        Append_File = 2
+    End Enum
+
+    Public Enum MyListviewIndexes
+        ''' <summary>
+        ''' The slot of LastCommandsListView in globalListviewArraY_.
+        ''' </summary>
+        LastCommandsListview = 7
+    End Enum
+
+    Public Enum GUIToolS
+        ''' <summary>
+        ''' The command tree that holds the netsh root whose switch the Netsh config sets.
+        ''' </summary>
+        showNETSHConfig = 6
+    End Enum
+
     'Structures
     Public Structure TagStruct
         Dim MyCommandItemIndex As Integer

@@ -77,21 +77,21 @@ Partial Public Class Form1
         If currentIndexLocal_ >= 0 Then
             If globalCurrentMyCommandItemsBrancH_.Item(currentIndexLocal_).IsReadOnly = False Then
                 Select Case globalCurrentMyCommandItemsBrancH_.Item(currentIndexLocal_).InputControlType
-                    Case InputControlTypeEnum.MultilineText
+                    Case InputControlTypeEnum.TextBox
                         MultiInputText.Text = ""
-                    Case InputControlTypeEnum.Checkbox
+                    Case InputControlTypeEnum.CheckBox
                         InputCheckBox.Checked = False
-                    Case InputControlTypeEnum.Combo_CheckBox
+                    Case InputControlTypeEnum.CheckBoxAndCombobox
                         ' SelectedIndex 0 requires the combo to hold at least one entry, or the
                         ' assignment throws ArgumentOutOfRangeException.
                         ComboBox1.SelectedIndex = 0
                         InputCheckBox.Checked = False
-                    Case InputControlTypeEnum.Combo
+                    Case InputControlTypeEnum.ComboBox
                         ComboBox1.SelectedIndex = 0
-                    Case InputControlTypeEnum.Combo_Multi
+                    Case InputControlTypeEnum.TextAndComboBox
                         ComboBox1.SelectedIndex = 0
                         MultiInputText.Text = ""
-                    Case InputControlTypeEnum.Multi_CheckBox
+                    Case InputControlTypeEnum.TextAndCheckBox
                         MultiInputText.Text = ""
                         InputCheckBox.Checked = False
                 End Select
@@ -583,7 +583,7 @@ Partial Public Class Form1
 
                 If globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).IsDisabled = False Then
                     Select Case globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).InputControlType
-                        Case InputControlTypeEnum.MultilineText, InputControlTypeEnum.Combo_Multi, InputControlTypeEnum.Multi_CheckBox
+                        Case InputControlTypeEnum.TextBox, InputControlTypeEnum.TextAndComboBox, InputControlTypeEnum.TextAndCheckBox
                             AutomaticQuoteMarksToolStripMenuItem.Checked = globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).AutoQuote
                             AutomaticQuoteMarksToolStripMenuItem.Enabled = True
                         Case Else

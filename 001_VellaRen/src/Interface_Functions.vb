@@ -293,10 +293,10 @@ Module Interface_Functions
             Else
                 globalCaptureAutocompletE2_ = True
             End If
-            If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).InputControlType < MyCommandItemInputControlTypeConsts.MyCommandItemInputTextOnly Then
+            If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).InputControlType < InputControlTypeEnum.TextBox Then
 
             End If
-            If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).InputControlType = MyCommandItemInputControlTypeConsts.MyCommandItemInputTextOnly Then
+            If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).InputControlType = InputControlTypeEnum.TextBox Then
                 inputCheckboxGrouP_.Hide()
                 My.Forms.Form1.ComboBox1GroupBox.Hide()
                 globalListviewArraY_.Item(7).Listview_.Height = globalLastCommandsListviewDefaultHeighT_
@@ -311,7 +311,7 @@ Module Interface_Functions
                 inputTextBoX_.Text = globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).TextValue
                 globalMultiInputTextModifiedByUseR_ = True
             End If
-            If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).InputControlType = MyCommandItemInputControlTypeConsts.MyCommandItemInputCheckBox Then
+            If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).InputControlType = InputControlTypeEnum.CheckBox Then
                 inputCheckboxGrouP_.Show()
                 My.Forms.Form1.ComboBox1GroupBox.Hide()
                 My.Forms.Form1.MultiInputTextGroupBox.Hide()
@@ -339,7 +339,7 @@ Module Interface_Functions
             ' Combo layout: list view height 185, with the combo group at Y 190 under it. Item 0
             ' is always "Un-specified", so the real items are shifted by one, and
             ' CurrentlySelected 0 means nothing chosen.
-            If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).InputControlType = MyCommandItemInputControlTypeConsts.MyCommandItemInputComboBox Then
+            If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).InputControlType = InputControlTypeEnum.ComboBox Then
                 inputCheckboxGrouP_.Show()
                 My.Forms.Form1.MultiInputTextGroupBox.Hide()
                 positionvar2_.Y = 190
@@ -376,7 +376,7 @@ Module Interface_Functions
             ' Text-and-combo layout. The combo goes at Y 215 and the text box at Y 190. A combo
             ' item is chosen when its Switch equals the stored TextAndComboTextValue, and empty
             ' switches never match.
-            If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).InputControlType = MyCommandItemInputControlTypeConsts.MyCommandItemInputComboMultitextAndCombo Then
+            If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).InputControlType = InputControlTypeEnum.TextAndComboBox Then
                 Dim nullComboItemSelectedBuffer_ As Boolean = True
                 inputCheckboxGrouP_.Hide()
                 Dim positionvar3_ As New Point
@@ -431,7 +431,7 @@ Module Interface_Functions
                 End If
             End If
             ' Text-and-check-box layout: list view height 185, with the text box at Y 190.
-            If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).InputControlType = MyCommandItemInputControlTypeConsts.MyCommandItemInputTextAndCheckBox Then
+            If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).InputControlType = InputControlTypeEnum.TextAndCheckBox Then
                 inputCheckboxGrouP_.Show()
                 My.Forms.Form1.ComboBox1GroupBox.Hide()
                 Dim positionvar3_ As New Point
@@ -1310,11 +1310,11 @@ Module Interface_Functions
 
                 ' The prefixes mark the input type in the row text: "<- " for a check box, and
                 ' "<-> " for text with check box or for a combo box.
-                If myCommandItemS_.Item(iterator_).InputControlType = MyCommandItemInputControlTypeConsts.MyCommandItemInputCheckBox Then
+                If myCommandItemS_.Item(iterator_).InputControlType = InputControlTypeEnum.CheckBox Then
                     listviewgridcurrow_.Text = prefixstringinput1_ + displaynamestringbuffer_
-                ElseIf myCommandItemS_.Item(iterator_).InputControlType = MyCommandItemInputControlTypeConsts.MyCommandItemInputTextAndCheckBox Then
+                ElseIf myCommandItemS_.Item(iterator_).InputControlType = InputControlTypeEnum.TextAndCheckBox Then
                     listviewgridcurrow_.Text = prefixstringinput2_ + displaynamestringbuffer_
-                ElseIf myCommandItemS_.Item(iterator_).InputControlType = MyCommandItemInputControlTypeConsts.MyCommandItemInputComboBox Then
+                ElseIf myCommandItemS_.Item(iterator_).InputControlType = InputControlTypeEnum.ComboBox Then
                     listviewgridcurrow_.Text = prefixstringcombo_ + displaynamestringbuffer_
                 Else
                     listviewgridcurrow_.Text = displaynamestringbuffer_
@@ -2157,5 +2157,14 @@ Module Interface_Functions
         End If
 
     End Function
+
+    ''' <summary>
+    ''' Shows quick tutor page n (QuickTutor\n.htm beside the program) in QuickTutorDialog. The
+    ''' callers show it only while My.Settings.QuickTutorEnabled is True.
+    ''' </summary>
+    Public Sub DisplayQuickTutor(ByVal pagE_ As Integer)
+        QuickTutorDialog.QTWebBrowser.Navigate(IO.Path.Combine(My.Application.Info.DirectoryPath, "QuickTutor", pagE_ & ".htm"))
+        QuickTutorDialog.Show()
+    End Sub
 
 End Module

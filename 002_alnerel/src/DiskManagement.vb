@@ -21,7 +21,7 @@ Module DiskManagement
         ' so it ends where it started. Entries that copy it see the raised value, and so does
         ' every Initialize...Data call below: entering at 0 gives them 1. If any of those calls
         ' throws, the lowering step never runs and the global stays one higher.
-        globalSyntaxPositioN_ += 1 'increment by 1 to start at the top
+        globalNextSyntaxPosition_ += 1 'increment by 1 to start at the top
 
         '<tn>
         '<name>Disk</name>
@@ -37,7 +37,7 @@ Module DiskManagement
         ReDim Preserve thisCollection.Item(startingPos)
         thisCollection.Item(startingPos).DisplayName = "NT backup GUI"
         thisCollection.Item(startingPos).Description = "Windows NTBackup Wizard. Backup user data."
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "Ntbackup.exe"
         ' Index must equal the entry's array position. Taking it from startingPos, and never
         ' typing it in by hand, keeps that true when blocks are moved, added or removed.
@@ -55,7 +55,7 @@ Module DiskManagement
         ReDim Preserve thisCollection.Item(startingPos)
         thisCollection.Item(startingPos).DisplayName = "Backup restore"
         thisCollection.Item(startingPos).FullName = "Launch Backup and Restore Center"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         ' The whole command, including the /name argument, is kept in Switch. It is not split into
         ' program and arguments here.
         thisCollection.Item(startingPos).Switch = "Control.exe /name microsoft.backupandrestorecenter"
@@ -74,7 +74,7 @@ Module DiskManagement
         ReDim Preserve thisCollection.Item(startingPos)
         thisCollection.Item(startingPos).DisplayName = "Check disk"
         thisCollection.Item(startingPos).Description = "Check the file system and file system metadata of a volume for logical and physical errors"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "Chkdsk"
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
@@ -96,7 +96,7 @@ Module DiskManagement
         ReDim Preserve thisCollection.Item(startingPos)
         thisCollection.Item(startingPos).DisplayName = "Check NTFS"
         thisCollection.Item(startingPos).Description = "Display or modify automatic disk checking when the computer is started"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "Chkntfs"
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
@@ -112,7 +112,7 @@ Module DiskManagement
         ReDim Preserve thisCollection.Item(startingPos)
         thisCollection.Item(startingPos).DisplayName = "FRS conn stat"
         thisCollection.Item(startingPos).FullName = "File Replication Service Connection Status Report"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "Connstat"
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
@@ -128,7 +128,7 @@ Module DiskManagement
         ReDim Preserve thisCollection.Item(startingPos)
         thisCollection.Item(startingPos).DisplayName = "Convert"
         thisCollection.Item(startingPos).FullName = "Convert file Allocation Table (FAT) and FAT32 volumes to NT File System (NTFS)"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "Convert"
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
@@ -145,7 +145,7 @@ Module DiskManagement
         thisCollection.Item(startingPos).DisplayName = "disk defrag"
         thisCollection.Item(startingPos).FullName = "disk defragmenter GUI"
         thisCollection.Item(startingPos).Description = "rearrange fragmented data so your hard disk can work more efficiently"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "Dfrgui.exe"
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
@@ -163,7 +163,7 @@ Module DiskManagement
         thisCollection.Item(startingPos).DisplayName = "DFS Mgmt"
         thisCollection.Item(startingPos).FullName = "Distributed file system Management"
         thisCollection.Item(startingPos).Description = "Manage DFS Namespaces and DFS Replication."
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "dfsmgmt.msc"
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
@@ -182,7 +182,7 @@ Module DiskManagement
         thisCollection.Item(startingPos).DisplayName = "Defrag"
         thisCollection.Item(startingPos).FullName = "Defragment Volume command"
         thisCollection.Item(startingPos).Description = "Locate and consolidate fragmented files on local volumes to improve system performance"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "Defrag"
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
@@ -201,7 +201,7 @@ Module DiskManagement
         thisCollection.Item(startingPos).DisplayName = "DFS command"
         thisCollection.Item(startingPos).FullName = "Distributed File System Commands"
         thisCollection.Item(startingPos).Description = "configure a Distributed File System (DFS) tree"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "Dfscmd"
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
@@ -222,7 +222,7 @@ Module DiskManagement
         thisCollection.Item(startingPos).DisplayName = "DFS utility"
         thisCollection.Item(startingPos).FullName = "Distributed File System Utility"
         thisCollection.Item(startingPos).Description = "Perform operations on DFS namespaces"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "Dfsutil"
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
@@ -240,7 +240,7 @@ Module DiskManagement
         thisCollection.Item(startingPos).DisplayName = "Disk cleanup"
         thisCollection.Item(startingPos).FullName = "Launch Disk Cleanup Wizard"
         thisCollection.Item(startingPos).Description = "free up space on your hard disk by removing temporary Internet files, removing installed components and programs that you no longer use, and emptying the Recycle Bin"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "Cleanmgr.exe"
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).ExecuteOnDBLClick = True
@@ -257,7 +257,7 @@ Module DiskManagement
         thisCollection.Item(startingPos).DisplayName = "Disk mgmt" 'orig name was "gui tool disk mgmt"
         thisCollection.Item(startingPos).FullName = "Disk Management Console"
         thisCollection.Item(startingPos).Description = "Perform disk-related tasks, such as creating and formatting partitions and volumes, and assigning drive letters"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "Diskmgmt.msc"
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
@@ -274,7 +274,7 @@ Module DiskManagement
         thisCollection.Item(startingPos).DisplayName = "Share and Storage"
         thisCollection.Item(startingPos).FullName = "Share and Storage Management"
         thisCollection.Item(startingPos).Description = "Manage Shares and Volumes."
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "Storagemgmt.msc"
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
@@ -292,7 +292,7 @@ Module DiskManagement
         thisCollection.Item(startingPos).DisplayName = "Storage Explorer"
         thisCollection.Item(startingPos).FullName = "Storage Explorer"
         thisCollection.Item(startingPos).Description = "view and manage the Fibre Channel and iSCSI fabrics that are available in a storage area network (SAN)"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "storexpl.msc"
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
@@ -310,7 +310,7 @@ Module DiskManagement
         thisCollection.Item(startingPos).DisplayName = "Server Backup"
         thisCollection.Item(startingPos).FullName = "Windows Server Backup"
         thisCollection.Item(startingPos).Description = "Perform a backup or recovery of this server."
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "wbadmin.msc"
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
@@ -330,7 +330,7 @@ Module DiskManagement
         thisCollection.Item(startingPos).DisplayName = "Disk partition"
         thisCollection.Item(startingPos).FullName = "Disk Partition Commands"
         thisCollection.Item(startingPos).Description = "Manage disks, partitions, volumes, or virtual hard disks"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
         thisCollection.Item(startingPos).SubCommandsCollection = Diskpart.InitializeDiskpartData
@@ -344,7 +344,7 @@ Module DiskManagement
         ReDim Preserve thisCollection.Item(startingPos)
         thisCollection.Item(startingPos).DisplayName = "Disk probe"
         thisCollection.Item(startingPos).Description = "Edit sector data for drives on computers"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "Dskprobe.exe"
         thisCollection.Item(startingPos).ExecuteOnDBLClick = True
         thisCollection.Item(startingPos).Index = startingPos
@@ -361,7 +361,7 @@ Module DiskManagement
         ReDim Preserve thisCollection.Item(startingPos)
         thisCollection.Item(startingPos).DisplayName = "DM diagnostics"
         thisCollection.Item(startingPos).FullName = "Disk Manager Diagnostics"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "Dmdiag"
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
@@ -416,7 +416,7 @@ Module DiskManagement
         thisCollection.Item(startingPos).DisplayName = "Health chk"
         thisCollection.Item(startingPos).Description = " retrieve FRS-related state information that can be used to monitor or troubleshoot an FRS system"
         thisCollection.Item(startingPos).FullName = "File Replication Service Health Check"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "Health_chk"
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
@@ -432,7 +432,7 @@ Module DiskManagement
         ReDim Preserve thisCollection.Item(startingPos)
         thisCollection.Item(startingPos).DisplayName = "IO log sum"
         thisCollection.Item(startingPos).FullName = "File Replication Service Inbound and Outbound Logs Summary Report Tool"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "Iologsum"
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).SubCommandsCollection = IOLogSum.InitializeIOLogSumData
@@ -589,7 +589,7 @@ Module DiskManagement
         ReDim Preserve thisCollection.Item(startingPos)
         thisCollection.Item(startingPos).DisplayName = "RS op request"
         thisCollection.Item(startingPos).FullName = "Removable Storage Operator Requests Management Console"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "Ntmsoprq.msc"
         thisCollection.Item(startingPos).ExecuteOnDBLClick = True
         thisCollection.Item(startingPos).Index = startingPos
@@ -625,7 +625,7 @@ Module DiskManagement
         ReDim Preserve thisCollection.Item(startingPos)
         thisCollection.Item(startingPos).DisplayName = "RS setup wiz"
         thisCollection.Item(startingPos).FullName = "Remote Storage Setup Wizard"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         ' This is the same console as the RSA admin entry, so Switch values are not unique in this
         ' list. A lookup by Switch alone can't tell these two entries apart.
         thisCollection.Item(startingPos).Switch = "Rsadmin.msc"
@@ -714,7 +714,7 @@ Module DiskManagement
         ReDim Preserve thisCollection.Item(startingPos)
         thisCollection.Item(startingPos).DisplayName = "append"
         thisCollection.Item(startingPos).FullName = "open data files in specified directories as if they were in the current directory"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "Append"
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
@@ -731,7 +731,7 @@ Module DiskManagement
         ReDim Preserve thisCollection.Item(startingPos)
         thisCollection.Item(startingPos).DisplayName = "Disk RAID"
         thisCollection.Item(startingPos).FullName = "configure and manage redundant array of independent (or inexpensive) disks (RAID) storage subsystems"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
         thisCollection.Item(startingPos).IsProCommand = True
@@ -746,7 +746,7 @@ Module DiskManagement
         ReDim Preserve thisCollection.Item(startingPos)
         thisCollection.Item(startingPos).DisplayName = "Disk shadow"
         thisCollection.Item(startingPos).FullName = "manage Volume Shadow Copy Service (VSS)"
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
         thisCollection.Item(startingPos).SubCommandsCollection = DiskShadow.InitializeDiskShadowData
@@ -764,7 +764,7 @@ Module DiskManagement
         ReDim Preserve thisCollection.Item(startingPos)
         thisCollection.Item(startingPos).DisplayName = "WB admin"
         thisCollection.Item(startingPos).FullName = "windows backup administrative tool - back up and restore your operating system, volumes, files, folders, and applications "
-        thisCollection.Item(startingPos).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(startingPos).Switch = "Wbadmin"
         thisCollection.Item(startingPos).UnSupportedOSString = osKeyStringS_.WindowsXP_WindowsServer2003
         thisCollection.Item(startingPos).Index = startingPos
@@ -778,7 +778,7 @@ Module DiskManagement
         ' This undoes the increment made on entry, so the two must stay paired. It must also come
         ' after the last sub-command builder has run, or that builder would see a different value
         ' than the entries above it.
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
 
 
         ' By here the global is back at its entry value, and the collection holds 42 entries at

@@ -92,8 +92,9 @@ Partial Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        MultiInputText.AutoCompleteCustomSource = globalAutocompleteStorE_
+        If My.Settings.Item("AutoComplete") Is Nothing Then My.Settings.Item("AutoComplete") = globalAutocompleteStorE_
         globalAutocompleteStorE_ = My.Settings.Item("AutoComplete")
+        MultiInputText.AutoCompleteCustomSource = globalAutocompleteStorE_
 
         If globalExecutionTracingEnableD_ Then
             ExecutionTracingTextBox2.Visible = True
@@ -159,6 +160,16 @@ Partial Public Class Form1
         Next
 
         globalOSNamE_ = My.Computer.Info.OSFullName
+
+        ' The request code comes from WMI, which can fail (it throws under Mono); the start then
+        ' goes on with the stored code. Full mode needs a stored ProductKey that matches the code.
+        Try
+            GenerateCXUID()
+        Catch ex As Exception
+        End Try
+        globalEvaluationSwitcH_ = CStr(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\VellaRen", "ProductKey", "")) <> General_Functions.GenerateEvaluationUnlockHash(CInt(My.Settings.CXUID)).ToString
+
+        Me.DictionaryTableAdapter.Fill(Me.SearchDictDataSet.Dictionary)
 
         initCX.Init()
 

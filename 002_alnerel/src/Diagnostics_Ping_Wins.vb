@@ -21,7 +21,7 @@ Module Diagnostics_Ping_Wins
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(3).SubCommandsCollection.Item(11).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Node"
-            .InputControlType = GuIControlTypeEnumeration.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = 1
             .PermanentBgColor = GloBalItemGroup_1_BackgroundColoR_
             ' Position 5 places the node text after the wins switch, which the ping list puts at

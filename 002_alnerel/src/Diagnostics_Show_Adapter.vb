@@ -20,7 +20,7 @@ Module Diagnostics_Show_Adapter
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(4).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Adapter"
-            .InputControlType = GuIControlTypeEnumeration.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.NicName
             .AutoQuote = 1
             .PermanentBgColor = GloBalItemGroup_1_BackgroundColoR_
@@ -32,7 +32,7 @@ Module Diagnostics_Show_Adapter
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(4).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1)
             .Index = 1
             .DisplayName = "Display"
-            .InputControlType = GuIControlTypeEnumeration.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = 1
             .PermanentBgColor = GloBalItemGroup_1_BackgroundColoR_
             ' ReDim with an upper bound of 1 makes two combo slots. Count below must be kept equal

@@ -19,7 +19,7 @@ Module Diagnostics_Show_All
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(4).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Display"
-            .InputControlType = GuIControlTypeEnumeration.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = 1
             .PermanentBgColor = GloBalItemGroup_1_BackgroundColoR_
             ' Upper bound 1 gives the two combo slots that Count 2 declares. This is the same /v

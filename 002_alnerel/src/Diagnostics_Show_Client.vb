@@ -22,7 +22,7 @@ Module Diagnostics_Show_Client
         With CommandItem
             .Index = 0
             .DisplayName = "Client"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 5
@@ -33,7 +33,7 @@ Module Diagnostics_Show_Client
         With CommandItem1
             .Index = 1
             .DisplayName = "Display"
-            .InputControlType = InputControlTypeStruct.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}

@@ -24,7 +24,7 @@ Module Diagnostics_Show_Computer
         With CommandItem1
             .Index = 0
             .DisplayName = "Display"
-            .InputControlType = InputControlTypeStruct.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}

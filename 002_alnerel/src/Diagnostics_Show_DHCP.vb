@@ -24,7 +24,7 @@ Module Diagnostics_Show_DHCP
         With CommandItem
             .Index = 0
             .DisplayName = "Adapter"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.NicName
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -36,7 +36,7 @@ Module Diagnostics_Show_DHCP
         With CommandItem1
             .Index = 1
             .DisplayName = "Display"
-            .InputControlType = InputControlTypeStruct.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}

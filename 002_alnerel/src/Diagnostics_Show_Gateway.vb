@@ -25,7 +25,7 @@ Module Diagnostics_Show_Gateway
             .Index = 0
             .DisplayName = "Adapter"
             .BrowseDialogType = BrowseDialogTypeStruct.NicName
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 5
@@ -36,7 +36,7 @@ Module Diagnostics_Show_Gateway
         With CommandItem1
             .Index = 1
             .DisplayName = "Display"
-            .InputControlType = InputControlTypeStruct.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}

@@ -18,7 +18,7 @@ Module HTTPSTunnel_Show_Interfaces
                 .DisplayName = "store"
                 .Switch = "store="
                 .Index = ItemIndex
-                .InputControlType = InputControlTypeStruct.DropDownCombo
+                .InputControlType = InputControlTypeEnum.ComboBox
                 IncrementComboIndex(True, True)
                 ' The store entries are filled through SetComboBoxData rather than by assigning
                 ' list fields directly.

@@ -18,7 +18,7 @@ Module HTTPSTunnel_Show_Statistics
                 .DisplayName = "interface name"
                 .Switch = "interface="
                 .Index = ItemIndex
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' This field is neither required nor auto-quoted, unlike the name fields in the
                 ' interface menus.
                 .ConcatenateTextValueToPrevText = True

@@ -41,7 +41,7 @@ Module Httpcfg_Set_SSL
                 ' The IP address is the one required option here. All nine others may stay blank.
                 .IsRequired = True
 
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -70,7 +70,7 @@ Module Httpcfg_Set_SSL
                 .DisplayName = "SSL Certificate Hash"
                 .Switch = "-h"
 
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -97,7 +97,7 @@ Module Httpcfg_Set_SSL
                 .DisplayName = "Owning Application GUID"
                 .Switch = "-g"
 
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 ' Set to AlwaysQuote, while the ConvLog path options use AutoQuote.
                 .AlwaysQuote = True
@@ -127,7 +127,7 @@ Module Httpcfg_Set_SSL
                 .DisplayName = "Certificate Store Name"
                 .Switch = "-c"
 
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -174,7 +174,7 @@ Module Httpcfg_Set_SSL
                 .ComboBoxItems.Item(3).DisplayName = "No usage check."
                 .ComboBoxItems.Item(3).Switch = "0x00010000"
 
-                .InputControlType = InputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -203,7 +203,7 @@ Module Httpcfg_Set_SSL
                 .DisplayName = "Revocation Freshness Time (Seconds)"
                 .Switch = "-r"
 
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -232,7 +232,7 @@ Module Httpcfg_Set_SSL
                 .DisplayName = "Url Retrieval Timeout (Milliseconds)"
                 .Switch = "-x"
 
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -259,7 +259,7 @@ Module Httpcfg_Set_SSL
                 .DisplayName = "SSL Control ID"
                 .Switch = "-t"
 
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -286,7 +286,7 @@ Module Httpcfg_Set_SSL
                 .DisplayName = "SSL Control Store Name"
                 .Switch = "-n"
 
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -329,7 +329,7 @@ Module Httpcfg_Set_SSL
                 .ComboBoxItems.Item(2).DisplayName = "Do not route to raw ISAPI filters."
                 .ComboBoxItems.Item(2).Switch = "0x00000004"
 
-                .InputControlType = InputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -387,7 +387,7 @@ Module Httpcfg_Set_UrlACL
                 ' Required, as is the ACL below. Every urlacl option in set is mandatory.
                 .IsRequired = True
 
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -416,7 +416,7 @@ Module Httpcfg_Set_UrlACL
 
                 .IsRequired = True
 
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -540,7 +540,7 @@ Module Httpcfg_Query_UrlACL
 
                 ' Not required here, unlike the same option in delete urlacl. The query can go
                 ' ahead with it blank.
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -596,7 +596,7 @@ Module Httpcfg_Query_IPListen
                 .Switch = "-i"
 
                 ' Not required in query. The delete list marks the same option IsRequired.
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -715,7 +715,7 @@ Module Httpcfg_Delete_UrlACL
 
                 .IsRequired = True
 
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -774,7 +774,7 @@ Module Httpcfg_Delete_IpListen
                 ' Required here but optional in the query list with the same switch.
                 .IsRequired = True
 
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 

@@ -27,7 +27,7 @@ Friend Module LAN_Set_EAPUserData
         newNetshCmd.Index = myCounter
         newNetshCmd.DisplayName = "File name"
         newNetshCmd.Switch = "filename="
-        newNetshCmd.InputControlType = General.CxDT_LanConnectionType.TextBox
+        newNetshCmd.InputControlType = InputControlTypeEnum.TextBox
         newNetshCmd.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
 
         newNetshCmd.IsRequired = True     'If netsh command is not available then this field thinks the field is not active
@@ -47,7 +47,7 @@ Friend Module LAN_Set_EAPUserData
         newNetshCmd.Index = myCounter
         newNetshCmd.DisplayName = "all users"
         newNetshCmd.Switch = "allusers="
-        newNetshCmd.InputControlType = General.CxDT_LanConnectionType.ComboBox
+        newNetshCmd.InputControlType = InputControlTypeEnum.ComboBox
         newNetshCmd.IsRequired = True     'If netsh command is not available then this field thinks the field is not active
         newNetshCmd.ComboBoxItems = yesNoCombO_
         newNetshCmd.ConcatenateTextValueToPrevText = True

@@ -40,7 +40,7 @@ Friend Module LAN_Set_ProfileParameter
         newNetshCmd.Index = myCounter
         newNetshCmd.DisplayName = "authentication mode"
         newNetshCmd.Switch = "authmode="
-        newNetshCmd.InputControlType = General.CxDT_LanConnectionType.ComboBox
+        newNetshCmd.InputControlType = InputControlTypeEnum.ComboBox
         newNetshCmd.AutoQuote = True
         ' IncrementComboIndex(True, True) runs before each list's choices. Each choice then takes
         ' its index from IncrementComboIndex(False, False), so choices are stored in the order of
@@ -69,7 +69,7 @@ Friend Module LAN_Set_ProfileParameter
         newNetshCmd.Index = myCounter
         newNetshCmd.DisplayName = "Single sign on mode"
         newNetshCmd.Switch = "ssomode="
-        newNetshCmd.InputControlType = General.CxDT_LanConnectionType.ComboBox
+        newNetshCmd.InputControlType = InputControlTypeEnum.ComboBox
         newNetshCmd.AutoQuote = True
         ' The same call pattern is repeated so the ssomode choices get their own indices.
         IncrementComboIndex(True, True)
@@ -94,7 +94,7 @@ Friend Module LAN_Set_ProfileParameter
         newNetshCmd.DisplayName = "single sign on timeout"
         newNetshCmd.Switch = "maxdelay="
         ' maxdelay is free text. No choices or range are set for it here.
-        newNetshCmd.InputControlType = General.CxDT_LanConnectionType.TextBox
+        newNetshCmd.InputControlType = InputControlTypeEnum.TextBox
         newNetshCmd.AutoQuote = True
         newNetshCmd.ConcatenateTextValueToPrevText = True
         newNetshCmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -110,7 +110,7 @@ Friend Module LAN_Set_ProfileParameter
         newNetshCmd.Index = myCounter
         newNetshCmd.DisplayName = "allow pre-logon dialog"
         newNetshCmd.Switch = "allowdialog="
-        newNetshCmd.InputControlType = General.CxDT_LanConnectionType.ComboBox
+        newNetshCmd.InputControlType = InputControlTypeEnum.ComboBox
         ' allowdialog, uservlan, onexenabled and onexenforced all reuse yesNoCombO_ instead of
         ' building their own choices.
         newNetshCmd.ComboBoxItems = yesNoCombO_
@@ -128,7 +128,7 @@ Friend Module LAN_Set_ProfileParameter
         newNetshCmd.Index = myCounter
         newNetshCmd.DisplayName = "user VLAN"
         newNetshCmd.Switch = "uservlan="
-        newNetshCmd.InputControlType = General.CxDT_LanConnectionType.ComboBox
+        newNetshCmd.InputControlType = InputControlTypeEnum.ComboBox
         newNetshCmd.ComboBoxItems = yesNoCombO_
         newNetshCmd.ConcatenateTextValueToPrevText = True
         newNetshCmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -144,7 +144,7 @@ Friend Module LAN_Set_ProfileParameter
         newNetshCmd.Index = myCounter
         newNetshCmd.DisplayName = "enable OneX authentication"
         newNetshCmd.Switch = "onexenabled="
-        newNetshCmd.InputControlType = General.CxDT_LanConnectionType.ComboBox
+        newNetshCmd.InputControlType = InputControlTypeEnum.ComboBox
         newNetshCmd.ComboBoxItems = yesNoCombO_
         newNetshCmd.ConcatenateTextValueToPrevText = True
         newNetshCmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -160,7 +160,7 @@ Friend Module LAN_Set_ProfileParameter
         newNetshCmd.Index = myCounter
         newNetshCmd.DisplayName = "enforce OneX authentication"
         newNetshCmd.Switch = "onexenforced="
-        newNetshCmd.InputControlType = General.CxDT_LanConnectionType.ComboBox
+        newNetshCmd.InputControlType = InputControlTypeEnum.ComboBox
         newNetshCmd.ComboBoxItems = yesNoCombO_
         newNetshCmd.ConcatenateTextValueToPrevText = True
         newNetshCmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -24,7 +24,7 @@ Friend Module LAN_Set_Tracing
         newNetshCmd.Index = myCounter
         newNetshCmd.DisplayName = "Mode"
         newNetshCmd.Switch = "mode="
-        newNetshCmd.InputControlType = General.CxDT_LanConnectionType.ComboBox
+        newNetshCmd.InputControlType = InputControlTypeEnum.ComboBox
         newNetshCmd.IsRequired = True    'If netsh command is not available then this field thinks the field is not active
 
         ' The array has three slots (upper bound 2) and Count is 3. A new choice needs both

@@ -23,7 +23,7 @@ Module NAP_Client_Add_Server
             Item.Index = MyCommandItemIndex
             Item.DisplayName = "Group Name"
             Item.Switch = "group="
-            Item.InputControlType = InputControlType.Textbox
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.IsRequired = True
             Item.AutoQuote = True
             ' The switch ends in "=", so the typed value is joined straight onto it.
@@ -39,7 +39,7 @@ Module NAP_Client_Add_Server
             Item.Index = MyCommandItemIndex
             Item.DisplayName = "URL"
             Item.Switch = "url="
-            Item.InputControlType = InputControlType.Textbox
+            Item.InputControlType = InputControlTypeEnum.TextBox
             ' The URL is required like the group, but unlike the group it is not auto-quoted.
             Item.IsRequired = True
             Item.ConcatenateTextValueToPrevText = True
@@ -55,7 +55,7 @@ Module NAP_Client_Add_Server
             Item.DisplayName = "Processing Order"
             Item.Switch = "processingorder="
             ' Not marked required, so this option may be left empty.
-            Item.InputControlType = InputControlType.Textbox
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.ConcatenateTextValueToPrevText = True
             Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             Item.SyntaxPosition = syntaxPos

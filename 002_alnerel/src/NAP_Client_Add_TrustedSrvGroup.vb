@@ -21,7 +21,7 @@ Module NAP_Client_Add_TrustedSrvGroup
             Item.Index = MyCommandItemIndex
             Item.DisplayName = "Server Group Name"
             Item.Switch = "name="
-            Item.InputControlType = InputControlType.Textbox
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.IsRequired = True
             Item.AutoQuote = True
             Item.ConcatenateTextValueToPrevText = True
@@ -38,7 +38,7 @@ Module NAP_Client_Add_TrustedSrvGroup
             Item.Switch = "requirehttps="
             ' The choice is limited to the entries of enableDisableCombo_, and free text cannot be
             ' typed.
-            Item.InputControlType = InputControlType.ComboBox_no_editing
+            Item.InputControlType = InputControlTypeEnum.TextAndComboBox
             Item.ComboBoxItems = enableDisableCombo_
             ' Not marked required, so this switch may be left out.
             Item.ConcatenateTextValueToPrevText = True

@@ -21,7 +21,7 @@ Module NAP_Client_Delete_Server
             Item.Index = MyCommandItemIndex
             Item.DisplayName = "Group Name"
             Item.Switch = "group="
-            Item.InputControlType = InputControlType.Textbox
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.IsRequired = True
             ' The group name is auto-quoted, but the URL below is not.
             Item.AutoQuote = True
@@ -37,7 +37,7 @@ Module NAP_Client_Delete_Server
             Item.Index = MyCommandItemIndex
             Item.DisplayName = "URL"
             Item.Switch = "url="
-            Item.InputControlType = InputControlType.Textbox
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.IsRequired = True
             Item.ConcatenateTextValueToPrevText = True
             Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

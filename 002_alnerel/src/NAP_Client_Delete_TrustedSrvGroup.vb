@@ -20,7 +20,7 @@ Module NAP_Client_Delete_TrustedSrvGroup
             Item.Index = MyCommandItemIndex
             Item.DisplayName = "Server Group Name"
             Item.Switch = "name="
-            Item.InputControlType = InputControlType.Textbox
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.IsRequired = True
             Item.AutoQuote = True
             ' The switch ends in "=", so the name is joined straight onto it.

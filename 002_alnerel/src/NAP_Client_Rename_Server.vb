@@ -21,7 +21,7 @@ Module NAP_Client_Rename_Server
             Item.Index = MyCommandItemIndex
             Item.DisplayName = "Group Name"
             Item.Switch = "group="
-            Item.InputControlType = InputControlType.Textbox
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.IsRequired = True
             Item.AutoQuote = True
             Item.ConcatenateTextValueToPrevText = True
@@ -38,7 +38,7 @@ Module NAP_Client_Rename_Server
             ' Uses the same "url=" switch as add and delete. The new address goes under "newurl="
             ' below.
             Item.Switch = "url="
-            Item.InputControlType = InputControlType.Textbox
+            Item.InputControlType = InputControlTypeEnum.TextBox
             ' Both URLs are required. Neither is auto-quoted, unlike the group name.
             Item.IsRequired = True
             Item.ConcatenateTextValueToPrevText = True
@@ -53,7 +53,7 @@ Module NAP_Client_Rename_Server
             Item.Index = MyCommandItemIndex
             Item.DisplayName = "New URL"
             Item.Switch = "newurl="
-            Item.InputControlType = InputControlType.Textbox
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.IsRequired = True
             Item.ConcatenateTextValueToPrevText = True
             Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -23,7 +23,7 @@ Module NAP_Client_Rename_TrustedSrvGrp
             ' The old name uses "name=" as in add and delete. The new name goes under "newname="
             ' below.
             Item.Switch = "name="
-            Item.InputControlType = InputControlType.Textbox
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.IsRequired = True
             Item.AutoQuote = True
             Item.ConcatenateTextValueToPrevText = True
@@ -38,7 +38,7 @@ Module NAP_Client_Rename_TrustedSrvGrp
             Item.Index = MyCommandItemIndex
             Item.DisplayName = "New Server Group Name"
             Item.Switch = "newname="
-            Item.InputControlType = InputControlType.Textbox
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.IsRequired = True
             Item.AutoQuote = True
             Item.ConcatenateTextValueToPrevText = True

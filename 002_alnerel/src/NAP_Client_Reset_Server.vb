@@ -21,7 +21,7 @@ Module NAP_Client_Reset_Server
             Item.Index = MyCommandItemIndex
             Item.DisplayName = "Group Name"
             Item.Switch = "group="
-            Item.InputControlType = InputControlType.Textbox
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.IsRequired = True
             Item.AutoQuote = True
             Item.ConcatenateTextValueToPrevText = True

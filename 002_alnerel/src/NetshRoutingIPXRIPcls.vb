@@ -36,7 +36,7 @@ Module Routing_IPX_RIP_Show_Filter
                 ' The same group value 43 is set on every Interface Name field in both files, so
                 ' change them together.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = enumControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .IsRequired = True
@@ -58,7 +58,7 @@ Module Routing_IPX_RIP_Show_Filter
                 .DisplayName = "Mode"
                 ' Mode has no IsRequired here, so only the interface is required to show filters,
                 ' unlike the SAP add, delete and set filter lists.
-                .InputControlType = enumControlTypes.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ComboBoxItems.Count = 2
                 ReDim .ComboBoxItems.Item(.ComboBoxItems.Count - 1)

@@ -42,7 +42,7 @@ Module Routing_IPX_SAP_Add_Filter
                 ' keep them identical.
                 .SharedValuesGroupIndex = 43
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
-                .InputControlType = enumControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 
@@ -61,7 +61,7 @@ Module Routing_IPX_SAP_Add_Filter
                 .Index = 1 'always begin count from 0, index increments from previous
 
                 .DisplayName = "Mode"
-                .InputControlType = enumControlTypes.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ' Mode is required for add, as it is for delete and set, but not for show.
                 .IsRequired = True
@@ -98,7 +98,7 @@ Module Routing_IPX_SAP_Add_Filter
                 ' Service type and service name use the group 2 colour, which sets them apart from
                 ' the group 1 interface and mode fields.
                 .DisplayName = "Service Type"
-                .InputControlType = enumControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 
@@ -119,7 +119,7 @@ Module Routing_IPX_SAP_Add_Filter
 
                 ' Service name follows service type at position 10, and help moves to 11 after it.
                 .DisplayName = "Service Name"
-                .InputControlType = enumControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 
@@ -224,7 +224,7 @@ Module Routing_IPX_SAP_Delete_Filter
 
                 .DisplayName = "Interface Name"
                 .SharedValuesGroupIndex = 43
-                .InputControlType = enumControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .IsRequired = True
@@ -244,7 +244,7 @@ Module Routing_IPX_SAP_Delete_Filter
                 .Index = 1 'always begin count from 0, index increments from previous
 
                 .DisplayName = "Mode"
-                .InputControlType = enumControlTypes.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ' Mode is required when deleting, as when adding.
                 .IsRequired = True
@@ -282,7 +282,7 @@ Module Routing_IPX_SAP_Delete_Filter
                 ' Service type and service name together use the group 2 colour, as in the add
                 ' list.
                 .DisplayName = "Service Type"
-                .InputControlType = enumControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 
@@ -302,7 +302,7 @@ Module Routing_IPX_SAP_Delete_Filter
                 .Index = 3 'always begin count from 0, index increments from previous
 
                 .DisplayName = "Service Name"
-                .InputControlType = enumControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 
@@ -408,7 +408,7 @@ Module Routing_IPX_SAP_Dump
                 ' The switch is the shell's > output redirect followed by a space. The path comes
                 ' from a file-save dialog.
                 .Switch = "> "
-                .InputControlType = enumControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 ' No IsRequired is set, so the output file may be left empty.
                 .AutoQuote = True
@@ -470,7 +470,7 @@ Module Routing_IPX_SAP_Set_Filter
             .Item(0).DisplayName = "Interface Name"
             ' The same group value 43 appears on every Interface Name field, so keep it in step.
             .Item(0).SharedValuesGroupIndex = 43
-            .Item(0).InputControlType = enumControlTypes.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).BrowseDialogType = BrowseDialogTypeStruct.NicName
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
@@ -488,7 +488,7 @@ Module Routing_IPX_SAP_Set_Filter
             .Item(1).Index = 1 'always begin count from 0, index increments from previous
 
             .Item(1).DisplayName = "Mode"
-            .Item(1).InputControlType = enumControlTypes.ComboBox
+            .Item(1).InputControlType = InputControlTypeEnum.ComboBox
             .Item(1).AutoQuote = True
             .Item(1).IsRequired = True
 
@@ -522,7 +522,7 @@ Module Routing_IPX_SAP_Set_Filter
             .Item(2).DisplayName = "Action"
             ' Action is a two-choice combo in the group 2 colour, which sets it apart from
             ' interface and mode.
-            .Item(2).InputControlType = enumControlTypes.ComboBox
+            .Item(2).InputControlType = InputControlTypeEnum.ComboBox
 
             .Item(2).ComboBoxItems.Count = 2
             ' Count 2 sizes the Deny and Permit entries as 0 and 1.
@@ -641,7 +641,7 @@ Module Routing_IPX_SAP_Show_Filter
                 ' The same group value 43 appears on every Interface Name field, so keep it in
                 ' step.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = enumControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .IsRequired = True
@@ -661,7 +661,7 @@ Module Routing_IPX_SAP_Show_Filter
                 .Index = 1 'always begin count from 0, index increments from previous
 
                 .DisplayName = "Mode"
-                .InputControlType = enumControlTypes.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
 
                 .ComboBoxItems.Count = 2
@@ -852,7 +852,7 @@ Module Routing_IPX_Set_Filter
             .Item(0).DisplayName = "Interface Name"
             ' The same group value 43 appears on every Interface Name field, so keep it in step.
             .Item(0).SharedValuesGroupIndex = 43
-            .Item(0).InputControlType = enumControlTypes.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).BrowseDialogType = BrowseDialogTypeStruct.NicName
             .Item(0).IsRequired = True
@@ -870,7 +870,7 @@ Module Routing_IPX_Set_Filter
             .Item(1).Index = 1 'always begin count from 0, index increments from previous
 
             .Item(1).DisplayName = "Mode"
-            .Item(1).InputControlType = enumControlTypes.ComboBox
+            .Item(1).InputControlType = InputControlTypeEnum.ComboBox
             .Item(1).AutoQuote = True
             .Item(1).IsRequired = True
 
@@ -901,7 +901,7 @@ Module Routing_IPX_Set_Filter
             .Item(2).Index = 2 'always begin count from 0, index increments from previous
 
             .Item(2).DisplayName = "Action"
-            .Item(2).InputControlType = enumControlTypes.ComboBox
+            .Item(2).InputControlType = InputControlTypeEnum.ComboBox
 
             .Item(2).ComboBoxItems.Count = 2
             ' Count 2 gives the Deny and Permit entries 0 and 1.
@@ -974,7 +974,7 @@ Module Routing_IPX_Set_Global
                 .DisplayName = "Logging level"
                 ' The switch ends in = with no trailing space, unlike the dump switch "> ".
                 .Switch = "LOGLEVEL="
-                .InputControlType = enumControlTypes.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' No IsRequired is set, so the level may be left out.
                 .AutoQuote = True
 

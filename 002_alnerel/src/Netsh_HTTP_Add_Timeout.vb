@@ -24,7 +24,7 @@ Module Netsh_HTTP_Add_Timeout
                 .Index = index
                 .DisplayName = "Timeout Type"
                 .Switch = "timeouttype="
-                .InputControlType = InputControlTypeEnum.IComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 .IsRequired = True
                 ' Bound 1 gives two slots, 0 and 1. If a choice is added, the bound and Count must
@@ -53,7 +53,7 @@ Module Netsh_HTTP_Add_Timeout
                 .Index = index
                 .DisplayName = "Value"
                 .Switch = "value="
-                .InputControlType = InputControlTypeEnum.ITextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .IsRequired = True
 

@@ -21,7 +21,7 @@ Module Netsh_HTTP_Add_URL_ACL
                 .Index = index
                 .DisplayName = "Fully Qualified URL"
                 .Switch = "url="
-                .InputControlType = InputControlTypeEnum.ITextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 ' Only url is marked required. user, listen, delegate and sddl can be left empty.
                 .IsRequired = True
@@ -42,7 +42,7 @@ Module Netsh_HTTP_Add_URL_ACL
                 .Index = index
                 .DisplayName = "User Name/User-Group Name"
                 .Switch = "user="
-                .InputControlType = InputControlTypeEnum.ITextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -59,7 +59,7 @@ Module Netsh_HTTP_Add_URL_ACL
                 .Index = index
                 .DisplayName = "Listen"
                 .Switch = "listen="
-                .InputControlType = InputControlTypeEnum.IComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 ' There are two choices, in slots 0 and 1. The array bound and Count must stay in
                 ' step.
@@ -86,7 +86,7 @@ Module Netsh_HTTP_Add_URL_ACL
                 .Index = index
                 .DisplayName = "Delegate"
                 .Switch = "delegate="
-                .InputControlType = InputControlTypeEnum.IComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 ' These are the same two-slot yes/no layout as listen. Change the bound and Count
                 ' together when adding a choice.
@@ -113,7 +113,7 @@ Module Netsh_HTTP_Add_URL_ACL
                 .Index = index
                 .DisplayName = "SDDL String"
                 .Switch = "sddl="
-                .InputControlType = InputControlTypeEnum.ITextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -19,7 +19,7 @@ Module Netsh_HTTP_Delete_Cache
                 .Index = index
                 .DisplayName = "URL"
                 .Switch = "url="
-                .InputControlType = InputControlTypeEnum.ITextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 ' url is required. recursive may be omitted.
                 .IsRequired = True
@@ -40,7 +40,7 @@ Module Netsh_HTTP_Delete_Cache
                 .Index = index
                 .DisplayName = "Recursive"
                 .Switch = "recursive="
-                .InputControlType = InputControlTypeEnum.IComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 ' The two slots, 0 and 1, hold yes and no. The array bound and Count must agree.
                 .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}

@@ -19,7 +19,7 @@ Module Netsh_HTTP_Delete_SSLCertificate
                 .Index = index
                 .DisplayName = "IP Address:Port"
                 .Switch = "ipport="
-                .InputControlType = InputControlTypeEnum.ITextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .IsRequired = True
 

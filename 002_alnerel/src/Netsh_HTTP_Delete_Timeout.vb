@@ -20,7 +20,7 @@ Module Netsh_HTTP_Delete_Timeout
                 .Index = index
                 .DisplayName = "Timeout Type"
                 .Switch = "timeouttype="
-                .InputControlType = InputControlTypeEnum.IComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 .IsRequired = True
                 ' Two choices fill slots 0 and 1. Keep the array bound and Count in step when

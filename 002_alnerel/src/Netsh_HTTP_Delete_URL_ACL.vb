@@ -19,7 +19,7 @@ Module Netsh_HTTP_Delete_URL_ACL
                 .Index = index
                 .DisplayName = "Fully Qualified URL"
                 .Switch = "url="
-                .InputControlType = InputControlTypeEnum.ITextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .IsRequired = True
 

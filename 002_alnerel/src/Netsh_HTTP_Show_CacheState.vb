@@ -22,7 +22,7 @@ Module Netsh_HTTP_Show_CacheState
                 .Switch = "url="
                 ' IsRequired is not set here, unlike on the url fields of the add and delete
                 ' commands.
-                .InputControlType = InputControlTypeEnum.ITextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -27,7 +27,7 @@ Module Netsh_NAP_Client_Set_Server
         tmpItm.Index = itmIDX     'IMPORTANT!!!
         tmpItm.DisplayName = "Group Name"
         tmpItm.Switch = "group="
-        tmpItm.InputControlType = InputControlTypeStruct.txtBox
+        tmpItm.InputControlType = InputControlTypeEnum.TextBox
         ' Group and url are both required. Processingorder is optional.
         tmpItm.IsRequired = True
         tmpItm.AutoQuote = True
@@ -45,7 +45,7 @@ Module Netsh_NAP_Client_Set_Server
         tmpItm.Index = itmIDX     'IMPORTANT!!!
         tmpItm.DisplayName = "URL"
         tmpItm.Switch = "url="
-        tmpItm.InputControlType = InputControlTypeStruct.txtBox
+        tmpItm.InputControlType = InputControlTypeEnum.TextBox
         ' Url is required but, unlike group, is not auto-quoted, so its value goes in as entered.
         tmpItm.IsRequired = True
         tmpItm.ConcatenateTextValueToPrevText = True
@@ -60,7 +60,7 @@ Module Netsh_NAP_Client_Set_Server
         tmpItm.Index = itmIDX     'IMPORTANT!!!
         tmpItm.DisplayName = "Processing Order"
         tmpItm.Switch = "processingorder="
-        tmpItm.InputControlType = InputControlTypeStruct.txtBox
+        tmpItm.InputControlType = InputControlTypeEnum.TextBox
         ' Processingorder is neither required nor quoted.
         tmpItm.ConcatenateTextValueToPrevText = True
         tmpItm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_     '(bgColor)

@@ -22,7 +22,7 @@ Module P2P_PNRP_Diagnostics_Ping_Host
             .DisplayName = "Host Name/IP Address"
             .Switch = "host="
             ' A plain single-line text field takes either a host name or an IP address.
-            .InputControlType = CommandLineInputControlType.SINGLE_LINE_TEXT_FIELD
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -41,7 +41,7 @@ Module P2P_PNRP_Diagnostics_Ping_Host
             ' Same shared group 47 as the other cloud name fields, so values entered for one are
             ' kept in step with the rest.
             .SharedValuesGroupIndex = 47
-            .InputControlType = CommandLineInputControlType.SINGLE_LINE_TEXT_FIELD
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             ' Only the cloud name is auto-quoted. The host field leaves AutoQuote unset.
             .AutoQuote = True

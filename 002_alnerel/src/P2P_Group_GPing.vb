@@ -39,7 +39,7 @@ Module P2P_Group_GPing
             '' but must be unique for each command. Every command in netsh has a SyntaxPosition member that distinguishes it from others. 
             m_Instance.Index = Index '' Assign the index of this parameter inside the collection 
             m_Instance.DisplayName = "IPv6 Address"   '' Assign the rest of the values that make up the parameter 
-            m_Instance.InputControlType = netInputControlType.TextBox
+            m_Instance.InputControlType = InputControlTypeEnum.TextBox
             m_Instance.AutoQuote = True
             m_Instance.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             m_Instance.SyntaxPosition = CurrentSyntaxPosition  '' Assign a new SyntaxPosition so that when assembling, the items will be distinguished correctly
@@ -55,7 +55,7 @@ Module P2P_Group_GPing
             m_Instance.Index = Index '' Assign the index of this parameter inside the collection 
             m_Instance.DisplayName = "Port"   '' Assign the rest of the values that make up the parameter 
             m_Instance.Switch = ":"
-            m_Instance.InputControlType = netInputControlType.TextBox
+            m_Instance.InputControlType = InputControlTypeEnum.TextBox
             m_Instance.IsRequired = True
             m_Instance.AutoQuote = True
             ' Port has the ":" switch and both Concatenate flags set, so it relies on the text

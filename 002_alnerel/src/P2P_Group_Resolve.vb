@@ -35,7 +35,7 @@ Module P2P_Group_Resolve
             m_Instance.Index = Index '' Assign the index of this parameter inside the collection 
             m_Instance.DisplayName = "Any/Remote"   '' Assign the rest of the values that make up the parameter 
             ' The combo is required, and its list holds only the two entries added below.
-            m_Instance.InputControlType = netInputControlType.ComboBox_ListItemsOnly
+            m_Instance.InputControlType = InputControlTypeEnum.ComboBox
             m_Instance.IsRequired = True
             m_Instance.AutoQuote = True
             '' 
@@ -65,7 +65,7 @@ Module P2P_Group_Resolve
             ' Every Group (P2P ID) item in these commands uses 46. Keep the same number on any new
             ' item of that kind.
             m_Instance.SharedValuesGroupIndex = 46
-            m_Instance.InputControlType = netInputControlType.TextBox
+            m_Instance.InputControlType = InputControlTypeEnum.TextBox
             m_Instance.IsRequired = True
             m_Instance.AutoQuote = True
             m_Instance.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -79,7 +79,7 @@ Module P2P_Group_Resolve
             '' but must be unique for each command. Every command in netsh has a SyntaxPosition member that distinguishes it from others. 
             m_Instance.Index = Index '' Assign the index of this parameter inside the collection 
             m_Instance.DisplayName = "Cloud Name"   '' Assign the rest of the values that make up the parameter 
-            m_Instance.InputControlType = netInputControlType.TextBox
+            m_Instance.InputControlType = InputControlTypeEnum.TextBox
             m_Instance.AutoQuote = True
             m_Instance.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             m_Instance.SyntaxPosition = CurrentSyntaxPosition  '' Assign a new SyntaxPosition so that when assembling, the items will be distinguished correctly

@@ -36,7 +36,7 @@ Module P2P_Group_Show_ACL_DB
             ' 45 is used for every Identity (P2P ID) item and 46 for every Group (P2P ID) item in
             ' these commands. Both items here are required.
             netCOMItem.SharedValuesGroupIndex = 45
-            netCOMItem.InputControlType = netInputControlType.TextBox
+            netCOMItem.InputControlType = InputControlTypeEnum.TextBox
             netCOMItem.IsRequired = True
             netCOMItem.AutoQuote = True
             netCOMItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -52,7 +52,7 @@ Module P2P_Group_Show_ACL_DB
             netCOMItem.Index = Index '' Assign the index of this command item inside the innermost collection 
             netCOMItem.DisplayName = "Group (P2P ID)"  '' Assign the rest of the values that make up the parameter 
             netCOMItem.SharedValuesGroupIndex = 46
-            netCOMItem.InputControlType = netInputControlType.TextBox
+            netCOMItem.InputControlType = InputControlTypeEnum.TextBox
             netCOMItem.IsRequired = True
             netCOMItem.AutoQuote = True
             netCOMItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -32,7 +32,7 @@ Module P2P_Group_Show_ACL_File
             '' but must be unique for each command. Every command in netsh has a SyntaxPosition member that distinguishes it from others. 
             netCOMItem.Index = Index '' Assign the index of this command item inside the innermost collection 
             netCOMItem.DisplayName = "File path"
-            netCOMItem.InputControlType = netInputControlType.TextBox
+            netCOMItem.InputControlType = InputControlTypeEnum.TextBox
             ' The path is entered in a text box with a FileOpen browse dialog. It is the only
             ' item, and it is required.
             netCOMItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen

@@ -35,7 +35,7 @@ Module P2P_Group_Show_ACL_Identity
             ' 45 matches every other Identity (P2P ID) item in these commands. Keep the same
             ' number if the item is copied.
             netCOMItem.SharedValuesGroupIndex = 45
-            netCOMItem.InputControlType = netInputControlType.TextBox
+            netCOMItem.InputControlType = InputControlTypeEnum.TextBox
             netCOMItem.IsRequired = True
             netCOMItem.AutoQuote = True
             netCOMItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -36,7 +36,7 @@ Module P2P_Group_Show_Address
             m_Instance.DisplayName = "Group (P2P ID)"   '' Assign the rest of the values that make up the parameter 
             ' Group uses 46, like every Group (P2P ID) item in these commands, and it is required.
             m_Instance.SharedValuesGroupIndex = 46
-            m_Instance.InputControlType = netInputControlType.TextBox
+            m_Instance.InputControlType = InputControlTypeEnum.TextBox
             m_Instance.IsRequired = True
             m_Instance.AutoQuote = True
             m_Instance.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -53,7 +53,7 @@ Module P2P_Group_Show_Address
             m_Instance.DisplayName = "Cloud Name"   '' Assign the rest of the values that make up the parameter 
             ' Cloud Name uses 47 and is optional.
             m_Instance.SharedValuesGroupIndex = 47
-            m_Instance.InputControlType = netInputControlType.TextBox
+            m_Instance.InputControlType = InputControlTypeEnum.TextBox
             m_Instance.AutoQuote = True
             m_Instance.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             m_Instance.SyntaxPosition = CurrentSyntaxPosition  '' Assign a new SyntaxPosition so that when assembling, the items will be distinguished correctly

@@ -35,7 +35,7 @@ Module P2P_IDManager_Delete_Group
             ' 45 is used for every Identity (P2P ID) item and 46 for every Group (P2P ID) item in
             ' these commands.
             m_Instance.SharedValuesGroupIndex = 45
-            m_Instance.InputControlType = netInputControlType.TextBox
+            m_Instance.InputControlType = InputControlTypeEnum.TextBox
             m_Instance.IsRequired = True
             m_Instance.AutoQuote = True
             m_Instance.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -52,7 +52,7 @@ Module P2P_IDManager_Delete_Group
             m_Instance.SharedValuesGroupIndex = 46
             ' Here Group is a required combo box with a fixed list, unlike the Group (P2P ID) text
             ' boxes in the other commands.
-            m_Instance.InputControlType = netInputControlType.ComboBox_ListItemsOnly
+            m_Instance.InputControlType = InputControlTypeEnum.ComboBox
             m_Instance.IsRequired = True
             m_Instance.AutoQuote = True
             '' 

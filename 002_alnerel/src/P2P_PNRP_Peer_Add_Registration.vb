@@ -37,7 +37,7 @@ Module P2P_PNRP_Peer_Add_Registration
             ' Every peer-name field in this tree uses group 48 and every cloud field uses 47, so
             ' keep these numbers matched across files.
             itm.SharedValuesGroupIndex = 48
-            itm.InputControlType = CommandNodeItemInputControlTypeConst.TEXT
+            itm.InputControlType = InputControlTypeEnum.TextBox
             itm.IsRequired = True
             itm.AutoQuote = True
             itm.ConcatenateTextValueToPrevText = True
@@ -55,7 +55,7 @@ Module P2P_PNRP_Peer_Add_Registration
             itm.DisplayName = "Cloud Name"
             itm.Switch = "cloud="
             itm.SharedValuesGroupIndex = 47
-            itm.InputControlType = CommandNodeItemInputControlTypeConst.TEXT
+            itm.InputControlType = InputControlTypeEnum.TextBox
             itm.IsRequired = True
             itm.AutoQuote = True
             itm.ConcatenateTextValueToPrevText = True
@@ -71,7 +71,7 @@ Module P2P_PNRP_Peer_Add_Registration
             ' Comment is optional, unlike the two names above.
             itm.DisplayName = "Comment"
             itm.Switch = "comment="
-            itm.InputControlType = CommandNodeItemInputControlTypeConst.TEXT
+            itm.InputControlType = InputControlTypeEnum.TextBox
             itm.AutoQuote = True
             itm.ConcatenateTextValueToPrevText = True
             itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -32,7 +32,7 @@ Module P2P_PNRP_Peer_Delete_Registration
             itm.Switch = "peername="
             ' Keep 48 for peer names and 47 for cloud names so they match the other commands.
             itm.SharedValuesGroupIndex = 48
-            itm.InputControlType = CommandNodeItemInputControlTypeConst.TEXT
+            itm.InputControlType = InputControlTypeEnum.TextBox
             itm.IsRequired = True
             itm.AutoQuote = True
             itm.ConcatenateTextValueToPrevText = True
@@ -49,7 +49,7 @@ Module P2P_PNRP_Peer_Delete_Registration
             itm.DisplayName = "Cloud Name"
             itm.Switch = "cloud="
             itm.SharedValuesGroupIndex = 47
-            itm.InputControlType = CommandNodeItemInputControlTypeConst.TEXT
+            itm.InputControlType = InputControlTypeEnum.TextBox
             itm.IsRequired = True
             itm.AutoQuote = True
             itm.ConcatenateTextValueToPrevText = True

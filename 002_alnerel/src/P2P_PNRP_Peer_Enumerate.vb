@@ -34,7 +34,7 @@ Module P2P_PNRP_Peer_Enumerate
             ' Group 48 pairs this field with the other peer-name fields and 47 pairs the cloud
             ' field with the other cloud fields.
             itm.SharedValuesGroupIndex = 48
-            itm.InputControlType = CommandNodeItemInputControlTypeConst.TEXT
+            itm.InputControlType = InputControlTypeEnum.TextBox
             itm.IsRequired = True
             itm.AutoQuote = True
             itm.ConcatenateTextValueToPrevText = True
@@ -50,7 +50,7 @@ Module P2P_PNRP_Peer_Enumerate
             itm.DisplayName = "Cloud Name"
             itm.Switch = "cloud="
             itm.SharedValuesGroupIndex = 47
-            itm.InputControlType = CommandNodeItemInputControlTypeConst.TEXT
+            itm.InputControlType = InputControlTypeEnum.TextBox
             itm.IsRequired = True
             itm.AutoQuote = True
             itm.ConcatenateTextValueToPrevText = True
@@ -66,7 +66,7 @@ Module P2P_PNRP_Peer_Enumerate
             ' Maximum Results is optional and has no AutoQuote, unlike the two name fields.
             itm.DisplayName = "Maximum Results"
             itm.Switch = "maxresults="
-            itm.InputControlType = CommandNodeItemInputControlTypeConst.TEXT
+            itm.InputControlType = InputControlTypeEnum.TextBox
             itm.ConcatenateTextValueToPrevText = True
             itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             itm.SyntaxPosition = itmSynPos

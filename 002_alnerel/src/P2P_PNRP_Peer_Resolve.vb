@@ -30,7 +30,7 @@ Module P2P_PNRP_Peer_Resolve
             itm.Switch = "peername="
             ' Use 48 for peer names and 47 for cloud names, as the other commands do.
             itm.SharedValuesGroupIndex = 48
-            itm.InputControlType = CommandNodeItemInputControlTypeConst.TEXT
+            itm.InputControlType = InputControlTypeEnum.TextBox
             itm.IsRequired = True
             itm.AutoQuote = True
             itm.ConcatenateTextValueToPrevText = True
@@ -47,7 +47,7 @@ Module P2P_PNRP_Peer_Resolve
             itm.DisplayName = "Cloud Name"
             itm.Switch = "cloud="
             itm.SharedValuesGroupIndex = 47
-            itm.InputControlType = CommandNodeItemInputControlTypeConst.TEXT
+            itm.InputControlType = InputControlTypeEnum.TextBox
             itm.AutoQuote = True
             itm.ConcatenateTextValueToPrevText = True
             itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

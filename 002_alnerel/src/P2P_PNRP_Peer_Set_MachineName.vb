@@ -33,7 +33,7 @@ Module P2P_PNRP_Peer_Set_MachineName
             ' other peer-name fields.
             itm.Switch = "name="
             itm.SharedValuesGroupIndex = 48
-            itm.InputControlType = CommandNodeItemInputControlTypeConst.TEXT
+            itm.InputControlType = InputControlTypeEnum.TextBox
             itm.IsRequired = True
             itm.AutoQuote = True
             itm.ConcatenateTextValueToPrevText = True
@@ -48,7 +48,7 @@ Module P2P_PNRP_Peer_Set_MachineName
             itm.Index = CountOfItemsAdded
             itm.DisplayName = "Publish"
             itm.Switch = "publish="
-            itm.InputControlType = CommandNodeItemInputControlTypeConst.COMBOBOX
+            itm.InputControlType = InputControlTypeEnum.ComboBox
             ' IncrementComboIndex(True, True) is called before each list's entries, and each entry
             ' takes its index from IncrementComboIndex(False, False). Keep that order for both
             ' lists.
@@ -69,7 +69,7 @@ Module P2P_PNRP_Peer_Set_MachineName
             itm.Index = CountOfItemsAdded
             itm.DisplayName = "Automatic Publication"
             itm.Switch = "autopublish="
-            itm.InputControlType = CommandNodeItemInputControlTypeConst.COMBOBOX
+            itm.InputControlType = InputControlTypeEnum.ComboBox
             Call IncrementComboIndex(True, True)
             Call SetComboBoxData(itm.ComboBoxItems, "Enable", "enable", IncrementComboIndex(False, False))
             Call SetComboBoxData(itm.ComboBoxItems, "Disable", "disable", IncrementComboIndex(False, False))

@@ -32,7 +32,7 @@ Module P2P_PNRP_Peer_Show_ConvertedName
             itm.Switch = "peername="
             ' Group 48 ties this to the other peer-name fields.
             itm.SharedValuesGroupIndex = 48
-            itm.InputControlType = CommandNodeItemInputControlTypeConst.TEXT
+            itm.InputControlType = InputControlTypeEnum.TextBox
             itm.IsRequired = True
             itm.AutoQuote = True
             itm.ConcatenateTextValueToPrevText = True

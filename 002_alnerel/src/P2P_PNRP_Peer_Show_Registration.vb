@@ -29,7 +29,7 @@ Module P2P_PNRP_Peer_Show_Registration
             itm.Switch = "cloud="
             ' Group 47 matches every other cloud field in this tree.
             itm.SharedValuesGroupIndex = 47
-            itm.InputControlType = CommandNodeItemInputControlTypeConst.TEXT
+            itm.InputControlType = InputControlTypeEnum.TextBox
             ' IsRequired is not set, so the cloud name may be left empty.
             itm.AutoQuote = True
             itm.ConcatenateTextValueToPrevText = True

@@ -45,7 +45,7 @@ Module RasDial
                 ' Entry name is the only item exempt from ExclusiveToAll, so it remains selectable
                 ' together with /disconnect.
                 .ExemptFromExclusiveToAll = True
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -63,7 +63,7 @@ Module RasDial
                 ' Every parameter from User Name to prefix suffix carries this list, so choosing
                 ' /disconnect excludes all of them.
                 .ExclusiveList = "/disconnect-"
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = currentSyntaxPosition
@@ -81,7 +81,7 @@ Module RasDial
                 ' identical.
                 .DependencyPolicies = "User Name^14~24"
                 .ExclusiveList = "/disconnect-"
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsPassword = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = currentSyntaxPosition
@@ -97,7 +97,7 @@ Module RasDial
                 .DisplayName = "domain name"
                 .Switch = "/domain:"
                 .ExclusiveList = "/disconnect-"
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' Set on each switch here that ends in a colon, where the typed value follows the
                 ' switch directly instead of as a separate token.
@@ -116,7 +116,7 @@ Module RasDial
                 .DisplayName = "phone number"
                 .Switch = "/phone:"
                 .ExclusiveList = "/disconnect-"
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -133,7 +133,7 @@ Module RasDial
                 .DisplayName = "callback number"
                 .Switch = "/callback:"
                 .ExclusiveList = "/disconnect-"
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -151,7 +151,7 @@ Module RasDial
                 .Switch = "/phonebook:"
                 .FileFilterString = "Phone Book files(*.pbk)|*.pbk"
                 .ExclusiveList = "/disconnect-"
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
@@ -169,7 +169,7 @@ Module RasDial
                 .DisplayName = "prefix suffix "
                 .Switch = "/prefixsuffix"
                 .ExclusiveList = "/disconnect-"
-                .InputControlType = InputControlTypes.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = currentSyntaxPosition
             End With
@@ -186,7 +186,7 @@ Module RasDial
                 ' Selecting disconnect excludes every other item except the one marked
                 ' ExemptFromExclusiveToAll.
                 .ExclusiveToAll = True
-                .InputControlType = InputControlTypes.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = currentSyntaxPosition
             End With

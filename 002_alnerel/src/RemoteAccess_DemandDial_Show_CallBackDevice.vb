@@ -24,7 +24,7 @@ Module RemoteAccess_DemandDial_Show_CallBackDevice
         item.DisplayName = "Name"
         ' The switch carries its own "=" so the typed value follows it directly.
         item.Switch = "name="
-        item.InputControlType = InputControlType.TextBoxControl
+        item.InputControlType = InputControlTypeEnum.TextBox
         ' IsRequired is not set here, unlike the interface name list.
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True

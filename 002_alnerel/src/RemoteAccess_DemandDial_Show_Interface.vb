@@ -25,7 +25,7 @@ Module RemoteAccess_DemandDial_Show_Interface
         item.DisplayName = "Interface Name"
         item.Switch = "name="
         item.SharedValuesGroupIndex = 49
-        item.InputControlType = InputControlType.TextBoxControl
+        item.InputControlType = InputControlTypeEnum.TextBox
         ' The interface name must be filled in; the callback device name does not carry this flag.
         item.IsRequired = True
         item.AutoQuote = True

@@ -24,7 +24,7 @@ Module RemoteAccess_Diagnostics_Set_LogLevel
         item.Index = currentIndex
         item.DisplayName = "Events To Log"
         item.Switch = "events="
-        item.InputControlType = InputControlType.ComboBoxControl
+        item.InputControlType = InputControlTypeEnum.ComboBox
         item.IsRequired = True
         ' Called with True, True before any choice is added. Each choice below then takes its
         ' index from the False, False call, in the order listed.

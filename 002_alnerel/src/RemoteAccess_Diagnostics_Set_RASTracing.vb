@@ -18,7 +18,7 @@ Module RemoteAccess_Diagnostics_Set_RASTracing
         cmdItem.Index = 0
         cmdItem.DisplayName = "Component"
         cmdItem.Switch = "Component="
-        cmdItem.InputControlType = InputControlType.ComboBoxControl
+        cmdItem.InputControlType = InputControlTypeEnum.ComboBox
         cmdItem.AutoQuote = True
         cmdItem.IsRequired = True
         ' Starts the choice index sequence before the single choice is added.
@@ -37,7 +37,7 @@ Module RemoteAccess_Diagnostics_Set_RASTracing
         stateItem.Index = 1
         stateItem.DisplayName = "State"
         stateItem.Switch = "state="
-        stateItem.InputControlType = InputControlType.ComboBoxControl
+        stateItem.InputControlType = InputControlTypeEnum.ComboBox
         stateItem.ComboBoxItems = enabledDisabledCombo_
         stateItem.AutoQuote = True
         stateItem.IsRequired = True

@@ -18,7 +18,7 @@ Module RemoteAccess_Diagnostics_Set_SecurityEventLog
         cmdItem.Index = 0
         cmdItem.DisplayName = "State"
         cmdItem.Switch = "state="
-        cmdItem.InputControlType = InputControlType.ComboBoxControl
+        cmdItem.InputControlType = InputControlTypeEnum.ComboBox
         ' Uses the shared enabled/disabled choice list.
         cmdItem.ComboBoxItems = enabledDisabledCombo_
         cmdItem.AutoQuote = True

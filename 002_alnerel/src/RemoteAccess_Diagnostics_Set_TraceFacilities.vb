@@ -18,7 +18,7 @@ Module RemoteAccess_Diagnostics_Set_TraceFacilities
         cmdItem.Index = 0
         cmdItem.DisplayName = "State"
         cmdItem.Switch = "state="
-        cmdItem.InputControlType = InputControlType.ComboBoxControl
+        cmdItem.InputControlType = InputControlTypeEnum.ComboBox
         ' This list is built here instead of using enabledDisabledCombo_ because it needs a third
         ' "clear" choice. Count 3 matches ReDim Item(2).
         cmdItem.ComboBoxItems.Count = 3

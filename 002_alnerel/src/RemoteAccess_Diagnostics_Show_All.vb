@@ -33,7 +33,7 @@ Module RemoteAccess_Diagnostics_Show_All
             iterativeCommand.Index = 0
             iterativeCommand.DisplayName = "Type"
             iterativeCommand.Switch = "type="
-            iterativeCommand.InputControlType = InputControlTypeStruct.ComboBox
+            iterativeCommand.InputControlType = InputControlTypeEnum.ComboBox
             ' Set the count before the ReDim on the next line, which sizes the list from it. Count
             ' 2 gives indexes 0 and 1, and ReDim without Preserve discards any earlier entries.
             iterativeCommand.ComboBoxItems.Count = 2
@@ -61,7 +61,7 @@ Module RemoteAccess_Diagnostics_Show_All
             iterativeCommand.Index = 1
             iterativeCommand.DisplayName = "Destination"
             iterativeCommand.Switch = "destination="
-            iterativeCommand.InputControlType = InputControlTypeStruct.Text
+            iterativeCommand.InputControlType = InputControlTypeEnum.TextBox
             ' A save-file dialog is used to pick the output path.
             iterativeCommand.BrowseDialogType = BrowseDialogTypeStruct.FileSave
             iterativeCommand.AutoQuote = True
@@ -75,7 +75,7 @@ Module RemoteAccess_Diagnostics_Show_All
             iterativeCommand.Index = 2
             iterativeCommand.DisplayName = "Compression"
             iterativeCommand.Switch = "compression="
-            iterativeCommand.InputControlType = InputControlTypeStruct.ComboBox
+            iterativeCommand.InputControlType = InputControlTypeEnum.ComboBox
             ' Compression and Verbose both take their choices from enabledDisabledCombo_.
             iterativeCommand.ComboBoxItems = enabledDisabledCombo_
             iterativeCommand.AutoQuote = True
@@ -88,7 +88,7 @@ Module RemoteAccess_Diagnostics_Show_All
             iterativeCommand.Index = 3
             iterativeCommand.DisplayName = "Hours"
             iterativeCommand.Switch = "hours="
-            iterativeCommand.InputControlType = InputControlTypeStruct.Text
+            iterativeCommand.InputControlType = InputControlTypeEnum.TextBox
             iterativeCommand.AutoQuote = True
             iterativeCommand.ConcatenateTextValueToPrevText = True
             iterativeCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -99,7 +99,7 @@ Module RemoteAccess_Diagnostics_Show_All
             iterativeCommand.Index = 4
             iterativeCommand.DisplayName = "Verbose"
             iterativeCommand.Switch = "verbose="
-            iterativeCommand.InputControlType = InputControlTypeStruct.ComboBox
+            iterativeCommand.InputControlType = InputControlTypeEnum.ComboBox
             iterativeCommand.ComboBoxItems = enabledDisabledCombo_
             iterativeCommand.AutoQuote = True
             iterativeCommand.ConcatenateTextValueToPrevText = True

@@ -33,7 +33,7 @@ Module RemoteAccess_Diagnostics_Show_Installation
             iterativeCommand.Index = 0
             iterativeCommand.DisplayName = "Type"
             iterativeCommand.Switch = "type="
-            iterativeCommand.InputControlType = InputControlTypeStruct.ComboBox
+            iterativeCommand.InputControlType = InputControlTypeEnum.ComboBox
             ' The count must come before the ReDim on the next line, which reads it. Count 2 gives
             ' indexes 0 and 1, and ReDim without Preserve discards earlier entries.
             iterativeCommand.ComboBoxItems.Count = 2
@@ -59,7 +59,7 @@ Module RemoteAccess_Diagnostics_Show_Installation
             iterativeCommand.Index = 1
             iterativeCommand.DisplayName = "Destination"
             iterativeCommand.Switch = "destination="
-            iterativeCommand.InputControlType = InputControlTypeStruct.Text
+            iterativeCommand.InputControlType = InputControlTypeEnum.TextBox
             ' A save-file dialog is used to pick the output path.
             iterativeCommand.BrowseDialogType = BrowseDialogTypeStruct.FileSave
             iterativeCommand.AutoQuote = True
@@ -73,7 +73,7 @@ Module RemoteAccess_Diagnostics_Show_Installation
             iterativeCommand.Index = 2
             iterativeCommand.DisplayName = "Compression"
             iterativeCommand.Switch = "compression="
-            iterativeCommand.InputControlType = InputControlTypeStruct.ComboBox
+            iterativeCommand.InputControlType = InputControlTypeEnum.ComboBox
             ' Compression and Verbose share the choices in enabledDisabledCombo_.
             iterativeCommand.ComboBoxItems = enabledDisabledCombo_
             iterativeCommand.AutoQuote = True
@@ -86,7 +86,7 @@ Module RemoteAccess_Diagnostics_Show_Installation
             iterativeCommand.Index = 3
             iterativeCommand.DisplayName = "Hours"
             iterativeCommand.Switch = "hours="
-            iterativeCommand.InputControlType = InputControlTypeStruct.Text
+            iterativeCommand.InputControlType = InputControlTypeEnum.TextBox
             iterativeCommand.AutoQuote = True
             iterativeCommand.ConcatenateTextValueToPrevText = True
             iterativeCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -97,7 +97,7 @@ Module RemoteAccess_Diagnostics_Show_Installation
             iterativeCommand.Index = 4
             iterativeCommand.DisplayName = "Verbose"
             iterativeCommand.Switch = "verbose="
-            iterativeCommand.InputControlType = InputControlTypeStruct.ComboBox
+            iterativeCommand.InputControlType = InputControlTypeEnum.ComboBox
             iterativeCommand.ComboBoxItems = enabledDisabledCombo_
             iterativeCommand.AutoQuote = True
             iterativeCommand.ConcatenateTextValueToPrevText = True

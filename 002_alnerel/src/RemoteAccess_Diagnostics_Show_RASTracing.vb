@@ -31,7 +31,7 @@ Module RemoteAccess_Diagnostics_Show_RASTracing
             iterativeCommand.Index = 0
             iterativeCommand.DisplayName = "Component"
             iterativeCommand.Switch = "component="
-            iterativeCommand.InputControlType = InputControlTypeStruct.Text
+            iterativeCommand.InputControlType = InputControlTypeEnum.TextBox
             iterativeCommand.AutoQuote = True
             iterativeCommand.ConcatenateTextValueToPrevText = True
             iterativeCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

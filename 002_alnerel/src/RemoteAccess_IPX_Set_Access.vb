@@ -25,7 +25,7 @@ Module RemoteAccess_IPX_Set_Access
                 '        access {all | serveronly}
                 .DisplayName = "Mode"
                 .Switch = "mode="
-                .InputControlType = InputControlTypes.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
 
                 With .ComboBoxItems

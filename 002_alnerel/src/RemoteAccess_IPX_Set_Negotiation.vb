@@ -24,7 +24,7 @@ Public Function InitializeNetshRemoteAccessIPXSetNegotiationData() As MyCommandI
             '        negotiation [allow | deny]
             .DisplayName = "Mode"
             .Switch = "mode="
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
 
             With .ComboBoxItems

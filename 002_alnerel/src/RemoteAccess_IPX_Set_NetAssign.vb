@@ -26,7 +26,7 @@ Public Function InitializeNetshRemoteAccessIPXSetNetAssignData() As MyCommandIte
             .DisplayName = "Mode"
             .Switch = "mode="
 
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
 
             With .ComboBoxItems

@@ -25,7 +25,7 @@ Public Function InitializeNetshRemoteAccessIPXSetNodeRequestData() As MyCommandI
             '        negotiation [allow | deny]
             .DisplayName = "Mode"
             .Switch = "mode="
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
 
             With .ComboBoxItems

@@ -28,7 +28,7 @@ Public Function InitializeNetshRemoteAccessIPXSetPoolData() As MyCommandItemColl
             .DisplayName = "First Network Number"
             .Switch = "firstnet="
             ' Free text is accepted, and nothing here checks the number format.
-            .InputControlType = InputControlTypes.Text
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
 
             .IsRequired = True
@@ -43,7 +43,7 @@ Public Function InitializeNetshRemoteAccessIPXSetPoolData() As MyCommandItemColl
             .Index = 1
             .DisplayName = "Size"
             .Switch = "size="
-            .InputControlType = InputControlTypes.Text
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
 
             .IsRequired = True

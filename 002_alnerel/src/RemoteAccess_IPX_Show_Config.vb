@@ -25,7 +25,7 @@ Public Function InitializeNetshRemoteAccessIPXShowConfigData() As MyCommandItemC
             .DisplayName = "Output To File"
             ' The trailing space separates the redirect sign from the file path.
             .Switch = "> "
-            .InputControlType = InputControlTypes.Text
+            .InputControlType = InputControlTypeEnum.TextBox
             ' A save dialog lets the user pick a file that does not exist yet.
             .BrowseDialogType = BrowseDialogTypeStruct.FileSave
 

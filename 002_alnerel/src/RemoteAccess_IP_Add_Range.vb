@@ -30,7 +30,7 @@ Module RemoteAccess_IP_Add_Range
             iterativeCommand.DisplayName = "From"
             iterativeCommand.Switch = "from="
             ' The address is taken as free text, and this list does not check its format.
-            iterativeCommand.InputControlType = InputControlTypeStruct.Text
+            iterativeCommand.InputControlType = InputControlTypeEnum.TextBox
             iterativeCommand.AutoQuote = True
             ' From and To are both required.
             iterativeCommand.IsRequired = True
@@ -44,7 +44,7 @@ Module RemoteAccess_IP_Add_Range
             iterativeCommand.Index = 1
             iterativeCommand.DisplayName = "To"
             iterativeCommand.Switch = "to="
-            iterativeCommand.InputControlType = InputControlTypeStruct.Text
+            iterativeCommand.InputControlType = InputControlTypeEnum.TextBox
             iterativeCommand.AutoQuote = True
             iterativeCommand.IsRequired = True
             iterativeCommand.ConcatenateTextValueToPrevText = True

@@ -36,7 +36,7 @@ Module RemoteAccess_IPv6_Set_Prefix
             tmpItem.DisplayName = "Prefix"
             tmpItem.Switch = "prefix="
             ' Free text is accepted, and nothing here checks the prefix format.
-            tmpItem.InputControlType = InputControlTypes.Text
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
 
             tmpItem.IsRequired = True
             tmpItem.ConcatenateTextValueToPrevText = True
@@ -55,7 +55,7 @@ Module RemoteAccess_IPv6_Set_Prefix
             ' The leading space separates lifetime from the prefix value when the two texts are
             ' joined.
             tmpItem.Switch = " lifetime="
-            tmpItem.InputControlType = InputControlTypes.Text
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             ' Lifetime is optional, so the command can end after the prefix.
             tmpItem.IsRequired = False
             tmpItem.ConcatenateTextValueToPrevText = True

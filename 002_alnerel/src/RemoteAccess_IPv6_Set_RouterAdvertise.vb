@@ -33,7 +33,7 @@ Module RemoteAccess_IPv6_Set_RouterAdvertise
             tmpItem.Index = i
             tmpItem.DisplayName = "Mode"
             tmpItem.Switch = "mode="
-            tmpItem.InputControlType = InputControlTypes.ComboBox
+            tmpItem.InputControlType = InputControlTypeEnum.ComboBox
             tmpItem.IsRequired = True
 
             IncrementComboIndex(True, True)

@@ -36,7 +36,7 @@ Public Function InitializeNetshRemoteAccessRemoteAccessAddAuthTypeData() As MyCo
             .Index = 0
             .DisplayName = "Type"
             .Switch = "type="
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
 
             With .ComboBoxItems

@@ -28,7 +28,7 @@ Public Function InitializeNetshRemoteAccessRemoteAccessAddLinkData() As MyComman
             .Index = 0
             .DisplayName = "Type"
             .Switch = "type="
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
 
             With .ComboBoxItems

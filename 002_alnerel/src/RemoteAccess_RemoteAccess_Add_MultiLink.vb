@@ -28,7 +28,7 @@ Public Function InitializeNetshRemoteAccessRemoteAccessAddMultiLinkData() As MyC
             .Index = 0
             .DisplayName = "Type"
             .Switch = "type="
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
 
             With .ComboBoxItems

@@ -26,7 +26,7 @@ Module RemoteAccess_RemoteAccess_Add_RegisteredServer
             .Index = 0
             .DisplayName = "Domain"
             .Switch = "domain="
-            .InputControlType = ENUM_InputControlType.ICT_TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -41,7 +41,7 @@ Module RemoteAccess_RemoteAccess_Add_RegisteredServer
             .Index = 1
             .DisplayName = "Server"
             .Switch = "server="
-            .InputControlType = ENUM_InputControlType.ICT_TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_

@@ -24,7 +24,7 @@ Module RemoteAccess_RemoteAccess_Delete_AuthType
             .Index = 0
             .DisplayName = "Type"
             .Switch = "type="
-            .InputControlType = ENUM_InputControlType.ICT_ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             Dim localCounter As Integer
             .ComboBoxItems.Count = 6

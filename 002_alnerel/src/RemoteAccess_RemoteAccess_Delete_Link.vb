@@ -24,7 +24,7 @@ Module RemoteAccess_RemoteAccess_Delete_Link
             .Index = 0
             .DisplayName = "Type"
             .Switch = "type="
-            .InputControlType = ENUM_InputControlType.ICT_ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ComboBoxItems.Count = 2
             ' Two entries use slots 0 and 1, so Count and the ReDim bound must change together.

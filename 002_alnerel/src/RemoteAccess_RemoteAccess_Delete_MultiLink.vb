@@ -24,7 +24,7 @@ Module RemoteAccess_RemoteAccess_Delete_MultiLink
             .Index = 0
             .DisplayName = "Type"
             .Switch = "type="
-            .InputControlType = ENUM_InputControlType.ICT_ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ComboBoxItems.Count = 2
             ' Count 2 matches the bound of 1, giving slots 0 and 1.

@@ -25,7 +25,7 @@ Module RemoteAccess_RemoteAccess_Delete_RegisteredServer
             .Index = 0
             .DisplayName = "Domain"
             .Switch = "domain="
-            .InputControlType = ENUM_InputControlType.ICT_TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Unlike the type choices in the other delete commands, neither text box sets
             ' IsRequired.
             .AutoQuote = True
@@ -40,7 +40,7 @@ Module RemoteAccess_RemoteAccess_Delete_RegisteredServer
             .Index = 1
             .DisplayName = "Server"
             .Switch = "server="
-            .InputControlType = ENUM_InputControlType.ICT_TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_

@@ -24,7 +24,7 @@ Module RemoteAccess_RemoteAccess_Set_AuthMode
             .Index = 0
             .DisplayName = "Type"
             .Switch = "type="
-            .InputControlType = ENUM_InputControlType.ICT_ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ComboBoxItems.Count = 3
             ' Three entries use slots 0 to 2. Count and the ReDim bound must stay in step when

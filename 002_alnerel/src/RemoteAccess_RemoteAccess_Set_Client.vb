@@ -38,7 +38,7 @@ Module RemoteAccess_RemoteAccess_Set_Client
             .Index = localCurrentItemIndex
             .DisplayName = "Client Name"
             .Switch = "name="
-            .InputControlType = ENUM_InputControlType.ICT_TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -57,7 +57,7 @@ Module RemoteAccess_RemoteAccess_Set_Client
             .Index = localCurrentItemIndex
             .DisplayName = "State"
             .Switch = "state="
-            .InputControlType = ENUM_InputControlType.ICT_ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .IsRequired = True
             ' The call with True, True comes before any entry is set. The calls passed as
             ' arguments below supply each entry's slot.

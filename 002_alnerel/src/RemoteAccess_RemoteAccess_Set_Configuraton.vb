@@ -36,7 +36,7 @@ Module RemoteAccess_RemoteAccess_Set_Configuraton
             .Index = localCurrentItemIndex
             .DisplayName = "Configuration State"
             .Switch = "confstate="
-            .InputControlType = ENUM_InputControlType.ICT_ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' The entries come from enabledDisabledCombo_ and are not built here.
             .ComboBoxItems = enabledDisabledCombo_
             .IsRequired = True

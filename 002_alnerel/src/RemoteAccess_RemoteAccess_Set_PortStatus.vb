@@ -37,7 +37,7 @@ Module RemoteAccess_RemoteAccess_Set_PortStatus
             ' AutoQuote.
             .DisplayName = "Port Name"
             .Switch = "name="
-            .InputControlType = ENUM_InputControlType.ICT_TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = localGlobalNavigationListItemID_

@@ -25,7 +25,7 @@ Module RemoteAccess_RemoteAccess_Set_Tracing
             .Index = 0
             .DisplayName = "Component"
             .Switch = "Component="
-            .InputControlType = ENUM_InputControlType.ICT_TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -39,7 +39,7 @@ Module RemoteAccess_RemoteAccess_Set_Tracing
             .Index = 1
             .DisplayName = "State"
             .Switch = "state="
-            .InputControlType = ENUM_InputControlType.ICT_ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' The state entries come from Declarations.enabledDisabledCombo_. AutoQuote is set on
             ' this choice as well as on the component text box.
             .ComboBoxItems = Declarations.enabledDisabledCombo_

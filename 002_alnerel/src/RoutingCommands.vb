@@ -37,7 +37,7 @@ Module Routing_IP_Delete_Interface
                 ' matching when adding another interface field so it joins the same group.
                 .SharedValuesGroupIndex = 43
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = InputControlTypeStruct.cxTextbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .IsRequired = True
@@ -93,7 +93,7 @@ Module Routing_IP_Delete_MulticastScope
                 .DisplayName = "Group Address"
                 .Switch = "grpaddr="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = InputControlTypeStruct.cxTextbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -107,7 +107,7 @@ Module Routing_IP_Delete_MulticastScope
                 .Index = 1
                 .DisplayName = "Group Mask"
                 .Switch = "grpmask="
-                .InputControlType = InputControlTypeStruct.cxTextbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .IsRequired = True
@@ -123,7 +123,7 @@ Module Routing_IP_Delete_MulticastScope
                 .Index = 2
                 .DisplayName = "Scope Name"
                 .Switch = "scopename="
-                .InputControlType = InputControlTypeStruct.cxTextbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -169,7 +169,7 @@ Module Routing_IP_Delete_NonPersitentRoute
                 .Index = 0
                 .DisplayName = "Destination Address"
                 .Switch = "dest="
-                .InputControlType = InputControlTypeStruct.cxTextbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .IsRequired = True
@@ -184,7 +184,7 @@ Module Routing_IP_Delete_NonPersitentRoute
                 .Index = 1
                 .DisplayName = "Destination Mask"
                 .Switch = "mask="
-                .InputControlType = InputControlTypeStruct.cxTextbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .IsRequired = True
@@ -204,7 +204,7 @@ Module Routing_IP_Delete_NonPersitentRoute
                 .SharedValuesGroupIndex = 43
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = InputControlTypeStruct.cxTextbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -218,7 +218,7 @@ Module Routing_IP_Delete_NonPersitentRoute
                 .Index = 3
                 .DisplayName = "Next Hop"
                 .Switch = "nhop="
-                .InputControlType = InputControlTypeStruct.cxTextbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 ' Next Hop is the one text field here without AutoQuote, and it uses the group 2
                 ' background, unlike the address and interface fields above.
@@ -269,7 +269,7 @@ Module Routing_IP_Delete_PersistentRoute
                 .Index = 0
                 .DisplayName = "Destination Address"
                 .Switch = "dest="
-                .InputControlType = InputControlTypeStruct.cxTextbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .IsRequired = True
@@ -284,7 +284,7 @@ Module Routing_IP_Delete_PersistentRoute
                 .Index = 1
                 .DisplayName = "Destination Mask"
                 .Switch = "mask="
-                .InputControlType = InputControlTypeStruct.cxTextbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .IsRequired = True
@@ -302,7 +302,7 @@ Module Routing_IP_Delete_PersistentRoute
                 .SharedValuesGroupIndex = 43
                 .ConcatenateTextValueToPrevText = True
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
-                .InputControlType = InputControlTypeStruct.cxTextbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -316,7 +316,7 @@ Module Routing_IP_Delete_PersistentRoute
                 .Index = 3
                 .DisplayName = "Next Hop"
                 .Switch = "nhop="
-                .InputControlType = InputControlTypeStruct.cxTextbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxPosition = 9
@@ -364,7 +364,7 @@ Module Routing_IP_Delete_PreferenceForProtocol
                 .Index = 0
                 .DisplayName = "Protocol"
                 .Switch = "proto="
-                .InputControlType = InputControlTypeStruct.cxComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' The combo list holds seven entries at indexes 0 to 6. Count = 7 has to track
                 ' this ReDim when an entry is added or dropped.
                 ReDim .ComboBoxItems.Item(6)
@@ -526,7 +526,7 @@ Module Routing_IP_DHCPRelay_Add_DHCPServer
                 .Index = 0
                 .DisplayName = "Server"
                 .Switch = "server="
-                .InputControlType = InputControlTypeStruct.cxTextbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -578,7 +578,7 @@ Module Routing_IP_DHCPRelay_Add_Interface
                 .DisplayName = "Interface Name"
                 .Switch = "name="
                 .SharedValuesGroupIndex = 43
-                .InputControlType = InputControlTypeStruct.cxTextbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .IsRequired = True
@@ -670,7 +670,7 @@ Module Routing_IP_DHCPRelay_Delete_DHCPServer
                 .Index = 0
                 .DisplayName = "Server"
                 .Switch = "server="
-                .InputControlType = InputControlTypeStruct.cxTextbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -721,7 +721,7 @@ Module Routing_IP_DHCPRelay_Delete_Interface
                 .DisplayName = "Interface Name"
                 .Switch = "name="
                 .SharedValuesGroupIndex = 43
-                .InputControlType = InputControlTypeStruct.cxTextbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .IsRequired = True
@@ -816,7 +816,7 @@ Module Routing_IP_DHCPRelay_Set_Global
                 .Index = 0
                 .DisplayName = "Logging level"
                 .Switch = "loglevel="
-                .InputControlType = InputControlTypeStruct.cxComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' The logging level is chosen from a combo list, yet AutoQuote is still set on it,
                 ' as it is on the text fields.
                 .AutoQuote = True

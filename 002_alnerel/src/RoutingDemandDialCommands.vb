@@ -36,7 +36,7 @@ Public Function InitializeNetshRoutingDemandDialAddInterfaceData() As MyCommandI
     ' The name items of add interface, set credentials, set interface and set ppp all use this
     ' same group value. The delete interface name item sets no group.
     mycrtItem.sharedValuesGroupIndex = 43
-    mycrtItem.InputControlType = InputControlTypeAllValues.eTextBox_x_InputControl
+    mycrtItem.InputControlType = InputControlTypeEnum.TextBox
     mycrtItem.browseDialogType = BrowseDialogTypeStruct.NicName
     mycrtItem.isRequired = True
     mycrtItem.AutoQuote = True
@@ -58,7 +58,7 @@ Public Function InitializeNetshRoutingDemandDialAddInterfaceData() As MyCommandI
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "Type"
     mycrtItem.Switch = "type="    'switch
-    mycrtItem.InputControlType = InputControlTypeAllValues.eComboBox
+    mycrtItem.InputControlType = InputControlTypeEnum.ComboBox
     mycrtItem.isRequired = True
     ' This call must stay ahead of the SetComboBoxData lines. Each entry receives the value
     ' IncrementComboIndex returns at its own call, so moving or reordering these lines changes
@@ -81,7 +81,7 @@ Public Function InitializeNetshRoutingDemandDialAddInterfaceData() As MyCommandI
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "host name/IP"
     mycrtItem.Switch = "host="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eTextBox_x_InputControl
+    mycrtItem.InputControlType = InputControlTypeEnum.TextBox
     mycrtItem.isRequired = True
     mycrtItem.AutoQuote = True
     mycrtItem.concatenateTextValueToPrevText = True
@@ -99,7 +99,7 @@ Public Function InitializeNetshRoutingDemandDialAddInterfaceData() As MyCommandI
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "Device"
     mycrtItem.Switch = "device="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eTextBox_x_InputControl
+    mycrtItem.InputControlType = InputControlTypeEnum.TextBox
     mycrtItem.isRequired = True
     mycrtItem.AutoQuote = True
     mycrtItem.concatenateTextValueToPrevText = True
@@ -117,7 +117,7 @@ Public Function InitializeNetshRoutingDemandDialAddInterfaceData() As MyCommandI
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "dial out user credentials"
     mycrtItem.Switch = "user="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eTextBox_x_InputControl
+    mycrtItem.InputControlType = InputControlTypeEnum.TextBox
     mycrtItem.isRequired = True
     mycrtItem.AutoQuote = True
     mycrtItem.concatenateTextValueToPrevText = True
@@ -136,7 +136,7 @@ Public Function InitializeNetshRoutingDemandDialAddInterfaceData() As MyCommandI
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "Password"
     mycrtItem.Switch = "password="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eTextBox_x_InputControl
+    mycrtItem.InputControlType = InputControlTypeEnum.TextBox
     mycrtItem.isRequired = True
     ' The password item marks isPassword and, unlike the other text items, does not set AutoQuote.
     mycrtItem.isPassword = True
@@ -205,7 +205,7 @@ Public Function InitializeNetshRoutingDemandDialDeleteInterfaceData() As MyComma
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "Interface name"
     mycrtItem.Switch = "name="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eTextBox_x_InputControl
+    mycrtItem.InputControlType = InputControlTypeEnum.TextBox
     ' This name item offers the same browse dialog as the other commands but sets no
     ' sharedValuesGroupIndex.
     mycrtItem.browseDialogType = BrowseDialogTypeStruct.NicName
@@ -273,7 +273,7 @@ Public Function InitializeNetshRoutingDemandDialSetCredentialsData() As MyComman
     mycrtItem.Switch = "name="
     ' The value matches the name item in the add, set interface and set ppp commands.
     mycrtItem.sharedValuesGroupIndex = 43
-    mycrtItem.InputControlType = InputControlTypeAllValues.eTextBox_x_InputControl
+    mycrtItem.InputControlType = InputControlTypeEnum.TextBox
     mycrtItem.browseDialogType = BrowseDialogTypeStruct.NicName
     mycrtItem.isRequired = True
     mycrtItem.AutoQuote = True
@@ -292,7 +292,7 @@ Public Function InitializeNetshRoutingDemandDialSetCredentialsData() As MyComman
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "user credentials"
     mycrtItem.Switch = "user="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eTextBox_x_InputControl
+    mycrtItem.InputControlType = InputControlTypeEnum.TextBox
     mycrtItem.isRequired = True
     mycrtItem.AutoQuote = True
     mycrtItem.concatenateTextValueToPrevText = True
@@ -311,7 +311,7 @@ Public Function InitializeNetshRoutingDemandDialSetCredentialsData() As MyComman
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "Password"
     mycrtItem.Switch = "password="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eTextBox_x_InputControl
+    mycrtItem.InputControlType = InputControlTypeEnum.TextBox
     mycrtItem.isRequired = True
     ' As in the add command, the password is masked and is not auto-quoted.
     mycrtItem.isPassword = True
@@ -377,7 +377,7 @@ Public Function InitializeNetshRoutingDemandDialSetInterfaceData() As MyCommandI
     mycrtItem.DisplayName = "Interface name"
     mycrtItem.Switch = "name="
     mycrtItem.sharedValuesGroupIndex = 43
-    mycrtItem.InputControlType = InputControlTypeAllValues.eTextBox_x_InputControl
+    mycrtItem.InputControlType = InputControlTypeEnum.TextBox
     mycrtItem.browseDialogType = BrowseDialogTypeStruct.NicName
     mycrtItem.isRequired = True
     mycrtItem.AutoQuote = True
@@ -396,7 +396,7 @@ Public Function InitializeNetshRoutingDemandDialSetInterfaceData() As MyCommandI
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "host name/IP"
     mycrtItem.Switch = "host="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eTextBox_x_InputControl
+    mycrtItem.InputControlType = InputControlTypeEnum.TextBox
     mycrtItem.isRequired = True
     mycrtItem.AutoQuote = True
     mycrtItem.concatenateTextValueToPrevText = True
@@ -414,7 +414,7 @@ Public Function InitializeNetshRoutingDemandDialSetInterfaceData() As MyCommandI
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "Device"
     mycrtItem.Switch = "device="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eTextBox_x_InputControl
+    mycrtItem.InputControlType = InputControlTypeEnum.TextBox
     mycrtItem.isRequired = True
     mycrtItem.AutoQuote = True
     mycrtItem.concatenateTextValueToPrevText = True
@@ -432,7 +432,7 @@ Public Function InitializeNetshRoutingDemandDialSetInterfaceData() As MyCommandI
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "connection type"
     mycrtItem.Switch = "conntype="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eComboBox
+    mycrtItem.InputControlType = InputControlTypeEnum.ComboBox
     ' This has the same ordering rule as the type list in the add command. The reset must come
     ' before the two SetComboBoxData calls so that each entry takes its index from its own
     ' IncrementComboIndex call.
@@ -456,7 +456,7 @@ Public Function InitializeNetshRoutingDemandDialSetInterfaceData() As MyCommandI
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "idle timeout (minutes)"
     mycrtItem.Switch = "idletime="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eTextBox_x_InputControl
+    mycrtItem.InputControlType = InputControlTypeEnum.TextBox
     mycrtItem.AutoQuote = True
     mycrtItem.concatenateTextValueToPrevText = True
     mycrtItem.permanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -473,7 +473,7 @@ Public Function InitializeNetshRoutingDemandDialSetInterfaceData() As MyCommandI
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "redial attempts"
     mycrtItem.Switch = "redialatt="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eTextBox_x_InputControl
+    mycrtItem.InputControlType = InputControlTypeEnum.TextBox
     mycrtItem.AutoQuote = True
     mycrtItem.concatenateTextValueToPrevText = True
     mycrtItem.permanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -490,7 +490,7 @@ Public Function InitializeNetshRoutingDemandDialSetInterfaceData() As MyCommandI
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "redial interval (seconds)"
     mycrtItem.Switch = "redialinterval="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eTextBox_x_InputControl
+    mycrtItem.InputControlType = InputControlTypeEnum.TextBox
     mycrtItem.AutoQuote = True
     mycrtItem.concatenateTextValueToPrevText = True
     mycrtItem.permanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -508,7 +508,7 @@ Public Function InitializeNetshRoutingDemandDialSetInterfaceData() As MyCommandI
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "call back"
     mycrtItem.Switch = "callback="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eComboBox
+    mycrtItem.InputControlType = InputControlTypeEnum.ComboBox
     mycrtItem.AutoQuote = True
     ' The entries come from the shared enabledDisabledCombo_ list rather than being built here.
     ' The admin item and the lcp and swc items of set ppp use the same list.
@@ -529,7 +529,7 @@ Public Function InitializeNetshRoutingDemandDialSetInterfaceData() As MyCommandI
     mycrtItem.DisplayName = "restriction times"
     ' Restriction times are entered as free text. Nothing here checks their format.
     mycrtItem.Switch = "restrictions="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eTextBox_x_InputControl
+    mycrtItem.InputControlType = InputControlTypeEnum.TextBox
     mycrtItem.AutoQuote = True
     mycrtItem.concatenateTextValueToPrevText = True
     mycrtItem.permanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -546,7 +546,7 @@ Public Function InitializeNetshRoutingDemandDialSetInterfaceData() As MyCommandI
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "interface enabled state"
     mycrtItem.Switch = "admin="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eComboBox
+    mycrtItem.InputControlType = InputControlTypeEnum.ComboBox
     mycrtItem.AutoQuote = True
     mycrtItem.ComboBoxItems = enabledDisabledCombo_
     mycrtItem.concatenateTextValueToPrevText = True
@@ -564,7 +564,7 @@ Public Function InitializeNetshRoutingDemandDialSetInterfaceData() As MyCommandI
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "interface connection state"
     mycrtItem.Switch = "connstate="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eComboBox
+    mycrtItem.InputControlType = InputControlTypeEnum.ComboBox
     ' Connection state builds its own two entries with a fresh IncrementComboIndex sequence. It
     ' does not use the shared list.
     IncrementComboIndex(True, True)
@@ -634,7 +634,7 @@ Public Function InitializeNetshRoutingDemandDialSetPPPData() As MyCommandItemCol
     mycrtItem.DisplayName = "Interface name"
     mycrtItem.Switch = "name="
     mycrtItem.sharedValuesGroupIndex = 43
-    mycrtItem.InputControlType = InputControlTypeAllValues.eTextBox_x_InputControl
+    mycrtItem.InputControlType = InputControlTypeEnum.TextBox
     mycrtItem.browseDialogType = BrowseDialogTypeStruct.NicName
     mycrtItem.isRequired = True
     mycrtItem.AutoQuote = True
@@ -653,7 +653,7 @@ Public Function InitializeNetshRoutingDemandDialSetPPPData() As MyCommandItemCol
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "LCP extensions"
     mycrtItem.Switch = "lcp="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eComboBox
+    mycrtItem.InputControlType = InputControlTypeEnum.ComboBox
     mycrtItem.AutoQuote = True
     ' This uses the same shared enabled/disabled entries as the callback and admin items of set
     ' interface.
@@ -673,7 +673,7 @@ Public Function InitializeNetshRoutingDemandDialSetPPPData() As MyCommandItemCol
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "software compression"
     mycrtItem.Switch = "swc="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eComboBox
+    mycrtItem.InputControlType = InputControlTypeEnum.ComboBox
     mycrtItem.AutoQuote = True
     mycrtItem.ComboBoxItems = enabledDisabledCombo_
     mycrtItem.concatenateTextValueToPrevText = True
@@ -691,7 +691,7 @@ Public Function InitializeNetshRoutingDemandDialSetPPPData() As MyCommandItemCol
     mycrtItem.Index = ii
     mycrtItem.DisplayName = "negotiate multilink"
     mycrtItem.Switch = "multi="
-    mycrtItem.InputControlType = InputControlTypeAllValues.eComboBox
+    mycrtItem.InputControlType = InputControlTypeEnum.ComboBox
     ' Negotiate multilink builds its own entries after resetting the combo index. It does not use
     ' the shared enabled/disabled list.
     IncrementComboIndex(True, True)

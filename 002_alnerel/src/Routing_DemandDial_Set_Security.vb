@@ -32,7 +32,7 @@ Module Routing_DemandDial_Set_Security
         tmpCmd.Switch = "name="
         ' Group 43 is also used by the other interface-name entries; keep them the same.
         tmpCmd.SharedValuesGroupIndex = 43
-        tmpCmd.InputControlType = InputControlTypeStruct.Textbox
+        tmpCmd.InputControlType = InputControlTypeEnum.TextBox
         tmpCmd.BrowseDialogType = BrowseDialogTypeStruct.NicName
         tmpCmd.IsRequired = True
         tmpCmd.AutoQuote = True
@@ -52,7 +52,7 @@ Module Routing_DemandDial_Set_Security
         tmpCmd.Index = ct
         tmpCmd.DisplayName = "encryption"
         tmpCmd.Switch = "encryption="
-        tmpCmd.InputControlType = InputControlTypeStruct.ComboBoxCtrl
+        tmpCmd.InputControlType = InputControlTypeEnum.ComboBox
         ' Called once before any option is added. Each option then takes its number from
         ' IncrementComboIndex(False, False) in the order listed.
         IncrementComboIndex(True, True)
@@ -77,7 +77,7 @@ Module Routing_DemandDial_Set_Security
         tmpCmd.Index = ct
         tmpCmd.DisplayName = "PAP authentication"
         tmpCmd.Switch = "pap="
-        tmpCmd.InputControlType = InputControlTypeStruct.ComboBoxCtrl
+        tmpCmd.InputControlType = InputControlTypeEnum.ComboBox
         tmpCmd.AutoQuote = True
         tmpCmd.ComboBoxItems = enabledDisabledCombo_
         tmpCmd.ConcatenateTextValueToPrevText = True
@@ -95,7 +95,7 @@ Module Routing_DemandDial_Set_Security
         tmpCmd.Index = ct
         tmpCmd.DisplayName = "CHAP authentication"
         tmpCmd.Switch = "chap="
-        tmpCmd.InputControlType = InputControlTypeStruct.ComboBoxCtrl
+        tmpCmd.InputControlType = InputControlTypeEnum.ComboBox
         tmpCmd.AutoQuote = True
         tmpCmd.ComboBoxItems = enabledDisabledCombo_
         tmpCmd.ConcatenateTextValueToPrevText = True
@@ -112,7 +112,7 @@ Module Routing_DemandDial_Set_Security
         tmpCmd.Index = ct
         tmpCmd.DisplayName = "MSCHAPv2 authentication"
         tmpCmd.Switch = "mschapv2="
-        tmpCmd.InputControlType = InputControlTypeStruct.ComboBoxCtrl
+        tmpCmd.InputControlType = InputControlTypeEnum.ComboBox
         tmpCmd.AutoQuote = True
         tmpCmd.ComboBoxItems = enabledDisabledCombo_
         tmpCmd.ConcatenateTextValueToPrevText = True
@@ -129,7 +129,7 @@ Module Routing_DemandDial_Set_Security
         tmpCmd.Index = ct
         tmpCmd.DisplayName = "pre-shared key"
         tmpCmd.Switch = "psk="
-        tmpCmd.InputControlType = InputControlTypeStruct.ComboBoxCtrl
+        tmpCmd.InputControlType = InputControlTypeEnum.ComboBox
         tmpCmd.AutoQuote = True
         tmpCmd.ComboBoxItems = enabledDisabledCombo_
         tmpCmd.ConcatenateTextValueToPrevText = True
@@ -149,7 +149,7 @@ Module Routing_DemandDial_Set_Security
         tmpCmd.Switch = "secret="
         ' The policy quotes the psk= switch of the entry above, so the two must change together.
         tmpCmd.DependencyPolicies = "psk=^1~2"
-        tmpCmd.InputControlType = InputControlTypeStruct.Textbox
+        tmpCmd.InputControlType = InputControlTypeEnum.TextBox
         tmpCmd.IsRequired = True
         tmpCmd.AutoQuote = True
         tmpCmd.ConcatenateTextValueToPrevText = True

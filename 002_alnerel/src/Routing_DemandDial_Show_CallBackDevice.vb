@@ -27,7 +27,7 @@ Module Routing_DemandDial_Show_CallBackDevice
         tmpCmd.Index = ct
         tmpCmd.DisplayName = "name"
         tmpCmd.Switch = "name="
-        tmpCmd.InputControlType = InputControlTypeStruct.Textbox
+        tmpCmd.InputControlType = InputControlTypeEnum.TextBox
         tmpCmd.AutoQuote = True
         tmpCmd.ConcatenateTextValueToPrevText = True
         tmpCmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -29,7 +29,7 @@ Module Routing_DemandDial_Show_Interface
         tmpCmd.Switch = "name="
         ' Group 43 is also used by the other interface-name entries; keep them the same.
         tmpCmd.SharedValuesGroupIndex = 43
-        tmpCmd.InputControlType = InputControlTypeStruct.Textbox
+        tmpCmd.InputControlType = InputControlTypeEnum.TextBox
         tmpCmd.BrowseDialogType = BrowseDialogTypeStruct.NicName
         tmpCmd.IsRequired = True
         tmpCmd.AutoQuote = True

@@ -1,3 +1,5 @@
+' Module Routing_IPX_NetBIOS_Add_NetBiosName: the same builder stands in RoutingIPX_NetBIOS_Add_NetBiosName.vb, which is built.
+#If False Then
 ''' <summary>
 ''' Fields for adding a NetBIOS name. Interface and name are required. The name type is optional.
 ''' </summary>
@@ -70,6 +72,7 @@ Module Routing_IPX_NetBIOS_Add_NetBiosName
         Return localNetshcommandItemColl
     End Function
 End Module
+#End If
 ''' <summary>
 ''' Add menu of the NetBIOS context: nbname and help, both at position 6.
 ''' </summary>

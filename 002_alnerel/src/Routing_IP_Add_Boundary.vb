@@ -29,7 +29,7 @@ Module Routing_IP_Add_Boundary
         tmpCmd.SharedValuesGroupIndex = 43
         tmpCmd.ConcatenateTextValueToPrevText = True
         tmpCmd.BrowseDialogType = BrowseDialogTypeStruct.NicName
-        tmpCmd.InputControlType = InputControlTypeStruct.Textbox
+        tmpCmd.InputControlType = InputControlTypeEnum.TextBox
         tmpCmd.AutoQuote = True
         tmpCmd.IsRequired = True
         ' Only this entry uses group 3's colour; the others use group 1.
@@ -44,7 +44,7 @@ Module Routing_IP_Add_Boundary
         tmpCmd.DisplayName = "Group Address"
         tmpCmd.Switch = "grpaddr="
         tmpCmd.ConcatenateTextValueToPrevText = True
-        tmpCmd.InputControlType = InputControlTypeStruct.Textbox
+        tmpCmd.InputControlType = InputControlTypeEnum.TextBox
         tmpCmd.AutoQuote = True
         tmpCmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpCmd.SyntaxPosition = 7
@@ -55,7 +55,7 @@ Module Routing_IP_Add_Boundary
         tmpCmd.Index = 2
         tmpCmd.DisplayName = "Group Mask"
         tmpCmd.Switch = "grpmask="
-        tmpCmd.InputControlType = InputControlTypeStruct.Textbox
+        tmpCmd.InputControlType = InputControlTypeEnum.TextBox
         tmpCmd.AutoQuote = True
         tmpCmd.ConcatenateTextValueToPrevText = True
         tmpCmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -68,7 +68,7 @@ Module Routing_IP_Add_Boundary
         tmpCmd.Index = 3
         tmpCmd.DisplayName = "Scope Name"
         tmpCmd.Switch = "scopename="
-        tmpCmd.InputControlType = InputControlTypeStruct.Textbox
+        tmpCmd.InputControlType = InputControlTypeEnum.TextBox
         tmpCmd.AutoQuote = True
         tmpCmd.ConcatenateTextValueToPrevText = True
         tmpCmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -22,7 +22,7 @@ Public Function InitializeNetshRoutingIPAutoDHCPAddExclusionData() As MyCommandI
     ipaddress.Index = 0
     ipaddress.DisplayName = "IP Address"
     ipaddress.Switch = "exclusion="
-    ipaddress.InputControlType = ControlTypeEnum.TextBox
+    ipaddress.InputControlType = InputControlTypeEnum.TextBox
     ipaddress.AutoQuote = True
     ipaddress.IsRequired = True
     ipaddress.ConcatenateTextValueToPrevText = True

@@ -24,7 +24,7 @@ Public Function InitializeNetshRoutingIPAutoDHCPDeleteExclusionData() As MyComma
     ipaddress.Index = 0
     ipaddress.DisplayName = "IP Address"
     ipaddress.Switch = "exclusion="
-    ipaddress.InputControlType = ControlTypeEnum.TextBox
+    ipaddress.InputControlType = InputControlTypeEnum.TextBox
     ipaddress.AutoQuote = True
     ipaddress.IsRequired = True
     ipaddress.ConcatenateTextValueToPrevText = True

@@ -23,7 +23,7 @@ Public Function InitializeNetshRoutingIPAutoDHCPSetGlobalData() As MyCommandItem
     scopenetwork.Index = 0
     scopenetwork.DisplayName = "Scope Network"
     scopenetwork.Switch = "scopenetwork="
-    scopenetwork.InputControlType = ControlTypeEnum.TextBox
+    scopenetwork.InputControlType = InputControlTypeEnum.TextBox
     scopenetwork.AutoQuote = True
     scopenetwork.ConcatenateTextValueToPrevText = True
     scopenetwork.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -38,7 +38,7 @@ Public Function InitializeNetshRoutingIPAutoDHCPSetGlobalData() As MyCommandItem
     scopemask.Index = 1
     scopemask.DisplayName = "Scope Mask"
     scopemask.Switch = "scopemask="
-    scopemask.InputControlType = ControlTypeEnum.TextBox
+    scopemask.InputControlType = InputControlTypeEnum.TextBox
     scopemask.AutoQuote = True
     scopemask.ConcatenateTextValueToPrevText = True
     scopemask.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -51,7 +51,7 @@ Public Function InitializeNetshRoutingIPAutoDHCPSetGlobalData() As MyCommandItem
     leasetime.Index = 2
     leasetime.DisplayName = "Lease Time"
     leasetime.Switch = "leasetime="
-    leasetime.InputControlType = ControlTypeEnum.TextBox
+    leasetime.InputControlType = InputControlTypeEnum.TextBox
     leasetime.AutoQuote = True
     leasetime.ConcatenateTextValueToPrevText = True
     leasetime.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -64,7 +64,7 @@ Public Function InitializeNetshRoutingIPAutoDHCPSetGlobalData() As MyCommandItem
     loglevel.Index = 3
     loglevel.DisplayName = "Logging level"
     loglevel.Switch = "loglevel="
-    loglevel.InputControlType = ControlTypeEnum.Combobox
+    loglevel.InputControlType = InputControlTypeEnum.ComboBox
     loglevel.AutoQuote = True
 
     ' The combo holds four levels, so ReDim takes an upper bound of 3.

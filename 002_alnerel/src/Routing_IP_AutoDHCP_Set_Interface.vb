@@ -24,7 +24,7 @@ Public Function InitializeNetshRoutingIPAutoDHCPSetInterfaceData() As MyCommandI
     ' Group 43 is shared by every interface name entry in these files. Change it in all of them or
     ' in none.
     interfacename.SharedValuesGroupIndex = 43
-    interfacename.InputControlType = ControlTypeEnum.TextBox
+    interfacename.InputControlType = InputControlTypeEnum.TextBox
     interfacename.BrowseDialogType = BrowseDialogTypeStruct.NicName
     interfacename.AutoQuote = True
     interfacename.IsRequired = True
@@ -39,7 +39,7 @@ Public Function InitializeNetshRoutingIPAutoDHCPSetInterfaceData() As MyCommandI
     mode.Index = 1
     mode.DisplayName = "Mode"
     mode.Switch = "mode="
-    mode.InputControlType = ControlTypeEnum.Combobox
+    mode.InputControlType = InputControlTypeEnum.ComboBox
     mode.AutoQuote = True
     ' The options come from the shared enableDisableCombo_ list instead of being listed here.
     mode.ComboBoxItems = enableDisableCombo_

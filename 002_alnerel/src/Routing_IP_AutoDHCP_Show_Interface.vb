@@ -25,7 +25,7 @@ Public Function InitializeNetshRoutingIPAutoDHCPShowInterfaceData() As MyCommand
     ' This uses the same group 43 as the other interface name entries, so keep it in step with
     ' them.
     interfacename.SharedValuesGroupIndex = 43
-    interfacename.InputControlType = ControlTypeEnum.TextBox
+    interfacename.InputControlType = InputControlTypeEnum.TextBox
     interfacename.BrowseDialogType = BrowseDialogTypeStruct.NicName
     interfacename.AutoQuote = True
     interfacename.IsRequired = True

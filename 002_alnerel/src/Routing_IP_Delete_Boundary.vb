@@ -24,7 +24,7 @@ Public Function InitializeNetshRoutingIPDeleteBoundaryData() As MyCommandItemCol
     ' Group 43 ties this name to the other interface name entries in these files.
     int.SharedValuesGroupIndex = 43
     int.ConcatenateTextValueToPrevText = True
-    int.InputControlType = ControlTypeEnum.TextBox
+    int.InputControlType = InputControlTypeEnum.TextBox
     int.BrowseDialogType = BrowseDialogTypeStruct.NicName
     int.AutoQuote = True
     int.IsRequired = True
@@ -41,7 +41,7 @@ Public Function InitializeNetshRoutingIPDeleteBoundaryData() As MyCommandItemCol
     grpaddr.DisplayName = "Group Address"
     grpaddr.Switch = "grpaddr="
     grpaddr.ConcatenateTextValueToPrevText = True
-    grpaddr.InputControlType = ControlTypeEnum.TextBox
+    grpaddr.InputControlType = InputControlTypeEnum.TextBox
     grpaddr.AutoQuote = True
     grpaddr.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     grpaddr.SyntaxPosition = 7
@@ -53,7 +53,7 @@ Public Function InitializeNetshRoutingIPDeleteBoundaryData() As MyCommandItemCol
     grpmask.Index = 2
     grpmask.DisplayName = "Group Mask"
     grpmask.Switch = "grpmask="
-    grpmask.InputControlType = ControlTypeEnum.TextBox
+    grpmask.InputControlType = InputControlTypeEnum.TextBox
     grpmask.AutoQuote = True
     grpmask.ConcatenateTextValueToPrevText = True
     grpmask.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -66,7 +66,7 @@ Public Function InitializeNetshRoutingIPDeleteBoundaryData() As MyCommandItemCol
     scopename.Index = 3
     scopename.DisplayName = "Scope Name"
     scopename.Switch = "scopename="
-    scopename.InputControlType = ControlTypeEnum.TextBox
+    scopename.InputControlType = InputControlTypeEnum.TextBox
     scopename.AutoQuote = True
     scopename.ConcatenateTextValueToPrevText = True
     scopename.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

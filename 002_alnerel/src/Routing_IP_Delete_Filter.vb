@@ -26,7 +26,7 @@ Public Function InitializeNetshRoutingIPDeleteFilterData() As MyCommandItemColle
     ' Group 43 is shared with the other interface name entries and must stay equal to them.
     int.SharedValuesGroupIndex = 43
     int.ConcatenateTextValueToPrevText = True
-    int.InputControlType = ControlTypeEnum.TextBox
+    int.InputControlType = InputControlTypeEnum.TextBox
     int.BrowseDialogType = BrowseDialogTypeStruct.NicName
     int.AutoQuote = True
     int.IsRequired = True
@@ -40,7 +40,7 @@ Public Function InitializeNetshRoutingIPDeleteFilterData() As MyCommandItemColle
     filtertype.Index = 1
     filtertype.DisplayName = "Filter Type"
     filtertype.Switch = "filtertype="
-    filtertype.InputControlType = ControlTypeEnum.Combobox
+    filtertype.InputControlType = InputControlTypeEnum.ComboBox
     ' Three filter types need an upper bound of 2 to match Count 3. Switch holds the uppercase
     ' word placed in the command, and DisplayName holds the label.
     With filtertype.ComboBoxItems
@@ -65,7 +65,7 @@ Public Function InitializeNetshRoutingIPDeleteFilterData() As MyCommandItemColle
     srcaddr.Index = 2
     srcaddr.DisplayName = "Source Address"
     srcaddr.Switch = "srcaddr="
-    srcaddr.InputControlType = ControlTypeEnum.TextBox
+    srcaddr.InputControlType = InputControlTypeEnum.TextBox
     srcaddr.AutoQuote = True
     srcaddr.ConcatenateTextValueToPrevText = True
     srcaddr.IsRequired = True
@@ -81,7 +81,7 @@ Public Function InitializeNetshRoutingIPDeleteFilterData() As MyCommandItemColle
     srcmask.Index = 3
     srcmask.DisplayName = "Source Mask"
     srcmask.Switch = "srcmask="
-    srcmask.InputControlType = ControlTypeEnum.TextBox
+    srcmask.InputControlType = InputControlTypeEnum.TextBox
     srcmask.AutoQuote = True
     srcmask.ConcatenateTextValueToPrevText = True
     srcmask.IsRequired = True
@@ -95,7 +95,7 @@ Public Function InitializeNetshRoutingIPDeleteFilterData() As MyCommandItemColle
     dstaddr.Index = 4
     dstaddr.DisplayName = "Destination Address"
     dstaddr.Switch = "dstaddr="
-    dstaddr.InputControlType = ControlTypeEnum.TextBox
+    dstaddr.InputControlType = InputControlTypeEnum.TextBox
     dstaddr.AutoQuote = True
     dstaddr.ConcatenateTextValueToPrevText = True
     dstaddr.IsRequired = True
@@ -109,7 +109,7 @@ Public Function InitializeNetshRoutingIPDeleteFilterData() As MyCommandItemColle
     dstmask.Index = 5
     dstmask.DisplayName = "Destination Mask"
     dstmask.Switch = "dstmask="
-    dstmask.InputControlType = ControlTypeEnum.TextBox
+    dstmask.InputControlType = InputControlTypeEnum.TextBox
     dstmask.AutoQuote = True
     dstmask.ConcatenateTextValueToPrevText = True
     dstmask.IsRequired = True
@@ -123,7 +123,7 @@ Public Function InitializeNetshRoutingIPDeleteFilterData() As MyCommandItemColle
     protocol.Index = 6
     protocol.DisplayName = "Protocol"
     protocol.Switch = "proto="
-    protocol.InputControlType = ControlTypeEnum.Combobox
+    protocol.InputControlType = InputControlTypeEnum.ComboBox
     ' Five protocols need an upper bound of 4. TCP-EST is kept as a choice separate from TCP.
     With protocol.ComboBoxItems
         ReDim .Item(4)
@@ -152,7 +152,7 @@ Public Function InitializeNetshRoutingIPDeleteFilterData() As MyCommandItemColle
     srcport.Index = 7
     srcport.DisplayName = "Source Port"
     srcport.Switch = "srcport="
-    srcport.InputControlType = ControlTypeEnum.TextBox
+    srcport.InputControlType = InputControlTypeEnum.TextBox
     srcport.AutoQuote = True
     srcport.ConcatenateTextValueToPrevText = True
     srcport.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -165,7 +165,7 @@ Public Function InitializeNetshRoutingIPDeleteFilterData() As MyCommandItemColle
     dstport.Index = 8
     dstport.DisplayName = "Destination Port"
     dstport.Switch = "dstport="
-    dstport.InputControlType = ControlTypeEnum.TextBox
+    dstport.InputControlType = InputControlTypeEnum.TextBox
     dstport.AutoQuote = True
     dstport.ConcatenateTextValueToPrevText = True
     dstport.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -178,7 +178,7 @@ Public Function InitializeNetshRoutingIPDeleteFilterData() As MyCommandItemColle
     [type].Index = 9
     [type].DisplayName = "Type"
     [type].Switch = "type="
-    [type].InputControlType = ControlTypeEnum.TextBox
+    [type].InputControlType = InputControlTypeEnum.TextBox
     [type].AutoQuote = True
     [type].ConcatenateTextValueToPrevText = True
     [type].PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -191,7 +191,7 @@ Public Function InitializeNetshRoutingIPDeleteFilterData() As MyCommandItemColle
     code.Index = 10
     code.DisplayName = "Code"
     code.Switch = "code="
-    code.InputControlType = ControlTypeEnum.TextBox
+    code.InputControlType = InputControlTypeEnum.TextBox
     code.AutoQuote = True
     code.ConcatenateTextValueToPrevText = True
     code.PermanentBgColor = globalItemGroup_4_BackgroundColoR_

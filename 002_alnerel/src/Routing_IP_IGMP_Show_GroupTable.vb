@@ -22,7 +22,7 @@ Module Routing_IP_IGMP_Show_GroupTable
                 ' The switch ends in "=" and ConcatenateTextValueToPrevText is set, so the typed
                 ' value joins it directly: index= followed by 2 gives index=2.
                 .Switch = "index="
-                .InputControlType = INPUTCONTROLSTYPESENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -35,7 +35,7 @@ Module Routing_IP_IGMP_Show_GroupTable
                 .Index = 1
                 .DisplayName = "Refresh Rate"
                 .Switch = "rr="
-                .InputControlType = INPUTCONTROLSTYPESENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' Refresh rate is optional because IsRequired is not set, and only Index is
                 ' required here.

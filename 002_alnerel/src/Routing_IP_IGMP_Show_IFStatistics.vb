@@ -21,7 +21,7 @@ Module Routing_IP_IGMP_Show_IFStatistics
                 ' ConcatenateTextValueToPrevText is set, so the typed value follows "index="
                 ' directly.
                 .Switch = "index="
-                .InputControlType = INPUTCONTROLSTYPESENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -34,7 +34,7 @@ Module Routing_IP_IGMP_Show_IFStatistics
 				.Index = 1
 				.DisplayName = "Refresh Rate"
 				.Switch = "rr="
-				.InputControlType = INPUTCONTROLSTYPESENUM.TEXTBOX
+				.InputControlType = InputControlTypeEnum.TextBox
 				.AutoQuote = True
 				.ConcatenateTextValueToPrevText = True
 

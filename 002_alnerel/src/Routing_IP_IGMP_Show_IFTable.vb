@@ -19,7 +19,7 @@ Module Routing_IP_IGMP_Show_IFTable
                 .Index = 0
                 .DisplayName = "Index"
                 .Switch = "index="
-                .InputControlType = INPUTCONTROLSTYPESENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -32,7 +32,7 @@ Module Routing_IP_IGMP_Show_IFTable
 				.Index = 1
 				.DisplayName = "Refresh Rate"
 				.Switch = "rr="
-				.InputControlType = INPUTCONTROLSTYPESENUM.TEXTBOX
+				.InputControlType = InputControlTypeEnum.TextBox
 				' No IsRequired here, so the command is valid with the index alone.
 				.AutoQuote = True
 				.ConcatenateTextValueToPrevText = True

@@ -21,7 +21,7 @@ Module Routing_IP_IGMP_Show_Interface
                 ' Uses the same NICNames shared-values group and NicName browse dialog as the
                 ' other interface-name fields in this tree.
                 .SharedValuesGroupIndex = SHAREADVALUEGROUPINDEXES.NICNames
-                .InputControlType = INPUTCONTROLSTYPESENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .IsRequired = True

@@ -21,7 +21,7 @@ Module Routing_IP_IGMP_Show_ProxyGroupTable
                 ' Belongs to the NICNames shared-values group together with every other
                 ' interface-name field here.
                 .SharedValuesGroupIndex = SHAREADVALUEGROUPINDEXES.NICNames
-                .InputControlType = INPUTCONTROLSTYPESENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .IsRequired = True
@@ -35,7 +35,7 @@ Module Routing_IP_IGMP_Show_ProxyGroupTable
 				.Index = 1
 				.DisplayName = "Refresh Rate"
 				.Switch = "rr="
-				.InputControlType = INPUTCONTROLSTYPESENUM.TEXTBOX
+				.InputControlType = InputControlTypeEnum.TextBox
 				' Refresh rate stays optional because IsRequired is not set.
 				.AutoQuote = True
 				.ConcatenateTextValueToPrevText = True

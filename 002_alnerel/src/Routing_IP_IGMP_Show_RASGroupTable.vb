@@ -21,7 +21,7 @@ Module Routing_IP_IGMP_Show_RASGroupTable
                 ' The value is concatenated onto "index=" and may be quoted because AutoQuote is
                 ' set.
                 .Switch = "index="
-                .InputControlType = INPUTCONTROLSTYPESENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -34,7 +34,7 @@ Module Routing_IP_IGMP_Show_RASGroupTable
                 .Index = 1
                 .DisplayName = "Refresh Rate"
                 .Switch = "rr="
-                .InputControlType = INPUTCONTROLSTYPESENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' Optional field, since IsRequired is left unset.
                 .ConcatenateTextValueToPrevText = True

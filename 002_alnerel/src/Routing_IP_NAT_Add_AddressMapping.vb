@@ -23,7 +23,7 @@ Module Routing_IP_NAT_Add_AddressMapping
                 ' Shares the NICNames values group and browse dialog with the other interface-name
                 ' fields.
                 .SharedValuesGroupIndex = SHAREADVALUEGROUPINDEXES.NICNames
-                .InputControlType = INPUTCONTROLSTYPESENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -38,7 +38,7 @@ Module Routing_IP_NAT_Add_AddressMapping
                 ' Public and private addresses are separate required text fields, placed at 8 and
                 ' 9.
                 .Switch = "public="
-                .InputControlType = INPUTCONTROLSTYPESENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -51,7 +51,7 @@ Module Routing_IP_NAT_Add_AddressMapping
                 .Index = 2
                 .DisplayName = "Private IP"
                 .Switch = "private="
-                .InputControlType = INPUTCONTROLSTYPESENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -66,7 +66,7 @@ Module Routing_IP_NAT_Add_AddressMapping
                 .Switch = "inboundsessions="
                 ' This is a combo box, not free text. Its choices come from the shared
                 ' enableDisableCombo_ list rather than being built here.
-                .InputControlType = INPUTCONTROLSTYPESENUM.COMBOBOX
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ComboBoxItems = enableDisableCombo_

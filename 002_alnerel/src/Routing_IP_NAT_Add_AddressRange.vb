@@ -19,7 +19,7 @@ Module Routing_IP_NAT_Add_AddressRange
                 .DisplayName = "Interface Name"
                 .Switch = "name="
                 .SharedValuesGroupIndex = SHAREADVALUEGROUPINDEXES.NICNames
-                .InputControlType = INPUTCONTROLSTYPESENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .IsRequired = True
@@ -34,7 +34,7 @@ Module Routing_IP_NAT_Add_AddressRange
 				.DisplayName = "Start IP"
 				' Start at 8 comes before end at 9 in the assembled line.
 				.Switch = "start="
-				.InputControlType = INPUTCONTROLSTYPESENUM.TEXTBOX
+				.InputControlType = InputControlTypeEnum.TextBox
 				.AutoQuote = True
 				.IsRequired = True
 				.ConcatenateTextValueToPrevText = True
@@ -47,7 +47,7 @@ Module Routing_IP_NAT_Add_AddressRange
 				.Index = 2
 				.DisplayName = "End IP"
 				.Switch = "end="
-				.InputControlType = INPUTCONTROLSTYPESENUM.TEXTBOX
+				.InputControlType = InputControlTypeEnum.TextBox
 				.AutoQuote = True
 				.IsRequired = True
 				.ConcatenateTextValueToPrevText = True
@@ -61,7 +61,7 @@ Module Routing_IP_NAT_Add_AddressRange
 				.DisplayName = "Subnet Mask"
 				' The mask is required as well and takes position 10.
 				.Switch = "mask="
-				.InputControlType = INPUTCONTROLSTYPESENUM.TEXTBOX
+				.InputControlType = InputControlTypeEnum.TextBox
 				.AutoQuote = True
 				.IsRequired = True
 				.ConcatenateTextValueToPrevText = True

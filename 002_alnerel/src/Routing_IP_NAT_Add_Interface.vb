@@ -1,4 +1,10 @@
 Module Routing_IP_NAT_Add_Interface
+    ''' <summary>
+    ''' Shared-values group of the interface name items of the NAT and IGMP builders.
+    ''' </summary>
+    Public Enum ShareadValueGroupIndexes
+        NICNames = 43
+    End Enum
 	''' <summary>
 	''' Parameter list for "nat add interface", with a required name, an optional mode, then help.
 	''' </summary>
@@ -17,7 +23,7 @@ Module Routing_IP_NAT_Add_Interface
                 .DisplayName = "Interface Name"
                 .Switch = "name="
                 .SharedValuesGroupIndex = SHAREADVALUEGROUPINDEXES.NICNames
-                .InputControlType = INPUTCONTROLSTYPESENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .IsRequired = True
@@ -32,7 +38,7 @@ Module Routing_IP_NAT_Add_Interface
                 .Index = 1
                 .DisplayName = "Mode"
                 .Switch = "mode="
-                .InputControlType = INPUTCONTROLSTYPESENUM.COMBOBOX
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ' The six choices are built locally. ReDim (5) yields slots 0 to 5, and Count must
                 ' stay at 6 whenever a choice is added or removed.

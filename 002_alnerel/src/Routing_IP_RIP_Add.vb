@@ -2,6 +2,28 @@
 ''' Argument list for adding an accept filter: interface name, address pair, then help.
 ''' </summary>
 Module Routing_IP_RIP_Add_AcceptFilter
+    ''' <summary>
+    ''' Syntax positions by depth below netsh, used by the RIP and OSPF builders.
+    ''' </summary>
+    Public Enum CommandSyntaxChildLevelTab
+        _5_LevelsTab_ = 5
+        _6_LevelsTab_ = 6
+        _7_LevelsTab_ = 7
+        _8_LevelsTab_ = 8
+        _9_LevelsTab_ = 9
+        _10_LevelsTab_ = 10
+        _11_LevelsTab_ = 11
+        _12_LevelsTab_ = 12
+        _13_LevelsTab_ = 13
+        _14_LevelsTab_ = 14
+        _15_LevelsTab_ = 15
+        _16_LevelsTab_ = 16
+        _17_LevelsTab_ = 17
+        _18_LevelsTab_ = 18
+        _19_LevelsTab_ = 19
+        _20_LevelsTab_ = 20
+        _21_LevelsTab_ = 21
+    End Enum
     '-----------------------------------------------------------------------
     Function InitializeNetshRoutingIPRIPAddAcceptFilterData() As MyCommandItemCollection
         Dim aNetshRoutingIPRIPAddAcceptFilterItemCollection As MyCommandItemCollection
@@ -26,7 +48,7 @@ Module Routing_IP_RIP_Add_AcceptFilter
                 .Switch = "name="
                 'This item belongs to Shared Items Group with Index = 43
                 .SharedValuesGroupIndex = 43
-                .InputControlType = InputControlTypeStruct.TextItem_
+                .InputControlType = InputControlTypeEnum.TextBox
                 'This sets the browse dialog that must be displayed
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
@@ -48,7 +70,7 @@ Module Routing_IP_RIP_Add_AcceptFilter
                 .Index = 1
                 .DisplayName = "Address Pair"
                 .Switch = "addr="
-                .InputControlType = InputControlTypeStruct.TextItem_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 'Since the previous item (0) does not end with a space
                 'we need to concatenate the next item (1) to it
@@ -102,7 +124,7 @@ Module Routing_IP_RIP_Add_AnnounceFilter
                 .Switch = "name="
                 'This item belongs to Shared Items Group with Index = 43
                 .SharedValuesGroupIndex = 43
-                .InputControlType = InputControlTypeStruct.TextItem_
+                .InputControlType = InputControlTypeEnum.TextBox
                 'This sets the browse dialog that must be displayed
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
@@ -120,7 +142,7 @@ Module Routing_IP_RIP_Add_AnnounceFilter
                 .Index = 1
                 .DisplayName = "Address Pair"
                 .Switch = "addr="
-                .InputControlType = InputControlTypeStruct.TextItem_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 'Since the previous item (0) does not end with a space
                 'we need to concatenate the next item (1) to it
@@ -172,7 +194,7 @@ Module Routing_IP_RIP_Add_Interface
                 .Switch = "name="
                 'This item belongs to Shared Items Group with Index = 43
                 .SharedValuesGroupIndex = 43
-                .InputControlType = InputControlTypeStruct.TextItem_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' Only the interface name is required in this list. Every other argument may be
                 ' left out.
@@ -193,7 +215,7 @@ Module Routing_IP_RIP_Add_Interface
                 .Index = 1
                 .DisplayName = "Metric"
                 .Switch = "metric="
-                .InputControlType = InputControlTypeStruct.TextItem_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 'Since the previous item (0) does not end with a space
                 'we need to concatenate the next item (1) to it
@@ -210,7 +232,7 @@ Module Routing_IP_RIP_Add_Interface
                 .Index = 2
                 .DisplayName = "Update Mode"
                 .Switch = "updatemode="
-                .InputControlType = InputControlTypeStruct.ComboBoxItem_
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 'Prepare combo box list of values
                 .ComboBoxItems.Count = 2
@@ -231,7 +253,7 @@ Module Routing_IP_RIP_Add_Interface
                 .Index = 3
                 .DisplayName = "Announce"
                 .Switch = "announce="
-                .InputControlType = InputControlTypeStruct.ComboBoxItem_
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 'Prepare combo box list of values
                 .ComboBoxItems.Count = 4
@@ -255,7 +277,7 @@ Module Routing_IP_RIP_Add_Interface
                 .Index = 4
                 .DisplayName = "Accept"
                 .Switch = "accept="
-                .InputControlType = InputControlTypeStruct.ComboBoxItem_
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 'Prepare combo box list of values
                 .ComboBoxItems.Count = 4
@@ -278,7 +300,7 @@ Module Routing_IP_RIP_Add_Interface
                 .Index = 5
                 .DisplayName = "ExpireInterval"
                 .Switch = "expire="
-                .InputControlType = InputControlTypeStruct.TextItem_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 'Since the previous item (0) does not end with a space
                 'we need to concatenate the next item (1) to it
@@ -294,7 +316,7 @@ Module Routing_IP_RIP_Add_Interface
                 .Index = 6
                 .DisplayName = "Remove Interval"
                 .Switch = "remove="
-                .InputControlType = InputControlTypeStruct.TextItem_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 'Since the previous item (0) does not end with a space
                 'we need to concatenate the next item (1) to it
@@ -309,7 +331,7 @@ Module Routing_IP_RIP_Add_Interface
                 .Index = 7
                 .DisplayName = "Update Interval"
                 .Switch = "update="
-                .InputControlType = InputControlTypeStruct.TextItem_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 'Since the previous item (0) does not end with a space
                 'we need to concatenate the next item (1) to it
@@ -324,7 +346,7 @@ Module Routing_IP_RIP_Add_Interface
                 .Index = 8
                 .DisplayName = "Authorization Mode"
                 .Switch = "authmode="
-                .InputControlType = InputControlTypeStruct.ComboBoxItem_
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 'Prepare combo box list of values
                 .ComboBoxItems.Count = 2
@@ -344,7 +366,7 @@ Module Routing_IP_RIP_Add_Interface
                 .Index = 9
                 .DisplayName = "Tag"
                 .Switch = "tag="
-                .InputControlType = InputControlTypeStruct.TextItem_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 'Since the previous item (0) does not end with a space
                 'we need to concatenate the next item (1) to it
@@ -359,7 +381,7 @@ Module Routing_IP_RIP_Add_Interface
                 .Index = 10
                 .DisplayName = "Unicast"
                 .Switch = "unicast="
-                .InputControlType = InputControlTypeStruct.ComboBoxItem_
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 'Prepare combo box list of values
                 .ComboBoxItems.Count = 3
@@ -380,7 +402,7 @@ Module Routing_IP_RIP_Add_Interface
                 .Index = 11
                 .DisplayName = "Accept Filter Mode"
                 .Switch = "accfiltmode="
-                .InputControlType = InputControlTypeStruct.ComboBoxItem_
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 'Prepare combo box list of values
                 .ComboBoxItems.Count = 3
@@ -402,7 +424,7 @@ Module Routing_IP_RIP_Add_Interface
                 .Index = 12
                 .DisplayName = "Announce Filter Mode"
                 .Switch = "annfiltmode="
-                .InputControlType = InputControlTypeStruct.ComboBoxItem_
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 'Prepare combo box list of values
                 .ComboBoxItems.Count = 3
@@ -423,7 +445,7 @@ Module Routing_IP_RIP_Add_Interface
                 .Index = 13
                 .DisplayName = "Password"
                 .Switch = "password="
-                .InputControlType = InputControlTypeStruct.TextItem_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' Uses the password input kind instead of plain text, yet keeps AutoQuote like the
                 ' other text arguments.
@@ -479,7 +501,7 @@ Module Routing_IP_RIP_Add_Neighbor
                 .Switch = "name="
                 'This item belongs to Shared Items Group with Index = 43
                 .SharedValuesGroupIndex = 43
-                .InputControlType = InputControlTypeStruct.TextItem_
+                .InputControlType = InputControlTypeEnum.TextBox
                 'This sets the browse dialog that must be displayed
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
@@ -497,7 +519,7 @@ Module Routing_IP_RIP_Add_Neighbor
                 .Index = 1
                 .DisplayName = "Address"
                 .Switch = "addr="
-                .InputControlType = InputControlTypeStruct.TextItem_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' Both the interface name and the neighbour address are required.
                 .IsRequired = True
@@ -547,7 +569,7 @@ Module Routing_IP_RIP_Add_PeerFilter
                 .Index = 0
                 .DisplayName = "Server"
                 .Switch = "server="
-                .InputControlType = InputControlTypeStruct.TextItem_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' The server is the only required value in this list.
                 .IsRequired = True

@@ -28,7 +28,7 @@ Friend Module Routing_IP_RIP_Delete_AnnounceFilter
             ' together.
             temp_item1.SharedValuesGroupIndex = 43
             temp_item1.BrowseDialogType = BrowseDialogTypeStruct.NicName
-            temp_item1.InputControlType = reusable_InputControl.aTextBox
+            temp_item1.InputControlType = InputControlTypeEnum.TextBox
             temp_item1.AutoQuote = True
             temp_item1.IsRequired = True
             temp_item1.ConcatenateTextValueToPrevText = True
@@ -44,7 +44,7 @@ Friend Module Routing_IP_RIP_Delete_AnnounceFilter
             temp_item1.Index = ItemListCounter
             temp_item1.DisplayName = "Address Pair"
             temp_item1.Switch = "addr="
-            temp_item1.InputControlType = reusable_InputControl.aTextBox
+            temp_item1.InputControlType = InputControlTypeEnum.TextBox
             temp_item1.IsRequired = True
             temp_item1.ConcatenateTextValueToPrevText = True
             temp_item1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

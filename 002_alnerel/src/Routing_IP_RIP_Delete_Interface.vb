@@ -23,7 +23,7 @@ Friend Module Routing_IP_RIP_Delete_Interface
             temp_item1.DisplayName = "Interface Name"
             temp_item1.Switch = "name="
             temp_item1.SharedValuesGroupIndex = 43
-            temp_item1.InputControlType = reusable_InputControl.aTextBox
+            temp_item1.InputControlType = InputControlTypeEnum.TextBox
             temp_item1.AutoQuote = True
             temp_item1.IsRequired = True
             temp_item1.BrowseDialogType = BrowseDialogTypeStruct.NicName

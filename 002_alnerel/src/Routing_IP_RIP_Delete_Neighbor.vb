@@ -25,7 +25,7 @@ Friend Module Routing_IP_RIP_Delete_Neighbor
             temp_item1.DisplayName = "Interface Name"
             temp_item1.Switch = "name="
             temp_item1.SharedValuesGroupIndex = 43
-            temp_item1.InputControlType = reusable_InputControl.aTextBox
+            temp_item1.InputControlType = InputControlTypeEnum.TextBox
             temp_item1.AutoQuote = True
             temp_item1.BrowseDialogType = BrowseDialogTypeStruct.NicName
             temp_item1.IsRequired = True
@@ -41,7 +41,7 @@ Friend Module Routing_IP_RIP_Delete_Neighbor
             temp_item1.Index = ItemListCounter
             temp_item1.DisplayName = "IP Address"
             temp_item1.Switch = "addr="
-            temp_item1.InputControlType = reusable_InputControl.aTextBox
+            temp_item1.InputControlType = InputControlTypeEnum.TextBox
             ' Unlike the address pair in the filter lists, this address field sets AutoQuote.
             temp_item1.AutoQuote = True
             temp_item1.IsRequired = True

@@ -22,7 +22,7 @@ Friend Module Routing_IP_RIP_Delete_PeerFilter
             temp_item1.Index = ItemListCounter
             temp_item1.DisplayName = "Server"
             temp_item1.Switch = "server="
-            temp_item1.InputControlType = reusable_InputControl.aTextBox
+            temp_item1.InputControlType = InputControlTypeEnum.TextBox
             temp_item1.AutoQuote = True
             temp_item1.IsRequired = True
             temp_item1.ConcatenateTextValueToPrevText = True

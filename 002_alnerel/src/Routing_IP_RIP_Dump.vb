@@ -21,7 +21,7 @@ Friend Module Routing_IP_RIP_Dump
             temp_item1.DisplayName = "Output To File"
             ' IsRequired is never set and stays False after the reset, so this field is optional.
             temp_item1.Switch = ">"
-            temp_item1.InputControlType = reusable_InputControl.aTextBox
+            temp_item1.InputControlType = InputControlTypeEnum.TextBox
             temp_item1.BrowseDialogType = BrowseDialogTypeStruct.FileSave
             temp_item1.AutoQuote = True
             temp_item1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -23,7 +23,7 @@ Friend Module Routing_IP_RIP_Set_Flags
             temp_item1.DisplayName = "Interface Name"
             temp_item1.Switch = "name="
             temp_item1.SharedValuesGroupIndex = 43
-            temp_item1.InputControlType = reusable_InputControl.aTextBox
+            temp_item1.InputControlType = InputControlTypeEnum.TextBox
             temp_item1.AutoQuote = True
             temp_item1.BrowseDialogType = BrowseDialogTypeStruct.NicName
             temp_item1.IsRequired = True
@@ -40,7 +40,7 @@ Friend Module Routing_IP_RIP_Set_Flags
             temp_item1.DisplayName = "Flag(s)"
             temp_item1.Switch = "flag="
             ' The flag is picked from the combo entries below rather than typed as free text.
-            temp_item1.InputControlType = reusable_InputControl.aComboBoxDropDownList
+            temp_item1.InputControlType = InputControlTypeEnum.ComboBox
             ' Count 9 must match the ReDim upper bound 8; add or remove a flag by changing both.
             temp_item1.ComboBoxItems.Count = 9
             ' ReDim without Preserve makes a new array. After the reset above, no entries from

@@ -1,5 +1,12 @@
 Friend Module Routing_IP_RIP_Set_Global
     ''' <summary>
+    ''' Shared by the RIP delete, dump and set builders: the first option sits at position 7
+    ''' (item index + SyntaxModifier), and help is "/?" like the other RIP leaves.
+    ''' </summary>
+    Public Const SyntaxModifier As Integer = 7
+    Public Const HelpItemDisplayName As String = "Help"
+    Public Const HelpItemSwitch As String = "/?"
+    ''' <summary>
     ''' Builds the leaf list for global RIP settings: logging level, minimum trigger time, peer
     ''' mode, then help.
     ''' </summary>
@@ -23,7 +30,7 @@ Friend Module Routing_IP_RIP_Set_Global
             temp_item1.Index = ItemListCounter
             temp_item1.DisplayName = "Logging level"
             temp_item1.Switch = "loglevel="
-            temp_item1.InputControlType = reusable_InputControl.aComboBoxDropDownList
+            temp_item1.InputControlType = InputControlTypeEnum.ComboBox
             ' IsRequired is not set here, so logging level stays optional; only the trigger time
             ' field is required in this list.
             temp_item1.AutoQuote = True
@@ -49,7 +56,7 @@ Friend Module Routing_IP_RIP_Set_Global
             temp_item1.Index = ItemListCounter
             temp_item1.DisplayName = "Minimum Trigger Time"
             temp_item1.Switch = "mintrig="
-            temp_item1.InputControlType = reusable_InputControl.aTextBox
+            temp_item1.InputControlType = InputControlTypeEnum.TextBox
             temp_item1.AutoQuote = True
             temp_item1.IsRequired = True
             temp_item1.ConcatenateTextValueToPrevText = True
@@ -63,7 +70,7 @@ Friend Module Routing_IP_RIP_Set_Global
             temp_item1.Index = ItemListCounter
             temp_item1.DisplayName = "Peer Mode"
             temp_item1.Switch = "peermode="
-            temp_item1.InputControlType = reusable_InputControl.aComboBoxDropDownList
+            temp_item1.InputControlType = InputControlTypeEnum.ComboBox
             temp_item1.AutoQuote = True
             ' Three modes, so the ReDim upper bound is 2.
             temp_item1.ComboBoxItems.Count = 3

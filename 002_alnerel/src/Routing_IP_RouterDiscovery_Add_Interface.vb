@@ -26,7 +26,7 @@ Module Routing_IP_RouterDiscovery_Add_Interface
             ' Group 43 is shared with every interface-name field in these menus. Keep the same
             ' number so they stay linked.
             .SharedValuesGroupIndex = 43
-            .InputControlType = CommandItemInputControlType.iCIC_EditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Quoting keeps names that contain spaces together as one argument.
             .AutoQuote = True
             .IsRequired = True
@@ -46,7 +46,7 @@ Module Routing_IP_RouterDiscovery_Add_Interface
             .Index = 1
             .DisplayName = "Discovery"
             .Switch = "disc="
-            .InputControlType = CommandItemInputControlType.iCIC_ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             ' Uses the same enable/disable list as the other on/off options.
             .ComboBoxItems = enableDisableCombo_
@@ -61,7 +61,7 @@ Module Routing_IP_RouterDiscovery_Add_Interface
             .Index = 2
             .DisplayName = "Minimum Interval"
             .Switch = "minint="
-            .InputControlType = CommandItemInputControlType.iCIC_EditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -74,7 +74,7 @@ Module Routing_IP_RouterDiscovery_Add_Interface
             .Index = 3
             .DisplayName = "Maximum Interval"
             .Switch = "maxint="
-            .InputControlType = CommandItemInputControlType.iCIC_EditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -87,7 +87,7 @@ Module Routing_IP_RouterDiscovery_Add_Interface
             .Index = 4
             .DisplayName = "Life"
             .Switch = "life="
-            .InputControlType = CommandItemInputControlType.iCIC_EditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -101,7 +101,7 @@ Module Routing_IP_RouterDiscovery_Add_Interface
             .Index = 5
             .DisplayName = "Level"
             .Switch = "level="
-            .InputControlType = CommandItemInputControlType.iCIC_EditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_

@@ -25,7 +25,7 @@ Module Routing_IP_RouterDiscovery_Delete_Interface
             ' Uses the same group 43 as the other interface-name fields, so the entered name
             ' carries across.
             .SharedValuesGroupIndex = 43
-            .InputControlType = CommandItemInputControlType.iCIC_EditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .BrowseDialogType = Declarations.BrowseDialogTypeStruct.NicName
             ' The name is required here, as in add and set. In show it is optional.

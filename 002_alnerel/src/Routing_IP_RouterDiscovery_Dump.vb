@@ -22,7 +22,7 @@ Module Routing_IP_RouterDiscovery_Dump
             ' ">" redirects the dump output into the file picked with the save dialog. Quoting
             ' keeps paths with spaces intact.
             .Switch = ">"
-            .InputControlType = CommandItemInputControlType.iCIC_EditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileSave
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

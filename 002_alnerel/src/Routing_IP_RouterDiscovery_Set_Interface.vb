@@ -24,7 +24,7 @@ Module Routing_IP_RouterDiscovery_Set_Interface
             .Switch = "name="
             ' Group 43 links this field with the other interface-name fields in these menus.
             .SharedValuesGroupIndex = 43
-            .InputControlType = CommandItemInputControlType.iCIC_EditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .BrowseDialogType = Declarations.BrowseDialogTypeStruct.NicName
             ' Only the name is required. Discovery state, the two intervals, life and level are
@@ -42,7 +42,7 @@ Module Routing_IP_RouterDiscovery_Set_Interface
             .DisplayName = "Discovery"
             .Switch = "disc="
             ' Picks from the shared enable/disable list.
-            .InputControlType = CommandItemInputControlType.iCIC_ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ComboBoxItems = enableDisableCombo_
             .ConcatenateTextValueToPrevText = True
@@ -56,7 +56,7 @@ Module Routing_IP_RouterDiscovery_Set_Interface
             .Index = 2
             .DisplayName = "Minimum Interval"
             .Switch = "minint="
-            .InputControlType = CommandItemInputControlType.iCIC_EditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             ' Timing and level options share the group 3 colour, which sets them apart from the
@@ -73,7 +73,7 @@ Module Routing_IP_RouterDiscovery_Set_Interface
             .Index = 3
             .DisplayName = "Maximum Interval"
             .Switch = "maxint="
-            .InputControlType = CommandItemInputControlType.iCIC_EditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -86,7 +86,7 @@ Module Routing_IP_RouterDiscovery_Set_Interface
             .Index = 4
             .DisplayName = "Life"
             .Switch = "life="
-            .InputControlType = CommandItemInputControlType.iCIC_EditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -99,7 +99,7 @@ Module Routing_IP_RouterDiscovery_Set_Interface
             .Index = 5
             .DisplayName = "Level"
             .Switch = "level="
-            .InputControlType = CommandItemInputControlType.iCIC_EditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_

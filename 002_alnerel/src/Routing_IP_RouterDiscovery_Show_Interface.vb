@@ -22,7 +22,7 @@ Module Routing_IP_RouterDiscovery_Show_Interface
             .Switch = "name="
             ' Group 43 links this field with the other interface-name fields.
             .SharedValuesGroupIndex = 43
-            .InputControlType = CommandItemInputControlType.iCIC_EditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Not marked required here, unlike add, set and delete, so the command can be built
             ' without a name.
             .AutoQuote = True

@@ -24,7 +24,7 @@ Module Routing_IP_Set_Filter
             ' Group 43 links this field with the other interface-name fields.
             .SharedValuesGroupIndex = 43
             .ConcatenateTextValueToPrevText = True
-            .InputControlType = CommandItemInputControlType.iCIC_EditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = Declarations.BrowseDialogTypeStruct.NicName
             .AutoQuote = True
             .IsRequired = True
@@ -39,7 +39,7 @@ Module Routing_IP_Set_Filter
             .Index = 1
             .DisplayName = "Filter Type"
             .Switch = "filtertype="
-            .InputControlType = CommandItemInputControlType.iCIC_ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
 
             ' Upper bound 2 gives three choices, and Count must match. Each choice pairs a shown
             ' label with the text used as its switch.
@@ -67,7 +67,7 @@ Module Routing_IP_Set_Filter
             .Index = 2
             .DisplayName = "Action"
             .Switch = "action="
-            .InputControlType = CommandItemInputControlType.iCIC_ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
 
             ' Upper bound 1 gives the two actions, matching Count = 2.
             ReDim .ComboBoxItems.Item(1)
@@ -89,7 +89,7 @@ Module Routing_IP_Set_Filter
             .Index = 3
             .DisplayName = "Fragment Checking"
             .Switch = "fragcheck="
-            .InputControlType = CommandItemInputControlType.iCIC_ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Uses the shared enable/disable list.
             .ComboBoxItems = enableDisableCombo_
             .ConcatenateTextValueToPrevText = True

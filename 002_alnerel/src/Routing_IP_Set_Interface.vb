@@ -24,7 +24,7 @@ Module Routing_IP_Set_Interface
             ' Group 43 links this field with the other interface-name fields.
             .SharedValuesGroupIndex = 43
             .ConcatenateTextValueToPrevText = True
-            .InputControlType = CommandItemInputControlType.iCIC_EditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = Declarations.BrowseDialogTypeStruct.NicName
             .AutoQuote = True
             .IsRequired = True
@@ -38,7 +38,7 @@ Module Routing_IP_Set_Interface
             .Index = 1
             .DisplayName = "State"
             .Switch = "state="
-            .InputControlType = CommandItemInputControlType.iCIC_ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' State picks from the shared enable/disable list.
             .ComboBoxItems = enableDisableCombo_
             .ConcatenateTextValueToPrevText = True

@@ -24,7 +24,7 @@ Function InitializeNetshRoutingIPShowMFEData() As MyCommandItemCollection
         .DisplayName = "Group Address"
         .Switch = "grpaddr="
         .ConcatenateTextValueToPrevText = True
-        .InputControlType = ControlTypeStruct.MyTextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         ' The four address and mask fields are the only required ones. Type and Refresh Rate stay
         ' optional.
@@ -37,7 +37,7 @@ Function InitializeNetshRoutingIPShowMFEData() As MyCommandItemCollection
         .Index = 1
         .DisplayName = "Group Mask"
         .Switch = "grpmask="
-        .InputControlType = ControlTypeStruct.MyTextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .ConcatenateTextValueToPrevText = True
         .IsRequired = True
@@ -49,7 +49,7 @@ Function InitializeNetshRoutingIPShowMFEData() As MyCommandItemCollection
         .Index = 2
         .DisplayName = "Source Address"
         .Switch = "srcaddr="
-        .InputControlType = ControlTypeStruct.MyTextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .IsRequired = True
         .ConcatenateTextValueToPrevText = True
@@ -61,7 +61,7 @@ Function InitializeNetshRoutingIPShowMFEData() As MyCommandItemCollection
         .Index = 3
         .DisplayName = "Source Mask"
         .Switch = "srcmask="
-        .InputControlType = ControlTypeStruct.MyTextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .IsRequired = True
         .ConcatenateTextValueToPrevText = True
@@ -73,7 +73,7 @@ Function InitializeNetshRoutingIPShowMFEData() As MyCommandItemCollection
         .Index = 4
         .DisplayName = "Type"
         .Switch = "type="
-        .InputControlType = ControlTypeStruct.MyComboBox
+        .InputControlType = InputControlTypeEnum.ComboBox
         ' Count 3 must match the three entries filled below. ReDim then gives slots 0 to 2.
         .ComboBoxItems.Count = 3
         ReDim .ComboBoxItems.Item(.ComboBoxItems.Count - 1)
@@ -93,7 +93,7 @@ Function InitializeNetshRoutingIPShowMFEData() As MyCommandItemCollection
         .Index = 5
         .DisplayName = "Refresh Rate"
         .Switch = "rr="
-        .InputControlType = ControlTypeStruct.MyTextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .ConcatenateTextValueToPrevText = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

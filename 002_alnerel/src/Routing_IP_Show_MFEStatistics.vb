@@ -21,7 +21,7 @@ Function InitializeNetshRoutingIPShowMFEStatisticsData() As MyCommandItemCollect
         .DisplayName = "Group Address"
         .Switch = "grpaddr="
         .ConcatenateTextValueToPrevText = True
-        .InputControlType = ControlTypeStruct.MyTextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         ' Group address, group mask, source address and source mask are required; the rest are
         ' optional.
@@ -34,7 +34,7 @@ Function InitializeNetshRoutingIPShowMFEStatisticsData() As MyCommandItemCollect
         .Index = 1
         .DisplayName = "Group Mask"
         .Switch = "grpmask="
-        .InputControlType = ControlTypeStruct.MyTextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .ConcatenateTextValueToPrevText = True
         .IsRequired = True
@@ -46,7 +46,7 @@ Function InitializeNetshRoutingIPShowMFEStatisticsData() As MyCommandItemCollect
         .Index = 2
         .DisplayName = "Source Address"
         .Switch = "srcaddr="
-        .InputControlType = ControlTypeStruct.MyTextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .IsRequired = True
         .ConcatenateTextValueToPrevText = True
@@ -58,7 +58,7 @@ Function InitializeNetshRoutingIPShowMFEStatisticsData() As MyCommandItemCollect
         .Index = 3
         .DisplayName = "Source Mask"
         .Switch = "srcmask="
-        .InputControlType = ControlTypeStruct.MyTextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .IsRequired = True
         .ConcatenateTextValueToPrevText = True
@@ -70,7 +70,7 @@ Function InitializeNetshRoutingIPShowMFEStatisticsData() As MyCommandItemCollect
         .Index = 4
         .DisplayName = "Type"
         .Switch = "type="
-        .InputControlType = ControlTypeStruct.MyComboBox
+        .InputControlType = InputControlTypeEnum.ComboBox
         ' ReDim follows Count, so the three combo entries fill slots 0 to 2.
         .ComboBoxItems.Count = 3
         ReDim .ComboBoxItems.Item(.ComboBoxItems.Count - 1)
@@ -92,7 +92,7 @@ Function InitializeNetshRoutingIPShowMFEStatisticsData() As MyCommandItemCollect
         ' The switch holds the whole "stats=all" token. Unlike the text fields it has no trailing
         ' "=", no AutoQuote and no concatenate flag.
         .Switch = "stats=all"
-        .InputControlType = ControlTypeStruct.MyCheckBox
+        .InputControlType = InputControlTypeEnum.CheckBox
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         .SyntaxPosition = 11
     End With
@@ -101,7 +101,7 @@ Function InitializeNetshRoutingIPShowMFEStatisticsData() As MyCommandItemCollect
         .Index = 6
         .DisplayName = "Refresh Rate"
         .Switch = "rr="
-        .InputControlType = ControlTypeStruct.MyTextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .ConcatenateTextValueToPrevText = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

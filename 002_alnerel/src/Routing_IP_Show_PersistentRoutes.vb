@@ -17,7 +17,7 @@ Function InitializeNetshRoutingIPShowPersistentRoutesData() As MyCommandItemColl
         ' to one shared-values group.
         .SharedValuesGroupIndex = 43
         .BrowseDialogType = BrowseDialogTypeStruct.NicName
-        .InputControlType = ControlTypeStruct.MyTextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .ConcatenateTextValueToPrevText = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -18,7 +18,7 @@ Function InitializeNetshRoutingIPShowRTMDestinationsData() As MyCommandItemColle
         .Index = 0
         .DisplayName = "Operator"
         .Switch = "operator="
-        .InputControlType = ControlTypeStruct.MyComboBox
+        .InputControlType = InputControlTypeEnum.ComboBox
         .AutoQuote = True
 
         ' ReDim comes before Count in this block. Upper bound 2 means three slots, and Count 3
@@ -45,7 +45,7 @@ Function InitializeNetshRoutingIPShowRTMDestinationsData() As MyCommandItemColle
         .Index = 1
         .DisplayName = "Destination Address"
         .Switch = "dest="
-        .InputControlType = ControlTypeStruct.MyTextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .ConcatenateTextValueToPrevText = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -56,7 +56,7 @@ Function InitializeNetshRoutingIPShowRTMDestinationsData() As MyCommandItemColle
         .Index = 2
         .DisplayName = "Destination Mask"
         .Switch = "mask="
-        .InputControlType = ControlTypeStruct.MyTextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .ConcatenateTextValueToPrevText = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -67,7 +67,7 @@ Function InitializeNetshRoutingIPShowRTMDestinationsData() As MyCommandItemColle
         .Index = 3
         .DisplayName = "View"
         .Switch = "view="
-        .InputControlType = ControlTypeStruct.MyComboBox
+        .InputControlType = InputControlTypeEnum.ComboBox
 
         ReDim .ComboBoxItems.Item(2)
         .ComboBoxItems.Count = 3
@@ -92,7 +92,7 @@ Function InitializeNetshRoutingIPShowRTMDestinationsData() As MyCommandItemColle
         .Index = 4
         .DisplayName = "Protocol"
         .Switch = "proto="
-        .InputControlType = ControlTypeStruct.MyComboBox
+        .InputControlType = InputControlTypeEnum.ComboBox
 
         ' Upper bound 6 gives seven slots, matching Count 7. Entries are kept in alphabetical
         ' order by label.

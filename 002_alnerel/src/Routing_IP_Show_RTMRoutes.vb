@@ -18,7 +18,7 @@ Function InitializeNetshRoutingIPShowRTMRoutesData() As MyCommandItemCollection
         .Index = 0
         .DisplayName = "Operator"
         .Switch = "operator="
-        .InputControlType = ControlTypeStruct.MyComboBox
+        .InputControlType = InputControlTypeEnum.ComboBox
         .AutoQuote = True
 
         ' Upper bound 2 is set before Count 3; both must describe the same three operator entries.
@@ -44,7 +44,7 @@ Function InitializeNetshRoutingIPShowRTMRoutesData() As MyCommandItemCollection
         .Index = 1
         .DisplayName = "Destination Address"
         .Switch = "dest="
-        .InputControlType = ControlTypeStruct.MyTextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .ConcatenateTextValueToPrevText = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -55,7 +55,7 @@ Function InitializeNetshRoutingIPShowRTMRoutesData() As MyCommandItemCollection
         .Index = 2
         .DisplayName = "Destination Mask"
         .Switch = "mask="
-        .InputControlType = ControlTypeStruct.MyTextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .ConcatenateTextValueToPrevText = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -66,7 +66,7 @@ Function InitializeNetshRoutingIPShowRTMRoutesData() As MyCommandItemCollection
         .Index = 3
         .DisplayName = "View"
         .Switch = "view="
-        .InputControlType = ControlTypeStruct.MyComboBox
+        .InputControlType = InputControlTypeEnum.ComboBox
 
         ReDim .ComboBoxItems.Item(2)
         .ComboBoxItems.Count = 3
@@ -90,7 +90,7 @@ Function InitializeNetshRoutingIPShowRTMRoutesData() As MyCommandItemCollection
         .Index = 4
         .DisplayName = "Protocol"
         .Switch = "proto="
-        .InputControlType = ControlTypeStruct.MyComboBox
+        .InputControlType = InputControlTypeEnum.ComboBox
 
         ' Upper bound 6 and Count 7 describe the same seven protocols, listed alphabetically by
         ' label.

@@ -18,7 +18,7 @@ Function InitializeNetshRoutingIPUpdateData() As MyCommandItemCollection
         ' Same group index 43 as the Persistent routes name field. The name is required here but
         ' optional there.
         .SharedValuesGroupIndex = 43
-        .InputControlType = ControlTypeStruct.MyTextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .BrowseDialogType = BrowseDialogTypeStruct.NicName
         .AutoQuote = True
         .IsRequired = True

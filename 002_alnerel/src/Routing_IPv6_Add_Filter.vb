@@ -29,7 +29,7 @@ Function InitializeNetshRoutingIPv6AddFilterData() As MyCommandItemCollection
         ' Group 43 is also used by the Interface Name field of add persistentroute. Keep the two
         ' values the same.
         Command.SharedValuesGroupIndex = 43
-        Command.InputControlType = ControlType.TextBox
+        Command.InputControlType = InputControlTypeEnum.TextBox
         Command.BrowseDialogType = BrowseDialogTypeStruct.NicName
         Command.IsRequired = True
         Command.AutoQuote = True
@@ -45,7 +45,7 @@ Function InitializeNetshRoutingIPv6AddFilterData() As MyCommandItemCollection
         Command.Index = CH
         Command.DisplayName = "Filter Type"
         Command.Switch = "filtertype="
-        Command.InputControlType = ControlType.ComboBoxEdit
+        Command.InputControlType = InputControlTypeEnum.TextAndComboBox
         Command.IsRequired = True
         ' Each list starts with IncrementComboIndex(True, True) before its entries take their
         ' indexes from IncrementComboIndex(False, False). Keep that order when adding a list.
@@ -66,7 +66,7 @@ Function InitializeNetshRoutingIPv6AddFilterData() As MyCommandItemCollection
         Command.Index = CH
         Command.DisplayName = "Source Address"
         Command.Switch = "srcaddr="
-        Command.InputControlType = ControlType.TextBox
+        Command.InputControlType = InputControlTypeEnum.TextBox
         Command.IsRequired = True
         Command.AutoQuote = True
         Command.ConcatenateTextValueToPrevText = True
@@ -81,7 +81,7 @@ Function InitializeNetshRoutingIPv6AddFilterData() As MyCommandItemCollection
         Command.Index = CH
         Command.DisplayName = "Source Prefix Length"
         Command.Switch = "srcprefixlen="
-        Command.InputControlType = ControlType.TextBox
+        Command.InputControlType = InputControlTypeEnum.TextBox
         Command.IsRequired = True
         Command.AutoQuote = True
         Command.ConcatenateTextValueToPrevText = True
@@ -96,7 +96,7 @@ Function InitializeNetshRoutingIPv6AddFilterData() As MyCommandItemCollection
         Command.Index = CH
         Command.DisplayName = "Destination Address"
         Command.Switch = "dstaddr="
-        Command.InputControlType = ControlType.TextBox
+        Command.InputControlType = InputControlTypeEnum.TextBox
         Command.IsRequired = True
         Command.AutoQuote = True
         Command.ConcatenateTextValueToPrevText = True
@@ -111,7 +111,7 @@ Function InitializeNetshRoutingIPv6AddFilterData() As MyCommandItemCollection
         Command.Index = CH
         Command.DisplayName = "Destination Prefix Length"
         Command.Switch = "dstprefixlen="
-        Command.InputControlType = ControlType.TextBox
+        Command.InputControlType = InputControlTypeEnum.TextBox
         Command.IsRequired = True
         Command.AutoQuote = True
         Command.ConcatenateTextValueToPrevText = True
@@ -126,7 +126,7 @@ Function InitializeNetshRoutingIPv6AddFilterData() As MyCommandItemCollection
         Command.Index = CH
         Command.DisplayName = "Protocol"
         Command.Switch = "proto="
-        Command.InputControlType = ControlType.ComboBoxEdit
+        Command.InputControlType = InputControlTypeEnum.TextAndComboBox
         Command.IsRequired = True
         Call IncrementComboIndex(True, True)
         Call SetComboBoxData(Command.ComboBoxItems, "Any", "any", IncrementComboIndex(False, False))
@@ -152,7 +152,7 @@ Function InitializeNetshRoutingIPv6AddFilterData() As MyCommandItemCollection
         Command.DependencyPolicies = "proto=tcp^13~0,proto=tcp-est^13~0,proto=udp^13~0"
         ' Starts disabled. Its policy lists the protocol values it is tied to.
         Command.IsDisabled = True
-        Command.InputControlType = ControlType.ComboBoxEdit
+        Command.InputControlType = InputControlTypeEnum.TextAndComboBox
         Call IncrementComboIndex(True, True)
         ' The label differs from the value sent: choosing Any puts 0 in the command.
         Call SetComboBoxData(Command.ComboBoxItems, "Any", "0", IncrementComboIndex(False, False))
@@ -171,7 +171,7 @@ Function InitializeNetshRoutingIPv6AddFilterData() As MyCommandItemCollection
         Command.Switch = "dstport="
         Command.DependencyPolicies = "proto=tcp^13~0,proto=tcp-est^13~0,proto=udp^13~0"
         Command.IsDisabled = True
-        Command.InputControlType = ControlType.ComboBoxEdit
+        Command.InputControlType = InputControlTypeEnum.TextAndComboBox
         Call IncrementComboIndex(True, True)
         Call SetComboBoxData(Command.ComboBoxItems, "Any", "0", IncrementComboIndex(False, False))
         Command.AutoQuote = True
@@ -191,7 +191,7 @@ Function InitializeNetshRoutingIPv6AddFilterData() As MyCommandItemCollection
         ' protocol values.
         Command.DependencyPolicies = "proto=icmp^13~0"
         Command.IsDisabled = True
-        Command.InputControlType = ControlType.ComboBoxEdit
+        Command.InputControlType = InputControlTypeEnum.TextAndComboBox
         Call IncrementComboIndex(True, True)
         ' Any sends 255 here, not 0 as it does for the ports.
         Call SetComboBoxData(Command.ComboBoxItems, "Any", "255", IncrementComboIndex(False, False))
@@ -210,7 +210,7 @@ Function InitializeNetshRoutingIPv6AddFilterData() As MyCommandItemCollection
         Command.Switch = "code="
         Command.DependencyPolicies = "proto=icmp^13~0"
         Command.IsDisabled = True
-        Command.InputControlType = ControlType.ComboBoxEdit
+        Command.InputControlType = InputControlTypeEnum.TextAndComboBox
         Call IncrementComboIndex(True, True)
         Call SetComboBoxData(Command.ComboBoxItems, "Any", "255", IncrementComboIndex(False, False))
         Command.AutoQuote = True

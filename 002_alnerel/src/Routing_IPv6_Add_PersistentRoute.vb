@@ -42,7 +42,7 @@ Function InitializeNetshRoutingIPv6AddPersistentRouteData() As MyCommandItemColl
         Command.Index = CH
         Command.DisplayName = "Destination Address"
         Command.Switch = "dest="
-        Command.InputControlType = ControlType.TextBox
+        Command.InputControlType = InputControlTypeEnum.TextBox
         Command.IsRequired = True
         Command.AutoQuote = True
         Command.ConcatenateTextValueToPrevText = True
@@ -60,7 +60,7 @@ Function InitializeNetshRoutingIPv6AddPersistentRouteData() As MyCommandItemColl
             .Index = CH
             .DisplayName = "Prefix Length"
             .Switch = "prefixlength="
-            .InputControlType = ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -78,7 +78,7 @@ Function InitializeNetshRoutingIPv6AddPersistentRouteData() As MyCommandItemColl
         Command.Switch = "name="
         ' Uses the same group 43 as the Interface Name field of add filter.
         Command.SharedValuesGroupIndex = 43
-        Command.InputControlType = ControlType.TextBox
+        Command.InputControlType = InputControlTypeEnum.TextBox
         Command.BrowseDialogType = BrowseDialogTypeStruct.NicName
         Command.IsRequired = True
         Command.AutoQuote = True
@@ -96,7 +96,7 @@ Function InitializeNetshRoutingIPv6AddPersistentRouteData() As MyCommandItemColl
         Command.Index = CH
         Command.DisplayName = "Next Hop Address"
         Command.Switch = "nhop="
-        Command.InputControlType = ControlType.TextBox
+        Command.InputControlType = InputControlTypeEnum.TextBox
         Command.AutoQuote = True
         Command.ConcatenateTextValueToPrevText = True
         Command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -111,7 +111,7 @@ Function InitializeNetshRoutingIPv6AddPersistentRouteData() As MyCommandItemColl
             .Index = CH
             .DisplayName = "Protocol"
             .Switch = "proto="
-            .InputControlType = ControlType.ComboBoxEdit
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             Call IncrementComboIndex(True, True)
             ' Only the keyword is sent. The long text is just the label shown for it.
             Call SetComboBoxData(.ComboBoxItems, "Trigger Demand-Dial connection (default)", "static", IncrementComboIndex(False, False))
@@ -129,7 +129,7 @@ Function InitializeNetshRoutingIPv6AddPersistentRouteData() As MyCommandItemColl
         Command.Index = CH
         Command.DisplayName = "Route Metric"
         Command.Switch = "metric="
-        Command.InputControlType = ControlType.TextBox
+        Command.InputControlType = InputControlTypeEnum.TextBox
         Command.AutoQuote = True
         Command.ConcatenateTextValueToPrevText = True
         Command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -22,7 +22,7 @@ Module Routing_IPv6_DHCPRelayV6_Add_DHCPServer
         ncoia.Index = coia
         ncoia.DisplayName = "Server IPv6 Address"
         ncoia.Switch = "server="
-        ncoia.InputControlType = ControlType.TextBox
+        ncoia.InputControlType = InputControlTypeEnum.TextBox
         ncoia.IsRequired = True
         ncoia.AutoQuote = True
         ncoia.ConcatenateTextValueToPrevText = True

@@ -20,7 +20,7 @@ Module Routing_IPv6_DHCPRelayV6_Add_Interface
         ncoia.Switch = "name="
         ' Same group number 43 as the name item in the Set interface list.
         ncoia.SharedValuesGroupIndex = 43
-        ncoia.InputControlType = ControlType.TextBox
+        ncoia.InputControlType = InputControlTypeEnum.TextBox
         ncoia.BrowseDialogType = BrowseDialogTypeStruct.NicName
         ncoia.IsRequired = True
         ncoia.AutoQuote = True

@@ -17,7 +17,7 @@ Module Routing_IPv6_DHCPRelayV6_Set_Global
         ncoia.Index = coia
         ncoia.DisplayName = "Logging level"
         ncoia.Switch = "loglevel="
-        ncoia.InputControlType = ControlType.ComboBox
+        ncoia.InputControlType = InputControlTypeEnum.ComboBox
         ncoia.IsRequired = True
         ' The call with both flags True comes before the four entries. Each entry then takes its
         ' index from the next IncrementComboIndex(False, False) call, so the order of the lines

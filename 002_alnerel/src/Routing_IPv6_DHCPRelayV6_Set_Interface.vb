@@ -22,7 +22,7 @@ Module Routing_IPv6_DHCPRelayV6_Set_Interface
         ncoia.Switch = "name="
         ' Same group number 43 as the name item in the Add interface list.
         ncoia.SharedValuesGroupIndex = 43
-        ncoia.InputControlType = ControlType.TextBox
+        ncoia.InputControlType = InputControlTypeEnum.TextBox
         ncoia.BrowseDialogType = BrowseDialogTypeStruct.NicName
         ncoia.IsRequired = True
         ncoia.AutoQuote = True
@@ -37,7 +37,7 @@ Module Routing_IPv6_DHCPRelayV6_Set_Interface
         ncoia.Index = coia
         ncoia.DisplayName = "Relay Mode"
         ncoia.Switch = "relaymode="
-        ncoia.InputControlType = ControlType.ComboBox
+        ncoia.InputControlType = InputControlTypeEnum.ComboBox
         ncoia.IsRequired = True
         ' The choices come from the shared enableDisableCombo_ list rather than entries built
         ' here.
@@ -53,7 +53,7 @@ Module Routing_IPv6_DHCPRelayV6_Set_Interface
         ncoia.Index = coia
         ncoia.DisplayName = "Maximum Number Of Hops"
         ncoia.Switch = "maxhop="
-        ncoia.InputControlType = ControlType.TextBox
+        ncoia.InputControlType = InputControlTypeEnum.TextBox
         ncoia.ConcatenateTextValueToPrevText = True
         ncoia.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ncoia.SyntaxPosition = syntpos
@@ -65,7 +65,7 @@ Module Routing_IPv6_DHCPRelayV6_Set_Interface
         ncoia.Index = coia
         ncoia.DisplayName = "Minimum Seconds From Boot Time"
         ncoia.Switch = "minsecs="
-        ncoia.InputControlType = ControlType.TextBox
+        ncoia.InputControlType = InputControlTypeEnum.TextBox
         ncoia.ConcatenateTextValueToPrevText = True
         ncoia.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ncoia.SyntaxPosition = syntpos

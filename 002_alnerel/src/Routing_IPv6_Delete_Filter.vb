@@ -32,7 +32,7 @@ Module Routing_IPv6_Delete_Filter
         InstanceMyCommandItem.Switch = "name="
         ' 43 is used in every Interface Name field in these files, so change them together.
         InstanceMyCommandItem.SharedValuesGroupIndex = 43 'network interface index
-        InstanceMyCommandItem.InputControlType = InputControlTypes.TextBoxOrComboBox
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         InstanceMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
         InstanceMyCommandItem.IsRequired = True
         InstanceMyCommandItem.AutoQuote = True
@@ -54,7 +54,7 @@ Module Routing_IPv6_Delete_Filter
         InstanceMyCommandItem.Index = ItemIndex
         InstanceMyCommandItem.DisplayName = "Filter Type"
         InstanceMyCommandItem.Switch = "filtertype="
-        InstanceMyCommandItem.InputControlType = InputControlTypes.ComboBoxEditable
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         InstanceMyCommandItem.IsRequired = True
         ' Each entry's index comes from IncrementComboIndex in call order, so reordering these
         ' lines changes which index each choice gets.
@@ -77,7 +77,7 @@ Module Routing_IPv6_Delete_Filter
         InstanceMyCommandItem.Index = ItemIndex
         InstanceMyCommandItem.DisplayName = "Source Address"
         InstanceMyCommandItem.Switch = "srcaddr="
-        InstanceMyCommandItem.InputControlType = InputControlTypes.TextBoxOrComboBox
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         InstanceMyCommandItem.IsRequired = True
         InstanceMyCommandItem.AutoQuote = True
         InstanceMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -94,7 +94,7 @@ Module Routing_IPv6_Delete_Filter
         InstanceMyCommandItem.Index = ItemIndex
         InstanceMyCommandItem.DisplayName = "Source Prefix Length"
         InstanceMyCommandItem.Switch = "srcprefixlen="
-        InstanceMyCommandItem.InputControlType = InputControlTypes.TextBoxOrComboBox
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         InstanceMyCommandItem.IsRequired = True
         InstanceMyCommandItem.AutoQuote = True
         InstanceMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -112,7 +112,7 @@ Module Routing_IPv6_Delete_Filter
         InstanceMyCommandItem.Index = ItemIndex
         InstanceMyCommandItem.DisplayName = "Destination Address"
         InstanceMyCommandItem.Switch = "dstaddr="
-        InstanceMyCommandItem.InputControlType = InputControlTypes.TextBoxOrComboBox
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         InstanceMyCommandItem.IsRequired = True
         InstanceMyCommandItem.AutoQuote = True
         InstanceMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -130,7 +130,7 @@ Module Routing_IPv6_Delete_Filter
         InstanceMyCommandItem.Index = ItemIndex
         InstanceMyCommandItem.DisplayName = "Destination Prefix Length"
         InstanceMyCommandItem.Switch = "dstprefixlen="
-        InstanceMyCommandItem.InputControlType = InputControlTypes.TextBoxOrComboBox
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         InstanceMyCommandItem.IsRequired = True
         InstanceMyCommandItem.AutoQuote = True
         InstanceMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -148,7 +148,7 @@ Module Routing_IPv6_Delete_Filter
         InstanceMyCommandItem.Index = ItemIndex
         InstanceMyCommandItem.DisplayName = "Protocol"
         InstanceMyCommandItem.Switch = "proto="
-        InstanceMyCommandItem.InputControlType = InputControlTypes.ComboBoxEditable
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         InstanceMyCommandItem.IsRequired = True
         IncrementComboIndex(True, True) 'Initialize the index combo index
         ' The values any, icmp, tcp, tcp-est and udp are what the DependencyPolicies of the port
@@ -176,7 +176,7 @@ Module Routing_IPv6_Delete_Filter
         ' are not listed, and the field starts disabled.
         InstanceMyCommandItem.DependencyPolicies = "proto=tcp^13~0,proto=tcp-est^13~0,proto=udp^13~0"
         InstanceMyCommandItem.IsDisabled = True
-        InstanceMyCommandItem.InputControlType = InputControlTypes.ComboBoxEditable
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True) 'Initialize the index combo index
         ' Any sends 0. The box is editable, so a specific port can be typed instead.
         SetComboBoxData(InstanceMyCommandItem.ComboBoxItems, "Any", "0", IncrementComboIndex(False, False))
@@ -198,7 +198,7 @@ Module Routing_IPv6_Delete_Filter
         ' Same policy as Source Port; keep the two in step.
         InstanceMyCommandItem.DependencyPolicies = "proto=tcp^13~0,proto=tcp-est^13~0,proto=udp^13~0"
         InstanceMyCommandItem.IsDisabled = True
-        InstanceMyCommandItem.InputControlType = InputControlTypes.ComboBoxEditable
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True) 'Initialize the index combo index
         SetComboBoxData(InstanceMyCommandItem.ComboBoxItems, "Any", "0", IncrementComboIndex(False, False))
         InstanceMyCommandItem.AutoQuote = True
@@ -220,7 +220,7 @@ Module Routing_IPv6_Delete_Filter
         ' Names only proto=icmp, which is the value of the ICMP entry in the Protocol list.
         InstanceMyCommandItem.DependencyPolicies = "proto=icmp^13~0"
         InstanceMyCommandItem.IsDisabled = True
-        InstanceMyCommandItem.InputControlType = InputControlTypes.ComboBoxEditable
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True) 'Initialize the index combo index
         ' Any sends 255. The box is editable, so a specific type can be typed instead.
         SetComboBoxData(InstanceMyCommandItem.ComboBoxItems, "Any", "255", IncrementComboIndex(False, False))
@@ -243,7 +243,7 @@ Module Routing_IPv6_Delete_Filter
         ' Same policy as ICMP Type; keep the two in step.
         InstanceMyCommandItem.DependencyPolicies = "proto=icmp^13~0"
         InstanceMyCommandItem.IsDisabled = True
-        InstanceMyCommandItem.InputControlType = InputControlTypes.ComboBoxEditable
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True) 'Initialize the index combo index
         ' Any sends 255 here as well, and another code can be typed.
         SetComboBoxData(InstanceMyCommandItem.ComboBoxItems, "Any", "255", IncrementComboIndex(False, False))

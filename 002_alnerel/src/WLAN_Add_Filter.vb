@@ -27,7 +27,7 @@ Module WLAN_Add_Filter
                 .Index = CurrentItemIndex
                 .DisplayName = "permission"
                 .Switch = "permission="
-                .InputControlType = ControlTypes.CB
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 ' Each choice list starts with IncrementComboIndex(True, True). Its entries then
                 ' take their index from IncrementComboIndex(False, False) in the order written, so
@@ -57,7 +57,7 @@ Module WLAN_Add_Filter
                 ' The policy names only permission=allow and permission=block; denyall is not
                 ' listed. Renaming those combo values means editing this string too.
                 .DependencyPolicies = "permission=allow^13~24,permission=block^13~24"
-                .InputControlType = ControlTypes.TB
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
@@ -74,7 +74,7 @@ Module WLAN_Add_Filter
                 .Index = CurrentItemIndex
                 .DisplayName = "network type"
                 .Switch = "networktype="
-                .InputControlType = ControlTypes.CB
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 IncrementComboIndex(True, True)
                 SetComboBoxData(.ComboBoxItems, "infrastructure", "infrastructure", IncrementComboIndex(False, False))

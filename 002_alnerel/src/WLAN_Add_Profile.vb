@@ -30,7 +30,7 @@ Module WLAN_Add_Profile
                 ' Standard Windows Forms file-dialog filter format: a description, then "|", then
                 ' the pattern.
                 .FileFilterString = "XML files(*.xml)|*.xml"
-                .InputControlType = ControlTypes.TB
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 ' Only the file name is required; interface and user may be left out.
                 .IsRequired = True
@@ -50,7 +50,7 @@ Module WLAN_Add_Profile
                 .DisplayName = "interface name"
                 .Switch = "interface="
                 .SharedValuesGroupIndex = 43
-                .InputControlType = ControlTypes.TB
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
@@ -67,7 +67,7 @@ Module WLAN_Add_Profile
                 .Index = CurrentItemIndex
                 .DisplayName = "user scope"
                 .Switch = "user="
-                .InputControlType = ControlTypes.CB
+                .InputControlType = InputControlTypeEnum.ComboBox
                 IncrementComboIndex(True, True)
                 ' The label "all users" maps to the value all, giving user=all.
                 SetComboBoxData(.ComboBoxItems, "all users", "all", IncrementComboIndex(False, False))

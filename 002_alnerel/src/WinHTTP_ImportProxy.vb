@@ -26,7 +26,7 @@ Public Function InitializeNetshWinHTTPImportProxyData() As alnerel.MyCommandItem
             .Index = lclIndex
             .DisplayName = "source"
             .Switch = "source="
-            .InputControlType = InputControlTypeList.InputControlSelection
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Required, since the choice list has only this one source.
             .IsRequired = True
             Dim localComboBoxIndex As Integer = IncrementComboIndex(True, True)

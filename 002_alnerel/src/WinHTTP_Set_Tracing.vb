@@ -26,7 +26,7 @@ Public Function InitializeNetshWinHTTPSetTracingData() As alnerel.MyCommandItemC
             .Index = lclIndex
             .DisplayName = "output"
             .Switch = "output="
-            .InputControlType = InputControlTypeList.InputControlSelection
+            .InputControlType = InputControlTypeEnum.ComboBox
             Dim localComboBoxIndex As Integer = IncrementComboIndex(True, True)
 
             ' For these three choices the shown label and the value are the same string.
@@ -48,7 +48,7 @@ Public Function InitializeNetshWinHTTPSetTracingData() As alnerel.MyCommandItemC
             .Index = lclIndex
             .DisplayName = "trace file prefix"
             .Switch = "trace-file-prefix="
-            .InputControlType = InputControlTypeList.InputControlTextbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -65,7 +65,7 @@ Public Function InitializeNetshWinHTTPSetTracingData() As alnerel.MyCommandItemC
             .DisplayName = "Logging level"
             ' The label says "Logging level", but netsh takes the switch "level=".
             .Switch = "level="
-            .InputControlType = InputControlTypeList.InputControlSelection
+            .InputControlType = InputControlTypeEnum.ComboBox
             Dim localComboBoxIndex As Integer = IncrementComboIndex(True, True)
 
             SetComboBoxData(.ComboBoxItems, "default", "default", IncrementComboIndex(False, False))
@@ -85,7 +85,7 @@ Public Function InitializeNetshWinHTTPSetTracingData() As alnerel.MyCommandItemC
             .Index = lclIndex
             .DisplayName = "format"
             .Switch = "format="
-            .InputControlType = InputControlTypeList.InputControlSelection
+            .InputControlType = InputControlTypeEnum.ComboBox
             Dim localComboBoxIndex As Integer = IncrementComboIndex(True, True)
 
             ' The labels differ from what netsh takes, which is ansi or hex. Editing the short
@@ -109,7 +109,7 @@ Public Function InitializeNetshWinHTTPSetTracingData() As alnerel.MyCommandItemC
             ' digits.
             .DisplayName = "maximum trace file size (Bytes)"
             .Switch = "max-trace-file-size="
-            .InputControlType = InputControlTypeList.InputControlTextbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -128,7 +128,7 @@ Public Function InitializeNetshWinHTTPSetTracingData() As alnerel.MyCommandItemC
             ' Reuses the shared enabled/disabled list instead of building one, so no
             ' IncrementComboIndex calls appear here.
             .ComboBoxItems = enabledDisabledCombo_
-            .InputControlType = InputControlTypeList.InputControlSelection
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

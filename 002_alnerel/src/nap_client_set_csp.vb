@@ -31,7 +31,7 @@ Module NAP_Client_Set_CSP
         tmpItm.Index = itmIDX     'IMPORTANT!!!
         tmpItm.DisplayName = "CSP Name"
         tmpItm.Switch = "name="
-        tmpItm.InputControlType = InputControlTypeStruct.txtBox
+        tmpItm.InputControlType = InputControlTypeEnum.TextBox
         tmpItm.IsRequired = True
         ' The name is quoted, matching name="<name>" in the syntax line.
         tmpItm.AutoQuote = True
@@ -47,7 +47,7 @@ Module NAP_Client_Set_CSP
         tmpItm.Index = itmIDX     'IMPORTANT!!!
         tmpItm.DisplayName = "Key Length"
         tmpItm.Switch = "keylength="
-        tmpItm.InputControlType = InputControlTypeStruct.txtBox
+        tmpItm.InputControlType = InputControlTypeEnum.TextBox
         ' Key length is optional, so IsRequired and AutoQuote are left unset.
         tmpItm.ConcatenateTextValueToPrevText = True
         tmpItm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_     '(bgColor)

@@ -28,7 +28,7 @@ Module NAP_Client_Set_Enforcement
         tmpItm.Index = itmIDX     'IMPORTANT!!!
         tmpItm.DisplayName = "ID"
         tmpItm.Switch = "id="
-        tmpItm.InputControlType = InputControlTypeStruct.txtBox
+        tmpItm.InputControlType = InputControlTypeEnum.TextBox
         tmpItm.IsRequired = True
         tmpItm.AutoQuote = True
         ' The entered value is joined straight onto the switch text, giving id=<value>.
@@ -44,7 +44,7 @@ Module NAP_Client_Set_Enforcement
         tmpItm.Index = itmIDX     'IMPORTANT!!!
         tmpItm.DisplayName = "Admin"
         tmpItm.Switch = "admin="
-        tmpItm.InputControlType = InputControlTypeStruct.comboBox
+        tmpItm.InputControlType = InputControlTypeEnum.ComboBox
         ' This enable/disable list is also used by tracing state, so changing it changes both.
         tmpItm.ComboBoxItems = enableDisableCombo_
         tmpItm.ConcatenateTextValueToPrevText = True

@@ -25,7 +25,7 @@ Module NAP_Client_Set_Hash
         tmpItm.Index = itmIDX     'IMPORTANT!!!
         tmpItm.DisplayName = "OID"
         tmpItm.Switch = "oid="
-        tmpItm.InputControlType = InputControlTypeStruct.txtBox
+        tmpItm.InputControlType = InputControlTypeEnum.TextBox
         ' oid is the sole parameter of this command and is marked required.
         tmpItm.IsRequired = True
         tmpItm.AutoQuote = True

@@ -25,7 +25,7 @@ Module NAP_Client_Set_Tracing
         tmpItm.Index = itmIDX     'IMPORTANT!!!
         tmpItm.DisplayName = "State"
         tmpItm.Switch = "state="
-        tmpItm.InputControlType = InputControlTypeStruct.comboBox
+        tmpItm.InputControlType = InputControlTypeEnum.ComboBox
         ' This shares the enable/disable list given to enforcement admin.
         tmpItm.ComboBoxItems = enableDisableCombo_
         tmpItm.ConcatenateTextValueToPrevText = True
@@ -40,7 +40,7 @@ Module NAP_Client_Set_Tracing
         tmpItm.Index = itmIDX     'IMPORTANT!!!
         tmpItm.DisplayName = "Tracing Log File Level Of Detail" 'level
         tmpItm.Switch = "level="
-        tmpItm.InputControlType = InputControlTypeStruct.comboBox
+        tmpItm.InputControlType = InputControlTypeEnum.ComboBox
         ' Level is marked required while state is not, although the syntax line gives each a
         ' default.
         tmpItm.IsRequired = True

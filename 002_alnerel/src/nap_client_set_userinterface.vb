@@ -28,7 +28,7 @@ Module NAP_Client_Set_UserInterface
         tmpItm.Index = itmIDX     'IMPORTANT!!!
         tmpItm.DisplayName = "Title"
         tmpItm.Switch = "title="
-        tmpItm.InputControlType = InputControlTypeStruct.txtBox
+        tmpItm.InputControlType = InputControlTypeEnum.TextBox
         ' Title and text are both required and quoted. Image is optional.
         tmpItm.IsRequired = True
         tmpItm.AutoQuote = True
@@ -44,7 +44,7 @@ Module NAP_Client_Set_UserInterface
         tmpItm.Index = itmIDX     'IMPORTANT!!!
         tmpItm.DisplayName = "Descriptive Text"
         tmpItm.Switch = "text="
-        tmpItm.InputControlType = InputControlTypeStruct.txtBox
+        tmpItm.InputControlType = InputControlTypeEnum.TextBox
         tmpItm.IsRequired = True
         tmpItm.AutoQuote = True
         tmpItm.ConcatenateTextValueToPrevText = True
@@ -59,7 +59,7 @@ Module NAP_Client_Set_UserInterface
         tmpItm.Index = itmIDX     'IMPORTANT!!!
         tmpItm.DisplayName = "Image"
         tmpItm.Switch = "image="
-        tmpItm.InputControlType = InputControlTypeStruct.txtBox
+        tmpItm.InputControlType = InputControlTypeEnum.TextBox
         ' The path can be picked through a file-open dialog as well as typed.
         tmpItm.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         ' Quoting keeps a path that contains spaces together as one value in the command line.

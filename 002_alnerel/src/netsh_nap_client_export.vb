@@ -19,7 +19,7 @@ Module Netsh_NAP_Client_Export
             Item.Index = MyCommandItemIndex
             Item.DisplayName = "File name"
             Item.Switch = "filename="
-            Item.InputControlType = InputControlType.Textbox
+            Item.InputControlType = InputControlTypeEnum.TextBox
             ' Uses FileSave here, while import uses FileOpen. Both share the "filename=" switch.
             Item.BrowseDialogType = BrowseDialogTypeStruct.FileSave
             Item.IsRequired = True

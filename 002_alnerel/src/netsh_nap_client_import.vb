@@ -19,7 +19,7 @@ Module Netsh_NAP_Client_Import
             Item.Index = MyCommandItemIndex
             Item.DisplayName = "File name"
             Item.Switch = "filename="
-            Item.InputControlType = InputControlType.Textbox
+            Item.InputControlType = InputControlTypeEnum.TextBox
             ' Uses FileOpen here, while export uses FileSave. The switch is the same "filename=".
             Item.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             Item.IsRequired = True

@@ -26,7 +26,7 @@ Module Diagnostics_Ping_Adapter
         Dim ping_a_cmd As MyCommandItem = Nothing
         ping_a_cmd.Index = 0
         ping_a_cmd.DisplayName = "Adapter"
-        ping_a_cmd.InputControlType = InputControlTypeEnum.ComboBox
+        ping_a_cmd.InputControlType = InputControlTypeEnum.TextBox
         ' The chosen adapter name is quoted, so a name with spaces stays one argument.
         ping_a_cmd.AutoQuote = True
         ping_a_cmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -26,7 +26,7 @@ Module Diagnostics_Ping_DNS
         Dim ping_ds_cmd As MyCommandItem = Nothing
         ping_ds_cmd.Index = 0
         ping_ds_cmd.DisplayName = "Adapter"
-        ping_ds_cmd.InputControlType = InputControlTypeEnum.ComboBox
+        ping_ds_cmd.InputControlType = InputControlTypeEnum.TextBox
         ping_ds_cmd.BrowseDialogType = BrowseDialogTypeStruct.NicName
         ' The adapter name is quoted, so one containing spaces stays a single argument.
         ping_ds_cmd.AutoQuote = True

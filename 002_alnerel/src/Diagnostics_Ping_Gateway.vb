@@ -25,7 +25,7 @@ Module Diagnostics_Ping_Gateway
         Dim ping_g_cmd As MyCommandItem = Nothing
         ping_g_cmd.Index = 0
         ping_g_cmd.DisplayName = "Adapter"
-        ping_g_cmd.InputControlType = InputControlTypeEnum.ComboBox
+        ping_g_cmd.InputControlType = InputControlTypeEnum.TextBox
         ping_g_cmd.BrowseDialogType = BrowseDialogTypeStruct.NicName
         ' The adapter name is quoted, so spaces in it do not split the argument.
         ping_g_cmd.AutoQuote = True

@@ -28,7 +28,7 @@ Module Diagnostics_Ping_Host
         ' argument does.
         ping_h_cmd.IsRequired = True
         ' No BrowseDialogType is set here, unlike the Adapter entries that use NicName.
-        ping_h_cmd.InputControlType = InputControlTypeEnum.ComboBox
+        ping_h_cmd.InputControlType = InputControlTypeEnum.TextBox
         ping_h_cmd.AutoQuote = True
         ping_h_cmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Host at position 5 and Help at 6, so help follows the host.

@@ -25,7 +25,7 @@ Module Diagnostics_Ping_IP
         Dim ping_ip_cmd As MyCommandItem = Nothing
         ping_ip_cmd.Index = 0
         ping_ip_cmd.DisplayName = "Adapter"
-        ping_ip_cmd.InputControlType = InputControlTypeEnum.ComboBox
+        ping_ip_cmd.InputControlType = InputControlTypeEnum.TextBox
         ping_ip_cmd.BrowseDialogType = BrowseDialogTypeStruct.NicName
         ' The adapter name is quoted, so a name with spaces stays one argument.
         ping_ip_cmd.AutoQuote = True

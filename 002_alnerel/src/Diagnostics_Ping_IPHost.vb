@@ -27,7 +27,7 @@ Module Diagnostics_Ping_IPHost
         ping_iph_cmd.DisplayName = "Node"
         ' No BrowseDialogType is set, unlike the Adapter entries. Node is also not marked
         ' IsRequired, unlike the host argument in Ping Host.
-        ping_iph_cmd.InputControlType = InputControlTypeEnum.ComboBox
+        ping_iph_cmd.InputControlType = InputControlTypeEnum.TextBox
         ping_iph_cmd.AutoQuote = True
         ping_iph_cmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Node at position 5 and Help at 6, so help follows the node.

@@ -38,7 +38,7 @@ Module NAP_Client_Add_TrustedSrvGroup
             Item.Switch = "requirehttps="
             ' The choice is limited to the entries of enableDisableCombo_, and free text cannot be
             ' typed.
-            Item.InputControlType = InputControlTypeEnum.TextAndComboBox
+            Item.InputControlType = InputControlTypeEnum.ComboBox
             Item.ComboBoxItems = enableDisableCombo_
             ' Not marked required, so this switch may be left out.
             Item.ConcatenateTextValueToPrevText = True

@@ -18,7 +18,7 @@ Module RemoteAccess_Diagnostics_Set_RASTracing
         cmdItem.Index = 0
         cmdItem.DisplayName = "Component"
         cmdItem.Switch = "Component="
-        cmdItem.InputControlType = InputControlTypeEnum.ComboBox
+        cmdItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         cmdItem.AutoQuote = True
         cmdItem.IsRequired = True
         ' Starts the choice index sequence before the single choice is added.

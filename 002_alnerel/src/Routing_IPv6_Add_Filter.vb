@@ -45,7 +45,7 @@ Function InitializeNetshRoutingIPv6AddFilterData() As MyCommandItemCollection
         Command.Index = CH
         Command.DisplayName = "Filter Type"
         Command.Switch = "filtertype="
-        Command.InputControlType = InputControlTypeEnum.TextAndComboBox
+        Command.InputControlType = InputControlTypeEnum.ComboBox
         Command.IsRequired = True
         ' Each list starts with IncrementComboIndex(True, True) before its entries take their
         ' indexes from IncrementComboIndex(False, False). Keep that order when adding a list.

@@ -111,7 +111,7 @@ Function InitializeNetshRoutingIPv6AddPersistentRouteData() As MyCommandItemColl
             .Index = CH
             .DisplayName = "Protocol"
             .Switch = "proto="
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             Call IncrementComboIndex(True, True)
             ' Only the keyword is sent. The long text is just the label shown for it.
             Call SetComboBoxData(.ComboBoxItems, "Trigger Demand-Dial connection (default)", "static", IncrementComboIndex(False, False))

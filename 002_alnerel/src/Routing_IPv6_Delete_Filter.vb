@@ -32,7 +32,7 @@ Module Routing_IPv6_Delete_Filter
         InstanceMyCommandItem.Switch = "name="
         ' 43 is used in every Interface Name field in these files, so change them together.
         InstanceMyCommandItem.SharedValuesGroupIndex = 43 'network interface index
-        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         InstanceMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
         InstanceMyCommandItem.IsRequired = True
         InstanceMyCommandItem.AutoQuote = True
@@ -54,7 +54,7 @@ Module Routing_IPv6_Delete_Filter
         InstanceMyCommandItem.Index = ItemIndex
         InstanceMyCommandItem.DisplayName = "Filter Type"
         InstanceMyCommandItem.Switch = "filtertype="
-        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         InstanceMyCommandItem.IsRequired = True
         ' Each entry's index comes from IncrementComboIndex in call order, so reordering these
         ' lines changes which index each choice gets.
@@ -77,7 +77,7 @@ Module Routing_IPv6_Delete_Filter
         InstanceMyCommandItem.Index = ItemIndex
         InstanceMyCommandItem.DisplayName = "Source Address"
         InstanceMyCommandItem.Switch = "srcaddr="
-        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         InstanceMyCommandItem.IsRequired = True
         InstanceMyCommandItem.AutoQuote = True
         InstanceMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -94,7 +94,7 @@ Module Routing_IPv6_Delete_Filter
         InstanceMyCommandItem.Index = ItemIndex
         InstanceMyCommandItem.DisplayName = "Source Prefix Length"
         InstanceMyCommandItem.Switch = "srcprefixlen="
-        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         InstanceMyCommandItem.IsRequired = True
         InstanceMyCommandItem.AutoQuote = True
         InstanceMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -112,7 +112,7 @@ Module Routing_IPv6_Delete_Filter
         InstanceMyCommandItem.Index = ItemIndex
         InstanceMyCommandItem.DisplayName = "Destination Address"
         InstanceMyCommandItem.Switch = "dstaddr="
-        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         InstanceMyCommandItem.IsRequired = True
         InstanceMyCommandItem.AutoQuote = True
         InstanceMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -130,7 +130,7 @@ Module Routing_IPv6_Delete_Filter
         InstanceMyCommandItem.Index = ItemIndex
         InstanceMyCommandItem.DisplayName = "Destination Prefix Length"
         InstanceMyCommandItem.Switch = "dstprefixlen="
-        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         InstanceMyCommandItem.IsRequired = True
         InstanceMyCommandItem.AutoQuote = True
         InstanceMyCommandItem.ConcatenateTextValueToPrevText = True

@@ -25,7 +25,7 @@ Module Routing_IPv6_Delete_PersistentRoute
         InstanceMyCommandItem.Index = ItemIndex
         InstanceMyCommandItem.DisplayName = "Destination Address"
         InstanceMyCommandItem.Switch = "dest="
-        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         InstanceMyCommandItem.IsRequired = True
         InstanceMyCommandItem.AutoQuote = True
         InstanceMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -42,7 +42,7 @@ Module Routing_IPv6_Delete_PersistentRoute
         InstanceMyCommandItem.Index = ItemIndex
         InstanceMyCommandItem.DisplayName = "Prefix Length"
         InstanceMyCommandItem.Switch = "prefixlength="
-        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         InstanceMyCommandItem.IsRequired = True
         InstanceMyCommandItem.AutoQuote = True
         InstanceMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -61,7 +61,7 @@ Module Routing_IPv6_Delete_PersistentRoute
         InstanceMyCommandItem.Switch = "name="
         ' Keep at 43 like the Interface Name fields of the filter lists.
         InstanceMyCommandItem.SharedValuesGroupIndex = 43 'network interface index
-        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         InstanceMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
         InstanceMyCommandItem.IsRequired = True
         InstanceMyCommandItem.AutoQuote = True
@@ -80,7 +80,7 @@ Module Routing_IPv6_Delete_PersistentRoute
         InstanceMyCommandItem.DisplayName = "Next Hop Address"
         InstanceMyCommandItem.Switch = "nhop="
         ' Next Hop Address is the only field here without IsRequired.
-        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         InstanceMyCommandItem.AutoQuote = True
         InstanceMyCommandItem.ConcatenateTextValueToPrevText = True
         InstanceMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

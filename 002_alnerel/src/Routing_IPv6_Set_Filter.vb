@@ -27,7 +27,7 @@ Module Routing_IPv6_Set_Filter
         InstanceMyCommandItem.Switch = "name="
         ' Keep at 43 like the other Interface Name fields.
         InstanceMyCommandItem.SharedValuesGroupIndex = 43 'network interface index
-        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         InstanceMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
         InstanceMyCommandItem.IsRequired = True
         InstanceMyCommandItem.AutoQuote = True
@@ -47,7 +47,7 @@ Module Routing_IPv6_Set_Filter
         InstanceMyCommandItem.Index = ItemIndex
         InstanceMyCommandItem.DisplayName = "Filter Type"
         InstanceMyCommandItem.Switch = "filtertype="
-        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         InstanceMyCommandItem.IsRequired = True
         ' Entry indexes follow call order, so reordering the lines below renumbers the choices.
         IncrementComboIndex(True, True) 'Initialize the index combo index
@@ -69,7 +69,7 @@ Module Routing_IPv6_Set_Filter
         InstanceMyCommandItem.Index = ItemIndex
         InstanceMyCommandItem.DisplayName = "Filter Action"
         InstanceMyCommandItem.Switch = "action="
-        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         InstanceMyCommandItem.IsRequired = True
         IncrementComboIndex(True, True) 'Initialize the index combo index
         ' The long text is only the label shown. The value paired with it is forward or drop.
@@ -91,7 +91,7 @@ Module Routing_IPv6_Set_Filter
         InstanceMyCommandItem.DisplayName = "Fragment Checking"
         ' A required field with no preset choices, unlike the two combo fields before it.
         InstanceMyCommandItem.Switch = "fragcheck="
-        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        InstanceMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         InstanceMyCommandItem.IsRequired = True
         InstanceMyCommandItem.AutoQuote = True
         InstanceMyCommandItem.ConcatenateTextValueToPrevText = True

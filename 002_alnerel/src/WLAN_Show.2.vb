@@ -104,6 +104,7 @@ Module WLAN_Show
         InitializeNetshWLANShowData.Item(iCount).Switch = "networks"
         InitializeNetshWLANShowData.Item(iCount).Index = iCount
         InitializeNetshWLANShowData.Item(iCount).ExecuteOnDBLClick = True
+        InitializeNetshWLANShowData.Item(iCount).SubCommandsCollection = WLAN_Show_Networks.InitializeNetshWLANShowNetworksData()
 
         iCount += 1
         globalNextSyntaxPosition_ = iSyntaxPos

@@ -7,8 +7,8 @@ Module RemoteAccess_RemoteAccess
         Dim CommandItemCollection As New MyCommandItemCollection
 
         Dim C As Integer = 0
-        ReDim CommandItemCollection.Item(6)
-        CommandItemCollection.Count = 7
+        ReDim CommandItemCollection.Item(4)
+        CommandItemCollection.Count = 5
         CommandItemCollection.ExtractDataOfSelectedItemOnly = True
         CommandItemCollection.CurrentlySelectedItemIndex = -1
         CommandItemCollection.ParentName = "Netsh RemoteAccess"

@@ -33,7 +33,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Name"
             aNewCmdItm.Switch = "name="
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Name, End Point 1, End Point 2 and Action are the only items marked IsRequired.
             ' Every later item is optional.
             aNewCmdItm.IsRequired = True
@@ -60,7 +60,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "endpoint1="
             ' The endpoint lists offer six fixed keywords. The input type is ComboBox here, not
             ' the ComboBoxUserInputFree used on Name.
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             aNewCmdItm.IsRequired = True
             ' ReDim with upper bound 5 gives six slots, 0 to 5, and Count has to be that bound
             ' plus one. Without Preserve, anything already in ComboBoxItems.Item is dropped here.
@@ -94,7 +94,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "endpoint2="
             ' Same six labels and Switch values as End Point 1. The two lists are built
             ' separately, so a change to one has to be repeated in the other.
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             aNewCmdItm.IsRequired = True
             ReDim aNewCmdItm.ComboBoxItems.Item(5)
             aNewCmdItm.ComboBoxItems.Count = 6
@@ -122,7 +122,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Action"
             aNewCmdItm.Switch = "action="
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             aNewCmdItm.IsRequired = True
             ' Five entries, upper bound 4. The Switch values join the two directions without
             ' separators, as in "requireinrequestout".
@@ -150,7 +150,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Description"
             aNewCmdItm.Switch = "description="
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Description is optional free text, auto-quoted like Name.
             aNewCmdItm.AutoQuote = True
             aNewCmdItm.ConcatenateTextValueToPrevText = True
@@ -165,7 +165,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Mode"
             aNewCmdItm.Switch = "mode="
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             ' Mode's Switch values "transport" and "tunnel" are the values the two tunnel endpoint
             ' policies below look for. Keep the spelling in both places the same.
             ReDim aNewCmdItm.ComboBoxItems.Item(1)
@@ -186,7 +186,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Enable"
             aNewCmdItm.Switch = "enable="
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             ' Enable uses the yesNoCombO_ list instead of building its own. The three health cert
             ' items later use the same list.
             aNewCmdItm.ComboBoxItems = yesNoCombO_
@@ -202,7 +202,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Profile"
             aNewCmdItm.Switch = "profile="
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             ' Four slots, 0 to 3, for Any, Domain, Private and Public. Count 4 matches.
             ReDim aNewCmdItm.ComboBoxItems.Item(3)
             aNewCmdItm.ComboBoxItems.Count = 4
@@ -234,7 +234,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Type"
             aNewCmdItm.Switch = "type="
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             ' Two slots, upper bound 1. The "(default)" mark sits on Static, the second entry, not
             ' on the first.
             ReDim aNewCmdItm.ComboBoxItems.Item(1)
@@ -263,7 +263,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.DependencyPolicies = "mode=tunnel^13~14,mode=transport^14~24"
             ' Free input, so any endpoint address text is accepted as typed. Only the dependency
             ' on Mode governs when it applies.
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -279,7 +279,7 @@ Module Advfirewall_ConSec_AddRule
             ' Same string as the local tunnel endpoint above. It has to stay identical there for
             ' both endpoints to follow Mode alike, so edit the two together.
             aNewCmdItm.DependencyPolicies = "mode=tunnel^13~14,mode=transport^14~24"
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -296,7 +296,7 @@ Module Advfirewall_ConSec_AddRule
             ' and "udp". Protocol is added further down, so the reference goes by switch text, not
             ' by list order. Port 2 carries the same string.
             aNewCmdItm.DependencyPolicies = "protocol=tcp^14~24,protocol=udp^14~24"
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             ' Upper bound 0 gives a single slot, so "any" is the only listed value. Count 1
             ' matches.
             ReDim aNewCmdItm.ComboBoxItems.Item(0)
@@ -319,7 +319,7 @@ Module Advfirewall_ConSec_AddRule
             ' Identical to the Port 1 policy. Both follow the tcp and udp entries of Protocol, so
             ' a change to one belongs in both.
             aNewCmdItm.DependencyPolicies = "protocol=tcp^14~24,protocol=udp^14~24"
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             ' One slot, as for Port 1.
             ReDim aNewCmdItm.ComboBoxItems.Item(0)
             aNewCmdItm.ComboBoxItems.Count = 1
@@ -338,7 +338,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Protocol"
             aNewCmdItm.Switch = "protocol="
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             ' Protocol's Switch values "tcp" and "udp" are named in the Port 1 and Port 2 policies
             ' above. Renaming them here requires editing those strings. Five entries, upper bound
             ' 4.
@@ -367,7 +367,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Interface Type"
             aNewCmdItm.Switch = "interfacetype="
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             ' Four slots, upper bound 3, for Any, RAS, LAN and Wireless.
             ReDim aNewCmdItm.ComboBoxItems.Item(3)
             aNewCmdItm.ComboBoxItems.Count = 4
@@ -394,7 +394,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "auth1="
             ' The colour changes to group 2 here and stays there through Authentication 1
             ' ECDSAP384 Health Cert.
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             ' Seven entries, upper bound 6. Count 7 matches.
             ReDim aNewCmdItm.ComboBoxItems.Item(6)
             aNewCmdItm.ComboBoxItems.Count = 7
@@ -426,7 +426,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.DisplayName = "Authentication 1 PSK"
             aNewCmdItm.Switch = "auth1psk="
             ' The PSK value is free text and is not auto-quoted, unlike Name and Description.
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -439,7 +439,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Authentication 1 kerb proxy fully-qualified DNS name"
             aNewCmdItm.Switch = "auth1kerbproxyfqdn="
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -454,7 +454,7 @@ Module Advfirewall_ConSec_AddRule
             ' The nine items after this one name this switch text, "auth1ca=", in their
             ' DependencyPolicies. Renaming it here means editing all nine strings.
             aNewCmdItm.Switch = "auth1ca="
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -478,7 +478,7 @@ Module Advfirewall_ConSec_AddRule
             ' indentation and the dependency together mark the nine certificate sub-options as
             ' belonging to "auth1ca=".
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             ' No ReDim or Count is set before this list is filled. Each SetComboBoxData call
             ' passes a label, a Switch value and the slot from IncrementComboIndex, after the same
@@ -499,7 +499,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "excludecaname:"
             aNewCmdItm.DependencyPolicies = "auth1ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Yes", "yes", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "No", "no", IncrementComboIndex)
@@ -517,7 +517,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "catype:"
             aNewCmdItm.DependencyPolicies = "auth1ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Root", "root", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Intermediate", "intermediate", IncrementComboIndex)
@@ -536,7 +536,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certhash:"
             aNewCmdItm.DependencyPolicies = "auth1ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -551,7 +551,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "followrenewal:"
             aNewCmdItm.DependencyPolicies = "auth1ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Yes", "yes", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "No", "no", IncrementComboIndex)
@@ -569,7 +569,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certeku:"
             aNewCmdItm.DependencyPolicies = "auth1ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -584,7 +584,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certname:"
             aNewCmdItm.DependencyPolicies = "auth1ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -599,7 +599,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certnametype:"
             aNewCmdItm.DependencyPolicies = "auth1ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             ' Six name types, one SetComboBoxData call each, in the order shown.
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "SubjectAltDNS", "subjectaltdns", IncrementComboIndex)
@@ -622,7 +622,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certcriteriatype:"
             aNewCmdItm.DependencyPolicies = "auth1ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             ' Three criteria types. As with the other unsized lists, no Count is set on this
             ' line's list.
@@ -641,7 +641,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Authentication 1 Health Cert"
             aNewCmdItm.Switch = "auth1healthcert="
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             ' Same yesNoCombO_ list as Enable.
             aNewCmdItm.ComboBoxItems = yesNoCombO_
             aNewCmdItm.ConcatenateTextValueToPrevText = True
@@ -658,7 +658,7 @@ Module Advfirewall_ConSec_AddRule
             ' The switch "auth1ecdsap256ca=" is the key named by the nine sub-options that follow.
             ' Keep it and their DependencyPolicies strings in step.
             aNewCmdItm.Switch = "auth1ecdsap256ca="
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -676,7 +676,7 @@ Module Advfirewall_ConSec_AddRule
             ' string and Index set it apart.
             aNewCmdItm.DependencyPolicies = "auth1ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Yes", "yes", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "No", "no", IncrementComboIndex)
@@ -694,7 +694,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "excludecaname:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Yes", "yes", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "No", "no", IncrementComboIndex)
@@ -712,7 +712,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "catype:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Root", "root", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Intermediate", "intermediate", IncrementComboIndex)
@@ -730,7 +730,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certhash:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -745,7 +745,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "followrenewal:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Yes", "yes", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "No", "no", IncrementComboIndex)
@@ -763,7 +763,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certeku:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -778,7 +778,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certname:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -793,7 +793,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certnametype:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "SubjectAltDNS", "subjectaltdns", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "SubjectAltEmail", "subjectaltemail", IncrementComboIndex)
@@ -815,7 +815,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certcriteriatype:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Selection", "selection", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Validation", "validation", IncrementComboIndex)
@@ -832,7 +832,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Authentication 1 ECDSAP256 Health Cert"
             aNewCmdItm.Switch = "auth1ecdsap256healthcert="
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             aNewCmdItm.ComboBoxItems = yesNoCombO_
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -848,7 +848,7 @@ Module Advfirewall_ConSec_AddRule
             ' The switch "auth1ecdsap384ca=" is the key named by the nine sub-options that follow.
             ' A change here has to reach all nine.
             aNewCmdItm.Switch = "auth1ecdsap384ca="
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -865,7 +865,7 @@ Module Advfirewall_ConSec_AddRule
             ' after the CA name item it depends on, in the same order as the first two copies.
             aNewCmdItm.DependencyPolicies = "auth1ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Yes", "yes", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "No", "no", IncrementComboIndex)
@@ -883,7 +883,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "excludecaname:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Yes", "yes", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "No", "no", IncrementComboIndex)
@@ -901,7 +901,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "catype:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Root", "root", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Intermediate", "intermediate", IncrementComboIndex)
@@ -919,7 +919,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certhash:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -934,7 +934,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "followrenewal:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Yes", "yes", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "No", "no", IncrementComboIndex)
@@ -952,7 +952,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certeku:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -967,7 +967,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certname:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -982,7 +982,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certnametype:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "SubjectAltDNS", "subjectaltdns", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "SubjectAltEmail", "subjectaltemail", IncrementComboIndex)
@@ -1004,7 +1004,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certcriteriatype:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Selection", "selection", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Validation", "validation", IncrementComboIndex)
@@ -1021,7 +1021,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Authentication 1 ECDSAP384 Health Cert"
             aNewCmdItm.Switch = "auth1ecdsap384healthcert="
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             aNewCmdItm.ComboBoxItems = yesNoCombO_
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -1037,7 +1037,7 @@ Module Advfirewall_ConSec_AddRule
             ' Authentication 2 opens colour group 4, which runs through its last certificate
             ' sub-option.
             aNewCmdItm.Switch = "auth2="
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             ' Nine entries, upper bound 8. Count 9 matches.
             ReDim aNewCmdItm.ComboBoxItems.Item(8)
             aNewCmdItm.ComboBoxItems.Count = 9
@@ -1072,7 +1072,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Authentication 2 kerb proxy fully-qualified DNS name"
             aNewCmdItm.Switch = "auth2kerbproxyfqdn="
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1087,7 +1087,7 @@ Module Advfirewall_ConSec_AddRule
             ' "auth2ca=" is the key named by the eight sub-options that follow. Renaming it means
             ' editing each of their policies.
             aNewCmdItm.Switch = "auth2ca="
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1105,7 +1105,7 @@ Module Advfirewall_ConSec_AddRule
             ' Authentication 1 copy.
             aNewCmdItm.DependencyPolicies = "auth2ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Yes", "yes", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "No", "no", IncrementComboIndex)
@@ -1123,7 +1123,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "catype:"
             aNewCmdItm.DependencyPolicies = "auth2ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Root", "root", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Intermediate", "intermediate", IncrementComboIndex)
@@ -1141,7 +1141,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certhash:"
             aNewCmdItm.DependencyPolicies = "auth2ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1156,7 +1156,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "followrenewal:"
             aNewCmdItm.DependencyPolicies = "auth2ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Yes", "yes", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "No", "no", IncrementComboIndex)
@@ -1174,7 +1174,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certeku:"
             aNewCmdItm.DependencyPolicies = "auth2ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1189,7 +1189,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certname:"
             aNewCmdItm.DependencyPolicies = "auth2ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1204,7 +1204,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certnametype:"
             aNewCmdItm.DependencyPolicies = "auth2ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "SubjectAltDNS", "subjectaltdns", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "SubjectAltEmail", "subjectaltemail", IncrementComboIndex)
@@ -1226,7 +1226,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certcriteriatype:"
             aNewCmdItm.DependencyPolicies = "auth2ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Selection", "selection", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Validation", "validation", IncrementComboIndex)
@@ -1244,7 +1244,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.DisplayName = "Authentication 2 ECDSAP256 CA name"
             ' "auth2ecdsap256ca=" is the key named by the eight sub-options that follow.
             aNewCmdItm.Switch = "auth2ecdsap256ca="
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1261,7 +1261,7 @@ Module Advfirewall_ConSec_AddRule
             ' auth2ca copy.
             aNewCmdItm.DependencyPolicies = "auth2ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Yes", "yes", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "No", "no", IncrementComboIndex)
@@ -1279,7 +1279,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "catype:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Root", "root", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Intermediate", "intermediate", IncrementComboIndex)
@@ -1297,7 +1297,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certhash:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1312,7 +1312,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "followrenewal:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Yes", "yes", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "No", "no", IncrementComboIndex)
@@ -1330,7 +1330,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certeku:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1345,7 +1345,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certname:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1360,7 +1360,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certnametype:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "SubjectAltDNS", "subjectaltdns", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "SubjectAltEmail", "subjectaltemail", IncrementComboIndex)
@@ -1382,7 +1382,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certcriteriatype:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Selection", "selection", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Validation", "validation", IncrementComboIndex)
@@ -1400,7 +1400,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.DisplayName = "Authentication 2 ECDSAP384 CA name"
             ' "auth2ecdsap384ca=" is the key named by the eight sub-options that follow.
             aNewCmdItm.Switch = "auth2ecdsap384ca="
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1417,7 +1417,7 @@ Module Advfirewall_ConSec_AddRule
             ' is the last CA name group before the quick mode options.
             aNewCmdItm.DependencyPolicies = "auth2ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Yes", "yes", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "No", "no", IncrementComboIndex)
@@ -1435,7 +1435,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "catype:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Root", "root", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Intermediate", "intermediate", IncrementComboIndex)
@@ -1453,7 +1453,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certhash:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1468,7 +1468,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "followrenewal:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Yes", "yes", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "No", "no", IncrementComboIndex)
@@ -1486,7 +1486,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certeku:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1501,7 +1501,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certname:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBoxUserInputFree
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1516,7 +1516,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certnametype:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "SubjectAltDNS", "subjectaltdns", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "SubjectAltEmail", "subjectaltemail", IncrementComboIndex)
@@ -1538,7 +1538,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certcriteriatype:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Selection", "selection", IncrementComboIndex)
             SetComboBoxData(aNewCmdItm.ComboBoxItems, "Validation", "validation", IncrementComboIndex)
@@ -1555,7 +1555,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "QM PFS"
             aNewCmdItm.Switch = "qmpfs="
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             ' QM PFS brings back colour group 1. Seven entries, upper bound 6, with "(default)" on
             ' the last entry, None.
             ReDim aNewCmdItm.ComboBoxItems.Item(6)
@@ -1587,7 +1587,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "QM Security Methods"
             aNewCmdItm.Switch = "qmsecmethods="
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             ' Single slot, upper bound 0, so "default" is the only listed value.
             ReDim aNewCmdItm.ComboBoxItems.Item(0)
             aNewCmdItm.ComboBoxItems.Count = 1
@@ -1606,7 +1606,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Exempt IPSEC protected connections"
             aNewCmdItm.Switch = "exemptipsecprotectedconnections="
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             ' Exempt IPSEC protected connections builds its own Yes/No entries through
             ' SetComboBoxData instead of using yesNoCombO_.
             IncrementComboIndex(True, True)
@@ -1624,7 +1624,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Apply Authz"
             aNewCmdItm.Switch = "applyauthz="
-            aNewCmdItm.InputControlType = ComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.ComboBox
             ' Apply Authz builds its own Yes/No entries the same way. It is the last option before
             ' Help.
             IncrementComboIndex(True, True)

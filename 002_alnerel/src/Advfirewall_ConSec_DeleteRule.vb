@@ -30,7 +30,7 @@ Module Advfirewall_ConSec_DeleteRule
         Item.Index = Index
         Item.DisplayName = "Name"
         Item.Switch = "name="
-        Item.InputControlType = InputControlType.VBTEXTBOX
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
@@ -52,7 +52,7 @@ Module Advfirewall_ConSec_DeleteRule
         Item.Index = Index
         Item.DisplayName = "Type"
         Item.Switch = "type="
-        Item.InputControlType = InputControlType.COMBOBOX
+        Item.InputControlType = InputControlTypeEnum.ComboBox
 
         'type combo box items
         ReDim Item.ComboBoxItems.Item(1)
@@ -85,7 +85,7 @@ Module Advfirewall_ConSec_DeleteRule
         Item.Index = Index
         Item.DisplayName = "Profile"
         Item.Switch = "profile="
-        Item.InputControlType = InputControlType.COMBOBOX
+        Item.InputControlType = InputControlTypeEnum.ComboBox
 
         'profile combo box items
         ReDim Item.ComboBoxItems.Item(3)
@@ -122,7 +122,7 @@ Module Advfirewall_ConSec_DeleteRule
         Item.Index = Index
         Item.DisplayName = "End Point 1"
         Item.Switch = "endpoint1="
-        Item.InputControlType = InputControlType.COMBOBOX
+        Item.InputControlType = InputControlTypeEnum.ComboBox
 
         'end point 1 combo box items
         ReDim Item.ComboBoxItems.Item(5)
@@ -164,7 +164,7 @@ Module Advfirewall_ConSec_DeleteRule
         Item.Index = Index
         Item.DisplayName = "End Point 2"
         Item.Switch = "endpoint2="
-        Item.InputControlType = InputControlType.COMBOBOX
+        Item.InputControlType = InputControlTypeEnum.ComboBox
 
         'end point 2 combo box items
         ReDim Item.ComboBoxItems.Item(5)
@@ -209,7 +209,7 @@ Module Advfirewall_ConSec_DeleteRule
         'For Connection Security Rules, the protocol must be tcp or udp to use the port1/port2 parameters.
         Item.DependencyPolicies = "protocol=tcp^14~24,protocol=udp^14~24"
 
-        Item.InputControlType = InputControlType.COMBOBOX
+        Item.InputControlType = InputControlTypeEnum.ComboBox
 
         'Port1 combo box items
         ReDim Item.ComboBoxItems.Item(0)
@@ -240,7 +240,7 @@ Module Advfirewall_ConSec_DeleteRule
         'For Connection Security Rules, the protocol must be tcp or udp to use the port1/port2 parameters.
         Item.DependencyPolicies = "protocol=tcp^14~24,protocol=udp^14~24"
 
-        Item.InputControlType = InputControlType.COMBOBOX
+        Item.InputControlType = InputControlTypeEnum.ComboBox
 
         'Port2 combo box items
         ReDim Item.ComboBoxItems.Item(0)

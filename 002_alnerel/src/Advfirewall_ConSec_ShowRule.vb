@@ -18,7 +18,7 @@ Module Advfirewall_ConSec_ShowRule
             newItem.Index = itemIndex
             newItem.DisplayName = "Name"
             newItem.Switch = "name="
-            newItem.InputControlType = MyControlTypes.ComboBox
+            newItem.InputControlType = InputControlTypeEnum.ComboBox
             ' Upper bound 0 gives one slot, so Count is 1; change both together.
             ReDim newItem.ComboBoxItems.Item(0)
             newItem.ComboBoxItems.Count = 1
@@ -43,7 +43,7 @@ Module Advfirewall_ConSec_ShowRule
             newItem.Index = itemIndex
             newItem.DisplayName = "Profile"
             newItem.Switch = "profile="
-            newItem.InputControlType = MyControlTypes.ComboBox
+            newItem.InputControlType = InputControlTypeEnum.ComboBox
             ' Upper bound 3 holds the four profiles, matching Count = 4.
             ReDim newItem.ComboBoxItems.Item(3)
             newItem.ComboBoxItems.Count = 4
@@ -67,7 +67,7 @@ Module Advfirewall_ConSec_ShowRule
             newItem.Index = itemIndex
             newItem.DisplayName = "Type"
             newItem.Switch = "type="
-            newItem.InputControlType = MyControlTypes.ComboBox
+            newItem.InputControlType = InputControlTypeEnum.ComboBox
             ReDim newItem.ComboBoxItems.Item(1)
             newItem.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)
@@ -88,7 +88,7 @@ Module Advfirewall_ConSec_ShowRule
             newItem.Switch = "verbose"
             ' A check box with no ComboBoxItems; it takes item group 1's colour rather than
             ' group 4's.
-            newItem.InputControlType = MyControlTypes.CheckBox
+            newItem.InputControlType = InputControlTypeEnum.CheckBox
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             newItem.SyntaxPosition = synPosition
             ReDim Preserve .Item(itemIndex)

@@ -16,7 +16,7 @@ Module Advfirewall_Export
             ' No Switch is set here, unlike the other items; the value comes from the FileSave
             ' browse dialog.
             newItem.DisplayName = "File Name"
-            newItem.InputControlType = MyControlTypes.TextBoxWithBrowseButton
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileSave
             newItem.IsRequired = True
             newItem.AutoQuote = True

@@ -24,7 +24,7 @@ Module Advfirewall_Firewall_AddRule
             .Index = itemIndex
             .DisplayName = "Name"
             .Switch = "name="
-            .InputControlType = ControlTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -42,7 +42,7 @@ Module Advfirewall_Firewall_AddRule
             .Index = itemIndex
             .DisplayName = "Direction"
             .Switch = "dir="
-            .InputControlType = ControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .IsRequired = True
             ' A fixed-size list: the upper bound 1 gives two slots, and Count must equal that slot
             ' count. Adding a choice means changing both lines.
@@ -70,7 +70,7 @@ Module Advfirewall_Firewall_AddRule
             .Index = itemIndex
             .DisplayName = "Action"
             .Switch = "action="
-            .InputControlType = ControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .IsRequired = True
             ' Upper bound 2 gives three slots for Allow, Block and Bypass. Count must stay at 3 to
             ' match.
@@ -98,7 +98,7 @@ Module Advfirewall_Firewall_AddRule
             .Index = itemIndex
             .DisplayName = "Program"
             .Switch = "program="
-            .InputControlType = ControlTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -114,7 +114,7 @@ Module Advfirewall_Firewall_AddRule
             .Index = itemIndex
             .DisplayName = "Service"
             .Switch = "service="
-            .InputControlType = ControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' A single slot holds only "Any". Other values are not in the list, which is why
             ' AutoQuote is set here.
             ReDim .ComboBoxItems.Item(0)
@@ -138,7 +138,7 @@ Module Advfirewall_Firewall_AddRule
             .Index = itemIndex
             .DisplayName = "Description"
             .Switch = "description="
-            .InputControlType = ControlTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -153,7 +153,7 @@ Module Advfirewall_Firewall_AddRule
             .Index = itemIndex
             .DisplayName = "Enable"
             .Switch = "enable="
-            .InputControlType = ControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems = yesNoCombO_
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -168,7 +168,7 @@ Module Advfirewall_Firewall_AddRule
             .Index = itemIndex
             .DisplayName = "Profile"
             .Switch = "profile="
-            .InputControlType = ControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ReDim .ComboBoxItems.Item(3)
             .ComboBoxItems.Count = 4
 
@@ -195,7 +195,7 @@ Module Advfirewall_Firewall_AddRule
             .Index = itemIndex
             .DisplayName = "Local IP Address"
             .Switch = "localip="
-            .InputControlType = ControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ReDim .ComboBoxItems.Item(0)
             .ComboBoxItems.Count = 1
 
@@ -217,7 +217,7 @@ Module Advfirewall_Firewall_AddRule
             .Index = itemIndex
             .DisplayName = "Remote IP Address"
             .Switch = "remoteip="
-            .InputControlType = ControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ReDim .ComboBoxItems.Item(5)
             .ComboBoxItems.Count = 6
 
@@ -253,7 +253,7 @@ Module Advfirewall_Firewall_AddRule
             ' Protocol item's switch and its combo switches ("tcp", "udp"), so renaming those
             ' switches breaks this link.
             .DependencyPolicies = "protocol=tcp^14~24,protocol=udp^14~24"
-            .InputControlType = ControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Upper bound 30 gives 31 spare slots. Count is then taken from the running index, and
             ' the array is trimmed to it, so a list longer than 31 entries would not fit.
             ReDim .ComboBoxItems.Item(30)
@@ -286,7 +286,7 @@ Module Advfirewall_Firewall_AddRule
             .Switch = "remoteport="
             ' Uses the same protocol conditions as LocalPort; keep the two strings in step.
             .DependencyPolicies = "protocol=tcp^14~24,protocol=udp^14~24"
-            .InputControlType = ControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ReDim .ComboBoxItems.Item(30)
 
             IncrementComboIndex(True, True)
@@ -310,7 +310,7 @@ Module Advfirewall_Firewall_AddRule
             .Index = itemIndex
             .DisplayName = "Protocol"
             .Switch = "protocol="
-            .InputControlType = ControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Protocol's switch and its "tcp"/"udp" switches are what the port items' dependency
             ' strings refer to.
             ReDim .ComboBoxItems.Item(30)
@@ -344,7 +344,7 @@ Module Advfirewall_Firewall_AddRule
             .Index = itemIndex
             .DisplayName = "Interface Type"
             .Switch = "interfacetype="
-            .InputControlType = ControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ReDim .ComboBoxItems.Item(30)
 
             IncrementComboIndex(True, True)
@@ -376,7 +376,7 @@ Module Advfirewall_Firewall_AddRule
             ' Refers to the Action item's switch and its "bypass" choice. Both must keep those
             ' exact texts.
             .DependencyPolicies = "action=bypass^13~14"
-            .InputControlType = ControlTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -391,7 +391,7 @@ Module Advfirewall_Firewall_AddRule
             .Index = itemIndex
             .DisplayName = "Remote User Group (SDDL String)"
             .Switch = "rmtusrgrp="
-            .InputControlType = ControlTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -409,7 +409,7 @@ Module Advfirewall_Firewall_AddRule
             ' Refers to the Direction item's switch and its "in" choice. Renaming either breaks
             ' this condition.
             .DependencyPolicies = "dir=in^14~24"
-            .InputControlType = ControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Uses the shared yes/no list, like Enable, so no size or Count is set here.
             .ComboBoxItems = yesNoCombO_
             .ConcatenateTextValueToPrevText = True
@@ -425,7 +425,7 @@ Module Advfirewall_Firewall_AddRule
             .Index = itemIndex
             .DisplayName = "Security"
             .Switch = "security="
-            .InputControlType = ControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Again 31 spare slots, trimmed below to the three entries that are filled.
             ReDim .ComboBoxItems.Item(30)
 

@@ -35,8 +35,8 @@ Module Advfirewall_Firewall_SetRule
         ' nothing.
         itm.DependencyPolicies = "name=^14~0"
         itm.ExclusiveList = "name=-"
-        itm.InputControlType = EntryfieldControlType. _
-            CreateEntryFieldControl
+        itm.InputControlType = InputControlTypeEnum. _
+            TextBox
         itm.IsRequired = True
         itm.AutoQuote = True
         itm.ConcatenateTextValueToPrevText = True
@@ -60,8 +60,8 @@ Module Advfirewall_Firewall_SetRule
         itm.Switch = "name="
         itm.DependencyPolicies = "group=^14~0"
         itm.ExclusiveList = "group=-"
-        itm.InputControlType = EntryfieldControlType. _
-            CreateEntryFieldControl
+        itm.InputControlType = InputControlTypeEnum. _
+            TextBox
         itm.IsRequired = True
         itm.AutoQuote = True
         itm.ConcatenateTextValueToPrevText = True
@@ -79,8 +79,8 @@ Module Advfirewall_Firewall_SetRule
         ' Direction and Edge are linked: this list names edge=, and Edge's DependencyPolicies
         ' names dir=in. "in" must stay the Switch of the In entry below.
         itm.DependentExclusionList = "edge="
-        itm.InputControlType = ListboxControlType. _
-            CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum. _
+            ComboBox
         ' Fixed-size list: the ReDim bound and Count have to match the number of entries filled in
         ' below, so both change together when an entry is added or removed.
         ReDim itm.ComboBoxItems.Item(1)
@@ -107,8 +107,8 @@ Module Advfirewall_Firewall_SetRule
         itm.Index = intItemIndx
         itm.DisplayName = "Profile"
         itm.Switch = "profile="
-        itm.InputControlType = ListboxControlType. _
-            CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum. _
+            ComboBox
         ReDim itm.ComboBoxItems.Item(3)
         itm.ComboBoxItems.Count = 4
         IncrementComboIndex(True, True)
@@ -136,7 +136,7 @@ Module Advfirewall_Firewall_SetRule
         itm.Index = intItemIndx
         itm.DisplayName = "Program"
         itm.Switch = "program="
-        itm.InputControlType = EntryfieldControlType.CreateEntryFieldControl
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         itm.AutoQuote = True
         itm.ConcatenateTextValueToPrevText = True
@@ -151,7 +151,7 @@ Module Advfirewall_Firewall_SetRule
         itm.Index = intItemIndx
         itm.DisplayName = "Service"
         itm.Switch = "service="
-        itm.InputControlType = ListboxControlType.CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum.ComboBox
         ReDim itm.ComboBoxItems.Item(0)
         itm.ComboBoxItems.Count = 1
         IncrementComboIndex(True, True)
@@ -170,8 +170,8 @@ Module Advfirewall_Firewall_SetRule
         itm.Index = intItemIndx
         itm.DisplayName = "Local IP Address"
         itm.Switch = "localip="
-        itm.InputControlType = ListboxControlType. _
-            CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum. _
+            ComboBox
         ReDim itm.ComboBoxItems.Item(0)
         itm.ComboBoxItems.Count = 1
         IncrementComboIndex(True, True)
@@ -191,8 +191,8 @@ Module Advfirewall_Firewall_SetRule
         itm.Index = intItemIndx
         itm.DisplayName = "Remote IP Address"
         itm.Switch = "remoteip="
-        itm.InputControlType = ListboxControlType. _
-            CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum. _
+            ComboBox
         ' These entries use fixed indices instead of IncrementComboIndex. Bound 5, Count 6 and the
         ' highest index written (5) must agree.
         ReDim itm.ComboBoxItems.Item(5)
@@ -226,8 +226,8 @@ Module Advfirewall_Firewall_SetRule
         ' there breaks this reference.
         itm.DependencyPolicies = "protocol=tcp^14~24,protocol=udp^14~24"
 
-        itm.InputControlType = ListboxControlType. _
-            CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum. _
+            ComboBox
         ' Allocates 31 slots up front so entries can be added without resizing first. The list is
         ' trimmed after the last entry, which caps it at 31 entries.
         ReDim itm.ComboBoxItems.Item(30)
@@ -264,7 +264,7 @@ Module Advfirewall_Firewall_SetRule
         itm.Switch = "remoteport="
         itm.DependencyPolicies = "protocol=tcp^14~24,protocol=udp^14~24"
 
-        itm.InputControlType = ListboxControlType.CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum.ComboBox
         ReDim itm.ComboBoxItems.Item(30)
         IncrementComboIndex(True, True)
         itm.ComboBoxItems.Item(IncrementComboIndex(False, True)).DisplayName = "Any (default)"
@@ -293,8 +293,8 @@ Module Advfirewall_Firewall_SetRule
         ' These entries match the DisplayName of other items, not a Switch as in Direction's list.
         ' Renaming those items has to be repeated here.
         itm.DependentExclusionList = "New Local Port,New Remote Port"
-        itm.InputControlType = ListboxControlType. _
-            CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum. _
+            ComboBox
         ReDim itm.ComboBoxItems.Item(30)
         IncrementComboIndex(True, True)
         itm.ComboBoxItems.Item(IncrementComboIndex(False, True)).DisplayName = "Any (default)"
@@ -329,7 +329,7 @@ Module Advfirewall_Firewall_SetRule
         ' position before or after this "new" keyword separates them in the command, so no
         ' new-value item may be placed ahead of it.
         itm.Switch = "new"
-        itm.InputControlType = CheckboxControlType.CreateCheckBoxControl
+        itm.InputControlType = InputControlTypeEnum.CheckBox
         ' Required, read-only and pre-checked, so "new" is always in the command and the user
         ' cannot clear it. Its switch has no "=" because it takes no value.
         itm.IsRequired = True
@@ -349,8 +349,8 @@ Module Advfirewall_Firewall_SetRule
         itm.Switch = "name="
         ' Refers to the group= switch of the Group selector by its Switch text.
         itm.DependentExclusionList = "group="
-        itm.InputControlType = EntryfieldControlType. _
-            CreateEntryFieldControl
+        itm.InputControlType = InputControlTypeEnum. _
+            TextBox
         itm.AutoQuote = True
         itm.ExclusiveToNone = True
         itm.ConcatenateTextValueToPrevText = True
@@ -365,8 +365,8 @@ Module Advfirewall_Firewall_SetRule
         itm.Index = intItemIndx
         itm.DisplayName = "New Direction"
         itm.Switch = "dir="
-        itm.InputControlType = ListboxControlType. _
-            CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum. _
+            ComboBox
         ReDim itm.ComboBoxItems.Item(1)
         itm.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)
@@ -386,7 +386,7 @@ Module Advfirewall_Firewall_SetRule
         itm.Index = intItemIndx
         itm.DisplayName = "New Program"
         itm.Switch = "program="
-        itm.InputControlType = EntryfieldControlType.CreateEntryFieldControl
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         itm.AutoQuote = True
         itm.ConcatenateTextValueToPrevText = True
@@ -401,7 +401,7 @@ Module Advfirewall_Firewall_SetRule
         itm.Index = intItemIndx
         itm.DisplayName = "New Service"
         itm.Switch = "service="
-        itm.InputControlType = ListboxControlType.CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum.ComboBox
         ReDim itm.ComboBoxItems.Item(0)
         itm.ComboBoxItems.Count = 1
         IncrementComboIndex(True, True)
@@ -420,7 +420,7 @@ Module Advfirewall_Firewall_SetRule
         itm.Index = intItemIndx
         itm.DisplayName = "New Action"
         itm.Switch = "action="
-        itm.InputControlType = ListboxControlType.CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum.ComboBox
 
         ReDim itm.ComboBoxItems.Item(2)
         itm.ComboBoxItems.Count = 3
@@ -446,8 +446,8 @@ Module Advfirewall_Firewall_SetRule
         itm.Index = intItemIndx
         itm.DisplayName = "New Description"
         itm.Switch = "description="
-        itm.InputControlType = EntryfieldControlType. _
-            CreateEntryFieldControl
+        itm.InputControlType = InputControlTypeEnum. _
+            TextBox
         itm.AutoQuote = True
         itm.ConcatenateTextValueToPrevText = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -463,7 +463,7 @@ Module Advfirewall_Firewall_SetRule
         ' them values to apply, and they carry the group 1 colour.
         itm.DisplayName = "Enable"
         itm.Switch = "enable="
-        itm.InputControlType = ListboxControlType.CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum.ComboBox
         ' Uses the shared yesNoCombO_ list, as Edge does, rather than building its own entries
         ' here.
         itm.ComboBoxItems = yesNoCombO_
@@ -480,8 +480,8 @@ Module Advfirewall_Firewall_SetRule
         itm.Index = intItemIndx
         itm.DisplayName = "New Profile"
         itm.Switch = "profile="
-        itm.InputControlType = ListboxControlType. _
-            CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum. _
+            ComboBox
         ReDim itm.ComboBoxItems.Item(3)
         itm.ComboBoxItems.Count = 4
         IncrementComboIndex(True, True)
@@ -509,8 +509,8 @@ Module Advfirewall_Firewall_SetRule
         itm.Index = intItemIndx
         itm.DisplayName = "New Local IP Address"
         itm.Switch = "localip="
-        itm.InputControlType = ListboxControlType. _
-            CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum. _
+            ComboBox
         ReDim itm.ComboBoxItems.Item(0)
         itm.ComboBoxItems.Count = 1
         IncrementComboIndex(True, True)
@@ -529,8 +529,8 @@ Module Advfirewall_Firewall_SetRule
         itm.Index = intItemIndx
         itm.DisplayName = "New Remote IP Address"
         itm.Switch = "remoteip="
-        itm.InputControlType = ListboxControlType. _
-            CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum. _
+            ComboBox
         ReDim itm.ComboBoxItems.Item(5)
         itm.ComboBoxItems.Count = 6
         itm.ComboBoxItems.Item(0).DisplayName = "Any"
@@ -560,8 +560,8 @@ Module Advfirewall_Firewall_SetRule
         itm.Switch = "localport="
         itm.DependencyPolicies = "protocol=tcp^14~24,protocol=udp^14~24"
 
-        itm.InputControlType = ListboxControlType. _
-            CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum. _
+            ComboBox
         ' Same pattern as Local Port: 31 slots, three entries, then a trim to Count 3.
         ReDim itm.ComboBoxItems.Item(30)
         IncrementComboIndex(True, True)
@@ -591,8 +591,8 @@ Module Advfirewall_Firewall_SetRule
         itm.Switch = "remoteport="
         itm.DependencyPolicies = "protocol=tcp^14~24,protocol=udp^14~24"
 
-        itm.InputControlType = ListboxControlType. _
-            CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum. _
+            ComboBox
         ReDim itm.ComboBoxItems.Item(30)
         IncrementComboIndex(True, True)
         itm.ComboBoxItems.Item(IncrementComboIndex(False, True)).DisplayName = "Any (default)"
@@ -615,8 +615,8 @@ Module Advfirewall_Firewall_SetRule
         itm.DisplayName = "New Protocol"
         itm.Switch = "protocol="
         itm.DependentExclusionList = "Local Port,Remote Port"
-        itm.InputControlType = ListboxControlType. _
-            CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum. _
+            ComboBox
         ReDim itm.ComboBoxItems.Item(30)
         IncrementComboIndex(True, True)
         itm.ComboBoxItems.Item(IncrementComboIndex(False, True)).DisplayName = "Any (default)"
@@ -646,7 +646,7 @@ Module Advfirewall_Firewall_SetRule
         itm.Index = intItemIndx
         itm.DisplayName = "New Interface Type"
         itm.Switch = "interfacetype="
-        itm.InputControlType = ListboxControlType.CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum.ComboBox
         ' Four entries here, so Count should come out as 4 and the trim keeps slots 0 to 3.
         ReDim itm.ComboBoxItems.Item(30)
         IncrementComboIndex(True, True)
@@ -680,7 +680,7 @@ Module Advfirewall_Firewall_SetRule
         ' "bypass" here is the Switch of the Bypass entry under New Action.
         itm.DependencyPolicies = "action=bypass^13~14"
         itm.Switch = "rmtcomputergrp="
-        itm.InputControlType = EntryfieldControlType.CreateEntryFieldControl
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.AutoQuote = True
         itm.ConcatenateTextValueToPrevText = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -694,8 +694,8 @@ Module Advfirewall_Firewall_SetRule
         itm.Index = intItemIndx
         itm.DisplayName = "New Remote User Group (SDDL String)"
         itm.Switch = "rmtusrgrp="
-        itm.InputControlType = EntryfieldControlType. _
-            CreateEntryFieldControl
+        itm.InputControlType = InputControlTypeEnum. _
+            TextBox
         itm.AutoQuote = True
         itm.ConcatenateTextValueToPrevText = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -713,7 +713,7 @@ Module Advfirewall_Firewall_SetRule
         itm.DependencyPolicies = "dir=in^14~24"
 
         itm.Switch = "edge="
-        itm.InputControlType = ListboxControlType.CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum.ComboBox
         itm.ComboBoxItems = yesNoCombO_
         itm.ConcatenateTextValueToPrevText = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -727,7 +727,7 @@ Module Advfirewall_Firewall_SetRule
         itm.Index = intItemIndx
         itm.DisplayName = "New Security"
         itm.Switch = "security="
-        itm.InputControlType = ListboxControlType.CreateListboxControl
+        itm.InputControlType = InputControlTypeEnum.ComboBox
         ' Three entries, so Count should come out as 3 and the trim keeps slots 0 to 2. The
         ' default is listed last, unlike the other lists, where "Any (default)" comes first.
         ReDim itm.ComboBoxItems.Item(30)

@@ -24,7 +24,7 @@ Module Advfirewall_Import
         y += 1
         myCmdItem.Index = x
         myCmdItem.DisplayName = "File Name"
-        myCmdItem.InputControlType = Declarations.ControlTypeStruct.BrowseFile
+        myCmdItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         myCmdItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileOpen
         myCmdItem.IsRequired = True
         myCmdItem.AutoQuote = True

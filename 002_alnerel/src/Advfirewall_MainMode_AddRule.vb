@@ -43,7 +43,7 @@ Module Advfirewall_MainMode_AddRule
 
         o.DisplayName = "Name"
         o.Switch = "name="
-        o.InputControlType = InputControlTypeConstants.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         ' Name and the main mode security methods are the only entries marked required.
         o.IsRequired = True
         o.AutoQuote = True
@@ -65,7 +65,7 @@ Module Advfirewall_MainMode_AddRule
 
         o.DisplayName = "Main mode security methods"
         o.Switch = "mmsecmethods="
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
         o.IsRequired = True
 
         ' ReDim takes the upper bound, so 13 gives 14 slots, and Count repeats that length. The
@@ -138,7 +138,7 @@ Module Advfirewall_MainMode_AddRule
 
         o.DisplayName = "MM forced H"
         o.Switch = "mmforcedh="
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
 
         ' The short lists use SetComboBoxData with noDependencyPolicies. The larger lists write
         ' DisplayName and Switch directly through IncrementComboIndex with dependencyPolicies.
@@ -160,7 +160,7 @@ Module Advfirewall_MainMode_AddRule
 
         o.DisplayName = "MM key lifetime"
         o.Switch = "mmkeylifetime="
-        o.InputControlType = InputControlTypeConstants.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         ' Only Name, key lifetime and description set AutoQuote. The authentication text boxes do
         ' not.
         o.AutoQuote = True
@@ -179,7 +179,7 @@ Module Advfirewall_MainMode_AddRule
 
         o.DisplayName = "Description"
         o.Switch = "description="
-        o.InputControlType = InputControlTypeConstants.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.AutoQuote = True
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -197,7 +197,7 @@ Module Advfirewall_MainMode_AddRule
 
         o.DisplayName = "Enable"
         o.Switch = "enable="
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
         ' Enable uses the shared yes/no list instead of building its own. The three health-cert
         ' entries use the same list.
         o.ComboBoxItems = yesNoCombO_
@@ -215,7 +215,7 @@ Module Advfirewall_MainMode_AddRule
 
         o.DisplayName = "Profile"
         o.Switch = "profile="
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
 
         ' Five slots hold any, domain, private, public and current, and Count repeats that length.
         ReDim o.ComboBoxItems.Item(4)
@@ -264,7 +264,7 @@ Module Advfirewall_MainMode_AddRule
 
         o.DisplayName = "End Point 1"
         o.Switch = "endpoint1="
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
 
         ' Endpoint 1 has one fixed slot filled by the literal index 0, without
         ' IncrementComboIndex. "any" is the only choice offered.
@@ -292,7 +292,7 @@ Module Advfirewall_MainMode_AddRule
 
         o.DisplayName = "End Point 2"
         o.Switch = "endpoint2="
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
 
         ' Six slots are filled by the literal indexes 0 to 5. An added choice needs a larger
         ' bound, a matching Count and the next literal index.
@@ -335,7 +335,7 @@ Module Advfirewall_MainMode_AddRule
 
         o.DisplayName = "Authentication 1"
         o.Switch = "auth1="
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
 
         ' Seven slots hold the seven methods below, including the two placed after the syntax
         ' notes. The bound and Count must follow that total.
@@ -396,7 +396,7 @@ Module Advfirewall_MainMode_AddRule
         o.DisplayName = "Authentication 1 PSK"
         ' The pre-shared key is entered as plain text with no AutoQuote.
         o.Switch = "auth1psk="
-        o.InputControlType = InputControlTypeConstants.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
@@ -412,7 +412,7 @@ Module Advfirewall_MainMode_AddRule
 
         o.DisplayName = "Authentication 1 kerb proxy fully-qualified DNS name"
         o.Switch = "auth1kerbproxyfqdn="
-        o.InputControlType = InputControlTypeConstants.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
@@ -431,7 +431,7 @@ Module Advfirewall_MainMode_AddRule
         ' certificate sub-options. Each carries a dependency string that begins with this switch
         ' text, so renaming the switch means editing all nine strings.
         o.Switch = "auth1ca="
-        o.InputControlType = InputControlTypeConstants.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
@@ -458,7 +458,7 @@ Module Advfirewall_MainMode_AddRule
         ' out in full on each entry rather than built, so every copy must be edited by hand.
         o.DependencyPolicies = "auth1ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
         ' The Yes/No sub-options build their own two-option list, unlike the top-level yes/no
         ' entries that use the shared list.
         IncrementComboIndex(firstIsDefault, dependencyPolicies)
@@ -483,7 +483,7 @@ Module Advfirewall_MainMode_AddRule
         o.Switch = "excludecaname:"
         o.DependencyPolicies = "auth1ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(firstIsDefault, dependencyPolicies)
         SetComboBoxData(o.ComboBoxItems, "Yes", "yes", IncrementComboIndex(firstIsNotDefault, noDependencyPolicies))
         SetComboBoxData(o.ComboBoxItems, "No", "no", IncrementComboIndex(firstIsNotDefault, noDependencyPolicies))
@@ -507,7 +507,7 @@ Module Advfirewall_MainMode_AddRule
         ' CA type offers exactly two choices, root and intermediate.
         o.DependencyPolicies = "auth1ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
 
         IncrementComboIndex(firstIsDefault, dependencyPolicies)
 
@@ -537,7 +537,7 @@ Module Advfirewall_MainMode_AddRule
         o.DependencyPolicies = "auth1ca=^1~2"
         o.ConcatenateTextValueToPrevText = True
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
 
@@ -556,7 +556,7 @@ Module Advfirewall_MainMode_AddRule
         o.Switch = "followrenewal:"
         o.DependencyPolicies = "auth1ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(firstIsDefault, dependencyPolicies)
         SetComboBoxData(o.ComboBoxItems, "Yes", "yes", IncrementComboIndex(firstIsNotDefault, noDependencyPolicies))
         SetComboBoxData(o.ComboBoxItems, "No", "no", IncrementComboIndex(firstIsNotDefault, noDependencyPolicies))
@@ -581,7 +581,7 @@ Module Advfirewall_MainMode_AddRule
         o.DependencyPolicies = "auth1ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
         o.ConcatenateTextValueToPrevText = True
-        o.InputControlType = InputControlTypeConstants.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
 
@@ -602,7 +602,7 @@ Module Advfirewall_MainMode_AddRule
         o.DependencyPolicies = "auth1ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
         o.ConcatenateTextValueToPrevText = True
-        o.InputControlType = InputControlTypeConstants.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
 
@@ -621,7 +621,7 @@ Module Advfirewall_MainMode_AddRule
         o.Switch = "certnametype:"
         o.DependencyPolicies = "auth1ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
 
         ' The six name types are added in the order listed in the syntax notes above. The same
         ' order is repeated for each CA entry.
@@ -664,7 +664,7 @@ Module Advfirewall_MainMode_AddRule
         o.Switch = "certcriteriatype:"
         o.DependencyPolicies = "auth1ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
 
         ' The criteria type offers selection, validation or both, the same three in all three CA
         ' blocks.
@@ -694,7 +694,7 @@ Module Advfirewall_MainMode_AddRule
 
         o.DisplayName = "Authentication 1 Health Cert"
         o.Switch = "auth1healthcert="
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
         o.ComboBoxItems = yesNoCombO_
 
         o.ConcatenateTextValueToPrevText = True
@@ -734,7 +734,7 @@ Module Advfirewall_MainMode_AddRule
         ' auth1ca. Only the switch named in their dependency strings differs, so a change to one
         ' block belongs in all three.
         o.Switch = "auth1ecdsap256ca="
-        o.InputControlType = InputControlTypeConstants.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
@@ -755,7 +755,7 @@ Module Advfirewall_MainMode_AddRule
         ' the ECDSAP 256 CA entry even though their switches match the earlier set.
         o.DependencyPolicies = "auth1ecdsap256ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(firstIsDefault, dependencyPolicies)
         SetComboBoxData(o.ComboBoxItems, "Yes", "yes", IncrementComboIndex(firstIsNotDefault, noDependencyPolicies))
         SetComboBoxData(o.ComboBoxItems, "No", "no", IncrementComboIndex(firstIsNotDefault, noDependencyPolicies))
@@ -778,7 +778,7 @@ Module Advfirewall_MainMode_AddRule
         o.Switch = "excludecaname:"
         o.DependencyPolicies = "auth1ecdsap256ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(firstIsDefault, dependencyPolicies)
         SetComboBoxData(o.ComboBoxItems, "Yes", "yes", IncrementComboIndex(firstIsNotDefault, noDependencyPolicies))
         SetComboBoxData(o.ComboBoxItems, "No", "no", IncrementComboIndex(firstIsNotDefault, noDependencyPolicies))
@@ -801,7 +801,7 @@ Module Advfirewall_MainMode_AddRule
         o.Switch = "catype:"
         o.DependencyPolicies = "auth1ecdsap256ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
 
         IncrementComboIndex(firstIsDefault, dependencyPolicies)
 
@@ -829,7 +829,7 @@ Module Advfirewall_MainMode_AddRule
         o.Switch = "certhash:"
         o.DependencyPolicies = "auth1ecdsap256ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
@@ -849,7 +849,7 @@ Module Advfirewall_MainMode_AddRule
         o.Switch = "followrenewal:"
         o.DependencyPolicies = "auth1ecdsap256ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(firstIsDefault, dependencyPolicies)
         SetComboBoxData(o.ComboBoxItems, "Yes", "yes", IncrementComboIndex(firstIsNotDefault, noDependencyPolicies))
         SetComboBoxData(o.ComboBoxItems, "No", "no", IncrementComboIndex(firstIsNotDefault, noDependencyPolicies))
@@ -874,7 +874,7 @@ Module Advfirewall_MainMode_AddRule
         o.DependencyPolicies = "auth1ecdsap256ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
         o.ConcatenateTextValueToPrevText = True
-        o.InputControlType = InputControlTypeConstants.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
 
@@ -894,7 +894,7 @@ Module Advfirewall_MainMode_AddRule
         o.DependencyPolicies = "auth1ecdsap256ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
         o.ConcatenateTextValueToPrevText = True
-        o.InputControlType = InputControlTypeConstants.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
 
@@ -913,7 +913,7 @@ Module Advfirewall_MainMode_AddRule
         o.Switch = "certnametype:"
         o.DependencyPolicies = "auth1ecdsap256ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
 
         IncrementComboIndex(firstIsDefault, dependencyPolicies)
 
@@ -954,7 +954,7 @@ Module Advfirewall_MainMode_AddRule
         o.Switch = "certcriteriatype:"
         o.DependencyPolicies = "auth1ecdsap256ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
 
         IncrementComboIndex(firstIsDefault, dependencyPolicies)
 
@@ -982,7 +982,7 @@ Module Advfirewall_MainMode_AddRule
 
         o.DisplayName = "Authentication 1 ECDSAP 256 Health Cert"
         o.Switch = "auth1ecdsap256healthcert="
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
         ' This entry takes the shared yes/no list, like the other health-cert entries.
         o.ComboBoxItems = yesNoCombO_
 
@@ -1011,7 +1011,7 @@ Module Advfirewall_MainMode_AddRule
 
         o.DisplayName = "Authentication 1 ECDSAP 384 CA name"
         o.Switch = "auth1ecdsap384ca="
-        o.InputControlType = InputControlTypeConstants.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
@@ -1032,7 +1032,7 @@ Module Advfirewall_MainMode_AddRule
         ' sub-options to the ECDSAP 384 CA entry.
         o.DependencyPolicies = "auth1ecdsap384ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(firstIsDefault, dependencyPolicies)
         SetComboBoxData(o.ComboBoxItems, "Yes", "yes", IncrementComboIndex(firstIsNotDefault, noDependencyPolicies))
         SetComboBoxData(o.ComboBoxItems, "No", "no", IncrementComboIndex(firstIsNotDefault, noDependencyPolicies))
@@ -1055,7 +1055,7 @@ Module Advfirewall_MainMode_AddRule
         o.Switch = "excludecaname:"
         o.DependencyPolicies = "auth1ecdsap384ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(firstIsDefault, dependencyPolicies)
         SetComboBoxData(o.ComboBoxItems, "Yes", "yes", IncrementComboIndex(firstIsNotDefault, noDependencyPolicies))
         SetComboBoxData(o.ComboBoxItems, "No", "no", IncrementComboIndex(firstIsNotDefault, noDependencyPolicies))
@@ -1078,7 +1078,7 @@ Module Advfirewall_MainMode_AddRule
         o.Switch = "catype:"
         o.DependencyPolicies = "auth1ecdsap384ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
 
         IncrementComboIndex(firstIsDefault, dependencyPolicies)
 
@@ -1106,7 +1106,7 @@ Module Advfirewall_MainMode_AddRule
         o.Switch = "certhash:"
         o.DependencyPolicies = "auth1ecdsap384ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
@@ -1126,7 +1126,7 @@ Module Advfirewall_MainMode_AddRule
         o.Switch = "followrenewal:"
         o.DependencyPolicies = "auth1ecdsap384ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(firstIsDefault, dependencyPolicies)
         SetComboBoxData(o.ComboBoxItems, "Yes", "yes", IncrementComboIndex(firstIsNotDefault, noDependencyPolicies))
         SetComboBoxData(o.ComboBoxItems, "No", "no", IncrementComboIndex(firstIsNotDefault, noDependencyPolicies))
@@ -1150,7 +1150,7 @@ Module Advfirewall_MainMode_AddRule
         o.DependencyPolicies = "auth1ecdsap384ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
         o.ConcatenateTextValueToPrevText = True
-        o.InputControlType = InputControlTypeConstants.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
         o.SyntaxPosition = italic
@@ -1169,7 +1169,7 @@ Module Advfirewall_MainMode_AddRule
         o.DependencyPolicies = "auth1ecdsap384ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
         o.ConcatenateTextValueToPrevText = True
-        o.InputControlType = InputControlTypeConstants.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
 
@@ -1188,7 +1188,7 @@ Module Advfirewall_MainMode_AddRule
         o.Switch = "certnametype:"
         o.DependencyPolicies = "auth1ecdsap384ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
 
         IncrementComboIndex(firstIsDefault, dependencyPolicies)
 
@@ -1228,7 +1228,7 @@ Module Advfirewall_MainMode_AddRule
         o.Switch = "certcriteriatype:"
         o.DependencyPolicies = "auth1ecdsap384ca=^1~2"
         o.ListviewDisplaynameIndentation = Indented
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
 
         IncrementComboIndex(firstIsDefault, dependencyPolicies)
 
@@ -1254,7 +1254,7 @@ Module Advfirewall_MainMode_AddRule
 
         o.DisplayName = "Authentication 1 ECDSAP 384 Health Cert"
         o.Switch = "auth1ecdsap384healthcert="
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
         o.ComboBoxItems = yesNoCombO_
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -1271,7 +1271,7 @@ Module Advfirewall_MainMode_AddRule
 
         o.DisplayName = "Type"
         o.Switch = "type="
-        o.InputControlType = InputControlTypeConstants.ComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
 
         ' Two slots hold dynamic and static, and Count repeats that length.
         ReDim o.ComboBoxItems.Item(1)

@@ -21,7 +21,7 @@ Module Advfirewall_MainMode_DeleteRule
             .Index = ItemIndex
             .DisplayName = "Name"
             .Switch = "name="
-            .InputControlType = cx_InputControlType.Text
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -40,7 +40,7 @@ Module Advfirewall_MainMode_DeleteRule
             .Index = ItemIndex
             .DisplayName = "Profile"
             .Switch = "profile="
-            .InputControlType = cx_InputControlType.Select_One
+            .InputControlType = InputControlTypeEnum.ComboBox
             'Initialize the combo list array
             ReDim .ComboBoxItems.Item(4)
             .ComboBoxItems.Count = 5
@@ -73,7 +73,7 @@ Module Advfirewall_MainMode_DeleteRule
             .Index = ItemIndex
             .DisplayName = "Type"
             .Switch = "type="
-            .InputControlType = cx_InputControlType.Select_One
+            .InputControlType = InputControlTypeEnum.ComboBox
             'Initialize the combo list array
             ReDim .ComboBoxItems.Item(1)
             .ComboBoxItems.Count = 2

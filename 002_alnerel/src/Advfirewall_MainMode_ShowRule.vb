@@ -23,7 +23,7 @@ Module Advfirewall_MainMode_ShowRule
         tmpData.Index = icount
         tmpData.DisplayName = "Name"
         tmpData.Switch = "name="
-        tmpData.InputControlType = InputControlType.ComboBox
+        tmpData.InputControlType = InputControlTypeEnum.ComboBox
         ' ReDim takes the upper bound, so Item(0) holds one entry and matches Count = 1. The
         ' number of DisplayName/Switch pairs written below must equal Count.
         ReDim tmpData.ComboBoxItems.Item(0)
@@ -48,7 +48,7 @@ Module Advfirewall_MainMode_ShowRule
         tmpData.Index = icount
         tmpData.DisplayName = "Profile"
         tmpData.Switch = "profile="
-        tmpData.InputControlType = InputControlType.ComboBox
+        tmpData.InputControlType = InputControlTypeEnum.ComboBox
         ' Upper bound 4 gives five entries, matching Count = 5.
         ReDim tmpData.ComboBoxItems.Item(4)
         tmpData.ComboBoxItems.Count = 5
@@ -74,7 +74,7 @@ Module Advfirewall_MainMode_ShowRule
         tmpData.Index = icount
         tmpData.DisplayName = "Type"
         tmpData.Switch = "type="
-        tmpData.InputControlType = InputControlType.ComboBox
+        tmpData.InputControlType = InputControlTypeEnum.ComboBox
         ReDim tmpData.ComboBoxItems.Item(1)
         tmpData.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)
@@ -93,7 +93,7 @@ Module Advfirewall_MainMode_ShowRule
         tmpData.Index = icount
         tmpData.DisplayName = "Verbose"
         tmpData.Switch = "verbose"
-        tmpData.InputControlType = InputControlType.Checkbox
+        tmpData.InputControlType = InputControlTypeEnum.CheckBox
         tmpData.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpData.SyntaxPosition = scount
         ReDim Preserve InitializeAdvfirewallMainModeShowRuleData.Item(icount)

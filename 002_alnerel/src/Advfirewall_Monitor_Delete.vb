@@ -20,7 +20,7 @@ Module Advfirewall_Monitor_Delete
         tmpData.Index = icount
         ' This option sets no Switch of its own. Its combo entries carry mmsa and qmsa.
         tmpData.DisplayName = "Main Mode SA/Quick Mode SA"
-        tmpData.InputControlType = InputControlType.ComboBox
+        tmpData.InputControlType = InputControlTypeEnum.ComboBox
         ' Required, so one of the two association kinds must be picked.
         tmpData.IsRequired = True
         ' Upper bound 1 gives two entries, matching Count = 2.
@@ -43,7 +43,7 @@ Module Advfirewall_Monitor_Delete
         ' This option also has no Switch. Its only preset entry is all, and it is not marked
         ' required.
         tmpData.DisplayName = "Source IP | Destination IP"
-        tmpData.InputControlType = InputControlType.ComboBox
+        tmpData.InputControlType = InputControlTypeEnum.ComboBox
         ReDim tmpData.ComboBoxItems.Item(0)
         tmpData.ComboBoxItems.Count = 1
         IncrementComboIndex(True, True)

@@ -21,7 +21,7 @@ Module Advfirewall_Monitor_Show_Consec
         ' syntax order.
         tmpData.DisplayName = "Rule"
         tmpData.Switch = "rule"
-        tmpData.InputControlType = InputControlType.Checkbox
+        tmpData.InputControlType = InputControlTypeEnum.CheckBox
         tmpData.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpData.SyntaxPosition = scount
         ReDim Preserve InitializeAdvfirewallMonitorShowConsecData.Item(icount)
@@ -32,7 +32,7 @@ Module Advfirewall_Monitor_Show_Consec
         tmpData.Index = icount
         tmpData.DisplayName = "Name"
         tmpData.Switch = "name="
-        tmpData.InputControlType = InputControlType.ComboBox
+        tmpData.InputControlType = InputControlTypeEnum.ComboBox
         ReDim tmpData.ComboBoxItems.Item(0)
         tmpData.ComboBoxItems.Count = 1
         IncrementComboIndex(True, True)
@@ -51,7 +51,7 @@ Module Advfirewall_Monitor_Show_Consec
         tmpData.Index = icount
         tmpData.DisplayName = "Profile"
         tmpData.Switch = "profile="
-        tmpData.InputControlType = InputControlType.ComboBox
+        tmpData.InputControlType = InputControlTypeEnum.ComboBox
         ' Five entries with upper bound 4. This list offers active where the main-mode show rule
         ' list offers current.
         ReDim tmpData.ComboBoxItems.Item(4)
@@ -79,7 +79,7 @@ Module Advfirewall_Monitor_Show_Consec
         tmpData.Index = icount
         tmpData.DisplayName = "Verbose"
         tmpData.Switch = "verbose"
-        tmpData.InputControlType = InputControlType.Checkbox
+        tmpData.InputControlType = InputControlTypeEnum.CheckBox
         tmpData.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpData.SyntaxPosition = scount
         ReDim Preserve InitializeAdvfirewallMonitorShowConsecData.Item(icount)

@@ -19,7 +19,7 @@ Module Advfirewall_Monitor_Show_Firewall
         tmpData.Index = icount
         tmpData.DisplayName = "Rule"
         tmpData.Switch = "rule"
-        tmpData.InputControlType = InputControlType.Checkbox
+        tmpData.InputControlType = InputControlTypeEnum.CheckBox
         tmpData.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpData.SyntaxPosition = scount
         ReDim Preserve InitializeAdvfirewallMonitorShowFirewallData.Item(icount)
@@ -31,7 +31,7 @@ Module Advfirewall_Monitor_Show_Firewall
         ' Name is not marked required here, unlike in the main-mode show rule list.
         tmpData.DisplayName = "Name"
         tmpData.Switch = "name="
-        tmpData.InputControlType = InputControlType.ComboBox
+        tmpData.InputControlType = InputControlTypeEnum.ComboBox
         ReDim tmpData.ComboBoxItems.Item(0)
         tmpData.ComboBoxItems.Count = 1
         IncrementComboIndex(True, True)
@@ -50,7 +50,7 @@ Module Advfirewall_Monitor_Show_Firewall
         tmpData.Index = icount
         tmpData.DisplayName = "Direction"
         tmpData.Switch = "dir="
-        tmpData.InputControlType = InputControlType.ComboBox
+        tmpData.InputControlType = InputControlTypeEnum.ComboBox
         ' Upper bound 1 gives two entries, in and out, matching Count = 2. Neither label is marked
         ' as the default.
         ReDim tmpData.ComboBoxItems.Item(1)
@@ -74,7 +74,7 @@ Module Advfirewall_Monitor_Show_Firewall
         tmpData.Index = icount
         tmpData.DisplayName = "Profile"
         tmpData.Switch = "profile="
-        tmpData.InputControlType = InputControlType.ComboBox
+        tmpData.InputControlType = InputControlTypeEnum.ComboBox
         ' These are the same five profile entries as in the consec list, with active rather than
         ' current.
         ReDim tmpData.ComboBoxItems.Item(4)
@@ -103,7 +103,7 @@ Module Advfirewall_Monitor_Show_Firewall
         tmpData.Index = icount
         tmpData.DisplayName = "Verbose"
         tmpData.Switch = "verbose"
-        tmpData.InputControlType = InputControlType.Checkbox
+        tmpData.InputControlType = InputControlTypeEnum.CheckBox
         tmpData.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpData.SyntaxPosition = scount
         ReDim Preserve InitializeAdvfirewallMonitorShowFirewallData.Item(icount)

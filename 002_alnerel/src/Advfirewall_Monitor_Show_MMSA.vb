@@ -17,7 +17,7 @@ Module Advfirewall_Monitor_Show_MMSA
         tmpData.Index = icount
         ' No Switch is set. Its one preset entry is all, and the option is not marked required.
         tmpData.DisplayName = "Source and Destination IPs"
-        tmpData.InputControlType = InputControlType.ComboBox
+        tmpData.InputControlType = InputControlTypeEnum.ComboBox
         ReDim tmpData.ComboBoxItems.Item(0)
         tmpData.ComboBoxItems.Count = 1
         IncrementComboIndex(True, True)

@@ -24,7 +24,7 @@ Module Advfirewall_Set_GlobalProperties_IPSecurity
         NewCmd.DisplayName = "Strong Certificate Revocation List Check"
         NewCmd.Switch = "strongcrlcheck"
         NewCmd.ExclusiveToAll = True
-            NewCmd.InputControlType = CMBT.Combobox
+            NewCmd.InputControlType = InputControlTypeEnum.ComboBox
             ' The ReDim upper bound is one less than Count. Both must match the number of entries
             ' filled below: bound 2, Count 3, three entries. A mismatch leaves an empty entry or
             ' runs past the array.
@@ -53,7 +53,7 @@ Module Advfirewall_Set_GlobalProperties_IPSecurity
             NewCmd.DisplayName = "Security Association Idle Time (Minutes)"
             NewCmd.Switch = "saidletimemin"
             NewCmd.ExclusiveToAll = True
-            NewCmd.InputControlType = CMBT.Combobox
+            NewCmd.InputControlType = InputControlTypeEnum.ComboBox
             ' This option has only one preset entry, so bound 0 gives one element to match Count
             ' 1.
             ReDim NewCmd.ComboBoxItems.Item(0)
@@ -73,7 +73,7 @@ Module Advfirewall_Set_GlobalProperties_IPSecurity
             NewCmd.DisplayName = "Default Exemptions"
             NewCmd.Switch = "defaultexemptions"
             NewCmd.ExclusiveToAll = True
-            NewCmd.InputControlType = CMBT.Combobox
+            NewCmd.InputControlType = InputControlTypeEnum.ComboBox
             ReDim NewCmd.ComboBoxItems.Item(2)
             NewCmd.ComboBoxItems.Count = 3
             Declarations.IncrementComboIndex(True, True)
@@ -95,7 +95,7 @@ Module Advfirewall_Set_GlobalProperties_IPSecurity
             NewCmd.DisplayName = "IPSec Through Network Address Translator"
             NewCmd.Switch = "ipsecthroughnat"
             NewCmd.ExclusiveToAll = True
-            NewCmd.InputControlType = CMBT.Combobox
+            NewCmd.InputControlType = InputControlTypeEnum.ComboBox
             ' There are four entries here, so the bound is 3 and Count is 4.
             ReDim NewCmd.ComboBoxItems.Item(3)
             NewCmd.ComboBoxItems.Count = 4
@@ -120,7 +120,7 @@ Module Advfirewall_Set_GlobalProperties_IPSecurity
             NewCmd.DisplayName = "Authz computer group"
             NewCmd.Switch = "authzcomputergrp"
             NewCmd.ExclusiveToAll = True
-            NewCmd.InputControlType = CMBT.Combobox
+            NewCmd.InputControlType = InputControlTypeEnum.ComboBox
             ReDim NewCmd.ComboBoxItems.Item(1)
             NewCmd.ComboBoxItems.Count = 2
             Declarations.IncrementComboIndex(True, True)
@@ -140,7 +140,7 @@ Module Advfirewall_Set_GlobalProperties_IPSecurity
             NewCmd.DisplayName = "Authz user group"
             NewCmd.Switch = "authzusergrp"
             NewCmd.ExclusiveToAll = True
-            NewCmd.InputControlType = CMBT.Combobox
+            NewCmd.InputControlType = InputControlTypeEnum.ComboBox
             ReDim NewCmd.ComboBoxItems.Item(1)
             NewCmd.ComboBoxItems.Count = 2
             Declarations.IncrementComboIndex(True, True)

@@ -21,7 +21,7 @@ Module Advfirewall_Set_GlobalProperties_MainMode_MMKeyLifeTime
         ' "sess") and a dependency policy string that names the other.
         NewCmd.TextValueAppendage = "min"
         NewCmd.DependencyPolicies = "Sessions^14~0"
-        NewCmd.InputControlType = CMBT.TextBox
+        NewCmd.InputControlType = InputControlTypeEnum.TextBox
         NewCmd.IsRequired = True
         NewCmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         NewCmd.SyntaxPosition = Position
@@ -38,7 +38,7 @@ Module Advfirewall_Set_GlobalProperties_MainMode_MMKeyLifeTime
             NewCmd.Switch = ","
             NewCmd.IsReadOnly = True
             NewCmd.DependencyPolicies = "Sessions+Minutes^14~24"
-            NewCmd.InputControlType = CMBT.CheckBox
+            NewCmd.InputControlType = InputControlTypeEnum.CheckBox
             NewCmd.IsCheckedInListview = True
             NewCmd.IsChecked = True
             NewCmd.ConcatenateSwitchToPrevText = True
@@ -54,7 +54,7 @@ Module Advfirewall_Set_GlobalProperties_MainMode_MMKeyLifeTime
             NewCmd.DisplayName = "Sessions"
             NewCmd.TextValueAppendage = "sess"
             NewCmd.DependencyPolicies = "Minutes^14~0"
-            NewCmd.InputControlType = CMBT.TextBox
+            NewCmd.InputControlType = InputControlTypeEnum.TextBox
             NewCmd.IsRequired = True
             NewCmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             NewCmd.SyntaxPosition = Position

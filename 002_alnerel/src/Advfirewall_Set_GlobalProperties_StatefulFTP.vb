@@ -17,7 +17,7 @@ Module Advfirewall_Set_GlobalProperties_StatefulFTP
         Position += 1
         NewCmd.Index = ItemIndex
         NewCmd.DisplayName = "Setting"
-        NewCmd.InputControlType = CMBT.Combobox
+        NewCmd.InputControlType = InputControlTypeEnum.ComboBox
         NewCmd.IsRequired = True
             ' Bound 2 matches Count 3 and the three entries below.
             ReDim NewCmd.ComboBoxItems.Item(2)

@@ -18,7 +18,7 @@ Module Advfirewall_Show_AllProfiles
             Position += 1
             NewCmd.Index = ItemIndex
             NewCmd.DisplayName = "Parameter"
-            NewCmd.InputControlType = CMBT.Combobox
+            NewCmd.InputControlType = InputControlTypeEnum.ComboBox
                 ' Four entries: bound 3 matches Count 4.
                 ReDim NewCmd.ComboBoxItems.Item(3)
                 NewCmd.ComboBoxItems.Count = 4

@@ -24,7 +24,7 @@ Module Advfirewall_Show_GlobalProperties
             DefSyntaxPos += 1
             localItem.Index = i
             localItem.DisplayName = "Parameter"
-            localItem.InputControlType = enuCommandItemViewTypes.VTcombobox
+            localItem.InputControlType = InputControlTypeEnum.ComboBox
 
             ' There are five slots for five options. Count must match the bound, and each option
             ' takes one DisplayName and one Switch assignment, ten helper calls in all.

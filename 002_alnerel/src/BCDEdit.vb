@@ -48,7 +48,7 @@ Module BCDEdit
             ' set. Unlike the file-name items, it is not marked IsRequired.
             anItem.Switch = "/store"
             anItem.DependencyPolicies = "/enum^1~2,/set^1~2,/deletevalue^1~2,/copy^1~2,/delete^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Textbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             anItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             anItem.AutoQuote = True
 
@@ -72,7 +72,7 @@ Module BCDEdit
             anItem.GUID = "0001-000004"
             anItem.ForceTextValueColorToSwitchColor = True
             anItem.IncludeInHelpSyntax = True
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.IsRequired = True
             ' This (True, True) call comes before the first option of every list built in this
             ' function. Each option then takes its index from a (False, False) call made in line
@@ -117,7 +117,7 @@ Module BCDEdit
             ' lists "-type of entries-" back. Renaming either DisplayName means editing the
             ' other's list.
             anItem.ExclusiveList = "-entry identifier-"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.AutoQuote = True
             IncrementComboIndex(True, True)
             ' The first value is "active", whose display text says it is the default. The values
@@ -144,7 +144,7 @@ Module BCDEdit
             ' "/timeout" value. The other plain Command entries in the table, such as "/enum^1~2",
             ' carry no GUID.
             anItem.DependencyPolicies = "/timeout{0001-000004}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Textbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             anItem.IsRequired = True
             anItem.AutoQuote = True
             anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -160,7 +160,7 @@ Module BCDEdit
             ' One item serves both /export and /createstore with a FileSave dialog. The backup
             ' file for /import uses FileOpen instead.
             anItem.DependencyPolicies = "/export^1~2,/createstore^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Textbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             anItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
             anItem.IsRequired = True
             anItem.AutoQuote = True
@@ -175,7 +175,7 @@ Module BCDEdit
             anItem.Index = ItemsInCollection
             anItem.DisplayName = "backup file name"
             anItem.DependencyPolicies = "/import^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Textbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             anItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             anItem.IsRequired = True
             anItem.AutoQuote = True
@@ -195,7 +195,7 @@ Module BCDEdit
             ' Mirror of the type-of-entries list: the two items name each other. Both DisplayName
             ' strings must stay exactly as written, including case and spaces.
             anItem.ExclusiveList = "-type of entries-"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.IsRequired = True
             anItem.AutoQuote = True
             IncrementComboIndex(True, True)
@@ -231,7 +231,7 @@ Module BCDEdit
             anItem.GUID = "0001-000001"
             anItem.ForceTextValueColorToSwitchColor = True
             anItem.DependencyPolicies = "/set^1~2,/deletevalue^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.IsRequired = True
             anItem.AutoQuote = True
             IncrementComboIndex(True, True)
@@ -336,7 +336,7 @@ Module BCDEdit
             anItem.Index = ItemsInCollection
             anItem.DisplayName = "on / off"
             anItem.DependencyPolicies = "/debug{0001-000004}^1~2,/bootdebug{0001-000004}^1~2,/ems{0001-000004}^1~2,/bootems{0001-000004}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.IsRequired = True
             ' Takes its choices from onOffCombO_ rather than building a list, so no
             ' IncrementComboIndex call precedes it. The four entries key it to /debug, /bootdebug,
@@ -356,7 +356,7 @@ Module BCDEdit
             ' DependencyPolicies, each of which names a single data type under "/set", so none of
             ' them can be picked out by DisplayName in an ExclusiveList.
             anItem.DependencyPolicies = "/set+firstmegabytepolicy{0001-000001}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.IsRequired = True
             IncrementComboIndex(True, True)
             SetComboBoxData(anItem.ComboBoxItems, "USE NONE", "usenone", IncrementComboIndex(False, False))
@@ -375,7 +375,7 @@ Module BCDEdit
             ' Same pattern as the other "value" items, keyed here to the configaccesspolicy data
             ' type.
             anItem.DependencyPolicies = "/set+configaccesspolicy{0001-000001}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.IsRequired = True
             IncrementComboIndex(True, True)
             SetComboBoxData(anItem.ComboBoxItems, "DEFAULT ", "default", IncrementComboIndex(False, False))
@@ -393,7 +393,7 @@ Module BCDEdit
             ' Two entries with different number pairs. One names "/dbgsettings" from the Command
             ' combobox, and the other names the "debugtype" data type under "/set".
             anItem.DependencyPolicies = "/dbgsettings{0001-000004}^14~2,/set+debugtype{0001-000001}^13~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.IsRequired = True
             IncrementComboIndex(True, True)
             SetComboBoxData(anItem.ComboBoxItems, "SERIAL", "serial", IncrementComboIndex(False, False))
@@ -414,7 +414,7 @@ Module BCDEdit
             ' "/dbgsettings" from the Command list.
             anItem.Switch = "debugport:"
             anItem.DependencyPolicies = "/dbgsettings{0001-000004}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Textbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             anItem.AutoQuote = True
             anItem.ConcatenateTextValueToPrevText = True
             anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -429,7 +429,7 @@ Module BCDEdit
             anItem.DisplayName = "serial debugging baud rate"
             anItem.Switch = "baudrate:"
             anItem.DependencyPolicies = "/dbgsettings{0001-000004}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Textbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             anItem.AutoQuote = True
             anItem.ConcatenateTextValueToPrevText = True
             anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -444,7 +444,7 @@ Module BCDEdit
             anItem.DisplayName = "1394 debugging channel "
             anItem.Switch = "channel:"
             anItem.DependencyPolicies = "/dbgsettings{0001-000004}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Textbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             anItem.AutoQuote = True
             anItem.ConcatenateTextValueToPrevText = True
             anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -459,7 +459,7 @@ Module BCDEdit
             anItem.DisplayName = "USB degugging target name "
             anItem.Switch = "targetname:"
             anItem.DependencyPolicies = "/dbgsettings{0001-000004}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Textbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             anItem.AutoQuote = True
             anItem.ConcatenateTextValueToPrevText = True
             anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -476,7 +476,7 @@ Module BCDEdit
             ' and is not marked IsRequired.
             anItem.Switch = "/start"
             anItem.DependencyPolicies = "/dbgsettings{0001-000004}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(anItem.ComboBoxItems, "ACTIVE", "active", IncrementComboIndex(False, False))
             SetComboBoxData(anItem.ComboBoxItems, "AUTOENABLE", "autoenable", IncrementComboIndex(False, False))
@@ -493,7 +493,7 @@ Module BCDEdit
             anItem.DisplayName = "ignore user-mode exceptions"
             anItem.Switch = "/noumex"
             anItem.DependencyPolicies = "/dbgsettings{0001-000004}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Checkbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.CheckBox
             anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             anItem.SyntaxPosition = p
             ReDim Preserve f_results.Item(ItemsInCollection)
@@ -509,7 +509,7 @@ Module BCDEdit
             ' This list names items by Switch text, not by DisplayName. "emsbaudrate:" and
             ' "emsport:" include their colons, and both of those items list "bios-" back.
             anItem.ExclusiveList = "emsbaudrate:-emsport:-"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Checkbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.CheckBox
             anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             anItem.SyntaxPosition = p
             ReDim Preserve f_results.Item(ItemsInCollection)
@@ -525,7 +525,7 @@ Module BCDEdit
             ' Names the "bios" switch. The EMS baud rate item carries the same list, so all three
             ' EMS items stay consistent only when the switch texts match exactly.
             anItem.ExclusiveList = "bios-"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Textbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             anItem.AutoQuote = True
             anItem.ConcatenateTextValueToPrevText = True
             anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -541,7 +541,7 @@ Module BCDEdit
             anItem.Switch = "emsbaudrate:"
             anItem.DependencyPolicies = "/emssettings^1~2"
             anItem.ExclusiveList = "bios-"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Textbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             anItem.AutoQuote = True
             anItem.ConcatenateTextValueToPrevText = True
             anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -558,7 +558,7 @@ Module BCDEdit
             ' keyed to the debugstart data type under "/set" and is marked IsRequired, while the
             ' "/start" item is not.
             anItem.DependencyPolicies = "/set+debugstart{0001-000001}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.IsRequired = True
             IncrementComboIndex(True, True)
             SetComboBoxData(anItem.ComboBoxItems, "ACTIVE", "active", IncrementComboIndex(False, False))
@@ -575,7 +575,7 @@ Module BCDEdit
             anItem.Index = ItemsInCollection
             anItem.DisplayName = "value"
             anItem.DependencyPolicies = "/set+driverloadfailurepolicy{0001-000001}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.IsRequired = True
             IncrementComboIndex(True, True)
             SetComboBoxData(anItem.ComboBoxItems, "Fatal", "fatal", IncrementComboIndex(False, False))
@@ -591,7 +591,7 @@ Module BCDEdit
             anItem.Index = ItemsInCollection
             anItem.DisplayName = "value"
             anItem.DependencyPolicies = "/set+pae{0001-000001}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.IsRequired = True
             IncrementComboIndex(True, True)
             SetComboBoxData(anItem.ComboBoxItems, "Default", "default", IncrementComboIndex(False, False))
@@ -608,7 +608,7 @@ Module BCDEdit
             anItem.Index = ItemsInCollection
             anItem.DisplayName = "value"
             anItem.DependencyPolicies = "/set+nx{0001-000001}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.IsRequired = True
             IncrementComboIndex(True, True)
             SetComboBoxData(anItem.ComboBoxItems, "OptIn", "optin", IncrementComboIndex(False, False))
@@ -626,7 +626,7 @@ Module BCDEdit
             anItem.Index = ItemsInCollection
             anItem.DisplayName = "value"
             anItem.DependencyPolicies = "/set+msi{0001-000001}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.IsRequired = True
             IncrementComboIndex(True, True)
             SetComboBoxData(anItem.ComboBoxItems, "Default", "default", IncrementComboIndex(False, False))
@@ -642,7 +642,7 @@ Module BCDEdit
             anItem.Index = ItemsInCollection
             anItem.DisplayName = "value"
             anItem.DependencyPolicies = "/set+safeboot{0001-000001}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.IsRequired = True
             IncrementComboIndex(True, True)
             SetComboBoxData(anItem.ComboBoxItems, "Minimal", "minimal", IncrementComboIndex(False, False))
@@ -659,7 +659,7 @@ Module BCDEdit
             anItem.Index = ItemsInCollection
             anItem.DisplayName = "policy value"
             anItem.DependencyPolicies = "/set+bootstatuspolicy{0001-000001}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.IsRequired = True
             IncrementComboIndex(True, True)
             SetComboBoxData(anItem.ComboBoxItems, "Display All Failures", "displayallfailures", IncrementComboIndex(False, False))
@@ -677,7 +677,7 @@ Module BCDEdit
             anItem.Index = ItemsInCollection
             anItem.DisplayName = "Basic / extended"
             anItem.DependencyPolicies = "/set+testmix{0001-000001}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.IsRequired = True
             IncrementComboIndex(True, True)
             SetComboBoxData(anItem.ComboBoxItems, "basic", "basic", IncrementComboIndex(False, False))
@@ -696,7 +696,7 @@ Module BCDEdit
             ' /enum) with "/set" plus data-type entries. Each names the Command GUID or the
             ' data-type GUID in braces to match the combobox its value comes from.
             anItem.DependencyPolicies = "/bootsequence{0001-000004}^1~2,/toolsdisplayorder{0001-000004}^1~2,/displayorder{0001-000004}^1~2,/enum{0001-000004}^1~2,/set+inherit{0001-000001}^1~2,/set+recoverysequence{0001-000001}^1~2,/set+toolsdisplayorder{0001-000001}^1~2,/set+displayorder{0001-000001}^1~2,/set+bootsequence{0001-000001}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.IsRequired = True
             IncrementComboIndex(True, True)
             SetComboBoxData(anItem.ComboBoxItems, "additional options required by the boot manager for RAM disk devices", "{ramdiskoptions}", IncrementComboIndex(False, False))
@@ -724,7 +724,7 @@ Module BCDEdit
             ' Limited to the three order-list commands. Its values are switches, "/addfirst",
             ' "/addlast" and "/remove", and the item is not marked IsRequired.
             anItem.DependencyPolicies = "/bootsequence{0001-000004}^1~2,/toolsdisplayorder{0001-000004}^1~2,/displayorder{0001-000004}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.AutoQuote = True
             IncrementComboIndex(True, True)
             SetComboBoxData(anItem.ComboBoxItems, "Add the entry identifier to the top of the boot sequence", "/addfirst", IncrementComboIndex(False, False))
@@ -743,7 +743,7 @@ Module BCDEdit
             ' Offers the same identifier values as the entry identifier item, keyed to the
             ' resumeobject and default data types under "/set".
             anItem.DependencyPolicies = "/set+resumeobject{0001-000001}^1~2,/set+default{0001-000001}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.IsRequired = True
             anItem.AutoQuote = True
             IncrementComboIndex(True, True)
@@ -772,7 +772,7 @@ Module BCDEdit
             ' Names the data types that take text. Each entry uses the "/set+name{0001-000001}"
             ' form, and the browse dialog type is FileOpen_Folder.
             anItem.DependencyPolicies = "/set+locale{0001-000001}^1~2,/set+targetname{0001-000001}^1~2,/set+filepath{0001-000001}^1~2,/set+systemroot{0001-000001}^1~2,/set+dbgtransport{0001-000001}^1~2,/set+kernel{0001-000001}^1~2,/set+hal{0001-000001}^1~2,/set+loadoptions{0001-000001}^1~2,/set+ramdisksdipath{0001-000001}^1~2,/set+path{0001-000001}^1~2,/set+description{0001-000001}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Textbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             anItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen_Folder
             anItem.IsRequired = True
             anItem.AutoQuote = True
@@ -789,7 +789,7 @@ Module BCDEdit
             ' The only data type named here is badmemorylist. Unlike the string and integer items,
             ' AutoQuote is not set.
             anItem.DependencyPolicies = "/set+badmemorylist{0001-000001}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Textbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             anItem.IsRequired = True
             anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             anItem.SyntaxPosition = p
@@ -805,7 +805,7 @@ Module BCDEdit
             ' item, the string item and the boolean item, its "/set+name{0001-000001}" entry must
             ' move with it. Editing the data-type list alone does not move it.
             anItem.DependencyPolicies = "/set+clustermodeaddressing{0001-000001}^1~2,/set+emsport{0001-000001}^1~2,/set+emsbaudrate{0001-000001}^1~2,/set+truncatememory{0001-000001}^1~2,/set+debugport{0001-000001}^1~2,/set+debugaddress{0001-000001}^1~2,/set+channel{0001-000001}^1~2,/set+baudrate{0001-000001}^1~2,/set+removememory{0001-000001}^1~2,/set+increaseuserva{0001-000001}^1~2,/set+perfmem{0001-000001}^1~2,/set+restrictapiccluster{0001-000001}^1~2,/set+numproc{0001-000001}^1~2,/set+configflags{0001-000001}^1~2,/set+passcount{0001-000001}^1~2,/set+ramdisktftpclientport{0001-000001}^1~2,/set+ramdiskimageoffset{0001-000001}^1~2,/set+ramdiskimagelength{0001-000001}^1~2,/set+timeout{0001-000001}^1~2,/set+emsport{0001-000001}^1~2,/set+emsbauderate{0001-000001}^1~2,/set+truncatememory{0001-000001}^1~2,/set+debugport{0001-000001}^1~2,/set+debugaddress{0001-000001}^1~2,/set+channel{0001-000001}^1~2,/set+baudrate{0001-000001}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Textbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             anItem.IsRequired = True
             anItem.AutoQuote = True
             anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -823,7 +823,7 @@ Module BCDEdit
             anItem.GUID = "0001-000003"
             anItem.DependencyPolicies = "/set+associatedosdevice{0001-000001}^1~2,/set+filedevice{0001-000001}^1~2,/set+osdevice{0001-000001}^1~2,/set+ramdisksdidevice{0001-000001}^1~2,/set+device{0001-000001}^1~2"
             anItem.ForceTextValueColorToSwitchColor = True
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.IsRequired = True
             IncrementComboIndex(True, True)
             SetComboBoxData(anItem.ComboBoxItems, "boot", "boot", IncrementComboIndex(False, False))
@@ -847,7 +847,7 @@ Module BCDEdit
             ' letter, since "file" alone is not one of its values. The item is flagged to join the
             ' preceding text.
             anItem.DependencyPolicies = "file={0001-000003}^1~2,ramdisk={0001-000003}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Textbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             anItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             anItem.IsRequired = True
             anItem.AutoQuote = True
@@ -867,7 +867,7 @@ Module BCDEdit
             ' flagged to join the text before them. Only "ramdisk=" is named, not "file=".
             anItem.Switch = ","
             anItem.DependencyPolicies = "ramdisk={0001-000003}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Textbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             anItem.IsRequired = True
             anItem.AutoQuote = True
             anItem.ConcatenateSwitchToPrevText = True
@@ -885,7 +885,7 @@ Module BCDEdit
             ' Named only under "partition=". Like the path item, it is flagged to join the
             ' preceding text.
             anItem.DependencyPolicies = "partition={0001-000003}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Textbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             anItem.IsRequired = True
             anItem.AutoQuote = True
             anItem.ConcatenateTextValueToPrevText = True
@@ -904,7 +904,7 @@ Module BCDEdit
             ' every other item in this table. A data type added to the list in the "data type"
             ' item needs a matching entry here as well.
             anItem.DependencyPolicies = "inherit{0001-000001}^2~0,device{0001-000001}^2~0,path{0001-000001}^2~0,description{0001-000001}^2~0,customsettings{0001-000001}^2~0,associatedosdevice{0001-000001}^2~0,filepath{0001-000001}^2~0,filedevice{0001-000001}^2~0,systemroot{0001-000001}^2~0,osdevice{0001-000001}^2~0,ems{0001-000001}^2~0,driverloadfailurepolicy{0001-000001}^2~0,removememory{0001-000001}^2~0,pae{0001-000001}^2~0,nx{0001-000001}^2~0,nolowmem{0001-000001}^2~0,increaseuserva{0001-000001}^2~0,perfmem{0001-000001}^2~0,debug{0001-000001}^2~0,dbgtransport{0001-000001}^2~0,vga{0001-000001}^2~0,msi{0001-000001}^2~0,usefirmwarepcisettings{0001-000001}^2~0,kernel{0001-000001}^2~0,halbreakpoint{0001-000001}^2~0,hal{0001-000001}^2~0,detecthal{0001-000001}^2~0,usephysicaldestination{0001-000001}^2~0,restrictapiccluster{0001-000001}^2~0,onecpu{0001-000001}^2~0,numproc{0001-000001}^2~0,maxproc{0001-000001}^2~0,configflags{0001-000001}^2~0,clustermodeaddressing{0001-000001}^2~0,optionsedit{0001-000001}^2~0,loadoptions{0001-000001}^2~0,advancedoptions{0001-000001}^2~0,winpe{0001-000001}^2~0,sos{0001-000001}^2~0,safebootalternateshell{0001-000001}^2~0,safeboot{0001-000001}^2~0,quietboot{0001-000001}^2~0,resumeobject{0001-000001}^2~0,nocrashautoreboot{0001-000001}^2~0,lastknowngood{0001-000001}^2~0,bootstatuspolicy{0001-000001}^2~0,bootlog{0001-000001}^2~0,testmix{0001-000001}^2~0,passcount{0001-000001}^2~0,ramdisktftpclientport{0001-000001}^2~0,ramdisksdipath{0001-000001}^2~0,ramdisksdidevice{0001-000001}^2~0,ramdiskimageoffset{0001-000001}^2~0,ramdiskimagelength{0001-000001}^2~0,exportascd{0001-000001}^2~0,toolsdisplayorder{0001-000001}^2~0,displayorder{0001-000001}^2~0,displaybootmenu{0001-000001}^2~0,resumeobject{0001-000001}^2~0,resume{0001-000001}^2~0,timeout{0001-000001}^2~0,default{0001-000001}^2~0,bootsequence{0001-000001}^2~0,testsigning{0001-000001}^2~0,recoverysequence{0001-000001}^2~0,recoveryenabled{0001-000001}^2~0,locale{0001-000001}^2~0,extendedinput{0001-000001}^2~0,firstmegabytepolicy{0001-000001}^2~0,configaccesspolicy{0001-000001}^2~0,emsport{0001-000001}^2~0,emsbaudrate{0001-000001}^2~0,bootems{0001-000001}^2~0,truncatememory{0001-000001}^2~0,badmemorylist{0001-000001}^2~0,badmemoryaccess{0001-000001}^2~0,targetname{0001-000001}^2~0,noumex{0001-000001}^2~0,debugport{0001-000001}^2~0,debugstart{0001-000001}^2~0,debugtype{0001-000001}^2~0,debugaddress{0001-000001}^2~0,channel{0001-000001}^2~0,bootdebug{0001-000001}^2~0,baudrate{0001-000001}^2~0,novesa{0001-000001}^2~0,graphicsmodedisabled{0001-000001}^2~0,/set+{0001-000001}^0~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Textbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             anItem.IsRequired = True
             anItem.AutoQuote = True
             anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -922,7 +922,7 @@ Module BCDEdit
             ' "/set+name{0001-000001}^1~2" form as the integer and string items, so a data type
             ' belongs in exactly one of these lists for its value kind.
             anItem.DependencyPolicies = "/set+safebootalternateshell{0001-000001}^1~2,/set+customsettings{0001-000001}^1~2,/set+ems{0001-000001}^1~2,/set+nolowmem{0001-000001}^1~2,/set+debug{0001-000001}^1~2,/set+vga{0001-000001}^1~2,/set+usefirmwarepcisettings{0001-000001}^1~2,/set+halbreakpoint{0001-000001}^1~2,/set+detecthal{0001-000001}^1~2,/set+usephysicaldestination{0001-000001}^1~2,/set+onecpu{0001-000001}^1~2,/set+maxproc{0001-000001}^1~2,/set+optionsedit{0001-000001}^1~2,/set+advancedoptions{0001-000001}^1~2,/set+winpe{0001-000001}^1~2,/set+sos{0001-000001}^1~2,/set+quietboot{0001-000001}^1~2,/set+nocrashautoreboot{0001-000001}^1~2,/set+lastknowngood{0001-000001}^1~2,/set+bootlog{0001-000001}^1~2,/set+exportascd{0001-000001}^1~2,/set+displaybootmenu{0001-000001}^1~2,/set+resume{0001-000001}^1~2,/set+testsigning{0001-000001}^1~2,/set+recoveryenabled{0001-000001}^1~2,/set+extendedinput{0001-000001}^1~2,/set+bootems{0001-000001}^1~2,/set+badmemoryaccess{0001-000001}^1~2,/set+noumex{0001-000001}^1~2,/set+bootdebug{0001-000001}^1~2,/set+graphicsmodedisabled{0001-000001}^1~2,/set+novesa{0001-000001}^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             anItem.IsRequired = True
             ' Takes its choices from yesNoCombO_ instead of a list built here, which is why no
             ' IncrementComboIndex call precedes it.
@@ -940,7 +940,7 @@ Module BCDEdit
             anItem.DisplayName = "forcefully delete entries with well-known IDs"
             anItem.Switch = "/f"
             anItem.DependencyPolicies = "/delete^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Checkbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.CheckBox
             anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             anItem.SyntaxPosition = p
             ReDim Preserve f_results.Item(ItemsInCollection)
@@ -953,7 +953,7 @@ Module BCDEdit
             anItem.DisplayName = "clean up"
             anItem.DependencyPolicies = "/delete^1~2"
             anItem.ForceTextValueColorToSwitchColor = True
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             ' The values are the switches "/cleanup" and "/nocleanup". The item is not marked
             ' IsRequired, unlike the required description item that follows.
@@ -972,7 +972,7 @@ Module BCDEdit
             ' Required under both /copy and /create, with the switch "/d".
             anItem.Switch = "/d"
             anItem.DependencyPolicies = "/copy^1~2,/create^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Textbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             anItem.IsRequired = True
             anItem.AutoQuote = True
             anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -991,7 +991,7 @@ Module BCDEdit
             ' ExclusiveList. Adding a fourth kind of new entry means adding its switch to all
             ' three lists and giving it a list that names them.
             anItem.ExclusiveList = "/inherit-/device-"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Checkbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.CheckBox
             anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             anItem.SyntaxPosition = p
             ReDim Preserve f_results.Item(ItemsInCollection)
@@ -1007,7 +1007,7 @@ Module BCDEdit
             ' Same pattern as the /application checkbox. The order of the names inside the list
             ' differs, while the set of names is the same.
             anItem.ExclusiveList = "/device-/application-"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Checkbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.CheckBox
             anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             anItem.SyntaxPosition = p
             ReDim Preserve f_results.Item(ItemsInCollection)
@@ -1021,7 +1021,7 @@ Module BCDEdit
             anItem.Switch = "/device"
             anItem.DependencyPolicies = "/create^1~2"
             anItem.ExclusiveList = "/inherit-/application-"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Checkbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.CheckBox
             anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             anItem.SyntaxPosition = p
             ReDim Preserve f_results.Item(ItemsInCollection)
@@ -1040,7 +1040,7 @@ Module BCDEdit
             ' "-application type-" back. Keep this in mind before renaming either one.
             anItem.ExclusiveList = "-device-"
             anItem.ForceTextValueColorToSwitchColor = True
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Combobox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(anItem.ComboBoxItems, "Boot sector application", "bootsector", IncrementComboIndex(False, False))
             SetComboBoxData(anItem.ComboBoxItems, "Windows Vista OS loader", "osloader", IncrementComboIndex(False, False))
@@ -1064,7 +1064,7 @@ Module BCDEdit
             ' each other in their ExclusiveList.
             anItem.DependencyPolicies = "/inherit^1~2"
             anItem.ExclusiveList = "-application type-"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Textbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             anItem.AutoQuote = True
             anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             anItem.SyntaxPosition = p
@@ -1079,7 +1079,7 @@ Module BCDEdit
             ' Named only under /enum, as a checkbox with the switch "/v".
             anItem.Switch = "/v"
             anItem.DependencyPolicies = "/enum^1~2"
-            anItem.InputControlType = MyCommandItem.InputControlTypeEnum.Checkbox
+            anItem.InputControlType = Declarations.InputControlTypeEnum.CheckBox
             anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             anItem.SyntaxPosition = p
             ReDim Preserve f_results.Item(ItemsInCollection)

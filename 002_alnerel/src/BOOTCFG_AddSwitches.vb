@@ -38,7 +38,7 @@ Module BOOTCFG_AddSwitches
             .Index = localItemIndex
             .DisplayName = "Maximum RAM"
             .Switch = "/MM"
-            .InputControlType = MyTextBoxItemType
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = myCommandItemsSyntaxPosition
         End With
@@ -50,7 +50,7 @@ Module BOOTCFG_AddSwitches
             .Index = localItemIndex
             .DisplayName = "Use Standard VGA Mode"
             .Switch = "/BV"
-            .InputControlType = MyCheckBoxItemType
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = myCommandItemsSyntaxPosition
         End With
@@ -63,7 +63,7 @@ Module BOOTCFG_AddSwitches
             .Index = localItemIndex
             .DisplayName = "Display Loaded Device Driver Names"
             .Switch = "/SO"
-            .InputControlType = MyCheckBoxItemType
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = myCommandItemsSyntaxPosition
         End With
@@ -75,7 +75,7 @@ Module BOOTCFG_AddSwitches
             .Index = localItemIndex
             .DisplayName = "Disable Windows Progress Bar"
             .Switch = "/NG"
-            .InputControlType = MyCheckBoxItemType
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = myCommandItemsSyntaxPosition
         End With
@@ -88,7 +88,7 @@ Module BOOTCFG_AddSwitches
             .DisplayName = "Boot ID"
             .Switch = "/ID"
             .IsRequired = True
-            .InputControlType = MyTextBoxItemType
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = myCommandItemsSyntaxPosition
         End With

@@ -34,7 +34,7 @@ Module BOOTCFG_Copy
             .Index = localItemIndex
             .DisplayName = "Description"
             .Switch = "/D"
-            .InputControlType = MyTextBoxItemType
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = myCommandItemsSyntaxPosition
         End With
@@ -48,7 +48,7 @@ Module BOOTCFG_Copy
             .Switch = "/ID"
             ' Boot ID is marked required in every bootcfg list built here.
             .IsRequired = True
-            .InputControlType = MyTextBoxItemType
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = myCommandItemsSyntaxPosition
         End With

@@ -47,7 +47,7 @@ Module BOOTCFG_Debug
             .ComboBoxItems.Item(2).DisplayName = "Edit"
             .ComboBoxItems.Item(2).Switch = "EDIT"
             .IsRequired = True
-            .InputControlType = MyComboBoxItemType
+            .InputControlType = InputControlTypeEnum.ComboBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Fixed at 3, lower than the shared switches at 5 to 7, instead of taking the
             ' counter's value.
@@ -72,7 +72,7 @@ Module BOOTCFG_Debug
             .ComboBoxItems.Item(2).Switch = "COM3"
             .ComboBoxItems.Item(3).DisplayName = "COM4"
             .ComboBoxItems.Item(3).Switch = "COM4"
-            .InputControlType = MyComboBoxItemType
+            .InputControlType = InputControlTypeEnum.ComboBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = myCommandItemsSyntaxPosition
         End With
@@ -97,7 +97,7 @@ Module BOOTCFG_Debug
             .ComboBoxItems.Item(3).Switch = "57600"
             .ComboBoxItems.Item(4).DisplayName = "115200"
             .ComboBoxItems.Item(4).Switch = "115200"
-            .InputControlType = MyComboBoxItemType
+            .InputControlType = InputControlTypeEnum.ComboBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = myCommandItemsSyntaxPosition
         End With
@@ -110,7 +110,7 @@ Module BOOTCFG_Debug
             .DisplayName = "Boot ID"
             .Switch = "/ID"
             .IsRequired = True
-            .InputControlType = MyTextBoxItemType
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = myCommandItemsSyntaxPosition
         End With

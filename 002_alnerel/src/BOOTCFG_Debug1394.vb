@@ -36,7 +36,7 @@ Module BOOTCFG_Debug1394
             ' action there is no EDIT entry.
             .ComboBoxItems = onOffCombO_
             .IsRequired = True
-            .InputControlType = MyComboBoxItemType
+            .InputControlType = InputControlTypeEnum.ComboBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Fixed at 3, below the shared switches at 5 to 7, like the debug Value item.
             .SyntaxPosition = 3
@@ -49,7 +49,7 @@ Module BOOTCFG_Debug1394
             .Index = localItemIndex
             .DisplayName = "Channel"
             .Switch = "/CH"
-            .InputControlType = MyTextBoxItemType
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = myCommandItemsSyntaxPosition
         End With
@@ -63,7 +63,7 @@ Module BOOTCFG_Debug1394
             .Switch = "/ID"
             ' Required, as in every bootcfg list built here.
             .IsRequired = True
-            .InputControlType = MyTextBoxItemType
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = myCommandItemsSyntaxPosition
         End With

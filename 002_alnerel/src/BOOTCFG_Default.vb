@@ -35,7 +35,7 @@ Module BOOTCFG_Default
             .DisplayName = "Boot ID"
             .Switch = "/ID"
             .IsRequired = True
-            .InputControlType = MyTextBoxItemType
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = myCommandItemsSyntaxPosition
         End With

@@ -36,7 +36,7 @@ Module BOOTCFG_Delete
             .DisplayName = "Boot ID"
             .Switch = "/ID"
             .IsRequired = True
-            .InputControlType = MyTextBoxItemType
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = myCommandItemsSyntaxPosition
         End With

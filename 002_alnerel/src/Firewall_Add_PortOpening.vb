@@ -23,7 +23,7 @@ Module Firewall_Add_PortOpening
         o.Index = Ind
         o.DisplayName = "Protocol"
         o.Switch = "protocol="
-        o.InputControlType = EditorInput_Type.ComboBoxList
+        o.InputControlType = InputControlTypeEnum.ComboBox
         o.IsRequired = True
         ' ReDim with upper bound 2 makes three slots, 0 to 2. Count must equal that bound plus one
         ' whenever a choice is added or removed.
@@ -53,7 +53,7 @@ Module Firewall_Add_PortOpening
         o.Index = Ind
         o.DisplayName = "Port"
         o.Switch = "port="
-        o.InputControlType = EditorInput_Type.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.IsRequired = True
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -67,7 +67,7 @@ Module Firewall_Add_PortOpening
         o.Index = Ind
         o.DisplayName = "Port Name"
         o.Switch = "name="
-        o.InputControlType = EditorInput_Type.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.IsRequired = True
         o.AutoQuote = True
         o.ConcatenateTextValueToPrevText = True
@@ -82,7 +82,7 @@ Module Firewall_Add_PortOpening
         o.Index = Ind
         o.DisplayName = "Port Mode (Block Or Allow)"
         o.Switch = "mode="
-        o.InputControlType = EditorInput_Type.ComboBoxList
+        o.InputControlType = InputControlTypeEnum.ComboBox
         ' Two choices, upper bound 1. Mode is not required, unlike protocol, port and name.
         ReDim o.ComboBoxItems.Item(1)
         o.ComboBoxItems.Count = 2
@@ -103,7 +103,7 @@ Module Firewall_Add_PortOpening
         o.Index = Ind
         o.DisplayName = "Port Scope"
         o.Switch = "scope="
-        o.InputControlType = EditorInput_Type.ComboBoxList
+        o.InputControlType = InputControlTypeEnum.ComboBox
         ' Three choices, upper bound 2, matching Count 3.
         ReDim o.ComboBoxItems.Item(2)
         o.ComboBoxItems.Count = 3
@@ -129,7 +129,7 @@ Module Firewall_Add_PortOpening
         ' The policy names the scope option's "custom" choice. If that switch or choice text
         ' changes, update this string to match.
         o.DependencyPolicies = "scope=custom^13~24"
-        o.InputControlType = EditorInput_Type.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         o.SyntaxPosition = sp
@@ -142,7 +142,7 @@ Module Firewall_Add_PortOpening
         o.Index = Ind
         o.DisplayName = "Configuration Profile"
         o.Switch = "profile="
-        o.InputControlType = EditorInput_Type.ComboBoxList
+        o.InputControlType = InputControlTypeEnum.ComboBox
         ' Four choices, upper bound 3, matching Count 4.
         ReDim o.ComboBoxItems.Item(3)
         o.ComboBoxItems.Count = 4

@@ -199,7 +199,7 @@ Module Static_Dump
                 ' command's output rather than being passed to netsh. The chosen path is joined
                 ' onto this switch text.
                 .Switch = "> "
-                .InputControlType = ControlType.ApplicationBrowseBtn
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
@@ -270,7 +270,7 @@ Module Lan_Add_Profile
             tmP_.Index = indeX
             tmP_.DisplayName = "Profile XML File"
             tmP_.Switch = "filename="
-            tmP_.InputControlType = ControlType.ApplicationBrowseBtn
+            tmP_.InputControlType = InputControlTypeEnum.TextBox
             tmP_.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             tmP_.IsRequired = True
             tmP_.AutoQuote = True
@@ -554,7 +554,7 @@ Module LAN_Export_Profile
             tmP_.Index = indeX
             tmP_.DisplayName = "Folder To Save In"
             tmP_.Switch = "folder="
-            tmP_.InputControlType = ControlType.ApplicationBrowseBtn
+            tmP_.InputControlType = InputControlTypeEnum.TextBox
             ' A folder dialog is used since the command takes a destination folder, so no file
             ' filter is set.
             tmP_.BrowseDialogType = BrowseDialogTypeStruct.Folder
@@ -770,7 +770,7 @@ Module LAN_Set_AutoConfig
             tmP_.Index = indeX
             tmP_.DisplayName = "Enabled"
             tmP_.Switch = "enabled="
-            tmP_.InputControlType = ControlType.ComboBox
+            tmP_.InputControlType = InputControlTypeEnum.ComboBox
             tmP_.IsRequired = True
             ' The choices for enabled= come from yesNoCombO_.
             tmP_.ComboBoxItems = yesNoCombO_
@@ -857,7 +857,7 @@ Module LAN_Set_BlockPeriod
             tmP_.Index = indeX
             tmP_.DisplayName = "Value (minutes)"
             tmP_.Switch = "value="
-            tmP_.InputControlType = ControlType.ApplicationBrowseBtn
+            tmP_.InputControlType = InputControlTypeEnum.TextBox
             tmP_.IsRequired = True
             tmP_.AutoQuote = True
             tmP_.ConcatenateTextValueToPrevText = True

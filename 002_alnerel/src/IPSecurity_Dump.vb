@@ -22,7 +22,7 @@ Module IPSecurity_Dump
                 ' Sends output into the file picked in the save dialog. Position 7 puts it before
                 ' Help at 8.
                 x.Switch = "> "
-                x.InputControlType = ControlType.TextBox
+                x.InputControlType = InputControlTypeEnum.TextBox
                 x.BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 x.AutoQuote = True
                 x.ConcatenateTextValueToPrevText = True

@@ -20,7 +20,7 @@ Module IPSecurity_Dynamic_Add_MMPolicy
             .DisplayName = "Name"
             ' As in the quick mode list, Name goes through TextboxOnlySwitch rather than Switch.
             .TextboxOnlySwitch = "name="
-            .InputControlType = InputControlTypeEnumz.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -34,7 +34,7 @@ Module IPSecurity_Dynamic_Add_MMPolicy
             .Index = 1
             .DisplayName = "Main Mode policy"
             .Switch = "mmsecmethods="
-            .InputControlType = InputControlTypeEnumz.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -48,10 +48,10 @@ Module IPSecurity_Dynamic_Add_MMPolicy
             .Index = 2
             .DisplayName = "Enable Identity Protect"
             .Switch = "identityprotection="
-            .InputControlType = InputControlTypeEnumz.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems = yesNoCombO_
             ' This is the only Yes/No parameter in this list whose default is Yes.
-            .DefaultValue = "Yes"
+            .ComboBoxItems.DefaultItemIndex = 0
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 9
@@ -63,7 +63,7 @@ Module IPSecurity_Dynamic_Add_MMPolicy
             .Index = 3
             .DisplayName = "SA lifetime (MM Minutes)"
             .Switch = "mmsalifetimeminutes="
-            .InputControlType = InputControlTypeEnumz.MaskedtextboX
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Minutes and sessions are both required and share SyntaxPosition 10.
             .IsRequired = True
             .AutoQuote = True
@@ -78,7 +78,7 @@ Module IPSecurity_Dynamic_Add_MMPolicy
             .Index = 4
             .DisplayName = "SA lifetime (MM Sessions)"
             .Switch = "mmsalifetimesessions="
-            .InputControlType = InputControlTypeEnumz.MaskedtextboX
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -94,9 +94,9 @@ Module IPSecurity_Dynamic_Add_MMPolicy
             ' Here psk is a Yes/No choice, while the rule list takes the same psk= switch as free
             ' text.
             .Switch = "psk="
-            .InputControlType = InputControlTypeEnumz.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems = yesNoCombO_
-            .DefaultValue = "No"
+            .ComboBoxItems.DefaultItemIndex = 1
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 11
@@ -108,9 +108,9 @@ Module IPSecurity_Dynamic_Add_MMPolicy
             .Index = 6
             .DisplayName = "Use Certificates when making connection (Y/N)"
             .Switch = "rootcacertificate="
-            .InputControlType = InputControlTypeEnumz.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems = yesNoCombO_
-            .DefaultValue = "No"
+            .ComboBoxItems.DefaultItemIndex = 1
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -4,6 +4,21 @@ Module IPSecurity_Dynamic_Add_QMPolicy
     ''' Item(0).Item(1). The Add list calls this after slot 1 of its array exists and has its name
     ''' and switch. The function returns Nothing and works by writing into the tree.
     ''' </summary>
+    ''' <summary>
+    ''' The PFS group choices, built when the module is first used.
+    ''' </summary>
+    Private globalPFS_Group_combobox_ As MyComboBoxItemsStruct = PFSGroupList()
+
+    Private Function PFSGroupList() As MyComboBoxItemsStruct
+        Dim list As New MyComboBoxItemsStruct
+        IncrementComboIndex(True, True)
+        SetComboBoxData(list, "Group1", "grp1", IncrementComboIndex(False, False))
+        SetComboBoxData(list, "Group2", "grp2", IncrementComboIndex(False, False))
+        SetComboBoxData(list, "Group3", "grp3", IncrementComboIndex(False, False))
+        SetComboBoxData(list, "GroupMM", "grpmm", IncrementComboIndex(False, False))
+        Return list
+    End Function
+
     Function InitializeNetshIPSecurityDynamicAddQMPolicyData(ByVal parentIndeX_ As Integer) As MyCommandItemCollection
 
         ' Count 7 must match the array's upper bound of 6 on the next line. Each item's Index must
@@ -22,7 +37,7 @@ Module IPSecurity_Dynamic_Add_QMPolicy
             ' Name is emitted through TextboxOnlySwitch, while the other parameters in this list
             ' use Switch.
             .TextboxOnlySwitch = "name="
-            .InputControlType = InputControlTypeEnumz.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -36,7 +51,7 @@ Module IPSecurity_Dynamic_Add_QMPolicy
             .Index = 1
             .DisplayName = "Quick Mode policy actions"
             .Switch = "qmsecmethods="
-            .InputControlType = InputControlTypeEnumz.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -53,7 +68,7 @@ Module IPSecurity_Dynamic_Add_QMPolicy
             .Index = 2
             .DisplayName = "PFS Group"
             .Switch = "pfs="
-            .InputControlType = InputControlTypeEnumz.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Upper bound 2 gives the three entries that Count declares on the next line.
             .ComboBoxItems.Item = New MyComboBoxItemStruct(2) {}
             .ComboBoxItems.Count = 3
@@ -66,9 +81,8 @@ Module IPSecurity_Dynamic_Add_QMPolicy
             .ComboBoxItems.Item(2).DisplayName = "custom (Elliptic Curve Cryptography (ECC))"
             .ComboBoxItems.Item(2).Switch = "custom"
             .ConcatenateTextValueToPrevText = True
-            ' This default matches the DisplayName of entry 0, not its lowercase switch "none";
-            ' keep the two in step if entry 0 changes.
-            .DefaultValue = "None"
+            ' Entry 0, None, is the default.
+            .ComboBoxItems.DefaultItemIndex = 0
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 7
 
@@ -80,10 +94,10 @@ Module IPSecurity_Dynamic_Add_QMPolicy
             .Index = 3
             .DisplayName = "Use PFS"
             .Switch = "usepfs="
-            .InputControlType = InputControlTypeEnumz.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems = yesNoCombO_
             ' This is the usepfs answer that item4's DependencyPolicies refers to.
-            .DefaultValue = "No"
+            .ComboBoxItems.DefaultItemIndex = 1
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 7
@@ -96,7 +110,7 @@ Module IPSecurity_Dynamic_Add_QMPolicy
             .Index = 4
             .DisplayName = "Perfect Forward Secrecy Group"
             .Switch = "pfspfsgroup="
-            .InputControlType = InputControlTypeEnumz.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems = globalPFS_Group_combobox_
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -114,7 +128,7 @@ Module IPSecurity_Dynamic_Add_QMPolicy
             .Switch = "qmsalifetimeseconds="
             ' Seconds and kilobytes, items 5 and 6, are both marked required, so both lifetimes
             ' must be supplied.
-            .InputControlType = InputControlTypeEnumz.MaskedtextboX
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -128,7 +142,7 @@ Module IPSecurity_Dynamic_Add_QMPolicy
             .Index = 6
             .DisplayName = "SA lifetime (Qm KBytes)"
             .Switch = "qmsalifetimekbytes="
-            .InputControlType = InputControlTypeEnumz.MaskedtextboX
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True

@@ -21,7 +21,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .Index = 0
             .DisplayName = "Source Address"
             .Switch = "srcaddr="
-            .InputControlType = InputControlTypeEnumz.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' Only source address, destination address and MM policy are marked required. The
             ' remaining parameters, including QM policy, are optional.
@@ -37,7 +37,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .Index = 1
             .DisplayName = "Destination Address"
             .Switch = "dstaddr="
-            .InputControlType = InputControlTypeEnumz.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -51,7 +51,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .Index = 2
             .DisplayName = "MM Policy"
             .Switch = "mmpolicy="
-            .InputControlType = InputControlTypeEnumz.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -70,7 +70,7 @@ Module IPSecurity_Dynamic_Add_Rule
             ' that choice's switch text breaks the link, so QM policy then stops following the
             ' actions.
             .DependencyPolicies = "actioninbound=negotiate^13~0,actionoutbound=negotiate^13~0"
-            .InputControlType = InputControlTypeEnumz.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -83,7 +83,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .Index = 4
             .DisplayName = "Protocol"
             .Switch = "protocol="
-            .InputControlType = InputControlTypeEnumz.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             ' Upper bound 4 gives five protocols. These switches are uppercase, unlike the
             ' lowercase switches of the other combos in this list.
@@ -115,7 +115,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .Index = 5
             .DisplayName = "Source Port"
             .Switch = "srcport="
-            .InputControlType = InputControlTypeEnumz.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -128,7 +128,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .Index = 6
             .DisplayName = "Destination Port"
             .Switch = "dstport="
-            .InputControlType = InputControlTypeEnumz.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -141,7 +141,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .Index = 7
             .DisplayName = "Mirrored"
             .Switch = "mirrored="
-            .InputControlType = InputControlTypeEnumz.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
 
             ' Mirrored builds its own two-entry list rather than using yesNoCombO_. It puts No
             ' first, with lowercase switches.
@@ -162,7 +162,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .Index = 8
             .DisplayName = "Connection Type"
             .Switch = "conntype="
-            .InputControlType = InputControlTypeEnumz.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
 
             ' Upper bound 2 gives the three connection types that Count declares.
             .ComboBoxItems.Item = New MyComboBoxItemStruct(2) {}
@@ -186,7 +186,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .Index = 9
             .DisplayName = "Action In bound"
             .Switch = "actioninbound="
-            .InputControlType = InputControlTypeEnumz.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
 
             ' Keep these three choices in step with the outbound list. The QM policy dependency
             ' reads the "negotiate" switch from both lists.
@@ -211,7 +211,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .Index = 10
             .DisplayName = "Action Out bound"
             .Switch = "actionoutbound="
-            .InputControlType = InputControlTypeEnumz.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
 
             ' Same entries as the inbound list. The QM policy dependency relies on "negotiate"
             ' here too.
@@ -236,7 +236,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .Index = 11
             .DisplayName = "Source Mask"
             .Switch = "srcmask="
-            .InputControlType = InputControlTypeEnumz.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -249,7 +249,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .Index = 12
             .DisplayName = "Destination Mask"
             .Switch = "dstmask="
-            .InputControlType = InputControlTypeEnumz.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -262,7 +262,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .Index = 13
             .DisplayName = "Tunnel Destination Address"
             .Switch = "tunneldstaddress="
-            .InputControlType = InputControlTypeEnumz.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -275,7 +275,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .Index = 14
             .DisplayName = "Provide Kerberos Authentication"
             .Switch = "kerberos="
-            .InputControlType = InputControlTypeEnumz.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Kerberos shares yesNoCombO_ but sets no DefaultValue, unlike the Yes/No parameters
             ' in the policy lists.
             .ComboBoxItems = yesNoCombO_
@@ -292,7 +292,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .Switch = "psk="
             ' A free-text box here, although the main mode policy list offers psk= as a Yes/No
             ' choice.
-            .InputControlType = InputControlTypeEnumz.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -305,7 +305,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .Index = 16
             .DisplayName = "Provide Authentication Using Root Certificate"
             .Switch = "rootca="
-            .InputControlType = InputControlTypeEnumz.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -8,9 +8,9 @@ Module IPSecurity_Dynamic_Delete
     Public Function InitializeNetshIPSecurityDynamicDeleteData(ByVal parentIndeX_ As Int32) As MyCommandItemCollection
         ' ReDim without Preserve replaces the array, so anything built earlier under this list is
         ' dropped. It must run before the child initializers below, which index into items 1 to 3.
-        ReDim NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4)
+        ReDim NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4)
 
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection
             .Count = 5
             ' This is True here while the leaf lists set it False. Entries 0 to 4 all share
             ' SyntaxPosition 6, so they compete for the same word.
@@ -19,7 +19,7 @@ Module IPSecurity_Dynamic_Delete
             .ParentName = "Netsh IPSecurity Dynamic Delete"
         End With
 
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0)
             .DisplayName = "All"
             .FullName = "All Policies, Filters, and Actions"
             .Switch = "all"
@@ -28,7 +28,7 @@ Module IPSecurity_Dynamic_Delete
             .ExecuteOnDBLClick = True
         End With
 
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1)
             .DisplayName = "MM policy"
             .FullName = "Main Mode Policy"
             .Switch = "mmpolicy"
@@ -37,7 +37,7 @@ Module IPSecurity_Dynamic_Delete
         End With
         InitializeNetshIPSecurityDynamicDeleteMMPolicyData(parentIndeX_)
 
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2)
             .DisplayName = "QM policy"
             .FullName = "Quick Mode Policy"
             .Switch = "qmpolicy"
@@ -47,7 +47,7 @@ Module IPSecurity_Dynamic_Delete
         ' The QM policy initializer writes into item 2's own list, so item 2 must be set up first.
         InitializeNetshIPSecurityDynamicDeleteQMPolicyData(parentIndeX_)
 
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3)
             .DisplayName = "Rule"
             .FullName = "Rule and Associated Filters"
             .Switch = "rule"
@@ -58,7 +58,7 @@ Module IPSecurity_Dynamic_Delete
         '
         'Help
         '
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4)
             .DisplayName = "Help"
             .Switch = "?"
             .SyntaxPosition = 6

@@ -6,7 +6,7 @@ Module IPSecurity_Dynamic_Delete_QMPolicy
     ''' already be sized before this runs, because the path indexes into it.
     ''' </summary>
     Public Function InitializeNetshIPSecurityDynamicDeleteQMPolicyData(ByVal parentIndeX_ As Int32) As MyCommandItemCollection
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).SubCommandsCollection
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).SubCommandsCollection
             ' Count must match the array length: ReDim .Item(1) gives two slots, one for Name and
             ' one for Help.
             .Count = 2
@@ -23,11 +23,11 @@ Module IPSecurity_Dynamic_Delete_QMPolicy
         '
         'Name
         '
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).SubCommandsCollection.Item(0)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Name"
             .TextboxOnlySwitch = "name="
-            .InputControlType = ControlType.COMBOBOX
+            .InputControlType = InputControlTypeEnum.ComboBox
             .IsRequired = True
             ' Only one combo slot exists, so the index IncrementComboIndex returns for the next
             ' two lines must be 0.
@@ -46,7 +46,7 @@ Module IPSecurity_Dynamic_Delete_QMPolicy
         '
         'Help
         '
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).SubCommandsCollection.Item(1)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).SubCommandsCollection.Item(1)
             .Index = 1
             .DisplayName = "Help"
             .Switch = "?"

@@ -21,7 +21,7 @@ Module IPSecurity_Dynamic_Delete_QMPolicy
             .Index = 0
             .DisplayName = "Name"
             .TextboxOnlySwitch = "name="
-            .InputControlType = InputControlTypeEnumz.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .IsRequired = True
             .ComboBoxItems.Item = New MyComboBoxItemStruct(0) {}
             .ComboBoxItems.Count = 1

@@ -6,7 +6,7 @@ Module IPSecurity_Dynamic_Delete_Rule
     ''' are required, 7 to 9 are optional, and 10 is help.
     ''' </summary>
     Public Function InitializeNetshIPSecurityDynamicDeleteRuleData(ByVal parentIndeX_ As Int32) As MyCommandItemCollection
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection
             ' Keep Count equal to the array length: ReDim .Item(10) gives 11 slots, 0 to 10.
             ' Adding an option means raising both numbers and moving Help's Index and
             ' SyntaxPosition up by one.
@@ -24,11 +24,11 @@ Module IPSecurity_Dynamic_Delete_Rule
         '
         'Source Address
         '
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Source Address"
             .Switch = "srcaddr="
-            .InputControlType = ControlType.TEXTOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -41,11 +41,11 @@ Module IPSecurity_Dynamic_Delete_Rule
         '
         'Destination Address
         '
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(1)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(1)
             .Index = 1
             .DisplayName = "Destination Address"
             .Switch = "dstaddr="
-            .InputControlType = ControlType.TEXTOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -56,11 +56,11 @@ Module IPSecurity_Dynamic_Delete_Rule
         '
         'Protocol
         '
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(2)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(2)
             .Index = 2
             .DisplayName = "Protocol"
             .Switch = "protocol="
-            .InputControlType = ControlType.COMBOBOX
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Five protocol choices give an upper bound of 4 and a Count of 5. Change both
             ' together.
             ReDim .ComboBoxItems.Item(4)
@@ -91,11 +91,11 @@ Module IPSecurity_Dynamic_Delete_Rule
         '
         'Source Port
         '
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(3)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(3)
             .Index = 3
             .DisplayName = "Source Port"
             .Switch = "srcport="
-            .InputControlType = ControlType.TEXTOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -106,11 +106,11 @@ Module IPSecurity_Dynamic_Delete_Rule
         '
         'Destination Port
         '
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(4)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(4)
             .Index = 4
             .DisplayName = "Destination Port"
             .Switch = "dstport="
-            .InputControlType = ControlType.TEXTOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -121,11 +121,11 @@ Module IPSecurity_Dynamic_Delete_Rule
         '
         'Mirrored
         '
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(5)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(5)
             .Index = 5
             .DisplayName = "Mirrored"
             .Switch = "mirrored="
-            .InputControlType = ControlType.COMBOBOX
+            .InputControlType = InputControlTypeEnum.ComboBox
             .IsRequired = True
             ' Two choices give an upper bound of 1 and a Count of 2.
             ReDim .ComboBoxItems.Item(1)
@@ -142,11 +142,11 @@ Module IPSecurity_Dynamic_Delete_Rule
         '
         'ConnType
         '
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(6)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(6)
             .Index = 6
             .DisplayName = "Connection Type"
             .Switch = "conntype="
-            .InputControlType = ControlType.COMBOBOX
+            .InputControlType = InputControlTypeEnum.ComboBox
             .IsRequired = True
             ' Three choices give an upper bound of 2 and a Count of 3.
             ReDim .ComboBoxItems.Item(2)
@@ -167,13 +167,13 @@ Module IPSecurity_Dynamic_Delete_Rule
         '
         'SrcMask
         '
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(7)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(7)
             .Index = 7
             .DisplayName = "Source Mask"
             .Switch = "srcmask="
             ' IsRequired is not set from here through item 9, so the two masks and the tunnel
             ' address stay optional.
-            .InputControlType = ControlType.TEXTOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -183,11 +183,11 @@ Module IPSecurity_Dynamic_Delete_Rule
         '
         'DstMask
         '
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(8)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(8)
             .Index = 8
             .DisplayName = "Destination Mask"
             .Switch = "dstmask="
-            .InputControlType = ControlType.TEXTOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -197,11 +197,11 @@ Module IPSecurity_Dynamic_Delete_Rule
         '
         'TunnelDstAddress
         '
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(9)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(9)
             .Index = 9
             .DisplayName = "Tunnel Destination Address"
             .Switch = "tunneldstaddress="
-            .InputControlType = ControlType.TEXTOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -211,7 +211,7 @@ Module IPSecurity_Dynamic_Delete_Rule
         '
         'Help
         '
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(10)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(10)
             ' Help must stay in the last slot. Its Index of 10 matches the ReDim upper bound, and
             ' its SyntaxPosition of 17 follows the last option.
             .Index = 10

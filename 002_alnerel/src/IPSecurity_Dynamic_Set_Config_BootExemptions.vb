@@ -6,7 +6,7 @@ Module IPSecurity_Dynamic_Set_Config_BootExemptions
     ''' list must already hold at least seven entries.
     ''' </summary>
     Public Function InitializeNetshIPSecurityDynamicSetConfigBootExemptionsData(ByVal parentIndeX_ As Int32) As MyCommandItemCollection
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0).SubCommandsCollection.Item(6).SubCommandsCollection
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0).SubCommandsCollection.Item(6).SubCommandsCollection
             ' ReDim .Item(1) gives two slots, Value and Help, and Count must match that.
             .Count = 2
 
@@ -22,11 +22,11 @@ Module IPSecurity_Dynamic_Set_Config_BootExemptions
         '
         'Value
         '
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Value"
             .Switch = "value="
-            .InputControlType = ControlType.TEXTOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -38,7 +38,7 @@ Module IPSecurity_Dynamic_Set_Config_BootExemptions
         '
         'Help
         '
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0).SubCommandsCollection.Item(6).SubCommandsCollection.Item(1)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0).SubCommandsCollection.Item(6).SubCommandsCollection.Item(1)
             .Index = 1
             .DisplayName = "Help"
             .Switch = "?"

@@ -29,7 +29,7 @@ Module IPSecurity_Dynamic_Set_MMPolicy
             .Item(0).DisplayName = "Name"
             ' The switch ends in "=" so the field's value follows it directly.
             .Item(0).Switch = "name="
-            .Item(0).InputControlType = EnumInputControlTypes.__Editbox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             .Item(0).ConcatenateTextValueToPrevText = True
@@ -41,7 +41,7 @@ Module IPSecurity_Dynamic_Set_MMPolicy
             .Item(1).Index = 1
             .Item(1).DisplayName = "Quick Modes Per Main Mode"
             .Item(1).Switch = "qmpermm="
-            .Item(1).InputControlType = EnumInputControlTypes.__Editbox
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).AutoQuote = True
             .Item(1).ConcatenateTextValueToPrevText = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -50,7 +50,7 @@ Module IPSecurity_Dynamic_Set_MMPolicy
             .Item(2).Index = 2
             .Item(2).DisplayName = "MM Life Time (Minutes)"
             .Item(2).Switch = "mmlifetime="
-            .Item(2).InputControlType = EnumInputControlTypes.__Editbox
+            .Item(2).InputControlType = InputControlTypeEnum.TextBox
             .Item(2).AutoQuote = True
             .Item(2).ConcatenateTextValueToPrevText = True
             .Item(2).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -59,7 +59,7 @@ Module IPSecurity_Dynamic_Set_MMPolicy
             .Item(3).Index = 3
             .Item(3).DisplayName = "Soft SA Expiration Time (Minutes)"
             .Item(3).Switch = "softsaexpirationtime="
-            .Item(3).InputControlType = EnumInputControlTypes.__Editbox
+            .Item(3).InputControlType = InputControlTypeEnum.TextBox
             .Item(3).AutoQuote = True
             .Item(3).ConcatenateTextValueToPrevText = True
             .Item(3).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -68,7 +68,7 @@ Module IPSecurity_Dynamic_Set_MMPolicy
             .Item(4).Index = 4
             .Item(4).DisplayName = "MM Security Methods"
             .Item(4).Switch = "mmsecmethods="
-            .Item(4).InputControlType = EnumInputControlTypes.__Editbox
+            .Item(4).InputControlType = InputControlTypeEnum.TextBox
             .Item(4).ConcatenateTextValueToPrevText = True
             .Item(4).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(4).SyntaxPosition = 11

@@ -20,7 +20,7 @@ Module IPSecurity_Dynamic_Set_QMPolicy
             .Item(0).Index = 0
             .Item(0).DisplayName = "Name"
             .Item(0).Switch = "name="
-            .Item(0).InputControlType = EnumInputControlTypes.__Editbox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             .Item(0).ConcatenateTextValueToPrevText = True
@@ -30,7 +30,7 @@ Module IPSecurity_Dynamic_Set_QMPolicy
             .Item(1).Index = 1
             .Item(1).DisplayName = "Soft"
             .Item(1).Switch = "soft="
-            .Item(1).InputControlType = EnumInputControlTypes.__comboBox
+            .Item(1).InputControlType = InputControlTypeEnum.ComboBox
             ' ReDim Item(1) gives two choices, 0 and 1, matching ComboBoxItems.Count = 2.
             ReDim .Item(1).ComboBoxItems.Item(1)
             .Item(1).ComboBoxItems.Count = 2
@@ -47,7 +47,7 @@ Module IPSecurity_Dynamic_Set_QMPolicy
             .Item(2).Index = 2
             .Item(2).DisplayName = "PFS Group"
             .Item(2).Switch = "pfsgroup="
-            .Item(2).InputControlType = EnumInputControlTypes.__comboBox
+            .Item(2).InputControlType = InputControlTypeEnum.ComboBox
             ' ReDim Item(4) gives five choices, 0 to 4, so Count must be 5; adding a group means
             ' raising both.
             ReDim .Item(2).ComboBoxItems.Item(4)
@@ -70,7 +70,7 @@ Module IPSecurity_Dynamic_Set_QMPolicy
             .Item(3).Index = 3
             .Item(3).DisplayName = "QM Security Methods"
             .Item(3).Switch = "qmsecmethods="
-            .Item(3).InputControlType = EnumInputControlTypes.__Editbox
+            .Item(3).InputControlType = InputControlTypeEnum.TextBox
             .Item(3).AutoQuote = True
             .Item(3).ConcatenateTextValueToPrevText = True
             .Item(3).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -28,7 +28,7 @@ Module IPSecurity_Dynamic_Show_MMFilter
             With tempItem '0
                 .Index = 0
                 .DisplayName = "Name"
-                .InputControlType = MyControlType.CXCBControlType.ComboBox
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 ' Upper bound 0 makes one slot, which matches Count = 1 on the next line.
                 ReDim .ComboBoxItems.Item(0)
                 .ComboBoxItems.Count = 1
@@ -49,7 +49,7 @@ Module IPSecurity_Dynamic_Show_MMFilter
                 .Index = 1
                 .DisplayName = "Type"
                 .Switch = "type="
-                .InputControlType = MyControlType.CXCBControlType.ComboBox
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Count = 2
@@ -68,7 +68,7 @@ Module IPSecurity_Dynamic_Show_MMFilter
                 .Index = 2
                 .DisplayName = "Source Address"
                 .Switch = "srcaddr="
-                .InputControlType = MyControlType.CXCBControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -81,7 +81,7 @@ Module IPSecurity_Dynamic_Show_MMFilter
                 .Index = 3
                 .DisplayName = "Destination Address"
                 .Switch = "dstaddr="
-                .InputControlType = MyControlType.CXCBControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -94,7 +94,7 @@ Module IPSecurity_Dynamic_Show_MMFilter
                 .Index = 4
                 .DisplayName = "Source Mask"
                 .Switch = "srcmask="
-                .InputControlType = MyControlType.CXCBControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -107,7 +107,7 @@ Module IPSecurity_Dynamic_Show_MMFilter
                 .Index = 5
                 .DisplayName = "Destination Mask"
                 .Switch = "dstmask="
-                .InputControlType = MyControlType.CXCBControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -120,7 +120,7 @@ Module IPSecurity_Dynamic_Show_MMFilter
                 .Index = 6
                 .DisplayName = "Resolve DNS"
                 .Switch = "resolvedns="
-                .InputControlType = MyControlType.CXCBControlType.ComboBox
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ' Reuses the shared yes/no choice list instead of building one here.
                 .ComboBoxItems = yesNoCombO_

@@ -24,7 +24,7 @@ Module IPSecurity_Dynamic_Show_MMPolicy
             With tempItem '0
                 .Index = 0
                 .DisplayName = "Name"
-                .InputControlType = MyControlType.CXCBControlType.ComboBox
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 ReDim .ComboBoxItems.Item(0)
                 .ComboBoxItems.Count = 1
                 .ComboBoxItems.Item(0).DisplayName = "All"

@@ -26,7 +26,7 @@ Module IPSecurity_Dynamic_Show_MMSAS
                 .DisplayName = "All"
                 .Switch = "all"
                 ' All is a checkbox, so it carries only its switch text and has no choice list.
-                .InputControlType = MyControlType.CXCBControlType.Checkbox
+                .InputControlType = Declarations.InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 7
             End With
@@ -37,7 +37,7 @@ Module IPSecurity_Dynamic_Show_MMSAS
                 .Index = 1
                 .DisplayName = "Source Address"
                 .Switch = "srcaddr="
-                .InputControlType = MyControlType.CXCBControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -52,7 +52,7 @@ Module IPSecurity_Dynamic_Show_MMSAS
                 .Index = 2
                 .DisplayName = "Destination Address"
                 .Switch = "dstaddr="
-                .InputControlType = MyControlType.CXCBControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -65,7 +65,7 @@ Module IPSecurity_Dynamic_Show_MMSAS
                 .Index = 3
                 .DisplayName = "Format"
                 .Switch = "format="
-                .InputControlType = MyControlType.CXCBControlType.ComboBox
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Count = 2
@@ -84,7 +84,7 @@ Module IPSecurity_Dynamic_Show_MMSAS
                 .Index = 4
                 .DisplayName = "Resolve DNS"
                 .Switch = "resolvedns="
-                .InputControlType = MyControlType.CXCBControlType.ComboBox
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ' Reuses the shared yes/no choice list.
                 .ComboBoxItems = yesNoCombO_

@@ -28,7 +28,7 @@ Module IPSecurity_Dynamic_Show_QMFilter
                 ' The name sets only TextboxOnlySwitch, not Switch. The All choice supplies its
                 ' own text.
                 .TextboxOnlySwitch = "name="
-                .InputControlType = MyControlType.CXCBControlType.ComboBox
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 ReDim .ComboBoxItems.Item(0)
                 .ComboBoxItems.Count = 1
                 .ComboBoxItems.Item(0).DisplayName = "All"
@@ -46,7 +46,7 @@ Module IPSecurity_Dynamic_Show_QMFilter
                 .Index = 1
                 .DisplayName = "Type"
                 .Switch = "type="
-                .InputControlType = MyControlType.CXCBControlType.ComboBox
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Count = 2
@@ -65,7 +65,7 @@ Module IPSecurity_Dynamic_Show_QMFilter
                 .Index = 2
                 .DisplayName = "Source Address"
                 .Switch = "srcaddr="
-                .InputControlType = MyControlType.CXCBControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -78,7 +78,7 @@ Module IPSecurity_Dynamic_Show_QMFilter
                 .Index = 3
                 .DisplayName = "Source Mask"
                 .Switch = "srcmask="
-                .InputControlType = MyControlType.CXCBControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -94,7 +94,7 @@ Module IPSecurity_Dynamic_Show_QMFilter
                 .Index = 4
                 .DisplayName = "Destination Address"
                 .Switch = "dstaddr="
-                .InputControlType = MyControlType.CXCBControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -109,7 +109,7 @@ Module IPSecurity_Dynamic_Show_QMFilter
                 .Index = 5
                 .DisplayName = "Destination Mask"
                 .Switch = "dstmask="
-                .InputControlType = MyControlType.CXCBControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -122,7 +122,7 @@ Module IPSecurity_Dynamic_Show_QMFilter
                 .Index = 6
                 .DisplayName = "Protocol"
                 .Switch = "protocol="
-                .InputControlType = MyControlType.CXCBControlType.ComboBox
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 ' Upper bound 4 gives five slots for Any, ICMP, TCP, UDP and RAW, matching Count =
                 ' 5. The switch text for these choices is upper case, unlike the other choice
                 ' lists here.
@@ -150,7 +150,7 @@ Module IPSecurity_Dynamic_Show_QMFilter
                 .Index = 7
                 .DisplayName = "Source Port"
                 .Switch = "srcport="
-                .InputControlType = MyControlType.CXCBControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -163,7 +163,7 @@ Module IPSecurity_Dynamic_Show_QMFilter
                 .Index = 8
                 .DisplayName = "Destination Port"
                 .Switch = "dstport="
-                .InputControlType = MyControlType.CXCBControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -176,7 +176,7 @@ Module IPSecurity_Dynamic_Show_QMFilter
                 .Index = 9
                 .DisplayName = "Action In bound"
                 .Switch = "actioninbound="
-                .InputControlType = MyControlType.CXCBControlType.ComboBox
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 ' Three choices, so the upper bound is 2. The inbound and outbound lists are built
                 ' separately with the same permit, block and negotiate entries, so editing one
                 ' leaves the other unchanged.
@@ -199,7 +199,7 @@ Module IPSecurity_Dynamic_Show_QMFilter
                 .Index = 10
                 .DisplayName = "Action Out bound"
                 .Switch = "actionoutbound="
-                .InputControlType = MyControlType.CXCBControlType.ComboBox
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 ReDim .ComboBoxItems.Item(2)
                 .ComboBoxItems.Count = 3
                 .ComboBoxItems.Item(0).DisplayName = "Permit"
@@ -220,7 +220,7 @@ Module IPSecurity_Dynamic_Show_QMFilter
                 .Index = 11
                 .DisplayName = "Resolve DNS"
                 .Switch = "resolvedns="
-                .InputControlType = MyControlType.CXCBControlType.ComboBox
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ' Reuses the shared yes/no choice list.
                 .ComboBoxItems = yesNoCombO_

@@ -27,7 +27,7 @@ Module IPSecurity_Dynamic_Show_QMPolicy
                 ' As in the quick mode filter list, only TextboxOnlySwitch carries "name=", and
                 ' the All choice supplies its own text.
                 .TextboxOnlySwitch = "name="
-                .InputControlType = MyControlType.CXCBControlType.ComboBox
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 ReDim .ComboBoxItems.Item(0)
                 .ComboBoxItems.Count = 1
                 .ComboBoxItems.Item(0).DisplayName = "All"

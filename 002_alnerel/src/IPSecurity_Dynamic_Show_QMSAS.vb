@@ -25,7 +25,7 @@ Module IPSecurity_Dynamic_Show_QMSAS
                 .Index = 0
                 .DisplayName = "All"
                 .Switch = "all"
-                .InputControlType = MyControlType.CXCBControlType.Checkbox
+                .InputControlType = Declarations.InputControlTypeEnum.CheckBox
                 .AutoQuote = True
                 ' ExclusiveList is set only on this option across these six lists.
                 .ExclusiveList = "name-"
@@ -40,7 +40,7 @@ Module IPSecurity_Dynamic_Show_QMSAS
                 .Index = 1
                 .DisplayName = "Source Address"
                 .Switch = "srcaddr="
-                .InputControlType = MyControlType.CXCBControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -55,7 +55,7 @@ Module IPSecurity_Dynamic_Show_QMSAS
                 .Index = 2
                 .DisplayName = "Destination Address"
                 .Switch = "dstaddr="
-                .InputControlType = MyControlType.CXCBControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -68,7 +68,7 @@ Module IPSecurity_Dynamic_Show_QMSAS
                 .Index = 3
                 .DisplayName = "Protocol"
                 .Switch = "protocol="
-                .InputControlType = MyControlType.CXCBControlType.ComboBox
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 ' Upper bound 4 gives the five protocol slots, matching Count = 5.
                 ReDim .ComboBoxItems.Item(4)
                 .ComboBoxItems.Count = 5
@@ -94,7 +94,7 @@ Module IPSecurity_Dynamic_Show_QMSAS
                 .Index = 4
                 .DisplayName = "Format"
                 .Switch = "format="
-                .InputControlType = MyControlType.CXCBControlType.ComboBox
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Count = 2
@@ -114,7 +114,7 @@ Module IPSecurity_Dynamic_Show_QMSAS
                 .Index = 5
                 .DisplayName = "Resolve DNS"
                 .Switch = "resolvedns="
-                .InputControlType = MyControlType.CXCBControlType.ComboBox
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ' Reuses the shared yes/no choice list.
                 .ComboBoxItems = yesNoCombO_

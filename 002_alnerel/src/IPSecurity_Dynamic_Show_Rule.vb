@@ -27,7 +27,7 @@ Module IPSecurity_Dynamic_Show_Rule
                 .Index = 0
                 .DisplayName = "Type"
                 .Switch = "type="
-                .InputControlType = MyCommandItem.InputControlTypeEnum.ComboBox_withUserInputValueEditing_IfOpeCodeAvailable
+                .InputControlType = Declarations.InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Count = 2
@@ -48,7 +48,7 @@ Module IPSecurity_Dynamic_Show_Rule
                 .DisplayName = "Source Address"
                 .Switch = "srcaddr="
                 ' Addresses, masks and ports are free-text fields with no list of allowed values.
-                .InputControlType = MyCommandItem.InputControlTypeEnum.TextBox_withUserValueEditing
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -61,7 +61,7 @@ Module IPSecurity_Dynamic_Show_Rule
                 .Index = 2
                 .DisplayName = "Source Mask"
                 .Switch = "srcmask="
-                .InputControlType = MyCommandItem.InputControlTypeEnum.TextBox_withUserValueEditing
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -77,7 +77,7 @@ Module IPSecurity_Dynamic_Show_Rule
                 .Index = 3
                 .DisplayName = "Destination Address"
                 .Switch = "dstaddr="
-                .InputControlType = MyCommandItem.InputControlTypeEnum.TextBox_withUserValueEditing
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -90,7 +90,7 @@ Module IPSecurity_Dynamic_Show_Rule
                 .Index = 4
                 .DisplayName = "Destination Mask"
                 .Switch = "dstmask="
-                .InputControlType = MyCommandItem.InputControlTypeEnum.TextBox_withUserValueEditing
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -103,7 +103,7 @@ Module IPSecurity_Dynamic_Show_Rule
                 .Index = 5
                 .DisplayName = "Protocol"
                 .Switch = "protocol="
-                .InputControlType = MyCommandItem.InputControlTypeEnum.ComboBox_withUserInputValueEditing_IfOpeCodeAvailable
+                .InputControlType = Declarations.InputControlTypeEnum.TextAndComboBox
                 ' Five entries, 0 to 4. Count is set after them and must stay equal to the number
                 ' of entries.
                 ReDim .ComboBoxItems.Item(4)
@@ -136,7 +136,7 @@ Module IPSecurity_Dynamic_Show_Rule
                 .Index = 6
                 .DisplayName = "Source Port"
                 .Switch = "srcport="
-                .InputControlType = MyCommandItem.InputControlTypeEnum.TextBox_withUserValueEditing
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -149,7 +149,7 @@ Module IPSecurity_Dynamic_Show_Rule
                 .Index = 7
                 .DisplayName = "Destination Port"
                 .Switch = "dstport="
-                .InputControlType = MyCommandItem.InputControlTypeEnum.TextBox_withUserValueEditing
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -162,7 +162,7 @@ Module IPSecurity_Dynamic_Show_Rule
                 .Index = 8
                 .DisplayName = "Action In bound"
                 .Switch = "actioninbound="
-                .InputControlType = MyCommandItem.InputControlTypeEnum.ComboBox_withUserInputValueEditing_IfOpeCodeAvailable
+                .InputControlType = Declarations.InputControlTypeEnum.TextAndComboBox
                 ' Three actions, 0 to 2, to match Count = 3. The outbound list below repeats the
                 ' same three values.
                 ReDim .ComboBoxItems.Item(2)
@@ -184,7 +184,7 @@ Module IPSecurity_Dynamic_Show_Rule
                 .Index = 9
                 .DisplayName = "Action Out bound"
                 .Switch = "actionoutbound="
-                .InputControlType = MyCommandItem.InputControlTypeEnum.ComboBox_withUserInputValueEditing_IfOpeCodeAvailable
+                .InputControlType = Declarations.InputControlTypeEnum.TextAndComboBox
                 ReDim .ComboBoxItems.Item(2)
                 .ComboBoxItems.Item(0).DisplayName = "Permit"
                 .ComboBoxItems.Item(0).Switch = "permit"
@@ -204,7 +204,7 @@ Module IPSecurity_Dynamic_Show_Rule
                 .Index = 10
                 .DisplayName = "Resolve DNS"
                 .Switch = "resolvedns="
-                .InputControlType = MyCommandItem.InputControlTypeEnum.ComboBox_withUserInputValueEditing_IfOpeCodeAvailable
+                .InputControlType = Declarations.InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 ' Takes the shared yes/no list instead of building one here.
                 .ComboBoxItems = yesNoCombO_

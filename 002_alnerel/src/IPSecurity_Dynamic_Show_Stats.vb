@@ -22,7 +22,7 @@ Module IPSecurity_Dynamic_Show_Stats
             ' The switch ends in "=" so the chosen value can follow it directly. For example,
             ' "type=" and "ike" give type=ike.
             .Item(0).Switch = "type="
-            .Item(0).InputControlType = MyCommandItem.InputControlTypeEnum.ComboBox_withUserInputValueEditing_IfOpeCodeAvailable
+            .Item(0).InputControlType = Declarations.InputControlTypeEnum.TextAndComboBox
             .Item(0).AutoQuote = True
             ' Three entries, 0 to 2, to match Count = 3.
             ReDim .Item(0).ComboBoxItems.Item(2)

@@ -25,7 +25,7 @@ Friend Module IPSecurity_Static_Add_Filter
             .Index = 0
             .DisplayName = "Filter List"           'displayName
             .Switch = "filterlist="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -43,7 +43,7 @@ Friend Module IPSecurity_Static_Add_Filter
             .Index = 1
             .DisplayName = "Source Address"           'displayName
             .Switch = "srcaddr="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' The source and destination addresses are required along with the filter list. Masks
             ' and ports may be left empty.
@@ -61,7 +61,7 @@ Friend Module IPSecurity_Static_Add_Filter
             .Index = 2
             .DisplayName = "Source Mask"           'displayName
             .Switch = "srcmask="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -75,7 +75,7 @@ Friend Module IPSecurity_Static_Add_Filter
             .Index = 3
             .DisplayName = "Destination Address"           'displayName
             .Switch = "dstaddr="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -90,7 +90,7 @@ Friend Module IPSecurity_Static_Add_Filter
             .Index = 4
             .DisplayName = "Destination Mask"           'displayName
             .Switch = "dstmask="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -105,7 +105,7 @@ Friend Module IPSecurity_Static_Add_Filter
             .Index = 5
             .DisplayName = "Description"           'displayName
             .Switch = "description="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -120,7 +120,7 @@ Friend Module IPSecurity_Static_Add_Filter
             .Index = 6
             .DisplayName = "Protocol"           'displayName
             .Switch = "protocol="
-            .InputControlType = MyControlType.MyComboBoxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' ReDim takes the upper bound, so 4 yields five entries, matching Count = 5 below.
             ' Adding a protocol means raising both.
             ReDim .ComboBoxItems.Item(4)
@@ -151,7 +151,7 @@ Friend Module IPSecurity_Static_Add_Filter
             .Index = 7
             .DisplayName = "Mirrored"           'displayName
             .Switch = "mirrored="
-            .InputControlType = MyControlType.MyComboBoxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems = yesNoCombo_
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -165,7 +165,7 @@ Friend Module IPSecurity_Static_Add_Filter
             .Index = 8
             .DisplayName = "Source Port"           'displayName
             .Switch = "srcport="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -178,7 +178,7 @@ Friend Module IPSecurity_Static_Add_Filter
             .Index = 9
             .DisplayName = "Destination Port"           'displayName
             .Switch = "dstport="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -21,7 +21,7 @@ Friend Module IPSecurity_Static_Add_FilterAction
             .Index = 0
             .DisplayName = "Name"           'displayName
             .Switch = "name="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' Name is the only required option here. Every other setting may be left empty.
             .IsRequired = True
@@ -38,7 +38,7 @@ Friend Module IPSecurity_Static_Add_FilterAction
             .Index = 1
             .DisplayName = "Description"           'displayName
             .Switch = "description="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -52,7 +52,7 @@ Friend Module IPSecurity_Static_Add_FilterAction
             .Index = 2
             .DisplayName = "QM Perfect Forward Secrecy"           'displayName
             .Switch = "qmpfs="
-            .InputControlType = MyControlType.MyComboBoxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             ' Yes/no choices come from the shared yesNoCombo_ list rather than a local one. A
             ' change to that list reaches every option assigned from it, in all these menus.
@@ -68,7 +68,7 @@ Friend Module IPSecurity_Static_Add_FilterAction
             .Index = 3
             .DisplayName = "In Pass"           'displayName
             .Switch = "inpass="
-            .InputControlType = MyControlType.MyComboBoxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ComboBoxItems = yesNoCombo_
             .ConcatenateTextValueToPrevText = True
@@ -83,7 +83,7 @@ Friend Module IPSecurity_Static_Add_FilterAction
             .Index = 4
             .DisplayName = "Soft"           'displayName
             .Switch = "soft="
-            .InputControlType = MyControlType.MyComboBoxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems = yesNoCombo_
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -97,7 +97,7 @@ Friend Module IPSecurity_Static_Add_FilterAction
            .Index = 5
             .DisplayName = "Action"           'displayName
             .Switch = "action="
-            .InputControlType = MyControlType.MyComboBoxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' An upper bound of 2 gives three entries, matching Count = 3. Keep the two in step
             ' when adding an action.
             ReDim .ComboBoxItems.Item(2)
@@ -124,7 +124,7 @@ Friend Module IPSecurity_Static_Add_FilterAction
             .Index = 6
             .DisplayName = "QM Security Methods"           'displayName
             .Switch = "qmsecmethods="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 13

@@ -20,7 +20,7 @@ Friend Module IPSecurity_Static_Add_FilterList
             .Index = 0
             .DisplayName = "Name"           'displayName
             .Switch = "name="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -35,7 +35,7 @@ Friend Module IPSecurity_Static_Add_FilterList
             .Index = 1
             .DisplayName = "Description"           'displayName
             .Switch = "description="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

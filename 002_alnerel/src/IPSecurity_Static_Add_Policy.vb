@@ -21,7 +21,7 @@ Friend Module IPSecurity_Static_Add_Policy
             .Index = 0
             .DisplayName = "Name"           'displayName
             .Switch = "name="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' Only Name is required. Every other policy setting is optional.
             .IsRequired = True
@@ -41,7 +41,7 @@ Friend Module IPSecurity_Static_Add_Policy
             .Index = 1
             .DisplayName = "Description"           'displayName
             .Switch = "description="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -56,7 +56,7 @@ Friend Module IPSecurity_Static_Add_Policy
             .Index = 2
             .DisplayName = "MM Perfect Forward Secrecy"           'displayName
             .Switch = "mmpfs="
-            .InputControlType = MyControlType.MyComboBoxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             ' This uses the same shared yes/no list as the other yes/no options.
             .ComboBoxItems = yesNoCombo_
@@ -74,7 +74,7 @@ Friend Module IPSecurity_Static_Add_Policy
             ' others.
             .DisplayName = "Quick Modes Per Main Mode"           'displayName
             .Switch = "qmpermm="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -91,7 +91,7 @@ Friend Module IPSecurity_Static_Add_Policy
             ' data limits the value to a number of minutes.
             .DisplayName = "MM Life Time (Minutes)"           'displayName
             .Switch = "mmlifetime="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -106,7 +106,7 @@ Friend Module IPSecurity_Static_Add_Policy
             .Index = 5
             .DisplayName = "Activate Default Rule"           'displayName
             .Switch = "activatedefaultrule="
-            .InputControlType = MyControlType.MyComboBoxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems = yesNoCombo_
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -123,7 +123,7 @@ Friend Module IPSecurity_Static_Add_Policy
             ' the value to a number.
             .DisplayName = "Polling Interval (Minutes)"           'displayName
             .Switch = "pollinginterval="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -138,7 +138,7 @@ Friend Module IPSecurity_Static_Add_Policy
             .Index = 7
             .DisplayName = "Assign"           'displayName
             .Switch = "assign="
-            .InputControlType = MyControlType.MyComboBoxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems = yesNoCombo_
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -155,7 +155,7 @@ Friend Module IPSecurity_Static_Add_Policy
             .DisplayName = "MM Security Methods"           'displayName
             ' Security methods are entered as one free-text value and quoted as a whole.
             .Switch = "mmsecmethods="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -20,7 +20,7 @@ Friend Module IPSecurity_Static_Add_Rule
             .Index = 0
             .DisplayName = "Name"           'displayName
             .Switch = "name="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' A rule ties a policy, a filter list and a filter action together under its own name.
             ' Those four options are the required ones; everything after Index 3 is optional.
@@ -37,7 +37,7 @@ Friend Module IPSecurity_Static_Add_Rule
             .DisplayName = "Policy"           'displayName
             ' The value is the name of a policy, as entered in the policy menu's Name option.
             .Switch = "policy="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -55,7 +55,7 @@ Friend Module IPSecurity_Static_Add_Rule
             ' The value is the name of a filter list, as entered in the filter list menu's Name
             ' option.
             .Switch = "filterlist="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
 
@@ -73,7 +73,7 @@ Friend Module IPSecurity_Static_Add_Rule
             ' The value is the name of a filter action, as entered in the filter action menu's
             ' Name option.
             .Switch = "filteraction="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .IsRequired = True
@@ -92,7 +92,7 @@ Friend Module IPSecurity_Static_Add_Rule
             ' Only the end point address is entered here. Leaving it empty leaves tunnel= out of
             ' the required set.
             .Switch = "tunnel="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -107,7 +107,7 @@ Friend Module IPSecurity_Static_Add_Rule
             .Index = 5
             .DisplayName = "Connection Type"           'displayName
             .Switch = "conntype="
-            .InputControlType = MyControlType.MyComboBoxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
 
             ' An upper bound of 2 gives three entries, matching Count = 3.
             ReDim .ComboBoxItems.Item(2)
@@ -135,7 +135,7 @@ Friend Module IPSecurity_Static_Add_Rule
             .Index = 6
             .DisplayName = "Activate"           'displayName
             .Switch = "activate="
-            .InputControlType = MyControlType.MyComboBoxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems = yesNoCombo_
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -150,7 +150,7 @@ Friend Module IPSecurity_Static_Add_Rule
             .Index = 7
             .DisplayName = "Description"           'displayName
             .Switch = "description="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -168,7 +168,7 @@ Friend Module IPSecurity_Static_Add_Rule
             ' Kerberos, psk and rootca are separate authentication options, each optional here.
             ' Kerberos is a yes/no choice, while the other two take typed text.
             .Switch = "kerberos="
-            .InputControlType = MyControlType.MyComboBoxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems = yesNoCombo_
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -183,7 +183,7 @@ Friend Module IPSecurity_Static_Add_Rule
             .DisplayName = "Provide Authentication Using Preshared Key"           'displayName
             ' The preshared key is typed as free text and quoted like the other text options.
             .Switch = "psk="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -198,7 +198,7 @@ Friend Module IPSecurity_Static_Add_Rule
             .Index = 10
             .DisplayName = "Provide Authentication Using Root Certificate"           'displayName
             .Switch = "rootca="
-            .InputControlType = MyControlType.MyTextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -20,7 +20,7 @@ Module IPSecurity_Static_Show_All
                 .Index = 0
                 .DisplayName = "Format"
                 .Switch = "format="
-                .InputControlType = Declarations.Enum_InputControlType.ComboBox_TextNotEditable
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ' Two choices need an upper bound of 1. ComboBoxItems.Count on the next line must
                 ' stay equal to the number of slots.
@@ -41,7 +41,7 @@ Module IPSecurity_Static_Show_All
                 .Index = 1
                 .DisplayName = "Wide"
                 .Switch = "wide="
-                .InputControlType = Declarations.Enum_InputControlType.ComboBox_TextNotEditable
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ComboBoxItems = Declarations.yesNoCombO_
                 .ConcatenateTextValueToPrevText = True

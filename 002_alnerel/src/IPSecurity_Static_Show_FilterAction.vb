@@ -21,7 +21,7 @@ Module IPSecurity_Static_Show_FilterAction
                 ' Names the other two members of the Name/Rule/All group by their Switch text.
                 ' These strings must stay equal to the sibling Switch values.
                 .DependencyPolicies = "rule=^14~0,all^14~0"
-                .InputControlType = Declarations.Enum_InputControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 ' Each entry is a sibling Switch text ended by "-". Name excludes All and Rule,
@@ -37,7 +37,7 @@ Module IPSecurity_Static_Show_FilterAction
                 .DisplayName = "Rule"
                 .Switch = "rule="
                 .DependencyPolicies = "name=^14~0,all^14~0"
-                .InputControlType = Declarations.Enum_InputControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ExclusiveList = "all-name=-"
@@ -55,7 +55,7 @@ Module IPSecurity_Static_Show_FilterAction
                 ' Renaming any Switch in the group means editing the DependencyPolicies and
                 ' ExclusiveList strings of the other two items as well.
                 .DependencyPolicies = "name=^14~0,rule=^14~0"
-                .InputControlType = Declarations.Enum_InputControlType.CheckBox
+                .InputControlType = Declarations.InputControlTypeEnum.CheckBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ExclusiveList = "name=-rule=-"
@@ -68,7 +68,7 @@ Module IPSecurity_Static_Show_FilterAction
                 .Index = 3
                 .DisplayName = "Level"
                 .Switch = "level="
-                .InputControlType = Declarations.Enum_InputControlType.ComboBox_TextNotEditable
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -88,7 +88,7 @@ Module IPSecurity_Static_Show_FilterAction
                 .Index = 4
                 .DisplayName = "Format"
                 .Switch = "format="
-                .InputControlType = Declarations.Enum_InputControlType.ComboBox_TextNotEditable
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Count = 2
@@ -105,7 +105,7 @@ Module IPSecurity_Static_Show_FilterAction
                 .Index = 5
                 .DisplayName = "Wide"
                 .Switch = "wide="
-                .InputControlType = Declarations.Enum_InputControlType.ComboBox_TextNotEditable
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ComboBoxItems = Declarations.yesNoCombO_
                 .ConcatenateTextValueToPrevText = True

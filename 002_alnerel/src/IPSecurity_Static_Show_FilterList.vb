@@ -23,7 +23,7 @@ Module IPSecurity_Static_Show_FilterList
                 ' Refers to Rule and All by their exact Switch text, "rule=" with its "=" and
                 ' "all" without one.
                 .DependencyPolicies = "rule=^14~0,all^14~0"
-                .InputControlType = Declarations.Enum_InputControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 ' Uses Switch texts ended by "-". Choosing Name rules out All and Rule, and those
@@ -39,7 +39,7 @@ Module IPSecurity_Static_Show_FilterList
                 .DisplayName = "Rule"
                 .Switch = "rule="
                 .DependencyPolicies = "name=^14~0,all^14~0"
-                .InputControlType = Declarations.Enum_InputControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ExclusiveList = "all-name=-"
@@ -55,7 +55,7 @@ Module IPSecurity_Static_Show_FilterList
                 ' All depends on the two text selectors. Its own Switch has no "=" because the
                 ' check box adds the word alone.
                 .DependencyPolicies = "name=^14~0,rule=^14~0"
-                .InputControlType = Declarations.Enum_InputControlType.CheckBox
+                .InputControlType = Declarations.InputControlTypeEnum.CheckBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ExclusiveList = "name=-rule=-"
@@ -68,7 +68,7 @@ Module IPSecurity_Static_Show_FilterList
                 .Index = 3
                 .DisplayName = "Level"
                 .Switch = "level="
-                .InputControlType = Declarations.Enum_InputControlType.ComboBox_TextNotEditable
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -85,7 +85,7 @@ Module IPSecurity_Static_Show_FilterList
                 .Index = 4
                 .DisplayName = "Format"
                 .Switch = "format="
-                .InputControlType = Declarations.Enum_InputControlType.ComboBox_TextNotEditable
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Count = 2
@@ -102,7 +102,7 @@ Module IPSecurity_Static_Show_FilterList
                 .Index = 5
                 .DisplayName = "Resolve DNS"
                 .Switch = "resolvedns="
-                .InputControlType = Declarations.Enum_InputControlType.ComboBox_TextNotEditable
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ' Takes its choices from Declarations.yesNoCombO_, the same list Wide uses.
                 .ComboBoxItems = Declarations.yesNoCombO_
@@ -116,7 +116,7 @@ Module IPSecurity_Static_Show_FilterList
                 .Index = 6
                 .DisplayName = "Wide"
                 .Switch = "wide="
-                .InputControlType = Declarations.Enum_InputControlType.ComboBox_TextNotEditable
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ComboBoxItems = Declarations.yesNoCombO_
                 .ConcatenateTextValueToPrevText = True

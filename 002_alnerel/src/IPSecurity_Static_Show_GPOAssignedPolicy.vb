@@ -18,7 +18,7 @@ Module IPSecurity_Static_Show_GPOAssignedPolicy
                 .Index = 0
                 .DisplayName = "Name"
                 .Switch = "name="
-                .InputControlType = Declarations.Enum_InputControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_

@@ -21,7 +21,7 @@ Module IPSecurity_Static_Show_Policy
                 ' Refers only to All, the one other member of the group. The policy options have
                 ' no Rule item.
                 .DependencyPolicies = "all^14~0"
-                .InputControlType = Declarations.Enum_InputControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 ' "all-" is All's Switch text plus the "-" separator. All lists "name=-" in
@@ -38,7 +38,7 @@ Module IPSecurity_Static_Show_Policy
                 ' The bare word "all" has no "=" because the check box adds the word alone.
                 .Switch = "all"
                 .DependencyPolicies = "name=^14~0"
-                .InputControlType = Declarations.Enum_InputControlType.CheckBox
+                .InputControlType = Declarations.InputControlTypeEnum.CheckBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ExclusiveList = "name=-"
@@ -51,7 +51,7 @@ Module IPSecurity_Static_Show_Policy
                 .Index = 2
                 .DisplayName = "Level"
                 .Switch = "level="
-                .InputControlType = Declarations.Enum_InputControlType.ComboBox_TextNotEditable
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -70,7 +70,7 @@ Module IPSecurity_Static_Show_Policy
                 .Index = 3
                 .DisplayName = "Format"
                 .Switch = "format="
-                .InputControlType = Declarations.Enum_InputControlType.ComboBox_TextNotEditable
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Count = 2
@@ -87,7 +87,7 @@ Module IPSecurity_Static_Show_Policy
                 .Index = 4
                 .DisplayName = "Wide"
                 .Switch = "wide="
-                .InputControlType = Declarations.Enum_InputControlType.ComboBox_TextNotEditable
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ComboBoxItems = Declarations.yesNoCombO_
                 .ConcatenateTextValueToPrevText = True

@@ -21,7 +21,7 @@ Module IPSecurity_Static_Show_Rule
                 ' Lists the other three selectors by Switch text. Each of the four selectors lists
                 ' the other three, so adding a selector means editing all four.
                 .DependencyPolicies = "id=^14~0,default^14~0,all^14~0"
-                .InputControlType = Declarations.Enum_InputControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 ' Entries are Switch texts, each ended by "-". Text items keep their "=" (id=) and
@@ -38,7 +38,7 @@ Module IPSecurity_Static_Show_Rule
                 .DisplayName = "ID"
                 .Switch = "id="
                 .DependencyPolicies = "name=^14~0,default^14~0,all^14~0"
-                .InputControlType = Declarations.Enum_InputControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ExclusiveList = "all-name=-default-"
@@ -52,7 +52,7 @@ Module IPSecurity_Static_Show_Rule
                 .DisplayName = "All"
                 .Switch = "all"
                 .DependencyPolicies = "name=^14~0,default^14~0,id=^14~0"
-                .InputControlType = Declarations.Enum_InputControlType.CheckBox
+                .InputControlType = Declarations.InputControlTypeEnum.CheckBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ExclusiveList = "name=-id=-default-"
@@ -68,7 +68,7 @@ Module IPSecurity_Static_Show_Rule
                 ' value.
                 .Switch = "default"
                 .DependencyPolicies = "name=^14~0,all^14~0,id=^14~0"
-                .InputControlType = Declarations.Enum_InputControlType.CheckBox
+                .InputControlType = Declarations.InputControlTypeEnum.CheckBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ExclusiveList = "name=-id=-all-"
@@ -81,7 +81,7 @@ Module IPSecurity_Static_Show_Rule
                 .Index = 4
                 .DisplayName = "Policy"
                 .Switch = "policy="
-                .InputControlType = Declarations.Enum_InputControlType.TextBox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' Policy is required but appears in no dependency or exclusion string, so it
                 ' combines with any of the four selectors.
@@ -95,7 +95,7 @@ Module IPSecurity_Static_Show_Rule
                 .Index = 5
                 .DisplayName = "Type"
                 .Switch = "type="
-                .InputControlType = Declarations.Enum_InputControlType.ComboBox_TextNotEditable
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -116,7 +116,7 @@ Module IPSecurity_Static_Show_Rule
                 .Index = 6
                 .DisplayName = "Level"
                 .Switch = "level="
-                .InputControlType = Declarations.Enum_InputControlType.ComboBox_TextNotEditable
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -133,7 +133,7 @@ Module IPSecurity_Static_Show_Rule
                 .Index = 7
                 .DisplayName = "Format"
                 .Switch = "format="
-                .InputControlType = Declarations.Enum_InputControlType.ComboBox_TextNotEditable
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Count = 2
@@ -150,7 +150,7 @@ Module IPSecurity_Static_Show_Rule
                 .Index = 8
                 .DisplayName = "Wide"
                 .Switch = "wide="
-                .InputControlType = Declarations.Enum_InputControlType.ComboBox_TextNotEditable
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ComboBoxItems = Declarations.yesNoCombO_
                 .ConcatenateTextValueToPrevText = True

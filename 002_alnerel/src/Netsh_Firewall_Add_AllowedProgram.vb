@@ -21,7 +21,7 @@ Module Netsh_Firewall_Add_AllowedProgram
         o.Index = Ind
         o.DisplayName = "Program"
         o.Switch = "program="
-        o.InputControlType = EditorInput_Type.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         ' The path can come from a file-open dialog, but it is still text box input, so it can
         ' also be typed.
         o.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
@@ -39,7 +39,7 @@ Module Netsh_Firewall_Add_AllowedProgram
         o.Index = Ind
         o.DisplayName = "Program Name"
         o.Switch = "name="
-        o.InputControlType = EditorInput_Type.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.IsRequired = True
         o.AutoQuote = True
         o.ConcatenateTextValueToPrevText = True
@@ -54,7 +54,7 @@ Module Netsh_Firewall_Add_AllowedProgram
         o.Index = Ind
         o.DisplayName = "Program Mode (Block Or Allow)"
         o.Switch = "mode="
-        o.InputControlType = EditorInput_Type.ComboBoxList
+        o.InputControlType = InputControlTypeEnum.ComboBox
         ' Upper bound 1 gives two slots; Count 2 must match it.
         ReDim o.ComboBoxItems.Item(1)
         o.ComboBoxItems.Count = 2
@@ -78,7 +78,7 @@ Module Netsh_Firewall_Add_AllowedProgram
         o.Index = Ind
         o.DisplayName = "Program Scope"
         o.Switch = "scope="
-        o.InputControlType = EditorInput_Type.ComboBoxList
+        o.InputControlType = InputControlTypeEnum.ComboBox
         ' Three choices, upper bound 2.
         ReDim o.ComboBoxItems.Item(2)
         o.ComboBoxItems.Count = 3
@@ -104,7 +104,7 @@ Module Netsh_Firewall_Add_AllowedProgram
         ' Names the scope option's "custom" choice. Keep it in step with that switch and choice
         ' text.
         o.DependencyPolicies = "scope=custom^13~24"
-        o.InputControlType = EditorInput_Type.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         o.SyntaxPosition = sp
@@ -117,7 +117,7 @@ Module Netsh_Firewall_Add_AllowedProgram
         o.Index = Ind
         o.DisplayName = "Configuration Profile"
         o.Switch = "profile="
-        o.InputControlType = EditorInput_Type.ComboBoxList
+        o.InputControlType = InputControlTypeEnum.ComboBox
         ' Four choices, upper bound 3.
         ReDim o.ComboBoxItems.Item(3)
         o.ComboBoxItems.Count = 4

@@ -21,7 +21,7 @@ Module Netsh_Firewall_Delete_AllowedProgram
         o.Index = Ind
         o.DisplayName = "Program"
         o.Switch = "program="
-        o.InputControlType = EditorInput_Type.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         o.IsRequired = True
         o.AutoQuote = True
@@ -37,7 +37,7 @@ Module Netsh_Firewall_Delete_AllowedProgram
         o.Index = Ind
         o.DisplayName = "Configuration Profile"
         o.Switch = "profile="
-        o.InputControlType = EditorInput_Type.ComboBoxList
+        o.InputControlType = InputControlTypeEnum.ComboBox
         ' Four choices, upper bound 3, matching Count 4.
         ReDim o.ComboBoxItems.Item(3)
         o.ComboBoxItems.Count = 4

@@ -23,7 +23,7 @@ Module Netsh_Firewall_Delete_PortOpening
         o.Index = Ind
         o.DisplayName = "Protocol"
         o.Switch = "protocol="
-        o.InputControlType = EditorInput_Type.ComboBoxList
+        o.InputControlType = InputControlTypeEnum.ComboBox
         o.IsRequired = True
         ' Three choices, upper bound 2; Count 3 must match.
         ReDim o.ComboBoxItems.Item(2)
@@ -49,7 +49,7 @@ Module Netsh_Firewall_Delete_PortOpening
         o.Index = Ind
         o.DisplayName = "Port"
         o.Switch = "port="
-        o.InputControlType = EditorInput_Type.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.IsRequired = True
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -63,7 +63,7 @@ Module Netsh_Firewall_Delete_PortOpening
         o.Index = Ind
         o.DisplayName = "Configuration Profile"
         o.Switch = "profile="
-        o.InputControlType = EditorInput_Type.ComboBoxList
+        o.InputControlType = InputControlTypeEnum.ComboBox
         ' Four choices, upper bound 3.
         ReDim o.ComboBoxItems.Item(3)
         o.ComboBoxItems.Count = 4

@@ -47,7 +47,7 @@ Module Netsh_Firewall_Set_ICMPSetting
             NewItm.Index = IDX
             NewItm.DisplayName = "ICMP Type"
             NewItm.Switch = "type="
-            NewItm.InputControlType = FrmInputControlTypeStruct.ComboBox
+            NewItm.InputControlType = InputControlTypeEnum.ComboBox
             NewItm.IsRequired = True
             ' The bound is the last index, so Item(10) gives slots 0 to 10. That is eleven slots,
             ' matching Count and the eleven choices below. To add a choice, raise both.
@@ -112,7 +112,7 @@ Module Netsh_Firewall_Set_ICMPSetting
             NewItm.DisplayName = "ICMP Mode (Block Or Allow)"
             ' Unlike type=, this entry and profile= below do not set IsRequired.
             NewItm.Switch = "mode="
-            NewItm.InputControlType = FrmInputControlTypeStruct.ComboBox
+            NewItm.InputControlType = InputControlTypeEnum.ComboBox
             ' Two choices: bound 1, Count 2.
             ReDim NewItm.ComboBoxItems.Item(1)
             NewItm.ComboBoxItems.Count = 2
@@ -139,7 +139,7 @@ Module Netsh_Firewall_Set_ICMPSetting
             NewItm.Index = IDX
             NewItm.DisplayName = "Configuration Profile"
             NewItm.Switch = "profile="
-            NewItm.InputControlType = FrmInputControlTypeStruct.ComboBox
+            NewItm.InputControlType = InputControlTypeEnum.ComboBox
             ' Four choices: bound 3 gives slots 0 to 3.
             ReDim NewItm.ComboBoxItems.Item(3)
             NewItm.ComboBoxItems.Count = 4

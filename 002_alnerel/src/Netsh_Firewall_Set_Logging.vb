@@ -47,7 +47,7 @@ Module Netsh_Firewall_Set_Logging
             ' DependencyPolicies. A new logging option must be added to every one of these lists
             ' and be given its own list.
             NewItm.DependencyPolicies = "maxfilesize=^14~0,droppedpackets=^14~0,connections=^14~0"
-            NewItm.InputControlType = FrmInputControlTypeStruct.Default_FullAdressBrowse
+            NewItm.InputControlType = InputControlTypeEnum.TextBox
             NewItm.BrowseDialogType = BrowseDialogTypeStruct.FileSave
             ' All four options in this menu are marked required.
             NewItm.IsRequired = True
@@ -68,7 +68,7 @@ Module Netsh_Firewall_Set_Logging
             NewItm.DisplayName = "Maximum File Size"
             NewItm.Switch = "maxfilesize="
             NewItm.DependencyPolicies = "filelocation=^14~0,droppedpackets=^14~0,connections=^14~0"
-            NewItm.InputControlType = FrmInputControlTypeStruct.Default_FullAdressBrowse
+            NewItm.InputControlType = InputControlTypeEnum.TextBox
             NewItm.IsRequired = True
             NewItm.ConcatenateTextValueToPrevText = True
             NewItm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -85,7 +85,7 @@ Module Netsh_Firewall_Set_Logging
             NewItm.DisplayName = "Dropped Packets Logging"
             NewItm.Switch = "droppedpackets="
             NewItm.DependencyPolicies = "filelocation=^14~0,maxfilesize=^14~0,connections=^14~0"
-            NewItm.InputControlType = FrmInputControlTypeStruct.ComboBox
+            NewItm.InputControlType = InputControlTypeEnum.ComboBox
             NewItm.IsRequired = True
             ' Bound 1 gives two slots, matching Count 2 and the enable and disable pair.
             ReDim NewItm.ComboBoxItems.Item(1)
@@ -117,7 +117,7 @@ Module Netsh_Firewall_Set_Logging
             NewItm.DisplayName = "Successful Connections Logging"
             NewItm.Switch = "connections="
             NewItm.DependencyPolicies = "filelocation=^14~0,maxfilesize=^14~0,droppedpackets=^14~0"
-            NewItm.InputControlType = FrmInputControlTypeStruct.ComboBox
+            NewItm.InputControlType = InputControlTypeEnum.ComboBox
             NewItm.IsRequired = True
             ReDim NewItm.ComboBoxItems.Item(1)
             NewItm.ComboBoxItems.Count = 2

@@ -44,7 +44,7 @@ Module Netsh_Firewall_Set_McastBcastRsp
             NewItm.Index = IDX
             NewItm.DisplayName = "Mode (Block Or Allow)"
             NewItm.Switch = "mode="
-            NewItm.InputControlType = FrmInputControlTypeStruct.ComboBox
+            NewItm.InputControlType = InputControlTypeEnum.ComboBox
             ' Only mode= is required; profile= below is not.
             NewItm.IsRequired = True
             ' Bound 1 gives slots 0 and 1, matching Count 2.
@@ -75,7 +75,7 @@ Module Netsh_Firewall_Set_McastBcastRsp
             NewItm.Index = IDX
             NewItm.DisplayName = "Configuration Profile"
             NewItm.Switch = "profile="
-            NewItm.InputControlType = FrmInputControlTypeStruct.ComboBox
+            NewItm.InputControlType = InputControlTypeEnum.ComboBox
             ' Bound 3 gives four slots for the four profile choices. Count must match.
             ReDim NewItm.ComboBoxItems.Item(3)
             NewItm.ComboBoxItems.Count = 4

@@ -44,7 +44,7 @@ Module Netsh_Firewall_Set_Notifications
             NewItm.Index = IDX
             NewItm.DisplayName = "Notification Mode"
             NewItm.Switch = "mode="
-            NewItm.InputControlType = FrmInputControlTypeStruct.ComboBox
+            NewItm.InputControlType = InputControlTypeEnum.ComboBox
             ' The mode entry is required; the profile entry is left without IsRequired.
             NewItm.IsRequired = True
             ' Two slots, 0 and 1, for enable and disable; Count is 2.
@@ -77,7 +77,7 @@ Module Netsh_Firewall_Set_Notifications
             NewItm.Index = IDX
             NewItm.DisplayName = "Configuration Profile"
             NewItm.Switch = "profile="
-            NewItm.InputControlType = FrmInputControlTypeStruct.ComboBox
+            NewItm.InputControlType = InputControlTypeEnum.ComboBox
             ' Bound 3 means slots 0 to 3, which is four choices, equal to Count.
             ReDim NewItm.ComboBoxItems.Item(3)
             NewItm.ComboBoxItems.Count = 4

@@ -24,7 +24,7 @@ Module Netsh_Firewall_Set_OPMode
                 .Index = index
                 .DisplayName = "Firewall Operational State"
                 .Switch = "mode="
-                .InputControlType = Declarations.InputControlTypes.CTL_COMBOBOX
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 ' ReDim takes the upper bound, so 1 means two entries. Count must equal that bound
                 ' plus one.
@@ -57,7 +57,7 @@ Module Netsh_Firewall_Set_OPMode
                 .Index = index
                 .DisplayName = "Exceptions"
                 .Switch = "exceptions="
-                .InputControlType = Declarations.InputControlTypes.CTL_COMBOBOX
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Count = 2
                 Declarations.IncrementComboIndex(True, True)
@@ -81,7 +81,7 @@ Module Netsh_Firewall_Set_OPMode
                 .Index = index
                 .DisplayName = "Configuration Profile"
                 .Switch = "profile="
-                .InputControlType = Declarations.InputControlTypes.CTL_COMBOBOX
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 ReDim .ComboBoxItems.Item(3)
                 .ComboBoxItems.Count = 4
                 Declarations.IncrementComboIndex(True, True)

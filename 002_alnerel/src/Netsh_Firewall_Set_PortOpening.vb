@@ -27,7 +27,7 @@ Module Netsh_Firewall_Set_PortOpening
                 .Index = index
                 .DisplayName = "Protocol"
                 .Switch = "protocol="
-                .InputControlType = Declarations.InputControlTypes.CTL_COMBOBOX
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 ' Upper bound 2 holds the three protocols. Count must stay 3, with three
                 ' DisplayName/Switch pairs below.
@@ -59,7 +59,7 @@ Module Netsh_Firewall_Set_PortOpening
                 .Switch = "port="
                 ' Nothing here limits the port to digits or a range. The text box passes on
                 ' whatever is typed.
-                .InputControlType = Declarations.InputControlTypes.CTL_TEXTBOX
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -77,7 +77,7 @@ Module Netsh_Firewall_Set_PortOpening
                 .Index = index
                 .DisplayName = "Port Name"
                 .Switch = "name="
-                .InputControlType = Declarations.InputControlTypes.CTL_TEXTBOX
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 ' Only the name is quoted, since it is free text. A name with spaces would
                 ' otherwise split into several netsh arguments.
                 .AutoQuote = True
@@ -96,7 +96,7 @@ Module Netsh_Firewall_Set_PortOpening
                 .Index = index
                 .DisplayName = "Port Mode (Block Or Allow)"
                 .Switch = "mode="
-                .InputControlType = Declarations.InputControlTypes.CTL_COMBOBOX
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Count = 2
                 Declarations.IncrementComboIndex(True, True)
@@ -119,7 +119,7 @@ Module Netsh_Firewall_Set_PortOpening
                 .Index = index
                 .DisplayName = "Port Scope"
                 .Switch = "scope="
-                .InputControlType = Declarations.InputControlTypes.CTL_COMBOBOX
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 ' The custom entry's switch must stay "custom", because the addresses option below
                 ' refers to it by that text.
                 ReDim .ComboBoxItems.Item(2)
@@ -150,7 +150,7 @@ Module Netsh_Firewall_Set_PortOpening
                 ' The policy names the scope switch and its custom value, not an item index.
                 ' Renaming either one in the scope list must be mirrored here.
                 .DependencyPolicies = "scope=custom^13~24"
-                .InputControlType = Declarations.InputControlTypes.CTL_TEXTBOX
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition
@@ -167,7 +167,7 @@ Module Netsh_Firewall_Set_PortOpening
                 .Index = index
                 .DisplayName = "Configuration Profile"
                 .Switch = "profile="
-                .InputControlType = Declarations.InputControlTypes.CTL_COMBOBOX
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 ' This profile list also appears word for word in the opmode and service menus. A
                 ' change to one copy does not reach the others.
                 ReDim .ComboBoxItems.Item(3)

@@ -27,7 +27,7 @@ Module Netsh_Firewall_Set_Service
                 .Index = index
                 .DisplayName = "Type"
                 .Switch = "type="
-                .InputControlType = Declarations.InputControlTypes.CTL_COMBOBOX
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 ' Upper bound 4 gives five service types. Count, this bound and the number of
                 ' DisplayName/Switch pairs must all agree at 5.
@@ -61,7 +61,7 @@ Module Netsh_Firewall_Set_Service
                 .Index = index
                 .DisplayName = "Service Mode (Block Or Allow)"
                 .Switch = "mode="
-                .InputControlType = Declarations.InputControlTypes.CTL_COMBOBOX
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Count = 2
                 Declarations.IncrementComboIndex(True, True)
@@ -86,7 +86,7 @@ Module Netsh_Firewall_Set_Service
                 ' These three scope switches match the ones in portopening. The addresses option
                 ' below refers to "custom" by its text.
                 .Switch = "scope="
-                .InputControlType = Declarations.InputControlTypes.CTL_COMBOBOX
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 ReDim .ComboBoxItems.Item(2)
                 .ComboBoxItems.Count = 3
                 Declarations.IncrementComboIndex(True, True)
@@ -116,7 +116,7 @@ Module Netsh_Firewall_Set_Service
                 ' item's index. Moving the scope item keeps it valid, but renaming "custom" breaks
                 ' it.
                 .DependencyPolicies = "scope=custom^13~24"
-                .InputControlType = Declarations.InputControlTypes.CTL_TEXTBOX
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition
@@ -133,7 +133,7 @@ Module Netsh_Firewall_Set_Service
                 .Index = index
                 .DisplayName = "Configuration Profile"
                 .Switch = "profile="
-                .InputControlType = Declarations.InputControlTypes.CTL_COMBOBOX
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 ' Upper bound 3 for four profiles. Count and the four pairs below must stay in
                 ' step.
                 ReDim .ComboBoxItems.Item(3)

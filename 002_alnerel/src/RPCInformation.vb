@@ -78,7 +78,7 @@ Module RPCInformation
         Item.DisplayName = "operation"
         ' The four switches added below are the keys used in the dependency policies of the next
         ' three items. Changing one here means changing it there too.
-        Item.InputControlType = InputControlTypeSTRUCT.ComboBox
+        Item.InputControlType = InputControlTypeEnum.ComboBox
         Item.IsRequired = True
         Item.ForceTextValueColorToSwitchColor = True
 
@@ -103,7 +103,7 @@ Module RPCInformation
         Item.DisplayName = "Node/ computer name"
         ' Lists -p, -t and -u, but not -b.
         Item.DependencyPolicies = "-p^14~24,-t^13~24,-u^13~24"
-        Item.InputControlType = InputControlTypeSTRUCT.Textbox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = SyntaxPositionCount
@@ -117,7 +117,7 @@ Module RPCInformation
         Item.DisplayName = "Program  name"
         ' Lists -b, -t and -u, but not -p.
         Item.DependencyPolicies = "-b^13~24,-t^13~24,-u^13~24"
-        Item.InputControlType = InputControlTypeSTRUCT.Textbox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = SyntaxPositionCount
@@ -132,7 +132,7 @@ Module RPCInformation
         ' Lists the same three operations as the program name. Here -t and -u carry ^14 where the
         ' program name uses ^13.
         Item.DependencyPolicies = "-b^13~24,-t^14~24,-u^14~24"
-        Item.InputControlType = InputControlTypeSTRUCT.Textbox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = SyntaxPositionCount
         ReDim Preserve ReturnCommandItemCollection.Item(ItemCount)

@@ -33,7 +33,7 @@ Module WdsUtil_Delete_AutoAddDevices
         item.DisplayName = "Server name "
         item.Switch = "/server:"
         item.SharedValuesGroupIndex = 67
-        item.InputControlType = cControlTYPE.txtNONCOMBO
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True 'If Not, then separate the current Display_ClassName_ with the next by a space
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -51,7 +51,7 @@ Module WdsUtil_Delete_AutoAddDevices
         item.Index = index
         item.DisplayName = "Device Type"
         item.Switch = "/devicetype:"
-        item.InputControlType = cControlTYPE.txtCOMBO
+        item.InputControlType = InputControlTypeEnum.TextAndComboBox
         item.IsRequired = True
         ' This call is made for its effect on the combo counter, and its return is ignored. It
         ' must stay ahead of the SetComboBoxData calls, which take their positions from
@@ -129,7 +129,7 @@ Module WdsUtil_Disable_Server
         ' The numbers 65, 66 and 67 are given to /progress, /verbose and /server: in every command
         ' here. Keep a switch's number the same wherever it appears.
         item.SharedValuesGroupIndex = 65
-        item.InputControlType = cControlTYPE.chk
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' The fixed 2 ignores nextSyntaxPosition, which was still advanced above. Because of that,
         ' the items after this one skip a number for each pinned item. Example: with the global at
@@ -147,7 +147,7 @@ Module WdsUtil_Disable_Server
         item.DisplayName = "Display verbose output"
         item.Switch = "/verbose"
         item.SharedValuesGroupIndex = 66
-        item.InputControlType = cControlTYPE.chk
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' This is fixed at 3, one after /progress. Keep the pair in this order in every builder
         ' that uses them.
@@ -164,7 +164,7 @@ Module WdsUtil_Disable_Server
         item.DisplayName = "Server name "
         item.Switch = "/server:"
         item.SharedValuesGroupIndex = 67
-        item.InputControlType = cControlTYPE.txtNONCOMBO
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True 'If Not, then separate the current Display_ClassName_ with the next by a space
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -226,7 +226,7 @@ Module WdsUtil_Disable_TransportServer
         item.DisplayName = "Display progress status"
         item.Switch = "/progress"
         item.SharedValuesGroupIndex = 65
-        item.InputControlType = cControlTYPE.chk
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' As in the server builder, this is pinned to 2, and the local counter still advances past
         ' it.
@@ -243,7 +243,7 @@ Module WdsUtil_Disable_TransportServer
         item.DisplayName = "Display verbose output"
         item.Switch = "/verbose"
         item.SharedValuesGroupIndex = 66
-        item.InputControlType = cControlTYPE.chk
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item.SyntaxPosition = 3 'on top regardless
 
@@ -258,7 +258,7 @@ Module WdsUtil_Disable_TransportServer
         item.DisplayName = "Server name "
         item.Switch = "/server:"
         item.SharedValuesGroupIndex = 67
-        item.InputControlType = cControlTYPE.txtNONCOMBO
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True 'If Not, then separate the current Display_ClassName_ with the next by a space
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -380,7 +380,7 @@ Module WdsUtil_DisconnectClient
         item.Index = index
         item.DisplayName = "Client ID"
         item.Switch = "/clientid:"
-        item.InputControlType = cControlTYPE.txtNONCOMBO
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True 'If Not, then separate the current Display_ClassName_ with the next by a space
@@ -398,7 +398,7 @@ Module WdsUtil_DisconnectClient
         item.DisplayName = "Server name "
         item.Switch = "/server:"
         item.SharedValuesGroupIndex = 67
-        item.InputControlType = cControlTYPE.txtNONCOMBO
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True 'If Not, then separate the current Display_ClassName_ with the next by a space
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -414,7 +414,7 @@ Module WdsUtil_DisconnectClient
         item.Index = index
         item.DisplayName = "Stop installation completely without using a fallback method"
         item.Switch = "/force"
-        item.InputControlType = cControlTYPE.chk
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item.SyntaxPosition = nextSyntaxPosition
 
@@ -473,7 +473,7 @@ Module WdsUtil_Get_AllDevices
         item.DisplayName = "Display progress status"
         item.Switch = "/progress"
         item.SharedValuesGroupIndex = 65
-        item.InputControlType = cControlTYPE.chk
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' This is pinned to 2 like /progress elsewhere, so the forest item gets the third number
         ' from the local counter.
@@ -490,7 +490,7 @@ Module WdsUtil_Get_AllDevices
         item.DisplayName = "Display verbose output"
         item.Switch = "/verbose"
         item.SharedValuesGroupIndex = 66
-        item.InputControlType = cControlTYPE.chk
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item.SyntaxPosition = 3 'on top regardless
 
@@ -504,7 +504,7 @@ Module WdsUtil_Get_AllDevices
         item.Index = index
         item.DisplayName = "include entire forest "
         item.Switch = "/forest:"
-        item.InputControlType = cControlTYPE.txtCOMBO
+        item.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         ' Choosing "yes" or "no" puts that word after /forest:. The second entry is labelled as
         ' the default.
@@ -524,7 +524,7 @@ Module WdsUtil_Get_AllDevices
         item.Index = index
         item.DisplayName = "Referral server name "
         item.Switch = "/referralserver:"
-        item.InputControlType = cControlTYPE.txtNONCOMBO
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True 'If Not, then separate the current Display_ClassName_ with the next by a space
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -584,7 +584,7 @@ Module WdsUtil_Get_AllImageGroups
         item.DisplayName = "Display progress status"
         item.Switch = "/progress"
         item.SharedValuesGroupIndex = 65
-        item.InputControlType = cControlTYPE.chk
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item.SyntaxPosition = 2 'on top regardless
 
@@ -599,7 +599,7 @@ Module WdsUtil_Get_AllImageGroups
         item.DisplayName = "Display verbose output"
         item.Switch = "/verbose"
         item.SharedValuesGroupIndex = 66
-        item.InputControlType = cControlTYPE.chk
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item.SyntaxPosition = 3 'on top regardless
 
@@ -614,7 +614,7 @@ Module WdsUtil_Get_AllImageGroups
         item.DisplayName = "server name "
         item.Switch = "/server:"
         item.SharedValuesGroupIndex = 67
-        item.InputControlType = cControlTYPE.txtNONCOMBO
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True 'If Not, then separate the current Display_ClassName_ with the next by a space
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -630,7 +630,7 @@ Module WdsUtil_Get_AllImageGroups
         item.Index = index
         item.DisplayName = "Return image metadata from each image"
         item.Switch = "/detailed"
-        item.InputControlType = cControlTYPE.chk
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item.SyntaxPosition = nextSyntaxPosition
 
@@ -662,6 +662,8 @@ Module WdsUtil_Get_AllImageGroups
     End Function
 End Module
 
+' Module WdsUtil_Get_AllImages stands twice; the copy in WdsUtil.Get-AllImages.vb is built.
+#If False Then
 ''' <summary>
 ''' This lists images. The image type is required, and its combo values are boot, Install, legacyris
 ''' and all, added in that order.
@@ -689,7 +691,7 @@ Module WdsUtil_Get_AllImages
         item.DisplayName = "server name "
         item.Switch = "/server:"
         item.SharedValuesGroupIndex = 67
-        item.InputControlType = cControlTYPE.txtNONCOMBO
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True 'If Not, then separate the current Display_ClassName_ with the next by a space
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -705,7 +707,7 @@ Module WdsUtil_Get_AllImages
         item.Index = index
         item.DisplayName = "type of images to show"
         item.Switch = "/show:"
-        item.InputControlType = cControlTYPE.txtCOMBO
+        item.InputControlType = InputControlTypeEnum.TextAndComboBox
         item.IsRequired = True
         ' As above, this call on the counter must come before the first entry is added.
         IncrementComboIndex(True, True)
@@ -727,7 +729,7 @@ Module WdsUtil_Get_AllImages
         item.Index = index
         item.DisplayName = "Return image metadata from each image"
         item.Switch = "/detailed"
-        item.InputControlType = cControlTYPE.chk
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item.SyntaxPosition = nextSyntaxPosition
 
@@ -758,3 +760,4 @@ Module WdsUtil_Get_AllImages
         InitializeWdsUtilGetAllImagesData = itemData
     End Function
 End Module
+#End If

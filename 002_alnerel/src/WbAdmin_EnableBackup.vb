@@ -34,7 +34,7 @@ Module WbAdmin_EnableBackup
         newItem.DisplayName = "add storage location for backups"
         newItem.Switch = "-addtarget:"
 
-        newItem.InputControlType = Declarations.InputControlTypeEnum.textbox
+        newItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         newItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.Folder
 
         newItem.AutoQuote = True
@@ -57,7 +57,7 @@ Module WbAdmin_EnableBackup
         newItem.DisplayName = "remove storage location for backups"
         newItem.Switch = "-removetarget:"
 
-        newItem.InputControlType = Declarations.InputControlTypeEnum.textbox
+        newItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         newItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.Folder
 
         newItem.AutoQuote = True
@@ -83,7 +83,7 @@ Module WbAdmin_EnableBackup
 
         ' Unlike its neighbours, this text item gets no folder browser, because the value is a
         ' time of day.
-        newItem.InputControlType = Declarations.InputControlTypeEnum.textbox
+        newItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
 
 
         newItem.AutoQuote = True
@@ -106,7 +106,7 @@ Module WbAdmin_EnableBackup
         newItem.Switch = "-include:"
 
 
-        newItem.InputControlType = Declarations.InputControlTypeEnum.textbox
+        newItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         newItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.Folder
 
         newItem.AutoQuote = True
@@ -131,7 +131,7 @@ Module WbAdmin_EnableBackup
 
         ' Checkbox switches carry no colon and take no typed value, so AutoQuote and concatenation
         ' are left as InitializeMyCommandItem sets them.
-        newItem.InputControlType = Declarations.InputControlTypeEnum.checkbox
+        newItem.InputControlType = Declarations.InputControlTypeEnum.CheckBox
 
         newItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
 
@@ -151,7 +151,7 @@ Module WbAdmin_EnableBackup
         newItem.DisplayName = "run command without prompts"
         newItem.Switch = "-quiet"
 
-        newItem.InputControlType = Declarations.InputControlTypeEnum.checkbox
+        newItem.InputControlType = Declarations.InputControlTypeEnum.CheckBox
 
 
         newItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_

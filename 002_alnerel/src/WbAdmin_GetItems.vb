@@ -29,7 +29,7 @@ Module WbAdmin_GetItems
         newItem.DisplayName = "backup Version (mm/dd/yyyy-hh:mm)"
         newItem.Switch = "-version:"
 
-        newItem.InputControlType = Declarations.InputControlTypeEnum.textbox
+        newItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         ' Version is the only item in this list marked as required.
         newItem.IsRequired = True
 
@@ -52,7 +52,7 @@ Module WbAdmin_GetItems
         newItem.DisplayName = "storage location containing backup  (volume /Network Share)"
         newItem.Switch = "-backuptarget:"
 
-        newItem.InputControlType = Declarations.InputControlTypeEnum.textbox
+        newItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         newItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.Folder
 
         newItem.AutoQuote = True
@@ -77,7 +77,7 @@ Module WbAdmin_GetItems
         ' The policy text names the -backuptarget: switch of the previous item, so renaming that
         ' switch means editing this string as well.
         newItem.DependencyPolicies = "-backuptarget:^14~24"
-        newItem.InputControlType = Declarations.InputControlTypeEnum.textbox
+        newItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         newItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.Folder
 
         newItem.AutoQuote = True

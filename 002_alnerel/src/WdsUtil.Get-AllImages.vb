@@ -36,7 +36,7 @@ Module WdsUtil_Get_AllImages
             ' 65, 66 and 67 are the same group numbers that /progress, /verbose and /server: carry
             ' in the other command files, so keep them matching.
             CurItem.SharedValuesGroupIndex = 65
-            CurItem.InputControlType = InputControlTypeStruct.CheckBox_YesNoSwitch
+            CurItem.InputControlType = InputControlTypeEnum.CheckBox
             CurItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             ' This is fixed at 2, and /verbose at 3, instead of using SyntaxPos, so these switches
             ' sit at the same place in every command. SyntaxPos is still advanced so the later
@@ -54,7 +54,7 @@ Module WdsUtil_Get_AllImages
             CurItem.DisplayName = "Display verbose output"
             CurItem.Switch = "/verbose"
             CurItem.SharedValuesGroupIndex = 66
-            CurItem.InputControlType = InputControlTypeStruct.CheckBox_YesNoSwitch
+            CurItem.InputControlType = InputControlTypeEnum.CheckBox
             CurItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             CurItem.SyntaxPosition = 3
             ReDim Preserve .Item(i)
@@ -67,7 +67,7 @@ Module WdsUtil_Get_AllImages
             CurItem.DisplayName = "Server name "
             CurItem.Switch = "/server:"
             CurItem.SharedValuesGroupIndex = 67
-            CurItem.InputControlType = InputControlTypeStruct.TextBox_AlphaNum
+            CurItem.InputControlType = InputControlTypeEnum.TextBox
             CurItem.AutoQuote = True
             CurItem.ConcatenateTextValueToPrevText = True
             CurItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -84,7 +84,7 @@ Module WdsUtil_Get_AllImages
             CurItem.Index = i
             CurItem.DisplayName = "type of information to show"
             CurItem.Switch = "/show:"
-            CurItem.InputControlType = InputControlTypeStruct.ComboBox_DropDown_ValueSwitches
+            CurItem.InputControlType = InputControlTypeEnum.ComboBox
             CurItem.IsRequired = True
 
             ' This call must come before the SetComboBoxData calls, because each entry takes its
@@ -112,7 +112,7 @@ Module WdsUtil_Get_AllImages
             CurItem.Index = i
             CurItem.DisplayName = "Return image metadata from each image"
             CurItem.Switch = "/detailed"
-            CurItem.InputControlType = InputControlTypeStruct.CheckBox_YesNoSwitch
+            CurItem.InputControlType = InputControlTypeEnum.CheckBox
             CurItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             CurItem.SyntaxPosition = SyntaxPos
             ReDim Preserve .Item(i)

@@ -35,7 +35,7 @@ Module WdsUtil_Get_Server
             ' Group numbers 65, 66 and 67 match those of the same switches in the other command
             ' files.
             CurItem.SharedValuesGroupIndex = 65
-            CurItem.InputControlType = InputControlTypeStruct.CheckBox_YesNoSwitch
+            CurItem.InputControlType = InputControlTypeEnum.CheckBox
             CurItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             ' This is fixed at 2, and /verbose at 3, so these switches keep the same place in
             ' every command. SyntaxPos is still advanced so the later positions stay as counted.
@@ -50,7 +50,7 @@ Module WdsUtil_Get_Server
             CurItem.DisplayName = "Display verbose output"
             CurItem.Switch = "/verbose"
             CurItem.SharedValuesGroupIndex = 66
-            CurItem.InputControlType = InputControlTypeStruct.CheckBox_YesNoSwitch
+            CurItem.InputControlType = InputControlTypeEnum.CheckBox
             CurItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             CurItem.SyntaxPosition = 3
             ReDim Preserve .Item(i)
@@ -63,7 +63,7 @@ Module WdsUtil_Get_Server
             CurItem.DisplayName = "Server name "
             CurItem.Switch = "/server:"
             CurItem.SharedValuesGroupIndex = 67
-            CurItem.InputControlType = InputControlTypeStruct.TextBox_AlphaNum
+            CurItem.InputControlType = InputControlTypeEnum.TextBox
             CurItem.AutoQuote = True
             CurItem.ConcatenateTextValueToPrevText = True
             CurItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -80,7 +80,7 @@ Module WdsUtil_Get_Server
             CurItem.Index = i
             CurItem.DisplayName = "type of information to show"
             CurItem.Switch = "/show:"
-            CurItem.InputControlType = InputControlTypeStruct.ComboBox_DropDown_ValueSwitches
+            CurItem.InputControlType = InputControlTypeEnum.ComboBox
             CurItem.IsRequired = True
             ' This must run before the three SetComboBoxData calls, which are numbered in the
             ' order they are listed.
@@ -104,7 +104,7 @@ Module WdsUtil_Get_Server
             CurItem.Index = i
             CurItem.DisplayName = "Return image metadata from each image"
             CurItem.Switch = "/detailed"
-            CurItem.InputControlType = InputControlTypeStruct.CheckBox_YesNoSwitch
+            CurItem.InputControlType = InputControlTypeEnum.CheckBox
             CurItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             CurItem.SyntaxPosition = SyntaxPos
             ReDim Preserve .Item(i)

@@ -33,7 +33,7 @@ Module WdsUtil_Get_TransportServer
             CurItem.DisplayName = "Display progress status"
             CurItem.Switch = "/progress"
             CurItem.SharedValuesGroupIndex = 65
-            CurItem.InputControlType = InputControlTypeStruct.CheckBox_YesNoSwitch
+            CurItem.InputControlType = InputControlTypeEnum.CheckBox
             CurItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             ' This is fixed at 2, and /verbose at 3, to match the other commands. SyntaxPos still
             ' counts these two items.
@@ -48,7 +48,7 @@ Module WdsUtil_Get_TransportServer
             CurItem.DisplayName = "Display verbose output"
             CurItem.Switch = "/verbose"
             CurItem.SharedValuesGroupIndex = 66
-            CurItem.InputControlType = InputControlTypeStruct.CheckBox_YesNoSwitch
+            CurItem.InputControlType = InputControlTypeEnum.CheckBox
             CurItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             CurItem.SyntaxPosition = 3
             ReDim Preserve .Item(i)
@@ -62,7 +62,7 @@ Module WdsUtil_Get_TransportServer
             CurItem.Switch = "/server:"
             ' 67 is the group number that /server: carries in every command file here.
             CurItem.SharedValuesGroupIndex = 67
-            CurItem.InputControlType = InputControlTypeStruct.TextBox_AlphaNum
+            CurItem.InputControlType = InputControlTypeEnum.TextBox
             CurItem.AutoQuote = True
             CurItem.ConcatenateTextValueToPrevText = True
             CurItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -79,7 +79,7 @@ Module WdsUtil_Get_TransportServer
             ' The value is written into the switch itself, so no text is entered and
             ' ConcatenateTextValueToPrevText is not set.
             CurItem.Switch = "/show:config"
-            CurItem.InputControlType = InputControlTypeStruct.CheckBox_YesNoSwitch
+            CurItem.InputControlType = InputControlTypeEnum.CheckBox
             CurItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             CurItem.SyntaxPosition = SyntaxPos
             ReDim Preserve .Item(i)

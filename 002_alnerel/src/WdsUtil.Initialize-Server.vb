@@ -32,7 +32,7 @@ Module WdsUtil_InitializeServer
             CurItem.Switch = "/server:"
             ' 67 is the same group number that /server: uses in the query commands.
             CurItem.SharedValuesGroupIndex = 67
-            CurItem.InputControlType = InputControlTypeStruct.TextBox_AlphaNum
+            CurItem.InputControlType = InputControlTypeEnum.TextBox
             CurItem.AutoQuote = True
             CurItem.ConcatenateTextValueToPrevText = True
             CurItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -47,7 +47,7 @@ Module WdsUtil_InitializeServer
             CurItem.Index = i
             CurItem.DisplayName = "Remote Install folder full path and name"
             CurItem.Switch = "/reminst:"
-            CurItem.InputControlType = InputControlTypeStruct.TextBox_AlphaNum
+            CurItem.InputControlType = InputControlTypeEnum.TextBox
             CurItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
             ' Here only the folder path is marked required, and /server: is left optional.
             CurItem.IsRequired = True
@@ -66,7 +66,7 @@ Module WdsUtil_InitializeServer
             CurItem.Index = i
             CurItem.DisplayName = "Authorize DHCP"
             CurItem.Switch = "/authorize"
-            CurItem.InputControlType = InputControlTypeStruct.CheckBox_YesNoSwitch
+            CurItem.InputControlType = InputControlTypeEnum.CheckBox
             CurItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             CurItem.SyntaxPosition = SyntaxPos
             ReDim Preserve .Item(i)

@@ -32,7 +32,7 @@ Module WdsUtil_Add_ImageGroup
             ' Keep 65, 66 and 67 equal to the tags the image menus give /progress, /verbose and
             ' /server:.
             cmdItem.SharedValuesGroupIndex = 65 '  common tag
-            cmdItem.InputControlType = COMSInputControlType.CheckBox
+            cmdItem.InputControlType = InputControlTypeEnum.CheckBox
             cmdItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             ' The position is fixed at 2, the same as /progress in the image menus.
             cmdItem.SyntaxPosition = 2
@@ -47,7 +47,7 @@ Module WdsUtil_Add_ImageGroup
             cmdItem.DisplayName = "Display verbose output"
             cmdItem.Switch = "/verbose"
             cmdItem.SharedValuesGroupIndex = 66 '  common tag
-            cmdItem.InputControlType = COMSInputControlType.CheckBox
+            cmdItem.InputControlType = InputControlTypeEnum.CheckBox
             cmdItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             cmdItem.SyntaxPosition = 3
 
@@ -62,7 +62,7 @@ Module WdsUtil_Add_ImageGroup
             cmdItem.Index = index
             cmdItem.DisplayName = "Image Group name"
             cmdItem.Switch = "/imagegroup:"
-            cmdItem.InputControlType = COMSInputControlType.TextBox
+            cmdItem.InputControlType = InputControlTypeEnum.TextBox
             ' The group name is required here, while the install-image menu leaves /imagegroup:
             ' optional.
             cmdItem.IsRequired = True
@@ -80,7 +80,7 @@ Module WdsUtil_Add_ImageGroup
             cmdItem.DisplayName = "Server name "
             cmdItem.Switch = "/server:"
             cmdItem.SharedValuesGroupIndex = 67 '  common tag
-            cmdItem.InputControlType = COMSInputControlType.TextBox
+            cmdItem.InputControlType = InputControlTypeEnum.TextBox
             cmdItem.AutoQuote = True
             cmdItem.ConcatenateTextValueToPrevText = True
             cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

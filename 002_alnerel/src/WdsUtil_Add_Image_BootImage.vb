@@ -33,7 +33,7 @@ Module WdsUtil_Add_Image_BootImage
             ' 65, 66 and 67 are the same tags the other Add menus give /progress, /verbose and
             ' /server:, so keep them matching across files.
             cmdItem.SharedValuesGroupIndex = 65 '  common tag
-            cmdItem.InputControlType = COMSInputControlType.CheckBox
+            cmdItem.InputControlType = InputControlTypeEnum.CheckBox
             cmdItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             ' Fixed at 2 rather than taken from the running count, so /progress gets the same
             ' position in every menu that lists it.
@@ -52,7 +52,7 @@ Module WdsUtil_Add_Image_BootImage
             cmdItem.DisplayName = "Display verbose output"
             cmdItem.Switch = "/verbose"
             cmdItem.SharedValuesGroupIndex = 66 '  common tag
-            cmdItem.InputControlType = COMSInputControlType.CheckBox
+            cmdItem.InputControlType = InputControlTypeEnum.CheckBox
             cmdItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             cmdItem.SyntaxPosition = 3
 
@@ -65,7 +65,7 @@ Module WdsUtil_Add_Image_BootImage
             cmdItem.Index = index
             cmdItem.DisplayName = "windows Image File name"
             cmdItem.Switch = "/imagefile:"
-            cmdItem.InputControlType = COMSInputControlType.TextBox
+            cmdItem.InputControlType = InputControlTypeEnum.TextBox
             cmdItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
             cmdItem.IsRequired = True
             cmdItem.AutoQuote = True
@@ -86,7 +86,7 @@ Module WdsUtil_Add_Image_BootImage
             cmdItem.DisplayName = "server name"
             cmdItem.Switch = "/server:"
             cmdItem.SharedValuesGroupIndex = 67 '  common tag
-            cmdItem.InputControlType = COMSInputControlType.TextBox
+            cmdItem.InputControlType = InputControlTypeEnum.TextBox
             cmdItem.AutoQuote = True
             cmdItem.ConcatenateTextValueToPrevText = True
             cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -103,7 +103,7 @@ Module WdsUtil_Add_Image_BootImage
             ' Choosing this branch fixes the image type, so the box starts checked, is required
             ' and cannot be changed.
             cmdItem.Switch = "/imagetype:boot"
-            cmdItem.InputControlType = COMSInputControlType.CheckBox
+            cmdItem.InputControlType = InputControlTypeEnum.CheckBox
             cmdItem.IsReadOnly = True
             cmdItem.IsRequired = True
             cmdItem.IsChecked = True
@@ -120,7 +120,7 @@ Module WdsUtil_Add_Image_BootImage
             cmdItem.Index = index
             cmdItem.DisplayName = "skip integrity verification"
             cmdItem.Switch = "/skipverify"
-            cmdItem.InputControlType = COMSInputControlType.CheckBox
+            cmdItem.InputControlType = InputControlTypeEnum.CheckBox
             cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             cmdItem.SyntaxPosition = postCurrentGlobalSyntaxPosition
 
@@ -133,7 +133,7 @@ Module WdsUtil_Add_Image_BootImage
             cmdItem.Index = index
             cmdItem.DisplayName = "Image name"
             cmdItem.Switch = "/name:"
-            cmdItem.InputControlType = COMSInputControlType.TextBox
+            cmdItem.InputControlType = InputControlTypeEnum.TextBox
             cmdItem.AutoQuote = True
             cmdItem.ConcatenateTextValueToPrevText = True
             cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -148,7 +148,7 @@ Module WdsUtil_Add_Image_BootImage
             cmdItem.Index = index
             cmdItem.DisplayName = "Image description"
             cmdItem.Switch = "/description:"
-            cmdItem.InputControlType = COMSInputControlType.TextBox
+            cmdItem.InputControlType = InputControlTypeEnum.TextBox
             cmdItem.AutoQuote = True
             cmdItem.ConcatenateTextValueToPrevText = True
             cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -33,7 +33,7 @@ Module WdsUtil_Add_Image_InstallationImage
             ' 65, 66 and 67 match the tags used for /progress, /verbose and /server: in the
             ' boot-image and image-group menus. Change them together.
             cmdItem.SharedValuesGroupIndex = 65 '  common tag
-            cmdItem.InputControlType = COMSInputControlType.CheckBox
+            cmdItem.InputControlType = InputControlTypeEnum.CheckBox
             cmdItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             ' /progress and /verbose stay at 2 and 3 in every branch, whatever the counter holds.
             cmdItem.SyntaxPosition = 2
@@ -50,7 +50,7 @@ Module WdsUtil_Add_Image_InstallationImage
             cmdItem.DisplayName = "Display verbose output"
             cmdItem.Switch = "/verbose"
             cmdItem.SharedValuesGroupIndex = 66 '  common tag
-            cmdItem.InputControlType = COMSInputControlType.CheckBox
+            cmdItem.InputControlType = InputControlTypeEnum.CheckBox
             cmdItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             cmdItem.SyntaxPosition = 3
 
@@ -64,7 +64,7 @@ Module WdsUtil_Add_Image_InstallationImage
             cmdItem.Index = index
             cmdItem.DisplayName = "windows Image File name"
             cmdItem.Switch = "/imagefile:"
-            cmdItem.InputControlType = COMSInputControlType.TextBox
+            cmdItem.InputControlType = InputControlTypeEnum.TextBox
             cmdItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
             cmdItem.IsRequired = True
             cmdItem.AutoQuote = True
@@ -86,7 +86,7 @@ Module WdsUtil_Add_Image_InstallationImage
             cmdItem.DisplayName = "server name"
             cmdItem.Switch = "/server:"
             cmdItem.SharedValuesGroupIndex = 67 '  common tag
-            cmdItem.InputControlType = COMSInputControlType.TextBox
+            cmdItem.InputControlType = InputControlTypeEnum.TextBox
             cmdItem.AutoQuote = True
             cmdItem.ConcatenateTextValueToPrevText = True
             cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -104,7 +104,7 @@ Module WdsUtil_Add_Image_InstallationImage
             ' The install type is fixed by this branch, so the option is pre-checked, required and
             ' read-only.
             cmdItem.Switch = "/imagetype:install"
-            cmdItem.InputControlType = COMSInputControlType.CheckBox
+            cmdItem.InputControlType = InputControlTypeEnum.CheckBox
             cmdItem.IsReadOnly = True
             cmdItem.IsRequired = True
             cmdItem.IsChecked = True
@@ -121,7 +121,7 @@ Module WdsUtil_Add_Image_InstallationImage
             cmdItem.Index = index
             cmdItem.DisplayName = "skip integrity verification"
             cmdItem.Switch = "/skipverify"
-            cmdItem.InputControlType = COMSInputControlType.CheckBox
+            cmdItem.InputControlType = InputControlTypeEnum.CheckBox
             cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             cmdItem.SyntaxPosition = postCurrentGlobalSyntaxPosition
 
@@ -137,7 +137,7 @@ Module WdsUtil_Add_Image_InstallationImage
             ' This is optional here. Of these menus, only the image-group one marks /imagegroup:
             ' as required.
             cmdItem.Switch = "/imagegroup:"
-            cmdItem.InputControlType = COMSInputControlType.TextBox
+            cmdItem.InputControlType = InputControlTypeEnum.TextBox
             cmdItem.AutoQuote = True
             cmdItem.ConcatenateTextValueToPrevText = True
             cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -153,7 +153,7 @@ Module WdsUtil_Add_Image_InstallationImage
             cmdItem.Index = index
             cmdItem.DisplayName = "Single Image name"
             cmdItem.Switch = "/singleimage:"
-            cmdItem.InputControlType = COMSInputControlType.TextBox
+            cmdItem.InputControlType = InputControlTypeEnum.TextBox
             cmdItem.AutoQuote = True
             cmdItem.ConcatenateTextValueToPrevText = True
             cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -168,7 +168,7 @@ Module WdsUtil_Add_Image_InstallationImage
             cmdItem.Index = index
             cmdItem.DisplayName = "Image name"
             cmdItem.Switch = "/name:"
-            cmdItem.InputControlType = COMSInputControlType.TextBox
+            cmdItem.InputControlType = InputControlTypeEnum.TextBox
             cmdItem.AutoQuote = True
             cmdItem.ConcatenateTextValueToPrevText = True
             cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -183,7 +183,7 @@ Module WdsUtil_Add_Image_InstallationImage
             cmdItem.Index = index
             cmdItem.DisplayName = "Image description"
             cmdItem.Switch = "/description:"
-            cmdItem.InputControlType = COMSInputControlType.TextBox
+            cmdItem.InputControlType = InputControlTypeEnum.TextBox
             cmdItem.AutoQuote = True
             cmdItem.ConcatenateTextValueToPrevText = True
             cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -199,7 +199,7 @@ Module WdsUtil_Add_Image_InstallationImage
             cmdItem.Index = index
             cmdItem.DisplayName = "new file name"
             cmdItem.Switch = "/filename:"
-            cmdItem.InputControlType = COMSInputControlType.TextBox
+            cmdItem.InputControlType = InputControlTypeEnum.TextBox
             cmdItem.AutoQuote = True
             cmdItem.ConcatenateTextValueToPrevText = True
             cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -214,7 +214,7 @@ Module WdsUtil_Add_Image_InstallationImage
             cmdItem.Index = index
             cmdItem.DisplayName = "Unattend File path"
             cmdItem.Switch = "/unattendfile:"
-            cmdItem.InputControlType = COMSInputControlType.TextBox
+            cmdItem.InputControlType = InputControlTypeEnum.TextBox
             cmdItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             cmdItem.AutoQuote = True
             cmdItem.ConcatenateTextValueToPrevText = True

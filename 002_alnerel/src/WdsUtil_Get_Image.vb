@@ -1,6 +1,16 @@
 Module WdsUtil_Get_Image
 
     ''' <summary>
+    ''' Shared-values group ids of the WdsUtil switches that every subcommand carries; the other
+    ''' WdsUtil builders set the same ids as literals (65, 66, 67).
+    ''' </summary>
+    Public Enum ValuesGroup
+        Progress = 65
+        Verbose = 66
+        ServerName = 67
+    End Enum
+
+    ''' <summary>
     ''' Builds the option list for the "get image" subcommand. The function name is the result
     ''' variable, so its fields are filled in place and returned at the end. Items are added in
     ''' display order, and each item's Index equals its array slot.
@@ -37,7 +47,7 @@ Module WdsUtil_Get_Image
 
         dummyData.Switch = "/progress"
         dummyData.SharedValuesGroupIndex = ValuesGroup.Progress
-        dummyData.InputControlType = CmdletSwitchControlType.CheckBox
+        dummyData.InputControlType = InputControlTypeEnum.CheckBox
 
         dummyData.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' Fixed position that does not follow globalNextSyntaxPosition_; /verbose uses 3 the same
@@ -60,7 +70,7 @@ Module WdsUtil_Get_Image
 
         dummyData.Switch = "/verbose"
         dummyData.SharedValuesGroupIndex = ValuesGroup.Verbose
-        dummyData.InputControlType = CmdletSwitchControlType.CheckBox
+        dummyData.InputControlType = InputControlTypeEnum.CheckBox
 
         dummyData.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         dummyData.SyntaxPosition = 3
@@ -81,7 +91,7 @@ Module WdsUtil_Get_Image
         dummyData.DisplayName = "image name "
 
         dummyData.Switch = "/image:"
-        dummyData.InputControlType = CmdletSwitchControlType.TextBox
+        dummyData.InputControlType = InputControlTypeEnum.TextBox
         dummyData.IsRequired = True
         dummyData.AutoQuote = True
         dummyData.ConcatenateTextValueToPrevText = True
@@ -105,7 +115,7 @@ Module WdsUtil_Get_Image
         ' Same ValuesGroup.ServerName as the /server: items of the other get subcommands shown
         ' here.
         dummyData.SharedValuesGroupIndex = ValuesGroup.ServerName
-        dummyData.InputControlType = CmdletSwitchControlType.TextBox
+        dummyData.InputControlType = InputControlTypeEnum.TextBox
         dummyData.AutoQuote = True
         dummyData.ConcatenateTextValueToPrevText = True
 
@@ -128,7 +138,7 @@ Module WdsUtil_Get_Image
         dummyData.DisplayName = "Image Type"
 
         dummyData.Switch = "/imagetype:"
-        dummyData.InputControlType = CmdletSwitchControlType.ComboBox
+        dummyData.InputControlType = InputControlTypeEnum.ComboBox
         dummyData.IsRequired = True
         SetComboBoxData(ComboBoxItems:=dummyData.ComboBoxItems, _
                         DataItem:="boot image", DataValue:="boot", _
@@ -162,7 +172,7 @@ Module WdsUtil_Get_Image
         ' The part before ^ is the "/imagetype:" switch joined with the "boot" value of the combo
         ' above. If either is renamed, this text must change with it.
         dummyData.DependencyPolicies = "/imagetype:boot^13~2"
-        dummyData.InputControlType = CmdletSwitchControlType.ComboBox
+        dummyData.InputControlType = InputControlTypeEnum.ComboBox
         SetComboBoxData(ComboBoxItems:=dummyData.ComboBoxItems, _
                         DataItem:="x86", DataValue:="x86", _
                         Index:=IncrementComboIndex(False, False))   ' increment value after adding item
@@ -195,7 +205,7 @@ Module WdsUtil_Get_Image
         dummyData.Switch = "/imagegroup:"
         ' Same form as the architecture policy, tied to the "install" value of /imagetype:.
         dummyData.DependencyPolicies = "/imagetype:install^12~2"
-        dummyData.InputControlType = CmdletSwitchControlType.TextBox
+        dummyData.InputControlType = InputControlTypeEnum.TextBox
 
         dummyData.AutoQuote = True
         dummyData.ConcatenateTextValueToPrevText = True
@@ -218,7 +228,7 @@ Module WdsUtil_Get_Image
         dummyData.DisplayName = "image file name"
 
         dummyData.Switch = "/filename:"
-        dummyData.InputControlType = CmdletSwitchControlType.TextBox
+        dummyData.InputControlType = InputControlTypeEnum.TextBox
         dummyData.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
 
         dummyData.AutoQuote = True

@@ -32,7 +32,7 @@ Module WdsUtil_Get_ImageFile
 
         dummyData.Switch = "/progress"
         dummyData.SharedValuesGroupIndex = ValuesGroup.Progress
-        dummyData.InputControlType = CmdletSwitchControlType.CheckBox
+        dummyData.InputControlType = InputControlTypeEnum.CheckBox
 
         dummyData.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' Fixed position, as in the other lists. The increment above still runs, so /imagefile:
@@ -54,7 +54,7 @@ Module WdsUtil_Get_ImageFile
 
         dummyData.Switch = "/verbose"
         dummyData.SharedValuesGroupIndex = ValuesGroup.Verbose
-        dummyData.InputControlType = CmdletSwitchControlType.CheckBox
+        dummyData.InputControlType = InputControlTypeEnum.CheckBox
 
         dummyData.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         dummyData.SyntaxPosition = 3
@@ -75,7 +75,7 @@ Module WdsUtil_Get_ImageFile
         dummyData.DisplayName = "Image File path"
 
         dummyData.Switch = "/imagefile:"
-        dummyData.InputControlType = CmdletSwitchControlType.TextBox
+        dummyData.InputControlType = InputControlTypeEnum.TextBox
         dummyData.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         dummyData.IsRequired = True
         dummyData.AutoQuote = True
@@ -99,7 +99,7 @@ Module WdsUtil_Get_ImageFile
         dummyData.Switch = "/detailed"
         ' Plain flag with no value, so it sets neither AutoQuote nor
         ' ConcatenateTextValueToPrevText.
-        dummyData.InputControlType = CmdletSwitchControlType.CheckBox
+        dummyData.InputControlType = InputControlTypeEnum.CheckBox
         dummyData.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyData.SyntaxPosition = currentSyntaxPosition
 

@@ -30,7 +30,7 @@ Module WdsUtil_Get_ImageGroup
 
         dummyData.Switch = "/progress"
         dummyData.SharedValuesGroupIndex = ValuesGroup.Progress
-        dummyData.InputControlType = CmdletSwitchControlType.CheckBox
+        dummyData.InputControlType = InputControlTypeEnum.CheckBox
 
 
         dummyData.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -54,7 +54,7 @@ Module WdsUtil_Get_ImageGroup
 
         dummyData.Switch = "/verbose"
         dummyData.SharedValuesGroupIndex = ValuesGroup.Verbose
-        dummyData.InputControlType = CmdletSwitchControlType.CheckBox
+        dummyData.InputControlType = InputControlTypeEnum.CheckBox
 
         dummyData.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         dummyData.SyntaxPosition = 3
@@ -75,7 +75,7 @@ Module WdsUtil_Get_ImageGroup
         dummyData.DisplayName = "Image Group name"
 
         dummyData.Switch = "/imagegroup:"
-        dummyData.InputControlType = CmdletSwitchControlType.TextBox
+        dummyData.InputControlType = InputControlTypeEnum.TextBox
         ' Required here and carries no DependencyPolicies, unlike the /imagegroup: item of the
         ' "get image" list.
         dummyData.IsRequired = True
@@ -100,7 +100,7 @@ Module WdsUtil_Get_ImageGroup
         dummyData.Switch = "/server:"
         ' Shares ValuesGroup.ServerName with the other /server: items shown here.
         dummyData.SharedValuesGroupIndex = ValuesGroup.ServerName
-        dummyData.InputControlType = CmdletSwitchControlType.TextBox
+        dummyData.InputControlType = InputControlTypeEnum.TextBox
         dummyData.AutoQuote = True
         dummyData.ConcatenateTextValueToPrevText = True
 
@@ -121,7 +121,7 @@ Module WdsUtil_Get_ImageGroup
         dummyData.DisplayName = "Return image metadata from each image"
 
         dummyData.Switch = "/detailed"
-        dummyData.InputControlType = CmdletSwitchControlType.CheckBox
+        dummyData.InputControlType = InputControlTypeEnum.CheckBox
         dummyData.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyData.SyntaxPosition = currentSyntaxPosition
 

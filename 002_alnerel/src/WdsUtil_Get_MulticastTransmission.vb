@@ -30,7 +30,7 @@ Module WdsUtil_Get_MulticastTransmission
 
         dummyData.Switch = "/progress"
         dummyData.SharedValuesGroupIndex = ValuesGroup.Progress
-        dummyData.InputControlType = CmdletSwitchControlType.CheckBox
+        dummyData.InputControlType = InputControlTypeEnum.CheckBox
 
 
         dummyData.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -54,7 +54,7 @@ Module WdsUtil_Get_MulticastTransmission
 
         dummyData.Switch = "/verbose"
         dummyData.SharedValuesGroupIndex = ValuesGroup.Verbose
-        dummyData.InputControlType = CmdletSwitchControlType.CheckBox
+        dummyData.InputControlType = InputControlTypeEnum.CheckBox
 
         dummyData.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         dummyData.SyntaxPosition = 3
@@ -74,7 +74,7 @@ Module WdsUtil_Get_MulticastTransmission
         dummyData.DisplayName = "Image name"
 
         dummyData.Switch = "/image:"
-        dummyData.InputControlType = CmdletSwitchControlType.TextBox
+        dummyData.InputControlType = InputControlTypeEnum.TextBox
         dummyData.IsRequired = True
         dummyData.AutoQuote = True
         dummyData.ConcatenateTextValueToPrevText = True
@@ -98,7 +98,7 @@ Module WdsUtil_Get_MulticastTransmission
         dummyData.Switch = "/server:"
         ' Shares ValuesGroup.ServerName with the other /server: items shown here.
         dummyData.SharedValuesGroupIndex = ValuesGroup.ServerName
-        dummyData.InputControlType = CmdletSwitchControlType.TextBox
+        dummyData.InputControlType = InputControlTypeEnum.TextBox
         dummyData.AutoQuote = True
         dummyData.ConcatenateTextValueToPrevText = True
 
@@ -122,7 +122,7 @@ Module WdsUtil_Get_MulticastTransmission
         ' The value is part of the switch, so this item is a checkbox rather than a combo and
         ' takes no text.
         dummyData.Switch = "/imagetype:install"
-        dummyData.InputControlType = CmdletSwitchControlType.CheckBox
+        dummyData.InputControlType = InputControlTypeEnum.CheckBox
         dummyData.IsReadOnly = True ' only installation images can be transmitted..
         dummyData.IsRequired = True
         dummyData.IsChecked = True ' only installation images can be transmitted..
@@ -150,7 +150,7 @@ Module WdsUtil_Get_MulticastTransmission
         dummyData.DisplayName = "Image Group name"
 
         dummyData.Switch = "/imagegroup:"
-        dummyData.InputControlType = CmdletSwitchControlType.TextBox
+        dummyData.InputControlType = InputControlTypeEnum.TextBox
         dummyData.AutoQuote = True
         dummyData.ConcatenateTextValueToPrevText = True
 
@@ -172,7 +172,7 @@ Module WdsUtil_Get_MulticastTransmission
         dummyData.DisplayName = "file name"
 
         dummyData.Switch = "/filename:"
-        dummyData.InputControlType = CmdletSwitchControlType.TextBox
+        dummyData.InputControlType = InputControlTypeEnum.TextBox
         dummyData.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
 
         dummyData.AutoQuote = True
@@ -197,7 +197,7 @@ Module WdsUtil_Get_MulticastTransmission
 
         ' The value "clients" is part of the switch, so this is a checkbox with no text input.
         dummyData.Switch = "/show:clients"
-        dummyData.InputControlType = CmdletSwitchControlType.CheckBox
+        dummyData.InputControlType = InputControlTypeEnum.CheckBox
 
 
         dummyData.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -29,7 +29,7 @@ Module WdsUtil_Get_Namespace
         dummyData.DisplayName = "Name space name"
 
         dummyData.Switch = "/namespace:"
-        dummyData.InputControlType = CmdletSwitchControlType.TextBox
+        dummyData.InputControlType = InputControlTypeEnum.TextBox
         dummyData.IsRequired = True
         dummyData.AutoQuote = True
         dummyData.ConcatenateTextValueToPrevText = True
@@ -51,7 +51,7 @@ Module WdsUtil_Get_Namespace
         dummyData.Switch = "/server:"
         ' Shares ValuesGroup.ServerName with the other /server: items shown here.
         dummyData.SharedValuesGroupIndex = ValuesGroup.ServerName
-        dummyData.InputControlType = CmdletSwitchControlType.TextBox
+        dummyData.InputControlType = InputControlTypeEnum.TextBox
         dummyData.AutoQuote = True
         dummyData.ConcatenateTextValueToPrevText = True
 
@@ -74,7 +74,7 @@ Module WdsUtil_Get_Namespace
 
         dummyData.Switch = "/show:clients"
         ' The value "clients" is part of the switch, so this is a checkbox with no text input.
-        dummyData.InputControlType = CmdletSwitchControlType.CheckBox
+        dummyData.InputControlType = InputControlTypeEnum.CheckBox
 
 
         dummyData.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -34,7 +34,7 @@ Module WdsUtil_New_CaptureImage
         ' Progress, verbose and server name use shared value groups 65, 66 and 67. The discover
         ' image list gives these same switches the same numbers.
         aItem.SharedValuesGroupIndex = 65
-        aItem.InputControlType = InputControlTypeStruct.CheckBox
+        aItem.InputControlType = InputControlTypeEnum.CheckBox
         aItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' This is fixed at 2 rather than taken from position_. position_ is still stepped above,
         ' so later items keep their offsets.
@@ -52,7 +52,7 @@ Module WdsUtil_New_CaptureImage
         aItem.DisplayName = "Display verbose output"
         aItem.Switch = "/verbose"
         aItem.SharedValuesGroupIndex = 66
-        aItem.InputControlType = InputControlTypeStruct.CheckBox
+        aItem.InputControlType = InputControlTypeEnum.CheckBox
         aItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' This is fixed at 3, like the progress item.
         aItem.SyntaxPosition = 3
@@ -67,7 +67,7 @@ Module WdsUtil_New_CaptureImage
         aItem.DisplayName = "Server name "
         aItem.Switch = "/server:"
         aItem.SharedValuesGroupIndex = 67
-        aItem.InputControlType = InputControlTypeStruct.TextBox
+        aItem.InputControlType = InputControlTypeEnum.TextBox
         aItem.AutoQuote = True
         aItem.ConcatenateTextValueToPrevText = True
         aItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -82,7 +82,7 @@ Module WdsUtil_New_CaptureImage
         aItem.Index = mainposition
         aItem.DisplayName = "source boot Image name "
         aItem.Switch = "/image:"
-        aItem.InputControlType = InputControlTypeStruct.TextBox
+        aItem.InputControlType = InputControlTypeEnum.TextBox
         ' This is the first required option. Server name above is optional.
         aItem.IsRequired = True
         aItem.AutoQuote = True
@@ -99,7 +99,7 @@ Module WdsUtil_New_CaptureImage
         aItem.Index = mainposition
         aItem.DisplayName = "Image Architecture"
         aItem.Switch = "/architecture:"
-        aItem.InputControlType = InputControlTypeStruct.ComboBox
+        aItem.InputControlType = InputControlTypeEnum.ComboBox
         aItem.IsRequired = True
         ' The True, True call comes once before the entries. Each entry then takes its index from
         ' the IncrementComboIndex(False, False) call in its own argument list, so reordering the
@@ -123,7 +123,7 @@ Module WdsUtil_New_CaptureImage
         aItem.Index = mainposition
         aItem.DisplayName = "image file name"
         aItem.Switch = "/filename:"
-        aItem.InputControlType = InputControlTypeStruct.TextBox
+        aItem.InputControlType = InputControlTypeEnum.TextBox
         aItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         aItem.AutoQuote = True
         aItem.ConcatenateTextValueToPrevText = True
@@ -141,7 +141,7 @@ Module WdsUtil_New_CaptureImage
         aItem.DisplayName = "Destination image File path and name"
         ' Both switches are held in one Switch string, so they cannot be selected apart.
         aItem.Switch = "/destinationimage /filepath:"
-        aItem.InputControlType = InputControlTypeStruct.TextBox
+        aItem.InputControlType = InputControlTypeEnum.TextBox
         aItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
         aItem.IsRequired = True
         aItem.AutoQuote = True
@@ -159,7 +159,7 @@ Module WdsUtil_New_CaptureImage
         aItem.Index = mainposition
         aItem.DisplayName = "Destination image display name "
         aItem.Switch = "/name:"
-        aItem.InputControlType = InputControlTypeStruct.TextBox
+        aItem.InputControlType = InputControlTypeEnum.TextBox
         aItem.AutoQuote = True
         aItem.ConcatenateTextValueToPrevText = True
         aItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -174,7 +174,7 @@ Module WdsUtil_New_CaptureImage
         aItem.Index = mainposition
         aItem.DisplayName = "Destination image Description "
         aItem.Switch = "/description:"
-        aItem.InputControlType = InputControlTypeStruct.TextBox
+        aItem.InputControlType = InputControlTypeEnum.TextBox
         aItem.AutoQuote = True
         aItem.ConcatenateTextValueToPrevText = True
         aItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -189,7 +189,7 @@ Module WdsUtil_New_CaptureImage
         aItem.Index = mainposition
         aItem.DisplayName = "overwrite"
         aItem.Switch = "/overwrite:"
-        aItem.InputControlType = InputControlTypeStruct.ComboBox
+        aItem.InputControlType = InputControlTypeEnum.ComboBox
         ' This starts a new index sequence for this combo box, as with the architecture choices.
         IncrementComboIndex(True, True)
         SetComboBoxData(aItem.ComboBoxItems, "yes", "yes", IncrementComboIndex(False, False))
@@ -210,7 +210,7 @@ Module WdsUtil_New_CaptureImage
         ' Only the capture list has this option. The discover list has a WDS server name item
         ' instead.
         aItem.Switch = "/unattendfilepath:"
-        aItem.InputControlType = InputControlTypeStruct.TextBox
+        aItem.InputControlType = InputControlTypeEnum.TextBox
         aItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         aItem.AutoQuote = True
         aItem.ConcatenateTextValueToPrevText = True

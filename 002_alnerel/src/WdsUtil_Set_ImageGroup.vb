@@ -25,7 +25,7 @@ Module WdsUtil_Set_ImageGroup
         mciRet.DisplayName = "Display progress status"
         mciRet.Switch = "/progress"
         mciRet.SharedValuesGroupIndex = 65
-        mciRet.InputControlType = ControlsRenderType.CheckBox
+        mciRet.InputControlType = InputControlTypeEnum.CheckBox
         mciRet.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' The flags use fixed positions 2 and 3, yet nextSyntaxPos still steps past them, so the
         ' later items start two places further on.
@@ -43,7 +43,7 @@ Module WdsUtil_Set_ImageGroup
         mciRet.DisplayName = "Display verbose output"
         mciRet.Switch = "/verbose"
         mciRet.SharedValuesGroupIndex = 66
-        mciRet.InputControlType = ControlsRenderType.CheckBox
+        mciRet.InputControlType = InputControlTypeEnum.CheckBox
         mciRet.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         mciRet.SyntaxPosition = 3
         ReDim Preserve mciCollectionRet.Item(_index)
@@ -56,7 +56,7 @@ Module WdsUtil_Set_ImageGroup
         'Item /imagegroup:"text" - Required. Name of the image group.
         mciRet.DisplayName = "Image Group name"
         mciRet.Switch = "/imagegroup:"
-        mciRet.InputControlType = ControlsRenderType.TextBox
+        mciRet.InputControlType = InputControlTypeEnum.TextBox
         mciRet.IsRequired = True
         mciRet.AutoQuote = True
         mciRet.ConcatenateTextValueToPrevText = True
@@ -73,7 +73,7 @@ Module WdsUtil_Set_ImageGroup
         mciRet.DisplayName = "Server name "
         mciRet.Switch = "/server:"
         mciRet.SharedValuesGroupIndex = 67
-        mciRet.InputControlType = ControlsRenderType.TextBox
+        mciRet.InputControlType = InputControlTypeEnum.TextBox
         mciRet.AutoQuote = True
         mciRet.ConcatenateTextValueToPrevText = True
         mciRet.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -88,7 +88,7 @@ Module WdsUtil_Set_ImageGroup
         'Item /name:"text" - Optional. Specifying this parameter changes the name of the image group.
         mciRet.DisplayName = "New image group name"
         mciRet.Switch = "/name:"
-        mciRet.InputControlType = ControlsRenderType.TextBox
+        mciRet.InputControlType = InputControlTypeEnum.TextBox
         mciRet.AutoQuote = True
         mciRet.ConcatenateTextValueToPrevText = True
         mciRet.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -103,7 +103,7 @@ Module WdsUtil_Set_ImageGroup
         'Item /security:"SDDL string" - Optional. Represents the permissions for the object.
         mciRet.DisplayName = "Security Descriptor string (SDDL)"
         mciRet.Switch = "/security:"
-        mciRet.InputControlType = ControlsRenderType.TextBox
+        mciRet.InputControlType = InputControlTypeEnum.TextBox
         mciRet.AutoQuote = True
         mciRet.ConcatenateTextValueToPrevText = True
         mciRet.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

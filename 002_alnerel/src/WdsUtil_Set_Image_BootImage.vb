@@ -38,7 +38,7 @@ Module WdsUtil_Set_Image_BootImage
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "Image name"
         tmpItem.Switch = "/image:"
-        tmpItem.InputControlType = InputControlTypeStruct.ComboListView
+        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         tmpItem.IsRequired = True
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
@@ -59,7 +59,7 @@ Module WdsUtil_Set_Image_BootImage
         tmpItem.Switch = "/server:"
         ' Group 67 is also used by /server in the install image list, so change both together.
         tmpItem.SharedValuesGroupIndex = 67
-        tmpItem.InputControlType = InputControlTypeStruct.ComboListView
+        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
         tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -79,7 +79,7 @@ Module WdsUtil_Set_Image_BootImage
         ' The image type is fixed in the switch text and forced on (read-only, required, checked).
         ' This is what limits the list to boot images.
         tmpItem.Switch = "/imagetype:boot"
-        tmpItem.InputControlType = InputControlTypeStruct.CheckBoxList
+        tmpItem.InputControlType = InputControlTypeEnum.CheckBoxAndCombobox
         tmpItem.IsReadOnly = True
         tmpItem.IsRequired = True
         tmpItem.IsChecked = True
@@ -103,7 +103,7 @@ Module WdsUtil_Set_Image_BootImage
         ' This string names the /imagetype:boot switch above, so renaming that switch means
         ' updating it. The rest of the string is read elsewhere.
         tmpItem.DependencyPolicies = "/imagetype:boot^13~2"
-        tmpItem.InputControlType = InputControlTypeStruct.ComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.ComboBox
         ' The list restarts before the three architecture entries, which are numbered in the order
         ' added.
         IncrementComboIndex(True, True)
@@ -127,7 +127,7 @@ Module WdsUtil_Set_Image_BootImage
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "image file name"
         tmpItem.Switch = "/filename:"
-        tmpItem.InputControlType = InputControlTypeStruct.ComboListView
+        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         tmpItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True

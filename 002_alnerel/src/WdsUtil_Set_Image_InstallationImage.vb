@@ -38,7 +38,7 @@ Module WdsUtil_Set_Image_InstallationImage
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "Image name"
         tmpItem.Switch = "/image:"
-        tmpItem.InputControlType = InputControlTypeStruct.ComboListView
+        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' /image and the preset /imagetype below are the only required options.
         tmpItem.IsRequired = True
         tmpItem.AutoQuote = True
@@ -60,7 +60,7 @@ Module WdsUtil_Set_Image_InstallationImage
         tmpItem.Switch = "/server:"
         ' Group 67 is shared with /server in the boot image list, so change both together.
         tmpItem.SharedValuesGroupIndex = 67
-        tmpItem.InputControlType = InputControlTypeStruct.ComboListView
+        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
         tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -80,7 +80,7 @@ Module WdsUtil_Set_Image_InstallationImage
         ' The type is fixed in the switch text and forced on, which limits this list to install
         ' images.
         tmpItem.Switch = "/imagetype:install"
-        tmpItem.InputControlType = InputControlTypeStruct.CheckBoxList
+        tmpItem.InputControlType = InputControlTypeEnum.CheckBoxAndCombobox
         tmpItem.IsReadOnly = True
         tmpItem.IsRequired = True
         tmpItem.IsChecked = True
@@ -101,7 +101,7 @@ Module WdsUtil_Set_Image_InstallationImage
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "Image Group name "
         tmpItem.Switch = "/imagegroup:"
-        tmpItem.InputControlType = InputControlTypeStruct.ComboListView
+        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
         tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -119,7 +119,7 @@ Module WdsUtil_Set_Image_InstallationImage
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "image file name"
         tmpItem.Switch = "/filename:"
-        tmpItem.InputControlType = InputControlTypeStruct.ComboListView
+        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         tmpItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
@@ -138,7 +138,7 @@ Module WdsUtil_Set_Image_InstallationImage
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "Image display name"
         tmpItem.Switch = "/name:"
-        tmpItem.InputControlType = InputControlTypeStruct.ComboListView
+        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
         tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -156,7 +156,7 @@ Module WdsUtil_Set_Image_InstallationImage
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "Image description"
         tmpItem.Switch = "/description:"
-        tmpItem.InputControlType = InputControlTypeStruct.ComboListView
+        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
         tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -175,7 +175,7 @@ Module WdsUtil_Set_Image_InstallationImage
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "user filter string (SDDL) "
         tmpItem.Switch = "/userfilter:"
-        tmpItem.InputControlType = InputControlTypeStruct.ComboListView
+        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
         tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -194,7 +194,7 @@ Module WdsUtil_Set_Image_InstallationImage
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "image is enabled"
         tmpItem.Switch = "/enabled:"
-        tmpItem.InputControlType = InputControlTypeStruct.ComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.ComboBox
         ' Takes its choices from yesNoCombO_, the same source as /overwriteunattend.
         tmpItem.ComboBoxItems = yesNoCombO_
         tmpItem.AutoQuote = True
@@ -216,7 +216,7 @@ Module WdsUtil_Set_Image_InstallationImage
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "Unattend File path"
         tmpItem.Switch = "/unattendfile:"
-        tmpItem.InputControlType = InputControlTypeStruct.ComboListView
+        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         tmpItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
@@ -239,7 +239,7 @@ Module WdsUtil_Set_Image_InstallationImage
         ' Ties this option to /unattendfile. If that switch is renamed, update the name in this
         ' string; the rest of the string is read elsewhere.
         tmpItem.DependencyPolicies = "unattendfile^1~2"
-        tmpItem.InputControlType = InputControlTypeStruct.ComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.ComboBox
         tmpItem.ComboBoxItems = yesNoCombO_
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True

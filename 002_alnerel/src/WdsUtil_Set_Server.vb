@@ -46,7 +46,7 @@ Module WdsUtil_Set_Server
         w.Switch = "/progress"
         w.SharedValuesGroupIndex = 65
 
-        w.InputControlType = UI_CHECKBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.CheckBox
         w.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' This item is fixed at 2 and the next at 3 instead of taking ndxSyntax, although
         ' ndxSyntax is still advanced for both. These two therefore keep the same positions
@@ -65,9 +65,9 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "Display verbose output"
         w.Switch = "/verbose"
-        w.SharedValuesGroupIndex = GROUP_66_SERVER_OPTIONS_
+        w.SharedValuesGroupIndex = ValuesGroup.Verbose
 
-        w.InputControlType = UI_CHECKBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.CheckBox
         w.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         w.SyntaxPosition = 3
 
@@ -84,9 +84,9 @@ Module WdsUtil_Set_Server
         ' ConcatenateTextValueToPrevText = True. Apart from Help, the switches without a colon
         ' belong to checkboxes and carry no value. A new option should follow the same pairing.
         w.Switch = "/server:"
-        w.SharedValuesGroupIndex = GROUP_67_SERVER_OPTIONS_
+        w.SharedValuesGroupIndex = ValuesGroup.ServerName
 
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         ' AutoQuote is set on the free-text items, the yes/no items and the enabled/disabled item.
         ' The choice lists built in place further down leave it unset.
         w.AutoQuote = True
@@ -103,7 +103,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "Authorize DHCP"
         w.Switch = "/authorize:"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
 
         ' The choices come from the shared yesNoCombO_ list instead of being built per item, so
         ' every item here that assigns it offers the same choices.
@@ -123,7 +123,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "enable DHCP Rogue Detection"
         w.Switch = "/roguedetection:"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
 
         w.ComboBoxItems = yesNoCombO_
         w.AutoQuote = True
@@ -141,7 +141,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "clients answer mode"
         w.Switch = "/answerclients:"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
 
         ' IncrementComboIndex(True, True) is called once before a list is built, and its result is
         ' ignored. Each entry then takes its index from a (False, False) call. Keep that call
@@ -167,7 +167,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "Response Delay time (seconds)"
         w.Switch = "/responsedelay:"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -182,7 +182,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "Allow No f12 For New Clients"
         w.Switch = "/allown12fornewclients:"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
 
         w.ComboBoxItems = yesNoCombO_
         w.AutoQuote = True
@@ -199,7 +199,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "enable Architecture Discovery"
         w.Switch = "/architecturediscovery:"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
 
         w.ComboBoxItems = yesNoCombO_
         w.AutoQuote = True
@@ -216,7 +216,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "Reset Boot Program"
         w.Switch = "/resetbootprogram:"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
 
         w.ComboBoxItems = yesNoCombO_
         w.AutoQuote = True
@@ -233,7 +233,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "Default X86 X64 Image Type"
         w.Switch = "/defaultx86x64imagetype:"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
 
         IncrementComboIndex(True, True)
         SetComboBoxData(w.ComboBoxItems, "x86", "x86", IncrementComboIndex(False, False))
@@ -253,7 +253,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "Use DHCP Ports"
         w.Switch = "/usedhcpports:"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
 
         w.ComboBoxItems = yesNoCombO_
         w.AutoQuote = True
@@ -270,7 +270,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "configure DHCP Option 60"
         w.Switch = "/dhcpoption60:"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
 
         w.ComboBoxItems = yesNoCombO_
         w.AutoQuote = True
@@ -287,7 +287,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "RPC Port number"
         w.Switch = "/rpcport:"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -303,7 +303,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "Boot Program Relative path "
         w.Switch = "/bootprogram:"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         ' FileOpen attaches a file picker to this textbox. The same is done for the other path
         ' items except the /bootimage: item under /autoaddsettings.
         w.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
@@ -326,7 +326,7 @@ Module WdsUtil_Set_Server
         ' Renaming that switch means changing this string too. The "13" and "2" codes are used as
         ' they stand, as in every dependency in this list.
         w.DependencyPolicies = "/bootprogram:" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "13" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
         ' IsRequired is set on the architecture choices tied to /bootprogram:, /n12bootprogram:
         ' and /autoaddsettings, but not on the one tied to /bootimage:.
         w.IsRequired = True
@@ -348,7 +348,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "No f12 Boot Program Relative path "
         w.Switch = "/n12bootprogram:"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
@@ -367,7 +367,7 @@ Module WdsUtil_Set_Server
         ' dependency string and SyntaxPosition, not by the switch.
         w.Switch = "/architecture:"
         w.DependencyPolicies = "/n12bootprogram:" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "13" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
         w.IsRequired = True
         IncrementComboIndex(True, True)
         setcomboboxdata(w.ComboBoxItems, "x86", "x86", IncrementComboIndex(False, False))
@@ -386,7 +386,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "Boot Image Relative path "
         w.Switch = "/bootimage:"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
@@ -403,7 +403,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "boot Image Architecture"
         w.Switch = "/architecture:"
         w.DependencyPolicies = "/bootimage:" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "13" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True)
         setcomboboxdata(w.ComboBoxItems, "x86", "x86", IncrementComboIndex(False, False))
         setcomboboxdata(w.ComboBoxItems, "IA64", "ia64", IncrementComboIndex(False, False))
@@ -421,7 +421,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "Preferred domain controller"
         w.Switch = "/preferreddc:"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -436,7 +436,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "Preferred Global Catalog server"
         w.Switch = "/preferredgc:"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -451,7 +451,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "Prestage Using MAC addresses"
         w.Switch = "/prestageusingmac:"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
 
         w.ComboBoxItems = yesNoCombO_
         w.AutoQuote = True
@@ -468,7 +468,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "New Machine Naming Policy"
         w.Switch = "/newmachinenamingpolicy:"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -485,7 +485,7 @@ Module WdsUtil_Set_Server
         ' No colon: this is a checkbox that the next two items name in their dependencies.
         w.Switch = "/newmachineou"
 
-        w.InputControlType = UI_CHECKBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.CheckBox
         w.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
         w.SyntaxPosition = ndxSyntax 'verbatim copy
 
@@ -501,7 +501,7 @@ Module WdsUtil_Set_Server
         ' The parent switch is written exactly as it stands, without a colon, to match the
         ' checkbox above.
         w.DependencyPolicies = "/newmachineou" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True)
         setcomboboxdata(w.ComboBoxItems, " create accounts in the computer container for the server's domain", "serverdomain", IncrementComboIndex(False, False))
         setcomboboxdata(w.ComboBoxItems, "create accounts in computer container for the domain of user performing installation", "userdomain ", IncrementComboIndex(False, False))
@@ -524,7 +524,7 @@ Module WdsUtil_Set_Server
         ' "/type:custom", which is the type switch plus one of its values listed above. Changing
         ' the "custom" value there means changing it here.
         w.DependencyPolicies = "/newmachineou" & ADD_DEPENDENT_ITEM_SEPARATOR & "/type:custom" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "13" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
@@ -539,7 +539,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "Domain Search Order"
         w.Switch = "/domainsearchorder:"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True)
         setcomboboxdata(w.ComboBoxItems, "Global Catalog Only", "gconly", IncrementComboIndex(False, False))
         setcomboboxdata(w.ComboBoxItems, "Domain Controller First", "dcfirst", IncrementComboIndex(False, False))
@@ -557,7 +557,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "New Machine Domain Joining"
         w.Switch = "/newmachinedomainjoin:"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
 
         w.ComboBoxItems = yesNoCombO_
         w.AutoQuote = True
@@ -574,7 +574,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "OSC Menu Name"
         w.Switch = "/oscmenuname:"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -591,7 +591,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "WDS Client Logging "
         ' Parent checkbox for the next two items; all three share colour group 6.
         w.Switch = "/wdsclientlogging"
-        w.InputControlType = UI_CHECKBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.CheckBox
         w.PermanentBgColor = globalItemGroup_6_BackgroundColoR_
         w.SyntaxPosition = ndxSyntax 'verbatim copy
         ReDim Preserve tp.Item(ndx)
@@ -605,7 +605,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "Client Logging Enabled"
         w.Switch = "/enabled:"
         w.DependencyPolicies = "/wdsclientlogging" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
         w.ComboBoxItems = yesNoCombO_
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
@@ -622,7 +622,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "WDS Client Logging Level"
         w.Switch = "/logginglevel:"
         w.DependencyPolicies = "/wdsclientlogging" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True)
         setcomboboxdata(w.ComboBoxItems, "disable logging", "none", IncrementComboIndex(False, False))
         setcomboboxdata(w.ComboBoxItems, "only errors", "errors", IncrementComboIndex(False, False))
@@ -643,7 +643,7 @@ Module WdsUtil_Set_Server
         ' Parent checkbox for the four items after it, which all name "/wdsunattend" in their
         ' dependencies and share colour group 2.
         w.Switch = "/wdsunattend"
-        w.InputControlType = UI_CHECKBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.CheckBox
         w.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         w.SyntaxPosition = ndxSyntax 'verbatim copy
         ReDim Preserve tp.Item(ndx)
@@ -658,7 +658,7 @@ Module WdsUtil_Set_Server
         w.Switch = "/policy:"
         w.DependencyPolicies = "/wdsunattend" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
 
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
         ' enabledDisabledCombo_ is the only shared list used here besides yesNoCombO_.
         w.ComboBoxItems = enabledDisabledCombo_
         w.AutoQuote = True
@@ -676,7 +676,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "use WDS Unattend Commandline Precedence"
         w.Switch = "/commandlineprecedence:"
         w.DependencyPolicies = "/wdsunattend" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
 
         w.ComboBoxItems = yesNoCombO_
         w.AutoQuote = True
@@ -695,7 +695,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "Unattend File relative path"
         w.Switch = "/file:"
         w.DependencyPolicies = "/wdsunattend" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
@@ -715,7 +715,7 @@ Module WdsUtil_Set_Server
         ' must stay as they are written on those items.
         w.DependencyPolicies = "/file:" & ADD_DEPENDENT_ITEM_SEPARATOR & "/wdsunattend" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "13" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
 
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
 
         IncrementComboIndex(True, True)
 
@@ -738,7 +738,7 @@ Module WdsUtil_Set_Server
         ' Parent checkbox for the six items after it, all in colour group 3.
         w.Switch = "/autoaddpolicy"
 
-        w.InputControlType = UI_CHECKBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.CheckBox
         w.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         w.SyntaxPosition = ndxSyntax 'verbatim copy
         ReDim Preserve tp.Item(ndx)
@@ -751,7 +751,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "policy"
         w.Switch = "/policy:"
         w.DependencyPolicies = "/autoaddpolicy" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True)
 
         setcomboboxdata(w.ComboBoxItems, "Admin Approval", "adminapproval", IncrementComboIndex(False, False))
@@ -770,7 +770,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "auto add policy Poll Interval (seconds)"
         w.Switch = "/pollinterval:"
         w.DependencyPolicies = "/autoaddpolicy" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -788,7 +788,7 @@ Module WdsUtil_Set_Server
         w.Switch = "/maxretry:"
         w.DependencyPolicies = "/autoaddpolicy" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
 
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -805,7 +805,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "client message"
         w.Switch = "/message:"
         w.DependencyPolicies = "/autoaddpolicy" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -821,7 +821,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "retention period for approved devices (days)"
         w.Switch = "/approved:"
         w.DependencyPolicies = "/autoaddpolicy" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -837,7 +837,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "retention period for unapproved devices  (days)"
         w.Switch = "/others:"
         w.DependencyPolicies = "/autoaddpolicy" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -855,7 +855,7 @@ Module WdsUtil_Set_Server
         ' switch texts that appear earlier in the list, such as "/architecture:", "/bootprogram:"
         ' and "/bootimage:".
         w.Switch = "/autoaddsettings"
-        w.InputControlType = UI_CHECKBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.CheckBox
         w.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
         w.SyntaxPosition = ndxSyntax 'verbatim copy
         ReDim Preserve tp.Item(ndx)
@@ -868,7 +868,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "Architecture"
         w.Switch = "/architecture:"
         w.DependencyPolicies = "/autoaddsettings" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
         w.IsRequired = True
         IncrementComboIndex(True, True)
 
@@ -889,7 +889,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "Boot Program relative path"
         w.Switch = "/bootprogram:"
         w.DependencyPolicies = "/autoaddsettings" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
@@ -906,7 +906,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "Wds Client Unattend file relative path"
         w.Switch = "/wdsclientunattend:"
         w.DependencyPolicies = "/autoaddsettings" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
@@ -924,7 +924,7 @@ Module WdsUtil_Set_Server
         w.Switch = "/referralserver:"
         w.DependencyPolicies = "/autoaddsettings" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
 
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
@@ -940,7 +940,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "Boot Image relative path"
         w.Switch = "/bootimage:"
         w.DependencyPolicies = "/autoaddsettings" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
@@ -956,7 +956,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "give user rights to join device to domain"
         w.Switch = "/user:"
         w.DependencyPolicies = "/autoaddsettings" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.BrowseDialogType = BrowseDialogTypeStruct.Users
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
@@ -973,7 +973,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "joining rights to be assigned to user"
         w.Switch = "/joinrights:"
         w.DependencyPolicies = "/autoaddsettings" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True)
 
         setcomboboxdata(w.ComboBoxItems, "administrator must reset the account before user can join computer to domain.", "joinonly", IncrementComboIndex(False, False))
@@ -993,7 +993,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "Join device to Domain during OS installation"
         w.Switch = "/joindomain:"
         w.DependencyPolicies = "/autoaddsettings" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True)
         setcomboboxdata(w.ComboBoxItems, "Yes", "yes", IncrementComboIndex(False, False))
         setcomboboxdata(w.ComboBoxItems, "No", "no", IncrementComboIndex(False, False))
@@ -1010,7 +1010,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "interface Binding Policy"
         w.Switch = "/bindpolicy"
-        w.InputControlType = UI_CHECKBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.CheckBox
         w.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         w.SyntaxPosition = ndxSyntax 'verbatim copy
         ReDim Preserve tp.Item(ndx)
@@ -1023,7 +1023,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "Policy"
         w.Switch = "/policy:"
         w.DependencyPolicies = "/bindpolicy" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True)
 
         setcomboboxdata(w.ComboBoxItems, "include", "include", IncrementComboIndex(False, False))
@@ -1046,7 +1046,7 @@ Module WdsUtil_Set_Server
         ' the values below keep their leading slash. The GUID gives the item a name that later
         ' items can depend on in place of a switch.
         w.GUID = "0004 - 000001"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
         w.ForceTextValueColorToSwitchColor = True
         IncrementComboIndex(True, True)
 
@@ -1068,7 +1068,7 @@ Module WdsUtil_Set_Server
         ' A dependency on an item without a switch refers to it by its GUID in braces. This text
         ' must match the GUID set above character for character, spaces included.
         w.DependencyPolicies = "{0004 - 000001}" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "13" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -1087,7 +1087,7 @@ Module WdsUtil_Set_Server
         ' Same GUID reference as the address item above; both depend on the add/remove choice, not
         ' on the checkbox.
         w.DependencyPolicies = "{0004 - 000001}" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "13" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
         w.ForceTextValueColorToSwitchColor = True
         IncrementComboIndex(True, True)
 
@@ -1107,7 +1107,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "server config Refresh Period (seconds)"
         w.Switch = "/refreshperiod:"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -1123,7 +1123,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "Banned GUID Policy"
         w.Switch = "/bannedguidpolicy"
-        w.InputControlType = UI_CHECKBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.CheckBox
         w.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         w.SyntaxPosition = ndxSyntax 'verbatim copy
         ReDim Preserve tp.Item(ndx)
@@ -1139,7 +1139,7 @@ Module WdsUtil_Set_Server
         ' Referenced as "{0004 - 000002}" by the GUID item below. It differs from the interface
         ' item's GUID so the two dependency chains stay apart.
         w.GUID = "0004 - 000002"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
         w.IsRequired = True
         w.ForceTextValueColorToSwitchColor = True
         IncrementComboIndex(True, True)
@@ -1159,7 +1159,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "GUID"
         w.Switch = "/guid:"
         w.DependencyPolicies = "{0004 - 000002}" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "13" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -1174,7 +1174,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "BCD Refresh Policy"
         w.Switch = "/bcdrefreshpolicy"
-        w.InputControlType = UI_CHECKBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.CheckBox
         w.PermanentBgColor = globalItemGroup_6_BackgroundColoR_
         w.SyntaxPosition = ndxSyntax 'verbatim copy
         ReDim Preserve tp.Item(ndx)
@@ -1187,7 +1187,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "Enabled"
         w.Switch = "/enabled:"
         w.DependencyPolicies = "/bcdrefreshpolicy" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
         w.ComboBoxItems = yesNoCombO_
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
@@ -1206,7 +1206,7 @@ Module WdsUtil_Set_Server
         ' Two conditions: the value "/enabled:yes" and the parent checkbox. The "yes" part has to
         ' match the value text of the Enabled item just above.
         w.DependencyPolicies = "/enabled:yes" & ADD_DEPENDENT_ITEM_SEPARATOR & "/bcdrefreshpolicy" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_6_BackgroundColoR_
@@ -1221,7 +1221,7 @@ Module WdsUtil_Set_Server
         w.Index = ndx
         w.DisplayName = "Transport server configuration"
         w.Switch = "/transport"
-        w.InputControlType = UI_CHECKBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.CheckBox
         w.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         w.SyntaxPosition = ndxSyntax 'verbatim copy
         ReDim Preserve tp.Item(ndx)
@@ -1234,7 +1234,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "source of IPv4 addresses"
         w.Switch = "/obtainipv4from:"
         w.DependencyPolicies = "/transport" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
         w.ForceTextValueColorToSwitchColor = True
         IncrementComboIndex(True, True)
 
@@ -1256,7 +1256,7 @@ Module WdsUtil_Set_Server
         ' Depends on one value of the item above, "range", not merely on its switch. Renaming that
         ' value means editing this string and the one for "/end:".
         w.DependencyPolicies = "/obtainipv4from:range" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "13" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -1273,7 +1273,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "Ending IPv4 address"
         w.Switch = "/end:"
         w.DependencyPolicies = "/obtainipv4from:range" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "13" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -1290,7 +1290,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "Starting Port"
         w.Switch = "/startport:"
         w.DependencyPolicies = "/transport" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -1307,7 +1307,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "Ending port"
         w.Switch = "/endport:"
         w.DependencyPolicies = "/transport" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_TEXTBOX_CONTROL_
+        w.InputControlType = InputControlTypeEnum.TextBox
         w.AutoQuote = True
         w.ConcatenateTextValueToPrevText = True
         w.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -1324,7 +1324,7 @@ Module WdsUtil_Set_Server
         w.DisplayName = "network profile to be used"
         w.Switch = "/profile:"
         w.DependencyPolicies = "/transport" & BEGIN_EXISTENCE_OR_NONEXISTENCE_CHAR & "1" & VALUE_OF_DEPENDENT_ITEM_SEPARATOR & "2"
-        w.InputControlType = UI_MULTIVALUED_CONTROL_
+        w.InputControlType = InputControlTypeEnum.ComboBox
         ' The profile values are written with the same text as their labels, including the case.
         w.ForceTextValueColorToSwitchColor = True
         IncrementComboIndex(True, True)

@@ -31,7 +31,7 @@ Module WdsUtil_Set_TransportServer
             ' 65 and 66 are the same group indices that /progress and /verbose use in the
             ' start-server options; keep them equal across builders.
             node.SharedValuesGroupIndex = 65
-            node.InputControlType = eInputControlType.eCheckBox
+            node.InputControlType = InputControlTypeEnum.CheckBox
             node.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             ' Fixed at 2 and 3, as in the start-server options, rather than taken from the
             ' counter.
@@ -49,7 +49,7 @@ Module WdsUtil_Set_TransportServer
             node.DisplayName = "Display verbose output"
             node.Switch = "/verbose"
             node.SharedValuesGroupIndex = 66
-            node.InputControlType = eInputControlType.eCheckBox
+            node.InputControlType = InputControlTypeEnum.CheckBox
             node.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             node.SyntaxPosition = 3
             ReDim Preserve .Item(node_index)
@@ -64,7 +64,7 @@ Module WdsUtil_Set_TransportServer
             node.Switch = "/server:"
             ' 67 is the group index every /server: item in these builders uses.
             node.SharedValuesGroupIndex = 67
-            node.InputControlType = eInputControlType.eTextBoxReadWrite
+            node.InputControlType = InputControlTypeEnum.TextBox
             node.AutoQuote = True
             node.ConcatenateTextValueToPrevText = True
             node.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -79,7 +79,7 @@ Module WdsUtil_Set_TransportServer
             node.Index = node_index
             node.DisplayName = "source of IPv4 addresses"
             node.Switch = "/obtainipv4from:"
-            node.InputControlType = eInputControlType.eComboBox
+            node.InputControlType = InputControlTypeEnum.ComboBox
             node.ForceTextValueColorToSwitchColor = True
             ' The (True, True) call comes before the first entry of each combo list. Each entry
             ' then takes its index from a (False, False) call, so entries are numbered in the
@@ -104,7 +104,7 @@ Module WdsUtil_Set_TransportServer
             ' switch above joined with its "range" entry value. Renaming that switch or that value
             ' means editing this string in both items.
             node.DependencyPolicies = "/obtainipv4from:range^13~2"
-            node.InputControlType = eInputControlType.eTextBoxReadWrite
+            node.InputControlType = InputControlTypeEnum.TextBox
             node.AutoQuote = True
             node.ConcatenateTextValueToPrevText = True
             node.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -120,7 +120,7 @@ Module WdsUtil_Set_TransportServer
             node.DisplayName = "Ending IPv4 address"
             node.Switch = "/end:"
             node.DependencyPolicies = "/obtainipv4from:range^13~2"
-            node.InputControlType = eInputControlType.eTextBoxReadWrite
+            node.InputControlType = InputControlTypeEnum.TextBox
             node.AutoQuote = True
             node.ConcatenateTextValueToPrevText = True
             node.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -135,7 +135,7 @@ Module WdsUtil_Set_TransportServer
             node.Index = node_index
             node.DisplayName = "Starting Port"
             node.Switch = "/startport:"
-            node.InputControlType = eInputControlType.eTextBoxReadWrite
+            node.InputControlType = InputControlTypeEnum.TextBox
             node.AutoQuote = True
             node.ConcatenateTextValueToPrevText = True
             node.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -150,7 +150,7 @@ Module WdsUtil_Set_TransportServer
             node.Index = node_index
             node.DisplayName = "Ending port"
             node.Switch = "/endport:"
-            node.InputControlType = eInputControlType.eTextBoxReadWrite
+            node.InputControlType = InputControlTypeEnum.TextBox
             node.AutoQuote = True
             node.ConcatenateTextValueToPrevText = True
             node.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -165,7 +165,7 @@ Module WdsUtil_Set_TransportServer
             node.Index = node_index
             node.DisplayName = "network profile to be used"
             node.Switch = "/profile:"
-            node.InputControlType = eInputControlType.eComboBox
+            node.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(node.ComboBoxItems, "10Mbps", "10Mbps", IncrementComboIndex(False, False))
             SetComboBoxData(node.ComboBoxItems, "100Mbps", "100Mbps", IncrementComboIndex(False, False))

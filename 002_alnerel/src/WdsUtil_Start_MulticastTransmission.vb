@@ -21,7 +21,7 @@ Module WdsUtil_Start_MulticastTransmission
             node.Index = node_index
             node.DisplayName = "Image name"
             node.Switch = "/image:"
-            node.InputControlType = eInputControlType.eTextBoxReadWrite
+            node.InputControlType = InputControlTypeEnum.TextBox
             ' /image: is one of two required items here; the other is the fixed image type below.
             node.IsRequired = True
             node.AutoQuote = True
@@ -40,7 +40,7 @@ Module WdsUtil_Start_MulticastTransmission
             node.Switch = "/server:"
             ' Same group 67 as the /server: items in the other builders.
             node.SharedValuesGroupIndex = 67
-            node.InputControlType = eInputControlType.eTextBoxReadWrite
+            node.InputControlType = InputControlTypeEnum.TextBox
             node.AutoQuote = True
             node.ConcatenateTextValueToPrevText = True
             node.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -57,7 +57,7 @@ Module WdsUtil_Start_MulticastTransmission
             ' The switch already carries its value, so this is a check box with no text input,
             ' checked in both the item and the list view.
             node.Switch = "/imagetype:install"
-            node.InputControlType = eInputControlType.eCheckBox
+            node.InputControlType = InputControlTypeEnum.CheckBox
             node.IsReadOnly = True ' it only comes for install image and "this" readonlyness would be good to be "inherited" by the command line preview
             node.IsRequired = True
             node.IsChecked = True
@@ -74,7 +74,7 @@ Module WdsUtil_Start_MulticastTransmission
             node.Index = node_index
             node.DisplayName = "Image Group name"
             node.Switch = "/imagegroup:"
-            node.InputControlType = eInputControlType.eTextBoxReadWrite
+            node.InputControlType = InputControlTypeEnum.TextBox
             node.AutoQuote = True
             node.ConcatenateTextValueToPrevText = True
             node.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -89,7 +89,7 @@ Module WdsUtil_Start_MulticastTransmission
             node.Index = node_index
             node.DisplayName = "image file name"
             node.Switch = "/filename:"
-            node.InputControlType = eInputControlType.eTextBoxReadWrite
+            node.InputControlType = InputControlTypeEnum.TextBox
             ' The value can be typed or picked through a file-open dialog.
             node.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             node.AutoQuote = True

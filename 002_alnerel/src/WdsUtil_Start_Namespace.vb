@@ -20,7 +20,7 @@ Module WdsUtil_Start_Namespace
             node.Index = node_index
             node.DisplayName = "Namespace name"
             node.Switch = "/namespace:"
-            node.InputControlType = eInputControlType.eTextBoxReadWrite
+            node.InputControlType = InputControlTypeEnum.TextBox
             ' Required, because the command line needs a namespace.
             node.IsRequired = True
             node.AutoQuote = True
@@ -39,7 +39,7 @@ Module WdsUtil_Start_Namespace
             node.Switch = "/server:"
             ' Same group 67 as the /server: items in the other builders.
             node.SharedValuesGroupIndex = 67
-            node.InputControlType = eInputControlType.eTextBoxReadWrite
+            node.InputControlType = InputControlTypeEnum.TextBox
             node.AutoQuote = True
             node.ConcatenateTextValueToPrevText = True
             node.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -22,7 +22,7 @@ Module WdsUtil_Start_Server
             node.DisplayName = "Display progress status"
             node.Switch = "/progress"
             node.SharedValuesGroupIndex = 65
-            node.InputControlType = eInputControlType.eCheckBox
+            node.InputControlType = InputControlTypeEnum.CheckBox
             node.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             ' Fixed at 2 and 3 to match /progress and /verbose in the set-transportserver options.
             ' The local counter still steps past them: from an entry value of 4, /server: takes 8
@@ -39,7 +39,7 @@ Module WdsUtil_Start_Server
             node.DisplayName = "Display verbose output"
             node.Switch = "/verbose"
             node.SharedValuesGroupIndex = 66
-            node.InputControlType = eInputControlType.eCheckBox
+            node.InputControlType = InputControlTypeEnum.CheckBox
             node.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             node.SyntaxPosition = 3
             ReDim Preserve .Item(node_index)
@@ -54,7 +54,7 @@ Module WdsUtil_Start_Server
             node.Switch = "/server:"
             ' Same group 67 as the /server: items in the other builders.
             node.SharedValuesGroupIndex = 67
-            node.InputControlType = eInputControlType.eTextBoxReadWrite
+            node.InputControlType = InputControlTypeEnum.TextBox
             node.AutoQuote = True
             node.ConcatenateTextValueToPrevText = True
             node.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -10,7 +10,7 @@ Module _Bootcfg_Password_Shared_Switch
             MyCommandItem.SharedItems.Item(12).DisplayName = "Password"
             MyCommandItem.SharedItems.Item(12).Switch = "/P"
             MyCommandItem.SharedItems.Item(12).SharedValuesGroupIndex = 12
-            MyCommandItem.SharedItems.Item(12).InputControlType = MyTextBoxItemType
+            MyCommandItem.SharedItems.Item(12).InputControlType = InputControlTypeEnum.TextBox
             MyCommandItem.SharedItems.Item(12).IsPassword = True
             MyCommandItem.SharedItems.Item(12).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             MyCommandItem.SharedItems.Item(12).SyntaxPosition = 7

@@ -11,7 +11,7 @@ Module _Bootcfg_System_Shared_Switch
             MyCommandItem.SharedItems.Item(10).DisplayName = "System"
             MyCommandItem.SharedItems.Item(10).Switch = "/S"
             MyCommandItem.SharedItems.Item(10).SharedValuesGroupIndex = 10
-            MyCommandItem.SharedItems.Item(10).InputControlType = MyTextBoxItemType
+            MyCommandItem.SharedItems.Item(10).InputControlType = InputControlTypeEnum.TextBox
             MyCommandItem.SharedItems.Item(10).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             MyCommandItem.SharedItems.Item(10).SyntaxPosition = 5
             firstTime = False

@@ -11,7 +11,7 @@ Module _Bootcfg_User_Shared_Switch
             MyCommandItem.SharedItems.Item(11).DisplayName = "User Name"
             MyCommandItem.SharedItems.Item(11).Switch = "/U"
             MyCommandItem.SharedItems.Item(11).SharedValuesGroupIndex = 11
-            MyCommandItem.SharedItems.Item(11).InputControlType = MyTextBoxItemType
+            MyCommandItem.SharedItems.Item(11).InputControlType = InputControlTypeEnum.TextBox
             MyCommandItem.SharedItems.Item(11).BrowseDialogType = BrowseDialogTypeStruct.Users
             MyCommandItem.SharedItems.Item(11).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             MyCommandItem.SharedItems.Item(11).SyntaxPosition = 6

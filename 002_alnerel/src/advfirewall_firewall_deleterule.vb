@@ -27,7 +27,7 @@ Module Advfirewall_Firewall_DeleteRule
             objCommandItem.Index = intItemSyntaxPosIndex
             objCommandItem.DisplayName = "Name"
             objCommandItem.Switch = "name="
-            objCommandItem.InputControlType = Declarations.InputControlTypeStruct.TextBox
+            objCommandItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             ' Name is the only option in this list marked required. All the others may be left out
             ' of the command.
             objCommandItem.IsRequired = True
@@ -47,7 +47,7 @@ Module Advfirewall_Firewall_DeleteRule
             objCommandItem.Index = intItemSyntaxPosIndex
             objCommandItem.DisplayName = "Direction"
             objCommandItem.Switch = "dir="
-            objCommandItem.InputControlType = Declarations.InputControlTypeStruct.Combo
+            objCommandItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             ' An upper bound of 1 gives two slots, matching Count = 2 and the two choices below.
             ' The bound and Count must change together.
             ReDim objCommandItem.ComboBoxItems.Item(1)
@@ -76,7 +76,7 @@ Module Advfirewall_Firewall_DeleteRule
             objCommandItem.Index = intItemSyntaxPosIndex
             objCommandItem.DisplayName = "Profile"
             objCommandItem.Switch = "profile="
-            objCommandItem.InputControlType = Declarations.InputControlTypeStruct.Combo
+            objCommandItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             ' An upper bound of 3 gives four slots, matching Count = 4 and the four profile
             ' choices.
             ReDim objCommandItem.ComboBoxItems.Item(3)
@@ -110,7 +110,7 @@ Module Advfirewall_Firewall_DeleteRule
             objCommandItem.Index = intItemSyntaxPosIndex
             objCommandItem.DisplayName = "Program"
             objCommandItem.Switch = "program="
-            objCommandItem.InputControlType = Declarations.InputControlTypeStruct.TextBox
+            objCommandItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
             ' Program gets a file-open browse dialog in addition to free text. No other option
             ' here has one.
             objCommandItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileOpen
@@ -128,7 +128,7 @@ Module Advfirewall_Firewall_DeleteRule
             objCommandItem.Index = intItemSyntaxPosIndex
             objCommandItem.DisplayName = "Service"
             objCommandItem.Switch = "service="
-            objCommandItem.InputControlType = Declarations.InputControlTypeStruct.Combo
+            objCommandItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             ' A single slot holds the one listed choice, Any.
             ReDim objCommandItem.ComboBoxItems.Item(0)
             objCommandItem.ComboBoxItems.Count = 1
@@ -152,7 +152,7 @@ Module Advfirewall_Firewall_DeleteRule
             objCommandItem.Index = intItemSyntaxPosIndex
             objCommandItem.DisplayName = "Local IP Address"
             objCommandItem.Switch = "localip="
-            objCommandItem.InputControlType = Declarations.InputControlTypeStruct.Combo
+            objCommandItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             ReDim objCommandItem.ComboBoxItems.Item(0)
             objCommandItem.ComboBoxItems.Count = 1
 
@@ -174,7 +174,7 @@ Module Advfirewall_Firewall_DeleteRule
             objCommandItem.Index = intItemSyntaxPosIndex
             objCommandItem.DisplayName = "Remote IP Address"
             objCommandItem.Switch = "remoteip="
-            objCommandItem.InputControlType = Declarations.InputControlTypeStruct.Combo
+            objCommandItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             ' Unlike the other combos, these choices are written at fixed indices 0 to 5, not
             ' through the combo counter. The bound of 5 and Count = 6 must match the highest index
             ' used.
@@ -208,7 +208,7 @@ Module Advfirewall_Firewall_DeleteRule
             ' The policy text names the Protocol switch and its tcp and udp choices. Renaming
             ' those switches or choices leaves this string out of step with them.
             objCommandItem.DependencyPolicies = "protocol=tcp^14~24,protocol=udp^14~24"
-            objCommandItem.InputControlType = Declarations.InputControlTypeStruct.Combo
+            objCommandItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             ' Reserves 31 slots before the real number of choices is known. The list is cut back
             ' once the choices are written.
             ReDim objCommandItem.ComboBoxItems.Item(30)
@@ -240,7 +240,7 @@ Module Advfirewall_Firewall_DeleteRule
             objCommandItem.Switch = "remoteport="
             ' Carries the same policy string as Local Port.
             objCommandItem.DependencyPolicies = "protocol=tcp^14~24,protocol=udp^14~24"
-            objCommandItem.InputControlType = Declarations.InputControlTypeStruct.Combo
+            objCommandItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             ReDim objCommandItem.ComboBoxItems.Item(30)
 
             Declarations.IncrementComboIndex(True, True)
@@ -264,7 +264,7 @@ Module Advfirewall_Firewall_DeleteRule
             objCommandItem.Index = intItemSyntaxPosIndex
             objCommandItem.DisplayName = "Protocol"
             objCommandItem.Switch = "protocol="
-            objCommandItem.InputControlType = Declarations.InputControlTypeStruct.Combo
+            objCommandItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
             ' The same 31-slot reserve is used here and trimmed after the five protocol choices
             ' are written.
             ReDim objCommandItem.ComboBoxItems.Item(30)

@@ -22,7 +22,7 @@ Module IPSecurity_Dynamic_Show_All
                 .Index = 0
                 .DisplayName = "Resolve DNS"
                 .Switch = "resolvedns="
-                .InputControlType = ControlStyleConstantS.CMBBOX_STYLE
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ComboBoxItems = yesNoCombO_
                 .ConcatenateTextValueToPrevText = True
@@ -68,7 +68,7 @@ Module IPSecurity_Dynamic_Set_Rule
                 .Index = 0
                 .DisplayName = "Source Address"
                 .Switch = "srcaddr="
-                .InputControlType = ControlStyleConstantS.EDIT_STYLE
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' Required options are source and destination address, protocol, both ports,
                 ' mirrored and connection type. The policies, masks, tunnel address and
@@ -86,7 +86,7 @@ Module IPSecurity_Dynamic_Set_Rule
                 .Index = 1
                 .DisplayName = "Destination Address"
                 .Switch = "dstaddr="
-                .InputControlType = ControlStyleConstantS.EDIT_STYLE
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -98,7 +98,7 @@ Module IPSecurity_Dynamic_Set_Rule
                 .Index = 2
                 .DisplayName = "MM Policy"
                 .Switch = "mmpolicy="
-                .InputControlType = ControlStyleConstantS.EDIT_STYLE
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -109,7 +109,7 @@ Module IPSecurity_Dynamic_Set_Rule
                 .Index = 3
                 .DisplayName = "QM Policy"
                 .Switch = "qmpolicy="
-                .InputControlType = ControlStyleConstantS.EDIT_STYLE
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -120,7 +120,7 @@ Module IPSecurity_Dynamic_Set_Rule
                 .Index = 4
                 .DisplayName = "Protocol"
                 .Switch = "protocol="
-                .InputControlType = ControlStyleConstantS.CMBBOX_STYLE
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' The upper bound is one less than the number of choices. Bound 4 gives five
                 ' slots, and Count on the next line must stay equal to that number.
                 ReDim .ComboBoxItems.Item(4)
@@ -148,7 +148,7 @@ Module IPSecurity_Dynamic_Set_Rule
                 .Index = 5
                 .DisplayName = "Source Port"
                 .Switch = "srcport="
-                .InputControlType = ControlStyleConstantS.EDIT_STYLE
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -160,7 +160,7 @@ Module IPSecurity_Dynamic_Set_Rule
                 .Index = 6
                 .DisplayName = "Destination Port"
                 .Switch = "dstport="
-                .InputControlType = ControlStyleConstantS.EDIT_STYLE
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -172,7 +172,7 @@ Module IPSecurity_Dynamic_Set_Rule
                 .Index = 7
                 .DisplayName = "Mirrored"
                 .Switch = "mirrored="
-                .InputControlType = ControlStyleConstantS.CMBBOX_STYLE
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 ' Two slots, 0 and 1. Keep Count equal to the slot total whenever a choice is
                 ' added or removed.
@@ -191,7 +191,7 @@ Module IPSecurity_Dynamic_Set_Rule
                 .Index = 8
                 .DisplayName = "Connection Type"
                 .Switch = "conntype="
-                .InputControlType = ControlStyleConstantS.CMBBOX_STYLE
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 ReDim .ComboBoxItems.Item(2)
                 .ComboBoxItems.Count = 3
@@ -210,7 +210,7 @@ Module IPSecurity_Dynamic_Set_Rule
                 .Index = 9
                 .DisplayName = "Action In bound"
                 .Switch = "actioninbound="
-                .InputControlType = ControlStyleConstantS.CMBBOX_STYLE
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ReDim .ComboBoxItems.Item(2)
                 .ComboBoxItems.Count = 3
                 .ComboBoxItems.Item(0).DisplayName = "Permit"
@@ -230,7 +230,7 @@ Module IPSecurity_Dynamic_Set_Rule
                 .Index = 10
                 .DisplayName = "Action Out bound"
                 .Switch = "actionoutbound="
-                .InputControlType = ControlStyleConstantS.CMBBOX_STYLE
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ReDim .ComboBoxItems.Item(2)
                 .ComboBoxItems.Count = 3
                 .ComboBoxItems.Item(0).DisplayName = "Permit"
@@ -248,7 +248,7 @@ Module IPSecurity_Dynamic_Set_Rule
                 .Index = 11
                 .DisplayName = "Source Mask"
                 .Switch = "srcmask="
-                .InputControlType = ControlStyleConstantS.EDIT_STYLE
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -259,7 +259,7 @@ Module IPSecurity_Dynamic_Set_Rule
                 .Index = 12
                 .DisplayName = "Destination Mask"
                 .Switch = "dstmask="
-                .InputControlType = ControlStyleConstantS.EDIT_STYLE
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -270,7 +270,7 @@ Module IPSecurity_Dynamic_Set_Rule
                 .Index = 13
                 .DisplayName = "Tunnel Destination Address"
                 .Switch = "tunneldstaddress="
-                .InputControlType = ControlStyleConstantS.EDIT_STYLE
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -282,7 +282,7 @@ Module IPSecurity_Dynamic_Set_Rule
                 .Index = 14
                 .DisplayName = "Provide Kerberos Authentication"
                 .Switch = "kerberos="
-                .InputControlType = ControlStyleConstantS.CMBBOX_STYLE
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Count = 2
                 .ComboBoxItems.Item(0).DisplayName = "No"
@@ -298,7 +298,7 @@ Module IPSecurity_Dynamic_Set_Rule
                 .Index = 15
                 .DisplayName = "Provide Authentication Using Preshared Key"
                 .Switch = "psk="
-                .InputControlType = ControlStyleConstantS.EDIT_STYLE
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -309,7 +309,7 @@ Module IPSecurity_Dynamic_Set_Rule
                 .Index = 16
                 .DisplayName = "Provide Authentication Using Root Certificate"
                 .Switch = "rootca="
-                .InputControlType = ControlStyleConstantS.EDIT_STYLE
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -33,7 +33,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Name"
             aNewCmdItm.Switch = "name="
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             ' Name, End Point 1, End Point 2 and Action are the only items marked IsRequired.
             ' Every later item is optional.
             aNewCmdItm.IsRequired = True
@@ -150,7 +150,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Description"
             aNewCmdItm.Switch = "description="
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             ' Description is optional free text, auto-quoted like Name.
             aNewCmdItm.AutoQuote = True
             aNewCmdItm.ConcatenateTextValueToPrevText = True
@@ -263,7 +263,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.DependencyPolicies = "mode=tunnel^13~14,mode=transport^14~24"
             ' Free input, so any endpoint address text is accepted as typed. Only the dependency
             ' on Mode governs when it applies.
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -279,7 +279,7 @@ Module Advfirewall_ConSec_AddRule
             ' Same string as the local tunnel endpoint above. It has to stay identical there for
             ' both endpoints to follow Mode alike, so edit the two together.
             aNewCmdItm.DependencyPolicies = "mode=tunnel^13~14,mode=transport^14~24"
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -426,7 +426,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.DisplayName = "Authentication 1 PSK"
             aNewCmdItm.Switch = "auth1psk="
             ' The PSK value is free text and is not auto-quoted, unlike Name and Description.
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -439,7 +439,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Authentication 1 kerb proxy fully-qualified DNS name"
             aNewCmdItm.Switch = "auth1kerbproxyfqdn="
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -454,7 +454,7 @@ Module Advfirewall_ConSec_AddRule
             ' The nine items after this one name this switch text, "auth1ca=", in their
             ' DependencyPolicies. Renaming it here means editing all nine strings.
             aNewCmdItm.Switch = "auth1ca="
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -536,7 +536,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certhash:"
             aNewCmdItm.DependencyPolicies = "auth1ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -569,7 +569,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certeku:"
             aNewCmdItm.DependencyPolicies = "auth1ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -584,7 +584,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certname:"
             aNewCmdItm.DependencyPolicies = "auth1ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -658,7 +658,7 @@ Module Advfirewall_ConSec_AddRule
             ' The switch "auth1ecdsap256ca=" is the key named by the nine sub-options that follow.
             ' Keep it and their DependencyPolicies strings in step.
             aNewCmdItm.Switch = "auth1ecdsap256ca="
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -730,7 +730,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certhash:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -763,7 +763,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certeku:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -778,7 +778,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certname:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -848,7 +848,7 @@ Module Advfirewall_ConSec_AddRule
             ' The switch "auth1ecdsap384ca=" is the key named by the nine sub-options that follow.
             ' A change here has to reach all nine.
             aNewCmdItm.Switch = "auth1ecdsap384ca="
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -919,7 +919,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certhash:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -952,7 +952,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certeku:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -967,7 +967,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certname:"
             aNewCmdItm.DependencyPolicies = "auth1ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1072,7 +1072,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Index = itmIndex
             aNewCmdItm.DisplayName = "Authentication 2 kerb proxy fully-qualified DNS name"
             aNewCmdItm.Switch = "auth2kerbproxyfqdn="
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1087,7 +1087,7 @@ Module Advfirewall_ConSec_AddRule
             ' "auth2ca=" is the key named by the eight sub-options that follow. Renaming it means
             ' editing each of their policies.
             aNewCmdItm.Switch = "auth2ca="
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1141,7 +1141,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certhash:"
             aNewCmdItm.DependencyPolicies = "auth2ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1174,7 +1174,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certeku:"
             aNewCmdItm.DependencyPolicies = "auth2ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1189,7 +1189,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certname:"
             aNewCmdItm.DependencyPolicies = "auth2ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1244,7 +1244,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.DisplayName = "Authentication 2 ECDSAP256 CA name"
             ' "auth2ecdsap256ca=" is the key named by the eight sub-options that follow.
             aNewCmdItm.Switch = "auth2ecdsap256ca="
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1297,7 +1297,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certhash:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1330,7 +1330,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certeku:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1345,7 +1345,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certname:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap256ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1400,7 +1400,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.DisplayName = "Authentication 2 ECDSAP384 CA name"
             ' "auth2ecdsap384ca=" is the key named by the eight sub-options that follow.
             aNewCmdItm.Switch = "auth2ecdsap384ca="
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1453,7 +1453,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certhash:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1486,7 +1486,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certeku:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex
@@ -1501,7 +1501,7 @@ Module Advfirewall_ConSec_AddRule
             aNewCmdItm.Switch = "certname:"
             aNewCmdItm.DependencyPolicies = "auth2ecdsap384ca=^1~2"
             aNewCmdItm.ListviewDisplaynameIndentation = 1
-            aNewCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+            aNewCmdItm.InputControlType = InputControlTypeEnum.TextBox
             aNewCmdItm.ConcatenateTextValueToPrevText = True
             aNewCmdItm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             aNewCmdItm.SyntaxPosition = syntaxIndex

@@ -17,7 +17,7 @@ Module Advfirewall_Set_GlobalProperties_MainMode_SecurityMethods
         Position += 1
         NewCmd.Index = ItemIndex
         NewCmd.DisplayName = "Security methods"
-        NewCmd.InputControlType = InputControlTypeEnum.TextBox
+        NewCmd.InputControlType = InputControlTypeEnum.TextAndComboBox
         NewCmd.IsRequired = True
             ' The only preset entry is "default", so bound 0 matches Count 1.
             ReDim NewCmd.ComboBoxItems.Item(0)

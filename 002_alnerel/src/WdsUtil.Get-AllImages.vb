@@ -91,11 +91,12 @@ Module WdsUtil_Get_AllImages
             ' number from IncrementComboIndex(False, False) in the order listed.
             IncrementComboIndex(True, True)
 
-            SetComboBoxData(CurItem.ComboBoxItems, "  return server configuration information", "config", IncrementComboIndex(False, False))
-            SetComboBoxData(CurItem.ComboBoxItems, " return server configuration and image information ", "all", IncrementComboIndex(False, False))
-            SetComboBoxData(CurItem.ComboBoxItems, "  return info about image groups, boot images, and installation images on the server", "images", IncrementComboIndex(False, False))
+            SetComboBoxData(CurItem.ComboBoxItems, " return only boot images", "boot", IncrementComboIndex(False, False))
+            SetComboBoxData(CurItem.ComboBoxItems, " return install images and information about the image groups that contain them", "Install", IncrementComboIndex(False, False))
+            SetComboBoxData(CurItem.ComboBoxItems, " return only Remote Installation Services (RIS) images", "legacyris", IncrementComboIndex(False, False))
+            SetComboBoxData(CurItem.ComboBoxItems, " return boot, install, and RIS image information ", "all", IncrementComboIndex(False, False))
 
-            ' The chosen value ("config", "all" or "images") is set to join onto "/show:", which
+            ' The chosen value ("boot", "Install", "legacyris" or "all") is set to join onto "/show:", which
             ' already ends in a colon.
             CurItem.ConcatenateTextValueToPrevText = True
             CurItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -45,9 +45,9 @@ Module WdsUtil_Set_Device
         tmpItem.Switch = "/progress"
         ' Groups 65 and 66 belong to /progress and /verbose. The image lists use 67 for /server.
         tmpItem.SharedValuesGroupIndex = 65
-        ' Flags (CheckBoxList) have no colon and no AutoQuote, and use the group 3 colour. Value
+        ' Flags (CheckBox) have no colon and no AutoQuote, and use the group 3 colour. Value
         ' options use group 1.
-        tmpItem.InputControlType = InputControlTypeEnum.CheckBoxAndCombobox
+        tmpItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' This is a fixed position, not nextSyntaxPos. nextSyntaxPos is still advanced for this
         ' item, so the later options keep their numbering.
@@ -69,7 +69,7 @@ Module WdsUtil_Set_Device
         tmpItem.DisplayName = "Display verbose output"
         tmpItem.Switch = "/verbose"
         tmpItem.SharedValuesGroupIndex = 66
-        tmpItem.InputControlType = InputControlTypeEnum.CheckBoxAndCombobox
+        tmpItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         tmpItem.SyntaxPosition = 3
 
@@ -85,7 +85,7 @@ Module WdsUtil_Set_Device
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "Device name"
         tmpItem.Switch = "/device:"
-        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.TextBox
         ' /device is the only required option in this list.
         tmpItem.IsRequired = True
         tmpItem.AutoQuote = True
@@ -106,7 +106,7 @@ Module WdsUtil_Set_Device
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "UUID/ GUID / MAC Address of computer"
         tmpItem.Switch = "/id:"
-        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.TextBox
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
         tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -123,7 +123,7 @@ Module WdsUtil_Set_Device
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "Referral Server name "
         tmpItem.Switch = "/referralserver:"
-        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.TextBox
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
         tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -141,7 +141,7 @@ Module WdsUtil_Set_Device
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "Boot Program Relative path "
         tmpItem.Switch = "/bootprogram:"
-        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.TextBox
         tmpItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
@@ -160,7 +160,7 @@ Module WdsUtil_Set_Device
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "WDS Client Unattend installation file Relative path"
         tmpItem.Switch = "/wdsclientunattend:"
-        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.TextBox
         tmpItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
@@ -179,7 +179,7 @@ Module WdsUtil_Set_Device
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "user having rights to join the device to domain ('Domain\User' / 'User@Domain')"
         tmpItem.Switch = "/user:"
-        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.TextBox
         tmpItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
@@ -248,7 +248,7 @@ Module WdsUtil_Set_Device
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "Boot Image Relative Path"
         tmpItem.Switch = "/bootimagepath:"
-        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.TextBox
         tmpItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
@@ -268,7 +268,7 @@ Module WdsUtil_Set_Device
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "Domain to search in "
         tmpItem.Switch = "/domain:"
-        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.TextBox
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
         tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -287,7 +287,7 @@ Module WdsUtil_Set_Device
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "Reset Account permissions "
         tmpItem.Switch = "/resetaccount"
-        tmpItem.InputControlType = InputControlTypeEnum.CheckBoxAndCombobox
+        tmpItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' Fixed at 2, the same position as /progress, rather than nextSyntaxPos.
         tmpItem.SyntaxPosition = 2

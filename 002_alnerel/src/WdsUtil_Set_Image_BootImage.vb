@@ -38,7 +38,7 @@ Module WdsUtil_Set_Image_BootImage
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "Image name"
         tmpItem.Switch = "/image:"
-        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.TextBox
         tmpItem.IsRequired = True
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
@@ -59,7 +59,7 @@ Module WdsUtil_Set_Image_BootImage
         tmpItem.Switch = "/server:"
         ' Group 67 is also used by /server in the install image list, so change both together.
         tmpItem.SharedValuesGroupIndex = 67
-        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.TextBox
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
         tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -79,7 +79,7 @@ Module WdsUtil_Set_Image_BootImage
         ' The image type is fixed in the switch text and forced on (read-only, required, checked).
         ' This is what limits the list to boot images.
         tmpItem.Switch = "/imagetype:boot"
-        tmpItem.InputControlType = InputControlTypeEnum.CheckBoxAndCombobox
+        tmpItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpItem.IsReadOnly = True
         tmpItem.IsRequired = True
         tmpItem.IsChecked = True
@@ -127,7 +127,7 @@ Module WdsUtil_Set_Image_BootImage
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "image file name"
         tmpItem.Switch = "/filename:"
-        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.TextBox
         tmpItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True

@@ -38,7 +38,7 @@ Module WdsUtil_Set_Image_InstallationImage
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "Image name"
         tmpItem.Switch = "/image:"
-        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.TextBox
         ' /image and the preset /imagetype below are the only required options.
         tmpItem.IsRequired = True
         tmpItem.AutoQuote = True
@@ -60,7 +60,7 @@ Module WdsUtil_Set_Image_InstallationImage
         tmpItem.Switch = "/server:"
         ' Group 67 is shared with /server in the boot image list, so change both together.
         tmpItem.SharedValuesGroupIndex = 67
-        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.TextBox
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
         tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -80,7 +80,7 @@ Module WdsUtil_Set_Image_InstallationImage
         ' The type is fixed in the switch text and forced on, which limits this list to install
         ' images.
         tmpItem.Switch = "/imagetype:install"
-        tmpItem.InputControlType = InputControlTypeEnum.CheckBoxAndCombobox
+        tmpItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpItem.IsReadOnly = True
         tmpItem.IsRequired = True
         tmpItem.IsChecked = True
@@ -101,7 +101,7 @@ Module WdsUtil_Set_Image_InstallationImage
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "Image Group name "
         tmpItem.Switch = "/imagegroup:"
-        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.TextBox
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
         tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -119,7 +119,7 @@ Module WdsUtil_Set_Image_InstallationImage
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "image file name"
         tmpItem.Switch = "/filename:"
-        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.TextBox
         tmpItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
@@ -138,7 +138,7 @@ Module WdsUtil_Set_Image_InstallationImage
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "Image display name"
         tmpItem.Switch = "/name:"
-        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.TextBox
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
         tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -156,7 +156,7 @@ Module WdsUtil_Set_Image_InstallationImage
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "Image description"
         tmpItem.Switch = "/description:"
-        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.TextBox
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
         tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -175,7 +175,7 @@ Module WdsUtil_Set_Image_InstallationImage
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "user filter string (SDDL) "
         tmpItem.Switch = "/userfilter:"
-        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.TextBox
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True
         tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -216,7 +216,7 @@ Module WdsUtil_Set_Image_InstallationImage
         tmpItem.Index = tmpItemCountIndex
         tmpItem.DisplayName = "Unattend File path"
         tmpItem.Switch = "/unattendfile:"
-        tmpItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpItem.InputControlType = InputControlTypeEnum.TextBox
         tmpItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         tmpItem.AutoQuote = True
         tmpItem.ConcatenateTextValueToPrevText = True

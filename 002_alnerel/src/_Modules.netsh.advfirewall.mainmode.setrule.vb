@@ -128,7 +128,7 @@ Module Advfirewall_MainMode_SetRule
             ' the list view, and it is required, so the user cannot drop it. Because positions
             ' only rise, every item added after this block lands after the keyword.
             .Switch = "new"
-            .InputControlType = InputControlTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .IsRequired = True
             .IsReadOnly = True
             .IsChecked = True

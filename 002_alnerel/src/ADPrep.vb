@@ -9,6 +9,13 @@ Imports System.Drawing
 ''' </summary>
 Module ADPrep
 
+    ''' <summary>
+    ''' Upper bounds of the spare capacity that the builder below allocates before it trims the
+    ''' option list and the combo list to what it filled (5 options, 4 entries).
+    ''' </summary>
+    Private globalMyCommandItemCollectionInitCounT_ As Integer = 31
+    Private globalMyCommandItemInitComboboxCounT_ As Integer = 31
+
     ''============================================================================================================================================================================================
     Public Function InitializeADPrepData() As MyCommandItemCollection ' NTRUI support for ADPrep.exe in XP AD Support Tools
 
@@ -36,7 +43,7 @@ Module ADPrep
             .Index = PrevIndex + 1
             .DisplayName = "Run 32 bit mode"
             .Switch = "32"
-            .InputControlType = Declarations.InputControlTypeStruct.CheckBox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .ConcatenateSwitchToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' SyntaxPosition values here are hard-coded from 2 to 6. A new item needs its own
@@ -51,7 +58,7 @@ Module ADPrep
             .Index = PrevIndex + 1
             .DisplayName = "Command"
             .IsRequired = True
-            .InputControlType = Declarations.InputControlTypeStruct.ComboBox
+            .InputControlType = Declarations.InputControlTypeEnum.ComboBox
             .ForceTextValueColorToSwitchColor = True
             ' The combo list also starts at spare capacity and is trimmed after the last entry.
             ' Add new entries before the trim and before Count is set.
@@ -87,7 +94,7 @@ Module ADPrep
             .Index = PrevIndex + 1
             .DisplayName = "Return expanded set of exit codes"
             .Switch = "/wssg"
-            .InputControlType = Declarations.InputControlTypeStruct.CheckBox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
         End With
@@ -102,7 +109,7 @@ Module ADPrep
             ' This string names the /wssg switch of the previous item. Renaming that switch means
             ' updating it here too.
             .DependencyPolicies = "/wssg^1~2"
-            .InputControlType = Declarations.InputControlTypeStruct.CheckBox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 5
         End With

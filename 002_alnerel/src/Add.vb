@@ -19,7 +19,7 @@ Module Interface_Add_Interface
             .Item(0).Index = 0
             .Item(0).DisplayName = "Name"
             .Item(0).Switch = "name="
-            .Item(0).InputControlType = InputControlTypeStruct.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(0).ConcatenateTextValueToPrevText = True
             .Item(0).AutoQuote = True
@@ -30,7 +30,7 @@ Module Interface_Add_Interface
             .Item(1).Index = 1
             .Item(1).DisplayName = "Type"
             .Item(1).Switch = "type="
-            .Item(1).InputControlType = InputControlTypeStruct.DropDownCombo
+            .Item(1).InputControlType = InputControlTypeEnum.ComboBox
             ' The list holds one entry, so ReDim 0 and Count 1 must change together. Switch is the
             ' text placed in the command, and DisplayName is the visible label.
             ReDim .Item(1).ComboBoxItems.Item(0)

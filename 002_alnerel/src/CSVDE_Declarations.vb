@@ -30,7 +30,7 @@ Module CSVDE_Declarations
 
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).Index = 0
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).DisplayName = "Export"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).PermanentBgColor = globaldefaultItemBackgroundColoR_
         ' Only the two branch rows set a foreground colour. The leaf entries set a background
@@ -53,7 +53,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.ParentName = "CSVDE"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.CurrentlySelectedItemIndex = -1
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).Index = 0
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).DisplayName = "Export File"
         ' AutoQuote is set on entries whose value may contain spaces, such as paths, DNs, filters
         ' and names. Check boxes carry no value and leave it off. Search Scope leaves it off as
@@ -79,7 +79,7 @@ Module CSVDE_Declarations
 
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).Index = 1
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).DisplayName = "Server Name"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).Switch = "-s"
@@ -87,21 +87,21 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2).Index = 2
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2).InputControlType = InputControlsType.CHECK_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2).InputControlType = InputControlTypeEnum.CheckBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2).DisplayName = "Verbose"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2).Switch = "-v"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2).SyntaxPosition = 5
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).Index = 3
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).DisplayName = "Replace String"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).Switch = "-c"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SyntaxPosition = 6
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(4).Index = 4
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(4).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(4).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(4).DisplayName = "Log Path"
         ' This uses a folder picker, not a file picker, because -j takes the directory where CSVDE
         ' writes its log files.
@@ -112,7 +112,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(4).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).Index = 5
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).DisplayName = "Port Number"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).Switch = "-t"
@@ -120,7 +120,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(6).Index = 6
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(6).InputControlType = InputControlsType.CHECK_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(6).InputControlType = InputControlTypeEnum.CheckBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(6).DisplayName = "Unicode Format"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(6).Switch = "-u"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(6).SyntaxPosition = 9
@@ -128,7 +128,7 @@ Module CSVDE_Declarations
 
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(7).Index = 7
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(7).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(7).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(7).DisplayName = "Root DN"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(7).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(7).Switch = "-d"
@@ -137,7 +137,7 @@ Module CSVDE_Declarations
 
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(8).Index = 8
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(8).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(8).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(8).DisplayName = "LDAP Filter"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(8).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(8).Switch = "-r"
@@ -145,7 +145,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(8).PermanentBgColor = globalItemGroup_4_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(9).Index = 9
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(9).InputControlType = InputControlsType.COMBO_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(9).InputControlType = InputControlTypeEnum.ComboBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(9).DisplayName = "Search Scope"
         ' ExclusiveList stays empty here. The three scope choices are filled into ComboBoxItems
         ' just below.
@@ -168,7 +168,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(9).ComboBoxItems.Item(2).Switch = "subtree"
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(10).Index = 10
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(10).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(10).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(10).DisplayName = "LDAP Attributes To Get"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(10).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(10).Switch = "-l"
@@ -176,7 +176,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(10).PermanentBgColor = globalItemGroup_4_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(11).Index = 11
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(11).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(11).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(11).DisplayName = "LDAP Attributes To Omit"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(11).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(11).Switch = "-o"
@@ -184,28 +184,28 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(11).PermanentBgColor = globalItemGroup_4_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(12).Index = 12
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(12).InputControlType = InputControlsType.CHECK_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(12).InputControlType = InputControlTypeEnum.CheckBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(12).DisplayName = "Disable Paged Searhes"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(12).Switch = "-g"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(12).SyntaxPosition = 15
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(12).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(13).Index = 13
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(13).InputControlType = InputControlsType.CHECK_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(13).InputControlType = InputControlTypeEnum.CheckBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(13).DisplayName = "Export SAM Logic"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(13).Switch = "-m"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(13).SyntaxPosition = 16
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(13).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(14).Index = 14
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(14).InputControlType = InputControlsType.CHECK_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(14).InputControlType = InputControlTypeEnum.CheckBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(14).DisplayName = "No Binary Values"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(14).Switch = "-n"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(14).SyntaxPosition = 17
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(14).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(15).Index = 15
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(15).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(15).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(15).DisplayName = "Simple bind User Distinguished name"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(15).AutoQuote = True
         ' -a takes the user DN and then the password as two arguments. The password entry
@@ -215,7 +215,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(15).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(16).Index = 16
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(16).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(16).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(16).DisplayName = "Simple bind Password"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(16).AutoQuote = True
         ' IsPassword is set on exactly two entries per branch: the -a password and the -b
@@ -228,7 +228,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(16).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(17).Index = 17
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(17).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(17).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(17).DisplayName = "Secure bind User Name"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(17).AutoQuote = True
         ' CSVDE's -b takes three arguments in a fixed order: user name, domain, password. So this
@@ -239,7 +239,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(17).PermanentBgColor = globalItemGroup_4_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(18).Index = 18
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(18).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(18).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(18).DisplayName = "Secure bind user Domain"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(18).AutoQuote = True
         ' The switch is empty because the domain is the second argument of -b. Position 21 comes
@@ -249,7 +249,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(18).PermanentBgColor = globalItemGroup_4_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(19).Index = 19
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(19).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(19).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(19).DisplayName = "Secure bind Password"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(19).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(19).IsPassword = True
@@ -272,7 +272,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(20).SyntaxPosition = 23
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).Index = 1
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).DisplayName = "Import"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).PermanentBgColor = globaldefaultItemBackgroundColoR_
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).PermanentFgColor = globaldefaultItemForegroundColoR_
@@ -290,7 +290,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.ParentName = "CSVDE"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.CurrentlySelectedItemIndex = -1
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0).Index = 0
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0).DisplayName = "Import File"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0).Switch = "-f"
@@ -303,7 +303,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0).IsRequired = True
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).Index = 1
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).DisplayName = "Replace String"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).Switch = "-c"
@@ -316,7 +316,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).Index = 2
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).DisplayName = "Server Name"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).Switch = "-s"
@@ -324,7 +324,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).Index = 3
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).DisplayName = "Port Number"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).Switch = "-t"
@@ -332,7 +332,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4).Index = 4
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4).DisplayName = "Log Path"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4).BrowseDialogType = BrowseDialogTypeStruct.Folder
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4).AutoQuote = True
@@ -342,7 +342,7 @@ Module CSVDE_Declarations
 
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(5).Index = 5
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(5).InputControlType = InputControlsType.CHECK_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(5).InputControlType = InputControlTypeEnum.CheckBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(5).DisplayName = "Verbose"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(5).Switch = "-v"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(5).SyntaxPosition = 5
@@ -350,7 +350,7 @@ Module CSVDE_Declarations
 
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(6).Index = 6
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(6).InputControlType = InputControlsType.CHECK_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(6).InputControlType = InputControlTypeEnum.CheckBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(6).DisplayName = "Unicode Format"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(6).Switch = "-u"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(6).SyntaxPosition = 9
@@ -358,7 +358,7 @@ Module CSVDE_Declarations
 
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(7).Index = 7
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(7).InputControlType = InputControlsType.CHECK_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(7).InputControlType = InputControlTypeEnum.CheckBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(7).DisplayName = "Ignore Errors"
         ' -k appears only on import. From here the import branch numbers on by itself from 10, so
         ' -a is 11 here but 18 on export. These numbers are not shared with the export branch.
@@ -367,7 +367,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(7).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(8).Index = 8
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(8).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(8).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(8).DisplayName = "Simple bind User Distinguished name"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(8).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(8).Switch = "-a"
@@ -385,7 +385,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(9).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(10).Index = 10
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(10).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(10).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(10).DisplayName = "Secure bind User Name"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(10).AutoQuote = True
         ' This is the -b triplet at positions 13, 14 and 15, matching export's 20, 21 and 22. Only
@@ -395,7 +395,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(10).PermanentBgColor = globalItemGroup_4_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(11).Index = 11
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(11).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(11).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(11).DisplayName = "Secure bind user Domain"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(11).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(11).Switch = ""
@@ -403,7 +403,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(11).PermanentBgColor = globalItemGroup_4_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(12).Index = 12
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(12).InputControlType = InputControlsType.EDIT_BOX
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(12).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(12).DisplayName = "Secure bind Password"
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(12).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(12).IsPassword = True

@@ -56,7 +56,7 @@ Module DSADD_Contact_declaratons
             ' after the object type, which sits at syntax position 2.
             .DisplayName = "Contact DN"
             .Index = 0
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Background groups: group 1 covers items 0 to 5, group 2 covers 6 to 16, group 3
             ' covers the connection items 17 to 20, group 4 covers 21 and 22, and Help uses its
             ' own color.
@@ -74,7 +74,7 @@ Module DSADD_Contact_declaratons
             .DisplayName = "First Name"
             .Switch = "-fn"
             .Index = 1
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 4
@@ -85,7 +85,7 @@ Module DSADD_Contact_declaratons
             .DisplayName = "Middle Initial"
             .Switch = "-mi"
             .Index = 2
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 5
@@ -96,7 +96,7 @@ Module DSADD_Contact_declaratons
             .DisplayName = "Last Name"
             .Switch = "-ln"
             .Index = 3
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 6
@@ -107,7 +107,7 @@ Module DSADD_Contact_declaratons
             .DisplayName = "Display Name"
             .Switch = "-display"
             .Index = 4
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 7
@@ -117,7 +117,7 @@ Module DSADD_Contact_declaratons
             .DisplayName = "Description"
             .Switch = "-desc"
             .Index = 5
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 8
@@ -128,7 +128,7 @@ Module DSADD_Contact_declaratons
             .DisplayName = "Office"
             .Switch = "-office"
             .Index = 6
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 9
@@ -139,7 +139,7 @@ Module DSADD_Contact_declaratons
             .DisplayName = "Phone Number"
             .Switch = "-tel"
             .Index = 7
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 10
@@ -150,7 +150,7 @@ Module DSADD_Contact_declaratons
             .DisplayName = "Email"
             .Switch = "-email"
             .Index = 8
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 11
@@ -161,7 +161,7 @@ Module DSADD_Contact_declaratons
             .DisplayName = "Home Phone"
             .Switch = "-hometel"
             .Index = 9
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 12
@@ -172,7 +172,7 @@ Module DSADD_Contact_declaratons
             .DisplayName = "Pager Number"
             .Switch = "-pager"
             .Index = 10
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 13
@@ -183,7 +183,7 @@ Module DSADD_Contact_declaratons
             .DisplayName = "Cell Phone Number"
             .Switch = "-mobile"
             .Index = 11
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 14
@@ -195,7 +195,7 @@ Module DSADD_Contact_declaratons
             .DisplayName = "Fax Number"
             .Switch = "-fax"
             .Index = 12
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 15
@@ -206,7 +206,7 @@ Module DSADD_Contact_declaratons
             .DisplayName = "IP Phone Number"
             .Switch = "-iptel"
             .Index = 13
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 16
@@ -217,7 +217,7 @@ Module DSADD_Contact_declaratons
             .DisplayName = "Title"
             .Switch = "-title"
             .Index = 14
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 17
@@ -228,7 +228,7 @@ Module DSADD_Contact_declaratons
             .DisplayName = "Department"
             .Switch = "-dept"
             .Index = 15
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 18
@@ -240,7 +240,7 @@ Module DSADD_Contact_declaratons
             .DisplayName = "Company"
             .Switch = "-company"
             .Index = 16
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 19
@@ -254,7 +254,7 @@ Module DSADD_Contact_declaratons
             ' Items 17 to 21 carry the consecutive SharedValuesGroupIndex values 68 to 72. No
             ' other contact item sets one.
             .SharedValuesGroupIndex = 68
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Server and Domain each list the other's switch followed by a dash. The pair must
             ' stay in step: renaming either switch means changing the partner's ExclusiveList too.
             .ExclusiveList = "-d-"
@@ -269,7 +269,7 @@ Module DSADD_Contact_declaratons
             .Switch = "-d"
             .Index = 18
             .SharedValuesGroupIndex = 69
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveList = "-s-"
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .AutoQuote = True
@@ -284,7 +284,7 @@ Module DSADD_Contact_declaratons
             .SharedValuesGroupIndex = 70
             ' This is the only item here that offers a browse dialog, and it is limited to users.
             .BrowseDialogType = BrowseDialogTypeStruct.Users
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 22
@@ -298,7 +298,7 @@ Module DSADD_Contact_declaratons
             .SharedValuesGroupIndex = 71
             ' This is the only item here flagged as a password.
             .IsPassword = True
-            .InputControlType = InputControlTypeEnum.MyTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 23
@@ -311,7 +311,7 @@ Module DSADD_Contact_declaratons
             .Index = 21
             .SharedValuesGroupIndex = 72
             ' A check box with no AutoQuote, because -q is a bare flag with no value to quote.
-            .InputControlType = InputControlTypeEnum.MyCheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = 24
         End With
@@ -323,7 +323,7 @@ Module DSADD_Contact_declaratons
             ' combo entries below.
             .Switch = ""
             .Index = 22
-            .InputControlType = InputControlTypeEnum.MyComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ForceTextValueColorToSwitchColor = True
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = 25

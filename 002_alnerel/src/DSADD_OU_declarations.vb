@@ -26,7 +26,7 @@ Module DSADD_OU_Declarations
 		' No Switch is set, so the OU DN is given without one, as with the group DN.
 		item0_.DisplayName = "OUDN"
 		item0_.Index = 0
-		item0_.InputControlType = ControlType.TextEditBox
+		item0_.InputControlType = InputControlTypeEnum.TextBox
 		item0_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		item0_.AutoQuote = True
 		' Positions start at 3 and rise by one in Index order, ending with Help at 11.
@@ -39,7 +39,7 @@ Module DSADD_OU_Declarations
 		item1_.DisplayName = "Description"
 		item1_.Switch = "-desc"
 		item1_.Index = 1
-		item1_.InputControlType = ControlType.TextEditBox
+		item1_.InputControlType = InputControlTypeEnum.TextBox
 		item1_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		item1_.AutoQuote = True
 		item1_.SyntaxPosition = 4
@@ -53,7 +53,7 @@ Module DSADD_OU_Declarations
 		' The numbers 68 to 72 for -s, -d, -u, -p and -q are shared with the quota and group
 		' lists. Keep them identical across all three.
 		item2_.SharedValuesGroupIndex = 68
-        item2_.InputControlType = ControlType.TextEditBox
+        item2_.InputControlType = InputControlTypeEnum.TextBox
         ' Server and domain each name the other's switch, so edit the pair together.
         item2_.ExclusiveList = "-d-"
         ' This list uses colour groups 3 and 4 and never uses group 2.
@@ -68,7 +68,7 @@ Module DSADD_OU_Declarations
         item3_.Switch = "-d"
 		item3_.SharedValuesGroupIndex = 69
         item3_.Index = 3
-        item3_.InputControlType = ControlType.TextEditBox
+        item3_.InputControlType = InputControlTypeEnum.TextBox
         item3_.ExclusiveList = "-s-"
         item3_.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item3_.AutoQuote = True
@@ -81,7 +81,7 @@ Module DSADD_OU_Declarations
         item4_.Switch = "-u"
         item4_.Index = 4
 		item4_.SharedValuesGroupIndex = 70
-        item4_.InputControlType = ControlType.TextEditBox
+        item4_.InputControlType = InputControlTypeEnum.TextBox
         item4_.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item4_.AutoQuote = True
         item4_.SyntaxPosition = 7
@@ -95,7 +95,7 @@ Module DSADD_OU_Declarations
 		item5_.IsPassword = True
         item5_.Index = 5
 		item5_.SharedValuesGroupIndex = 71
-        item5_.InputControlType = ControlType.TextEditBox
+        item5_.InputControlType = InputControlTypeEnum.TextBox
         item5_.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item5_.AutoQuote = True
         item5_.SyntaxPosition = 8
@@ -107,7 +107,7 @@ Module DSADD_OU_Declarations
         item6_.Switch = "-q"
         item6_.Index = 6
 		item6_.SharedValuesGroupIndex = 72
-        item6_.InputControlType = ControlType.CheckBox
+        item6_.InputControlType = InputControlTypeEnum.CheckBox
         item6_.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         item6_.SyntaxPosition = 9
         ADCommandsDeclarationsModule.ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(6) = item6_
@@ -118,7 +118,7 @@ Module DSADD_OU_Declarations
         ' Left empty because each combo entry below carries its own switch text.
         item7_.Switch = ""
         item7_.Index = 7
-        item7_.InputControlType = ControlType.ComboBoxBrowseForText
+        item7_.InputControlType = InputControlTypeEnum.TextAndComboBox
         item7_.ForceTextValueColorToSwitchColor = True
         item7_.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         item7_.SyntaxPosition = 10

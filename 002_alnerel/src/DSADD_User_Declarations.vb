@@ -28,7 +28,7 @@ Module DSADD_User_Declarations
         ' oversight to fill in.
         item0.DisplayName = "User DN"
         item0.Index = 0
-        item0.InputControlType = InputControlTypeStruct.TextBox
+        item0.InputControlType = InputControlTypeEnum.TextBox
         item0.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item0.AutoQuote = True
         item0.SyntaxPosition = 3
@@ -41,7 +41,7 @@ Module DSADD_User_Declarations
         item1.DisplayName = "Sam Name"
         item1.Switch = "-samid"
         item1.Index = 1
-        item1.InputControlType = InputControlTypeStruct.TextBox
+        item1.InputControlType = InputControlTypeEnum.TextBox
         item1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item1.AutoQuote = True
         item1.SyntaxPosition = 4
@@ -50,7 +50,7 @@ Module DSADD_User_Declarations
         item2.DisplayName = "User Principal Name"
         item2.Switch = "-upn"
         item2.Index = 2
-        item2.InputControlType = InputControlTypeStruct.TextBox
+        item2.InputControlType = InputControlTypeEnum.TextBox
         item2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item2.AutoQuote = True
         item2.SyntaxPosition = 5
@@ -59,7 +59,7 @@ Module DSADD_User_Declarations
         item3.DisplayName = "First Name"
         item3.Switch = "-fn"
         item3.Index = 3
-        item3.InputControlType = InputControlTypeStruct.TextBox
+        item3.InputControlType = InputControlTypeEnum.TextBox
         item3.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item3.AutoQuote = True
         item3.SyntaxPosition = 6
@@ -68,7 +68,7 @@ Module DSADD_User_Declarations
         item4.DisplayName = "Middle Initial"
         item4.Switch = "-mi"
         item4.Index = 4
-        item4.InputControlType = InputControlTypeStruct.TextBox
+        item4.InputControlType = InputControlTypeEnum.TextBox
         item4.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item4.AutoQuote = True
         item4.SyntaxPosition = 7
@@ -77,7 +77,7 @@ Module DSADD_User_Declarations
         item5.DisplayName = "Last Name"
         item5.Switch = "-ln"
         item5.Index = 5
-        item5.InputControlType = InputControlTypeStruct.TextBox
+        item5.InputControlType = InputControlTypeEnum.TextBox
         item5.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item5.AutoQuote = True
         item5.SyntaxPosition = 8
@@ -86,7 +86,7 @@ Module DSADD_User_Declarations
         item6.DisplayName = "Display Name"
         item6.Switch = "-display"
         item6.Index = 6
-        item6.InputControlType = InputControlTypeStruct.TextBox
+        item6.InputControlType = InputControlTypeEnum.TextBox
         item6.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item6.AutoQuote = True
         item6.SyntaxPosition = 9
@@ -95,7 +95,7 @@ Module DSADD_User_Declarations
         item7.DisplayName = "Employee ID"
         item7.Switch = "-empid"
         item7.Index = 7
-        item7.InputControlType = InputControlTypeStruct.TextBox
+        item7.InputControlType = InputControlTypeEnum.TextBox
         item7.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item7.AutoQuote = True
         item7.SyntaxPosition = 10
@@ -109,7 +109,7 @@ Module DSADD_User_Declarations
         item8.Index = 8
         ' IsPassword is set only here and on item37.
         item8.IsPassword = True
-        item8.InputControlType = InputControlTypeStruct.TextBox
+        item8.InputControlType = InputControlTypeEnum.TextBox
         item8.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item8.AutoQuote = True
         item8.SyntaxPosition = 11
@@ -118,7 +118,7 @@ Module DSADD_User_Declarations
         item9.DisplayName = "Description"
         item9.Switch = "-desc"
         item9.Index = 9
-        item9.InputControlType = InputControlTypeStruct.TextBox
+        item9.InputControlType = InputControlTypeEnum.TextBox
         item9.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item9.AutoQuote = True
         item9.SyntaxPosition = 12
@@ -127,7 +127,7 @@ Module DSADD_User_Declarations
         item10.DisplayName = "Group Membership"
         item10.Switch = "-memberof"
         item10.Index = 10
-        item10.InputControlType = InputControlTypeStruct.TextBox
+        item10.InputControlType = InputControlTypeEnum.TextBox
         item10.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item10.AutoQuote = True
         item10.SyntaxPosition = 13
@@ -137,7 +137,7 @@ Module DSADD_User_Declarations
         item11.DisplayName = "Office"
         item11.Switch = "-office"
         item11.Index = 11
-        item11.InputControlType = InputControlTypeStruct.TextBox
+        item11.InputControlType = InputControlTypeEnum.TextBox
         item11.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item11.AutoQuote = True
         item11.SyntaxPosition = 14
@@ -146,7 +146,7 @@ Module DSADD_User_Declarations
         item12.DisplayName = "Phone Number"
         item12.Switch = "-tel"
         item12.Index = 12
-        item12.InputControlType = InputControlTypeStruct.TextBox
+        item12.InputControlType = InputControlTypeEnum.TextBox
         item12.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item12.AutoQuote = True
         item12.SyntaxPosition = 15
@@ -155,7 +155,7 @@ Module DSADD_User_Declarations
         item13.DisplayName = "Email"
         item13.Switch = "-email"
         item13.Index = 13
-        item13.InputControlType = InputControlTypeStruct.TextBox
+        item13.InputControlType = InputControlTypeEnum.TextBox
         item13.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item13.AutoQuote = True
         item13.SyntaxPosition = 16
@@ -164,7 +164,7 @@ Module DSADD_User_Declarations
         item14.DisplayName = "Home Phone"
         item14.Switch = "-hometel"
         item14.Index = 14
-        item14.InputControlType = InputControlTypeStruct.TextBox
+        item14.InputControlType = InputControlTypeEnum.TextBox
         item14.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item14.AutoQuote = True
         item14.SyntaxPosition = 17
@@ -173,7 +173,7 @@ Module DSADD_User_Declarations
         item15.DisplayName = "Pager Number"
         item15.Switch = "-pager"
         item15.Index = 15
-        item15.InputControlType = InputControlTypeStruct.TextBox
+        item15.InputControlType = InputControlTypeEnum.TextBox
         item15.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item15.AutoQuote = True
         item15.SyntaxPosition = 18
@@ -182,7 +182,7 @@ Module DSADD_User_Declarations
         item16.DisplayName = "Cell Phone Number"
         item16.Switch = "-mobile"
         item16.Index = 16
-        item16.InputControlType = InputControlTypeStruct.TextBox
+        item16.InputControlType = InputControlTypeEnum.TextBox
         item16.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item16.AutoQuote = True
         item16.SyntaxPosition = 19
@@ -191,7 +191,7 @@ Module DSADD_User_Declarations
         item17.DisplayName = "Fax Number"
         item17.Switch = "-fax"
         item17.Index = 17
-        item17.InputControlType = InputControlTypeStruct.TextBox
+        item17.InputControlType = InputControlTypeEnum.TextBox
         item17.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item17.AutoQuote = True
         item17.SyntaxPosition = 20
@@ -200,7 +200,7 @@ Module DSADD_User_Declarations
         item18.DisplayName = "IP Phone Number"
         item18.Switch = "-iptel"
         item18.Index = 18
-        item18.InputControlType = InputControlTypeStruct.TextBox
+        item18.InputControlType = InputControlTypeEnum.TextBox
         item18.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item18.AutoQuote = True
         item18.SyntaxPosition = 21
@@ -209,7 +209,7 @@ Module DSADD_User_Declarations
         item19.DisplayName = "Web Page"
         item19.Switch = "-webpg"
         item19.Index = 19
-        item19.InputControlType = InputControlTypeStruct.TextBox
+        item19.InputControlType = InputControlTypeEnum.TextBox
         item19.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item19.AutoQuote = True
         item19.SyntaxPosition = 22
@@ -218,7 +218,7 @@ Module DSADD_User_Declarations
         item20.DisplayName = "Title"
         item20.Switch = "-title"
         item20.Index = 20
-        item20.InputControlType = InputControlTypeStruct.TextBox
+        item20.InputControlType = InputControlTypeEnum.TextBox
         item20.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item20.AutoQuote = True
         item20.SyntaxPosition = 23
@@ -227,7 +227,7 @@ Module DSADD_User_Declarations
         item21.DisplayName = "Department"
         item21.Switch = "-dept"
         item21.Index = 21
-        item21.InputControlType = InputControlTypeStruct.TextBox
+        item21.InputControlType = InputControlTypeEnum.TextBox
         item21.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item21.AutoQuote = True
         item21.SyntaxPosition = 24
@@ -236,7 +236,7 @@ Module DSADD_User_Declarations
         item22.DisplayName = "Company"
         item22.Switch = "-company"
         item22.Index = 22
-        item22.InputControlType = InputControlTypeStruct.TextBox
+        item22.InputControlType = InputControlTypeEnum.TextBox
         item22.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item22.AutoQuote = True
         item22.SyntaxPosition = 25
@@ -245,7 +245,7 @@ Module DSADD_User_Declarations
         item23.DisplayName = "Manager"
         item23.Switch = "-mgr"
         item23.Index = 23
-        item23.InputControlType = InputControlTypeStruct.TextBox
+        item23.InputControlType = InputControlTypeEnum.TextBox
         item23.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item23.AutoQuote = True
         item23.SyntaxPosition = 26
@@ -257,7 +257,7 @@ Module DSADD_User_Declarations
         ' Folder browsing is set on Home Directory, Profile Path and Script Path, but not on Home
         ' Drive.
         item24.BrowseDialogType = BrowseDialogTypeStruct.Folder
-        item24.InputControlType = InputControlTypeStruct.TextBox
+        item24.InputControlType = InputControlTypeEnum.TextBox
         item24.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item24.AutoQuote = True
         item24.SyntaxPosition = 27
@@ -266,7 +266,7 @@ Module DSADD_User_Declarations
         item25.DisplayName = "Home Drive"
         item25.Switch = "-hmdrv"
         item25.Index = 25
-        item25.InputControlType = InputControlTypeStruct.TextBox
+        item25.InputControlType = InputControlTypeEnum.TextBox
         item25.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item25.AutoQuote = True
         item25.SyntaxPosition = 28
@@ -276,7 +276,7 @@ Module DSADD_User_Declarations
         item26.Switch = "-profile"
         item26.Index = 26
         item26.BrowseDialogType = BrowseDialogTypeStruct.Folder
-        item26.InputControlType = InputControlTypeStruct.TextBox
+        item26.InputControlType = InputControlTypeEnum.TextBox
         item26.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item26.AutoQuote = True
         item26.SyntaxPosition = 29
@@ -285,7 +285,7 @@ Module DSADD_User_Declarations
         item27.DisplayName = "Script Path"
         item27.Switch = "-loscr"
         item27.Index = 27
-        item27.InputControlType = InputControlTypeStruct.TextBox
+        item27.InputControlType = InputControlTypeEnum.TextBox
         item27.BrowseDialogType = BrowseDialogTypeStruct.Folder
         item27.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item27.AutoQuote = True
@@ -298,7 +298,7 @@ Module DSADD_User_Declarations
         ' reaches all five.
         item28.ComboBoxItems = yesNoCombO_
         item28.Index = 28
-        item28.InputControlType = InputControlTypeStruct.ComboBox
+        item28.InputControlType = InputControlTypeEnum.ComboBox
         ' Group 3 holds the password and account rules: five yes/no combos and one text box.
         item28.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item28.AutoQuote = True
@@ -309,7 +309,7 @@ Module DSADD_User_Declarations
         item29.Switch = "-canchpwd"
         item29.ComboBoxItems = yesNoCombO_
         item29.Index = 29
-        item29.InputControlType = InputControlTypeStruct.ComboBox
+        item29.InputControlType = InputControlTypeEnum.ComboBox
         item29.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item29.AutoQuote = True
         item29.SyntaxPosition = 32
@@ -319,7 +319,7 @@ Module DSADD_User_Declarations
         item30.Switch = "-reversiblepwd"
         item30.ComboBoxItems = yesNoCombO_
         item30.Index = 30
-        item30.InputControlType = InputControlTypeStruct.ComboBox
+        item30.InputControlType = InputControlTypeEnum.ComboBox
         item30.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item30.AutoQuote = True
         item30.SyntaxPosition = 33
@@ -329,7 +329,7 @@ Module DSADD_User_Declarations
         item31.Switch = "-pwdneverexpires"
         item31.ComboBoxItems = yesNoCombO_
         item31.Index = 31
-        item31.InputControlType = InputControlTypeStruct.ComboBox
+        item31.InputControlType = InputControlTypeEnum.ComboBox
         item31.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item31.AutoQuote = True
         item31.SyntaxPosition = 34
@@ -340,7 +340,7 @@ Module DSADD_User_Declarations
         item32.Index = 32
         ' Account Expires is a free text box, unlike the yes/no combos around it in the same
         ' group.
-        item32.InputControlType = InputControlTypeStruct.TextBox
+        item32.InputControlType = InputControlTypeEnum.TextBox
         item32.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item32.AutoQuote = True
         item32.SyntaxPosition = 35
@@ -350,7 +350,7 @@ Module DSADD_User_Declarations
         item33.Switch = "-disabled"
         item33.ComboBoxItems = yesNoCombO_
         item33.Index = 33
-        item33.InputControlType = InputControlTypeStruct.ComboBox
+        item33.InputControlType = InputControlTypeEnum.ComboBox
         item33.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item33.AutoQuote = True
         item33.SyntaxPosition = 36
@@ -363,7 +363,7 @@ Module DSADD_User_Declarations
         ' Only items 34 to 38 set a SharedValuesGroupIndex, with the consecutive values 68 to 72.
         ' Every other item leaves it at the default.
         item34.SharedValuesGroupIndex = 68
-        item34.InputControlType = InputControlTypeStruct.TextBox
+        item34.InputControlType = InputControlTypeEnum.TextBox
         ' Server's exclusive list names the Domain switch -d, and Domain's list names -s. Each
         ' value is the other item's switch followed by a closing dash. The two lists refer to each
         ' other, so renaming either switch means updating the other item's list as well.
@@ -378,7 +378,7 @@ Module DSADD_User_Declarations
         item35.Switch = "-d"
         item35.Index = 35
         item35.SharedValuesGroupIndex = 69
-        item35.InputControlType = InputControlTypeStruct.TextBox
+        item35.InputControlType = InputControlTypeEnum.TextBox
         ' This mirrors Server's list: the -s switch followed by a closing dash.
         item35.ExclusiveList = "-s-"
         item35.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -393,7 +393,7 @@ Module DSADD_User_Declarations
         item36.SharedValuesGroupIndex = 70
         ' Connect as User opens a Users browse dialog rather than a folder one.
         item36.BrowseDialogType = BrowseDialogTypeStruct.Users
-        item36.InputControlType = InputControlTypeStruct.TextBox
+        item36.InputControlType = InputControlTypeEnum.TextBox
         item36.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         item36.AutoQuote = True
         item36.SyntaxPosition = 38
@@ -404,7 +404,7 @@ Module DSADD_User_Declarations
         item37.Switch = "-p"
         item37.Index = 37
         item37.SharedValuesGroupIndex = 71
-        item37.InputControlType = InputControlTypeStruct.TextBox
+        item37.InputControlType = InputControlTypeEnum.TextBox
         ' The connection password is masked the same way as the account password in item8.
         item37.IsPassword = True
         item37.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -418,7 +418,7 @@ Module DSADD_User_Declarations
         item38.Index = 38
         item38.SharedValuesGroupIndex = 72
         ' Quiet Mode is a check box, so it sets no AutoQuote.
-        item38.InputControlType = InputControlTypeStruct.CheckBox
+        item38.InputControlType = InputControlTypeEnum.CheckBox
         item38.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
         item38.SyntaxPosition = 40
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).SubCommandsCollection.Item(38) = item38
@@ -430,7 +430,7 @@ Module DSADD_User_Declarations
         ' marked for quoting.
         item39.Switch = ""
         item39.Index = 39
-        item39.InputControlType = InputControlTypeStruct.ComboBox
+        item39.InputControlType = InputControlTypeEnum.ComboBox
         ' This flag is set only on this item, whose chosen text value is itself a switch.
         item39.ForceTextValueColorToSwitchColor = True
         item39.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
@@ -454,7 +454,7 @@ Module DSADD_User_Declarations
         item40.DisplayName = "First Name Phonetic"
         item40.Switch = "-fnp"
         item40.Index = 40
-        item40.InputControlType = InputControlTypeStruct.TextBox
+        item40.InputControlType = InputControlTypeEnum.TextBox
         item40.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item40.AutoQuote = True
         item40.SyntaxPosition = 42
@@ -463,7 +463,7 @@ Module DSADD_User_Declarations
         item41.DisplayName = "Last Name Phonetic"
         item41.Switch = "-lnp"
         item41.Index = 41
-        item41.InputControlType = InputControlTypeStruct.TextBox
+        item41.InputControlType = InputControlTypeEnum.TextBox
         item41.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item41.AutoQuote = True
         item41.SyntaxPosition = 43
@@ -472,7 +472,7 @@ Module DSADD_User_Declarations
         item42.DisplayName = "Display Name Phonetic"
         item42.Switch = "-displayp"
         item42.Index = 42
-        item42.InputControlType = InputControlTypeStruct.TextBox
+        item42.InputControlType = InputControlTypeEnum.TextBox
         item42.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item42.AutoQuote = True
         item42.SyntaxPosition = 44

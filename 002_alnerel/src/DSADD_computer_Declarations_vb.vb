@@ -25,7 +25,7 @@ Module DSADD_computer_Declarations_vb
         ' This is the only option with no Switch, so its value is placed positionally at
         ' SyntaxPosition 3 rather than after a flag.
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).DisplayName = "Computer DN"
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).InputControlType = MyEnuminputControlsTypes_.TxtBx_
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).InputControlType = InputControlTypeEnum.TextBox
         ' Colour group 1 is used for the options describing the new account (items 0 to 4). Group
         ' 2 covers server and credentials, group 3 covers quiet mode and format, and group 4 is
         ' used only for help.
@@ -43,7 +43,7 @@ Module DSADD_computer_Declarations_vb
 
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).DisplayName = "SAM Name"
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).InputControlType = MyEnuminputControlsTypes_.TxtBx_
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SyntaxPosition = 4
@@ -52,7 +52,7 @@ Module DSADD_computer_Declarations_vb
 
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2).DisplayName = "Description"
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2).InputControlType = MyEnuminputControlsTypes_.TxtBx_
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2).SyntaxPosition = 5
@@ -61,7 +61,7 @@ Module DSADD_computer_Declarations_vb
 
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).DisplayName = "Location"
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).InputControlType = MyEnuminputControlsTypes_.TxtBx_
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SyntaxPosition = 6
@@ -70,7 +70,7 @@ Module DSADD_computer_Declarations_vb
 
         ' Group DN is passed with "-memberof" and auto-quoted like the other DN values.
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(4).DisplayName = "Group DN"
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(4).InputControlType = MyEnuminputControlsTypes_.TxtBx_
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(4).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(4).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(4).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(4).SyntaxPosition = 7
@@ -78,7 +78,7 @@ Module DSADD_computer_Declarations_vb
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(4).Index = 4
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).DisplayName = "Server"
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).InputControlType = MyEnuminputControlsTypes_.TxtBx_
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).SyntaxPosition = 8
@@ -93,7 +93,7 @@ Module DSADD_computer_Declarations_vb
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).Index = 5
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(6).DisplayName = "Domain"
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(6).InputControlType = MyEnuminputControlsTypes_.TxtBx_
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(6).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(6).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(6).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(6).SyntaxPosition = 9
@@ -107,7 +107,7 @@ Module DSADD_computer_Declarations_vb
         ' The credentials pair "-u" and "-p" have no exclusion between them, so either may be
         ' given alone.
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(7).DisplayName = "Connect as User"
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(7).InputControlType = MyEnuminputControlsTypes_.TxtBx_
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(7).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(7).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(7).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(7).SharedValuesGroupIndex = 70
@@ -116,7 +116,7 @@ Module DSADD_computer_Declarations_vb
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(7).Index = 7
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(8).DisplayName = "Password"
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(8).InputControlType = MyEnuminputControlsTypes_.TxtBx_
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(8).InputControlType = InputControlTypeEnum.TextBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(8).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(8).AutoQuote = True
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(8).SharedValuesGroupIndex = 71
@@ -129,7 +129,7 @@ Module DSADD_computer_Declarations_vb
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(9).DisplayName = "Quite Mode"
         ' This is a checkbox with no AutoQuote, so the switch is emitted on its own with no quoted
         ' value.
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(9).InputControlType = MyEnuminputControlsTypes_.ChkBx_
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(9).InputControlType = InputControlTypeEnum.CheckBox
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(9).SharedValuesGroupIndex = 72
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(9).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(9).SyntaxPosition = 12
@@ -141,7 +141,7 @@ Module DSADD_computer_Declarations_vb
         ' is chosen ("-uc", "-uco" or "-uci").
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(10).Switch = ""
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(10).Index = 10
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(10).InputControlType = MyEnuminputControlsTypes_.Splitted_ComboBoxStaticData_
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(10).InputControlType = InputControlTypeEnum.ComboBox
         ' The combo values are themselves switches, which is presumably why their text is coloured
         ' like a switch rather than like a value.
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(10).ForceTextValueColorToSwitchColor = True

@@ -27,7 +27,7 @@ Module DSADD_Group_declarations
         ' as with OUDN.
         item0_.DisplayName = "Group DN"
 		item0_.Index = 0
-        item0_.InputControlType = ControlType.TextEditBox
+        item0_.InputControlType = InputControlTypeEnum.TextBox
 		item0_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item0_.AutoQuote = True
 		' Positions start at 3 and rise by one in Index order, ending with Help at 16.
@@ -40,7 +40,7 @@ Module DSADD_Group_declarations
         item1_.DisplayName = "Security Group"
         item1_.Switch = "-secgrp"
         item1_.Index = 1
-        item1_.InputControlType = ControlType.ComboBoxBrowseForText
+        item1_.InputControlType = InputControlTypeEnum.TextAndComboBox
         item1_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item1_.AutoQuote = True
         item1_.SyntaxPosition = 4
@@ -54,7 +54,7 @@ Module DSADD_Group_declarations
         item2_.DisplayName = "Scope"
         item2_.Switch = "-scope"
         item2_.Index = 2
-        item2_.InputControlType = ControlType.ComboBoxBrowseForText
+        item2_.InputControlType = InputControlTypeEnum.TextAndComboBox
         item2_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item2_.AutoQuote = True
         item2_.SyntaxPosition = 5
@@ -76,7 +76,7 @@ Module DSADD_Group_declarations
         item3_.DisplayName = "SAM Name"
         item3_.Switch = "-samid"
         item3_.Index = 3
-        item3_.InputControlType = ControlType.TextEditBox
+        item3_.InputControlType = InputControlTypeEnum.TextBox
         item3_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item3_.AutoQuote = True
         item3_.SyntaxPosition = 6
@@ -88,7 +88,7 @@ Module DSADD_Group_declarations
         item4_.DisplayName = "Description"
         item4_.Switch = "-desc"
         item4_.Index = 4
-        item4_.InputControlType = ControlType.TextEditBox
+        item4_.InputControlType = InputControlTypeEnum.TextBox
         item4_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item4_.AutoQuote = True
         item4_.SyntaxPosition = 7
@@ -99,7 +99,7 @@ Module DSADD_Group_declarations
         item5_.DisplayName = "Group Membership"
         item5_.Switch = "-memberof"
         item5_.Index = 5
-        item5_.InputControlType = ControlType.TextEditBox
+        item5_.InputControlType = InputControlTypeEnum.TextBox
         item5_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item5_.AutoQuote = True
         item5_.SyntaxPosition = 8
@@ -111,7 +111,7 @@ Module DSADD_Group_declarations
         item6_.DisplayName = "Members"
         item6_.Switch = "-members"
         item6_.Index = 6
-        item6_.InputControlType = ControlType.TextEditBox
+        item6_.InputControlType = InputControlTypeEnum.TextBox
         item6_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item6_.AutoQuote = True
         item6_.SyntaxPosition = 9
@@ -126,7 +126,7 @@ Module DSADD_Group_declarations
         ' Change them together.
         item7_.SharedValuesGroupIndex = 68
         item7_.Index = 7
-        item7_.InputControlType = ControlType.TextEditBox
+        item7_.InputControlType = InputControlTypeEnum.TextBox
         ' Server and domain each name the other's switch, so edit the pair together.
         item7_.ExclusiveList = "-d-"
         ' This list uses colour group 2 for the connection switches and 3 for quiet and format.
@@ -142,7 +142,7 @@ Module DSADD_Group_declarations
         item8_.Switch = "-d"
         item8_.Index = 8
 		item8_.SharedValuesGroupIndex = 69
-        item8_.InputControlType = ControlType.TextEditBox
+        item8_.InputControlType = InputControlTypeEnum.TextBox
         item8_.ExclusiveList = "-s-"
         item8_.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item8_.AutoQuote = True
@@ -156,7 +156,7 @@ Module DSADD_Group_declarations
         item9_.Index = 9
 		item9_.SharedValuesGroupIndex = 70
         ' Unlike the quota list, -u has no browse dialog attached here.
-        item9_.InputControlType = ControlType.TextEditBox
+        item9_.InputControlType = InputControlTypeEnum.TextBox
         item9_.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item9_.AutoQuote = True
         item9_.SyntaxPosition = 12
@@ -168,7 +168,7 @@ Module DSADD_Group_declarations
         item10_.Switch = "-p"
         item10_.Index = 10
 		item10_.SharedValuesGroupIndex = 71
-        item10_.InputControlType = ControlType.TextEditBox
+        item10_.InputControlType = InputControlTypeEnum.TextBox
         item10_.IsPassword = True
         item10_.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item10_.AutoQuote = True
@@ -181,7 +181,7 @@ Module DSADD_Group_declarations
         item11_.Switch = "-q"
         item11_.Index = 11
 		item11_.SharedValuesGroupIndex = 72
-        item11_.InputControlType = ControlType.CheckBox
+        item11_.InputControlType = InputControlTypeEnum.CheckBox
         item11_.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item11_.SyntaxPosition = 14
         ADCommandsDeclarationsModule.ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2).SubCommandsCollection.Item(11) = item11_
@@ -192,7 +192,7 @@ Module DSADD_Group_declarations
         ' Left empty because each combo entry below carries its own switch text.
         item12_.Switch = ""
         item12_.Index = 12
-        item12_.InputControlType = ControlType.ComboBoxBrowseForText
+        item12_.InputControlType = InputControlTypeEnum.TextAndComboBox
         item12_.ForceTextValueColorToSwitchColor = True
         item12_.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item12_.SyntaxPosition = 15

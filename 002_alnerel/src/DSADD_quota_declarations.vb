@@ -30,7 +30,7 @@ Module DSADD_Quota_declarations
 		' give theirs without one.
 		item0_.Switch = "-part"
 		item0_.Index = 0
-		item0_.InputControlType = ControlType.TextEditBox
+		item0_.InputControlType = InputControlTypeEnum.TextBox
 		item0_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item0_.AutoQuote = True
 		' Syntax positions start at 3 and rise by one per item in the same order as Index, ending
@@ -44,7 +44,7 @@ Module DSADD_Quota_declarations
 		item1_.DisplayName = "Relative DN"
 		item1_.Switch = "-rdn"
 		item1_.Index = 1
-		item1_.InputControlType = ControlType.TextEditBox
+		item1_.InputControlType = InputControlTypeEnum.TextBox
 		item1_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item1_.AutoQuote = True
 		item1_.SyntaxPosition = 4
@@ -55,7 +55,7 @@ Module DSADD_Quota_declarations
 		item2_.DisplayName = "Account Name"
 		item2_.Switch = "-acct"
 		item2_.Index = 2
-		item2_.InputControlType = ControlType.TextEditBox
+		item2_.InputControlType = InputControlTypeEnum.TextBox
 		item2_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item2_.AutoQuote = True
 		item2_.SyntaxPosition = 5
@@ -67,7 +67,7 @@ Module DSADD_Quota_declarations
 		item3_.DisplayName = "Quota Limit"
 		item3_.Switch = "-qlimit"
 		item3_.Index = 3
-		item3_.InputControlType = ControlType.TextEditBox
+		item3_.InputControlType = InputControlTypeEnum.TextBox
 		item3_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item3_.AutoQuote = True
 		item3_.SyntaxPosition = 6
@@ -79,7 +79,7 @@ Module DSADD_Quota_declarations
 		item4_.DisplayName = "Description"
 		item4_.Switch = "-desc"
 		item4_.Index = 4
-		item4_.InputControlType = ControlType.TextEditBox
+		item4_.InputControlType = InputControlTypeEnum.TextBox
 		item4_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item4_.AutoQuote = True
 		item4_.SyntaxPosition = 7
@@ -93,7 +93,7 @@ Module DSADD_Quota_declarations
 		' The numbers 68 to 71 for -s, -d, -u and -p, and 72 for -q, are used for the same
 		' switches in the group and OU lists. Change them in all three lists together.
 		item5_.SharedValuesGroupIndex = 68
-		item5_.InputControlType = ControlType.TextEditBox
+		item5_.InputControlType = InputControlTypeEnum.TextBox
 		' Server and domain each name the other's switch here, so edit the pair together.
 		item5_.ExclusiveList = "-d-"
 		' This list colours the connection switches with group 4 and quiet and format with group
@@ -109,7 +109,7 @@ Module DSADD_Quota_declarations
 		item6_.Switch = "-d"
 		item6_.Index = 6
 		item6_.SharedValuesGroupIndex = 69
-		item6_.InputControlType = ControlType.TextEditBox
+		item6_.InputControlType = InputControlTypeEnum.TextBox
 		item6_.ExclusiveList = "-s-"
 		item6_.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         item6_.AutoQuote = True
@@ -124,7 +124,7 @@ Module DSADD_Quota_declarations
 		item7_.SharedValuesGroupIndex = 70
 		' Of the three lists, only this one attaches a user browse dialog to -u.
 		item7_.BrowseDialogType = BrowseDialogTypeStruct.Users
-		item7_.InputControlType = ControlType.TextEditBox
+		item7_.InputControlType = InputControlTypeEnum.TextBox
 		item7_.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         item7_.AutoQuote = True
 		item7_.SyntaxPosition = 10
@@ -136,7 +136,7 @@ Module DSADD_Quota_declarations
 		item8_.Switch = "-p"
 		item8_.Index = 8
 		item8_.SharedValuesGroupIndex = 71
-		item8_.InputControlType = ControlType.TextEditBox
+		item8_.InputControlType = InputControlTypeEnum.TextBox
 		item8_.IsPassword = True
 		item8_.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         item8_.AutoQuote = True
@@ -149,7 +149,7 @@ Module DSADD_Quota_declarations
 		item9_.Switch = "-q"
 		item9_.Index = 9
 		item9_.SharedValuesGroupIndex = 72
-		item9_.InputControlType = ControlType.CheckBox
+		item9_.InputControlType = InputControlTypeEnum.CheckBox
 		item9_.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
 		item9_.SyntaxPosition = 12
         ADCommandsDeclarationsModule.ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SubCommandsCollection.Item(4).SubCommandsCollection.Item(9) = item9_
@@ -160,7 +160,7 @@ Module DSADD_Quota_declarations
 		' Left empty because each combo entry below carries its own switch text.
 		item10_.Switch = ""
 		item10_.Index = 10
-		item10_.InputControlType = ControlType.ComboBoxBrowseForText
+		item10_.InputControlType = InputControlTypeEnum.TextAndComboBox
 		item10_.ForceTextValueColorToSwitchColor = True
 		item10_.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
 		item10_.SyntaxPosition = 13

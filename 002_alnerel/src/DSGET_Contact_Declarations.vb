@@ -39,7 +39,7 @@ Module DSGET_Contact_Declarations
         ' Index always equals the array slot the item is stored in: item1 goes to Item(0) and
         ' item27 to Item(26). Keep the two in step when inserting an item.
         item1.Index = 0
-        item1.InputControlType = InputControlTypeStruct.Text
+        item1.InputControlType = InputControlTypeEnum.TextBox
         ' PermanentBgColor groups the rows. Group 1 is the DN, group 2 the display switches,
         ' group 4 the connection options and group 5 the modes and format; help has its own
         ' colour.
@@ -64,7 +64,7 @@ Module DSGET_Contact_Declarations
         ' dash switch.
         item2.Switch = "-dn"
         item2.Index = 1
-        item2.InputControlType = InputControlTypeStruct.CheckBox
+        item2.InputControlType = InputControlTypeEnum.CheckBox
         item2.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item2.SyntaxPosition = 4
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1) = item2
@@ -75,7 +75,7 @@ Module DSGET_Contact_Declarations
         item3.DisplayName = "Display First Names"
         item3.Switch = "-fn"
         item3.Index = 2
-        item3.InputControlType = InputControlTypeStruct.CheckBox
+        item3.InputControlType = InputControlTypeEnum.CheckBox
         item3.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item3.SyntaxPosition = 5
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2) = item3
@@ -86,7 +86,7 @@ Module DSGET_Contact_Declarations
         item4.DisplayName = "Display Middle Initials"
         item4.Switch = "-mi"
         item4.Index = 3
-        item4.InputControlType = InputControlTypeStruct.CheckBox
+        item4.InputControlType = InputControlTypeEnum.CheckBox
         item4.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item4.SyntaxPosition = 6
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3) = item4
@@ -97,7 +97,7 @@ Module DSGET_Contact_Declarations
         item5.DisplayName = "Display Last Names"
         item5.Switch = "-ln"
         item5.Index = 4
-        item5.InputControlType = InputControlTypeStruct.CheckBox
+        item5.InputControlType = InputControlTypeEnum.CheckBox
         item5.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item5.SyntaxPosition = 7
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4) = item5
@@ -108,7 +108,7 @@ Module DSGET_Contact_Declarations
         item6.DisplayName = "Display Display Names"
         item6.Switch = "-display"
         item6.Index = 5
-        item6.InputControlType = InputControlTypeStruct.CheckBox
+        item6.InputControlType = InputControlTypeEnum.CheckBox
         item6.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item6.SyntaxPosition = 8
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(5) = item6
@@ -119,7 +119,7 @@ Module DSGET_Contact_Declarations
         item7.DisplayName = "Display Descriptions"
         item7.Switch = "-desc"
         item7.Index = 6
-        item7.InputControlType = InputControlTypeStruct.CheckBox
+        item7.InputControlType = InputControlTypeEnum.CheckBox
         item7.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item7.SyntaxPosition = 9
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(6) = item7
@@ -130,7 +130,7 @@ Module DSGET_Contact_Declarations
         item8.DisplayName = "Display Offices"
         item8.Switch = "-office"
         item8.Index = 7
-        item8.InputControlType = InputControlTypeStruct.CheckBox
+        item8.InputControlType = InputControlTypeEnum.CheckBox
         item8.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item8.SyntaxPosition = 10
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(7) = item8
@@ -141,7 +141,7 @@ Module DSGET_Contact_Declarations
         item9.DisplayName = "Display Phone Numbers"
         item9.Switch = "-tel"
         item9.Index = 8
-        item9.InputControlType = InputControlTypeStruct.CheckBox
+        item9.InputControlType = InputControlTypeEnum.CheckBox
         item9.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item9.SyntaxPosition = 11
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(8) = item9
@@ -152,7 +152,7 @@ Module DSGET_Contact_Declarations
         item10.DisplayName = "Display Emails"
         item10.Switch = "-email"
         item10.Index = 9
-        item10.InputControlType = InputControlTypeStruct.CheckBox
+        item10.InputControlType = InputControlTypeEnum.CheckBox
         item10.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item10.SyntaxPosition = 12
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(9) = item10
@@ -163,7 +163,7 @@ Module DSGET_Contact_Declarations
         item11.DisplayName = "Display Home Phones"
         item11.Switch = "-hometel"
         item11.Index = 10
-        item11.InputControlType = InputControlTypeStruct.CheckBox
+        item11.InputControlType = InputControlTypeEnum.CheckBox
         item11.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item11.SyntaxPosition = 13
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(10) = item11
@@ -174,7 +174,7 @@ Module DSGET_Contact_Declarations
         item12.DisplayName = "Display Pager Numbers"
         item12.Switch = "-pager"
         item12.Index = 11
-        item12.InputControlType = InputControlTypeStruct.CheckBox
+        item12.InputControlType = InputControlTypeEnum.CheckBox
         item12.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item12.SyntaxPosition = 14
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(11) = item12
@@ -185,7 +185,7 @@ Module DSGET_Contact_Declarations
         item13.DisplayName = "Display Mobile Numbers"
         item13.Switch = "-mobile"
         item13.Index = 12
-        item13.InputControlType = InputControlTypeStruct.CheckBox
+        item13.InputControlType = InputControlTypeEnum.CheckBox
         item13.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item13.SyntaxPosition = 15
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(12) = item13
@@ -196,7 +196,7 @@ Module DSGET_Contact_Declarations
         item14.DisplayName = "Display Fax Numbers"
         item14.Switch = "-fax"
         item14.Index = 13
-        item14.InputControlType = InputControlTypeStruct.CheckBox
+        item14.InputControlType = InputControlTypeEnum.CheckBox
         item14.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item14.SyntaxPosition = 16
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(13) = item14
@@ -207,7 +207,7 @@ Module DSGET_Contact_Declarations
         item15.DisplayName = "Display IP Phones"
         item15.Switch = "-iptel"
         item15.Index = 14
-        item15.InputControlType = InputControlTypeStruct.CheckBox
+        item15.InputControlType = InputControlTypeEnum.CheckBox
         item15.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item15.SyntaxPosition = 17
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(14) = item15
@@ -218,7 +218,7 @@ Module DSGET_Contact_Declarations
         item16.DisplayName = "Display Titles"
         item16.Switch = "-title"
         item16.Index = 15
-        item16.InputControlType = InputControlTypeStruct.CheckBox
+        item16.InputControlType = InputControlTypeEnum.CheckBox
         item16.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item16.SyntaxPosition = 18
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(15) = item16
@@ -229,7 +229,7 @@ Module DSGET_Contact_Declarations
         item17.DisplayName = "Display Departments"
         item17.Switch = "-dept"
         item17.Index = 16
-        item17.InputControlType = InputControlTypeStruct.CheckBox
+        item17.InputControlType = InputControlTypeEnum.CheckBox
         item17.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item17.SyntaxPosition = 19
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(16) = item17
@@ -240,7 +240,7 @@ Module DSGET_Contact_Declarations
         item18.DisplayName = "Display Company"
         item18.Switch = "-company"
         item18.Index = 17
-        item18.InputControlType = InputControlTypeStruct.CheckBox
+        item18.InputControlType = InputControlTypeEnum.CheckBox
         item18.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item18.SyntaxPosition = 20
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(17) = item18
@@ -257,7 +257,7 @@ Module DSGET_Contact_Declarations
         ' SharedValuesGroupIndex, 68 to 72 in that order. Continuous Mode, List Output and
         ' Format get none.
         item19.SharedValuesGroupIndex = 68
-        item19.InputControlType = InputControlTypeStruct.Text
+        item19.InputControlType = InputControlTypeEnum.TextBox
         ' Server and Domain exclude each other. Each ExclusiveList holds the other's switch
         ' followed by a dash: "-d-" here and "-s-" on Domain. Renaming either switch means
         ' updating the other's list.
@@ -274,7 +274,7 @@ Module DSGET_Contact_Declarations
         item20.Switch = "-d"
         item20.Index = 19
         item20.SharedValuesGroupIndex = 69
-        item20.InputControlType = InputControlTypeStruct.Text
+        item20.InputControlType = InputControlTypeEnum.TextBox
         ' Mirror of the Server list above; the pair must stay symmetric.
         item20.ExclusiveList = "-s-"
         item20.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -291,7 +291,7 @@ Module DSGET_Contact_Declarations
         item21.SharedValuesGroupIndex = 70
         ' Only Connect as User has a browse dialog, set to pick users.
         item21.BrowseDialogType = BrowseDialogTypeStruct.Users
-        item21.InputControlType = InputControlTypeStruct.Text
+        item21.InputControlType = InputControlTypeEnum.TextBox
         item21.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         item21.AutoQuote = True
         item21.SyntaxPosition = 23
@@ -304,7 +304,7 @@ Module DSGET_Contact_Declarations
         item22.Switch = "-p"
         item22.Index = 21
         item22.SharedValuesGroupIndex = 71
-        item22.InputControlType = InputControlTypeStruct.Text
+        item22.InputControlType = InputControlTypeEnum.TextBox
         ' This is the only item flagged IsPassword.
         item22.IsPassword = True
         item22.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -319,7 +319,7 @@ Module DSGET_Contact_Declarations
         item23.DisplayName = "Continuous Mode"
         item23.Switch = "-c"
         item23.Index = 22
-        item23.InputControlType = InputControlTypeStruct.CheckBox
+        item23.InputControlType = InputControlTypeEnum.CheckBox
         item23.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
         item23.SyntaxPosition = 25
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(22) = item23
@@ -333,7 +333,7 @@ Module DSGET_Contact_Declarations
         item24.Index = 23
         ' Quiet Mode is the only check box that carries a SharedValuesGroupIndex.
         item24.SharedValuesGroupIndex = 72
-        item24.InputControlType = InputControlTypeStruct.CheckBox
+        item24.InputControlType = InputControlTypeEnum.CheckBox
         item24.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
         item24.SyntaxPosition = 26
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(23) = item24
@@ -344,7 +344,7 @@ Module DSGET_Contact_Declarations
         item25.DisplayName = "List Output"
         item25.Switch = "-l"
         item25.Index = 24
-        item25.InputControlType = InputControlTypeStruct.CheckBox
+        item25.InputControlType = InputControlTypeEnum.CheckBox
         item25.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
         item25.SyntaxPosition = 27
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(24) = item25

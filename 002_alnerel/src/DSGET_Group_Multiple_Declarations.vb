@@ -18,7 +18,7 @@ Module DSGET_Group_Multiple_Declarations
   With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0)
    .DisplayName = "Group DN(s)"
    .Index = 0
-   .InputControlType = InputControlTypeStruct.TEXT
+   .InputControlType = InputControlTypeEnum.TextBox
    .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
    .AutoQuote = True
    .SyntaxPosition = 4
@@ -28,7 +28,7 @@ Module DSGET_Group_Multiple_Declarations
    .DisplayName = "Display DNs"
    .Switch = "-dn"
    .Index = 1
-   .InputControlType = InputControlTypeStruct.CHECKBOX
+   .InputControlType = InputControlTypeEnum.CheckBox
    .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
    .SyntaxPosition = 5
   End With
@@ -36,7 +36,7 @@ Module DSGET_Group_Multiple_Declarations
    .DisplayName = "Display SAM IDs"
    .Switch = "-samid"
    .Index = 2
-   .InputControlType = InputControlTypeStruct.CHECKBOX
+   .InputControlType = InputControlTypeEnum.CheckBox
    .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
    .SyntaxPosition = 6
   End With
@@ -44,7 +44,7 @@ Module DSGET_Group_Multiple_Declarations
    .DisplayName = "Display Security IDs"
    .Switch = "-sid"
    .Index = 3
-   .InputControlType = InputControlTypeStruct.CHECKBOX
+   .InputControlType = InputControlTypeEnum.CheckBox
    .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
    .SyntaxPosition = 7
   End With
@@ -52,7 +52,7 @@ Module DSGET_Group_Multiple_Declarations
    .DisplayName = "Display Descriptions"
    .Switch = "-desc"
    .Index = 4
-   .InputControlType = InputControlTypeStruct.CHECKBOX
+   .InputControlType = InputControlTypeEnum.CheckBox
    .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
    .SyntaxPosition = 8
   End With
@@ -60,7 +60,7 @@ Module DSGET_Group_Multiple_Declarations
    .DisplayName = "Display Security Group"
    .Switch = "-secgrp"
    .Index = 5
-   .InputControlType = InputControlTypeStruct.CHECKBOX
+   .InputControlType = InputControlTypeEnum.CheckBox
    .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
    .SyntaxPosition = 9
   End With
@@ -68,7 +68,7 @@ Module DSGET_Group_Multiple_Declarations
    .DisplayName = "Display Scope"
    .Switch = "-scope"
    .Index = 6
-   .InputControlType = InputControlTypeStruct.CHECKBOX
+   .InputControlType = InputControlTypeEnum.CheckBox
    .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
    .SyntaxPosition = 10
   End With
@@ -79,7 +79,7 @@ Module DSGET_Group_Multiple_Declarations
    ' Shared group numbers 68 to 71 here, and 72 on Quiet Mode, are the same ones the Single
    ' variant gives its matching fields. Keep the two files in step.
    .SharedValuesGroupIndex = 68
-   .InputControlType = InputControlTypeStruct.TEXT
+   .InputControlType = InputControlTypeEnum.TextBox
    ' Each ExclusiveList names the other switch between dashes, so Server and Domain exclude each
    ' other. If either switch changes, update both lists.
    .ExclusiveList = "-d-"
@@ -92,7 +92,7 @@ Module DSGET_Group_Multiple_Declarations
    .Switch = "-d"
    .Index = 8
    .SharedValuesGroupIndex = 69
-   .InputControlType = InputControlTypeStruct.TEXT
+   .InputControlType = InputControlTypeEnum.TextBox
    .ExclusiveList = "-s-"
    .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
    .AutoQuote = True
@@ -104,7 +104,7 @@ Module DSGET_Group_Multiple_Declarations
    .Index = 9
    .SharedValuesGroupIndex = 70
    .BrowseDialogType = BrowseDialogTypeStruct.Users
-   .InputControlType = InputControlTypeStruct.TEXT
+   .InputControlType = InputControlTypeEnum.TextBox
    .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
    .AutoQuote = True
    .SyntaxPosition = 13
@@ -114,7 +114,7 @@ Module DSGET_Group_Multiple_Declarations
    .Switch = "-p"
    .Index = 10
    .SharedValuesGroupIndex = 71
-   .InputControlType = InputControlTypeStruct.TEXT
+   .InputControlType = InputControlTypeEnum.TextBox
    .IsPassword = True
    .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
    .AutoQuote = True
@@ -126,7 +126,7 @@ Module DSGET_Group_Multiple_Declarations
    ' Modes use colour group 5 here, while the Single variant gives the same modes group 2. Blocks
    ' can't be copied between files without changing the colour.
    .Index = 11
-   .InputControlType = InputControlTypeStruct.CHECKBOX
+   .InputControlType = InputControlTypeEnum.CheckBox
    .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
    .SyntaxPosition = 15
   End With
@@ -135,7 +135,7 @@ Module DSGET_Group_Multiple_Declarations
    .Switch = "-q"
    .Index = 12
    .SharedValuesGroupIndex = 72
-   .InputControlType = InputControlTypeStruct.CHECKBOX
+   .InputControlType = InputControlTypeEnum.CheckBox
    .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
    .SyntaxPosition = 16
   End With
@@ -143,7 +143,7 @@ Module DSGET_Group_Multiple_Declarations
    .DisplayName = "List Output"
    .Switch = "-l"
    .Index = 13
-   .InputControlType = InputControlTypeStruct.CHECKBOX
+   .InputControlType = InputControlTypeEnum.CheckBox
    .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
    .SyntaxPosition = 17
   End With
@@ -153,7 +153,7 @@ Module DSGET_Group_Multiple_Declarations
    ' is shown in switch colour for the same reason.
    .Switch = ""
    .Index = 14
-   .InputControlType = InputControlTypeStruct.COMBOBOX
+   .InputControlType = InputControlTypeEnum.ComboBox
    .ForceTextValueColorToSwitchColor = True
    .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
    .SyntaxPosition = 18
@@ -173,7 +173,7 @@ Module DSGET_Group_Multiple_Declarations
    .DisplayName = "Partition DN"
    .Switch = "-part"
    .Index = 15
-   .InputControlType = InputControlTypeStruct.TEXT
+   .InputControlType = InputControlTypeEnum.TextBox
    .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
    .AutoQuote = True
    .SyntaxPosition = 19
@@ -182,7 +182,7 @@ Module DSGET_Group_Multiple_Declarations
    .DisplayName = "Display Quota Limit"
    .Switch = "-qlimit"
    .Index = 16
-   .InputControlType = InputControlTypeStruct.CHECKBOX
+   .InputControlType = InputControlTypeEnum.CheckBox
    .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
    .SyntaxPosition = 20
   End With
@@ -190,7 +190,7 @@ Module DSGET_Group_Multiple_Declarations
    .DisplayName = "Display Used Quota"
    .Switch = "-qused"
    .Index = 17
-   .InputControlType = InputControlTypeStruct.CHECKBOX
+   .InputControlType = InputControlTypeEnum.CheckBox
    .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
    .SyntaxPosition = 21
   End With

@@ -16,7 +16,7 @@ Module DSGET_Group_Single_Declarations
   With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0)
    .DisplayName = "Group DN"
    .Index = 0
-   .InputControlType = InputControlTypeStruct.TEXT
+   .InputControlType = InputControlTypeEnum.TextBox
    .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
    .AutoQuote = True
    .SyntaxPosition = 4
@@ -29,7 +29,7 @@ Module DSGET_Group_Single_Declarations
    ' chosen.
    .ExclusiveList = "-members-"
    .Index = 1
-   .InputControlType = InputControlTypeStruct.CHECKBOX
+   .InputControlType = InputControlTypeEnum.CheckBox
    .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
    .SyntaxPosition = 5
   End With
@@ -38,7 +38,7 @@ Module DSGET_Group_Single_Declarations
    .Switch = "-members"
    .ExclusiveList = "-memberof-"
    .Index = 2
-   .InputControlType = InputControlTypeStruct.CHECKBOX
+   .InputControlType = InputControlTypeEnum.CheckBox
    .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
    .SyntaxPosition = 6
   End With
@@ -46,7 +46,7 @@ Module DSGET_Group_Single_Declarations
    .DisplayName = "Expand"
    .Switch = "-expand"
    .Index = 3
-   .InputControlType = InputControlTypeStruct.CHECKBOX
+   .InputControlType = InputControlTypeEnum.CheckBox
    .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
    .SyntaxPosition = 7
   End With
@@ -57,7 +57,7 @@ Module DSGET_Group_Single_Declarations
    ' Uses the same shared group numbers, 68 to 72, that the Multiple variant gives Server, Domain,
    ' User, Password and Quiet Mode. A change here needs the same change there.
    .SharedValuesGroupIndex = 68
-   .InputControlType = InputControlTypeStruct.TEXT
+   .InputControlType = InputControlTypeEnum.TextBox
    ' Server and Domain exclude each other through these dashed switch names.
    .ExclusiveList = "-d-"
    .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -69,7 +69,7 @@ Module DSGET_Group_Single_Declarations
    .Switch = "-d"
    .Index = 5
    .SharedValuesGroupIndex = 69
-   .InputControlType = InputControlTypeStruct.TEXT
+   .InputControlType = InputControlTypeEnum.TextBox
    .ExclusiveList = "-s-"
    .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
    .AutoQuote = True
@@ -81,7 +81,7 @@ Module DSGET_Group_Single_Declarations
    .Index = 6
    .SharedValuesGroupIndex = 70
    .BrowseDialogType = BrowseDialogTypeStruct.Users
-   .InputControlType = InputControlTypeStruct.TEXT
+   .InputControlType = InputControlTypeEnum.TextBox
    .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
    .AutoQuote = True
    .SyntaxPosition = 10
@@ -91,7 +91,7 @@ Module DSGET_Group_Single_Declarations
    .Switch = "-p"
    .Index = 7
    .SharedValuesGroupIndex = 71
-   .InputControlType = InputControlTypeStruct.TEXT
+   .InputControlType = InputControlTypeEnum.TextBox
    .IsPassword = True
    .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
    .AutoQuote = True
@@ -101,7 +101,7 @@ Module DSGET_Group_Single_Declarations
    .DisplayName = "Continuous Mode"
    .Switch = "-c"
    .Index = 8
-   .InputControlType = InputControlTypeStruct.CHECKBOX
+   .InputControlType = InputControlTypeEnum.CheckBox
    ' Modes use colour group 2 here. Multiple gives group 2 to its display options and group 5 to
    ' these modes.
    .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -112,7 +112,7 @@ Module DSGET_Group_Single_Declarations
    .Switch = "-q"
    .Index = 9
    .SharedValuesGroupIndex = 72
-   .InputControlType = InputControlTypeStruct.CHECKBOX
+   .InputControlType = InputControlTypeEnum.CheckBox
    .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
    .SyntaxPosition = 13
   End With
@@ -120,7 +120,7 @@ Module DSGET_Group_Single_Declarations
    .DisplayName = "List Output"
    .Switch = "-l"
    .Index = 10
-   .InputControlType = InputControlTypeStruct.CHECKBOX
+   .InputControlType = InputControlTypeEnum.CheckBox
    .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
    .SyntaxPosition = 14
   End With
@@ -130,7 +130,7 @@ Module DSGET_Group_Single_Declarations
    ' three entries to match Count = 3.
    .Switch = ""
    .Index = 11
-   .InputControlType = InputControlTypeStruct.COMBOBOX
+   .InputControlType = InputControlTypeEnum.ComboBox
    .ForceTextValueColorToSwitchColor = True
    .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
    .SyntaxPosition = 15

@@ -3,6 +3,22 @@ Option Explicit On
 Imports alnerel.Declarations
 Module DSGET_OU_Declarations
     ''' <summary>
+    ''' Shared-values group ids (MyCommandItem.SharedValuesGroupIndex) of the AD commands: the ds*
+    ''' connection options (-s, -d, -u, -p, -q, ids 68 to 72 as their siblings set them literally)
+    ''' and the repadmin credentials (/u: 5, /pw: 6, /retry 74).
+    ''' </summary>
+    Public Enum SharedValuesGroupsStruct
+        eRepadmin_u = 5
+        eRepadmin_pw = 6
+        ServerNamE = 68
+        DomaiN = 69
+        UseR = 70
+        PasswordS = 71
+        Quiet = 72
+        eRepadmin_retry = 74
+    End Enum
+
+    ''' <summary>
     ''' Fills in place the option list of the "DSGET OU" command, under sub-command 1, entry 3, of
     ''' the tree entry at parentIndeX_.
     ''' </summary>
@@ -25,7 +41,7 @@ Module DSGET_OU_Declarations
                 ' No switch is set here, so the required OU DN value is placed bare at position 3.
                 .DisplayName = "OU DN(s)"
                 .Index = 0
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .AutoQuote = True
                 .SyntaxPosition = 3
@@ -36,7 +52,7 @@ Module DSGET_OU_Declarations
                 .DisplayName = "Display DNs"
                 .Switch = "-dn"
                 .Index = 1
-                .InputControlType = InputControlTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .AutoQuote = True
                 .SyntaxPosition = 4
@@ -45,7 +61,7 @@ Module DSGET_OU_Declarations
                 .DisplayName = "Display Descriptions"
                 .Switch = "-desc"
                 .Index = 2
-                .InputControlType = InputControlTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxPosition = 5
             End With
@@ -58,7 +74,7 @@ Module DSGET_OU_Declarations
                 ' The shared group indexes match those of the partition command, which links the
                 ' same settings across both commands.
                 .SharedValuesGroupIndex = SharedValuesGroupsStruct.ServerNamE
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Server and Domain each list the other's switch. Keep the pair in step.
                 .ExclusiveList = "-d-"
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -70,7 +86,7 @@ Module DSGET_OU_Declarations
                 .Switch = "-d"
                 .Index = 4
                 .SharedValuesGroupIndex = SharedValuesGroupsStruct.DomaiN
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ExclusiveList = "-s-"
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .AutoQuote = True
@@ -81,7 +97,7 @@ Module DSGET_OU_Declarations
                 .Switch = "-u"
                 .Index = 5
                 .SharedValuesGroupIndex = SharedValuesGroupsStruct.UseR
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .AutoQuote = True
                 .SyntaxPosition = 8
@@ -92,7 +108,7 @@ Module DSGET_OU_Declarations
                 .IsPassword = True
                 .Index = 6
                 .SharedValuesGroupIndex = SharedValuesGroupsStruct.PasswordS
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .AutoQuote = True
                 .SyntaxPosition = 9
@@ -102,7 +118,7 @@ Module DSGET_OU_Declarations
                 .DisplayName = "Continuous Mode"
                 .Switch = "-c"
                 .Index = 7
-                .InputControlType = InputControlTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
                 .SyntaxPosition = 10
             End With
@@ -111,7 +127,7 @@ Module DSGET_OU_Declarations
                 .Switch = "-q"
                 .SharedValuesGroupIndex = SharedValuesGroupsStruct.Quiet
                 .Index = 8
-                .InputControlType = InputControlTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
                 .SyntaxPosition = 11
             End With
@@ -119,7 +135,7 @@ Module DSGET_OU_Declarations
                 .DisplayName = "List Output"
                 .Switch = "-l"
                 .Index = 9
-                .InputControlType = InputControlTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
                 .SyntaxPosition = 12
             End With
@@ -129,7 +145,7 @@ Module DSGET_OU_Declarations
                 ' The empty switch is filled from the chosen entry: -uc, -uco or -uci.
                 .Switch = ""
                 .Index = 10
-                .InputControlType = InputControlTypeStruct.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ForceTextValueColorToSwitchColor = True
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
                 .SyntaxPosition = 13

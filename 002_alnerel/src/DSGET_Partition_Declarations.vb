@@ -26,7 +26,7 @@ Module DSGET_Partition_Declarations
                 ' required target.
                 .DisplayName = "Object DN(s)"
                 .Index = 0
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .AutoQuote = True
                 ' Syntax positions start at 3 and rise by one per item in array order, from 3 here
@@ -38,7 +38,7 @@ Module DSGET_Partition_Declarations
                 .DisplayName = "Display DNs"
                 .Switch = "-dn"
                 .Index = 1
-                .InputControlType = InputControlTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
             End With
@@ -46,7 +46,7 @@ Module DSGET_Partition_Declarations
                 .DisplayName = "Display Quota Defaults"
                 .Switch = "-qdefault"
                 .Index = 2
-                .InputControlType = InputControlTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 5
             End With
@@ -54,7 +54,7 @@ Module DSGET_Partition_Declarations
                 .DisplayName = "Display Quota tombstone Wt"
                 .Switch = "-qtmbstnwt"
                 .Index = 3
-                .InputControlType = InputControlTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .AutoQuote = True
                 .SyntaxPosition = 6
@@ -63,7 +63,7 @@ Module DSGET_Partition_Declarations
                 .DisplayName = "Display Top Object Owners"
                 .Switch = "-topobjowner"
                 .Index = 4
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .AutoQuote = True
@@ -77,7 +77,7 @@ Module DSGET_Partition_Declarations
                 ' Items with the same SharedValuesGroupIndex belong to one group. The OU command
                 ' uses the same groups for its server, domain, user, password and quiet items.
                 .SharedValuesGroupIndex = SharedValuesGroupsStruct.ServerNamE
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Server lists "-d-" and Domain lists "-s-", so each names the other's switch as
                 ' exclusive. Change both entries together.
                 .ExclusiveList = "-d-"
@@ -90,7 +90,7 @@ Module DSGET_Partition_Declarations
                 .Switch = "-d"
                 .Index = 6
                 .SharedValuesGroupIndex = SharedValuesGroupsStruct.DomaiN
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ExclusiveList = "-s-"
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .AutoQuote = True
@@ -102,7 +102,7 @@ Module DSGET_Partition_Declarations
                 .Index = 7
                 .SharedValuesGroupIndex = SharedValuesGroupsStruct.UseR
                 .BrowseDialogType = BrowseDialogTypeStruct.Users
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .AutoQuote = True
                 .SyntaxPosition = 10
@@ -112,7 +112,7 @@ Module DSGET_Partition_Declarations
                 .Switch = "-p"
                 .Index = 8
                 .SharedValuesGroupIndex = SharedValuesGroupsStruct.PasswordS
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Marks this text box as a password field.
                 .IsPassword = True
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -124,7 +124,7 @@ Module DSGET_Partition_Declarations
                 .DisplayName = "Continuous Mode"
                 .Switch = "-c"
                 .Index = 9
-                .InputControlType = InputControlTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxPosition = 12
             End With
@@ -133,7 +133,7 @@ Module DSGET_Partition_Declarations
                 .Switch = "-q"
                 .Index = 10
                 .SharedValuesGroupIndex = SharedValuesGroupsStruct.Quiet
-                .InputControlType = InputControlTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxPosition = 13
             End With
@@ -141,7 +141,7 @@ Module DSGET_Partition_Declarations
                 .DisplayName = "List Output"
                 .Switch = "-l"
                 .Index = 11
-                .InputControlType = InputControlTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxPosition = 14
             End With
@@ -152,7 +152,7 @@ Module DSGET_Partition_Declarations
                 ' or -uci.
                 .Switch = ""
                 .Index = 12
-                .InputControlType = InputControlTypeStruct.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ForceTextValueColorToSwitchColor = True
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
                 .SyntaxPosition = 15

@@ -43,7 +43,7 @@ Module DSGET_Server_DomainController_Declarations
         With MyCommandItem_0
             .DisplayName = "Server DN(s)"
             .Index = 0
-            .InputControlType = MyInputControlTypeEnum.MyTextBoxEnum
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             ' SyntaxPosition runs from 4 to 18 through this list and is always Index plus 4, so
@@ -52,7 +52,7 @@ Module DSGET_Server_DomainController_Declarations
             .SyntaxPosition = 4
             .IsRequired = True
         End With
-        ' Switch, BgColor, ForeColor, IsEnabled and QuoteBehavior are never set on the local, so
+        ' Switch, PermanentFgColor, IsDisabled and AlwaysQuote are never set on the local, so
         ' they arrive here with the values New MyCommandItem gives them.
         With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0)
             .DisplayName = MyCommandItem_0.DisplayName
@@ -62,15 +62,15 @@ Module DSGET_Server_DomainController_Declarations
             .InputControlType = MyCommandItem_0.InputControlType
 
             .PermanentBgColor = MyCommandItem_0.PermanentBgColor
-            .BgColor = MyCommandItem_0.BgColor
-            .ForeColor = MyCommandItem_0.ForeColor
-            .IsEnabled = MyCommandItem_0.IsEnabled
+            .PermanentBgColor = MyCommandItem_0.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_0.PermanentFgColor
+            .IsDisabled = MyCommandItem_0.IsDisabled
 
             .AutoQuote = MyCommandItem_0.AutoQuote
             .SyntaxPosition = MyCommandItem_0.SyntaxPosition
 
             .IsRequired = MyCommandItem_0.IsRequired
-            .QuoteBehavior = MyCommandItem_0.QuoteBehavior
+            .AlwaysQuote = MyCommandItem_0.AlwaysQuote
 
         End With
 
@@ -85,12 +85,12 @@ Module DSGET_Server_DomainController_Declarations
         '''''' DISPLAY DNS
         MyCommandItem_1 = New MyCommandItem
         ' Items 1 to 5 are checkboxes in colour group 3. Their copy blocks leave out AutoQuote and
-        ' QuoteBehavior, so the slots keep their own values for those.
+        ' AlwaysQuote, so the slots keep their own values for those.
         With MyCommandItem_1
             .DisplayName = "Display DNs"
             .Switch = "-dn"
             .Index = 1
-            .InputControlType = MyInputControlTypeEnum.MyCheckboxEnum
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 5
         End With
@@ -102,9 +102,9 @@ Module DSGET_Server_DomainController_Declarations
             .InputControlType = MyCommandItem_1.InputControlType
 
             .PermanentBgColor = MyCommandItem_1.PermanentBgColor
-            .BgColor = MyCommandItem_1.BgColor
-            .ForeColor = MyCommandItem_1.ForeColor
-            .IsEnabled = MyCommandItem_1.IsEnabled
+            .PermanentBgColor = MyCommandItem_1.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_1.PermanentFgColor
+            .IsDisabled = MyCommandItem_1.IsDisabled
 
             .SyntaxPosition = MyCommandItem_1.SyntaxPosition
 
@@ -117,7 +117,7 @@ Module DSGET_Server_DomainController_Declarations
             .DisplayName = "Display Descriptions"
             .Switch = "-desc"
             .Index = 2
-            .InputControlType = MyInputControlTypeEnum.MyCheckboxEnum
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
             .SyntaxPosition = 6
@@ -130,9 +130,9 @@ Module DSGET_Server_DomainController_Declarations
             .InputControlType = MyCommandItem_2.InputControlType
 
             .PermanentBgColor = MyCommandItem_2.PermanentBgColor
-            .BgColor = MyCommandItem_2.BgColor
-            .ForeColor = MyCommandItem_2.ForeColor
-            .IsEnabled = MyCommandItem_2.IsEnabled
+            .PermanentBgColor = MyCommandItem_2.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_2.PermanentFgColor
+            .IsDisabled = MyCommandItem_2.IsDisabled
 
             .SyntaxPosition = MyCommandItem_2.SyntaxPosition
 
@@ -145,7 +145,7 @@ Module DSGET_Server_DomainController_Declarations
             .DisplayName = "Display DNS Names"
             .Switch = "-dnsname"
             .Index = 3
-            .InputControlType = MyInputControlTypeEnum.MyCheckboxEnum
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
             .SyntaxPosition = 7
@@ -158,9 +158,9 @@ Module DSGET_Server_DomainController_Declarations
             .InputControlType = MyCommandItem_3.InputControlType
 
             .PermanentBgColor = MyCommandItem_3.PermanentBgColor
-            .BgColor = MyCommandItem_3.BgColor
-            .ForeColor = MyCommandItem_3.ForeColor
-            .IsEnabled = MyCommandItem_3.IsEnabled
+            .PermanentBgColor = MyCommandItem_3.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_3.PermanentFgColor
+            .IsDisabled = MyCommandItem_3.IsDisabled
 
             .SyntaxPosition = MyCommandItem_3.SyntaxPosition
         End With
@@ -172,7 +172,7 @@ Module DSGET_Server_DomainController_Declarations
             .DisplayName = "Display Site Names"
             .Switch = "-site"
             .Index = 4
-            .InputControlType = MyInputControlTypeEnum.MyCheckboxEnum
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
             .SyntaxPosition = 8
@@ -185,9 +185,9 @@ Module DSGET_Server_DomainController_Declarations
             .InputControlType = MyCommandItem_4.InputControlType
 
             .PermanentBgColor = MyCommandItem_4.PermanentBgColor
-            .BgColor = MyCommandItem_4.BgColor
-            .ForeColor = MyCommandItem_4.ForeColor
-            .IsEnabled = MyCommandItem_4.IsEnabled
+            .PermanentBgColor = MyCommandItem_4.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_4.PermanentFgColor
+            .IsDisabled = MyCommandItem_4.IsDisabled
 
             .SyntaxPosition = MyCommandItem_4.SyntaxPosition
 
@@ -200,7 +200,7 @@ Module DSGET_Server_DomainController_Declarations
             .DisplayName = "Display Global Catalog"
             .Switch = "-isgc"
             .Index = 5
-            .InputControlType = MyInputControlTypeEnum.MyCheckboxEnum
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
             .SyntaxPosition = 9
@@ -213,9 +213,9 @@ Module DSGET_Server_DomainController_Declarations
             .InputControlType = MyCommandItem_5.InputControlType
 
             .PermanentBgColor = MyCommandItem_5.PermanentBgColor
-            .BgColor = MyCommandItem_5.BgColor
-            .ForeColor = MyCommandItem_5.ForeColor
-            .IsEnabled = MyCommandItem_5.IsEnabled
+            .PermanentBgColor = MyCommandItem_5.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_5.PermanentFgColor
+            .IsDisabled = MyCommandItem_5.IsDisabled
 
             .SyntaxPosition = MyCommandItem_5.SyntaxPosition
 
@@ -234,7 +234,7 @@ Module DSGET_Server_DomainController_Declarations
             ' Likewise 69 to 72 match Domain, Connect as User, Password and Quiet Mode there, so
             ' change these numbers in both files together.
             .SharedValuesGroupIndex = 68
-            .InputControlType = MyInputControlTypeEnum.MyTextBoxEnum
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Server and Domain each name the other in ExclusiveList, which makes the exclusion
             ' hold in both directions. Editing only one side leaves the rule one-sided.
             .ExclusiveList = "-d-"
@@ -254,12 +254,12 @@ Module DSGET_Server_DomainController_Declarations
             .ExclusiveList = MyCommandItem_6.ExclusiveList
 
             .PermanentBgColor = MyCommandItem_6.PermanentBgColor
-            .BgColor = MyCommandItem_6.BgColor
-            .ForeColor = MyCommandItem_6.ForeColor
-            .IsEnabled = MyCommandItem_6.IsEnabled
+            .PermanentBgColor = MyCommandItem_6.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_6.PermanentFgColor
+            .IsDisabled = MyCommandItem_6.IsDisabled
 
             .AutoQuote = MyCommandItem_6.AutoQuote
-            .QuoteBehavior = MyCommandItem_6.QuoteBehavior
+            .AlwaysQuote = MyCommandItem_6.AlwaysQuote
 
             .SyntaxPosition = MyCommandItem_6.SyntaxPosition
 
@@ -273,7 +273,7 @@ Module DSGET_Server_DomainController_Declarations
             .Switch = "-d"
             .Index = 7
             .SharedValuesGroupIndex = 69
-            .InputControlType = MyInputControlTypeEnum.MyTextBoxEnum
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Mirror of the ExclusiveList entry on Server; keep the two in step.
             .ExclusiveList = "-s-"
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -291,12 +291,12 @@ Module DSGET_Server_DomainController_Declarations
             .ExclusiveList = MyCommandItem_7.ExclusiveList
 
             .PermanentBgColor = MyCommandItem_7.PermanentBgColor
-            .BgColor = MyCommandItem_7.BgColor
-            .ForeColor = MyCommandItem_7.ForeColor
-            .IsEnabled = MyCommandItem_7.IsEnabled
+            .PermanentBgColor = MyCommandItem_7.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_7.PermanentFgColor
+            .IsDisabled = MyCommandItem_7.IsDisabled
 
             .AutoQuote = MyCommandItem_7.AutoQuote
-            .QuoteBehavior = MyCommandItem_7.QuoteBehavior
+            .AlwaysQuote = MyCommandItem_7.AlwaysQuote
 
             .SyntaxPosition = MyCommandItem_7.SyntaxPosition
         End With
@@ -312,7 +312,7 @@ Module DSGET_Server_DomainController_Declarations
             ' A Users browse dialog is attached to this text box. This is the only copy block in
             ' the list that carries BrowseDialogType over.
             .BrowseDialogType = BrowseDialogTypeStruct.Users
-            .InputControlType = MyInputControlTypeEnum.MyTextBoxEnum
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
 
@@ -328,12 +328,12 @@ Module DSGET_Server_DomainController_Declarations
             .InputControlType = MyCommandItem_8.InputControlType
 
             .PermanentBgColor = MyCommandItem_8.PermanentBgColor
-            .BgColor = MyCommandItem_8.BgColor
-            .ForeColor = MyCommandItem_8.ForeColor
-            .IsEnabled = MyCommandItem_8.IsEnabled
+            .PermanentBgColor = MyCommandItem_8.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_8.PermanentFgColor
+            .IsDisabled = MyCommandItem_8.IsDisabled
 
             .AutoQuote = MyCommandItem_8.AutoQuote
-            .QuoteBehavior = MyCommandItem_8.QuoteBehavior
+            .AlwaysQuote = MyCommandItem_8.AlwaysQuote
 
             .SyntaxPosition = MyCommandItem_8.SyntaxPosition
         End With
@@ -346,7 +346,7 @@ Module DSGET_Server_DomainController_Declarations
             .Switch = "-p"
             .Index = 9
             .SharedValuesGroupIndex = 71
-            .InputControlType = MyInputControlTypeEnum.MyTextBoxEnum
+            .InputControlType = InputControlTypeEnum.TextBox
             ' IsPassword is copied only for this item; every other slot keeps its own value.
             .IsPassword = True
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -364,12 +364,12 @@ Module DSGET_Server_DomainController_Declarations
             .IsPassword = MyCommandItem_9.IsPassword
 
             .PermanentBgColor = MyCommandItem_9.PermanentBgColor
-            .BgColor = MyCommandItem_9.BgColor
-            .ForeColor = MyCommandItem_9.ForeColor
-            .IsEnabled = MyCommandItem_9.IsEnabled
+            .PermanentBgColor = MyCommandItem_9.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_9.PermanentFgColor
+            .IsDisabled = MyCommandItem_9.IsDisabled
 
             .AutoQuote = MyCommandItem_9.AutoQuote
-            .QuoteBehavior = MyCommandItem_9.QuoteBehavior
+            .AlwaysQuote = MyCommandItem_9.AlwaysQuote
 
             .SyntaxPosition = MyCommandItem_9.SyntaxPosition
 
@@ -384,7 +384,7 @@ Module DSGET_Server_DomainController_Declarations
             .DisplayName = "Continuous Mode"
             .Switch = "-c"
             .Index = 10
-            .InputControlType = MyInputControlTypeEnum.MyCheckboxEnum
+            .InputControlType = InputControlTypeEnum.CheckBox
             ' Items 10 to 13 use colour group 2. Of these, Quiet Mode alone also carries a
             ' SharedValuesGroupIndex.
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -398,9 +398,9 @@ Module DSGET_Server_DomainController_Declarations
             .InputControlType = MyCommandItem_10.InputControlType
 
             .PermanentBgColor = MyCommandItem_10.PermanentBgColor
-            .BgColor = MyCommandItem_10.BgColor
-            .ForeColor = MyCommandItem_10.ForeColor
-            .IsEnabled = MyCommandItem_10.IsEnabled
+            .PermanentBgColor = MyCommandItem_10.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_10.PermanentFgColor
+            .IsDisabled = MyCommandItem_10.IsDisabled
 
             .SyntaxPosition = MyCommandItem_10.SyntaxPosition
 
@@ -414,7 +414,7 @@ Module DSGET_Server_DomainController_Declarations
             .Switch = "-q"
             .Index = 11
             .SharedValuesGroupIndex = 72
-            .InputControlType = MyInputControlTypeEnum.MyCheckboxEnum
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 15
         End With
@@ -427,9 +427,9 @@ Module DSGET_Server_DomainController_Declarations
             .InputControlType = MyCommandItem_11.InputControlType
 
             .PermanentBgColor = MyCommandItem_11.PermanentBgColor
-            .BgColor = MyCommandItem_11.BgColor
-            .ForeColor = MyCommandItem_11.ForeColor
-            .IsEnabled = MyCommandItem_11.IsEnabled
+            .PermanentBgColor = MyCommandItem_11.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_11.PermanentFgColor
+            .IsDisabled = MyCommandItem_11.IsDisabled
 
             .SyntaxPosition = MyCommandItem_11.SyntaxPosition
 
@@ -442,7 +442,7 @@ Module DSGET_Server_DomainController_Declarations
             .DisplayName = "List Output"
             .Switch = "-l"
             .Index = 12
-            .InputControlType = MyInputControlTypeEnum.MyCheckboxEnum
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 16
         End With
@@ -454,9 +454,9 @@ Module DSGET_Server_DomainController_Declarations
             .InputControlType = MyCommandItem_12.InputControlType
 
             .PermanentBgColor = MyCommandItem_12.PermanentBgColor
-            .BgColor = MyCommandItem_12.BgColor
-            .ForeColor = MyCommandItem_12.ForeColor
-            .IsEnabled = MyCommandItem_12.IsEnabled
+            .PermanentBgColor = MyCommandItem_12.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_12.PermanentFgColor
+            .IsDisabled = MyCommandItem_12.IsDisabled
 
             .SyntaxPosition = MyCommandItem_12.SyntaxPosition
 
@@ -471,7 +471,7 @@ Module DSGET_Server_DomainController_Declarations
             ' entries below.
             .Switch = ""
             .Index = 13
-            .InputControlType = MyInputControlTypeEnum.MyComboBoxEnum
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ForceTextValueColorToSwitchColor = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 17
@@ -499,9 +499,9 @@ Module DSGET_Server_DomainController_Declarations
             .ForceTextValueColorToSwitchColor = MyCommandItem_13.ForceTextValueColorToSwitchColor
 
             .PermanentBgColor = MyCommandItem_13.PermanentBgColor
-            .BgColor = MyCommandItem_13.BgColor
-            .ForeColor = MyCommandItem_13.ForeColor
-            .IsEnabled = MyCommandItem_13.IsEnabled
+            .PermanentBgColor = MyCommandItem_13.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_13.PermanentFgColor
+            .IsDisabled = MyCommandItem_13.IsDisabled
 
             .SyntaxPosition = MyCommandItem_13.SyntaxPosition
 
@@ -542,9 +542,9 @@ Module DSGET_Server_DomainController_Declarations
 
 
             .PermanentBgColor = MyCommandItem_14.PermanentBgColor
-            .BgColor = MyCommandItem_14.BgColor
-            .ForeColor = MyCommandItem_14.ForeColor
-            .IsEnabled = MyCommandItem_14.IsEnabled
+            .PermanentBgColor = MyCommandItem_14.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_14.PermanentFgColor
+            .IsDisabled = MyCommandItem_14.IsDisabled
 
             .SyntaxPosition = MyCommandItem_14.SyntaxPosition
         End With

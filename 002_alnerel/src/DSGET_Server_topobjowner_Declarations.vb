@@ -40,7 +40,7 @@ Module DSGET_Server_topobjowner_Declarations
         With MyCommandItem_0
             .DisplayName = "Server DN(s)"
             .Index = 0
-            .InputControlType = MyInputControlTypeEnum.MyTextBoxEnum
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             ' Positions run from 4 to 14 and are always Index plus 4. For example, Server at Index
@@ -49,7 +49,7 @@ Module DSGET_Server_topobjowner_Declarations
             .SyntaxPosition = 4
             .IsRequired = True
         End With
-        ' Switch, BgColor, ForeColor, IsEnabled and QuoteBehavior are not set on the local, so
+        ' Switch, PermanentFgColor, IsDisabled and AlwaysQuote are not set on the local, so
         ' they reach the slot as New MyCommandItem leaves them.
         With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0)
             .DisplayName = MyCommandItem_0.DisplayName
@@ -59,15 +59,15 @@ Module DSGET_Server_topobjowner_Declarations
             .InputControlType = MyCommandItem_0.InputControlType
 
             .PermanentBgColor = MyCommandItem_0.PermanentBgColor
-            .BgColor = MyCommandItem_0.BgColor
-            .ForeColor = MyCommandItem_0.ForeColor
-            .IsEnabled = MyCommandItem_0.IsEnabled
+            .PermanentBgColor = MyCommandItem_0.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_0.PermanentFgColor
+            .IsDisabled = MyCommandItem_0.IsDisabled
 
             .AutoQuote = MyCommandItem_0.AutoQuote
             .SyntaxPosition = MyCommandItem_0.SyntaxPosition
 
             .IsRequired = MyCommandItem_0.IsRequired
-            .QuoteBehavior = MyCommandItem_0.QuoteBehavior
+            .AlwaysQuote = MyCommandItem_0.AlwaysQuote
 
         End With
 
@@ -82,7 +82,7 @@ Module DSGET_Server_topobjowner_Declarations
             .DisplayName = "Display Top Object Owners"
             .Switch = "-topobjowner"
             .Index = 1
-            .InputControlType = MyInputControlTypeEnum.MyTextBoxEnum
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
             .AutoQuote = True
 
@@ -96,9 +96,9 @@ Module DSGET_Server_topobjowner_Declarations
             .InputControlType = MyCommandItem_1.InputControlType
 
             .PermanentBgColor = MyCommandItem_1.PermanentBgColor
-            .BgColor = MyCommandItem_1.BgColor
-            .ForeColor = MyCommandItem_1.ForeColor
-            .IsEnabled = MyCommandItem_1.IsEnabled
+            .PermanentBgColor = MyCommandItem_1.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_1.PermanentFgColor
+            .IsDisabled = MyCommandItem_1.IsDisabled
 
             .AutoQuote = MyCommandItem_1.AutoQuote
             .SyntaxPosition = MyCommandItem_1.SyntaxPosition
@@ -116,7 +116,7 @@ Module DSGET_Server_topobjowner_Declarations
             ' The values 68 to 72 repeat the SharedValuesGroupIndex numbers used for the same
             ' options in the domain-controller list. Keep both files identical when changing one.
             .SharedValuesGroupIndex = 68
-            .InputControlType = MyInputControlTypeEnum.MyTextBoxEnum
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Server and Domain name each other in ExclusiveList, so the exclusion holds both
             ' ways. Edit both entries together.
             .ExclusiveList = "-d-"
@@ -135,12 +135,12 @@ Module DSGET_Server_topobjowner_Declarations
             .ExclusiveList = MyCommandItem_2.ExclusiveList
 
             .PermanentBgColor = MyCommandItem_2.PermanentBgColor
-            .BgColor = MyCommandItem_2.BgColor
-            .ForeColor = MyCommandItem_2.ForeColor
-            .IsEnabled = MyCommandItem_2.IsEnabled
+            .PermanentBgColor = MyCommandItem_2.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_2.PermanentFgColor
+            .IsDisabled = MyCommandItem_2.IsDisabled
 
             .AutoQuote = MyCommandItem_2.AutoQuote
-            .QuoteBehavior = MyCommandItem_2.QuoteBehavior
+            .AlwaysQuote = MyCommandItem_2.AlwaysQuote
 
             .SyntaxPosition = MyCommandItem_2.SyntaxPosition
 
@@ -154,7 +154,7 @@ Module DSGET_Server_topobjowner_Declarations
             .Switch = "-d"
             .Index = 3
             .SharedValuesGroupIndex = 69
-            .InputControlType = MyInputControlTypeEnum.MyTextBoxEnum
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveList = "-s-"
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
@@ -170,12 +170,12 @@ Module DSGET_Server_topobjowner_Declarations
             .ExclusiveList = MyCommandItem_3.ExclusiveList
 
             .PermanentBgColor = MyCommandItem_3.PermanentBgColor
-            .BgColor = MyCommandItem_3.BgColor
-            .ForeColor = MyCommandItem_3.ForeColor
-            .IsEnabled = MyCommandItem_3.IsEnabled
+            .PermanentBgColor = MyCommandItem_3.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_3.PermanentFgColor
+            .IsDisabled = MyCommandItem_3.IsDisabled
 
             .AutoQuote = MyCommandItem_3.AutoQuote
-            .QuoteBehavior = MyCommandItem_3.QuoteBehavior
+            .AlwaysQuote = MyCommandItem_3.AlwaysQuote
 
             .SyntaxPosition = MyCommandItem_3.SyntaxPosition
         End With
@@ -191,7 +191,7 @@ Module DSGET_Server_topobjowner_Declarations
             ' No other item in this list sets BrowseDialogType, and only this copy block carries
             ' it.
             .BrowseDialogType = BrowseDialogTypeStruct.Users
-            .InputControlType = MyInputControlTypeEnum.MyTextBoxEnum
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
 
@@ -207,12 +207,12 @@ Module DSGET_Server_topobjowner_Declarations
             .InputControlType = MyCommandItem_4.InputControlType
 
             .PermanentBgColor = MyCommandItem_4.PermanentBgColor
-            .BgColor = MyCommandItem_4.BgColor
-            .ForeColor = MyCommandItem_4.ForeColor
-            .IsEnabled = MyCommandItem_4.IsEnabled
+            .PermanentBgColor = MyCommandItem_4.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_4.PermanentFgColor
+            .IsDisabled = MyCommandItem_4.IsDisabled
 
             .AutoQuote = MyCommandItem_4.AutoQuote
-            .QuoteBehavior = MyCommandItem_4.QuoteBehavior
+            .AlwaysQuote = MyCommandItem_4.AlwaysQuote
 
             .SyntaxPosition = MyCommandItem_4.SyntaxPosition
         End With
@@ -225,7 +225,7 @@ Module DSGET_Server_topobjowner_Declarations
             .Switch = "-p"
             .Index = 5
             .SharedValuesGroupIndex = 71
-            .InputControlType = MyInputControlTypeEnum.MyTextBoxEnum
+            .InputControlType = InputControlTypeEnum.TextBox
             ' This is the only item whose copy block includes IsPassword.
             .IsPassword = True
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -243,12 +243,12 @@ Module DSGET_Server_topobjowner_Declarations
             .IsPassword = MyCommandItem_5.IsPassword
 
             .PermanentBgColor = MyCommandItem_5.PermanentBgColor
-            .BgColor = MyCommandItem_5.BgColor
-            .ForeColor = MyCommandItem_5.ForeColor
-            .IsEnabled = MyCommandItem_5.IsEnabled
+            .PermanentBgColor = MyCommandItem_5.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_5.PermanentFgColor
+            .IsDisabled = MyCommandItem_5.IsDisabled
 
             .AutoQuote = MyCommandItem_5.AutoQuote
-            .QuoteBehavior = MyCommandItem_5.QuoteBehavior
+            .AlwaysQuote = MyCommandItem_5.AlwaysQuote
 
             .SyntaxPosition = MyCommandItem_5.SyntaxPosition
 
@@ -263,7 +263,7 @@ Module DSGET_Server_topobjowner_Declarations
             .DisplayName = "Continuous Mode"
             .Switch = "-c"
             .Index = 6
-            .InputControlType = MyInputControlTypeEnum.MyCheckboxEnum
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 10
         End With
@@ -275,9 +275,9 @@ Module DSGET_Server_topobjowner_Declarations
             .InputControlType = MyCommandItem_6.InputControlType
 
             .PermanentBgColor = MyCommandItem_6.PermanentBgColor
-            .BgColor = MyCommandItem_6.BgColor
-            .ForeColor = MyCommandItem_6.ForeColor
-            .IsEnabled = MyCommandItem_6.IsEnabled
+            .PermanentBgColor = MyCommandItem_6.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_6.PermanentFgColor
+            .IsDisabled = MyCommandItem_6.IsDisabled
 
             .SyntaxPosition = MyCommandItem_6.SyntaxPosition
 
@@ -292,7 +292,7 @@ Module DSGET_Server_topobjowner_Declarations
             .Index = 7
             ' This is the only checkbox in this list with a SharedValuesGroupIndex.
             .SharedValuesGroupIndex = 72
-            .InputControlType = MyInputControlTypeEnum.MyCheckboxEnum
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 11
         End With
@@ -305,9 +305,9 @@ Module DSGET_Server_topobjowner_Declarations
             .InputControlType = MyCommandItem_7.InputControlType
 
             .PermanentBgColor = MyCommandItem_7.PermanentBgColor
-            .BgColor = MyCommandItem_7.BgColor
-            .ForeColor = MyCommandItem_7.ForeColor
-            .IsEnabled = MyCommandItem_7.IsEnabled
+            .PermanentBgColor = MyCommandItem_7.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_7.PermanentFgColor
+            .IsDisabled = MyCommandItem_7.IsDisabled
 
             .SyntaxPosition = MyCommandItem_7.SyntaxPosition
 
@@ -320,7 +320,7 @@ Module DSGET_Server_topobjowner_Declarations
             .DisplayName = "List Output"
             .Switch = "-l"
             .Index = 8
-            .InputControlType = MyInputControlTypeEnum.MyCheckboxEnum
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 12
         End With
@@ -332,9 +332,9 @@ Module DSGET_Server_topobjowner_Declarations
             .InputControlType = MyCommandItem_8.InputControlType
 
             .PermanentBgColor = MyCommandItem_8.PermanentBgColor
-            .BgColor = MyCommandItem_8.BgColor
-            .ForeColor = MyCommandItem_8.ForeColor
-            .IsEnabled = MyCommandItem_8.IsEnabled
+            .PermanentBgColor = MyCommandItem_8.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_8.PermanentFgColor
+            .IsDisabled = MyCommandItem_8.IsDisabled
 
             .SyntaxPosition = MyCommandItem_8.SyntaxPosition
 
@@ -349,7 +349,7 @@ Module DSGET_Server_topobjowner_Declarations
             ' entries below.
             .Switch = ""
             .Index = 9
-            .InputControlType = MyInputControlTypeEnum.MyComboBoxEnum
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ForceTextValueColorToSwitchColor = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 13
@@ -377,9 +377,9 @@ Module DSGET_Server_topobjowner_Declarations
             .ForceTextValueColorToSwitchColor = MyCommandItem_9.ForceTextValueColorToSwitchColor
 
             .PermanentBgColor = MyCommandItem_9.PermanentBgColor
-            .BgColor = MyCommandItem_9.BgColor
-            .ForeColor = MyCommandItem_9.ForeColor
-            .IsEnabled = MyCommandItem_9.IsEnabled
+            .PermanentBgColor = MyCommandItem_9.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_9.PermanentFgColor
+            .IsDisabled = MyCommandItem_9.IsDisabled
 
             .SyntaxPosition = MyCommandItem_9.SyntaxPosition
 
@@ -418,9 +418,9 @@ Module DSGET_Server_topobjowner_Declarations
 
 
             .PermanentBgColor = MyCommandItem_10.PermanentBgColor
-            .BgColor = MyCommandItem_10.BgColor
-            .ForeColor = MyCommandItem_10.ForeColor
-            .IsEnabled = MyCommandItem_10.IsEnabled
+            .PermanentBgColor = MyCommandItem_10.PermanentBgColor
+            .PermanentFgColor = MyCommandItem_10.PermanentFgColor
+            .IsDisabled = MyCommandItem_10.IsDisabled
 
             .SyntaxPosition = MyCommandItem_10.SyntaxPosition
         End With

@@ -38,7 +38,7 @@ Module DSGET_Site_Declarations
         ' only entry in the menu marked required.
         Command1Item0Declaration.DisplayName = "Site CN(s)"
         Command1Item0Declaration.Index = 0
-        Command1Item0Declaration.InputControlType = InputControlTypeStruct.TextBox
+        Command1Item0Declaration.InputControlType = InputControlTypeEnum.TextBox
         Command1Item0Declaration.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Command1Item0Declaration.AutoQuote = True
         Command1Item0Declaration.SyntaxPosition = 3
@@ -50,7 +50,7 @@ Module DSGET_Site_Declarations
         Command1Item1Declaration.DisplayName = "Display DNs"
         Command1Item1Declaration.Switch = "-dn"
         Command1Item1Declaration.Index = 1
-        Command1Item1Declaration.InputControlType = InputControlTypeStruct.CheckBox
+        Command1Item1Declaration.InputControlType = InputControlTypeEnum.CheckBox
         Command1Item1Declaration.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         Command1Item1Declaration.SyntaxPosition = 4
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(7).SubCommandsCollection.Item(1) = Command1Item1Declaration
@@ -59,7 +59,7 @@ Module DSGET_Site_Declarations
         Command1Item2Declaration.DisplayName = "Display Descriptions"
         Command1Item2Declaration.Switch = "-desc"
         Command1Item2Declaration.Index = 2
-        Command1Item2Declaration.InputControlType = InputControlTypeStruct.CheckBox
+        Command1Item2Declaration.InputControlType = InputControlTypeEnum.CheckBox
         Command1Item2Declaration.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         Command1Item2Declaration.SyntaxPosition = 5
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(7).SubCommandsCollection.Item(2) = Command1Item2Declaration
@@ -69,7 +69,7 @@ Module DSGET_Site_Declarations
         Command1Item3Declaration.DisplayName = "Display Auto-Topology"
         Command1Item3Declaration.Switch = "-autotopology"
         Command1Item3Declaration.Index = 3
-        Command1Item3Declaration.InputControlType = InputControlTypeStruct.CheckBox
+        Command1Item3Declaration.InputControlType = InputControlTypeEnum.CheckBox
         Command1Item3Declaration.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         Command1Item3Declaration.SyntaxPosition = 6
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(7).SubCommandsCollection.Item(3) = Command1Item3Declaration
@@ -79,7 +79,7 @@ Module DSGET_Site_Declarations
         Command1Item4Declaration.DisplayName = "Display Cache Groups"
         Command1Item4Declaration.Switch = "-cachegroups"
         Command1Item4Declaration.Index = 4
-        Command1Item4Declaration.InputControlType = InputControlTypeStruct.CheckBox
+        Command1Item4Declaration.InputControlType = InputControlTypeEnum.CheckBox
         Command1Item4Declaration.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         Command1Item4Declaration.SyntaxPosition = 7
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4) = Command1Item4Declaration
@@ -89,7 +89,7 @@ Module DSGET_Site_Declarations
         Command1Item5Declaration.DisplayName = "Display preferred global catalog site"
         Command1Item5Declaration.Switch = "-prefgcsite"
         Command1Item5Declaration.Index = 5
-        Command1Item5Declaration.InputControlType = InputControlTypeStruct.CheckBox
+        Command1Item5Declaration.InputControlType = InputControlTypeEnum.CheckBox
         Command1Item5Declaration.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         Command1Item5Declaration.SyntaxPosition = 8
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(7).SubCommandsCollection.Item(5) = Command1Item5Declaration
@@ -102,7 +102,7 @@ Module DSGET_Site_Declarations
         ' numbers to the same switches, so keep both menus in step when changing either.
         Command1Item6Declaration.SharedValuesGroupIndex = 68
         Command1Item6Declaration.Index = 6
-        Command1Item6Declaration.InputControlType = InputControlTypeStruct.TextBox
+        Command1Item6Declaration.InputControlType = InputControlTypeEnum.TextBox
         ' This lists the Domain switch between dashes, and Domain lists "-s" the same way. The
         ' pairing is mutual, so renaming either switch means updating the other's list.
         Command1Item6Declaration.ExclusiveList = "-d-"
@@ -117,7 +117,7 @@ Module DSGET_Site_Declarations
         Command1Item7Declaration.Switch = "-d"
         Command1Item7Declaration.Index = 7
         Command1Item7Declaration.SharedValuesGroupIndex = 69
-        Command1Item7Declaration.InputControlType = InputControlTypeStruct.TextBox
+        Command1Item7Declaration.InputControlType = InputControlTypeEnum.TextBox
         Command1Item7Declaration.ExclusiveList = "-s-"
         Command1Item7Declaration.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         Command1Item7Declaration.AutoQuote = True
@@ -132,7 +132,7 @@ Module DSGET_Site_Declarations
         Command1Item8Declaration.SharedValuesGroupIndex = 70
         ' This is the only entry in the menu that sets a browse dialog, and it picks from users.
         Command1Item8Declaration.BrowseDialogType = BrowseDialogTypeStruct.Users
-        Command1Item8Declaration.InputControlType = InputControlTypeStruct.TextBox
+        Command1Item8Declaration.InputControlType = InputControlTypeEnum.TextBox
         Command1Item8Declaration.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         Command1Item8Declaration.AutoQuote = True
         Command1Item8Declaration.SyntaxPosition = 11
@@ -144,7 +144,7 @@ Module DSGET_Site_Declarations
         Command1Item9Declaration.Switch = "-p"
         Command1Item9Declaration.Index = 9
         Command1Item9Declaration.SharedValuesGroupIndex = 71
-        Command1Item9Declaration.InputControlType = InputControlTypeStruct.TextBox
+        Command1Item9Declaration.InputControlType = InputControlTypeEnum.TextBox
         ' Marked as a password, but it is still auto-quoted like the other text fields in this
         ' group.
         Command1Item9Declaration.IsPassword = True
@@ -159,7 +159,7 @@ Module DSGET_Site_Declarations
         ' Continuous Mode and List Output carry no group number, unlike Quiet Mode between them.
         Command1Item10Declaration.Switch = "-c"
         Command1Item10Declaration.Index = 10
-        Command1Item10Declaration.InputControlType = InputControlTypeStruct.CheckBox
+        Command1Item10Declaration.InputControlType = InputControlTypeEnum.CheckBox
         Command1Item10Declaration.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
         Command1Item10Declaration.SyntaxPosition = 13
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(7).SubCommandsCollection.Item(10) = Command1Item10Declaration
@@ -170,7 +170,7 @@ Module DSGET_Site_Declarations
         Command1Item11Declaration.Switch = "-q"
         Command1Item11Declaration.Index = 11
         Command1Item11Declaration.SharedValuesGroupIndex = 72
-        Command1Item11Declaration.InputControlType = InputControlTypeStruct.CheckBox
+        Command1Item11Declaration.InputControlType = InputControlTypeEnum.CheckBox
         Command1Item11Declaration.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
         Command1Item11Declaration.SyntaxPosition = 14
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(7).SubCommandsCollection.Item(11) = Command1Item11Declaration
@@ -180,7 +180,7 @@ Module DSGET_Site_Declarations
         Command1Item12Declaration.DisplayName = "List Output"
         Command1Item12Declaration.Switch = "-l"
         Command1Item12Declaration.Index = 12
-        Command1Item12Declaration.InputControlType = InputControlTypeStruct.CheckBox
+        Command1Item12Declaration.InputControlType = InputControlTypeEnum.CheckBox
         Command1Item12Declaration.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
         Command1Item12Declaration.SyntaxPosition = 15
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(7).SubCommandsCollection.Item(12) = Command1Item12Declaration
@@ -192,7 +192,7 @@ Module DSGET_Site_Declarations
         ' Left empty because each combo entry below carries its own switch.
         Command1Item13Declaration.Switch = ""
         Command1Item13Declaration.Index = 13
-        Command1Item13Declaration.InputControlType = InputControlTypeStruct.ComboBox
+        Command1Item13Declaration.InputControlType = InputControlTypeEnum.ComboBox
         ' Combined with the empty Switch, the chosen entry's text takes the switch color.
         Command1Item13Declaration.ForceTextValueColorToSwitchColor = True
         Command1Item13Declaration.PermanentBgColor = globalItemGroup_5_BackgroundColoR_

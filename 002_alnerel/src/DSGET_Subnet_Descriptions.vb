@@ -32,7 +32,7 @@ Module DSGET_Subnet_Descriptions
         ' No Switch is set, and this is the only entry marked required in this menu.
         Command1Item0Declaration.DisplayName = "Subnet CN(s)"
         Command1Item0Declaration.Index = 0
-        Command1Item0Declaration.InputControlType = InputControlTypeStruct.TextBox
+        Command1Item0Declaration.InputControlType = InputControlTypeEnum.TextBox
         Command1Item0Declaration.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Command1Item0Declaration.AutoQuote = True
         Command1Item0Declaration.SyntaxPosition = 3
@@ -45,7 +45,7 @@ Module DSGET_Subnet_Descriptions
         Command1Item1Declaration.DisplayName = "Display DNs"
         Command1Item1Declaration.Switch = "-dn"
         Command1Item1Declaration.Index = 1
-        Command1Item1Declaration.InputControlType = InputControlTypeStruct.CheckBox
+        Command1Item1Declaration.InputControlType = InputControlTypeEnum.CheckBox
         Command1Item1Declaration.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         Command1Item1Declaration.SyntaxPosition = 4
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(6).SubCommandsCollection.Item(1) = Command1Item1Declaration
@@ -54,7 +54,7 @@ Module DSGET_Subnet_Descriptions
         Command1Item2Declaration.DisplayName = "Display Descriptions"
         Command1Item2Declaration.Switch = "-desc"
         Command1Item2Declaration.Index = 2
-        Command1Item2Declaration.InputControlType = InputControlTypeStruct.CheckBox
+        Command1Item2Declaration.InputControlType = InputControlTypeEnum.CheckBox
         Command1Item2Declaration.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         Command1Item2Declaration.SyntaxPosition = 5
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(6).SubCommandsCollection.Item(2) = Command1Item2Declaration
@@ -64,7 +64,7 @@ Module DSGET_Subnet_Descriptions
         Command1Item3Declaration.DisplayName = "Display Locations"
         Command1Item3Declaration.Switch = "-loc"
         Command1Item3Declaration.Index = 3
-        Command1Item3Declaration.InputControlType = InputControlTypeStruct.CheckBox
+        Command1Item3Declaration.InputControlType = InputControlTypeEnum.CheckBox
         Command1Item3Declaration.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         Command1Item3Declaration.SyntaxPosition = 6
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(6).SubCommandsCollection.Item(3) = Command1Item3Declaration
@@ -74,7 +74,7 @@ Module DSGET_Subnet_Descriptions
         Command1Item4Declaration.DisplayName = "Display Sites"
         Command1Item4Declaration.Switch = "-site"
         Command1Item4Declaration.Index = 4
-        Command1Item4Declaration.InputControlType = InputControlTypeStruct.CheckBox
+        Command1Item4Declaration.InputControlType = InputControlTypeEnum.CheckBox
         Command1Item4Declaration.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         Command1Item4Declaration.SyntaxPosition = 7
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(6).SubCommandsCollection.Item(4) = Command1Item4Declaration
@@ -87,7 +87,7 @@ Module DSGET_Subnet_Descriptions
         ' entries. Keep the two menus in step.
         Command1Item5Declaration.SharedValuesGroupIndex = 68
         Command1Item5Declaration.Index = 5
-        Command1Item5Declaration.InputControlType = InputControlTypeStruct.TextBox
+        Command1Item5Declaration.InputControlType = InputControlTypeEnum.TextBox
         ' This names the Domain switch, and Domain names "-s" in return. A rename of either switch
         ' must update the other list.
         Command1Item5Declaration.ExclusiveList = "-d-"
@@ -102,7 +102,7 @@ Module DSGET_Subnet_Descriptions
         Command1Item6Declaration.Switch = "-d"
         Command1Item6Declaration.Index = 6
         Command1Item6Declaration.SharedValuesGroupIndex = 69
-        Command1Item6Declaration.InputControlType = InputControlTypeStruct.TextBox
+        Command1Item6Declaration.InputControlType = InputControlTypeEnum.TextBox
         Command1Item6Declaration.ExclusiveList = "-s-"
         Command1Item6Declaration.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         Command1Item6Declaration.AutoQuote = True
@@ -117,7 +117,7 @@ Module DSGET_Subnet_Descriptions
         Command1Item7Declaration.SharedValuesGroupIndex = 70
         ' This is the only entry here with a browse dialog, and it picks from users.
         Command1Item7Declaration.BrowseDialogType = BrowseDialogTypeStruct.Users
-        Command1Item7Declaration.InputControlType = InputControlTypeStruct.TextBox
+        Command1Item7Declaration.InputControlType = InputControlTypeEnum.TextBox
         Command1Item7Declaration.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         Command1Item7Declaration.AutoQuote = True
         Command1Item7Declaration.SyntaxPosition = 10
@@ -129,7 +129,7 @@ Module DSGET_Subnet_Descriptions
         Command1Item8Declaration.Switch = "-p"
         Command1Item8Declaration.Index = 8
         Command1Item8Declaration.SharedValuesGroupIndex = 71
-        Command1Item8Declaration.InputControlType = InputControlTypeStruct.TextBox
+        Command1Item8Declaration.InputControlType = InputControlTypeEnum.TextBox
         ' A password field that is still auto-quoted, as the other text entries in this group are.
         Command1Item8Declaration.IsPassword = True
         Command1Item8Declaration.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -142,7 +142,7 @@ Module DSGET_Subnet_Descriptions
         Command1Item9Declaration.DisplayName = "Continuous Mode"
         Command1Item9Declaration.Switch = "-c"
         Command1Item9Declaration.Index = 9
-        Command1Item9Declaration.InputControlType = InputControlTypeStruct.CheckBox
+        Command1Item9Declaration.InputControlType = InputControlTypeEnum.CheckBox
         Command1Item9Declaration.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
         Command1Item9Declaration.SyntaxPosition = 12
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(6).SubCommandsCollection.Item(9) = Command1Item9Declaration
@@ -153,7 +153,7 @@ Module DSGET_Subnet_Descriptions
         Command1Item10Declaration.Switch = "-q"
         Command1Item10Declaration.Index = 10
         Command1Item10Declaration.SharedValuesGroupIndex = 72
-        Command1Item10Declaration.InputControlType = InputControlTypeStruct.CheckBox
+        Command1Item10Declaration.InputControlType = InputControlTypeEnum.CheckBox
         Command1Item10Declaration.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
         Command1Item10Declaration.SyntaxPosition = 13
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(6).SubCommandsCollection.Item(10) = Command1Item10Declaration
@@ -165,7 +165,7 @@ Module DSGET_Subnet_Descriptions
         Command1Item12Declaration.DisplayName = "List Output"
         Command1Item12Declaration.Switch = "-l"
         Command1Item12Declaration.Index = 11
-        Command1Item12Declaration.InputControlType = InputControlTypeStruct.CheckBox
+        Command1Item12Declaration.InputControlType = InputControlTypeEnum.CheckBox
         Command1Item12Declaration.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
         Command1Item12Declaration.SyntaxPosition = 14
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(6).SubCommandsCollection.Item(11) = Command1Item12Declaration
@@ -177,7 +177,7 @@ Module DSGET_Subnet_Descriptions
         ' Empty because the switch comes from whichever combo entry is picked below.
         Command1Item13Declaration.Switch = ""
         Command1Item13Declaration.Index = 12
-        Command1Item13Declaration.InputControlType = InputControlTypeStruct.ComboBox
+        Command1Item13Declaration.InputControlType = InputControlTypeEnum.ComboBox
         Command1Item13Declaration.ForceTextValueColorToSwitchColor = True
         Command1Item13Declaration.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
         Command1Item13Declaration.SyntaxPosition = 15

@@ -22,7 +22,7 @@ Module DSGET_User_Single_Declarations
             ' Each .Index repeats its slot number. Keep the two equal when inserting or reordering
             ' options.
             .Index = 0
-            .InputControlType = Declarations.cControlTypes.cTextBox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             ' There is no switch, so the DN is emitted as a bare argument and quoted automatically
@@ -36,7 +36,7 @@ Module DSGET_User_Single_Declarations
             .DisplayName = "Display Member Of"
             .Switch = "-memberof"
             .Index = 1
-            .InputControlType = Declarations.cControlTypes.cCheckbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 5
         End With
@@ -45,7 +45,7 @@ Module DSGET_User_Single_Declarations
             .DisplayName = "Expand"
             .Switch = "-expand"
             .Index = 2
-            .InputControlType = Declarations.cControlTypes.cCheckbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 6
@@ -58,7 +58,7 @@ Module DSGET_User_Single_Declarations
             ' Shared values group numbers 68 to 72 go to the same switches in the DSMOD computer
             ' list, so a change here must be made there as well.
             .SharedValuesGroupIndex = 68
-            .InputControlType = Declarations.cControlTypes.cTextBox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             ' Server and Domain exclude each other. Each one lists the other's switch between
             ' dashes.
             .ExclusiveList = "-d-"
@@ -74,7 +74,7 @@ Module DSGET_User_Single_Declarations
             .Switch = "-d"
             .Index = 4
             .SharedValuesGroupIndex = 69
-            .InputControlType = Declarations.cControlTypes.cTextBox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             .ExclusiveList = "-s-"
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
@@ -87,7 +87,7 @@ Module DSGET_User_Single_Declarations
             .Index = 5
             .SharedValuesGroupIndex = 70
             .BrowseDialogType = BrowseDialogTypeStruct.Users
-            .InputControlType = Declarations.cControlTypes.cTextBox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 9
@@ -98,7 +98,7 @@ Module DSGET_User_Single_Declarations
             .Switch = "-p"
             .Index = 6
             .SharedValuesGroupIndex = 71
-            .InputControlType = Declarations.cControlTypes.cTextBox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
@@ -109,7 +109,7 @@ Module DSGET_User_Single_Declarations
             .DisplayName = "Continuous Mode"
             .Switch = "-c"
             .Index = 7
-            .InputControlType = Declarations.cControlTypes.cCheckbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             ' The mode and format options here use colour group 2.
             .PermanentBgColor = globalItemGroup_2_backgroundColoR_
             .SyntaxPosition = 11
@@ -120,7 +120,7 @@ Module DSGET_User_Single_Declarations
             .Switch = "-q"
             .Index = 8
             .SharedValuesGroupIndex = 72
-            .InputControlType = Declarations.cControlTypes.cCheckbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_backgroundColoR_
             .SyntaxPosition = 12
         End With
@@ -129,7 +129,7 @@ Module DSGET_User_Single_Declarations
             .DisplayName = "List Output"
             .Switch = "-l"
             .Index = 9
-            .InputControlType = Declarations.cControlTypes.cCheckbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_backgroundColoR_
             .SyntaxPosition = 13
         End With
@@ -140,7 +140,7 @@ Module DSGET_User_Single_Declarations
             ' or -uci. The forced colour draws the chosen value like a switch.
             .Switch = ""
             .Index = 10
-            .InputControlType = Declarations.cControlTypes.cComboBox
+            .InputControlType = Declarations.InputControlTypeEnum.ComboBox
             .ForceTextValueColorToSwitchColor = True
             .PermanentBgColor = globalItemGroup_2_backgroundColoR_
             .SyntaxPosition = 14

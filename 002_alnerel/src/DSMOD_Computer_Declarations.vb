@@ -19,7 +19,7 @@ Module DSMOD_Computer_Declarations
         With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0)
             .DisplayName = "Computer DN(s)"
             .Index = 0
-            .InputControlType = Declarations.cControlTypes.cTextBox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             ' The DN is a bare, auto-quoted argument with no switch. It takes position 3 here,
@@ -32,7 +32,7 @@ Module DSMOD_Computer_Declarations
             .DisplayName = "Description"
             .Switch = "-desc"
             .Index = 1
-            .InputControlType = Declarations.cControlTypes.cTextBox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' In this list colour group 2 holds the attribute edits, so the mode and format
             ' options further down use group 5.
@@ -44,7 +44,7 @@ Module DSMOD_Computer_Declarations
             .DisplayName = "Location"
             .Switch = "-loc"
             .Index = 2
-            .InputControlType = Declarations.cControlTypes.cTextBox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_2_backgroundColoR_
             .SyntaxPosition = 5
@@ -54,7 +54,7 @@ Module DSMOD_Computer_Declarations
             .DisplayName = "Disabled"
             .Switch = "-disabled"
             .Index = 3
-            .InputControlType = Declarations.cControlTypes.cComboBox
+            .InputControlType = Declarations.InputControlTypeEnum.ComboBox
             ' The yes/no choices come from the list in Declarations and are not built here.
             .ComboBoxItems = Declarations.yesNoCombO_
             .PermanentBgColor = globalItemGroup_2_backgroundColoR_
@@ -65,7 +65,7 @@ Module DSMOD_Computer_Declarations
             .DisplayName = "Reset"
             .Switch = "-reset"
             .Index = 4
-            .InputControlType = Declarations.cControlTypes.cCheckbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_backgroundColoR_
             .SyntaxPosition = 7
         End With
@@ -77,7 +77,7 @@ Module DSMOD_Computer_Declarations
             ' Shared values group numbers 68 to 72 match the same switches in the DSGET user list.
             ' Keep both lists in step.
             .SharedValuesGroupIndex = 68
-            .InputControlType = Declarations.cControlTypes.cTextBox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             ' Server and Domain exclude each other. Each one lists the other's switch between
             ' dashes.
             .ExclusiveList = "-d-"
@@ -91,7 +91,7 @@ Module DSMOD_Computer_Declarations
             .Switch = "-d"
             .Index = 6
             .SharedValuesGroupIndex = 69
-            .InputControlType = Declarations.cControlTypes.cTextBox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             .ExclusiveList = "-s-"
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
@@ -104,7 +104,7 @@ Module DSMOD_Computer_Declarations
             .Index = 7
             .SharedValuesGroupIndex = 70
             .BrowseDialogType = BrowseDialogTypeStruct.Users
-            .InputControlType = Declarations.cControlTypes.cTextBox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 10
@@ -115,7 +115,7 @@ Module DSMOD_Computer_Declarations
             .Switch = "-p"
             .Index = 8
             .SharedValuesGroupIndex = 71
-            .InputControlType = Declarations.cControlTypes.cTextBox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
@@ -126,7 +126,7 @@ Module DSMOD_Computer_Declarations
             .DisplayName = "Continuous Mode"
             .Switch = "-c"
             .Index = 9
-            .InputControlType = Declarations.cControlTypes.cCheckbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_5_backgroundColoR_
             .SyntaxPosition = 12
         End With
@@ -136,7 +136,7 @@ Module DSMOD_Computer_Declarations
             .Switch = "-q"
             .Index = 10
             .SharedValuesGroupIndex = 72
-            .InputControlType = Declarations.cControlTypes.cCheckbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_5_backgroundColoR_
             .SyntaxPosition = 13
         End With
@@ -147,7 +147,7 @@ Module DSMOD_Computer_Declarations
             ' The forced colour draws that value like a switch.
             .Switch = ""
             .Index = 11
-            .InputControlType = Declarations.cControlTypes.cComboBox
+            .InputControlType = Declarations.InputControlTypeEnum.ComboBox
             .ForceTextValueColorToSwitchColor = True
             .PermanentBgColor = globalItemGroup_5_backgroundColoR_
             .SyntaxPosition = 14

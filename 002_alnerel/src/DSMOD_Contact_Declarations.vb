@@ -283,7 +283,7 @@ Module DSMOD_Contact_Declarations
             .Switch = "-c"
             .Index = 21
             ' Checkbox, combo and help items leave AutoQuote unset, unlike every text field above.
-            .InputControlType = InputControlTypEE_.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = 24
         End With
@@ -295,7 +295,7 @@ Module DSMOD_Contact_Declarations
             .Index = 22
             ' Quiet Mode carries a shared-values group, while Continuous Mode has none.
             .SharedValuesGroupIndex = 72
-            .InputControlType = InputControlTypEE_.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = 25
         End With
@@ -305,7 +305,7 @@ Module DSMOD_Contact_Declarations
             ' This item has no Switch of its own; each combo entry below carries its own switch.
             .DisplayName = "Input/Output Format"
             .Index = 23
-            .InputControlType = InputControlTypEE_.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ForceTextValueColorToSwitchColor = True
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = 26

@@ -31,7 +31,7 @@ Module DSMOD_Group_Declarations
             With _dsmodgroupDnTypeParam
                 .DisplayName = "Group DN(s)"
                 .Index = 0
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .AutoQuote = True
                 ' SyntaxPosition runs from 3 here to 17 for Help, one step per slot. Inserting an
@@ -49,7 +49,7 @@ Module DSMOD_Group_Declarations
                 .DisplayName = "SAM Name"
                 .Switch = "-samid"
                 .Index = 1
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .AutoQuote = True
                 .SyntaxPosition = 4
@@ -64,7 +64,7 @@ Module DSMOD_Group_Declarations
                 .DisplayName = "Description"
                 .Switch = "-desc"
                 .Index = 2
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .AutoQuote = True
                 .SyntaxPosition = 5
@@ -79,7 +79,7 @@ Module DSMOD_Group_Declarations
                 .DisplayName = "Security Group"
                 .Switch = "-secgrp"
                 .Index = 3
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .AutoQuote = True
                 .SyntaxPosition = 6
@@ -97,7 +97,7 @@ Module DSMOD_Group_Declarations
                 .DisplayName = "Scope"
                 .Switch = "-scope"
                 .Index = 4
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .AutoQuote = True
                 .SyntaxPosition = 7
@@ -129,7 +129,7 @@ Module DSMOD_Group_Declarations
             With _addChangeRemoveMemberCommand
                 .DisplayName = "Add/Change/Remove Member"
                 .Index = 5
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 '- ComboBox Items
                 '------------------
@@ -157,7 +157,7 @@ Module DSMOD_Group_Declarations
             With _membersCommand
                 .DisplayName = "Member(s)"
                 .Index = 6
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .AutoQuote = True
                 .SyntaxPosition = 9
@@ -176,7 +176,7 @@ Module DSMOD_Group_Declarations
                 ' The OU and Partition lists use the same keys for the same options, so keep them
                 ' aligned.
                 .SharedValuesGroupIndex = 68
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Server and Domain each list the other's switch between dashes, "-d-" here and
                 ' "-s-" there. Renaming either switch means updating the other's list too.
                 .ExclusiveList = "-d-"
@@ -194,7 +194,7 @@ Module DSMOD_Group_Declarations
                 .Switch = "-d"
                 .Index = 8
                 .SharedValuesGroupIndex = 69
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ExclusiveList = "-s-"
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .AutoQuote = True
@@ -211,7 +211,7 @@ Module DSMOD_Group_Declarations
                 .Switch = "-u"
                 .Index = 9
                 .SharedValuesGroupIndex = 70
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .AutoQuote = True
                 .SyntaxPosition = 12
@@ -226,7 +226,7 @@ Module DSMOD_Group_Declarations
                 .Switch = "-p"
                 .Index = 10
                 .SharedValuesGroupIndex = 71
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsPassword = True
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .AutoQuote = True
@@ -242,7 +242,7 @@ Module DSMOD_Group_Declarations
                 .Switch = "-c"
                 .Index = 11
                 ' A yes/no radio choice has no free text, so no AutoQuote is set.
-                .InputControlType = clsMyTypemenuitemtypeEnum.YesNo_radioButton
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
                 .SyntaxPosition = 14
             End With
@@ -257,7 +257,7 @@ Module DSMOD_Group_Declarations
                 .Switch = "-q"
                 .Index = 12
                 .SharedValuesGroupIndex = 72
-                .InputControlType = clsMyTypemenuitemtypeEnum.YesNo_radioButton
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
                 .SyntaxPosition = 15
             End With
@@ -272,7 +272,7 @@ Module DSMOD_Group_Declarations
                 ' Left empty because the switch comes from the picked entry: -uc, -uco or -uci.
                 .Switch = ""
                 .Index = 13
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ForceTextValueColorToSwitchColor = True
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
                 .SyntaxPosition = 16

@@ -30,7 +30,7 @@ Module DSMOD_OU_Declarations
             With _ouDNtypeParam
                 .DisplayName = "OU DN(s)"
                 .Index = 0
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .AutoQuote = True
                 ' Positions run from 3 here to 12 for Help in slot order. An inserted option
@@ -48,7 +48,7 @@ Module DSMOD_OU_Declarations
                 .DisplayName = "Description"
                 .Switch = "-desc"
                 .Index = 1
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .AutoQuote = True
                 .SyntaxPosition = 4
@@ -65,7 +65,7 @@ Module DSMOD_OU_Declarations
                 .Index = 2
                 ' Keys 68 to 72 match the same options in the Group and Partition lists.
                 .SharedValuesGroupIndex = 68
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Lists Domain's switch, and Domain lists "-s-" in turn. A renamed switch must be
                 ' updated in both.
                 .ExclusiveList = "-d-"
@@ -85,7 +85,7 @@ Module DSMOD_OU_Declarations
                 .Switch = "-d"
                 .Index = 3
                 .SharedValuesGroupIndex = 69
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ExclusiveList = "-s-"
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .AutoQuote = True
@@ -101,7 +101,7 @@ Module DSMOD_OU_Declarations
                 .Switch = "-u"
                 .Index = 4
                 .SharedValuesGroupIndex = 70
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .AutoQuote = True
                 .SyntaxPosition = 7
@@ -117,7 +117,7 @@ Module DSMOD_OU_Declarations
                 .IsPassword = True
                 .Index = 5
                 .SharedValuesGroupIndex = 71
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .AutoQuote = True
                 .SyntaxPosition = 8
@@ -132,7 +132,7 @@ Module DSMOD_OU_Declarations
                 .Switch = "-c"
                 .Index = 6
                 ' A radio choice carries no free text, so no AutoQuote is set.
-                .InputControlType = clsMyTypemenuitemtypeEnum.YesNo_radioButton
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxPosition = 9
             End With
@@ -147,7 +147,7 @@ Module DSMOD_OU_Declarations
                 .Switch = "-q"
                 .Index = 7
                 .SharedValuesGroupIndex = 72
-                .InputControlType = clsMyTypemenuitemtypeEnum.YesNo_radioButton
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxPosition = 10
             End With
@@ -161,7 +161,7 @@ Module DSMOD_OU_Declarations
                 ' Left empty because the switch comes from the picked entry.
                 .Switch = ""
                 .Index = 8
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ForceTextValueColorToSwitchColor = True
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxPosition = 11

@@ -28,7 +28,7 @@ Module DSMOD_Partition_Declarations
             With _partitionDnTypeParam
                 .DisplayName = "Partition DN(s)"
                 .Index = 0
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .AutoQuote = True
                 ' Positions run from 3 here to 13 for Help in slot order. Inserting an option
@@ -47,7 +47,7 @@ Module DSMOD_Partition_Declarations
                 .Switch = "-qdefault"
                 .Index = 1
                 ' Quota values are typed as free text and auto-quoted, like the DN.
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .AutoQuote = True
                 .SyntaxPosition = 4
@@ -62,7 +62,7 @@ Module DSMOD_Partition_Declarations
                 .DisplayName = "Quota tombstone Wt"
                 .Switch = "-qtmbstnwt"
                 .Index = 2
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .AutoQuote = True
                 .SyntaxPosition = 5
@@ -79,7 +79,7 @@ Module DSMOD_Partition_Declarations
                 .Index = 3
                 ' Keys 68 to 72 match the same options in the Group and OU lists.
                 .SharedValuesGroupIndex = 68
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Lists Domain's switch, and Domain lists "-s-" in turn. A renamed switch must be
                 ' changed in both.
                 .ExclusiveList = "-d-"
@@ -97,7 +97,7 @@ Module DSMOD_Partition_Declarations
                 .Switch = "-d"
                 .Index = 4
                 .SharedValuesGroupIndex = 69
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ExclusiveList = "-s-"
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .AutoQuote = True
@@ -117,7 +117,7 @@ Module DSMOD_Partition_Declarations
                 ' Only this Connect as User entry sets a browse dialog for users. The Group and OU
                 ' versions set none.
                 .BrowseDialogType = BrowseDialogTypeStruct.Users
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .AutoQuote = True
                 .SyntaxPosition = 8
@@ -132,7 +132,7 @@ Module DSMOD_Partition_Declarations
                 .Switch = "-p"
                 .Index = 6
                 .SharedValuesGroupIndex = 71
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyEditBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsPassword = True
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .AutoQuote = True
@@ -149,7 +149,7 @@ Module DSMOD_Partition_Declarations
                 .Switch = "-c"
                 .Index = 7
                 ' A radio choice has no free text, so no AutoQuote is set.
-                .InputControlType = clsMyTypemenuitemtypeEnum.YesNo_radioButton
+                .InputControlType = InputControlTypeEnum.CheckBox
                 ' Modes here use colour group 2 and the connection options use group 4. This
                 ' pairing differs from the other two lists.
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -166,7 +166,7 @@ Module DSMOD_Partition_Declarations
                 .Switch = "-q"
                 .Index = 8
                 .SharedValuesGroupIndex = 72
-                .InputControlType = clsMyTypemenuitemtypeEnum.YesNo_radioButton
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxPosition = 11
             End With
@@ -181,7 +181,7 @@ Module DSMOD_Partition_Declarations
                 ' Left empty because the picked entry supplies -uc, -uco or -uci.
                 .Switch = ""
                 .Index = 9
-                .InputControlType = clsMyTypemenuitemtypeEnum.MyComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ForceTextValueColorToSwitchColor = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxPosition = 12

@@ -24,7 +24,7 @@ Module DSMOD_Quota_Declarations
             ' Index always equals the array slot. Syntax positions run from 3 to 13 in slot order,
             ' so inserting an option means renumbering both.
             .Index = 0
-            .InputControlType = InputControlTypeEnum.TextBoxOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 3
@@ -35,7 +35,7 @@ Module DSMOD_Quota_Declarations
             .DisplayName = "Quota Limit"
             .Switch = "-qlimit"
             .Index = 1
-            .InputControlType = InputControlTypeEnum.TextBoxOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 4
@@ -46,7 +46,7 @@ Module DSMOD_Quota_Declarations
             .DisplayName = "Description"
             .Switch = "-desc"
             .Index = 2
-            .InputControlType = InputControlTypeEnum.TextBoxOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 5
@@ -59,7 +59,7 @@ Module DSMOD_Quota_Declarations
             ' Groups 68 to 72 match the same switches in the DSMOD Server list. Change both lists
             ' together.
             .SharedValuesGroupIndex = 68 ' arbitrary numbers I chose to avoid conflict with existing values
-            .InputControlType = InputControlTypeEnum.TextBoxOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Server and Domain each name the other here. Edit them as a pair.
             .ExclusiveList = "-d-"
             ' The connection options use group 4 here, where the server list uses group 3.
@@ -73,7 +73,7 @@ Module DSMOD_Quota_Declarations
             .Switch = "-d"
             .Index = 4
             .SharedValuesGroupIndex = 69 ' arbitrary numbers I chose to avoid conflict with existing values
-            .InputControlType = InputControlTypeEnum.TextBoxOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveList = "-s-"
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
@@ -87,7 +87,7 @@ Module DSMOD_Quota_Declarations
             .SharedValuesGroupIndex = 70 ' arbitrary numbers I chose to avoid conflict with existing values
             ' Only this list attaches the user browse dialog to Connect as User.
             .BrowseDialogType = BrowseDialogTypeStruct.Users
-            .InputControlType = InputControlTypeEnum.TextBoxOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 8
@@ -98,7 +98,7 @@ Module DSMOD_Quota_Declarations
             .Switch = "-p"
             .Index = 6
             .SharedValuesGroupIndex = 71 ' arbitrary numbers I chose to avoid conflict with existing values
-            .InputControlType = InputControlTypeEnum.TextBoxOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
@@ -109,7 +109,7 @@ Module DSMOD_Quota_Declarations
             .DisplayName = "Continuous Mode"
             .Switch = "-c"
             .Index = 7
-            .InputControlType = InputControlTypeEnum.CheckBoxOnly
+            .InputControlType = InputControlTypeEnum.CheckBox
             ' The mode options use group 2 here, where the server list uses group 4.
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 10
@@ -119,7 +119,7 @@ Module DSMOD_Quota_Declarations
             .Switch = "-q"
             .Index = 8
             .SharedValuesGroupIndex = 72 ' arbitrary numbers I chose to avoid conflict with existing values
-            .InputControlType = InputControlTypeEnum.CheckBoxOnly
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 11
         End With
@@ -129,7 +129,7 @@ Module DSMOD_Quota_Declarations
             ' therefore takes the switch colour.
             .Switch = ""
             .Index = 9
-            .InputControlType = InputControlTypeEnum.ComboOrTextBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .ForceTextValueColorToSwitchColor = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 12

@@ -26,7 +26,7 @@ Module DSMOD_Server_Declarations
             ' Index always equals the array slot. Syntax positions run from 3 to 13 in slot order,
             ' so inserting an option means renumbering both.
             .Index = 0
-            .InputControlType = InputControlTypeEnum.TextBoxOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 3
@@ -36,7 +36,7 @@ Module DSMOD_Server_Declarations
             .DisplayName = "Description"
             .Switch = "-desc"
             .Index = 1
-            .InputControlType = InputControlTypeEnum.TextBoxOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 4
@@ -45,7 +45,7 @@ Module DSMOD_Server_Declarations
             .DisplayName = "Global Catalog Server"
             .Switch = "-isgc"
             .Index = 2
-            .InputControlType = InputControlTypeEnum.ComboOrTextBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Reuses the shared yes/no list instead of building its own entries.
             .ComboBoxItems = yesNoCombO_
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -59,7 +59,7 @@ Module DSMOD_Server_Declarations
             ' Group numbers 68 to 72 are used for the same switches in the DSMOD Quota list. A
             ' change here needs the matching change there.
             .SharedValuesGroupIndex = 68 ' arbitrary numbers I chose to avoid conflict with existing values
-            .InputControlType = InputControlTypeEnum.TextBoxOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Server and Domain each name the other here. Edit them as a pair.
             .ExclusiveList = "-d-"
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -71,7 +71,7 @@ Module DSMOD_Server_Declarations
             .Switch = "-d"
             .Index = 4
             .SharedValuesGroupIndex = 69 ' arbitrary numbers I chose to avoid conflict with existing values
-            .InputControlType = InputControlTypeEnum.TextBoxOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveList = "-s-"
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .AutoQuote = True
@@ -83,7 +83,7 @@ Module DSMOD_Server_Declarations
             .Switch = "-u"
             .Index = 5
             .SharedValuesGroupIndex = 70 ' arbitrary numbers I chose to avoid conflict with existing values
-            .InputControlType = InputControlTypeEnum.TextBoxOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 8
@@ -95,7 +95,7 @@ Module DSMOD_Server_Declarations
             .IsPassword = True
             .Index = 6
             .SharedValuesGroupIndex = 71 ' arbitrary numbers I chose to avoid conflict with existing values
-            .InputControlType = InputControlTypeEnum.TextBoxOnly
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 9
@@ -106,7 +106,7 @@ Module DSMOD_Server_Declarations
             .DisplayName = "Continuous Mode"
             .Switch = "-c"
             .Index = 7
-            .InputControlType = InputControlTypeEnum.CheckBoxOnly
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = 10
         End With
@@ -115,7 +115,7 @@ Module DSMOD_Server_Declarations
             .Switch = "-q"
             .Index = 8
             .SharedValuesGroupIndex = 72 ' arbitrary numbers I chose to avoid conflict with existing values
-            .InputControlType = InputControlTypeEnum.CheckBoxOnly
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = 11
         End With
@@ -125,7 +125,7 @@ Module DSMOD_Server_Declarations
             ' text takes the switch colour.
             .Switch = ""
             .Index = 9
-            .InputControlType = InputControlTypeEnum.ComboOrTextBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .ForceTextValueColorToSwitchColor = True
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = 12

@@ -337,7 +337,7 @@ Module DSMOD_User_Declarations
         ' Uses the shared yes/no list, as do slots 30, 31, 32 and 34.
         User_mustChangePass.ComboBoxItems = Declarations.yesNoCombO_
         User_mustChangePass.Index = 29
-        User_mustChangePass.InputControlType = Declarations.InputControlTypeStruct.dropdownlist
+        User_mustChangePass.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         ' Colour group 3 covers the password and account flags, slots 29 to 34.
         User_mustChangePass.PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
         User_mustChangePass.AutoQuote = True
@@ -349,7 +349,7 @@ Module DSMOD_User_Declarations
         User_canChangePass.Switch = "-canchpwd"
         User_canChangePass.ComboBoxItems = Declarations.yesNoCombO_
         User_canChangePass.Index = 30
-        User_canChangePass.InputControlType = Declarations.InputControlTypeStruct.dropdownlist
+        User_canChangePass.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         User_canChangePass.PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
         User_canChangePass.AutoQuote = True
         User_canChangePass.SyntaxPosition = 33
@@ -360,7 +360,7 @@ Module DSMOD_User_Declarations
         User_revPass.Switch = "-reversiblepwd"
         User_revPass.ComboBoxItems = Declarations.yesNoCombO_
         User_revPass.Index = 31
-        User_revPass.InputControlType = Declarations.InputControlTypeStruct.dropdownlist
+        User_revPass.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         User_revPass.PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
         User_revPass.AutoQuote = True
         User_revPass.SyntaxPosition = 34
@@ -371,7 +371,7 @@ Module DSMOD_User_Declarations
         User_noExpiresPassword.Switch = "-pwdneverexpires"
         User_noExpiresPassword.ComboBoxItems = Declarations.yesNoCombO_
         User_noExpiresPassword.Index = 32
-        User_noExpiresPassword.InputControlType = Declarations.InputControlTypeStruct.dropdownlist
+        User_noExpiresPassword.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         User_noExpiresPassword.PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
         User_noExpiresPassword.AutoQuote = True
         User_noExpiresPassword.SyntaxPosition = 35
@@ -394,7 +394,7 @@ Module DSMOD_User_Declarations
         User_AcctDisabled.Switch = "-disabled"
         User_AcctDisabled.ComboBoxItems = Declarations.yesNoCombO_
         User_AcctDisabled.Index = 34
-        User_AcctDisabled.InputControlType = Declarations.InputControlTypeStruct.dropdownlist
+        User_AcctDisabled.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         User_AcctDisabled.PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
         User_AcctDisabled.AutoQuote = True
         User_AcctDisabled.SyntaxPosition = 37
@@ -460,7 +460,7 @@ Module DSMOD_User_Declarations
         User_c.Switch = "-c"
         User_c.Index = 39
         ' Checkbox flags carry no value, so AutoQuote is left unset on slots 39 and 40.
-        User_c.InputControlType = Declarations.InputControlTypeStruct.checkbox
+        User_c.InputControlType = Declarations.InputControlTypeEnum.CheckBox
         ' Colour group 5 covers slots 39 to 41: continuous, quiet and the format choice.
         User_c.PermanentBgColor = Declarations.globalItemGroup_5_BackgroundColoR_
         User_c.SyntaxPosition = 42
@@ -471,7 +471,7 @@ Module DSMOD_User_Declarations
         User_q.Switch = "-q"
         User_q.Index = 40
         User_q.SharedValuesGroupIndex = 72
-        User_q.InputControlType = Declarations.InputControlTypeStruct.checkbox
+        User_q.InputControlType = Declarations.InputControlTypeEnum.CheckBox
         User_q.PermanentBgColor = Declarations.globalItemGroup_5_BackgroundColoR_
         User_q.SyntaxPosition = 43
         ADCommandsDeclarationsModule.ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(5).SubCommandsCollection.Item(40) = User_q
@@ -482,7 +482,7 @@ Module DSMOD_User_Declarations
         ' -uci.
         User_uc_uco_uci.Switch = ""
         User_uc_uco_uci.Index = 41
-        User_uc_uco_uci.InputControlType = Declarations.InputControlTypeStruct.dropdownlist
+        User_uc_uco_uci.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         ' The only item here with this flag set, since its value text is itself a switch.
         User_uc_uco_uci.ForceTextValueColorToSwitchColor = True
         User_uc_uco_uci.PermanentBgColor = Declarations.globalItemGroup_5_BackgroundColoR_

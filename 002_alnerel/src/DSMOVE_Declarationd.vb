@@ -21,7 +21,7 @@ Module DSMOVE_Declarationd
             ' this list marked IsRequired.
             .DisplayName = "Object DN"
             .Index = 0
-            .InputControlType = ADCommands.IntraCellDropDownText
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             ' SyntaxPosition runs from 3 to 12 in slot order, always slot plus 3. Shift the later
@@ -35,7 +35,7 @@ Module DSMOVE_Declarationd
             .DisplayName = "New Parent DN"
             .Switch = "-newparent"
             .Index = 1
-            .InputControlType = ADCommands.IntraCellDropDownText
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 4
@@ -46,7 +46,7 @@ Module DSMOVE_Declarationd
             .DisplayName = "New Name"
             .Switch = "-newname"
             .Index = 2
-            .InputControlType = ADCommands.IntraCellDropDownText
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 5
@@ -61,7 +61,7 @@ Module DSMOVE_Declarationd
             ' its server, domain, user, password and quiet items. Change them in both files
             ' together.
             .SharedValuesGroupIndex = 68
-            .InputControlType = ADCommands.IntraCellDropDownText
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' This names the domain switch, and the domain item names "-s-" back. Edit the pair
             ' together so each still points at the other.
             .ExclusiveList = "-d-"
@@ -76,7 +76,7 @@ Module DSMOVE_Declarationd
             .Switch = "-d"
             .Index = 4
             .SharedValuesGroupIndex = 69
-            .InputControlType = ADCommands.IntraCellDropDownText
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .ExclusiveList = "-s-"
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
@@ -90,7 +90,7 @@ Module DSMOVE_Declarationd
             .Index = 5
             .SharedValuesGroupIndex = 70
             .BrowseDialogType = Declarations.BrowseDialogTypeStruct.Users
-            .InputControlType = ADCommands.IntraCellDropDownText
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 8
@@ -102,7 +102,7 @@ Module DSMOVE_Declarationd
             .Switch = "-p"
             .Index = 6
             .SharedValuesGroupIndex = 71
-            .InputControlType = ADCommands.IntraCellDropDownText
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .IsPassword = True
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
@@ -116,7 +116,7 @@ Module DSMOVE_Declarationd
             .Index = 7
             .SharedValuesGroupIndex = 72
             ' Check box items in these files never set AutoQuote.
-            .InputControlType = ADCommands.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 10
         End With
@@ -128,7 +128,7 @@ Module DSMOVE_Declarationd
             ' itself.
             .Switch = ""
             .Index = 8
-            .InputControlType = ADCommands.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ForceTextValueColorToSwitchColor = True
             .PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 11

@@ -23,7 +23,7 @@ Module DSQUERY_Computer_Declarations
             ' forestroot, is the value itself.
             .DisplayName = "Start Node"
             .Index = 0
-            .InputControlType = ADCommands.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Upper bound 1 gives two entries, matching Count = 2. Grow both together when adding
             ' an entry.
             ReDim .ComboBoxItems.Item(1)
@@ -43,7 +43,7 @@ Module DSQUERY_Computer_Declarations
             ' The Switch of each entry here is the value passed after -o: dn, rdn or samid.
             .Switch = "-o"
             .Index = 1
-            .InputControlType = ADCommands.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
@@ -65,7 +65,7 @@ Module DSQUERY_Computer_Declarations
             ' onelevel and base.
             .Switch = "-scope"
             .Index = 2
-            .InputControlType = ADCommands.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 5
@@ -86,7 +86,7 @@ Module DSQUERY_Computer_Declarations
             .DisplayName = "Computer Name"
             .Switch = "-name"
             .Index = 3
-            .InputControlType = ADCommands.IntraCellDropDownText
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 6
@@ -98,7 +98,7 @@ Module DSQUERY_Computer_Declarations
             .DisplayName = "Description"
             .Switch = "-desc"
             .Index = 4
-            .InputControlType = ADCommands.IntraCellDropDownText
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 7
@@ -109,7 +109,7 @@ Module DSQUERY_Computer_Declarations
             .DisplayName = "SAM Name"
             .Switch = "-samid"
             .Index = 5
-            .InputControlType = ADCommands.IntraCellDropDownText
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 8
@@ -121,7 +121,7 @@ Module DSQUERY_Computer_Declarations
             .DisplayName = "Inactive (Number of Weeks)"
             .Switch = "-inactive"
             .Index = 6
-            .InputControlType = ADCommands.IntraCellDropDownText
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 9
@@ -134,7 +134,7 @@ Module DSQUERY_Computer_Declarations
             .DisplayName = "Stale Password (Number of Days)"
             .Switch = "-stalepwd"
             .Index = 7
-            .InputControlType = ADCommands.IntraCellDropDownText
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 10
@@ -146,7 +146,7 @@ Module DSQUERY_Computer_Declarations
             .Switch = "-disabled"
             .Index = 8
             ' Disabled is a check box, so it sets no AutoQuote and adds only its switch.
-            .InputControlType = ADCommands.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 11
         End With
@@ -159,7 +159,7 @@ Module DSQUERY_Computer_Declarations
             ' Groups 68 to 72 match the DSMOVE list's server, domain, user, password and quiet
             ' items. Keep the numbers equal across both files.
             .SharedValuesGroupIndex = 68
-            .InputControlType = ADCommands.IntraCellDropDownText
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Server and domain name each other's switch in ExclusiveList, "-d-" here and "-s-"
             ' there. Change both when renaming either switch.
             .ExclusiveList = "-d-"
@@ -174,7 +174,7 @@ Module DSQUERY_Computer_Declarations
             .Switch = "-d"
             .Index = 10
             .SharedValuesGroupIndex = 69
-            .InputControlType = ADCommands.IntraCellDropDownText
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .ExclusiveList = "-s-"
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
@@ -189,7 +189,7 @@ Module DSQUERY_Computer_Declarations
             .SharedValuesGroupIndex = 70
             ' Only the user item sets BrowseDialogType, and it uses the Users dialog.
             .BrowseDialogType = Declarations.BrowseDialogTypeStruct.Users
-            .InputControlType = ADCommands.IntraCellDropDownText
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 14
@@ -201,7 +201,7 @@ Module DSQUERY_Computer_Declarations
             .Switch = "-p"
             .Index = 12
             .SharedValuesGroupIndex = 71
-            .InputControlType = ADCommands.IntraCellDropDownText
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' IsPassword is set only on this item.
             .IsPassword = True
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
@@ -217,7 +217,7 @@ Module DSQUERY_Computer_Declarations
             ' Quiet mode is the only check box here with a SharedValuesGroupIndex. The -r and -gc
             ' items below set none.
             .SharedValuesGroupIndex = 72
-            .InputControlType = ADCommands.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 16
         End With
@@ -227,7 +227,7 @@ Module DSQUERY_Computer_Declarations
             .DisplayName = "Use Recursion/Referrals"
             .Switch = "-r"
             .Index = 14
-            .InputControlType = ADCommands.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 17
         End With
@@ -237,7 +237,7 @@ Module DSQUERY_Computer_Declarations
             .DisplayName = "Use Global Catalog"
             .Switch = "-gc"
             .Index = 15
-            .InputControlType = ADCommands.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 18
         End With
@@ -247,7 +247,7 @@ Module DSQUERY_Computer_Declarations
             .DisplayName = "Result Limit"
             .Switch = "-limit"
             .Index = 16
-            .InputControlType = ADCommands.IntraCellDropDownText
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Group 4 colours only the result limit item.
             .PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
@@ -260,7 +260,7 @@ Module DSQUERY_Computer_Declarations
             ' The switch is empty because the selected entry supplies -uc, -uco or -uci.
             .Switch = ""
             .Index = 17
-            .InputControlType = ADCommands.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ForceTextValueColorToSwitchColor = True
             ' This list puts the item in group 5, while DSMOVE gives the same item group 3.
             .PermanentBgColor = Declarations.globalItemGroup_5_BackgroundColoR_

@@ -34,7 +34,7 @@ Module DSQUERY_Contact_Declarations
         ' Index always equals the slot the item is stored in. Keep them equal when adding or
         ' reordering options.
         mci.Index = 0
-        mci.InputControlType = InputControlTypeStruct.ComboBox
+        mci.InputControlType = InputControlTypeEnum.ComboBox
         ' An upper bound of 1 gives the two entries counted on the next line. Keep the bound one
         ' less than Count.
         mci.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
@@ -58,7 +58,7 @@ Module DSQUERY_Contact_Declarations
         mci.DisplayName = "Output Format"
         mci.Switch = "-o"
         mci.Index = 1
-        mci.InputControlType = InputControlTypeStruct.ComboBox
+        mci.InputControlType = InputControlTypeEnum.ComboBox
         mci.AutoQuote = True
         mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mci.SyntaxPosition = 4
@@ -74,7 +74,7 @@ Module DSQUERY_Contact_Declarations
         mci.DisplayName = "Search Scope"
         mci.Switch = "-scope"
         mci.Index = 2
-        mci.InputControlType = InputControlTypeStruct.ComboBox
+        mci.InputControlType = InputControlTypeEnum.ComboBox
         mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mci.AutoQuote = True
         mci.SyntaxPosition = 5
@@ -92,7 +92,7 @@ Module DSQUERY_Contact_Declarations
         mci.DisplayName = "Name"
         mci.Switch = "-name"
         mci.Index = 3
-        mci.InputControlType = InputControlTypeStruct.TextBox
+        mci.InputControlType = InputControlTypeEnum.TextBox
         mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mci.AutoQuote = True
         mci.SyntaxPosition = 6
@@ -102,7 +102,7 @@ Module DSQUERY_Contact_Declarations
         mci.DisplayName = "Description"
         mci.Switch = "-desc"
         mci.Index = 4
-        mci.InputControlType = InputControlTypeStruct.TextBox
+        mci.InputControlType = InputControlTypeEnum.TextBox
         mci.AutoQuote = True
         mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mci.SyntaxPosition = 7
@@ -113,7 +113,7 @@ Module DSQUERY_Contact_Declarations
         mci.Switch = "-s"
         mci.Index = 5
         mci.SharedValuesGroupIndex = 68
-        mci.InputControlType = InputControlTypeStruct.TextBox
+        mci.InputControlType = InputControlTypeEnum.TextBox
         ' Server and Domain exclude each other because each lists the other's switch between
         ' dashes. Renaming either switch means editing the other's list too.
         mci.ExclusiveList = "-d-"
@@ -127,7 +127,7 @@ Module DSQUERY_Contact_Declarations
         mci.Switch = "-d"
         mci.Index = 6
         mci.SharedValuesGroupIndex = 69
-        mci.InputControlType = InputControlTypeStruct.TextBox
+        mci.InputControlType = InputControlTypeEnum.TextBox
         mci.ExclusiveList = "-s-"
         mci.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         mci.AutoQuote = True
@@ -140,7 +140,7 @@ Module DSQUERY_Contact_Declarations
         mci.Index = 7
         mci.SharedValuesGroupIndex = 70
         mci.BrowseDialogType = BrowseDialogTypeStruct.Users
-        mci.InputControlType = InputControlTypeStruct.TextBox
+        mci.InputControlType = InputControlTypeEnum.TextBox
         mci.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         mci.AutoQuote = True
         mci.SyntaxPosition = 10
@@ -151,7 +151,7 @@ Module DSQUERY_Contact_Declarations
         mci.Switch = "-p"
         mci.Index = 8
         mci.SharedValuesGroupIndex = 71
-        mci.InputControlType = InputControlTypeStruct.TextBox
+        mci.InputControlType = InputControlTypeEnum.TextBox
         ' Only this option sets IsPassword.
         mci.IsPassword = True
         mci.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -166,7 +166,7 @@ Module DSQUERY_Contact_Declarations
         mci.SharedValuesGroupIndex = 72
         ' The check boxes and the switchless format combo leave AutoQuote unset. Every typed
         ' option and the first three combos set it.
-        mci.InputControlType = InputControlTypeStruct.CheckBox
+        mci.InputControlType = InputControlTypeEnum.CheckBox
         mci.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         mci.SyntaxPosition = 12
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(1).SubCommandsCollection.Item(9) = mci
@@ -175,7 +175,7 @@ Module DSQUERY_Contact_Declarations
         mci.DisplayName = "Use Recursion/Referrals"
         mci.Switch = "-r"
         mci.Index = 10
-        mci.InputControlType = InputControlTypeStruct.CheckBox
+        mci.InputControlType = InputControlTypeEnum.CheckBox
         mci.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         mci.SyntaxPosition = 13
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(1).SubCommandsCollection.Item(10) = mci
@@ -184,7 +184,7 @@ Module DSQUERY_Contact_Declarations
         mci.DisplayName = "Use Global Catalog"
         mci.Switch = "-gc"
         mci.Index = 11
-        mci.InputControlType = InputControlTypeStruct.CheckBox
+        mci.InputControlType = InputControlTypeEnum.CheckBox
         mci.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         mci.SyntaxPosition = 14
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(1).SubCommandsCollection.Item(11) = mci
@@ -193,7 +193,7 @@ Module DSQUERY_Contact_Declarations
         mci.DisplayName = "Result Limit"
         mci.Switch = "-limit"
         mci.Index = 12
-        mci.InputControlType = InputControlTypeStruct.TextBox
+        mci.InputControlType = InputControlTypeEnum.TextBox
         mci.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         mci.AutoQuote = True
         mci.SyntaxPosition = 15
@@ -203,7 +203,7 @@ Module DSQUERY_Contact_Declarations
         mci.DisplayName = "Input/Output Format"
         mci.Switch = "" ' This is a comboitem that requires no switch
         mci.Index = 13
-        mci.InputControlType = InputControlTypeStruct.ComboBox
+        mci.InputControlType = InputControlTypeEnum.ComboBox
         ' The entries here are switches themselves (-uc, -uco, -uci). That is why an empty Switch
         ' is enough, and why the chosen value takes the switch colour.
         mci.ForceTextValueColorToSwitchColor = True

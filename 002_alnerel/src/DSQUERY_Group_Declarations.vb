@@ -27,7 +27,7 @@ Module DSQUERY_Group_Declarations
         With groupStartNodeItem_
             .DisplayName = "Start Node"
             .Index = 0
-            .InputControlType = InputControlTypeEnum.combobox_
+            .InputControlType = InputControlTypeEnum.ComboBox
             Dim items_(1) As MyComboBoxItemStruct
             items_(0) = New MyComboBoxItemStruct
             With items_(0)
@@ -55,7 +55,7 @@ Module DSQUERY_Group_Declarations
             .DisplayName = "Output Format"
             .Switch = "-o"
             .Index = 1
-            .InputControlType = InputControlTypeEnum.combobox_
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
@@ -88,7 +88,7 @@ Module DSQUERY_Group_Declarations
             .DisplayName = "Search Scope"
             .Switch = "-scope"
             .Index = 2
-            .InputControlType = InputControlTypeEnum.combobox_
+            .InputControlType = InputControlTypeEnum.ComboBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 5
@@ -119,7 +119,7 @@ Module DSQUERY_Group_Declarations
             .DisplayName = "Name"
             .Switch = "-name"
             .Index = 3
-            .InputControlType = InputControlTypeEnum.textbox_
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 6
@@ -132,7 +132,7 @@ Module DSQUERY_Group_Declarations
             .DisplayName = "Description"
             .Switch = "-desc"
             .Index = 4
-            .InputControlType = InputControlTypeEnum.textbox_
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 7
@@ -148,7 +148,7 @@ Module DSQUERY_Group_Declarations
             .DisplayName = "SAM Name"
             .Switch = "-samid"
             .Index = 5
-            .InputControlType = InputControlTypeEnum.textbox_
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 8
@@ -165,7 +165,7 @@ Module DSQUERY_Group_Declarations
             ' Connect as User, Password and Quiet Mode, even though their Index here is one
             ' higher. These numbers do not follow Index.
             .SharedValuesGroupIndex = 68
-            .InputControlType = InputControlTypeEnum.textbox_
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Server and Domain name each other in ExclusiveList, each as the other's switch
             ' between dashes. Renaming either switch means updating the other item's list.
             .ExclusiveList = "-d-"
@@ -182,7 +182,7 @@ Module DSQUERY_Group_Declarations
             .Switch = "-d"
             .Index = 7
             .SharedValuesGroupIndex = 69
-            .InputControlType = InputControlTypeEnum.textbox_
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveList = "-s-"
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
@@ -198,7 +198,7 @@ Module DSQUERY_Group_Declarations
             .Index = 8
             .SharedValuesGroupIndex = 70
             .BrowseDialogType = BrowseDialogTypeStruct.Users
-            .InputControlType = InputControlTypeEnum.textbox_
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 11
@@ -212,7 +212,7 @@ Module DSQUERY_Group_Declarations
             .Switch = "-p"
             .Index = 9
             .SharedValuesGroupIndex = 71
-            .InputControlType = InputControlTypeEnum.textbox_
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
@@ -228,7 +228,7 @@ Module DSQUERY_Group_Declarations
             .Index = 10
             .SharedValuesGroupIndex = 72
             ' The three checkbox options set no AutoQuote, unlike the textbox options around them.
-            .InputControlType = InputControlTypeEnum.checkbox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 13
         End With
@@ -240,7 +240,7 @@ Module DSQUERY_Group_Declarations
             .DisplayName = "Use Recursion/Referrals"
             .Switch = "-r"
             .Index = 11
-            .InputControlType = InputControlTypeEnum.checkbox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 14
         End With
@@ -252,7 +252,7 @@ Module DSQUERY_Group_Declarations
             .DisplayName = "Use Global Catalog"
             .Switch = "-gc"
             .Index = 12
-            .InputControlType = InputControlTypeEnum.checkbox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 15
         End With
@@ -265,7 +265,7 @@ Module DSQUERY_Group_Declarations
             .DisplayName = "Result Limit"
             .Switch = "-limit"
             .Index = 13
-            .InputControlType = InputControlTypeEnum.textbox_
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 16
@@ -280,7 +280,7 @@ Module DSQUERY_Group_Declarations
             ' -uci), not a value for a flag.
             .Switch = ""
             .Index = 14
-            .InputControlType = InputControlTypeEnum.combobox_
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ForceTextValueColorToSwitchColor = True
             .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
             .SyntaxPosition = 17

@@ -28,7 +28,7 @@ Module DSQUERY_OU_Declarations
         With ouStartNodeItem_
             .DisplayName = "Start Node"
             .Index = 0
-            .InputControlType = InputControlTypeEnum.combobox_
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Dim items_(1) declares two elements, 0 and 1. ComboBoxItems.Count below must stay
             ' equal to that length.
             Dim items_(1) As MyComboBoxItemStruct
@@ -59,7 +59,7 @@ Module DSQUERY_OU_Declarations
             .DisplayName = "Output Format"
             .Switch = "-o"
             .Index = 1
-            .InputControlType = InputControlTypeEnum.combobox_
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
@@ -85,7 +85,7 @@ Module DSQUERY_OU_Declarations
             .DisplayName = "Search Scope"
             .Switch = "-scope"
             .Index = 2
-            .InputControlType = InputControlTypeEnum.combobox_
+            .InputControlType = InputControlTypeEnum.ComboBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 5
@@ -116,7 +116,7 @@ Module DSQUERY_OU_Declarations
             .DisplayName = "Name"
             .Switch = "-name"
             .Index = 3
-            .InputControlType = InputControlTypeEnum.textbox_
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 6
@@ -129,7 +129,7 @@ Module DSQUERY_OU_Declarations
             .DisplayName = "Description"
             .Switch = "-desc"
             .Index = 4
-            .InputControlType = InputControlTypeEnum.textbox_
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 7
@@ -146,7 +146,7 @@ Module DSQUERY_OU_Declarations
             ' Password and Quiet Mode are the same numbers the group query uses for those options.
             ' Changing one list without the other breaks that match.
             .SharedValuesGroupIndex = 68
-            .InputControlType = InputControlTypeEnum.textbox_
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Server and Domain name each other in ExclusiveList, each as the other's switch
             ' between dashes. Renaming either switch means updating the other item's list.
             .ExclusiveList = "-d-"
@@ -163,7 +163,7 @@ Module DSQUERY_OU_Declarations
             .Switch = "-d"
             .Index = 6
             .SharedValuesGroupIndex = 69
-            .InputControlType = InputControlTypeEnum.textbox_
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveList = "-s-"
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
@@ -179,7 +179,7 @@ Module DSQUERY_OU_Declarations
             .Index = 7
             .SharedValuesGroupIndex = 70
             .BrowseDialogType = BrowseDialogTypeStruct.Users
-            .InputControlType = InputControlTypeEnum.textbox_
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 10
@@ -193,7 +193,7 @@ Module DSQUERY_OU_Declarations
             .Switch = "-p"
             .Index = 8
             .SharedValuesGroupIndex = 71
-            .InputControlType = InputControlTypeEnum.textbox_
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
@@ -209,7 +209,7 @@ Module DSQUERY_OU_Declarations
             .Index = 9
             .SharedValuesGroupIndex = 72
             ' The three checkbox options set no AutoQuote, unlike the textbox options around them.
-            .InputControlType = InputControlTypeEnum.checkbox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 12
         End With
@@ -221,7 +221,7 @@ Module DSQUERY_OU_Declarations
             .DisplayName = "Use Recursion/Referrals"
             .Switch = "-r"
             .Index = 10
-            .InputControlType = InputControlTypeEnum.checkbox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 13
         End With
@@ -233,7 +233,7 @@ Module DSQUERY_OU_Declarations
             .DisplayName = "Use Global Catalog"
             .Switch = "-gc"
             .Index = 11
-            .InputControlType = InputControlTypeEnum.checkbox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 14
         End With
@@ -246,7 +246,7 @@ Module DSQUERY_OU_Declarations
             .DisplayName = "Result Limit"
             .Switch = "-limit"
             .Index = 12
-            .InputControlType = InputControlTypeEnum.textbox_
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 15
@@ -261,7 +261,7 @@ Module DSQUERY_OU_Declarations
             ' -uci), not a value for a flag.
             .Switch = ""
             .Index = 13
-            .InputControlType = InputControlTypeEnum.combobox_
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ForceTextValueColorToSwitchColor = True
             .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
             .SyntaxPosition = 16

@@ -26,7 +26,7 @@ Module DSQUERY_star_Declarations
         ' as "domainroot" rather than dashed switches.
         bxd.DisplayName = "Start Node"
         bxd.Index = 0
-        bxd.InputControlType = InputType.ComboList
+        bxd.InputControlType = InputControlTypeEnum.ComboBox
         ' The choice array bound of 1 gives 2 slots, which is the Count set on the next line. The
         ' bound and the Count have to change together.
         bxd.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
@@ -45,7 +45,7 @@ Module DSQUERY_star_Declarations
         bxx.DisplayName = "Search Scope"
         bxx.Switch = "-scope"
         bxx.Index = 1
-        bxx.InputControlType = InputType.ComboList
+        bxx.InputControlType = InputControlTypeEnum.ComboBox
         bxx.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         bxx.AutoQuote = True
         bxx.SyntaxPosition = 4
@@ -63,7 +63,7 @@ Module DSQUERY_star_Declarations
         bxy.DisplayName = "LDAP Filter"
         bxy.Switch = "-filter"
         bxy.Index = 2
-        bxy.InputControlType = InputType.Text
+        bxy.InputControlType = InputControlTypeEnum.TextBox
         bxy.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         bxy.AutoQuote = True
         bxy.SyntaxPosition = 5
@@ -73,7 +73,7 @@ Module DSQUERY_star_Declarations
         bxa.DisplayName = "LDAP Attribute List"
         bxa.Switch = "-attr"
         bxa.Index = 3
-        bxa.InputControlType = InputType.Text
+        bxa.InputControlType = InputControlTypeEnum.TextBox
         bxa.AutoQuote = True
         bxa.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         bxa.SyntaxPosition = 6
@@ -83,7 +83,7 @@ Module DSQUERY_star_Declarations
         bxb.DisplayName = "Display Attribues Only"
         bxb.Switch = "-attrsonly"
         bxb.Index = 4
-        bxb.InputControlType = InputType.Checkbox
+        bxb.InputControlType = InputControlTypeEnum.CheckBox
         bxb.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         bxb.SyntaxPosition = 7
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(9).SubCommandsCollection.Item(4) = bxb
@@ -92,7 +92,7 @@ Module DSQUERY_star_Declarations
         bxc.DisplayName = "List Output"
         bxc.Switch = "-l"
         bxc.Index = 5
-        bxc.InputControlType = InputType.Checkbox
+        bxc.InputControlType = InputControlTypeEnum.CheckBox
         bxc.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         bxc.SyntaxPosition = 8
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(9).SubCommandsCollection.Item(5) = bxc
@@ -105,7 +105,7 @@ Module DSQUERY_star_Declarations
         ' The user query gives its matching entries the same numbers, so renumbering one command
         ' needs the same change in the other.
         bxe.SharedValuesGroupIndex = 68
-        bxe.InputControlType = InputType.Text
+        bxe.InputControlType = InputControlTypeEnum.TextBox
         ' Server lists the Domain switch between dashes, and Domain lists "-s-" in return.
         ' Renaming either switch means updating the other entry's ExclusiveList too.
         bxe.ExclusiveList = "-d-"
@@ -119,7 +119,7 @@ Module DSQUERY_star_Declarations
         bxf.Switch = "-d"
         bxf.Index = 7
         bxf.SharedValuesGroupIndex = 69
-        bxf.InputControlType = InputType.Text
+        bxf.InputControlType = InputControlTypeEnum.TextBox
         bxf.ExclusiveList = "-s-"
         bxf.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         bxf.AutoQuote = True
@@ -133,7 +133,7 @@ Module DSQUERY_star_Declarations
         bxg.SharedValuesGroupIndex = 70
         ' This is the only entry that sets a browse dialog, and it asks for the Users kind.
         bxg.BrowseDialogType = BrowseDialogTypeStruct.Users
-        bxg.InputControlType = InputType.Text
+        bxg.InputControlType = InputControlTypeEnum.TextBox
         bxg.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         bxg.AutoQuote = True
         bxg.SyntaxPosition = 11
@@ -144,7 +144,7 @@ Module DSQUERY_star_Declarations
         bxh.Switch = "-p"
         bxh.Index = 9
         bxh.SharedValuesGroupIndex = 71
-        bxh.InputControlType = InputType.Text
+        bxh.InputControlType = InputControlTypeEnum.TextBox
         ' Only the Password entry sets IsPassword.
         bxh.IsPassword = True
         bxh.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -159,7 +159,7 @@ Module DSQUERY_star_Declarations
         bxi.SharedValuesGroupIndex = 72
         ' Quiet Mode joins a shared-values group, but the other two checkboxes in colour group 3
         ' (-r and -gc) do not.
-        bxi.InputControlType = InputType.Checkbox
+        bxi.InputControlType = InputControlTypeEnum.CheckBox
         bxi.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         bxi.SyntaxPosition = 13
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(9).SubCommandsCollection.Item(10) = bxi
@@ -168,7 +168,7 @@ Module DSQUERY_star_Declarations
         bxj.DisplayName = "Use Recursion/Referrals"
         bxj.Switch = "-r"
         bxj.Index = 11
-        bxj.InputControlType = InputType.Checkbox
+        bxj.InputControlType = InputControlTypeEnum.CheckBox
         bxj.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         bxj.SyntaxPosition = 14
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(9).SubCommandsCollection.Item(11) = bxj
@@ -177,7 +177,7 @@ Module DSQUERY_star_Declarations
         bxk.DisplayName = "Use Global Catalog"
         bxk.Switch = "-gc"
         bxk.Index = 12
-        bxk.InputControlType = InputType.Checkbox
+        bxk.InputControlType = InputControlTypeEnum.CheckBox
         bxk.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         bxk.SyntaxPosition = 15
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(9).SubCommandsCollection.Item(12) = bxk
@@ -186,7 +186,7 @@ Module DSQUERY_star_Declarations
         bxl.DisplayName = "Result Limit"
         bxl.Switch = "-limit"
         bxl.Index = 13
-        bxl.InputControlType = InputType.Text
+        bxl.InputControlType = InputControlTypeEnum.TextBox
         bxl.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         bxl.AutoQuote = True
         bxl.SyntaxPosition = 16
@@ -198,7 +198,7 @@ Module DSQUERY_star_Declarations
         ' below carries a full switch, -uc, -uco or -uci, as its value.
         bxm.Switch = ""
         bxm.Index = 14
-        bxm.InputControlType = InputType.ComboList
+        bxm.InputControlType = InputControlTypeEnum.ComboBox
         ' Only the two format entries, one in each command, set this flag, and both have an empty
         ' Switch.
         bxm.ForceTextValueColorToSwitchColor = True
@@ -258,7 +258,7 @@ Module DSQUERY_User_Declarations
         Dim bxc As New MyCommandItem
         bxc.DisplayName = "Start Node"
         bxc.Index = 0
-        bxc.InputControlType = InputType.ComboList
+        bxc.InputControlType = InputControlTypeEnum.ComboBox
         bxc.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         bxc.ComboBoxItems.Count = 2
         bxc.ComboBoxItems.Item(0).DisplayName = "Domain root"
@@ -277,7 +277,7 @@ Module DSQUERY_User_Declarations
         bxf.DisplayName = "Output Format"
         bxf.Switch = "-o"
         bxf.Index = 1
-        bxf.InputControlType = InputType.ComboList
+        bxf.InputControlType = InputControlTypeEnum.ComboBox
         bxf.AutoQuote = True
         bxf.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         bxf.SyntaxPosition = 4
@@ -299,7 +299,7 @@ Module DSQUERY_User_Declarations
         bxo.DisplayName = "Search Scope"
         bxo.Switch = "-scope"
         bxo.Index = 2
-        bxo.InputControlType = InputType.ComboList
+        bxo.InputControlType = InputControlTypeEnum.ComboBox
         bxo.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         bxo.AutoQuote = True
         bxo.SyntaxPosition = 5
@@ -318,7 +318,7 @@ Module DSQUERY_User_Declarations
         bxj.DisplayName = "Name"
         bxj.Switch = "-name"
         bxj.Index = 3
-        bxj.InputControlType = InputType.Text
+        bxj.InputControlType = InputControlTypeEnum.TextBox
         bxj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         bxj.AutoQuote = True
         bxj.SyntaxPosition = 6
@@ -328,7 +328,7 @@ Module DSQUERY_User_Declarations
         bxk.DisplayName = "Phonetic Name"
         bxk.Switch = "-namep"
         bxk.Index = 4
-        bxk.InputControlType = InputType.Text
+        bxk.InputControlType = InputControlTypeEnum.TextBox
         bxk.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         bxk.AutoQuote = True
         bxk.SyntaxPosition = 7
@@ -339,7 +339,7 @@ Module DSQUERY_User_Declarations
         bxl.DisplayName = "Description"
         bxl.Switch = "-desc"
         bxl.Index = 5
-        bxl.InputControlType = InputType.Text
+        bxl.InputControlType = InputControlTypeEnum.TextBox
         bxl.AutoQuote = True
         bxl.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         bxl.SyntaxPosition = 8
@@ -349,7 +349,7 @@ Module DSQUERY_User_Declarations
         bxg.DisplayName = "User Principal Name"
         bxg.Switch = "-upn"
         bxg.Index = 6
-        bxg.InputControlType = InputType.Text
+        bxg.InputControlType = InputControlTypeEnum.TextBox
         bxg.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         bxg.AutoQuote = True
         bxg.SyntaxPosition = 9
@@ -359,7 +359,7 @@ Module DSQUERY_User_Declarations
         bxh.DisplayName = "SAM Name"
         bxh.Switch = "-samid"
         bxh.Index = 7
-        bxh.InputControlType = InputType.Text
+        bxh.InputControlType = InputControlTypeEnum.TextBox
         bxh.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         bxh.AutoQuote = True
         bxh.SyntaxPosition = 10
@@ -371,7 +371,7 @@ Module DSQUERY_User_Declarations
         bxi.DisplayName = "Inactive (Number of Weeks)"
         bxi.Switch = "-inactive"
         bxi.Index = 8
-        bxi.InputControlType = InputType.Text
+        bxi.InputControlType = InputControlTypeEnum.TextBox
         bxi.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         bxi.AutoQuote = True
         bxi.SyntaxPosition = 11
@@ -383,7 +383,7 @@ Module DSQUERY_User_Declarations
         bxm.DisplayName = "Stale Password (Number of Days)"
         bxm.Switch = "-stalepwd"
         bxm.Index = 9
-        bxm.InputControlType = InputType.Text
+        bxm.InputControlType = InputControlTypeEnum.TextBox
         bxm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         bxm.AutoQuote = True
         bxm.SyntaxPosition = 12
@@ -395,7 +395,7 @@ Module DSQUERY_User_Declarations
         bxn.Index = 10
         ' Disabled is the only checkbox in colour group 1, and like the other checkboxes it sets
         ' no AutoQuote.
-        bxn.InputControlType = InputType.Checkbox
+        bxn.InputControlType = InputControlTypeEnum.CheckBox
         bxn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         bxn.SyntaxPosition = 13
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(6).SubCommandsCollection.Item(10) = bxn
@@ -407,7 +407,7 @@ Module DSQUERY_User_Declarations
         bxo1.Switch = "-s"
         bxo1.Index = 11
         bxo1.SharedValuesGroupIndex = 68
-        bxo1.InputControlType = InputType.Text
+        bxo1.InputControlType = InputControlTypeEnum.TextBox
         ' Server lists "-d-" and Domain lists "-s-", the same mutual pair as in "DSQUERY *".
         bxo1.ExclusiveList = "-d-"
         bxo1.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -421,7 +421,7 @@ Module DSQUERY_User_Declarations
         bxf1.Switch = "-d"
         bxf1.Index = 12
         bxf1.SharedValuesGroupIndex = 69
-        bxf1.InputControlType = InputType.Text
+        bxf1.InputControlType = InputControlTypeEnum.TextBox
         bxf1.ExclusiveList = "-s-"
         bxf1.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         bxf1.AutoQuote = True
@@ -434,7 +434,7 @@ Module DSQUERY_User_Declarations
         bxg1.Index = 13
         bxg1.SharedValuesGroupIndex = 70
         bxg1.BrowseDialogType = BrowseDialogTypeStruct.Users
-        bxg1.InputControlType = InputType.Text
+        bxg1.InputControlType = InputControlTypeEnum.TextBox
         bxg1.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         bxg1.AutoQuote = True
         bxg1.SyntaxPosition = 16
@@ -445,7 +445,7 @@ Module DSQUERY_User_Declarations
         bxh1.Switch = "-p"
         bxh1.Index = 14
         bxh1.SharedValuesGroupIndex = 71
-        bxh1.InputControlType = InputType.Text
+        bxh1.InputControlType = InputControlTypeEnum.TextBox
         bxh1.IsPassword = True
         bxh1.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         bxh1.AutoQuote = True
@@ -458,7 +458,7 @@ Module DSQUERY_User_Declarations
         bxi1.Index = 15
         ' Quiet Mode keeps group 72 here, the same as its copy in "DSQUERY *".
         bxi1.SharedValuesGroupIndex = 72
-        bxi1.InputControlType = InputType.Checkbox
+        bxi1.InputControlType = InputControlTypeEnum.CheckBox
         bxi1.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         bxi1.SyntaxPosition = 18
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(6).SubCommandsCollection.Item(15) = bxi1
@@ -467,7 +467,7 @@ Module DSQUERY_User_Declarations
         bxj1.DisplayName = "Use Recursion/Referrals"
         bxj1.Switch = "-r"
         bxj1.Index = 16
-        bxj1.InputControlType = InputType.Checkbox
+        bxj1.InputControlType = InputControlTypeEnum.CheckBox
         bxj1.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         bxj1.SyntaxPosition = 19
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(6).SubCommandsCollection.Item(16) = bxj1
@@ -476,7 +476,7 @@ Module DSQUERY_User_Declarations
         bxo11.DisplayName = "Use Global Catalog"
         bxo11.Switch = "-gc"
         bxo11.Index = 17
-        bxo11.InputControlType = InputType.Checkbox
+        bxo11.InputControlType = InputControlTypeEnum.CheckBox
         bxo11.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         bxo11.SyntaxPosition = 20
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(6).SubCommandsCollection.Item(17) = bxo11
@@ -486,7 +486,7 @@ Module DSQUERY_User_Declarations
         bxoi.DisplayName = "Result Limit"
         bxoi.Switch = "-limit"
         bxoi.Index = 18
-        bxoi.InputControlType = InputType.Text
+        bxoi.InputControlType = InputControlTypeEnum.TextBox
         bxoi.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         bxoi.AutoQuote = True
         bxoi.SyntaxPosition = 21
@@ -498,7 +498,7 @@ Module DSQUERY_User_Declarations
         ' only text this entry supplies.
         bxn1.Switch = ""
         bxn1.Index = 19
-        bxn1.InputControlType = InputType.ComboList
+        bxn1.InputControlType = InputControlTypeEnum.ComboBox
         bxn1.ForceTextValueColorToSwitchColor = True
         bxn1.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
         bxn1.SyntaxPosition = 22

@@ -38,7 +38,7 @@ Module DSQUERY_Server_Declarations
                 .DisplayName = "Output Format" '                       >>>>>> DSQUERY Server command 
                 .Switch = "-o" '                       >>>>>> DSQUERY Server command 
                 .Index = 0 '                           >>>>>> DSQUERY Server command 
-                .InputControlType = MyCommandItem.InputControlTypeStruct.ComboBox '                       >>>>>> DSQUERY Server command 
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox '                       >>>>>> DSQUERY Server command 
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_ '                       >>>>>> DSQUERY Server command
                 ' Syntax positions run from 3 up to 21 with no gaps, in the same order as the
@@ -64,7 +64,7 @@ Module DSQUERY_Server_Declarations
                 .DisplayName = "Forest Wide" '                       >>>>>> DSQUERY Server command 
                 .Switch = "-forest" '                       >>>>>> DSQUERY Server command 
                 .Index = 1 '                           >>>>>> DSQUERY Server command 
-                .InputControlType = MyCommandItem.InputControlTypeStruct.CheckBox '                       >>>>>> DSQUERY Server command 
+                .InputControlType = Declarations.InputControlTypeEnum.CheckBox '                       >>>>>> DSQUERY Server command 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_ '                       >>>>>> DSQUERY Server command 
                 .SyntaxPosition = 4
             End With
@@ -78,7 +78,7 @@ Module DSQUERY_Server_Declarations
                 .DisplayName = "Domain" '                       >>>>>> DSQUERY Server command 
                 .Switch = "-domain" '                       >>>>>> DSQUERY Server command 
                 .Index = 2 '                           >>>>>> DSQUERY Server command 
-                .InputControlType = MyCommandItem.InputControlTypeStruct.TextBox '                       >>>>>> DSQUERY Server command 
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox '                       >>>>>> DSQUERY Server command 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_ '                       >>>>>> DSQUERY Server command 
                 .AutoQuote = True
                 .SyntaxPosition = 5
@@ -91,7 +91,7 @@ Module DSQUERY_Server_Declarations
                 .DisplayName = "Site" '                       >>>>>> DSQUERY Server command 
                 .Switch = "-site" '                       >>>>>> DSQUERY Server command 
                 .Index = 3 '                           >>>>>> DSQUERY Server command 
-                .InputControlType = MyCommandItem.InputControlTypeStruct.TextBox '                       >>>>>> DSQUERY Server command 
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox '                       >>>>>> DSQUERY Server command 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_ '                       >>>>>> DSQUERY Server command 
                 .AutoQuote = True
                 .SyntaxPosition = 6
@@ -105,7 +105,7 @@ Module DSQUERY_Server_Declarations
                 .DisplayName = "Name" '                       >>>>>> DSQUERY Server command 
                 .Switch = "-name" '                       >>>>>> DSQUERY Server command 
                 .Index = 4 '                           >>>>>> DSQUERY Server command 
-                .InputControlType = MyCommandItem.InputControlTypeStruct.TextBox '                       >>>>>> DSQUERY Server command 
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox '                       >>>>>> DSQUERY Server command 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_ '                       >>>>>> DSQUERY Server command 
                 .AutoQuote = True
                 .SyntaxPosition = 7
@@ -119,7 +119,7 @@ Module DSQUERY_Server_Declarations
                 .DisplayName = "Description" '                       >>>>>> DSQUERY Server command 
                 .Switch = "-desc" '                       >>>>>> DSQUERY Server command 
                 .Index = 5 '                           >>>>>> DSQUERY Server command 
-                .InputControlType = MyCommandItem.InputControlTypeStruct.TextBox '                       >>>>>> DSQUERY Server command 
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox '                       >>>>>> DSQUERY Server command 
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_ '                       >>>>>> DSQUERY Server command 
                 .SyntaxPosition = 8
@@ -133,7 +133,7 @@ Module DSQUERY_Server_Declarations
                 .DisplayName = "Has FSMO" '                       >>>>>> DSQUERY Server command 
                 .Switch = "-hasfsmo" '                       >>>>>> DSQUERY Server command 
                 .Index = 6 '                           >>>>>> DSQUERY Server command 
-                .InputControlType = MyCommandItem.InputControlTypeStruct.ComboBox '                       >>>>>> DSQUERY Server command 
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox '                       >>>>>> DSQUERY Server command 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_ '                       >>>>>> DSQUERY Server command 
                 .SyntaxPosition = 9
                 ' Bound 4 gives five role choices at indices 0 through 4, so the Count on the next
@@ -161,7 +161,7 @@ Module DSQUERY_Server_Declarations
                 .DisplayName = "Is Global Catalog Server" '                       >>>>>> DSQUERY Server command 
                 .Switch = "-isgc" '                       >>>>>> DSQUERY Server command 
                 .Index = 7 '                           >>>>>> DSQUERY Server command 
-                .InputControlType = MyCommandItem.InputControlTypeStruct.CheckBox '                       >>>>>> DSQUERY Server command 
+                .InputControlType = Declarations.InputControlTypeEnum.CheckBox '                       >>>>>> DSQUERY Server command 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_ '                       >>>>>> DSQUERY Server command 
                 .SyntaxPosition = 10
             End With
@@ -174,7 +174,7 @@ Module DSQUERY_Server_Declarations
                 .DisplayName = "Is Read Only" '                       >>>>>> DSQUERY Server command 
                 .Switch = "-isreadonly" '                       >>>>>> DSQUERY Server command 
                 .Index = 8 '                           >>>>>> DSQUERY Server command 
-                .InputControlType = MyCommandItem.InputControlTypeStruct.CheckBox '                       >>>>>> DSQUERY Server command 
+                .InputControlType = Declarations.InputControlTypeEnum.CheckBox '                       >>>>>> DSQUERY Server command 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_ '                       >>>>>> DSQUERY Server command 
                 .SyntaxPosition = 11
             End With
@@ -191,7 +191,7 @@ Module DSQUERY_Server_Declarations
                 .Switch = "-s" '                       >>>>>> DSQUERY Server command 
                 .Index = 9 '                           >>>>>> DSQUERY Server command 
                 .SharedValuesGroupIndex = 68 '                       >>>>>> DSQUERY Server command 
-                .InputControlType = MyCommandItem.InputControlTypeStruct.TextBox '                       >>>>>> DSQUERY Server command 
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox '                       >>>>>> DSQUERY Server command 
                 ' "-d-" names the -d switch between dashes, and the Domain item in slot 10 names
                 ' "-s-" in return. If either switch text changes, both lists must change so the
                 ' pair stays symmetric.
@@ -214,7 +214,7 @@ Module DSQUERY_Server_Declarations
                 .Switch = "-d" '                       >>>>>> DSQUERY Server command 
                 .Index = 10 '                           >>>>>> DSQUERY Server command 
                 .SharedValuesGroupIndex = 69 '                       >>>>>> DSQUERY Server command 
-                .InputControlType = MyCommandItem.InputControlTypeStruct.TextBox '                       >>>>>> DSQUERY Server command 
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox '                       >>>>>> DSQUERY Server command 
                 .ExclusiveList = "-s-" '                       >>>>>> DSQUERY Server command 
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_ '                       >>>>>> DSQUERY Server command 
                 .AutoQuote = True
@@ -230,7 +230,7 @@ Module DSQUERY_Server_Declarations
                 .Switch = "-u" '                       >>>>>> DSQUERY Server command 
                 .Index = 11 '                           >>>>>> DSQUERY Server command 
                 .SharedValuesGroupIndex = 70 '                       >>>>>> DSQUERY Server command 
-                .InputControlType = MyCommandItem.InputControlTypeStruct.TextBox '                       >>>>>> DSQUERY Server command 
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox '                       >>>>>> DSQUERY Server command 
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_ '                       >>>>>> DSQUERY Server command 
                 .AutoQuote = True
                 .SyntaxPosition = 14
@@ -245,7 +245,7 @@ Module DSQUERY_Server_Declarations
                 .Switch = "-p" '                       >>>>>> DSQUERY Server command 
                 .Index = 12 '                           >>>>>> DSQUERY Server command 
                 .SharedValuesGroupIndex = 71 '                       >>>>>> DSQUERY Server command 
-                .InputControlType = MyCommandItem.InputControlTypeStruct.TextBox '                       >>>>>> DSQUERY Server command 
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox '                       >>>>>> DSQUERY Server command 
                 ' This is the only item in the list with IsPassword set.
                 .IsPassword = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_ '                       >>>>>> DSQUERY Server command 
@@ -263,7 +263,7 @@ Module DSQUERY_Server_Declarations
                 .Index = 13 '                           >>>>>> DSQUERY Server command 
                 .SharedValuesGroupIndex = 72 '                       >>>>>> DSQUERY Server command 
                 ' -q is the only check box here that carries a SharedValuesGroupIndex.
-                .InputControlType = MyCommandItem.InputControlTypeStruct.CheckBox '                       >>>>>> DSQUERY Server command 
+                .InputControlType = Declarations.InputControlTypeEnum.CheckBox '                       >>>>>> DSQUERY Server command 
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_ '                       >>>>>> DSQUERY Server command 
                 .SyntaxPosition = 16
             End With
@@ -276,7 +276,7 @@ Module DSQUERY_Server_Declarations
                 .DisplayName = "Use Recursion/Referrals" '                       >>>>>> DSQUERY Server command 
                 .Switch = "-r" '                       >>>>>> DSQUERY Server command 
                 .Index = 14 '                           >>>>>> DSQUERY Server command 
-                .InputControlType = MyCommandItem.InputControlTypeStruct.CheckBox '                       >>>>>> DSQUERY Server command 
+                .InputControlType = Declarations.InputControlTypeEnum.CheckBox '                       >>>>>> DSQUERY Server command 
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_ '                       >>>>>> DSQUERY Server command 
                 .SyntaxPosition = 17
             End With
@@ -289,7 +289,7 @@ Module DSQUERY_Server_Declarations
                 .DisplayName = "Use Global Catalog" '                       >>>>>> DSQUERY Server command 
                 .Switch = "-gc" '                       >>>>>> DSQUERY Server command 
                 .Index = 15 '                           >>>>>> DSQUERY Server command 
-                .InputControlType = MyCommandItem.InputControlTypeStruct.CheckBox '                       >>>>>> DSQUERY Server command 
+                .InputControlType = Declarations.InputControlTypeEnum.CheckBox '                       >>>>>> DSQUERY Server command 
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_ '                       >>>>>> DSQUERY Server command 
                 .SyntaxPosition = 18
             End With
@@ -302,7 +302,7 @@ Module DSQUERY_Server_Declarations
                 .DisplayName = "Result Limit"  '                       >>>>>> DSQUERY Server command
                 .Switch = "-limit"  '                       >>>>>> DSQUERY Server command
                 .Index = 16  '                           >>>>>> DSQUERY Server command
-                .InputControlType = MyCommandItem.InputControlTypeStruct.TextBox  '                       >>>>>> DSQUERY Server command
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox  '                       >>>>>> DSQUERY Server command
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_  '                       >>>>>> DSQUERY Server command
                 .AutoQuote = True
                 .SyntaxPosition = 19
@@ -319,7 +319,7 @@ Module DSQUERY_Server_Declarations
                 ' "dn".
                 .Switch = ""  '                       >>>>>> DSQUERY Server command
                 .Index = 17  '                           >>>>>> DSQUERY Server command
-                .InputControlType = MyCommandItem.InputControlTypeStruct.ComboBox  '                       >>>>>> DSQUERY Server command
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox  '                       >>>>>> DSQUERY Server command
                 ' The chosen value is itself a complete switch, so it takes the switch colour. No
                 ' other item in the list sets this.
                 .ForceTextValueColorToSwitchColor = True

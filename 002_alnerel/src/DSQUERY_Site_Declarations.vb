@@ -33,7 +33,7 @@ Module DSQUERY_Site_Declarations
                 .DisplayName = "Output Format"  '                       >>>>>> DSQUERY Site command
                 .Switch = "-o"  '                       >>>>>> DSQUERY Site command
                 .Index = 0  '                           >>>>>> DSQUERY Site command
-                .InputControlType = MyCommandItem.InputControlTypeStruct.ComboBox  '                       >>>>>> DSQUERY Site command
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox  '                       >>>>>> DSQUERY Site command
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_  '                       >>>>>> DSQUERY Site command
                 ' Syntax positions run from 3 to 15 with no gaps, in slot order. Inserting an
@@ -56,7 +56,7 @@ Module DSQUERY_Site_Declarations
                 .DisplayName = "Name"  '                       >>>>>> DSQUERY Site command
                 .Switch = "-name"  '                       >>>>>> DSQUERY Site command
                 .Index = 1  '                           >>>>>> DSQUERY Site command
-                .InputControlType = MyCommandItem.InputControlTypeStruct.TextBox  '                       >>>>>> DSQUERY Site command
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox  '                       >>>>>> DSQUERY Site command
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_  '                       >>>>>> DSQUERY Site command
                 .AutoQuote = True
                 .SyntaxPosition = 4
@@ -70,7 +70,7 @@ Module DSQUERY_Site_Declarations
                 .DisplayName = "Description" '                       >>>>>> DSQUERY Site command 
                 .Switch = "-desc" '                       >>>>>> DSQUERY Site command 
                 .Index = 2 '                           >>>>>> DSQUERY Site command 
-                .InputControlType = MyCommandItem.InputControlTypeStruct.TextBox '                       >>>>>> DSQUERY Site command 
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox '                       >>>>>> DSQUERY Site command 
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_ '                       >>>>>> DSQUERY Site command 
                 .SyntaxPosition = 5
@@ -87,7 +87,7 @@ Module DSQUERY_Site_Declarations
                 ' This list gives -s, -d, -u, -p and -q the same SharedValuesGroupIndex numbers,
                 ' 68 through 72, as the Server list does. Change them in both files together.
                 .SharedValuesGroupIndex = 68  '                       >>>>>> DSQUERY Site command 
-                .InputControlType = MyCommandItem.InputControlTypeStruct.TextBox  '                       >>>>>> DSQUERY Site command
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox  '                       >>>>>> DSQUERY Site command
                 ' "-d-" names the -d switch between dashes, and the Domain item in the next slot
                 ' names "-s-" in return. Keep the two entries symmetric if either switch changes.
                 .ExclusiveList = "-d-"  '                       >>>>>> DSQUERY Site command
@@ -105,7 +105,7 @@ Module DSQUERY_Site_Declarations
                 .Switch = "-d"  '                       >>>>>> DSQUERY Site command
                 .SharedValuesGroupIndex = 69 '                       >>>>>> DSQUERY Site command 
                 .Index = 4  '                           >>>>>> DSQUERY Site command
-                .InputControlType = MyCommandItem.InputControlTypeStruct.TextBox  '                       >>>>>> DSQUERY Site command
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox  '                       >>>>>> DSQUERY Site command
                 .ExclusiveList = "-s-"  '                       >>>>>> DSQUERY Site command
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_  '                       >>>>>> DSQUERY Site command
                 .AutoQuote = True
@@ -124,7 +124,7 @@ Module DSQUERY_Site_Declarations
                 ' In this list, -u opens a browse dialog for users. The Server list's -u item sets
                 ' no browse dialog.
                 .BrowseDialogType = Declarations.BrowseDialogTypeStruct.Users  '                       >>>>>> DSQUERY Site command
-                .InputControlType = MyCommandItem.InputControlTypeStruct.TextBox  '                       >>>>>> DSQUERY Site command
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox  '                       >>>>>> DSQUERY Site command
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_  '                       >>>>>> DSQUERY Site command
                 .AutoQuote = True
                 .SyntaxPosition = 8
@@ -139,7 +139,7 @@ Module DSQUERY_Site_Declarations
                 .Switch = "-p"  '                       >>>>>> DSQUERY Site command
                 .Index = 6  '                           >>>>>> DSQUERY Site command
                 .SharedValuesGroupIndex = 71  '                       >>>>>> DSQUERY Site command 
-                .InputControlType = MyCommandItem.InputControlTypeStruct.TextBox  '                       >>>>>> DSQUERY Site command
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox  '                       >>>>>> DSQUERY Site command
                 ' This is the only item in the list with IsPassword set.
                 .IsPassword = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_  '                       >>>>>> DSQUERY Site command
@@ -157,7 +157,7 @@ Module DSQUERY_Site_Declarations
                 .Index = 7  '                           >>>>>> DSQUERY Site command
                 ' -q is the only check box here that carries a SharedValuesGroupIndex.
                 .SharedValuesGroupIndex = 72  '                       >>>>>> DSQUERY Site command 
-                .InputControlType = MyCommandItem.InputControlTypeStruct.CheckBox  '                       >>>>>> DSQUERY Site command
+                .InputControlType = Declarations.InputControlTypeEnum.CheckBox  '                       >>>>>> DSQUERY Site command
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_  '                       >>>>>> DSQUERY Site command
                 .SyntaxPosition = 10
             End With
@@ -170,7 +170,7 @@ Module DSQUERY_Site_Declarations
                 .DisplayName = "Use Recursion/Referrals"  '                       >>>>>> DSQUERY Site command
                 .Switch = "-r"  '                       >>>>>> DSQUERY Site command
                 .Index = 8  '                           >>>>>> DSQUERY Site command
-                .InputControlType = MyCommandItem.InputControlTypeStruct.CheckBox  '                       >>>>>> DSQUERY Site command
+                .InputControlType = Declarations.InputControlTypeEnum.CheckBox  '                       >>>>>> DSQUERY Site command
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_  '                       >>>>>> DSQUERY Site command
                 .SyntaxPosition = 11
             End With
@@ -183,7 +183,7 @@ Module DSQUERY_Site_Declarations
                 .DisplayName = "Use Global Catalog"  '                       >>>>>> DSQUERY Site command
                 .Switch = "-gc"  '                       >>>>>> DSQUERY Site command
                 .Index = 9  '                           >>>>>> DSQUERY Site command
-                .InputControlType = MyCommandItem.InputControlTypeStruct.CheckBox  '                       >>>>>> DSQUERY Site command
+                .InputControlType = Declarations.InputControlTypeEnum.CheckBox  '                       >>>>>> DSQUERY Site command
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_  '                       >>>>>> DSQUERY Site command
                 .SyntaxPosition = 12
             End With
@@ -196,7 +196,7 @@ Module DSQUERY_Site_Declarations
                 .DisplayName = "Result Limit"  '                       >>>>>> DSQUERY Site command
                 .Switch = "-limit"  '                       >>>>>> DSQUERY Site command
                 .Index = 10  '                           >>>>>> DSQUERY Site command
-                .InputControlType = MyCommandItem.InputControlTypeStruct.TextBox  '                       >>>>>> DSQUERY Site command
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox  '                       >>>>>> DSQUERY Site command
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_  '                       >>>>>> DSQUERY Site command
                 .AutoQuote = True
                 .SyntaxPosition = 13
@@ -212,7 +212,7 @@ Module DSQUERY_Site_Declarations
                 ' and its choices hold only "dn" or "rdn".
                 .Switch = ""  '                       >>>>>> DSQUERY Site command
                 .Index = 11  '                           >>>>>> DSQUERY Site command
-                .InputControlType = MyCommandItem.InputControlTypeStruct.ComboBox  '                       >>>>>> DSQUERY Site command
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox  '                       >>>>>> DSQUERY Site command
                 .ForceTextValueColorToSwitchColor = True
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_  '                       >>>>>> DSQUERY Site command
                 .SyntaxPosition = 14

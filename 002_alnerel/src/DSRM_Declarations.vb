@@ -28,7 +28,7 @@ Module DSRM_Declarations
         With objectDNTextBoxCommandItem
             .DisplayName = "Object DN(s)"
             .Index = 0
-            .InputControlType = MyControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' AutoQuote keeps a DN that contains spaces together as one argument.
             .AutoQuote = True
@@ -45,7 +45,7 @@ Module DSRM_Declarations
             .DisplayName = "No Prompt"
             .Switch = "-noprompt"
             .Index = 1
-            .InputControlType = MyControlType.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 4
         End With
@@ -57,7 +57,7 @@ Module DSRM_Declarations
             .DisplayName = "Subtree"
             .Switch = "-subtree"
             .Index = 2
-            .InputControlType = MyControlType.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 5
         End With
@@ -69,7 +69,7 @@ Module DSRM_Declarations
             .DisplayName = "Exclude"
             .Switch = "-exclude"
             .Index = 3
-            .InputControlType = MyControlType.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 6
         End With
@@ -82,8 +82,8 @@ Module DSRM_Declarations
             .Switch = "-s"
             .Index = 4
             ' Server and Domain are in different shared value groups, so each keeps its own value.
-            .SharedValuesGroupIndex = MyGroupNamesEnum.Server
-            .InputControlType = MyControlType.TextBox
+            .SharedValuesGroupIndex = SharedValuesGroupsStruct.ServerNamE
+            .InputControlType = InputControlTypeEnum.TextBox
             ' ExclusiveList holds the switch text of each option that cannot be used with this
             ' one, each followed by "-". Server and Domain exclude each other, so renaming either
             ' switch means editing the other's list too.
@@ -100,8 +100,8 @@ Module DSRM_Declarations
             .DisplayName = "Domain"
             .Switch = "-d"
             .Index = 5
-            .SharedValuesGroupIndex = MyGroupNamesEnum.Domain
-            .InputControlType = MyControlType.TextBox
+            .SharedValuesGroupIndex = SharedValuesGroupsStruct.DomaiN
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveList = "-s-"
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
@@ -115,9 +115,9 @@ Module DSRM_Declarations
             .DisplayName = "Connect as User"
             .Switch = "-u"
             .Index = 6
-            .SharedValuesGroupIndex = MyGroupNamesEnum.Account
+            .SharedValuesGroupIndex = SharedValuesGroupsStruct.UseR
             .BrowseDialogType = BrowseDialogTypeStruct.Users
-            .InputControlType = MyControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 10
@@ -130,8 +130,8 @@ Module DSRM_Declarations
             .DisplayName = "Password"
             .Switch = "-p"
             .Index = 7
-            .SharedValuesGroupIndex = MyGroupNamesEnum.Password
-            .InputControlType = MyControlType.TextBox
+            .SharedValuesGroupIndex = SharedValuesGroupsStruct.PasswordS
+            .InputControlType = InputControlTypeEnum.TextBox
             ' IsPassword marks this box as password input, unlike the other text boxes in this
             ' list.
             .IsPassword = True
@@ -147,7 +147,7 @@ Module DSRM_Declarations
             .DisplayName = "Continuous Mode"
             .Switch = "-c"
             .Index = 8
-            .InputControlType = MyControlType.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
             .SyntaxPosition = 12
         End With
@@ -159,8 +159,8 @@ Module DSRM_Declarations
             .DisplayName = "Quiet Mode"
             .Switch = "-q"
             .Index = 9
-            .SharedValuesGroupIndex = MyGroupNamesEnum.Quiet
-            .InputControlType = MyControlType.CheckBox
+            .SharedValuesGroupIndex = SharedValuesGroupsStruct.Quiet
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
             .SyntaxPosition = 13
         End With
@@ -174,7 +174,7 @@ Module DSRM_Declarations
             ' "-uci").
             .Switch = ""
             .Index = 10
-            .InputControlType = MyControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' The chosen value is itself a switch, so it is coloured like one.
             .ForceTextValueColorToSwitchColor = True
             .PermanentBgColor = globalItemGroup_5_BackgroundColoR_

@@ -32,7 +32,7 @@ Module GPResult
         iItem.Index = 0
         iItem.DisplayName = "Remote System"
         iItem.Switch = "/S"
-        iItem.InputControlType = eMyControlType.Textbox_1_
+        iItem.InputControlType = InputControlTypeEnum.TextBox
         iItem.AutoQuote = True
         iItem.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         iItem.SyntaxPosition = 2
@@ -43,7 +43,7 @@ Module GPResult
         iItem.Index = 1
         iItem.DisplayName = "Run as User"
         iItem.Switch = "/U"
-        iItem.InputControlType = eMyControlType.Textbox_1_
+        iItem.InputControlType = InputControlTypeEnum.TextBox
         iItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         iItem.AutoQuote = True
         iItem.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
@@ -56,7 +56,7 @@ Module GPResult
         iItem.DisplayName = "Password"
         iItem.Switch = "/P"
         iItem.IsPassword = True
-        iItem.InputControlType = eMyControlType.Textbox_1_
+        iItem.InputControlType = InputControlTypeEnum.TextBox
         iItem.AutoQuote = True
         iItem.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         iItem.SyntaxPosition = 4
@@ -68,7 +68,7 @@ Module GPResult
         iItem.DisplayName = "Target User Name"
         iItem.Switch = "/USER"
         iItem.BrowseDialogType = BrowseDialogTypeStruct.Users
-        iItem.InputControlType = eMyControlType.Textbox_1_
+        iItem.InputControlType = InputControlTypeEnum.TextBox
         iItem.AutoQuote = True
         iItem.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         iItem.SyntaxPosition = 5
@@ -79,7 +79,7 @@ Module GPResult
         iItem.Index = 4
         iItem.DisplayName = "Scope"
         iItem.Switch = "/SCOPE"
-        iItem.InputControlType = eMyControlType.Combobox_1_
+        iItem.InputControlType = InputControlTypeEnum.ComboBox
 
         ' Combo entries are sized and filled directly. Count 2 with ReDim to Count - 1 gives slots
         ' 0 and 1.
@@ -100,7 +100,7 @@ Module GPResult
         iItem.Index = 5
         iItem.DisplayName = "Save report in XML format"
         iItem.Switch = "/X"
-        iItem.InputControlType = eMyControlType.Textbox_1_
+        iItem.InputControlType = InputControlTypeEnum.TextBox
         iItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
         iItem.AutoQuote = True
         ' The filter uses the file dialog format "description|pattern".
@@ -114,7 +114,7 @@ Module GPResult
         iItem.Index = 6
         iItem.DisplayName = "Save report in HTML format"
         iItem.Switch = "/H"
-        iItem.InputControlType = eMyControlType.Textbox_1_
+        iItem.InputControlType = InputControlTypeEnum.TextBox
         iItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
         iItem.AutoQuote = True
         iItem.FileFilterString = "HTML File(*.html)|*.html"
@@ -127,7 +127,7 @@ Module GPResult
         iItem.Index = 7
         iItem.DisplayName = "Forcefully overwrite existing HTML or XML files"
         iItem.Switch = "/F"
-        iItem.InputControlType = eMyControlType.Checkbox_1_
+        iItem.InputControlType = InputControlTypeEnum.CheckBox
         iItem.PermanentBgColor = GlobalItemGroup_3_BackgroundColoR_
         iItem.SyntaxPosition = 9
         rDt.Item(7) = iItem
@@ -141,7 +141,7 @@ Module GPResult
         ' The Output Detail item has no Switch, so it is referred to by its DisplayName. Renaming
         ' that display name breaks this exclusion.
         iItem.ExclusiveList = "-Output Detail-"
-        iItem.InputControlType = eMyControlType.Checkbox_1_
+        iItem.InputControlType = InputControlTypeEnum.CheckBox
         iItem.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         iItem.SyntaxPosition = 10
         rDt.Item(8) = iItem
@@ -153,7 +153,7 @@ Module GPResult
         ' This pairs with the /R item's list, so summary output and detail level exclude each
         ' other.
         iItem.ExclusiveList = "/R-"
-        iItem.InputControlType = eMyControlType.Combobox_1_
+        iItem.InputControlType = InputControlTypeEnum.ComboBox
 
         iItem.ComboBoxItems.Count = 2
         ReDim iItem.ComboBoxItems.Item(iItem.ComboBoxItems.Count - 1)

@@ -34,7 +34,7 @@ Module GPUpdate
             .ComboBoxItems.Item(0).Switch = "computer"
             .ComboBoxItems.Item(1).DisplayName = "User"
             .ComboBoxItems.Item(1).Switch = "user"
-            .InputControlType = MyControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' The chosen value is appended to "/Target:" with no space, e.g. "/Target:computer".
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -48,7 +48,7 @@ Module GPUpdate
             .Index = 1
             .DisplayName = "Re-Apply All Policy Settings"
             .Switch = "/force"
-            .InputControlType = MyControlType.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             ' /force cannot be used with /sync. /sync lists /force in return, so the exclusion is
             ' declared on both sides.
             .ExclusiveList = "/sync-"
@@ -64,7 +64,7 @@ Module GPUpdate
             .DisplayName = "Wait For Policy Processing (seconds)"
             .Switch = "/wait:"
             .ExclusiveList = "/sync-"
-            .InputControlType = MyControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' The typed number is appended to "/wait:" with no space, e.g. 30 gives "/wait:30".
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -78,7 +78,7 @@ Module GPUpdate
             .Index = 3
             .DisplayName = "Log off After Policy Refresh"
             .Switch = "/logoff"
-            .InputControlType = MyControlType.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 6
         End With
@@ -90,7 +90,7 @@ Module GPUpdate
             .Index = 4
             .DisplayName = "Reboot After Policy Refresh"
             .Switch = "/boot"
-            .InputControlType = MyControlType.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 7
         End With
@@ -102,7 +102,7 @@ Module GPUpdate
             .Index = 5
             .DisplayName = "Synchronize Next Foreground Policy"
             .Switch = "/sync"
-            .InputControlType = MyControlType.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             ' Two switches are excluded here, each followed by "-". Both must match the switch
             ' text of /force and /wait: exactly.
             .ExclusiveList = "/force-/wait:-"

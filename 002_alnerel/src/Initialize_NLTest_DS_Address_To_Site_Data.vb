@@ -29,7 +29,7 @@ Module Initialize_NLTest_DS_Address_To_Site_Data
         iSyntaxPosition = iSyntaxPosition + 2
         jCounter.Index = iCounter
         jCounter.DisplayName = "Machine name"
-        jCounter.InputControlType = MyCommandItem.ControlsTypes.enuTextBoxControl
+        jCounter.InputControlType = Declarations.InputControlTypeEnum.TextBox
         jCounter.AutoQuote = True
         jCounter.ConcatenateTextValueToPrevText = True
         jCounter.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -45,7 +45,7 @@ Module Initialize_NLTest_DS_Address_To_Site_Data
         jCounter.Index = iCounter
         jCounter.DisplayName = "Address(es)"
         jCounter.Switch = "/addresses:"
-        jCounter.InputControlType = MyCommandItem.ControlsTypes.enuTextBoxControl
+        jCounter.InputControlType = Declarations.InputControlTypeEnum.TextBox
         jCounter.AutoQuote = True
         jCounter.ConcatenateTextValueToPrevText = True
         jCounter.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

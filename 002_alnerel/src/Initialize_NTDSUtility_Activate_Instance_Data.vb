@@ -9,14 +9,14 @@ Module Initialize_NTDSUtility_Activate_Instance_Data
         InitializeNTDSUtilityActivateInstanceData.CurrentlySelectedItemIndex = -1
         Dim tmpMyCommandItem As MyCommandItem
         Dim i As Integer = -1
-        Dim SyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim SyntaxPosition As Integer = globalNextSyntaxPosition_
 
         tmpMyCommandItem = InitializeMyCommandItem()
         i = i + 1
         SyntaxPosition = SyntaxPosition + 1
         tmpMyCommandItem.Index = i
         tmpMyCommandItem.DisplayName = "Instance"
-        tmpMyCommandItem.InputControlType = InputControlTypeStruct.TextBox
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.IsRequired = True
         tmpMyCommandItem.AutoQuote = True
         tmpMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -9,16 +9,16 @@ Module Initialize_NTDSUtility_Auth_Restore_Create_LDIF_File_Data
         InitializeNTDSUtilityAuthRestoreCreateLDIFFileData.CurrentlySelectedItemIndex = -1
         Dim tmpMyCommandItem As MyCommandItem
         Dim i As Integer = -1
-        Dim SyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim SyntaxPosition As Integer = globalNextSyntaxPosition_
 
         tmpMyCommandItem = InitializeMyCommandItem()
         i = i + 1
-        ' Positions continue from the global counter, so this entry lands at globalSyntaxPositioN_
+        ' Positions continue from the global counter, so this entry lands at globalNextSyntaxPosition_
         ' + 1.
         SyntaxPosition = SyntaxPosition + 1
         tmpMyCommandItem.Index = i
         tmpMyCommandItem.DisplayName = "NTDSUtil generated File"
-        tmpMyCommandItem.InputControlType = InputControlTypeStruct.TextBox
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         tmpMyCommandItem.IsRequired = True
         tmpMyCommandItem.AutoQuote = True

@@ -8,14 +8,14 @@ Module Initialize_NTDSUtility_Auth_Restore_Restore_Object_Verinc_Data
         InitializeNTDSUtilityAuthRestoreRestoreObjectVerincData.CurrentlySelectedItemIndex = -1
         Dim tmpMyCommandItem As MyCommandItem
         Dim i As Integer = -1
-        Dim SyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim SyntaxPosition As Integer = globalNextSyntaxPosition_
 
         tmpMyCommandItem = InitializeMyCommandItem()
         i = i + 1
         SyntaxPosition = SyntaxPosition + 1
         tmpMyCommandItem.Index = i
         tmpMyCommandItem.DisplayName = "Object"
-        tmpMyCommandItem.InputControlType = InputControlTypeStruct.TextBox
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.IsRequired = True
         tmpMyCommandItem.AutoQuote = True
         tmpMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -32,7 +32,7 @@ Module Initialize_NTDSUtility_Auth_Restore_Restore_Object_Verinc_Data
         tmpMyCommandItem.DisplayName = "Version increment multiplier"
         ' The switch text has no leading slash, unlike the netlogon switches.
         tmpMyCommandItem.Switch = "verinc"
-        tmpMyCommandItem.InputControlType = InputControlTypeStruct.TextBox
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.IsRequired = True
         tmpMyCommandItem.AutoQuote = True
         tmpMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -9,14 +9,14 @@ Module Initialize_NTDSUtility_Change_Service_Account_Data
         InitializeNTDSUtilityChangeServiceAccountData.CurrentlySelectedItemIndex = -1
         Dim tmpMyCommandItem As MyCommandItem
         Dim i As Integer = -1
-        Dim SyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim SyntaxPosition As Integer = globalNextSyntaxPosition_
 
         tmpMyCommandItem = InitializeMyCommandItem()
         i = i + 1
         SyntaxPosition = SyntaxPosition + 1
         tmpMyCommandItem.Index = i
         tmpMyCommandItem.DisplayName = "User name"
-        tmpMyCommandItem.InputControlType = InputControlTypeStruct.TextBox
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         tmpMyCommandItem.IsRequired = True
         tmpMyCommandItem.AutoQuote = True
@@ -30,7 +30,7 @@ Module Initialize_NTDSUtility_Change_Service_Account_Data
         SyntaxPosition = SyntaxPosition + 1
         tmpMyCommandItem.Index = i
         tmpMyCommandItem.DisplayName = "Password"
-        tmpMyCommandItem.InputControlType = InputControlTypeStruct.TextBox
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.IsRequired = True
         ' The password entry is marked IsPassword and, unlike the user name, is not auto-quoted.
         tmpMyCommandItem.IsPassword = True

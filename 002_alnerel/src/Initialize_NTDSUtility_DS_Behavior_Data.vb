@@ -11,14 +11,14 @@ Module Initialize_NTDSUtility_DS_Behavior_Data
 
         ' This must run before the submenu builders below, which read the raised value as their
         ' base. Starting from 0, these entries sit at 1 and their parameters start at 2.
-        globalSyntaxPositioN_ += 1 'increase our syntax position so that parameter displays indent
+        globalNextSyntaxPosition_ += 1 'increase our syntax position so that parameter displays indent
         myCount += 1
         ' This grows the array by one slot and keeps earlier entries. myCount starts at -1, so the
         ' first item lands at index 0.
         ReDim Preserve output.Item(myCount)
         output.Item(myCount).DisplayName = ">Launch->"
         output.Item(myCount).Switch = "Ds behavior"
-        output.Item(myCount).SyntaxPosition = globalSyntaxPositioN_
+        output.Item(myCount).SyntaxPosition = globalNextSyntaxPosition_
         ' Index always equals the array slot the item occupies.
         output.Item(myCount).Index = myCount
         output.Item(myCount).ExecuteOnDBLClick = True
@@ -28,7 +28,7 @@ Module Initialize_NTDSUtility_DS_Behavior_Data
         output.Item(myCount).DisplayName = "Unsecured pwds"
         output.Item(myCount).FullName = "Unsecured Passwords"
         output.Item(myCount).Description = "Modify AD DS/LDS Behavior to allow or deny password operations over unsecured connection."
-        output.Item(myCount).SyntaxPosition = globalSyntaxPositioN_
+        output.Item(myCount).SyntaxPosition = globalNextSyntaxPosition_
         output.Item(myCount).Index = myCount
         output.Item(myCount).SubCommandsCollection = InitializeNTDSUtilityDSBehaviorUnsecuredPasswordsData()
 
@@ -38,7 +38,7 @@ Module Initialize_NTDSUtility_DS_Behavior_Data
         output.Item(myCount).FullName = ""
         output.Item(myCount).Description = "Invoke the server connections submenu"
         output.Item(myCount).Switch = ""
-        output.Item(myCount).SyntaxPosition = globalSyntaxPositioN_
+        output.Item(myCount).SyntaxPosition = globalNextSyntaxPosition_
         output.Item(myCount).Index = myCount
         output.Item(myCount).SubCommandsCollection = InitializeNTDSUtilityConfigSettingsConnectionsData()
 
@@ -48,7 +48,7 @@ Module Initialize_NTDSUtility_DS_Behavior_Data
         output.Item(myCount).FullName = ""
         output.Item(myCount).Description = "List current AD DS/LDS Behavior"
         output.Item(myCount).Switch = "List current ds-behavior"
-        output.Item(myCount).SyntaxPosition = globalSyntaxPositioN_
+        output.Item(myCount).SyntaxPosition = globalNextSyntaxPosition_
         output.Item(myCount).Index = myCount
         output.Item(myCount).ExecuteOnDBLClick = True
 
@@ -56,7 +56,7 @@ Module Initialize_NTDSUtility_DS_Behavior_Data
         ReDim Preserve output.Item(myCount)
         output.Item(myCount).DisplayName = "Help"
         output.Item(myCount).Switch = "Help"
-        output.Item(myCount).SyntaxPosition = globalSyntaxPositioN_
+        output.Item(myCount).SyntaxPosition = globalNextSyntaxPosition_
         output.Item(myCount).Index = myCount
         output.Item(myCount).ExecuteOnDBLClick = True
 
@@ -64,7 +64,7 @@ Module Initialize_NTDSUtility_DS_Behavior_Data
         ReDim Preserve output.Item(myCount)
         output.Item(myCount).DisplayName = "<-Quit<"
         output.Item(myCount).Switch = "Quit"
-        output.Item(myCount).SyntaxPosition = globalSyntaxPositioN_
+        output.Item(myCount).SyntaxPosition = globalNextSyntaxPosition_
         output.Item(myCount).Index = myCount
         output.Item(myCount).ExecuteOnDBLClick = True
 
@@ -73,7 +73,7 @@ Module Initialize_NTDSUtility_DS_Behavior_Data
 
         ' This pairs with the increment above. Without it, every menu built afterwards inherits
         ' one extra level.
-        globalSyntaxPositioN_ -= 1 'decrease our syntax position so that parameter displays indent
+        globalNextSyntaxPosition_ -= 1 'decrease our syntax position so that parameter displays indent
 
         Return output
     End Function

@@ -12,8 +12,8 @@ Module Initialize_NTDSUtility_DS_Behavior_Unsecured_Passwords_Data
 
         With output
             ' This is a local copy of the global, and this function never changes
-            ' globalSyntaxPositioN_. With a base of n, Allow gets n+1 and Deny n+2.
-            Dim defaultSyntaxPosition As Integer = globalSyntaxPositioN_
+            ' globalNextSyntaxPosition_. With a base of n, Allow gets n+1 and Deny n+2.
+            Dim defaultSyntaxPosition As Integer = globalNextSyntaxPosition_
 
             ' Each entry starts from InitializeMyCommandItem defaults so that settings of a
             ' previous entry don't carry over.
@@ -26,7 +26,7 @@ Module Initialize_NTDSUtility_DS_Behavior_Unsecured_Passwords_Data
             ' The text between the dashes matches the Deny entry's Switch. Keep both strings in
             ' step when renaming either one.
             currentCommandItem.ExclusiveList = "-Deny passwd op on unsecured connection-"
-            currentCommandItem.InputControlType = InputControlTypeStruct.RadioButton
+            currentCommandItem.InputControlType = InputControlTypeEnum.CheckBox
             currentCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             currentCommandItem.SyntaxPosition = defaultSyntaxPosition
             ReDim Preserve .Item(myCount)
@@ -39,7 +39,7 @@ Module Initialize_NTDSUtility_DS_Behavior_Unsecured_Passwords_Data
             currentCommandItem.DisplayName = "Deny"
             currentCommandItem.Switch = "Deny passwd op on unsecured connection"
             currentCommandItem.ExclusiveList = "-Allow passwd op on unsecured connection-"
-            currentCommandItem.InputControlType = InputControlTypeStruct.RadioButton
+            currentCommandItem.InputControlType = InputControlTypeEnum.CheckBox
             currentCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             currentCommandItem.SyntaxPosition = defaultSyntaxPosition
             ReDim Preserve .Item(myCount)

@@ -11,14 +11,14 @@ Module Initialize_NTDSUtility_File_Mgmt_Dump_Page_Data
         Dim myCount As Integer = -1
 
         With output
-            Dim defaultSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim defaultSyntaxPosition As Integer = globalNextSyntaxPosition_
 
             currentCommandItem = InitializeMyCommandItem()
             myCount += 1
             defaultSyntaxPosition += 1
             currentCommandItem.Index = myCount
             currentCommandItem.DisplayName = "Page Number"
-            currentCommandItem.InputControlType = InputControlTypeStruct.EditBox
+            currentCommandItem.InputControlType = InputControlTypeEnum.TextBox
             currentCommandItem.IsRequired = True
             currentCommandItem.AutoQuote = True
             currentCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

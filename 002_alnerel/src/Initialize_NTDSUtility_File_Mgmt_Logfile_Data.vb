@@ -12,14 +12,14 @@ Module Initialize_NTDSUtility_File_Mgmt_Logfile_Data
         Dim myCount As Integer = -1
 
         With output
-            Dim defaultSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim defaultSyntaxPosition As Integer = globalNextSyntaxPosition_
 
             currentCommandItem = InitializeMyCommandItem()
             myCount += 1
             defaultSyntaxPosition += 1
             currentCommandItem.Index = myCount
             currentCommandItem.DisplayName = "Log File"
-            currentCommandItem.InputControlType = InputControlTypeStruct.EditBox
+            currentCommandItem.InputControlType = InputControlTypeEnum.TextBox
             currentCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             currentCommandItem.IsRequired = True
             currentCommandItem.AutoQuote = True

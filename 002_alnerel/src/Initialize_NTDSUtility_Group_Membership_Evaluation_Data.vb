@@ -11,13 +11,13 @@ Module Initialize_NTDSUtility_Group_Membership_Evaluation_Data
 
         ' Raise the position before the submenu builders below, which take the raised value as
         ' their base. Starting from 0, these entries sit at 1 and their parameters start at 2.
-        globalSyntaxPositioN_ += 1 'increase our syntax position so that parameter displays indent
+        globalNextSyntaxPosition_ += 1 'increase our syntax position so that parameter displays indent
 
         myCount += 1
         ReDim Preserve output.Item(myCount)
         output.Item(myCount).DisplayName = ">Launch->"
         output.Item(myCount).Switch = "Group membership evaluation"
-        output.Item(myCount).SyntaxPosition = globalSyntaxPositioN_
+        output.Item(myCount).SyntaxPosition = globalNextSyntaxPosition_
         output.Item(myCount).Index = myCount
         output.Item(myCount).ExecuteOnDBLClick = True
 
@@ -26,7 +26,7 @@ Module Initialize_NTDSUtility_Group_Membership_Evaluation_Data
         output.Item(myCount).DisplayName = "Clear credentials"
         output.Item(myCount).Description = "Clear prior connection credentials"
         output.Item(myCount).Switch = "Clear credentials"
-        output.Item(myCount).SyntaxPosition = globalSyntaxPositioN_
+        output.Item(myCount).SyntaxPosition = globalNextSyntaxPosition_
         output.Item(myCount).Index = myCount
         output.Item(myCount).ExecuteOnDBLClick = True
 
@@ -35,7 +35,7 @@ Module Initialize_NTDSUtility_Group_Membership_Evaluation_Data
         output.Item(myCount).DisplayName = "Run token eval"
         output.Item(myCount).Description = "Run token evaluation for a principal in a domain"
         output.Item(myCount).Switch = "Run"
-        output.Item(myCount).SyntaxPosition = globalSyntaxPositioN_
+        output.Item(myCount).SyntaxPosition = globalNextSyntaxPosition_
         output.Item(myCount).Index = myCount
         ' Each builder call returns a new collection, so every entry owns its own submenu.
         output.Item(myCount).SubCommandsCollection = InitializeNTDSUtilityGroupMembershipRunData()
@@ -45,7 +45,7 @@ Module Initialize_NTDSUtility_Group_Membership_Evaluation_Data
         output.Item(myCount).DisplayName = "Set account DC"
         output.Item(myCount).Description = "Set the Active Directory Domain Controller used in account domain"
         output.Item(myCount).Switch = "Set account dc"
-        output.Item(myCount).SyntaxPosition = globalSyntaxPositioN_
+        output.Item(myCount).SyntaxPosition = globalNextSyntaxPosition_
         output.Item(myCount).Index = myCount
         output.Item(myCount).SubCommandsCollection = InitializeNTDSUtilityGroupMembershipSetAccountDCData()
 
@@ -53,7 +53,7 @@ Module Initialize_NTDSUtility_Group_Membership_Evaluation_Data
         ReDim Preserve output.Item(myCount)
         output.Item(myCount).DisplayName = "Set credentials"
         output.Item(myCount).Switch = "Set credentials"
-        output.Item(myCount).SyntaxPosition = globalSyntaxPositioN_
+        output.Item(myCount).SyntaxPosition = globalNextSyntaxPosition_
         output.Item(myCount).Index = myCount
         output.Item(myCount).SubCommandsCollection = InitializeNTDSUtilityGroupMembershipSetCredentialsData()
 
@@ -62,7 +62,7 @@ Module Initialize_NTDSUtility_Group_Membership_Evaluation_Data
         output.Item(myCount).DisplayName = "Set G catalog"
         output.Item(myCount).Description = "Set the Global Catalog used"
         output.Item(myCount).Switch = "Set global catalog"
-        output.Item(myCount).SyntaxPosition = globalSyntaxPositioN_
+        output.Item(myCount).SyntaxPosition = globalNextSyntaxPosition_
         output.Item(myCount).Index = myCount
         output.Item(myCount).SubCommandsCollection = InitializeNTDSUtilityGroupMembershipSetGlobalCatalogData()
 
@@ -71,7 +71,7 @@ Module Initialize_NTDSUtility_Group_Membership_Evaluation_Data
         output.Item(myCount).DisplayName = "Set resource DC"
         output.Item(myCount).Description = "Set the Active Directory Domain Controller used in a resource domain"
         output.Item(myCount).Switch = "Set resource dc"
-        output.Item(myCount).SyntaxPosition = globalSyntaxPositioN_
+        output.Item(myCount).SyntaxPosition = globalNextSyntaxPosition_
         output.Item(myCount).Index = myCount
         ' This reuses the account DC builder, so the resource DC entry asks for the same single
         ' Domain Controller field.
@@ -82,7 +82,7 @@ Module Initialize_NTDSUtility_Group_Membership_Evaluation_Data
         output.Item(myCount).DisplayName = "Verbose"
         output.Item(myCount).Description = "Turn verbose mode on/off"
         output.Item(myCount).Switch = "Verbose"
-        output.Item(myCount).SyntaxPosition = globalSyntaxPositioN_
+        output.Item(myCount).SyntaxPosition = globalNextSyntaxPosition_
         output.Item(myCount).Index = myCount
         output.Item(myCount).SubCommandsCollection = InitializeNTDSUtilityGroupMembershipVerboseData()
 
@@ -90,7 +90,7 @@ Module Initialize_NTDSUtility_Group_Membership_Evaluation_Data
         ReDim Preserve output.Item(myCount)
         output.Item(myCount).DisplayName = "Help"
         output.Item(myCount).Switch = "Help"
-        output.Item(myCount).SyntaxPosition = globalSyntaxPositioN_
+        output.Item(myCount).SyntaxPosition = globalNextSyntaxPosition_
         output.Item(myCount).Index = myCount
         output.Item(myCount).ExecuteOnDBLClick = True
         output.Item(myCount).IsLeaf = True
@@ -99,7 +99,7 @@ Module Initialize_NTDSUtility_Group_Membership_Evaluation_Data
         ReDim Preserve output.Item(myCount)
         output.Item(myCount).DisplayName = "<-Quit<"
         output.Item(myCount).Switch = "Quit"
-        output.Item(myCount).SyntaxPosition = globalSyntaxPositioN_
+        output.Item(myCount).SyntaxPosition = globalNextSyntaxPosition_
         output.Item(myCount).Index = myCount
         output.Item(myCount).ExecuteOnDBLClick = True
         output.Item(myCount).IsLeaf = True
@@ -109,7 +109,7 @@ Module Initialize_NTDSUtility_Group_Membership_Evaluation_Data
 
         ' This must pair with the increment above. Otherwise every later menu inherits an extra
         ' level.
-        globalSyntaxPositioN_ -= 1 'decrease our syntax position so that parameter displays indent
+        globalNextSyntaxPosition_ -= 1 'decrease our syntax position so that parameter displays indent
 
         Return output
     End Function

@@ -13,14 +13,14 @@ Module Initialize_NTDSUtility_Group_Membership_Run_Data
         With output
             ' Parameters are numbered from the current global position in block order. With a base
             ' of n, Principal is n+1 and Domain n+2, so moving a block changes its number.
-            Dim defaultSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim defaultSyntaxPosition As Integer = globalNextSyntaxPosition_
 
             currentCommandItem = InitializeMyCommandItem()
             myCount += 1
             defaultSyntaxPosition += 1
             currentCommandItem.Index = myCount
             currentCommandItem.DisplayName = "Principal"
-            currentCommandItem.InputControlType = InputControlTypeStruct.EditBox
+            currentCommandItem.InputControlType = InputControlTypeEnum.TextBox
             currentCommandItem.IsRequired = True
             currentCommandItem.AutoQuote = True
             currentCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -33,7 +33,7 @@ Module Initialize_NTDSUtility_Group_Membership_Run_Data
             defaultSyntaxPosition += 1
             currentCommandItem.Index = myCount
             currentCommandItem.DisplayName = "Domain"
-            currentCommandItem.InputControlType = InputControlTypeStruct.EditBox
+            currentCommandItem.InputControlType = InputControlTypeEnum.TextBox
             currentCommandItem.IsRequired = True
             currentCommandItem.AutoQuote = True
             currentCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

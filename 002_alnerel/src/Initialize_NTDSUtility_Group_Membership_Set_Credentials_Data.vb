@@ -12,14 +12,14 @@ Module Initialize_NTDSUtility_Group_Membership_Set_Credentials_Data
         Dim myCount As Integer = -1
 
         With output
-            Dim defaultSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim defaultSyntaxPosition As Integer = globalNextSyntaxPosition_
 
             currentCommandItem = InitializeMyCommandItem()
             myCount += 1
             defaultSyntaxPosition += 1
             currentCommandItem.Index = myCount
             currentCommandItem.DisplayName = "Domain"
-            currentCommandItem.InputControlType = InputControlTypeStruct.EditBox
+            currentCommandItem.InputControlType = InputControlTypeEnum.TextBox
             currentCommandItem.IsRequired = True
             currentCommandItem.AutoQuote = True
             currentCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -32,7 +32,7 @@ Module Initialize_NTDSUtility_Group_Membership_Set_Credentials_Data
             defaultSyntaxPosition += 1
             currentCommandItem.Index = myCount
             currentCommandItem.DisplayName = "User"
-            currentCommandItem.InputControlType = InputControlTypeStruct.EditBox
+            currentCommandItem.InputControlType = InputControlTypeEnum.TextBox
             ' The user can also be picked from a users browse dialog.
             currentCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Users
             currentCommandItem.IsRequired = True
@@ -49,7 +49,7 @@ Module Initialize_NTDSUtility_Group_Membership_Set_Credentials_Data
             currentCommandItem.DisplayName = "Password"
             ' Marked IsPassword. Unlike Domain and User, this entry does not set AutoQuote.
             currentCommandItem.IsPassword = True
-            currentCommandItem.InputControlType = InputControlTypeStruct.EditBox
+            currentCommandItem.InputControlType = InputControlTypeEnum.TextBox
             currentCommandItem.IsRequired = True
             currentCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             currentCommandItem.SyntaxPosition = defaultSyntaxPosition

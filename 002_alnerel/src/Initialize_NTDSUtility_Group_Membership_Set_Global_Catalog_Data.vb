@@ -12,14 +12,14 @@ Module Initialize_NTDSUtility_Group_Membership_Set_Global_Catalog_Data
         Dim myCount As Integer = -1
 
         With output
-            Dim defaultSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim defaultSyntaxPosition As Integer = globalNextSyntaxPosition_
 
             currentCommandItem = InitializeMyCommandItem()
             myCount += 1
             defaultSyntaxPosition += 1
             currentCommandItem.Index = myCount
             currentCommandItem.DisplayName = "Global Catalog"
-            currentCommandItem.InputControlType = InputControlTypeStruct.EditBox
+            currentCommandItem.InputControlType = InputControlTypeEnum.TextBox
             currentCommandItem.IsRequired = True
             currentCommandItem.AutoQuote = True
             currentCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -11,14 +11,14 @@ Module Initialize_NTDSUtility_Group_Membership_Verbose_Data
         Dim myCount As Integer = -1
 
         With output
-            Dim defaultSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim defaultSyntaxPosition As Integer = globalNextSyntaxPosition_
 
             currentCommandItem = InitializeMyCommandItem()
             myCount += 1
             defaultSyntaxPosition += 1
             currentCommandItem.Index = myCount
             currentCommandItem.DisplayName = "On/Off"
-            currentCommandItem.InputControlType = InputControlTypeStruct.ComboBox
+            currentCommandItem.InputControlType = InputControlTypeEnum.ComboBox
             currentCommandItem.IsRequired = True
             ' This (True, True) call must come before the two entries. They take their combo
             ' indices from successive (False, False) calls, which gives On the earlier index.

@@ -18,14 +18,14 @@ Module Initialize_NTDSUtility_IFMFull_Data
       Dim index_ As Integer = -1
       ' Read while the IFM menu holds the global value raised, so the folder lands one position
       ' past the chosen variant.
-      Dim local_syntaxPositioN_ As Integer = globalSyntaxPositioN_
+      Dim local_syntaxPositioN_ As Integer = globalNextSyntaxPosition_
       temp_item = InitializeMyCommandItem()
       index_ += 1
       local_syntaxPositioN_ += 1
       With temp_item
         .Index = index_
         .DisplayName = "Folder"
-        .InputControlType = MyInputControlType.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .BrowseDialogType = BrowseDialogTypeStruct.Folder
         .IsRequired = True
         .AutoQuote = True

@@ -16,14 +16,14 @@ Module Initialize_NTDSUtility_IFM_Data
       Dim index_ As Integer = -1
       ' Raised for the whole build, so every entry here and every Folder field built below sits
       ' one step deeper. It is restored at the end.
-      globalSyntaxPositioN_ += 1
+      globalNextSyntaxPosition_ += 1
 
       index_ += 1
       ReDim Preserve .Item(index_)
       With .Item(index_)
         .DisplayName = ">Launch->"
         .Switch = "Ifm"
-        .SyntaxPosition = globalSyntaxPositioN_
+        .SyntaxPosition = globalNextSyntaxPosition_
         .Index = index_
         .ExecuteOnDBLClick = True ' so, the dblclick on a ">Launch-" item executes it (jumps to the associated subcommands)
       End With
@@ -33,7 +33,7 @@ Module Initialize_NTDSUtility_IFM_Data
         .DisplayName = "Full"
         .Description = "Create IFM media for a full AD DC or an AD/LDS instance into a folder"
         .Switch = "Create full"
-        .SyntaxPosition = globalSyntaxPositioN_
+        .SyntaxPosition = globalNextSyntaxPosition_
         .Index = index_
         ' Each variant calls the builder again, so each one gets its own Folder collection rather
         ' than a shared one.
@@ -45,7 +45,7 @@ Module Initialize_NTDSUtility_IFM_Data
         .DisplayName = "Full no defrag"
         .Description = "Create IFM media without defragmenting for a full AD DC or an AD/LDS instance into a folder"
         .Switch = "Create full nodefrag"
-        .SyntaxPosition = globalSyntaxPositioN_
+        .SyntaxPosition = globalNextSyntaxPosition_
         .Index = index_
         .SubCommandsCollection = Initialize_NTDSUtility_IFMFull_Data.InitializeNTDSUtilityIFMCreateFullData()
       End With
@@ -55,7 +55,7 @@ Module Initialize_NTDSUtility_IFM_Data
         .DisplayName = "RODC"
         .Description = "Create IFM media for a Read-only DC into a folder"
         .Switch = "Create rodc"
-        .SyntaxPosition = globalSyntaxPositioN_
+        .SyntaxPosition = globalNextSyntaxPosition_
         .Index = index_
         .SubCommandsCollection = Initialize_NTDSUtility_IFMFull_Data.InitializeNTDSUtilityIFMCreateFullData()
       End With
@@ -65,7 +65,7 @@ Module Initialize_NTDSUtility_IFM_Data
         .DisplayName = "Sysvol full"
         .Description = "Create IFM media with SYSVOL for a full AD DC into a folder"
         .Switch = "Create sysvol full"
-        .SyntaxPosition = globalSyntaxPositioN_
+        .SyntaxPosition = globalNextSyntaxPosition_
         .Index = index_
         .SubCommandsCollection = Initialize_NTDSUtility_IFMFull_Data.InitializeNTDSUtilityIFMCreateFullData()
       End With
@@ -75,7 +75,7 @@ Module Initialize_NTDSUtility_IFM_Data
         .DisplayName = "Sysvol no defrag"
         .Description = "Create IFM media with SYSVOL and without defragmenting for a full AD DC into a folder"
         .Switch = "Create sysvol full nodefrag"
-        .SyntaxPosition = globalSyntaxPositioN_
+        .SyntaxPosition = globalNextSyntaxPosition_
         .Index = index_
         .SubCommandsCollection = Initialize_NTDSUtility_IFMFull_Data.InitializeNTDSUtilityIFMCreateFullData()
       End With
@@ -85,7 +85,7 @@ Module Initialize_NTDSUtility_IFM_Data
         .DisplayName = "Sysvol RODC"
         .Description = "Create IFM media with SYSVOL for a Read-only DC into a folder"
         .Switch = "Create sysvol rodc"
-        .SyntaxPosition = globalSyntaxPositioN_
+        .SyntaxPosition = globalNextSyntaxPosition_
         .Index = index_
         .SubCommandsCollection = Initialize_NTDSUtility_IFMFull_Data.InitializeNTDSUtilityIFMCreateFullData()
       End With
@@ -95,7 +95,7 @@ Module Initialize_NTDSUtility_IFM_Data
       With .Item(index_)
         .DisplayName = "Help"
         .Switch = "Help"
-        .SyntaxPosition = globalSyntaxPositioN_
+        .SyntaxPosition = globalNextSyntaxPosition_
         .Index = index_
         .ExecuteOnDBLClick = True
         .IsLeaf = True
@@ -106,7 +106,7 @@ Module Initialize_NTDSUtility_IFM_Data
       With .Item(index_)
         .DisplayName = "<-Quit<"
         .Switch = "Quit"
-        .SyntaxPosition = globalSyntaxPositioN_
+        .SyntaxPosition = globalNextSyntaxPosition_
         .Index = index_
         .ExecuteOnDBLClick = True
         .IsLeaf = True
@@ -117,7 +117,7 @@ Module Initialize_NTDSUtility_IFM_Data
       ' This must stay after the last submenu build. Moving it earlier would give the Folder
       ' fields the same position as these entries, and leaving it out would shift every menu built
       ' afterwards by one.
-      globalSyntaxPositioN_ -= 1
+      globalNextSyntaxPosition_ -= 1
     End With
   End Function
 End Module

@@ -19,14 +19,14 @@ Module Initialize_NTDSUtility_Local_Roles_Add_Data
       Dim index_ As Integer = -1
       ' Fields take consecutive positions after the current one, so Account always precedes Role.
       ' For example, a global value of 3 gives Account 4 and Role 5.
-      Dim local_syntaxPositioN_ As Integer = globalSyntaxPositioN_
+      Dim local_syntaxPositioN_ As Integer = globalNextSyntaxPosition_
       temp_item = InitializeMyCommandItem()
       index_ += 1
       local_syntaxPositioN_ += 1
       With temp_item
         .Index = index_
         .DisplayName = "Account"
-        .InputControlType = MyInputControlType.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .IsRequired = True
         .AutoQuote = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -40,7 +40,7 @@ Module Initialize_NTDSUtility_Local_Roles_Add_Data
       With temp_item
         .Index = index_
         .DisplayName = "Role"
-        .InputControlType = MyInputControlType.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .IsRequired = True
         .AutoQuote = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -16,14 +16,14 @@ Module Initialize_NTDSUtility_Local_Roles_Data
       Dim index_ As Integer = -1
       ' Raised before any submenu is built so that those builders read the raised value. The
       ' decrement at the end must stay after the last of them.
-      globalSyntaxPositioN_ += 1
+      globalNextSyntaxPosition_ += 1
 
       index_ += 1
       ReDim Preserve .Item(index_)
       With .Item(index_)
         .DisplayName = ">Launch->"
         .Switch = "Local roles"
-        .SyntaxPosition = globalSyntaxPositioN_
+        .SyntaxPosition = globalNextSyntaxPosition_
         .Index = index_
         .ExecuteOnDBLClick = True ' so, the dblclick on a ">Launch-" item executes it (jumps to the associated subcommands)
       End With
@@ -33,7 +33,7 @@ Module Initialize_NTDSUtility_Local_Roles_Data
         .DisplayName = "Add account"
         .Description = "Add an account to a local role"
         .Switch = "Add"
-        .SyntaxPosition = globalSyntaxPositioN_
+        .SyntaxPosition = globalNextSyntaxPosition_
         .Index = index_
         .SubCommandsCollection = Initialize_NTDSUtility_Local_Roles_Add_Data.InitializeNTDSUtilityLocalRolesAddData()
       End With
@@ -44,7 +44,7 @@ Module Initialize_NTDSUtility_Local_Roles_Data
         .FullName = ""
         .Description = "Invoke the server connections submenu"
         .Switch = ""
-        .SyntaxPosition = globalSyntaxPositioN_
+        .SyntaxPosition = globalNextSyntaxPosition_
         .Index = index_
         ' The connections submenu is also built while the position is raised.
         .SubCommandsCollection = NTDSUtilityConfigSettingsConnections.InitializeNTDSUtilityConfigSettingsConnectionsData()
@@ -56,7 +56,7 @@ Module Initialize_NTDSUtility_Local_Roles_Data
         .DisplayName = "List roles"
         .Description = "List defined local roles"
         .Switch = "List roles"
-        .SyntaxPosition = globalSyntaxPositioN_
+        .SyntaxPosition = globalNextSyntaxPosition_
         .Index = index_
         .ExecuteOnDBLClick = True
       End With
@@ -66,7 +66,7 @@ Module Initialize_NTDSUtility_Local_Roles_Data
         .DisplayName = "Remove account"
         .Description = "Removes an account from a local role"
         .Switch = "Remove"
-        .SyntaxPosition = globalSyntaxPositioN_
+        .SyntaxPosition = globalNextSyntaxPosition_
         .Index = index_
         ' Remove reuses the Add builder, so it asks for the same Account and Role fields. The call
         ' still returns a separate collection.
@@ -78,7 +78,7 @@ Module Initialize_NTDSUtility_Local_Roles_Data
         .DisplayName = "Show role"
         .Description = "Show local role members"
         .Switch = "Show role"
-        .SyntaxPosition = globalSyntaxPositioN_
+        .SyntaxPosition = globalNextSyntaxPosition_
         .Index = index_
         .SubCommandsCollection = Initialize_NTDSUtility_Local_Roles_Show_Role_Data.InitializeNTDSUtilityLocalRolesShowRoleData()
       End With
@@ -87,7 +87,7 @@ Module Initialize_NTDSUtility_Local_Roles_Data
       With .Item(index_)
         .DisplayName = "Help"
         .Switch = "Help"
-        .SyntaxPosition = globalSyntaxPositioN_
+        .SyntaxPosition = globalNextSyntaxPosition_
         .Index = index_
         .ExecuteOnDBLClick = True
         .IsLeaf = True
@@ -98,7 +98,7 @@ Module Initialize_NTDSUtility_Local_Roles_Data
       With .Item(index_)
         .DisplayName = "<-Quit<"
         .Switch = "Quit"
-        .SyntaxPosition = globalSyntaxPositioN_
+        .SyntaxPosition = globalNextSyntaxPosition_
         .Index = index_
         .ExecuteOnDBLClick = True
         .IsLeaf = True
@@ -106,7 +106,7 @@ Module Initialize_NTDSUtility_Local_Roles_Data
       End With
       ' Eight entries end at index 7, giving Count 8.
       .Count = index_ + 1
-      globalSyntaxPositioN_ -= 1
+      globalNextSyntaxPosition_ -= 1
     End With
   End Function
 End Module

@@ -18,14 +18,14 @@ Module Initialize_NTDSUtility_Local_Roles_Show_Role_Data
       Dim index_ As Integer = -1
       ' Only reads the global position. The field lands one step past the menu entry that is being
       ' built.
-      Dim local_syntaxPositioN_ As Integer = globalSyntaxPositioN_
+      Dim local_syntaxPositioN_ As Integer = globalNextSyntaxPosition_
       temp_item = InitializeMyCommandItem()
       index_ += 1
       local_syntaxPositioN_ += 1
       With temp_item
         .Index = index_
         .DisplayName = "Role"
-        .InputControlType = MyInputControlType.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .IsRequired = True
         .AutoQuote = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -15,14 +15,14 @@ Module Initialize_NTDSUtility_Metadata_ClnUp_Remove_Selected_Server_Data
       .CurrentlySelectedItemIndex = -1
       Dim temp_item As New MyCommandItem
       Dim index_ As Integer = -1
-      Dim local_syntaxPositioN_ As Integer = globalSyntaxPositioN_
+      Dim local_syntaxPositioN_ As Integer = globalNextSyntaxPosition_
       temp_item = InitializeMyCommandItem()
       index_ += 1
       local_syntaxPositioN_ += 1
       With temp_item
         .Index = index_
         .DisplayName = "Target server"
-        .InputControlType = MyInputControlType.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         .SyntaxPosition = local_syntaxPositioN_
@@ -38,7 +38,7 @@ Module Initialize_NTDSUtility_Metadata_ClnUp_Remove_Selected_Server_Data
         .Index = index_
         .DisplayName = "Connect to server"
         .Switch = "on"
-        .InputControlType = MyInputControlType.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         .SyntaxPosition = local_syntaxPositioN_

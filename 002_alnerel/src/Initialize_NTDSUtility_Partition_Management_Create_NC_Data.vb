@@ -18,14 +18,14 @@ Module Initialize_NTDSUtility_Partition_Management_Create_NC_Data
       Dim index_ As Integer = -1
       ' Positions follow the order of the blocks below, so reordering them changes the argument
       ' order. A global value of 5 gives DN 6, DNS name 7, object class 8 and port 9.
-      Dim local_syntaxPositioN_ As Integer = globalSyntaxPositioN_
+      Dim local_syntaxPositioN_ As Integer = globalNextSyntaxPosition_
       temp_item = InitializeMyCommandItem()
       index_ += 1
       local_syntaxPositioN_ += 1
       With temp_item
         .Index = index_
         .DisplayName = "Application directory partition DN"
-        .InputControlType = MyInputControlType.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .IsRequired = True
         .AutoQuote = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -41,7 +41,7 @@ Module Initialize_NTDSUtility_Partition_Management_Create_NC_Data
       With temp_item
         .Index = index_
         .DisplayName = "DC DNS name"
-        .InputControlType = MyInputControlType.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         .SyntaxPosition = local_syntaxPositioN_
@@ -54,7 +54,7 @@ Module Initialize_NTDSUtility_Partition_Management_Create_NC_Data
       With temp_item
         .Index = index_
         .DisplayName = "Object class"
-        .InputControlType = MyInputControlType.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         .SyntaxPosition = local_syntaxPositioN_
@@ -67,7 +67,7 @@ Module Initialize_NTDSUtility_Partition_Management_Create_NC_Data
       With temp_item
         .Index = index_
         .DisplayName = "Machine LDAP port"
-        .InputControlType = MyInputControlType.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         .SyntaxPosition = local_syntaxPositioN_

@@ -21,7 +21,7 @@ Friend Module Initialize_NTDSUtility_Partition_Management_Data
 
 
         ' Launch
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ + 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ + 1
 
         i = i + 1
         ' ReDim Preserve grows the array by one slot and keeps earlier entries. Properties are
@@ -33,7 +33,7 @@ Friend Module Initialize_NTDSUtility_Partition_Management_Data
         PartitionManagementCollection.Item(i).Switch = "Partition management"
         ' Every entry of this menu shares the same raised level, so siblings occupy the same place
         ' in the built command.
-        PartitionManagementCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        PartitionManagementCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         ' Index mirrors the array position. When inserting or reordering entries, shift the later
         ' indexes so they stay equal.
         PartitionManagementCollection.Item(i).Index = i
@@ -50,7 +50,7 @@ Friend Module Initialize_NTDSUtility_Partition_Management_Data
         PartitionManagementCollection.Item(i).DisplayName = "Add NC replica"
         PartitionManagementCollection.Item(i).Description = "Add a Domain Controller (DC) to the replica set for an application directory partition"
         PartitionManagementCollection.Item(i).Switch = "Add nc replica"
-        PartitionManagementCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        PartitionManagementCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         PartitionManagementCollection.Item(i).Index = i
         ' Each builder call returns a new collection, so every entry owns its own sub-tree.
         PartitionManagementCollection.Item(i).SubCommandsCollection = NTDSUtility_DomainMgmt_AddNCReplica.InitializeNTDSUtilityDomainMgmtAddNCReplicaData()
@@ -62,7 +62,7 @@ Friend Module Initialize_NTDSUtility_Partition_Management_Data
 
         PartitionManagementCollection.Item(i).DisplayName = "Connections"
         PartitionManagementCollection.Item(i).Description = "Connect to a specific domain controller"
-        PartitionManagementCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        PartitionManagementCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         PartitionManagementCollection.Item(i).Index = i
         PartitionManagementCollection.Item(i).SubCommandsCollection = NTDSUtilityConfigSettingsConnections.InitializeNTDSUtilityConfigSettingsConnectionsData()
 
@@ -74,7 +74,7 @@ Friend Module Initialize_NTDSUtility_Partition_Management_Data
         PartitionManagementCollection.Item(i).DisplayName = "Create NC"
         PartitionManagementCollection.Item(i).Description = "Create an application directory partition"
         PartitionManagementCollection.Item(i).Switch = "Create nc"
-        PartitionManagementCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        PartitionManagementCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         PartitionManagementCollection.Item(i).Index = i
         PartitionManagementCollection.Item(i).SubCommandsCollection = Initialize_NTDSUtility_Partition_Management_Create_NC_Data.InitializeNTDSUtilityPartitionManagementCreateNCData()
 
@@ -85,7 +85,7 @@ Friend Module Initialize_NTDSUtility_Partition_Management_Data
         PartitionManagementCollection.Item(i).DisplayName = "Delete NC"
         PartitionManagementCollection.Item(i).Description = " Completely remove an application directory partition"
         PartitionManagementCollection.Item(i).Switch = "Delete nc"
-        PartitionManagementCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        PartitionManagementCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         PartitionManagementCollection.Item(i).Index = i
         PartitionManagementCollection.Item(i).SubCommandsCollection = NTDSUtility_DomainMgmt_DeleteNC.InitializeNTDSUtilityDomainMgmtDeleteNCData()
 
@@ -95,7 +95,7 @@ Friend Module Initialize_NTDSUtility_Partition_Management_Data
 
         PartitionManagementCollection.Item(i).DisplayName = "Help"
         PartitionManagementCollection.Item(i).Switch = "Help"
-        PartitionManagementCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        PartitionManagementCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         PartitionManagementCollection.Item(i).Index = i
         PartitionManagementCollection.Item(i).ExecuteOnDBLClick = True
         PartitionManagementCollection.Item(i).IsLeaf = True
@@ -108,7 +108,7 @@ Friend Module Initialize_NTDSUtility_Partition_Management_Data
         PartitionManagementCollection.Item(i).DisplayName = "List"
         PartitionManagementCollection.Item(i).Description = "List known naming contexts"
         PartitionManagementCollection.Item(i).Switch = "List"
-        PartitionManagementCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        PartitionManagementCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         PartitionManagementCollection.Item(i).Index = i
         PartitionManagementCollection.Item(i).ExecuteOnDBLClick = True
         PartitionManagementCollection.Item(i).IsLeaf = True
@@ -121,7 +121,7 @@ Friend Module Initialize_NTDSUtility_Partition_Management_Data
         PartitionManagementCollection.Item(i).DisplayName = "List NC info"
         PartitionManagementCollection.Item(i).Description = "Show the reference domain, and replication delays for an application directory partition"
         PartitionManagementCollection.Item(i).Switch = "List nc information"
-        PartitionManagementCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        PartitionManagementCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         PartitionManagementCollection.Item(i).Index = i
         PartitionManagementCollection.Item(i).SubCommandsCollection = NTDSUtility_DomainMgmt_ListNCInfo.InitializeNTDSUtilityDomainMgmtListNCInfoData()
 
@@ -133,7 +133,7 @@ Friend Module Initialize_NTDSUtility_Partition_Management_Data
         PartitionManagementCollection.Item(i).DisplayName = "List NC replicas"
         PartitionManagementCollection.Item(i).Description = "Show the list of Domain Controllers (DC) in the replica set for an application directory partition"
         PartitionManagementCollection.Item(i).Switch = "List nc replicas"
-        PartitionManagementCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        PartitionManagementCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         PartitionManagementCollection.Item(i).Index = i
         ' Reuses the List NC info builder, so both entries ask for the same fields, each from a
         ' separate instance.
@@ -147,7 +147,7 @@ Friend Module Initialize_NTDSUtility_Partition_Management_Data
         PartitionManagementCollection.Item(i).DisplayName = "Precreate CRO"
         PartitionManagementCollection.Item(i).Description = "Precreate cross reference object for domain or application directory partition"
         PartitionManagementCollection.Item(i).Switch = "Precreate"
-        PartitionManagementCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        PartitionManagementCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         PartitionManagementCollection.Item(i).Index = i
         PartitionManagementCollection.Item(i).SubCommandsCollection = NTDSUtility_DomainMgmt_Precreate.InitializeNTDSUtilityDomainMgmtPrecreateData()
 
@@ -161,7 +161,7 @@ Friend Module Initialize_NTDSUtility_Partition_Management_Data
         PartitionManagementCollection.Item(i).FullName = "Remove NC Replica"
         PartitionManagementCollection.Item(i).Description = "Delete a Domain Controller (DC) from the replica set for an application directory partition"
         PartitionManagementCollection.Item(i).Switch = "Remove nc replica"
-        PartitionManagementCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        PartitionManagementCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         PartitionManagementCollection.Item(i).Index = i
         PartitionManagementCollection.Item(i).SubCommandsCollection = NTDSUtility_DomainMgmt_RemNCReplica.InitializeNTDSUtilityDomainMgmtRemNCReplicaData()
 
@@ -173,7 +173,7 @@ Friend Module Initialize_NTDSUtility_Partition_Management_Data
         PartitionManagementCollection.Item(i).DisplayName = "Select op target"
         PartitionManagementCollection.Item(i).FullName = "Select operation target"
         PartitionManagementCollection.Item(i).Description = "Select sites, servers, domains, roles and naming contexts"
-        PartitionManagementCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        PartitionManagementCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         PartitionManagementCollection.Item(i).Index = i
         PartitionManagementCollection.Item(i).SubCommandsCollection = NTDSUtility_DomainMgmt_SelOpTarget.InitializeNTDSUtilityDomainMgmtSelOpTargetData()
 
@@ -186,7 +186,7 @@ Friend Module Initialize_NTDSUtility_Partition_Management_Data
         PartitionManagementCollection.Item(i).FullName = "Set NC Reference Domain"
         PartitionManagementCollection.Item(i).Description = "Set the reference domain of an application directory partition"
         PartitionManagementCollection.Item(i).Switch = "Set nc reference domain"
-        PartitionManagementCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        PartitionManagementCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         PartitionManagementCollection.Item(i).Index = i
         PartitionManagementCollection.Item(i).SubCommandsCollection = NTDSUtility_DomainMgmt_SetNCRefDomain.InitializeNTDSUtilityDomainMgmtSetNCRefDomainData()
 
@@ -199,7 +199,7 @@ Friend Module Initialize_NTDSUtility_Partition_Management_Data
         PartitionManagementCollection.Item(i).FullName = "Set NC Replicate Notification delay"
         PartitionManagementCollection.Item(i).Description = "Set the notification delays of a directory partition"
         PartitionManagementCollection.Item(i).Switch = "Set nc replicate notification delay"
-        PartitionManagementCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        PartitionManagementCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         PartitionManagementCollection.Item(i).Index = i
         PartitionManagementCollection.Item(i).SubCommandsCollection = NTDSUtility_DomainMgmt_SetNCReplNotDelay.InitializeNTDSUtilityDomainMgmtSetNCReplNotDelayData()
 
@@ -211,7 +211,7 @@ Friend Module Initialize_NTDSUtility_Partition_Management_Data
         ' Quit runs on double-click but is not flagged as a leaf, unlike Launch and Help.
         PartitionManagementCollection.Item(i).DisplayName = "<-Quit<"
         PartitionManagementCollection.Item(i).Switch = "Quit"
-        PartitionManagementCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        PartitionManagementCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         PartitionManagementCollection.Item(i).Index = i
         PartitionManagementCollection.Item(i).ExecuteOnDBLClick = True
 
@@ -223,7 +223,7 @@ Friend Module Initialize_NTDSUtility_Partition_Management_Data
         ' Restores the level raised at entry so the caller's later siblings start where they were.
         ' Nothing wraps this in Finally, so an exception in a nested builder leaves the level
         ' raised.
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ - 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 1
 
         Return PartitionManagementCollection
 

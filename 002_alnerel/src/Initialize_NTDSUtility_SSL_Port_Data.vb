@@ -14,7 +14,7 @@ Friend Module Initialize_NTDSUtility_SSL_Port_Data
 
         Dim itemIndex As Integer = -1
         ' Read at call time. With the global at 3, the port lands at 4.
-        Dim itemSyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim itemSyntaxPosition As Integer = globalNextSyntaxPosition_
 
         ' port
         MyCommand = Functions.InitializeMyCommandItem()

@@ -16,7 +16,7 @@ Friend Module Initialize_NTDSUtility_Set_DSRM_Pwd_Sync_From_Domain_Account_Data
 
         Dim itemIndex As Integer = -1
         ' With the global at 3, the account field ends up at position 4.
-        Dim itemSyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim itemSyntaxPosition As Integer = globalNextSyntaxPosition_
 
 
         ' account

@@ -20,14 +20,14 @@ Friend Module Initialize_NTDSUtility_Snapshots_Data
         Dim i As Integer = -1
 
         ' Launch
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ + 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ + 1
 
         i = i + 1
         ReDim Preserve SnapshotsCollection.Item(i)
 
         SnapshotsCollection.Item(i).DisplayName = ">Launch->"
         SnapshotsCollection.Item(i).Switch = "Snapshot"
-        SnapshotsCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        SnapshotsCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         SnapshotsCollection.Item(i).Index = i
         SnapshotsCollection.Item(i).IsLeaf = True
         SnapshotsCollection.Item(i).ExecuteOnDBLClick = True
@@ -40,7 +40,7 @@ Friend Module Initialize_NTDSUtility_Snapshots_Data
         SnapshotsCollection.Item(i).FullName = ""
         SnapshotsCollection.Item(i).Switch = "Activate instance"
         SnapshotsCollection.Item(i).Description = "Set 'NTDS' or a specific AD LDS instance as the active instance"
-        SnapshotsCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        SnapshotsCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         SnapshotsCollection.Item(i).Index = i
         SnapshotsCollection.Item(i).SubCommandsCollection = Initialize_NTDSUtility_Activate_Instance_Data.InitializeNTDSUtilityActivateInstanceData()
 
@@ -52,7 +52,7 @@ Friend Module Initialize_NTDSUtility_Snapshots_Data
         SnapshotsCollection.Item(i).DisplayName = "Create"
         SnapshotsCollection.Item(i).Description = "Create a snapshot"
         SnapshotsCollection.Item(i).Switch = "Create"
-        SnapshotsCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        SnapshotsCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         SnapshotsCollection.Item(i).Index = i
         ' Create takes no input, so it runs on double-click like the list entries, though it is
         ' not marked as a leaf.
@@ -67,7 +67,7 @@ Friend Module Initialize_NTDSUtility_Snapshots_Data
         SnapshotsCollection.Item(i).DisplayName = "Delete"
         SnapshotsCollection.Item(i).Description = "Delete snapshot(s)"
         SnapshotsCollection.Item(i).Switch = "Delete"
-        SnapshotsCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        SnapshotsCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         SnapshotsCollection.Item(i).Index = i
         SnapshotsCollection.Item(i).SubCommandsCollection = Initialize_NTDSUtility_Snapshots_Delete_Data.InitializeNTDSUtilitySnapshotsDeleteData()
 
@@ -79,7 +79,7 @@ Friend Module Initialize_NTDSUtility_Snapshots_Data
         SnapshotsCollection.Item(i).DisplayName = "List all"
         SnapshotsCollection.Item(i).Description = "List snapshots"
         SnapshotsCollection.Item(i).Switch = "List all"
-        SnapshotsCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        SnapshotsCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         SnapshotsCollection.Item(i).Index = i
         SnapshotsCollection.Item(i).ExecuteOnDBLClick = True
 
@@ -91,7 +91,7 @@ Friend Module Initialize_NTDSUtility_Snapshots_Data
         SnapshotsCollection.Item(i).DisplayName = "List mounted"
         SnapshotsCollection.Item(i).Description = "List mounted snapshots"
         SnapshotsCollection.Item(i).Switch = "List mounted"
-        SnapshotsCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        SnapshotsCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         SnapshotsCollection.Item(i).Index = i
         SnapshotsCollection.Item(i).ExecuteOnDBLClick = True
 
@@ -103,7 +103,7 @@ Friend Module Initialize_NTDSUtility_Snapshots_Data
         SnapshotsCollection.Item(i).DisplayName = "Mount"
         SnapshotsCollection.Item(i).Description = "Mount snapshot"
         SnapshotsCollection.Item(i).Switch = "Mount"
-        SnapshotsCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        SnapshotsCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         SnapshotsCollection.Item(i).Index = i
         ' Mount reuses the Delete field list, a single required Index/GUID, in its own instance.
         SnapshotsCollection.Item(i).SubCommandsCollection = Initialize_NTDSUtility_Snapshots_Delete_Data.InitializeNTDSUtilitySnapshotsDeleteData()
@@ -115,7 +115,7 @@ Friend Module Initialize_NTDSUtility_Snapshots_Data
         SnapshotsCollection.Item(i).DisplayName = "Unmount"
         SnapshotsCollection.Item(i).Description = "Unmount snapshot"
         SnapshotsCollection.Item(i).Switch = "Unmount"
-        SnapshotsCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        SnapshotsCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         SnapshotsCollection.Item(i).Index = i
         ' Unmount likewise reuses the Delete field list in a separate instance.
         SnapshotsCollection.Item(i).SubCommandsCollection = Initialize_NTDSUtility_Snapshots_Delete_Data.InitializeNTDSUtilitySnapshotsDeleteData()
@@ -127,7 +127,7 @@ Friend Module Initialize_NTDSUtility_Snapshots_Data
 
         SnapshotsCollection.Item(i).DisplayName = "Help"
         SnapshotsCollection.Item(i).Switch = "Help"
-        SnapshotsCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        SnapshotsCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         SnapshotsCollection.Item(i).Index = i
         SnapshotsCollection.Item(i).ExecuteOnDBLClick = True
         SnapshotsCollection.Item(i).IsLeaf = True
@@ -139,7 +139,7 @@ Friend Module Initialize_NTDSUtility_Snapshots_Data
 
         SnapshotsCollection.Item(i).DisplayName = "<-Quit<"
         SnapshotsCollection.Item(i).Switch = "Quit"
-        SnapshotsCollection.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        SnapshotsCollection.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         SnapshotsCollection.Item(i).Index = i
         SnapshotsCollection.Item(i).ExecuteOnDBLClick = True
 
@@ -148,7 +148,7 @@ Friend Module Initialize_NTDSUtility_Snapshots_Data
 
         ' Must balance the raise at entry. An exception in a nested builder skips this line and
         ' leaves the level raised.
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ - 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 1
 
         Return SnapshotsCollection
 
@@ -176,7 +176,7 @@ Friend Module Initialize_NTDSUtility_Snapshots_Delete_Data
         Dim itemIndex As Integer = -1
         ' Read when called, so the field's position depends on how far the caller has raised the
         ' global.
-        Dim itemSyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim itemSyntaxPosition As Integer = globalNextSyntaxPosition_
 
         ' index or guid
         NewCommand = Functions.InitializeMyCommandItem()

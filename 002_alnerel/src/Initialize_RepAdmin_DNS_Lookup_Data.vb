@@ -17,17 +17,17 @@ Module Initialize_RepAdmin_DNS_Lookup_Data
 
         'now list the commandItem
         '---------------------------------------------------------------------------
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
         CI = InitializeMyCommandItem()
         x += 1 'the key must be this automatic sequential number
         CI.Index = x
         CI.DisplayName = "IP address"
         CI.Description = ""
         CI.Switch = "/alias"
-        ' The child initializer reads globalSyntaxPositioN_ while it is still raised by one. Its
+        ' The child initializer reads globalNextSyntaxPosition_ while it is still raised by one. Its
         ' local position then adds one more, so its first field sits at base + 2.
         CI.SubCommandsCollection = InitializeRepAdminDNSLookupIPAddressData()
-        CI.SyntaxPosition = globalSyntaxPositioN_
+        CI.SyntaxPosition = globalNextSyntaxPosition_
 
         ReDim Preserve C.Item(x)
         C.Item(x) = CI
@@ -39,14 +39,14 @@ Module Initialize_RepAdmin_DNS_Lookup_Data
         CI.Description = ""
         CI.SubCommandsCollection = InitializeRepAdminDNSLookupHostNameData()
         ' Both branch items share the same position.
-        CI.SyntaxPosition = globalSyntaxPositioN_
+        CI.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve C.Item(x)
         C.Item(x) = CI
 
         C.Count = x + 1
         ' Undoes the raise above, so callers get back the value they had. It must stay after both
         ' child initializers have run.
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
 
         Return C
 

@@ -1,7 +1,7 @@
 Module Initialize_RepAdmin_DNS_Lookup_Host_Name_Data
     ''' <summary>
     ''' Field list for the host name branch of "/dnslookup". InitializeRepAdminDNSLookupData calls
-    ''' it while globalSyntaxPositioN_ is raised by one.
+    ''' it while globalNextSyntaxPosition_ is raised by one.
     ''' </summary>
     Public Function InitializeRepAdminDNSLookupHostNameData() As MyCommandItemCollection
         'here we initialize the data for the  "/dnslookup" subcommand of "repadmin.exe" program
@@ -14,7 +14,7 @@ Module Initialize_RepAdmin_DNS_Lookup_Host_Name_Data
         Dim x As Integer = -1
         ' A copy of the raised global value, so this list's positions start one higher than the
         ' sibling-level items. The global itself is left alone.
-        Dim localSyntaxPositioN_ As Integer = globalSyntaxPositioN_
+        Dim localSyntaxPositioN_ As Integer = globalNextSyntaxPosition_
 
         'now list the commandItem
         '---------------------------------------------------------------------------
@@ -66,7 +66,7 @@ Module Initialize_RepAdmin_DNS_Lookup_Host_Name_Data
         CI.Index = x
         CI.DisplayName = "Home server DNS name"
         CI.Switch = "/homeserver:"
-        CI.InputControlType = InputControlTypeEnum.ComputerName
+        CI.InputControlType = InputControlTypeEnum.TextBox
         ' The switch ends with ":" and this flag is set, so the value is meant to follow it
         ' directly.
         CI.ConcatenateTextValueToPrevText = True
@@ -137,7 +137,7 @@ Module Initialize_RepAdmin_DNS_Lookup_Host_Name_Data
         CMi.PermanentBgColor = globalHelpItemBackgroundColoR_
         CMi.IsHelpItem = True
         ' Uses the base position rather than the incremented local one.
-        CMi.SyntaxPosition = globalSyntaxPositioN_
+        CMi.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve C.Item(x) : C.Item(x) = CMi
         ' The last index is 6 (items 0 to 6), so Count is 7.
         C.Count = x + 1

@@ -1,7 +1,7 @@
 Module Initialize_RepAdmin_DNS_Lookup_IP_Address_Data
     ''' <summary>
     ''' Field list for the IP address branch of "/dnslookup". InitializeRepAdminDNSLookupData calls
-    ''' it while globalSyntaxPositioN_ is raised by one.
+    ''' it while globalNextSyntaxPosition_ is raised by one.
     ''' </summary>
     Public Function InitializeRepAdminDNSLookupIPAddressData() As MyCommandItemCollection
         'here we initialize the data for the  "/dnslookup" subcommand of "repadmin.exe" program
@@ -14,7 +14,7 @@ Module Initialize_RepAdmin_DNS_Lookup_IP_Address_Data
         Dim x As Integer = -1
         ' This copy picks up the raised global, so the first field here sits at base + 2. The
         ' global is not changed.
-        Dim localSyntaxPositioN_ As Integer = globalSyntaxPositioN_
+        Dim localSyntaxPositioN_ As Integer = globalNextSyntaxPosition_
 
         'now list the commandItem
         '---------------------------------------------------------------------------
@@ -39,7 +39,7 @@ Module Initialize_RepAdmin_DNS_Lookup_IP_Address_Data
         CI.Index = x
         CI.DisplayName = "Home server DNS name"
         CI.Switch = "/homeserver:"
-        CI.InputControlType = InputControlTypeEnum.ComputerName
+        CI.InputControlType = InputControlTypeEnum.TextBox
         ' With a switch ending in ":" and this flag set, the value is meant to be attached
         ' directly after "/homeserver:".
         CI.ConcatenateTextValueToPrevText = True
@@ -109,7 +109,7 @@ Module Initialize_RepAdmin_DNS_Lookup_IP_Address_Data
         CMi.PermanentBgColor = globalHelpItemBackgroundColoR_
         CMi.IsHelpItem = True
         ' Takes the base position, not the local one.
-        CMi.SyntaxPosition = globalSyntaxPositioN_
+        CMi.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve C.Item(x) : C.Item(x) = CMi
         ' The last index is 5 (items 0 to 5), so Count is 6.
         C.Count = x + 1

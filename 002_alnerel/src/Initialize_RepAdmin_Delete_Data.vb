@@ -14,7 +14,7 @@ Module Initialize_RepAdmin_Delete_Data
 
         ' Raised before the child lists are built and lowered again before returning, as in the
         ' add menu.
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
 
         '     REPSFROM
         Item2 = InitializeMyCommandItem()
@@ -26,7 +26,7 @@ Module Initialize_RepAdmin_Delete_Data
         ' Built while the level is raised, so the child positions start one step deeper.
         Item2.SubCommandsCollection = InitializeRepAdminDeleteRepsFromData()
 
-        Item2.SyntaxPosition = globalSyntaxPositioN_
+        Item2.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
         CommandItemsCollection2.Item(ItemIndex) = Item2
 
@@ -38,14 +38,14 @@ Module Initialize_RepAdmin_Delete_Data
         Item2.Description = "Delete the Reps-To attribute on the domain controller for the specified naming context."
         Item2.Switch = "/delrepsto"
         Item2.SubCommandsCollection = InitializeRepAdminDeleteRepsToData()
-        Item2.SyntaxPosition = globalSyntaxPositioN_
+        Item2.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
         CommandItemsCollection2.Item(ItemIndex) = Item2
 
         ' Two entries, so Count is 2.
         CommandItemsCollection2.Count = ItemIndex + 1
 
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
 
         Return CommandItemsCollection2
     End Function

@@ -14,9 +14,9 @@ Module Initialize_RepAdmin_Delete_RepsFrom_Data
 
         Dim CI As New MyCommandItem
         Dim x As Integer = -1
-        ' Works on a copy, so globalSyntaxPositioN_ stays unchanged for other modules. Positions
+        ' Works on a copy, so globalNextSyntaxPosition_ stays unchanged for other modules. Positions
         ' here count up from one above it, in listing order.
-        Dim localSyntaxPositioN_ As Integer = globalSyntaxPositioN_
+        Dim localSyntaxPositioN_ As Integer = globalNextSyntaxPosition_
 
         'now list the commandItem
         '---------------------------------------------------------------------------
@@ -104,7 +104,7 @@ Module Initialize_RepAdmin_Delete_RepsFrom_Data
         CI.Index = x
         CI.DisplayName = "Home server DNS name"
         CI.Switch = "/homeserver:"
-        CI.InputControlType = InputControlTypeEnum.ComputerName
+        CI.InputControlType = InputControlTypeEnum.TextBox
         ' The switch ends with a colon and this flag is set, so the value is meant to follow
         ' "/homeserver:" directly.
         CI.ConcatenateTextValueToPrevText = True
@@ -175,7 +175,7 @@ Module Initialize_RepAdmin_Delete_RepsFrom_Data
         CMi.IsHelpItem = True
         ' Unlike every other item here, the help item takes the base position rather than the
         ' incremented local one.
-        CMi.SyntaxPosition = globalSyntaxPositioN_
+        CMi.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve C.Item(x) : C.Item(x) = CMi
         ' The last index is 10 (eleven items, 0 to 10), so Count is 11.
         C.Count = x + 1

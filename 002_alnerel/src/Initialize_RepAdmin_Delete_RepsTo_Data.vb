@@ -16,7 +16,7 @@ Module Initialize_RepAdmin_Delete_RepsTo_Data
         Dim x As Integer = -1
         ' A copy, so the shared position is not moved by this module. Field positions run upward
         ' from one above it.
-        Dim localSyntaxPositioN_ As Integer = globalSyntaxPositioN_
+        Dim localSyntaxPositioN_ As Integer = globalNextSyntaxPosition_
 
         'now list the commandItem
         '---------------------------------------------------------------------------
@@ -82,7 +82,7 @@ Module Initialize_RepAdmin_Delete_RepsTo_Data
         CI.Index = x
         CI.DisplayName = "Home server DNS name"
         CI.Switch = "/homeserver:"
-        CI.InputControlType = InputControlTypeEnum.ComputerName
+        CI.InputControlType = InputControlTypeEnum.TextBox
         ' With this flag and a switch ending in ":", the value is meant to come right after
         ' "/homeserver:".
         CI.ConcatenateTextValueToPrevText = True
@@ -156,7 +156,7 @@ Module Initialize_RepAdmin_Delete_RepsTo_Data
         CMi.PermanentBgColor = globalHelpItemBackgroundColoR_
         CMi.IsHelpItem = True
         ' The help item keeps the base position rather than the raised local one.
-        CMi.SyntaxPosition = globalSyntaxPositioN_
+        CMi.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve C.Item(x) : C.Item(x) = CMi
         ' The last index is 8 (items 0 to 8), so Count is 9.
         C.Count = x + 1

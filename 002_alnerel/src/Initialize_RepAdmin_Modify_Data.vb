@@ -19,7 +19,7 @@ Module Initialize_RepAdmin_Modify_Data
         ' the first field gets B + 1 and Retry gets B + 11.
         p = -1
         q = _
-        globalSyntaxPositioN_
+        globalNextSyntaxPosition_
         ' The three leading fields have no switch and are marked required. Only their
         ' SyntaxPosition places them in the command, so keep them ahead of the switch fields.
         MyItem = InitializeMyCommandItem()
@@ -29,7 +29,7 @@ Module Initialize_RepAdmin_Modify_Data
         MyItem.DisplayName = "Naming context"
         MyItem.AutoQuote = True
         MyItem.IsRequired = True
-        MyItem.InputControlType = InputControlTypeStruct.Text
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.PermanentBgColor = _
         globalItemGroup_4_BackgroundColoR_
         MyItem.SyntaxPosition = q
@@ -46,7 +46,7 @@ Module Initialize_RepAdmin_Modify_Data
         MyItem.DisplayName = "Destination DSA"
         MyItem.AutoQuote = True
         MyItem.IsRequired = True
-        MyItem.InputControlType = InputControlTypeStruct.Text
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.PermanentBgColor = _
         globalItemGroup_1_BackgroundColoR_
         MyItem.SyntaxPosition = q
@@ -61,7 +61,7 @@ Module Initialize_RepAdmin_Modify_Data
         MyItem.DisplayName = "Source GUID"
         MyItem.AutoQuote = True
         MyItem.IsRequired = True
-        MyItem.InputControlType = InputControlTypeStruct.Text
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.PermanentBgColor = _
         globalItemGroup_1_BackgroundColoR_
         MyItem.SyntaxPosition = q
@@ -75,7 +75,7 @@ Module Initialize_RepAdmin_Modify_Data
         MyItem.Index = p
         MyItem.DisplayName = "Read-only partition"
         MyItem.Switch = "/readonly"
-        MyItem.InputControlType = InputControlTypeStruct.CheckBox
+        MyItem.InputControlType = InputControlTypeEnum.CheckBox
         MyItem.PermanentBgColor = _
         globalItemGroup_4_BackgroundColoR_
         MyItem.SyntaxPosition = q
@@ -91,7 +91,7 @@ Module Initialize_RepAdmin_Modify_Data
         MyItem.Switch = "/srcdsaaddr:"
         MyItem.AutoQuote = True
         MyItem.ConcatenateTextValueToPrevText = True
-        MyItem.InputControlType = InputControlTypeStruct.Text
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.PermanentBgColor = _
         globalItemGroup_1_BackgroundColoR_
         MyItem.SyntaxPosition = q
@@ -107,7 +107,7 @@ Module Initialize_RepAdmin_Modify_Data
         MyItem.Switch = "/transportdn:"
         MyItem.AutoQuote = True
         MyItem.ConcatenateTextValueToPrevText = True
-        MyItem.InputControlType = InputControlTypeStruct.Text
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.PermanentBgColor = _
         globalItemGroup_1_BackgroundColoR_
         MyItem.SyntaxPosition = q
@@ -120,7 +120,7 @@ Module Initialize_RepAdmin_Modify_Data
         q += 1
         MyItem.Index = p
         MyItem.DisplayName = "Nbr flag option"
-        MyItem.InputControlType = InputControlTypeStruct.ComboBox
+        MyItem.InputControlType = InputControlTypeEnum.ComboBox
         MyItem.AutoQuote = True
         ' The (True, True) call is made once before a combo's entries. Each entry then takes the
         ' value returned by its own (False, False) call, made in the order the entries are added.
@@ -143,7 +143,7 @@ Module Initialize_RepAdmin_Modify_Data
         MyItem.Index = p
         MyItem.DisplayName = "Home server DNS name"
         MyItem.Switch = "/homeserver:"
-        MyItem.InputControlType = InputControlTypeStruct.MachineTextBox
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.ConcatenateTextValueToPrevText = True
         MyItem.PermanentBgColor = _
         globalItemGroup_1_BackgroundColoR_
@@ -163,7 +163,7 @@ Module Initialize_RepAdmin_Modify_Data
         ' the options command. Keep them equal in both places.
         MyItem.SharedValuesGroupIndex = 5
         MyItem.ConcatenateTextValueToPrevText = True
-        MyItem.InputControlType = InputControlTypeStruct.Text
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         MyItem.PermanentBgColor = _
         globalItemGroup_3_BackgroundColoR_
@@ -184,7 +184,7 @@ Module Initialize_RepAdmin_Modify_Data
         MyItem.SharedValuesGroupIndex = 6
         MyItem.IsRequired = True
         MyItem.ConcatenateTextValueToPrevText = True
-        MyItem.InputControlType = InputControlTypeStruct.Text
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.IsPassword = True
         MyItem.PermanentBgColor = _
         globalItemGroup_3_BackgroundColoR_
@@ -199,7 +199,7 @@ Module Initialize_RepAdmin_Modify_Data
         MyItem.Index = p
         MyItem.DisplayName = "Retry failed DC binding"
         MyItem.Switch = "/retry"
-        MyItem.InputControlType = InputControlTypeStruct.CheckBox
+        MyItem.InputControlType = InputControlTypeEnum.CheckBox
         MyItem.SharedValuesGroupIndex = 74
         MyItem.PermanentBgColor = _
         globalItemGroup_3_BackgroundColoR_
@@ -228,7 +228,7 @@ Module Initialize_RepAdmin_Modify_Data
         ' Help gets the base position itself, not q. Its position is therefore lower than every
         ' input field's, which run from B + 1 to B + 11.
         MyItem.SyntaxPosition = _
-        globalSyntaxPositioN_
+        globalNextSyntaxPosition_
         ReDim Preserve InitializeRepAdminModifyData.Item( _
             p)
         InitializeRepAdminModifyData.Item(p) = _

@@ -18,13 +18,13 @@ Module Initialize_RepAdmin_Options_Data
         ' before each field, so the first field gets base + 1.
         m_CtrList = -1
         SyntaxPos = _
-        globalSyntaxPositioN_
+        globalNextSyntaxPosition_
         MyItem = InitializeMyCommandItem()
         m_CtrList += 1
         SyntaxPos += 1
         MyItem.Index = m_CtrList
         MyItem.DisplayName = "DC/DSA_List"
-        MyItem.InputControlType = InputControlTypeStruct.ComboBox
+        MyItem.InputControlType = InputControlTypeEnum.ComboBox
         MyItem.AutoQuote = True
         ' The entry values are prefixes such as site: and nc:. Later fields match these exact
         ' strings in their dependency policies, so editing a value here means editing those
@@ -71,7 +71,7 @@ Module Initialize_RepAdmin_Options_Data
         ' The policy names the site: value from the list above, which ties this field to that
         ' choice.
         MyItem.DependencyPolicies = "site:^1~2"
-        MyItem.InputControlType = InputControlTypeStruct.Text
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.AutoQuote = True
         MyItem.IsRequired = True
         MyItem.ConcatenateTextValueToPrevText = True
@@ -90,7 +90,7 @@ Module Initialize_RepAdmin_Options_Data
         ' There is one policy entry for each NC-based choice: nc:, pnc: and mnc:. All three must
         ' keep matching the list values.
         MyItem.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-        MyItem.InputControlType = InputControlTypeStruct.Text
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.AutoQuote = True
         MyItem.IsRequired = True
         MyItem.ConcatenateTextValueToPrevText = True
@@ -109,7 +109,7 @@ Module Initialize_RepAdmin_Options_Data
         ' Only fsmo_pdc:, fsmo_rid:, fsmo_im: and fsmo_istg: are named here. The fsmo_dnm: and
         ' fsmo_schema: values from the list do not appear in this policy.
         MyItem.DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-        MyItem.InputControlType = InputControlTypeStruct.Text
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.AutoQuote = True
         MyItem.ConcatenateTextValueToPrevText = True
         MyItem.PermanentBgColor = _
@@ -124,7 +124,7 @@ Module Initialize_RepAdmin_Options_Data
         SyntaxPos += 1
         MyItem.Index = m_CtrList
         MyItem.DisplayName = "Global catalog server"
-        MyItem.InputControlType = InputControlTypeStruct.ComboBox
+        MyItem.InputControlType = InputControlTypeEnum.ComboBox
         MyItem.AutoQuote = True
         ' The values come in +/- pairs. The + form sets the named option on the domain controller
         ' and the - form clears it.
@@ -146,7 +146,7 @@ Module Initialize_RepAdmin_Options_Data
         SyntaxPos += 1
         MyItem.Index = m_CtrList
         MyItem.DisplayName = "Inbound replication"
-        MyItem.InputControlType = InputControlTypeStruct.ComboBox
+        MyItem.InputControlType = InputControlTypeEnum.ComboBox
         MyItem.AutoQuote = True
         ' The flag itself disables replication, so "Disable" sets it with + and "Enable" clears it
         ' with -. Swapping the values would invert the effect of each label. The same holds for
@@ -169,7 +169,7 @@ Module Initialize_RepAdmin_Options_Data
         SyntaxPos += 1
         MyItem.Index = m_CtrList
         MyItem.DisplayName = "Outbound replication"
-        MyItem.InputControlType = InputControlTypeStruct.ComboBox
+        MyItem.InputControlType = InputControlTypeEnum.ComboBox
         MyItem.AutoQuote = True
         IncrementComboIndex(True, True)
         SetComboBoxData(MyItem.ComboBoxItems, "Disable", "+DISABLE_OUTBOUND_REPL", _
@@ -189,7 +189,7 @@ Module Initialize_RepAdmin_Options_Data
         SyntaxPos += 1
         MyItem.Index = m_CtrList
         MyItem.DisplayName = "translate connection objects into replication links"
-        MyItem.InputControlType = InputControlTypeStruct.ComboBox
+        MyItem.InputControlType = InputControlTypeEnum.ComboBox
         MyItem.AutoQuote = True
         IncrementComboIndex(True, True)
         SetComboBoxData(MyItem.ComboBoxItems, "Disable", "+DISABLE_NTDSCONN_XLATE", _
@@ -210,7 +210,7 @@ Module Initialize_RepAdmin_Options_Data
         MyItem.Index = m_CtrList
         MyItem.DisplayName = "Home server DNS name"
         MyItem.Switch = "/homeserver:"
-        MyItem.InputControlType = InputControlTypeStruct.MachineTextBox
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.ConcatenateTextValueToPrevText = True
         MyItem.PermanentBgColor = _
         globalItemGroup_1_BackgroundColoR_
@@ -230,7 +230,7 @@ Module Initialize_RepAdmin_Options_Data
         ' modify command. Keep them equal in both places.
         MyItem.SharedValuesGroupIndex = 5
         MyItem.ConcatenateTextValueToPrevText = True
-        MyItem.InputControlType = InputControlTypeStruct.Text
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         MyItem.PermanentBgColor = _
         globalItemGroup_3_BackgroundColoR_
@@ -251,7 +251,7 @@ Module Initialize_RepAdmin_Options_Data
         MyItem.SharedValuesGroupIndex = 6
         MyItem.IsRequired = True
         MyItem.ConcatenateTextValueToPrevText = True
-        MyItem.InputControlType = InputControlTypeStruct.Text
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.IsPassword = True
         MyItem.PermanentBgColor = _
         globalItemGroup_3_BackgroundColoR_
@@ -266,7 +266,7 @@ Module Initialize_RepAdmin_Options_Data
         MyItem.Index = m_CtrList
         MyItem.DisplayName = "Retry failed DC binding"
         MyItem.Switch = "/retry"
-        MyItem.InputControlType = InputControlTypeStruct.CheckBox
+        MyItem.InputControlType = InputControlTypeEnum.CheckBox
         MyItem.SharedValuesGroupIndex = 74
         MyItem.PermanentBgColor = _
         globalItemGroup_3_BackgroundColoR_
@@ -297,7 +297,7 @@ Module Initialize_RepAdmin_Options_Data
         ' Help gets the base position itself, not SyntaxPos. Its position is therefore lower than
         ' every input field's, which run from B + 1 to B + 12.
         MyItem.SyntaxPosition = _
-        globalSyntaxPositioN_
+        globalNextSyntaxPosition_
         ReDim Preserve InitializeRepAdminOptionsData.Item( _
             m_CtrList)
         InitializeRepAdminOptionsData.Item(m_CtrList) = _

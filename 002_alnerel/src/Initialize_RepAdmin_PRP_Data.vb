@@ -13,14 +13,14 @@ Module Initialize_RepAdmin_PRP_Data
             Dim newData As New MyCommandItem
 
             Dim enumeratorIndex As Integer = -1
-            Dim syntaxPositionIndex As Integer = globalSyntaxPositioN_
+            Dim syntaxPositionIndex As Integer = globalNextSyntaxPosition_
 
             newData = InitializeMyCommandItem()
             enumeratorIndex += 1 : syntaxPositionIndex += 1
             With newData
                 .Index = enumeratorIndex
                 .DisplayName = "Operation"
-                .InputControlType = clsComboBoxDataType
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 .AutoQuote = True
 
@@ -46,7 +46,7 @@ Module Initialize_RepAdmin_PRP_Data
                 ' The RODC name is required and has no switch, so it is placed only by its
                 ' position right after Operation.
                 .DisplayName = "RODC name"
-                .InputControlType = clsNormalTextType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -63,7 +63,7 @@ Module Initialize_RepAdmin_PRP_Data
                 ' Group name, No auth2 cleanup and Move only users or computers all depend on
                 ' "move".
                 .DependencyPolicies = "move^1~2"
-                .InputControlType = clsNormalTextType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -79,7 +79,7 @@ Module Initialize_RepAdmin_PRP_Data
                 .DisplayName = "No auth2 cleanup"
                 .Switch = "/noauth2cleanup"
                 .DependencyPolicies = "move^1~2"
-                .InputControlType = clsOneLineCheckBoxType
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPositionIndex
             End With
@@ -92,7 +92,7 @@ Module Initialize_RepAdmin_PRP_Data
                 .Index = enumeratorIndex
                 .DisplayName = "Move only users or computers"
                 .DependencyPolicies = "move^1~2"
-                .InputControlType = clsComboBoxDataType
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 IncrementComboIndex(True, True)
                 ' Each value here is itself a switch, so the chosen entry supplies the switch
@@ -115,7 +115,7 @@ Module Initialize_RepAdmin_PRP_Data
                 .DependencyPolicies = "view^1~2"
                 ' Offers fixed list keywords and also a user browse dialog. It is not marked
                 ' required.
-                .InputControlType = clsComboBoxDataType
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Users
                 .AutoQuote = True
 
@@ -142,7 +142,7 @@ Module Initialize_RepAdmin_PRP_Data
                 .DisplayName = "Principal"
                 .Switch = "allow"
                 .DependencyPolicies = "add^1~2"
-                .InputControlType = clsNormalTextType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -161,7 +161,7 @@ Module Initialize_RepAdmin_PRP_Data
                 ' Names the Switch of the "Delete all auth2 principals" item with "-" appended.
                 ' That item's list names "allow" the same way, so the pair point at each other.
                 .ExclusiveList = "auth2 /all-"
-                .InputControlType = clsComboBoxDataType
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Users
                 .IsRequired = True
                 .AutoQuote = True
@@ -187,7 +187,7 @@ Module Initialize_RepAdmin_PRP_Data
                 .Switch = "auth2 /all"
                 .DependencyPolicies = "delete^1~2"
                 .ExclusiveList = "allow-"
-                .InputControlType = clsOneLineCheckBoxType
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -206,7 +206,7 @@ Module Initialize_RepAdmin_PRP_Data
                 ' Groups 5, 6 and 74 match the same items in the other RepAdmin builders.
                 .SharedValuesGroupIndex = 5
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = clsNormalTextType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Users
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = syntaxPositionIndex
@@ -225,7 +225,7 @@ Module Initialize_RepAdmin_PRP_Data
                 .SharedValuesGroupIndex = 6
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = clsNormalTextType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsPassword = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = syntaxPositionIndex
@@ -239,7 +239,7 @@ Module Initialize_RepAdmin_PRP_Data
                 .Index = enumeratorIndex
                 .DisplayName = "Retry failed DC binding"
                 .Switch = "/retry"
-                .InputControlType = clsOneLineCheckBoxType
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .SharedValuesGroupIndex = 74
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = syntaxPositionIndex
@@ -258,7 +258,7 @@ Module Initialize_RepAdmin_PRP_Data
                 .IsHelpItem = True
                 ' As in the other builders, the help item takes the base position rather than base
                 ' + 13.
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
             End With
             ReDim Preserve .Item(enumeratorIndex)
             .Item(enumeratorIndex) = helpItem

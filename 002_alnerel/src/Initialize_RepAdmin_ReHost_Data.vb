@@ -19,7 +19,7 @@ Module Initialize_RepAdmin_ReHost_Data
         Dim iIndex As Integer = -1
         ' This is a local copy of the global, so this list starts one position after the caller's
         ' and the global itself is not changed.
-        Dim iSyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim iSyntaxPosition As Integer = globalNextSyntaxPosition_
         With CmdItms
 
             'DSA (mandatory)
@@ -157,7 +157,7 @@ Module Initialize_RepAdmin_ReHost_Data
             NewHelpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
             NewHelpItem.IsHelpItem = True
             ' This uses the global position, not iSyntaxPosition.
-            NewHelpItem.SyntaxPosition = globalSyntaxPositioN_
+            NewHelpItem.SyntaxPosition = globalNextSyntaxPosition_
             ReDim Preserve .Item(iIndex)
             .Item(iIndex) = NewHelpItem
 

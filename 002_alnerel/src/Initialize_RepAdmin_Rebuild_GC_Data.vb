@@ -12,18 +12,18 @@ Module Initialize_RepAdmin_Rebuild_GC_Data
             Dim newData As New MyCommandItem
 
             Dim enumeratorIndex As Integer = -1
-            Dim syntaxPositionIndex As Integer = globalSyntaxPositioN_
+            Dim syntaxPositionIndex As Integer = globalNextSyntaxPosition_
 
             newData = InitializeMyCommandItem()
             enumeratorIndex += 1 : syntaxPositionIndex += 1
             With newData
                 .Index = enumeratorIndex
-                ' DC has no switch, so only its SyntaxPosition, globalSyntaxPositioN_ + 1, places
+                ' DC has no switch, so only its SyntaxPosition, globalNextSyntaxPosition_ + 1, places
                 ' its text.
                 .DisplayName = "DC"
                 .AutoQuote = True
                 .IsRequired = True
-                .InputControlType = clsNormalTextType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxPosition = syntaxPositionIndex
             End With
@@ -36,7 +36,7 @@ Module Initialize_RepAdmin_Rebuild_GC_Data
                 .Index = enumeratorIndex
                 .DisplayName = "Home server DNS name"
                 .Switch = "/homeserver:"
-                .InputControlType = clsConnectionDataType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPositionIndex
@@ -55,7 +55,7 @@ Module Initialize_RepAdmin_Rebuild_GC_Data
                 ' builders.
                 .SharedValuesGroupIndex = 5
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = clsNormalTextType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Users
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = syntaxPositionIndex
@@ -74,7 +74,7 @@ Module Initialize_RepAdmin_Rebuild_GC_Data
                 .SharedValuesGroupIndex = 6
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = clsNormalTextType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsPassword = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = syntaxPositionIndex
@@ -88,7 +88,7 @@ Module Initialize_RepAdmin_Rebuild_GC_Data
                 .Index = enumeratorIndex
                 .DisplayName = "Retry failed DC binding"
                 .Switch = "/retry"
-                .InputControlType = clsOneLineCheckBoxType
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .SharedValuesGroupIndex = 74
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = syntaxPositionIndex
@@ -106,7 +106,7 @@ Module Initialize_RepAdmin_Rebuild_GC_Data
                 .PermanentBgColor = globalHelpItemBackgroundColoR_
                 .IsHelpItem = True
                 ' The help item uses the base position rather than base + 6.
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
             End With
             ReDim Preserve .Item(enumeratorIndex)
             .Item(enumeratorIndex) = helpItem

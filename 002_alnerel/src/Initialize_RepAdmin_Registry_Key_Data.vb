@@ -14,17 +14,17 @@ Module Initialize_RepAdmin_Registry_Key_Data
             Dim newData As New MyCommandItem
 
             ' Both counters advance before each item is filled. The first item gets Index 0 and
-            ' SyntaxPosition globalSyntaxPositioN_ + 1. The tenth gets Index 9 and base + 10.
+            ' SyntaxPosition globalNextSyntaxPosition_ + 1. The tenth gets Index 9 and base + 10.
             ' Moving an item changes both numbers for it and for every item after it.
             Dim enumeratorIndex As Integer = -1
-            Dim syntaxPositionIndex As Integer = globalSyntaxPositioN_
+            Dim syntaxPositionIndex As Integer = globalNextSyntaxPosition_
 
             newData = InitializeMyCommandItem()
             enumeratorIndex += 1 : syntaxPositionIndex += 1
             With newData
                 .Index = enumeratorIndex
                 .DisplayName = "DSA_List"
-                .InputControlType = clsComboBoxDataType
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 .AutoQuote = True
 
@@ -64,7 +64,7 @@ Module Initialize_RepAdmin_Registry_Key_Data
                 ' The dependency key is the exact choice value "site:", colon included. Renaming
                 ' that value without changing this string breaks the link.
                 .DependencyPolicies = "site:^1~2"
-                .InputControlType = clsNormalTextType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 ' This text is concatenated onto the previous value, so the site name follows the
@@ -84,7 +84,7 @@ Module Initialize_RepAdmin_Registry_Key_Data
                 ' There is one comma-separated entry per choice value it depends on: nc:, pnc: and
                 ' mnc:.
                 .DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-                .InputControlType = clsNormalTextType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -102,7 +102,7 @@ Module Initialize_RepAdmin_Registry_Key_Data
                 ' Unlike Site name and NC, this item is not required. Its policy names four of the
                 ' FSMO choice values.
                 .DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-                .InputControlType = clsNormalTextType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -116,7 +116,7 @@ Module Initialize_RepAdmin_Registry_Key_Data
             With newData
                 .Index = enumeratorIndex
                 .DisplayName = "Key setting"
-                .InputControlType = clsComboBoxDataType
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 .AutoQuote = True
                 IncrementComboIndex(True, True)
@@ -141,7 +141,7 @@ Module Initialize_RepAdmin_Registry_Key_Data
                 ' by SyntaxPosition.
                 .DisplayName = "Value"
                 .AutoQuote = True
-                .InputControlType = clsNormalTextType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxPosition = syntaxPositionIndex
             End With
@@ -154,7 +154,7 @@ Module Initialize_RepAdmin_Registry_Key_Data
                 .Index = enumeratorIndex
                 .DisplayName = "Home server DNS name"
                 .Switch = "/homeserver:"
-                .InputControlType = clsConnectionDataType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPositionIndex
@@ -173,7 +173,7 @@ Module Initialize_RepAdmin_Registry_Key_Data
                 ' in each RepAdmin builder shown. Keep them matched across these files.
                 .SharedValuesGroupIndex = 5
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = clsNormalTextType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Users
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = syntaxPositionIndex
@@ -193,7 +193,7 @@ Module Initialize_RepAdmin_Registry_Key_Data
                 .SharedValuesGroupIndex = 6
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = clsNormalTextType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsPassword = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = syntaxPositionIndex
@@ -207,7 +207,7 @@ Module Initialize_RepAdmin_Registry_Key_Data
                 .Index = enumeratorIndex
                 .DisplayName = "Retry failed DC binding"
                 .Switch = "/retry"
-                .InputControlType = clsOneLineCheckBoxType
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .SharedValuesGroupIndex = 74
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = syntaxPositionIndex
@@ -225,9 +225,9 @@ Module Initialize_RepAdmin_Registry_Key_Data
                 .ExecuteOnDBLClick = True
                 .PermanentBgColor = globalHelpItemBackgroundColoR_
                 .IsHelpItem = True
-                ' The help item takes globalSyntaxPositioN_ itself, which is lower than every
+                ' The help item takes globalNextSyntaxPosition_ itself, which is lower than every
                 ' other item here, even though the counter still advanced.
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
             End With
             ReDim Preserve .Item(enumeratorIndex)
             .Item(enumeratorIndex) = helpItem

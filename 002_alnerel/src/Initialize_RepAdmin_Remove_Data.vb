@@ -18,7 +18,7 @@ Module Initialize_RepAdmin_Remove_Data
             ' This must be raised before the leaf builders run, because they start their positions
             ' from this global. For example, an entry value of 3 puts both switches at 4 and the
             ' first leaf items at 5.
-            globalSyntaxPositioN_ += 1
+            globalNextSyntaxPosition_ += 1
 
             '////////////////////////////////////////////////
             NewCmdItem = InitializeMyCommandItem()
@@ -35,7 +35,7 @@ Module Initialize_RepAdmin_Remove_Data
             ' this switch.
             NewCmdItem.SubCommandsCollection = _
             InitializeRepAdminRemoveLingeringObjectsData()
-            NewCmdItem.SyntaxPosition = globalSyntaxPositioN_
+            NewCmdItem.SyntaxPosition = globalNextSyntaxPosition_
             ReDim Preserve .Item(iIndex)
             .Item(iIndex) = NewCmdItem
 
@@ -48,14 +48,14 @@ Module Initialize_RepAdmin_Remove_Data
             NewCmdItem.Switch = "/removesources"
             NewCmdItem.SubCommandsCollection = _
             InitializeRepAdminRemoveSourcesData()
-            NewCmdItem.SyntaxPosition = globalSyntaxPositioN_
+            NewCmdItem.SyntaxPosition = globalNextSyntaxPosition_
             ReDim Preserve .Item(iIndex)
             .Item(iIndex) = NewCmdItem
 
             .Count = iIndex + 1
             ' This restores the global to its entry value so later builders are not shifted. It
             ' must stay paired with the increment above.
-            globalSyntaxPositioN_ -= 1
+            globalNextSyntaxPosition_ -= 1
 
         End With
         Return CmdItms

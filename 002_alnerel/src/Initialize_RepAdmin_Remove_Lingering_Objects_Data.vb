@@ -14,7 +14,7 @@ Module Initialize_RepAdmin_Remove_Lingering_Objects_Data
         Dim NewHelpItem As MyCommandItem
         Dim iIndex As Integer = -1
         ' This is a local copy of the global, which is left unchanged here.
-        Dim iSyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim iSyntaxPosition As Integer = globalNextSyntaxPosition_
         With CmdItms
 
             'Destination DSA_List (mandatory combo box list with possible textbox)
@@ -233,7 +233,7 @@ Module Initialize_RepAdmin_Remove_Lingering_Objects_Data
             NewHelpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
             NewHelpItem.IsHelpItem = True
             ' This uses the global position, not iSyntaxPosition.
-            NewHelpItem.SyntaxPosition = globalSyntaxPositioN_
+            NewHelpItem.SyntaxPosition = globalNextSyntaxPosition_
             ReDim Preserve .Item(iIndex)
             .Item(iIndex) = NewHelpItem
 

@@ -23,7 +23,7 @@ Module Initialize_RepAdmin_Remove_Sources_Data
         ' The base comes from the global, which the replication menu raises by one before calling
         ' here. Each option takes the next position: a base of 3 puts DSA_List at 4 and Retry at
         ' 12.
-        Dim syntaxpos As Integer = globalSyntaxPositioN_
+        Dim syntaxpos As Integer = globalNextSyntaxPosition_
 
         '//------------------------------------------------------------------------------------------
         oItem = InitializeMyCommandItem()
@@ -32,7 +32,7 @@ Module Initialize_RepAdmin_Remove_Sources_Data
 
         oItem.Index = counter
         oItem.DisplayName = "DSA_List"
-        oItem.InputControlType = TypeOfControl.TextBoxCombo
+        oItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         oItem.IsRequired = True
         oItem.AutoQuote = True
 
@@ -71,7 +71,7 @@ Module Initialize_RepAdmin_Remove_Sources_Data
         oItem.DisplayName = "Site name"
         ' Tied to the "site:" value of DSA_List and placed directly after it.
         oItem.DependencyPolicies = "site:^1~2"
-        oItem.InputControlType = TypeOfControl.TextBoxEdit
+        oItem.InputControlType = InputControlTypeEnum.TextBox
         oItem.AutoQuote = True
         oItem.IsRequired = True
         oItem.ConcatenateTextValueToPrevText = True
@@ -90,7 +90,7 @@ Module Initialize_RepAdmin_Remove_Sources_Data
         oItem.DisplayName = "NC"
         ' Covers the three list values that name a naming context: nc:, pnc: and mnc:.
         oItem.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-        oItem.InputControlType = TypeOfControl.TextBoxEdit
+        oItem.InputControlType = InputControlTypeEnum.TextBox
         oItem.AutoQuote = True
         oItem.IsRequired = True
         oItem.ConcatenateTextValueToPrevText = True
@@ -110,7 +110,7 @@ Module Initialize_RepAdmin_Remove_Sources_Data
         ' Lists only fsmo_pdc, fsmo_rid, fsmo_im and fsmo_istg, so fsmo_dnm: and fsmo_schema:
         ' match no policy here. Unlike the site and NC fields, this field is not marked required.
         oItem.DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-        oItem.InputControlType = TypeOfControl.TextBoxEdit
+        oItem.InputControlType = InputControlTypeEnum.TextBox
         oItem.AutoQuote = True
         oItem.ConcatenateTextValueToPrevText = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -130,7 +130,7 @@ Module Initialize_RepAdmin_Remove_Sources_Data
         oItem.DisplayName = "Naming context"
         oItem.AutoQuote = True
         oItem.IsRequired = True
-        oItem.InputControlType = TypeOfControl.TextBoxEdit
+        oItem.InputControlType = InputControlTypeEnum.TextBox
         oItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         oItem.SyntaxPosition = syntaxpos
 
@@ -145,7 +145,7 @@ Module Initialize_RepAdmin_Remove_Sources_Data
         oItem.Index = counter
         oItem.DisplayName = "Home server DNS name"
         oItem.Switch = "/homeserver:"
-        oItem.InputControlType = TypeOfControl.TextBoxComboFocusable
+        oItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         oItem.ConcatenateTextValueToPrevText = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = syntaxpos
@@ -164,9 +164,9 @@ Module Initialize_RepAdmin_Remove_Sources_Data
         oItem.AutoQuote = True
         ' /u:, /pw: and /retry use the same SharedValuesGroupIndex values as the matching items of
         ' the auth mode list.
-        oItem.SharedValuesGroupIndex = TabSharedValuesGroupEnum.eRepadmin_u
+        oItem.SharedValuesGroupIndex = SharedValuesGroupsStruct.eRepadmin_u
         oItem.ConcatenateTextValueToPrevText = True
-        oItem.InputControlType = TypeOfControl.TextBoxEdit
+        oItem.InputControlType = InputControlTypeEnum.TextBox
         oItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         oItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         oItem.SyntaxPosition = syntaxpos
@@ -185,10 +185,10 @@ Module Initialize_RepAdmin_Remove_Sources_Data
         ' the same change here.
         oItem.DependencyPolicies = "/u:^1~2"
         oItem.Switch = "/pw:"
-        oItem.SharedValuesGroupIndex = TabSharedValuesGroupEnum.eRepadmin_pw
+        oItem.SharedValuesGroupIndex = SharedValuesGroupsStruct.eRepadmin_pw
         oItem.IsRequired = True
         oItem.ConcatenateTextValueToPrevText = True
-        oItem.InputControlType = TypeOfControl.TextBoxEdit
+        oItem.InputControlType = InputControlTypeEnum.TextBox
         oItem.IsPassword = True
         oItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         oItem.SyntaxPosition = syntaxpos
@@ -204,8 +204,8 @@ Module Initialize_RepAdmin_Remove_Sources_Data
         oItem.Index = counter
         oItem.DisplayName = "Retry failed DC binding"
         oItem.Switch = "/retry"
-        oItem.InputControlType = TypeOfControl.CheckBox
-        oItem.SharedValuesGroupIndex = TabSharedValuesGroupEnum.eRepadmin_retry
+        oItem.InputControlType = InputControlTypeEnum.CheckBox
+        oItem.SharedValuesGroupIndex = SharedValuesGroupsStruct.eRepadmin_retry
         oItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         oItem.SyntaxPosition = syntaxpos
 
@@ -228,7 +228,7 @@ Module Initialize_RepAdmin_Remove_Sources_Data
         oHelpItem.IsHelpItem = True
         ' Uses the base position, not syntaxpos, so Help sits at the parent's position instead of
         ' following Retry.
-        oHelpItem.SyntaxPosition = globalSyntaxPositioN_
+        oHelpItem.SyntaxPosition = globalNextSyntaxPosition_
 
         ReDim Preserve RetCode.Item(counter)
         RetCode.Item(counter) = oHelpItem

@@ -20,7 +20,7 @@ Module Initialize_RepAdmin_Replicate_Data
 
         ' The three sub-list builders run while the global is one higher, so anything they read
         ' from it sees the raised value. All three entries share that raised position.
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ + 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ + 1
 
         '//------------------------------------------------------------------------------------------
         oItem = InitializeMyCommandItem()
@@ -31,7 +31,7 @@ Module Initialize_RepAdmin_Replicate_Data
         oItem.Description = "Start a replication event for the directory partition between the source and destination domain controllers"
         oItem.Switch = "/replicate"
         oItem.SubCommandsCollection = InitializeRepAdminReplicatePartitionData()
-        oItem.SyntaxPosition = globalSyntaxPositioN_
+        oItem.SyntaxPosition = globalNextSyntaxPosition_
 
         ReDim Preserve RetCode.Item(counter)
         RetCode.Item(counter) = oItem
@@ -45,7 +45,7 @@ Module Initialize_RepAdmin_Replicate_Data
         oItem.Description = "Replicate a single object between any two domain controllers that have partitions in common"
         oItem.Switch = "/replsingleobj"
         oItem.SubCommandsCollection = InitializeRepAdminReplicateSingleObjData()
-        oItem.SyntaxPosition = globalSyntaxPositioN_
+        oItem.SyntaxPosition = globalNextSyntaxPosition_
 
         ReDim Preserve RetCode.Item(counter)
         RetCode.Item(counter) = oItem
@@ -59,7 +59,7 @@ Module Initialize_RepAdmin_Replicate_Data
         oItem.Description = "Trigger replication of passwords for specified user(s) from the source (Hub DC) to one or more Read Only Domain controllers."
         oItem.Switch = "/rodcpwdrepl"
         oItem.SubCommandsCollection = InitializeRepAdminRODCPasswordReplData()
-        oItem.SyntaxPosition = globalSyntaxPositioN_
+        oItem.SyntaxPosition = globalNextSyntaxPosition_
 
         ReDim Preserve RetCode.Item(counter)
         RetCode.Item(counter) = oItem
@@ -68,7 +68,7 @@ Module Initialize_RepAdmin_Replicate_Data
 
         ' Puts the global back to its value on entry. Keep it paired with the increment above and
         ' after the last sub-list call.
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ - 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 1
 
         Return RetCode
 

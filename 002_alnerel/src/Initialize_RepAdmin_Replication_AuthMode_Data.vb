@@ -22,7 +22,7 @@ Module Initialize_RepAdmin_Replication_AuthMode_Data
         Dim counter As Integer = -1
         ' Reads the global after the replication menu has raised it by one. Options take base + 1
         ' upward, so a base of 3 puts DSA_List at 4 and Retry at 12.
-        Dim syntaxpos As Integer = globalSyntaxPositioN_
+        Dim syntaxpos As Integer = globalNextSyntaxPosition_
 
         '//------------------------------------------------------------------------------------------
         oItem = InitializeMyCommandItem()
@@ -31,7 +31,7 @@ Module Initialize_RepAdmin_Replication_AuthMode_Data
 
         oItem.Index = counter
         oItem.DisplayName = "DSA_List"
-        oItem.InputControlType = TypeOfControl.TextBoxCombo
+        oItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         oItem.AutoQuote = True
 
         ' The entries evaluate IncrementComboIndex one by one, so their listing order fixes the
@@ -69,7 +69,7 @@ Module Initialize_RepAdmin_Replication_AuthMode_Data
         oItem.DisplayName = "Site name"
         ' Active with the "site:" value of DSA_List and placed directly after it.
         oItem.DependencyPolicies = "site:^1~2"
-        oItem.InputControlType = TypeOfControl.TextBoxEdit
+        oItem.InputControlType = InputControlTypeEnum.TextBox
         oItem.AutoQuote = True
         oItem.IsRequired = True
         oItem.ConcatenateTextValueToPrevText = True
@@ -88,7 +88,7 @@ Module Initialize_RepAdmin_Replication_AuthMode_Data
         oItem.DisplayName = "NC"
         ' Any of the three values nc:, pnc: or mnc: brings this field in.
         oItem.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-        oItem.InputControlType = TypeOfControl.TextBoxEdit
+        oItem.InputControlType = InputControlTypeEnum.TextBox
         oItem.AutoQuote = True
         oItem.IsRequired = True
         oItem.ConcatenateTextValueToPrevText = True
@@ -108,7 +108,7 @@ Module Initialize_RepAdmin_Replication_AuthMode_Data
         ' Names four FSMO values, so fsmo_dnm: and fsmo_schema: appear in no policy. Unlike the
         ' site and NC fields, this field is not required.
         oItem.DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-        oItem.InputControlType = TypeOfControl.TextBoxEdit
+        oItem.InputControlType = InputControlTypeEnum.TextBox
         oItem.AutoQuote = True
         oItem.ConcatenateTextValueToPrevText = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -126,7 +126,7 @@ Module Initialize_RepAdmin_Replication_AuthMode_Data
         ' Has no Switch and is not required.
         oItem.DisplayName = "New mode"
         oItem.AutoQuote = True
-        oItem.InputControlType = TypeOfControl.TextBoxEdit
+        oItem.InputControlType = InputControlTypeEnum.TextBox
         oItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         oItem.SyntaxPosition = syntaxpos
 
@@ -141,7 +141,7 @@ Module Initialize_RepAdmin_Replication_AuthMode_Data
         oItem.Index = counter
         oItem.DisplayName = "Home server DNS name"
         oItem.Switch = "/homeserver:"
-        oItem.InputControlType = TypeOfControl.TextBoxComboFocusable
+        oItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         oItem.ConcatenateTextValueToPrevText = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = syntaxpos
@@ -160,9 +160,9 @@ Module Initialize_RepAdmin_Replication_AuthMode_Data
         oItem.AutoQuote = True
         ' Uses the same SharedValuesGroupIndex values for /u:, /pw: and /retry as the
         ' /removesources list.
-        oItem.SharedValuesGroupIndex = TabSharedValuesGroupEnum.eRepadmin_u
+        oItem.SharedValuesGroupIndex = SharedValuesGroupsStruct.eRepadmin_u
         oItem.ConcatenateTextValueToPrevText = True
-        oItem.InputControlType = TypeOfControl.TextBoxEdit
+        oItem.InputControlType = InputControlTypeEnum.TextBox
         oItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         oItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         oItem.SyntaxPosition = syntaxpos
@@ -180,10 +180,10 @@ Module Initialize_RepAdmin_Replication_AuthMode_Data
         ' Refers to the "/u:" Switch of the item above, so both strings must match.
         oItem.DependencyPolicies = "/u:^1~2"
         oItem.Switch = "/pw:"
-        oItem.SharedValuesGroupIndex = TabSharedValuesGroupEnum.eRepadmin_pw
+        oItem.SharedValuesGroupIndex = SharedValuesGroupsStruct.eRepadmin_pw
         oItem.IsRequired = True
         oItem.ConcatenateTextValueToPrevText = True
-        oItem.InputControlType = TypeOfControl.TextBoxEdit
+        oItem.InputControlType = InputControlTypeEnum.TextBox
         oItem.IsPassword = True
         oItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         oItem.SyntaxPosition = syntaxpos
@@ -199,8 +199,8 @@ Module Initialize_RepAdmin_Replication_AuthMode_Data
         oItem.Index = counter
         oItem.DisplayName = "Retry failed DC binding"
         oItem.Switch = "/retry"
-        oItem.InputControlType = TypeOfControl.CheckBox
-        oItem.SharedValuesGroupIndex = TabSharedValuesGroupEnum.eRepadmin_retry
+        oItem.InputControlType = InputControlTypeEnum.CheckBox
+        oItem.SharedValuesGroupIndex = SharedValuesGroupsStruct.eRepadmin_retry
         oItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         oItem.SyntaxPosition = syntaxpos
 
@@ -222,7 +222,7 @@ Module Initialize_RepAdmin_Replication_AuthMode_Data
         oHelpItem.IsHelpItem = True
         ' Uses the base position rather than syntaxpos, so Help sits at the parent's position, not
         ' after Retry.
-        oHelpItem.SyntaxPosition = globalSyntaxPositioN_
+        oHelpItem.SyntaxPosition = globalNextSyntaxPosition_
 
         ReDim Preserve RetCode.Item(counter)
         RetCode.Item(counter) = oHelpItem

@@ -20,7 +20,7 @@ Module Initialize_RepAdmin_Replication_Data
         ' Raised before the sub-lists are built because the auth mode list reads this global as
         ' its base. For example, 2 on entry puts both entries at 3 and the auth mode options from
         ' 4 upward.
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ + 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ + 1
 
         '//------------------------------------------------------------------------------------------
         oItem = InitializeMyCommandItem()
@@ -32,7 +32,7 @@ Module Initialize_RepAdmin_Replication_Data
         oItem.Description = "Modify or display the replication authentication mode in use by an ADAM configuration set."
         oItem.Switch = "/replauthmode"
         oItem.SubCommandsCollection = InitializeRepAdminReplicationAuthModeData()
-        oItem.SyntaxPosition = globalSyntaxPositioN_
+        oItem.SyntaxPosition = globalNextSyntaxPosition_
 
         ReDim Preserve RetCode.Item(counter)
         RetCode.Item(counter) = oItem
@@ -47,7 +47,7 @@ Module Initialize_RepAdmin_Replication_Data
         oItem.Switch = "/replsummary"
         oItem.ExecuteOnDBLClick = True
         oItem.SubCommandsCollection = InitializeRepAdminReplSummaryData()
-        oItem.SyntaxPosition = globalSyntaxPositioN_
+        oItem.SyntaxPosition = globalNextSyntaxPosition_
 
         ReDim Preserve RetCode.Item(counter)
         RetCode.Item(counter) = oItem
@@ -56,7 +56,7 @@ Module Initialize_RepAdmin_Replication_Data
 
         ' Restores the value from entry. It must stay paired with the increment above and come
         ' after the last sub-list is built.
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ - 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 1
 
         Return RetCode
 

@@ -18,9 +18,9 @@ Module Initialize_RepAdmin_Show_Backup_Data
         ' Starts at -1 and is raised before each entry, so the first entry takes slot 0 and the
         ' help entry takes slot 8.
         Dim tmpCounter As Integer = -1
-        ' Raised before each entry, so the option entries get globalSyntaxPositioN_ + 1 through +
+        ' Raised before each entry, so the option entries get globalNextSyntaxPosition_ + 1 through +
         ' 8. With a base of 0, that is 1 to 8.
-        Dim tmpSyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim tmpSyntaxPosition As Integer = globalNextSyntaxPosition_
 
         tmpCommandItem = InitializeMyCommandItem()
         tmpCounter += 1
@@ -192,7 +192,7 @@ Module Initialize_RepAdmin_Show_Backup_Data
             .IsHelpItem = True
             ' Uses the base position instead of tmpSyntaxPosition, which has just been raised to
             ' base + 9. With a base of 0, the options take 1 to 8 and help takes 0.
-            .SyntaxPosition = globalSyntaxPositioN_
+            .SyntaxPosition = globalNextSyntaxPosition_
             ReDim Preserve tmpRepADMinShowBackUPSyntax.Item(tmpCounter)
             tmpRepADMinShowBackUPSyntax.Item(tmpCounter) = helpCommandItem
         End With

@@ -18,7 +18,7 @@ Module Initialize_RepAdmin_Show_SCP_Data
         Dim tmpCounter As Integer = -1
         ' The option entries receive the base plus 1 through plus 8. The help entry goes back to
         ' the base itself.
-        Dim tmpSyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim tmpSyntaxPosition As Integer = globalNextSyntaxPosition_
 
         tmpCommandItem = InitializeMyCommandItem()
         tmpCounter += 1
@@ -189,7 +189,7 @@ Module Initialize_RepAdmin_Show_SCP_Data
             .IsHelpItem = True
             ' Uses the base position rather than tmpSyntaxPosition. With a base of 0, the options
             ' hold 1 to 8 and help holds 0, even though tmpSyntaxPosition was just raised to 9.
-            .SyntaxPosition = globalSyntaxPositioN_
+            .SyntaxPosition = globalNextSyntaxPosition_
             ReDim Preserve tmpRepAdminShowSCPSyntax.Item(tmpCounter)
             tmpRepAdminShowSCPSyntax.Item(tmpCounter) = helpCommandItem
         End With

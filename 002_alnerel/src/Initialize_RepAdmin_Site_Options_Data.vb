@@ -21,7 +21,7 @@ Module Initialize_RepAdmin_Site_Options_Data
             ' ItemIndex starts one below 0 and syntaxPosition at the shared base because both are
             ' incremented before each use; with a base of 10 the first field gets index 0 and
             ' position 11.
-            Dim ItemIndex As Integer = -1, syntaxPosition As Integer = globalSyntaxPositioN_
+            Dim ItemIndex As Integer = -1, syntaxPosition As Integer = globalNextSyntaxPosition_
 
             ' Taking a fresh item from InitializeMyCommandItem for every field keeps the previous
             ' field's settings from carrying over.
@@ -154,7 +154,7 @@ Module Initialize_RepAdmin_Site_Options_Data
             helpItem.IsHelpItem = True
             ' The help item takes the base position rather than the running syntaxPosition, so its
             ' position stays the same whatever the number of fields.
-            helpItem.SyntaxPosition = globalSyntaxPositioN_
+            helpItem.SyntaxPosition = globalNextSyntaxPosition_
             ReDim Preserve .Item(ItemIndex)
             .Item(ItemIndex) = helpItem
 

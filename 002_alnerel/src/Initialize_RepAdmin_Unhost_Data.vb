@@ -14,7 +14,7 @@ Module Initialize_RepAdmin_Unhost_Data
         With InitializeRepAdminUnhostData
 
             Dim Item As New MyCommandItem
-            Dim ItemIndex As Integer = -1, syntaxPosition As Integer = globalSyntaxPositioN_
+            Dim ItemIndex As Integer = -1, syntaxPosition As Integer = globalNextSyntaxPosition_
 
             Item = InitializeMyCommandItem()
             ItemIndex += 1 : syntaxPosition += 1 : Item.Index = ItemIndex
@@ -88,7 +88,7 @@ Module Initialize_RepAdmin_Unhost_Data
             helpItem.IsHelpItem = True
             ' Uses the base position rather than syntaxPosition, so the help item's position does
             ' not depend on how many fields come before it.
-            helpItem.SyntaxPosition = globalSyntaxPositioN_
+            helpItem.SyntaxPosition = globalNextSyntaxPosition_
             ReDim Preserve .Item(ItemIndex)
             .Item(ItemIndex) = helpItem
 

@@ -15,7 +15,7 @@ Module Initialize_RepAdmin_Update_Repsto_Data
         With InitializeRepAdminUpdateRepstoData
 
             Dim Item As New MyCommandItem
-            Dim ItemIndex As Integer = -1, syntaxPosition As Integer = globalSyntaxPositioN_
+            Dim ItemIndex As Integer = -1, syntaxPosition As Integer = globalNextSyntaxPosition_
 
             ' Naming context, DSA, reps-to DSA and its GUID must stay in this order; swapping two
             ' blocks swaps where their values appear.
@@ -132,7 +132,7 @@ Module Initialize_RepAdmin_Update_Repsto_Data
             helpItem.IsHelpItem = True
             ' Uses the base position like the other help items, so it stays fixed as fields are
             ' added.
-            helpItem.SyntaxPosition = globalSyntaxPositioN_
+            helpItem.SyntaxPosition = globalNextSyntaxPosition_
             ReDim Preserve .Item(ItemIndex)
             .Item(ItemIndex) = helpItem
 

@@ -26,7 +26,7 @@ Module Initialize_RepAdmin_Write_SPN_Data
         Dim ParamCounter As Integer = -1
         ' Starts at the shared base position. Each item adds one before use, so DSA_List gets
         ' base+1 and Retry gets base+11 here.
-        Dim Syntax As Integer = globalSyntaxPositioN_
+        Dim Syntax As Integer = globalNextSyntaxPosition_
 
         '//NAMING CONVENSION FOR THINGS IN THE INTERFASE
         '//Name of command: this is what the user sees,usually a space between words instead of underscores
@@ -45,7 +45,7 @@ Module Initialize_RepAdmin_Write_SPN_Data
             '//name of command this will be usually text
             .DisplayName = "DSA_List"
             '//it is not actually an inputcontroltype but a ExtendedInputControlType
-            .InputControlType = ExtendedInputControlTypeStruct.FlatComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             ' Each combo's entries are preceded by one IncrementComboIndex(True, True) call, and
             ' each entry takes the value of an IncrementComboIndex(False, False) call. Keep that
@@ -85,7 +85,7 @@ Module Initialize_RepAdmin_Write_SPN_Data
             ' Keep this item directly after DSA_List: it is marked ConcatenateTextValueToPrevText
             ' and its syntax position follows DSA_List's.
             .DependencyPolicies = "site:^1~2"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -103,7 +103,7 @@ Module Initialize_RepAdmin_Write_SPN_Data
             .Index = ParamCounter
             .DisplayName = "NC"
             .DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -121,7 +121,7 @@ Module Initialize_RepAdmin_Write_SPN_Data
             .Index = ParamCounter
             .DisplayName = "FSMO DN/RDN"
             .DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' Unlike Site name and NC, this item sets no IsRequired.
             .ConcatenateTextValueToPrevText = True
@@ -138,7 +138,7 @@ Module Initialize_RepAdmin_Write_SPN_Data
         With SPNParamCollection
             .Index = ParamCounter
             .DisplayName = "Operation"
-            .InputControlType = ExtendedInputControlTypeStruct.FlatComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Operation has no Switch, so only its SyntaxPosition fixes where add, replace or
             ' delete goes in the command.
             .IsRequired = True
@@ -160,7 +160,7 @@ Module Initialize_RepAdmin_Write_SPN_Data
         With SPNParamCollection
             .Index = ParamCounter
             .DisplayName = "Account DN"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -175,7 +175,7 @@ Module Initialize_RepAdmin_Write_SPN_Data
         With SPNParamCollection
             .Index = ParamCounter
             .DisplayName = "SPN"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -191,7 +191,7 @@ Module Initialize_RepAdmin_Write_SPN_Data
             .Index = ParamCounter
             .DisplayName = "Home server DNS name"
             .Switch = "/homeserver:"
-            .InputControlType = InputControlTypeStruct.ComboBox_DropDown
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = Syntax
@@ -211,7 +211,7 @@ Module Initialize_RepAdmin_Write_SPN_Data
             ' sharing a group index must keep the same name, type and required flag.
             .SharedValuesGroupIndex = 5
             .ConcatenateTextValueToPrevText = True
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.Users
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = Syntax
@@ -233,7 +233,7 @@ Module Initialize_RepAdmin_Write_SPN_Data
             .SharedValuesGroupIndex = 6
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = Syntax
@@ -248,7 +248,7 @@ Module Initialize_RepAdmin_Write_SPN_Data
             .Index = ParamCounter
             .DisplayName = "Retry failed DC binding"
             .Switch = "/retry"
-            .InputControlType = InputControlTypeStruct.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             ' Group 74 is shared with the retry item of the bind list, so both must stay alike.
             .SharedValuesGroupIndex = 74
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -271,7 +271,7 @@ Module Initialize_RepAdmin_Write_SPN_Data
             .IsHelpItem = True
             ' Takes the base position, one below DSA_List, rather than the running Syntax value,
             ' so no other item shares it.
-            .SyntaxPosition = globalSyntaxPositioN_
+            .SyntaxPosition = globalNextSyntaxPosition_
         End With
 
         ReDim Preserve RepAdminWriteSPNDataCollection.Item(ParamCounter)

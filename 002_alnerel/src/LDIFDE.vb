@@ -22,7 +22,7 @@ Friend Module LDIFDE
             .Index = 0
             .DisplayName = "Import"
             .Switch = "-i"
-            .InputControlType = InputControlTypeStruct.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 3
         End With
@@ -30,7 +30,7 @@ Friend Module LDIFDE
             .Index = 1
             .DisplayName = "File Name"
             .Switch = "-f"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' The filter uses the Windows Forms dialog form "description|pattern". More file types
             ' go in as further pairs, separated by "|".
             .FileFilterString = "Lightweight Directory File(*.ldf)|*.ldf"
@@ -43,7 +43,7 @@ Friend Module LDIFDE
             .Index = 2
             .DisplayName = "Server Name"
             .Switch = "-s"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 5
         End With
@@ -51,7 +51,7 @@ Friend Module LDIFDE
             .Index = 3
             .DisplayName = "Replace String(s)"
             .Switch = "-c"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 6
         End With
@@ -59,7 +59,7 @@ Friend Module LDIFDE
             .Index = 4
             .DisplayName = "Verbose"
             .Switch = "-v"
-            .InputControlType = InputControlTypeStruct.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 7
         End With
@@ -69,7 +69,7 @@ Friend Module LDIFDE
             .Switch = "-j"
             ' Browsed with a folder dialog, not a file dialog, so the value picked is a directory.
             .BrowseDialogType = BrowseDialogTypeStruct.Folder
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 8
         End With
@@ -77,7 +77,7 @@ Friend Module LDIFDE
             .Index = 6
             .DisplayName = "LDAP Port Number"
             .Switch = "-t"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 9
         End With
@@ -85,7 +85,7 @@ Friend Module LDIFDE
             .Index = 7
             .DisplayName = "Unicode Format"
             .Switch = "-u"
-            .InputControlType = InputControlTypeStruct.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 10
         End With
@@ -93,7 +93,7 @@ Friend Module LDIFDE
             .Index = 8
             .DisplayName = "Timeout"
             .Switch = "-w"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 11
         End With
@@ -101,7 +101,7 @@ Friend Module LDIFDE
             .Index = 9
             .DisplayName = "SASL Encryption"
             .Switch = "-h"
-            .InputControlType = InputControlTypeStruct.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 12
         End With
@@ -110,7 +110,7 @@ Friend Module LDIFDE
             .Index = 10
             .DisplayName = "Root DN"
             .Switch = "-d"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 13
         End With
@@ -118,7 +118,7 @@ Friend Module LDIFDE
             .Index = 11
             .DisplayName = "LDAP Filter"
             .Switch = "-r"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 14
         End With
@@ -126,7 +126,7 @@ Friend Module LDIFDE
             .DisplayName = "Scope"
             .Switch = "-p"
             .Index = 12
-            .InputControlType = InputControlTypeStruct.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 15
             'This is a combotextbox item 
@@ -152,7 +152,7 @@ Friend Module LDIFDE
             .Index = 13
             .DisplayName = "Return LDAP Attributes"
             .Switch = "-l"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 16
         End With
@@ -160,7 +160,7 @@ Friend Module LDIFDE
             .Index = 14
             .DisplayName = "Omit LDAP Attributes"
             .Switch = "-o"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 17
         End With
@@ -168,7 +168,7 @@ Friend Module LDIFDE
             .Index = 15
             .DisplayName = "Disable Paged Searches"
             .Switch = "-g"
-            .InputControlType = InputControlTypeStruct.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 18
         End With
@@ -176,7 +176,7 @@ Friend Module LDIFDE
             .Index = 16
             .DisplayName = "SAM Logic Export"
             .Switch = "-m" '-m   SAM logic export.  Only produces correct results when -c is also specified.
-            .InputControlType = InputControlTypeStruct.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 19
         End With
@@ -184,7 +184,7 @@ Friend Module LDIFDE
             .Index = 17
             .DisplayName = "Omit Binary Export"
             .Switch = "-n"
-            .InputControlType = InputControlTypeStruct.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 20
         End With
@@ -192,7 +192,7 @@ Friend Module LDIFDE
             .Index = 18
             .DisplayName = "Ignore Errors"
             .Switch = "-k"
-            .InputControlType = InputControlTypeStruct.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 21
         End With
@@ -202,7 +202,7 @@ Friend Module LDIFDE
             ' keeps these two exclusive flags from both being picked.
             .Switch = ""
             .Index = 19
-            .InputControlType = InputControlTypeStruct.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
 
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 22
@@ -224,7 +224,7 @@ Friend Module LDIFDE
             .Index = 20
             .DisplayName = "Threads"
             .Switch = "-q"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 23
         End With
@@ -232,7 +232,7 @@ Friend Module LDIFDE
             .Index = 21
             .DisplayName = "User DN & Password"
             .Switch = "-a"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = 24
         End With
@@ -240,7 +240,7 @@ Friend Module LDIFDE
             .Index = 22
             .DisplayName = "User Domain Password"
             .Switch = "-b"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = 25
         End With

@@ -10,7 +10,7 @@ Module NLTestDS_DeregDNS
         InitializeNLTestDSDeregDNSData.CurrentlySelectedItemIndex = -1
         Dim tmpMyCommandItem As MyCommandItem
         Dim i As Integer = -1
-        ' This starts at a fixed 1 rather than globalSyntaxPositioN_, so positions here run from 2
+        ' This starts at a fixed 1 rather than globalNextSyntaxPosition_, so positions here run from 2
         ' to 6.
         Dim SyntaxPosition As Integer = 1
         i = i + 1
@@ -30,7 +30,7 @@ Module NLTestDS_DeregDNS
         tmpMyCommandItem.Switch = "/dsderegdns:"
         ' Only the host name is required. The domain name and both GUIDs may be left empty.
         tmpMyCommandItem.IsRequired = True
-        tmpMyCommandItem.InputControlType = InputControlTypeStruct.TextBox
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.AutoQuote = True
         ' Each value is joined to its switch text, which is why every switch here ends with a
         ' colon.
@@ -46,7 +46,7 @@ Module NLTestDS_DeregDNS
         tmpMyCommandItem.Index = i
         tmpMyCommandItem.DisplayName = "DNS Domain Name"
         tmpMyCommandItem.Switch = "/dom:"
-        tmpMyCommandItem.InputControlType = InputControlTypeStruct.TextBox
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.AutoQuote = True
         tmpMyCommandItem.ConcatenateTextValueToPrevText = True
         tmpMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -61,7 +61,7 @@ Module NLTestDS_DeregDNS
         tmpMyCommandItem.Index = i
         tmpMyCommandItem.DisplayName = "Domain GUID"
         tmpMyCommandItem.Switch = "/domguid:"
-        tmpMyCommandItem.InputControlType = InputControlTypeStruct.TextBox
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ' The two GUID entries are not auto-quoted, unlike the two name entries.
         tmpMyCommandItem.ConcatenateTextValueToPrevText = True
         tmpMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -75,7 +75,7 @@ Module NLTestDS_DeregDNS
         tmpMyCommandItem.Index = i
         tmpMyCommandItem.DisplayName = "DSA GUID"
         tmpMyCommandItem.Switch = "/dsaguid:"
-        tmpMyCommandItem.InputControlType = InputControlTypeStruct.TextBox
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.ConcatenateTextValueToPrevText = True
         tmpMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         tmpMyCommandItem.SyntaxPosition = SyntaxPosition

@@ -31,7 +31,7 @@ Module NLTest_CDigest
         jCounter.DisplayName = "Message"
         jCounter.Switch = "/cdigest:"
         jCounter.IsRequired = True
-        jCounter.InputControlType = MyCommandItem.ControlsTypes.enuTextBoxControl
+        jCounter.InputControlType = Declarations.InputControlTypeEnum.TextBox
         jCounter.AutoQuote = True
         jCounter.ConcatenateTextValueToPrevText = True
         jCounter.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -30,7 +30,7 @@ Module NLTest_DBFlag
         jCounter.Switch = "/dbflag:"
         ' The only required entry here; the shared server switch is not marked required.
         jCounter.IsRequired = True
-        jCounter.InputControlType = MyCommandItem.ControlsTypes.enuTextBoxControl
+        jCounter.InputControlType = Declarations.InputControlTypeEnum.TextBox
         jCounter.AutoQuote = True
         jCounter.ConcatenateTextValueToPrevText = True
         jCounter.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -52,7 +52,7 @@ Module NLTest_DNSGetDC
         item.Index = index
         item.DisplayName = "PDC"
         item.Switch = "/pdc"
-        item.InputControlType = MyCommandItemInputControl.CheckBox
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
         ReDim Preserve empty.Item(index)
@@ -64,7 +64,7 @@ Module NLTest_DNSGetDC
         item.Index = index
         item.DisplayName = "GC"
         item.Switch = "/gc"
-        item.InputControlType = MyCommandItemInputControl.CheckBox
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
         ReDim Preserve empty.Item(index)
@@ -76,7 +76,7 @@ Module NLTest_DNSGetDC
         item.Index = index
         item.DisplayName = "KDC"
         item.Switch = "/kdc"
-        item.InputControlType = MyCommandItemInputControl.CheckBox
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
         ReDim Preserve empty.Item(index)
@@ -88,7 +88,7 @@ Module NLTest_DNSGetDC
         item.Index = index
         item.DisplayName = "Writable"
         item.Switch = "/writable"
-        item.InputControlType = MyCommandItemInputControl.CheckBox
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
         ReDim Preserve empty.Item(index)
@@ -100,7 +100,7 @@ Module NLTest_DNSGetDC
         item.Index = index
         item.DisplayName = "LDAP Only"
         item.Switch = "/ldaponly"
-        item.InputControlType = MyCommandItemInputControl.CheckBox
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
         ReDim Preserve empty.Item(index)
@@ -112,7 +112,7 @@ Module NLTest_DNSGetDC
         item.Index = index
         item.DisplayName = "Force"
         item.Switch = "/force"
-        item.InputControlType = MyCommandItemInputControl.CheckBox
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
         ReDim Preserve empty.Item(index)
@@ -124,7 +124,7 @@ Module NLTest_DNSGetDC
         item.Index = index
         item.DisplayName = "Site Spec"
         item.Switch = "/sitespec"
-        item.InputControlType = MyCommandItemInputControl.CheckBox
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
         ReDim Preserve empty.Item(index)

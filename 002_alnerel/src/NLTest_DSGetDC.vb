@@ -51,7 +51,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "Avoid Self"
         ItemTemp.Switch = "/avoidself"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ' Plain flags use the group 2 colour. Only Try next closest site, Site name and Account
         ' name further down use group 1.
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -66,7 +66,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "Back G"
         ItemTemp.Switch = "/backg"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)
@@ -78,7 +78,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "DNS"
         ItemTemp.Switch = "/dns"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)
@@ -89,7 +89,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "DS"
         ItemTemp.Switch = "/ds"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)
@@ -100,7 +100,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "DSP"
         ItemTemp.Switch = "/dsp"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)
@@ -111,7 +111,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "Force"
         ItemTemp.Switch = "/force"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)
@@ -122,7 +122,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "GC"
         ItemTemp.Switch = "/gc"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)
@@ -133,7 +133,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "IP"
         ItemTemp.Switch = "/ip"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)
@@ -144,7 +144,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "KDC"
         ItemTemp.Switch = "/kdc"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)
@@ -155,7 +155,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "LDAP Only"
         ItemTemp.Switch = "/ldaponly"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)
@@ -166,7 +166,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "NetBIOS"
         ItemTemp.Switch = "/netbios"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)
@@ -177,7 +177,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "PDC"
         ItemTemp.Switch = "/pdc"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)
@@ -188,7 +188,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "Time Server"
         ItemTemp.Switch = "/timeserv"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)
@@ -199,7 +199,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "G Time Server"
         ItemTemp.Switch = "/gtimeserv"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)
@@ -210,7 +210,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "Writable"
         ItemTemp.Switch = "/writable"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)
@@ -221,7 +221,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "WS"
         ItemTemp.Switch = "/ws"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)
@@ -232,7 +232,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "DS_6"
         ItemTemp.Switch = "/ds_6"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)
@@ -243,7 +243,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "DS_8"
         ItemTemp.Switch = "/ds_8"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)
@@ -254,7 +254,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "DS_9"
         ItemTemp.Switch = "/ds_9"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)
@@ -265,7 +265,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "Try next closest site"
         ItemTemp.Switch = "/try_next_closest_site"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ' Try next closest site, Site name and Account name form the group 1 block. RET_DNS and
         ' RET_NETBIOS after it go back to group 2.
         ItemTemp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -281,7 +281,7 @@ Module NLTest_DSGetDC
         ' This is a text field: the switch ends in a colon, AutoQuote is on and
         ' ConcatenateTextValueToPrevText is set. Every text field in these lists uses the same
         ' combination.
-        ItemTemp.InputControlType = InputControlTypeEnum.IsTextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.AutoQuote = True
         ItemTemp.ConcatenateTextValueToPrevText = True
         ItemTemp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -294,7 +294,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "Account name"
         ItemTemp.Switch = "/account:"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsTextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.AutoQuote = True
         ItemTemp.ConcatenateTextValueToPrevText = True
         ItemTemp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -307,7 +307,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "RET_DNS"
         ItemTemp.Switch = "/ret_dns"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)
@@ -318,7 +318,7 @@ Module NLTest_DSGetDC
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "RET_NETBIOS"
         ItemTemp.Switch = "/ret_netbios"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetDCData.Item(ItemIndex)

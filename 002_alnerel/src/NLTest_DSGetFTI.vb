@@ -32,7 +32,7 @@ Module NLTest_DSGetFTI
         ItemTemp.Index = ItemIndex
         ItemTemp.DisplayName = "Update TDO"
         ItemTemp.Switch = "/update_tdo"
-        ItemTemp.InputControlType = InputControlTypeEnum.IsCheckBox
+        ItemTemp.InputControlType = InputControlTypeEnum.CheckBox
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ItemTemp.SyntaxPosition = globalSyntaxPosition
         ReDim Preserve InitializeNLTestDSGetFTIData.Item(ItemIndex)

@@ -39,7 +39,7 @@ Module NLTest_Domain_Trusts
         item.DisplayName = "All_Trusts"
         item.Switch = "/all_trusts"
         item.ExclusiveToAll = True
-        item.InputControlType = MyCommandItemInputControl.CheckBox
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
         ReDim Preserve empty.Item(index)
@@ -52,7 +52,7 @@ Module NLTest_Domain_Trusts
         item.DisplayName = "Direct_In"
         item.Switch = "/direct_in"
         item.ExclusiveToAll = True
-        item.InputControlType = MyCommandItemInputControl.CheckBox
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
         ReDim Preserve empty.Item(index)
@@ -65,7 +65,7 @@ Module NLTest_Domain_Trusts
         item.DisplayName = "Direct_Out"
         item.Switch = "/direct_out"
         item.ExclusiveToAll = True
-        item.InputControlType = MyCommandItemInputControl.CheckBox
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
         ReDim Preserve empty.Item(index)
@@ -78,7 +78,7 @@ Module NLTest_Domain_Trusts
         item.DisplayName = "Forest"
         item.Switch = "/forest"
         item.ExclusiveToAll = True
-        item.InputControlType = MyCommandItemInputControl.CheckBox
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
         ReDim Preserve empty.Item(index)
@@ -91,7 +91,7 @@ Module NLTest_Domain_Trusts
         item.DisplayName = "Primary"
         item.Switch = "/primary"
         item.ExclusiveToAll = True
-        item.InputControlType = MyCommandItemInputControl.CheckBox
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
         ReDim Preserve empty.Item(index)
@@ -106,7 +106,7 @@ Module NLTest_Domain_Trusts
         ' Verbose is exempt like the server switch, and its position 14 is the highest in this
         ' list.
         item.ExemptFromExclusiveToAll = True
-        item.InputControlType = MyCommandItemInputControl.CheckBox
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
         ReDim Preserve empty.Item(index)

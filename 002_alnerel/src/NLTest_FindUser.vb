@@ -27,7 +27,7 @@ Module NLTest_FindUser
         ' The user name is the only required value here, and the field offers a users browse
         ' dialog.
         ItemTemp.IsRequired = True
-        ItemTemp.InputControlType = InputControlTypeEnum.IsTextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.AutoQuote = True
         ItemTemp.ConcatenateTextValueToPrevText = True
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_

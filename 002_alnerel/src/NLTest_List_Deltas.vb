@@ -25,7 +25,7 @@ Module NLTest_List_Deltas
         ItemTemp.Switch = "/list_deltas:"
         ItemTemp.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         ItemTemp.IsRequired = True
-        ItemTemp.InputControlType = InputControlTypeEnum.IsTextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.AutoQuote = True
         ItemTemp.ConcatenateTextValueToPrevText = True
         ItemTemp.PermanentBgColor = globalItemGroup_2_BackgroundColoR_

@@ -50,7 +50,7 @@ Module NLTest_SCReset
         objMyCommandItem.Index = intMyCommandItemIndex
         objMyCommandItem.DisplayName = "DC Name"
         objMyCommandItem.DependencyPolicies = "/sc_reset:^14~24"
-        objMyCommandItem.InputControlType = InputControlTypeIntValue.enumTextbox
+        objMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objMyCommandItem.ConcatenateTextValueToPrevText = True
         objMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         objMyCommandItem.SyntaxPosition = intMyCommandItemSyntaxPosition

@@ -40,7 +40,7 @@ Module NLTest_SDigest
         ' instead.
         objMyCommandItem.Switch = "/sdigest:"
         objMyCommandItem.IsRequired = True
-        objMyCommandItem.InputControlType = InputControlTypeIntValue.enumTextbox
+        objMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objMyCommandItem.AutoQuote = True
         objMyCommandItem.ConcatenateTextValueToPrevText = True
         objMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -56,7 +56,7 @@ Module NLTest_SDigest
         ' This item is optional. It lands at index 2 and syntax position 4, right after Message.
         objMyCommandItem.DisplayName = "RID (Hex)"
         objMyCommandItem.Switch = "/rid:"
-        objMyCommandItem.InputControlType = InputControlTypeIntValue.enumTextbox
+        objMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objMyCommandItem.AutoQuote = True
         objMyCommandItem.ConcatenateTextValueToPrevText = True
         objMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

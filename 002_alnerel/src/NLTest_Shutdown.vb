@@ -36,7 +36,7 @@ Module NLTest_Shutdown
         objMyCommandItem.DisplayName = "Reason"
         objMyCommandItem.Switch = "/shutdown:"
         objMyCommandItem.IsRequired = True
-        objMyCommandItem.InputControlType = InputControlTypeIntValue.enumTextbox
+        objMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objMyCommandItem.AutoQuote = True
         objMyCommandItem.ConcatenateTextValueToPrevText = True
         objMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -53,7 +53,7 @@ Module NLTest_Shutdown
         ' Unlike Reason, this item sets neither a switch nor ConcatenateTextValueToPrevText. It
         ' sits at syntax position 4, right after Reason.
         objMyCommandItem.DisplayName = "Seconds"
-        objMyCommandItem.InputControlType = InputControlTypeIntValue.enumTextbox
+        objMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         objMyCommandItem.SyntaxPosition = intMyCommandItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(intMyCommandItemIndex)

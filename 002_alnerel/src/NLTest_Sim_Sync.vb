@@ -48,7 +48,7 @@ Module NLTest_Sim_Sync
         ' is required and sits at syntax position 4.
         objMyCommandItem.DisplayName = "Machine name"
         objMyCommandItem.IsRequired = True
-        objMyCommandItem.InputControlType = InputControlTypeIntValue.enumTextbox
+        objMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objMyCommandItem.AutoQuote = True
         objMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         objMyCommandItem.SyntaxPosition = intMyCommandItemSyntaxPosition

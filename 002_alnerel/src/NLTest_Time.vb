@@ -37,7 +37,7 @@ Module NLTest_Time
         objMyCommandItem.DisplayName = "Least Significant Long Word (Hex)"
         objMyCommandItem.Switch = "/time:"
         objMyCommandItem.IsRequired = True
-        objMyCommandItem.InputControlType = InputControlTypeIntValue.enumTextbox
+        objMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objMyCommandItem.AutoQuote = True
         objMyCommandItem.ConcatenateTextValueToPrevText = True
         objMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -55,7 +55,7 @@ Module NLTest_Time
         ' It takes syntax position 4.
         objMyCommandItem.DisplayName = "Most Significant Long Word (Hex)"
         objMyCommandItem.IsRequired = True
-        objMyCommandItem.InputControlType = InputControlTypeIntValue.enumTextbox
+        objMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objMyCommandItem.AutoQuote = True
         objMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         objMyCommandItem.SyntaxPosition = intMyCommandItemSyntaxPosition

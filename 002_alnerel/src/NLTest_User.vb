@@ -38,7 +38,7 @@ Module NLTest_User
         objMyCommandItem.Switch = "/user:"
         objMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         objMyCommandItem.IsRequired = True
-        objMyCommandItem.InputControlType = InputControlTypeIntValue.enumTextbox
+        objMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objMyCommandItem.AutoQuote = True
         objMyCommandItem.ConcatenateTextValueToPrevText = True
         objMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_

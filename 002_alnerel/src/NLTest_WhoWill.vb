@@ -38,7 +38,7 @@ Module NLTest_WhoWill
         objMyCommandItem.DisplayName = "Domain"
         objMyCommandItem.Switch = "/whowill:"
         objMyCommandItem.IsRequired = True
-        objMyCommandItem.InputControlType = InputControlTypeIntValue.enumTextbox
+        objMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objMyCommandItem.AutoQuote = True
         objMyCommandItem.ConcatenateTextValueToPrevText = True
         objMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -57,7 +57,7 @@ Module NLTest_WhoWill
         objMyCommandItem.DisplayName = "User"
         objMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         objMyCommandItem.IsRequired = True
-        objMyCommandItem.InputControlType = InputControlTypeIntValue.enumTextbox
+        objMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objMyCommandItem.AutoQuote = True
         objMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         objMyCommandItem.SyntaxPosition = intMyCommandItemSyntaxPosition
@@ -73,7 +73,7 @@ Module NLTest_WhoWill
         ' Optional and last, at index 3 and syntax position 5. Any item added after it needs the
         ' same ReDim Preserve step and must come before the Count line.
         objMyCommandItem.DisplayName = "Iteration"
-        objMyCommandItem.InputControlType = InputControlTypeIntValue.enumTextbox
+        objMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objMyCommandItem.AutoQuote = True
         objMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         objMyCommandItem.SyntaxPosition = intMyCommandItemSyntaxPosition

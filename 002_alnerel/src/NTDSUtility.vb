@@ -18,7 +18,7 @@ Module NTDSUtility
 			' Raises the shared position by one for this level. Every item below copies it, and
 			' each nested initializer raises and lowers it again, so a sub-menu's items land one
 			' position further along in the command line.
-			globalSyntaxPositioN_ += 1
+			globalNextSyntaxPosition_ += 1
 			
 			'Adding ▸Launch▸ item
 			lngItemsCount += 1
@@ -28,7 +28,7 @@ Module NTDSUtility
 			With .Item(lngItemsCount)
 				.DisplayName = ">Launch->"
 			 	.Switch = "Ntdsutil"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				 ' Every entry here without a sub-collection sets this flag, and entries with one
 				 ' never do.
@@ -44,7 +44,7 @@ Module NTDSUtility
 				.Switch = "Activate instance"
 				.Description = _
 					 "Set 'NTDS' or a specific AD LDS instance as the active instance"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				' The sub-collection is built after SyntaxPosition is copied. The nested
 				' initializer must return the shared position to this level's value before the
@@ -62,7 +62,7 @@ Module NTDSUtility
 					 "Restore domain controllers to a specific point in time, and mark objects in Active Directory as being authoritative with respect to their replication partners"
 				 ' There is no Switch here. The command word comes from the Launch item of the
 				 ' sub-menu, which adds "Authoritative restore".
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = InitializeNTDSUtilityAuthRestoreData
 			End With
@@ -76,7 +76,7 @@ Module NTDSUtility
 				.Description = _
 					 "Change AD DS/LDS Service Account to username and password"
 				.Switch = "Change service account"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = Initialize_NTDSUtility_Change_Service_Account_Data.InitializeNTDSUtilityChangeServiceAccountData
 			End With
@@ -89,7 +89,7 @@ Module NTDSUtility
 				.FullName = "" 
 				.Description = _
 					 "View and modify AD DS/LDS Behavior"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = Initialize_NTDSUtility_DS_Behavior_Data.InitializeNTDSUtilityDSBehaviorData
 			End With
@@ -102,7 +102,7 @@ Module NTDSUtility
 				.FullName = "Group Membership Evaluation"
 				.Description = _
 					 "Evaluate SIDs in token for a user or group"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = Initialize_NTDSUtility_Group_Membership_Evaluation_Data.InitializeNTDSUtilityGroupMembershipEvaluationData
 			End With
@@ -115,7 +115,7 @@ Module NTDSUtility
 				.FullName = "IFM media creation"
 				.Description = _
 					 "Create installation media for writable (full) domain controllers, read-only domain controllers (RODCs), and instances of Active Directory Lightweight Directory Services (AD LDS)."
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = Initialize_NTDSUtility_IFM_Data.InitializeNTDSUtilityIFMData
 			End With
@@ -129,7 +129,7 @@ Module NTDSUtility
 				.Description = _
 					 "Configure LDAP port for an AD LDS instance"
 				.Switch = "LDAP port"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = Initialize_NTDSUtility_SSL_Port_Data.InitializeNTDSUtilitySSLPortData
 			End With
@@ -143,7 +143,7 @@ Module NTDSUtility
 				.Description = _
 					 "List all AD LDS instances installed on this machine."
 				.Switch = "List instances"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				 .ExecuteOnDBLClick = True
 			End With
@@ -156,7 +156,7 @@ Module NTDSUtility
 				.FullName = "" 
 				.Description = _
 					 "Local read-only domain controller (RODC) roles management"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = Initialize_NTDSUtility_Local_Roles_Data.InitializeNTDSUtilityLocalRolesData
 			End With
@@ -169,7 +169,7 @@ Module NTDSUtility
 				.FullName = "" 
 				.Description = _
 					 "Manage directory partitions"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = Initialize_NTDSUtility_Partition_Management_Data.InitializeNTDSUtilityPartitionManagementData
 			End With
@@ -182,7 +182,7 @@ Module NTDSUtility
 				.FullName = "" 
 				.Description = _
 					 "Snapshot management"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = Initialize_NTDSUtility_Snapshots_Data.InitializeNTDSUtilitySnapshotsData
 			End With
@@ -196,7 +196,7 @@ Module NTDSUtility
 				.Description = _
 					 "Configure SSL Port for an AD LDS Instance"
 				.Switch = "Ssl port"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = Initialize_NTDSUtility_SSL_Port_Data.InitializeNTDSUtilitySSLPortData
 			End With
@@ -209,7 +209,7 @@ Module NTDSUtility
 				.FullName = "Configurable settings"
 				.Description = _
 					 "Modify the time to live (TTL) of dynamic data that is stored in Active Directory Domain Services (AD DS)"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = NTDSUtilityConfigSettings.InitializeNTDSUtilityConfigSettingsData
 			End With
@@ -221,7 +221,7 @@ Module NTDSUtility
 			With .Item(lngItemsCount)
 				.DisplayName = "Domains"
 				.FullName = "Domain management"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = NTDSUtility_DomainMgmt.InitializeNTDSUtilityDomainMgmtData
 			End With
@@ -235,7 +235,7 @@ Module NTDSUtility
 				.FullName = "File Management"
 				.Description = _
 					 "Manage NT DS database files"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = NTDSUtility_FileMgmt.InitializeNTDSUtilityFileMgmtData
 			End With
@@ -247,7 +247,7 @@ Module NTDSUtility
 			With .Item(lngItemsCount)
 				.DisplayName = "Help"
 				.Switch = "Help"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				 .ExecuteOnDBLClick = True
 			End With
@@ -261,7 +261,7 @@ Module NTDSUtility
 				.FullName = "LDAP policies"
 				.Description = _
 					 "Manage Lightweight Directory Access Protocol (LDAP) protocol policies"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = NTDSUtility_LDAPPolicies.InitializeNTDSUtilityLDAPPoliciesData
 			End With
@@ -275,7 +275,7 @@ Module NTDSUtility
 				.FullName = "Metadata clean-up"
 				.Description = _
 					 "Clean up objects of decommissioned servers"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = NTDSUtility_MetadataClnUp.InitializeNTDSUtilityMetadataClnUpData
 			End With
@@ -289,7 +289,7 @@ Module NTDSUtility
 				 .Description = _
 					 "Enable or Disable Popups"
 				 .Switch = "Popups"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = NTDSUtility_Popups.InitializeNTDSUtilityPopupsData
 			End With
@@ -302,7 +302,7 @@ Module NTDSUtility
 				.DisplayName = "Roles"
 				 .Description = _
 					 "Manage NT DS role owner tokens (also known as flexible single master operations or FSMO roles) "
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = NTDSUtility_Roles.InitializeNTDSUtilityRolesData
 			End With
@@ -316,7 +316,7 @@ Module NTDSUtility
 				.FullName = "Security account management"
 				 .Description = _
 					 "Manage security identifiers (SIDs)"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = NTDSUtility_SecAcctMgmt.InitializeNTDSUtilitySecAcctMgmtData
 			End With
@@ -330,7 +330,7 @@ Module NTDSUtility
 				.FullName = "Semantic database analysis"
 				.Description = _
 					 "Verify the integrity of Active Directory Domain Services (AD DS) or Active Directory Lightweight Directory Services (AD LDS) database files with respect to Active Directory semantics"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = NTDSUtility_SmticDBAnalysis.InitializeNTDSUtilitySmticDBAnalysisData
 			End With
@@ -344,7 +344,7 @@ Module NTDSUtility
 				.FullName = "Set DSRM Password"
 				.Description = _
 					 "Reset the Directory Services Restore Mode (DSRM) password on a domain controller"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = NTDSUtility_SetDSRMPwd.InitializeNTDSUtilitySetDSRMPwdData
 			End With
@@ -356,7 +356,7 @@ Module NTDSUtility
 			With .Item(lngItemsCount)
 				.DisplayName = "<-Quit<"
 				.Switch = "Quit"
-				.SyntaxPosition = globalSyntaxPositioN_
+				.SyntaxPosition = globalNextSyntaxPosition_
 				.Index = lngItemsCount
 				.ExecuteOnDBLClick = True
 				.IsLeaf = True
@@ -369,7 +369,7 @@ Module NTDSUtility
 			' This must pair with the increment at the top to give the caller back its own level.
 			' Any exit between the two, including an exception from a sub-collection initializer,
 			' leaves every later item one position too deep.
-			globalSyntaxPositioN_ -= 1
+			globalNextSyntaxPosition_ -= 1
 
 		End With
 	End Function

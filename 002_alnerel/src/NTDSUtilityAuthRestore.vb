@@ -11,7 +11,7 @@ Module NTDSUtilityAuthRestore
 			
 			' The same pairing rule as the root applies. The decrement at the end restores the
 			' value that the root menu's remaining items will read.
-			globalSyntaxPositioN_ += 1
+			globalNextSyntaxPosition_ += 1
 			
 			'Adding ▸Launch▸ item
 			lngItemsCount += 1
@@ -22,7 +22,7 @@ Module NTDSUtilityAuthRestore
 			 	' This Switch supplies the command word for the whole branch, because the parent's
 			 	' Auth restore entry sets none.
 			 	.Switch = "Authoritative restore"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				 .ExecuteOnDBLClick = True
 			End With
@@ -36,7 +36,7 @@ Module NTDSUtilityAuthRestore
 				.Description = _
 					 "Create an LDIF file of link updates from an NTDSUtil-generated text file."
 				.Switch = "Create ldif File(s) from"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = Initialize_NTDSUtility_Auth_Restore_Create_LDIF_File_Data.InitializeNTDSUtilityAuthRestoreCreateLDIFFileData
 			End With
@@ -50,7 +50,7 @@ Module NTDSUtilityAuthRestore
 				.Description = _
 					 "List partitions and cross-references."
 				.Switch = "List nc crs"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				 .ExecuteOnDBLClick = True
 			End With
@@ -64,7 +64,7 @@ Module NTDSUtilityAuthRestore
 				.Description = _
 					 "Mark an object as being authoritative"
 				.Switch = "Restore object"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = Initialize_NTDSUtility_Auth_Restore_Restore_Object_Data.InitializeNTDSUtilityAuthRestoreRestoreObjectData
 			End With
@@ -80,7 +80,7 @@ Module NTDSUtilityAuthRestore
 				' This has the same Switch as Restr object, so the two entries differ only in
 				' their sub-collection.
 				.Switch = "Restore object"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = Initialize_NTDSUtility_Auth_Restore_Restore_Object_Verinc_Data.InitializeNTDSUtilityAuthRestoreRestoreObjectVerincData
 			End With
@@ -93,7 +93,7 @@ Module NTDSUtilityAuthRestore
 				 .Description = _
 					 "Restore database"
 				.Switch = "Restore database"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				 .ExecuteOnDBLClick = True
 			End With
@@ -109,7 +109,7 @@ Module NTDSUtilityAuthRestore
 				 ' The verinc word is part of this Switch, so the multiplier field in the
 				 ' sub-collection carries no Switch of its own.
 				 .Switch = "Restore database verinc"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = NTDSUtilityAuthRestoreDataBaseVerInc.InitializeNTDSUtilityAuthRestoreDataBaseVerIncData
 			End With
@@ -121,7 +121,7 @@ Module NTDSUtilityAuthRestore
 			With .Item(lngItemsCount)
 				.DisplayName = "Help"
 				.Switch = "Help"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				 .ExecuteOnDBLClick = True
 			End With
@@ -134,7 +134,7 @@ Module NTDSUtilityAuthRestore
 				 .Description = _
 					 "Restore subtree"
 				 .Switch = "Restore subtree"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = NTDSUtilityAuthRestoreSubtree.InitializeNTDSUtilityAuthRestoreSubtreeData
 			End With
@@ -150,7 +150,7 @@ Module NTDSUtilityAuthRestore
 				 ' Unlike Restore DB v, this Switch leaves out verinc. The multiplier field of the
 				 ' sub-collection supplies it with Switch "verinc".
 				 .Switch = "Restore subtree"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				.SubCommandsCollection = NTDSUtilityAuthRestoreSubtreeVerInc.InitializeNTDSUtilityAuthRestoreSubtreeVerIncData
 			End With
@@ -162,7 +162,7 @@ Module NTDSUtilityAuthRestore
 			With .Item(lngItemsCount)
 				.DisplayName = "<-Quit<"
 				 .Switch = "Quit"
-				 .SyntaxPosition = globalSyntaxPositioN_
+				 .SyntaxPosition = globalNextSyntaxPosition_
 				 .Index = lngItemsCount
 				 .ExecuteOnDBLClick = True
 			End With
@@ -171,7 +171,7 @@ Module NTDSUtilityAuthRestore
 			.Count = lngItemsCount + 1
 			
 
-			globalSyntaxPositioN_ -= 1
+			globalNextSyntaxPosition_ -= 1
 		End With
 	End Function
 End Module

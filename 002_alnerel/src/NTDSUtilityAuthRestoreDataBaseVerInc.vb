@@ -19,7 +19,7 @@ Module NTDSUtilityAuthRestoreDataBaseVerInc
 				.InputControlType = 1
 				.IsRequired = True
 				.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-				' A literal position, independent of globalSyntaxPositioN_, which this form leaves
+				' A literal position, independent of globalNextSyntaxPosition_, which this form leaves
 				' untouched.
 				.SyntaxPosition = 4
 			End With

@@ -19,7 +19,7 @@ Module NTDSUtilityAuthRestoreSubtree
 				.IsRequired = True
 				.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 				' Fixed at 4, not taken from the shared position. This form never changes
-				' globalSyntaxPositioN_.
+				' globalNextSyntaxPosition_.
 				.SyntaxPosition = 4
 			End With
 

@@ -9,7 +9,7 @@ Module NTDSUtility_FileMgmt_SetPathBackup
             ' Count must be assigned before the ReDim, because the ReDim reads it. With 1, the
             ' upper bound is -1 + 1 = 0, so the array holds exactly one item.
             .Count = 1
-            ReDim .ItemS(-1 + .Count)
+            ReDim .Item(-1 + .Count)
 
             ' False here, while the menu collections set True. None of the items in this
             ' collection has a SubCommandsCollection.
@@ -29,13 +29,13 @@ Module NTDSUtility_FileMgmt_SetPathBackup
 
                 .DisplayName = "Target Directory"
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = InputControls.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Folder paths are the only fields in this file with AutoQuote set. The Policy and
                 ' Value fields leave it unset.
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
-                ' This is a fixed position of 3, not taken from globalSyntaxPositioN_. It stays
+                ' This is a fixed position of 3, not taken from globalNextSyntaxPosition_. It stays
                 ' the same however deep the calling menu sits.
                 .SyntaxPosition = 3
 
@@ -50,7 +50,7 @@ Module NTDSUtility_FileMgmt_SetPathDB
     Public Function InitializeNTDSUtilityFileMgmtSetPathDBData() As MyCommandItemCollection
         With InitializeNTDSUtilityFileMgmtSetPathDBData
             .Count = 1
-            ReDim .ItemS(-1 + .Count)
+            ReDim .Item(-1 + .Count)
 
             .ExtractDataOfSelectedItemOnly = False
             .isEndOfBranch = True
@@ -65,7 +65,7 @@ Module NTDSUtility_FileMgmt_SetPathDB
 
                 .DisplayName = "Target Directory"
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = InputControls.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
@@ -82,7 +82,7 @@ Module NTDSUtility_FileMgmt_SetPathLogs
     Public Function InitializeNTDSUtilityFileMgmtSetPathLogsData() As MyCommandItemCollection
         With InitializeNTDSUtilityFileMgmtSetPathLogsData
             .Count = 1
-            ReDim .ItemS(-1 + .Count)
+            ReDim .Item(-1 + .Count)
 
             .ExtractDataOfSelectedItemOnly = False
             .isEndOfBranch = True
@@ -97,7 +97,7 @@ Module NTDSUtility_FileMgmt_SetPathLogs
 
                 .DisplayName = "Target Directory"
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = InputControls.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
@@ -114,7 +114,7 @@ Module NTDSUtility_FileMgmt_SetPathWrkDir
     Public Function InitializeNTDSUtilityFileMgmtSetPathWrkDirData() As MyCommandItemCollection
         With InitializeNTDSUtilityFileMgmtSetPathWrkDirData
             .Count = 1
-            ReDim .ItemS(-1 + .Count)
+            ReDim .Item(-1 + .Count)
 
             .ExtractDataOfSelectedItemOnly = False
             .isEndOfBranch = True
@@ -129,7 +129,7 @@ Module NTDSUtility_FileMgmt_SetPathWrkDir
 
                 .DisplayName = "Target Directory"
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = InputControls.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
@@ -158,18 +158,18 @@ Module NTDSUtility_FileMgmt
             ' one position, one deeper than the caller's. If it is 1 on entry, each item gets 2,
             ' and it is back to 1 on return. An early exit between here and the decrement would
             ' leave it raised for every menu built afterward.
-            globalSyntaxPositioN_ += 1
+            globalNextSyntaxPosition_ += 1
 
             curCount += 1
             ' Preserve keeps the items already filled. Without it, each ReDim would clear the
             ' earlier items.
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = ">Launch->"
                 .Switch = "Files"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 ' Index always equals the array position, because both come from curCount.
                 .Index = curCount
                 .IsLeaf = True
@@ -177,30 +177,30 @@ Module NTDSUtility_FileMgmt
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "Compact to"
                 .Description = "Invoke Esentutl.exe to compact the existing data file and write the compacted file to the specified directory"
                 .Switch = "Compact to"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
 
-                ' Submenu collections are built here, while globalSyntaxPositioN_ is still raised.
+                ' Submenu collections are built here, while globalNextSyntaxPosition_ is still raised.
                 .SubCommandsCollection = NTDSUtility_FileMgmt_CompactTo.InitializeNTDSUtilityFileMgmtCompactToData
 
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "Header"
                 .Description = "Write the header of the Ntds.dit data file to the screen"
                 .Switch = "Header"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
 
                 .IsLeaf = True
@@ -208,147 +208,147 @@ Module NTDSUtility_FileMgmt
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "Checkpoint"
                 .Description = "Dump Jet checkpoint file"
                 .Switch = "Checkpoint"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
                 .ExecuteOnDBLClick = True
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "Checksum"
                 .Description = "Perform Jet physical integrity check"
                 .Switch = "Checksum"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
                 .ExecuteOnDBLClick = True
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "Dump page"
                 .Description = "Dump Jet Database page number"
                 .Switch = "Dump page"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
 
                 .SubCommandsCollection = Initialize_NTDSUtility_File_Mgmt_Dump_Page_Data.InitializeNTDSUtilityFileMgmtDumpPageData
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "Logfile"
                 .Description = "Dump Jet log file"
                 .Switch = "Logfile"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
 
                 .SubCommandsCollection = Initialize_NTDSUtility_File_Mgmt_Logfile_Data.InitializeNTDSUtilityFileMgmtLogfileData
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "Metadata"
                 .Description = "Dump Jet Database metadata"
                 .Switch = "Metadata"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
                 .ExecuteOnDBLClick = True
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "backup excl key"
                 .Description = "Set backup exclusion key for the AD DS/LDS"
                 .Switch = "Set backup exclusion key"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
                 .ExecuteOnDBLClick = True
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "Folder Security"
                 .Description = "Reset security on NTDS folders to default values"
                 .Switch = "Set default folder security"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
                 .ExecuteOnDBLClick = True
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "Space Usage"
                 .Description = "Dump Jet Database space usage"
                 .Switch = "Space usage"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
                 .ExecuteOnDBLClick = True
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "Help"
                 .Switch = "Help"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
                 .ExecuteOnDBLClick = True
                 .IsLeaf = True
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "Information"
                 .Description = "Analyze and report the free space for the disks that are installed in the system, read the registry, and then report the sizes of the data and log files"
                 .Switch = "Info"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
                 .IsLeaf = True
                 .ExecuteOnDBLClick = True
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "Integrity"
                 .Description = "Invoke Esentutl.exe to perform an integrity check on the data file, which can detect low-level database corruption"
                 .Switch = "Integrity"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
                 .ExecuteOnDBLClick = True
                 .IsLeaf = True
@@ -356,14 +356,14 @@ Module NTDSUtility_FileMgmt
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "Move DB to"
                 .Description = "Move the Ntds.dit data file to the new directory specified by %s and update the registry so that, upon service restart, the directory service uses the new location"
                 .Switch = "Move db to"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
 
                 .SubCommandsCollection = NTDSUtility_FileMgmt_MoveDBTo.InitializeNTDSUtilityFileMgmtMoveDBToData
@@ -371,56 +371,56 @@ Module NTDSUtility_FileMgmt
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "Move logs to"
                 .Description = "Move the directory service log files to the new directory specified by %s, and update the registry so that, upon service restart, the directory service uses the new location"
                 .Switch = "Move logs to"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
 
                 .SubCommandsCollection = NTDSUtility_FileMgmt_MoveLogsTo.InitializeNTDSUtilityFileMgmtMoveLogsToData
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "Recover"
                 .Description = "Invoke Esentutl.exe to perform a soft recovery of the database"
                 .Switch = "Recover"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
                 .ExecuteOnDBLClick = True
                 .IsLeaf = True
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "Set backup path "
                 .Description = "Set the disk-to-disk backup target directory"
                 .Switch = "Set path backup"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
 
                 .SubCommandsCollection = NTDSUtility_FileMgmt_SetPathBackup.InitializeNTDSUtilityFileMgmtSetPathBackupData
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "Set DB path"
                 .Description = "Update the part of the registry that identifies the location and file name of the data file"
                 .Switch = "Set path db"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
 
                 .SubCommandsCollection = NTDSUtility_FileMgmt_SetPathDB.InitializeNTDSUtilityFileMgmtSetPathDBData
@@ -428,14 +428,14 @@ Module NTDSUtility_FileMgmt
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "Set log path"
                 .Description = "Update the part of the registry that identifies the location of the log files"
                 .Switch = "Set path logs"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
 
                 .SubCommandsCollection = NTDSUtility_FileMgmt_SetPathLogs.InitializeNTDSUtilityFileMgmtSetPathLogsData
@@ -443,14 +443,14 @@ Module NTDSUtility_FileMgmt
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "Set path wrk dir"
                 .Description = "Set the part of the registry that identifies the directory service's working directory"
                 .Switch = "Set path working dir"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
 
                 .SubCommandsCollection = NTDSUtility_FileMgmt_SetPathWrkDir.InitializeNTDSUtilityFileMgmtSetPathWrkDirData
@@ -458,13 +458,13 @@ Module NTDSUtility_FileMgmt
             End With
 
             curCount += 1
-            ReDim Preserve .ItemS(curCount)
+            ReDim Preserve .Item(curCount)
             With .Item(curCount)
                 'Stuff that impacts the looks of the list box
                 .DisplayName = "<-Quit<"
                 .Switch = "Quit"
                 'Stuff that does not change the looks of the list box at all
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
                 .Index = curCount
                 .ExecuteOnDBLClick = True
                 .IsLeaf = True
@@ -474,7 +474,7 @@ Module NTDSUtility_FileMgmt
             .Count = curCount + 1
             ' Must mirror the increment at the top. Without it, the position would shift for every
             ' menu built afterward.
-            globalSyntaxPositioN_ -= 1
+            globalNextSyntaxPosition_ -= 1
         End With
     End Function
 End Module
@@ -486,7 +486,7 @@ Module NTDSUtility_LDAPPolicies_Set
         With InitializeNTDSUtilityLDAPPoliciesSetData
             ' 2 gives an upper bound of -1 + 2 = 1, so slots 0 and 1.
             .Count = 2
-            ReDim .ItemS(-1 + .Count)
+            ReDim .Item(-1 + .Count)
 
             .ExtractDataOfSelectedItemOnly = False
             .isEndOfBranch = True
@@ -500,7 +500,7 @@ Module NTDSUtility_LDAPPolicies_Set
                 .Index = 0
 
                 .DisplayName = "Policy"
-                .InputControlType = InputControls.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
                 ' Policy takes position 3 and Value takes 4, so Policy always comes first.
@@ -516,7 +516,7 @@ Module NTDSUtility_LDAPPolicies_Set
                 ' Value carries the switch text "to", while Policy has no switch of its own.
                 .DisplayName = "Value"
                 .Switch = "to"
-                .InputControlType = InputControls.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
@@ -532,7 +532,7 @@ Module NTDSUtility_LDAPPolicies
     ''' </summary>
     Public Function InitializeNTDSUtilityLDAPPoliciesData() As MyCommandItemCollection
         With InitializeNTDSUtilityLDAPPoliciesData
-            ReDim .ItemS(8)
+            ReDim .Item(8)
             .Count = 9
 
             .ExtractDataOfSelectedItemOnly = True
@@ -540,7 +540,7 @@ Module NTDSUtility_LDAPPolicies
 
             .Item(0).DisplayName = ">Launch->"
             .Item(0).Switch = "Ldap policies"
-            ' Positions in this menu are fixed at 1 rather than taken from globalSyntaxPositioN_.
+            ' Positions in this menu are fixed at 1 rather than taken from globalNextSyntaxPosition_.
             .Item(0).SyntaxPosition = 1
             .Item(0).Index = 0
             .Item(0).IsLeaf = True
@@ -616,7 +616,7 @@ Module NTDSUtility_MetadataClnUp
     ''' </summary>
     Public Function InitializeNTDSUtilityMetadataClnUpData() As MyCommandItemCollection
         With InitializeNTDSUtilityMetadataClnUpData
-            ReDim .ItemS(7)
+            ReDim .Item(7)
             .Count = 8
 
             .ExtractDataOfSelectedItemOnly = True
@@ -702,7 +702,7 @@ Module NTDSUtility_Popups
         With InitializeNTDSUtilityPopupsData
             ' 1 gives an upper bound of -1 + 1 = 0, so one slot.
             .Count = 1
-            ReDim .ItemS(-1 + .Count)
+            ReDim .Item(-1 + .Count)
 
             .ExtractDataOfSelectedItemOnly = False
             .isEndOfBranch = True
@@ -717,7 +717,7 @@ Module NTDSUtility_Popups
 
                 .DisplayName = "Setting"
                 .ComboBoxItems = OnOffCombo_
-                .InputControlType = InputControls.Combobox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 .PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 3

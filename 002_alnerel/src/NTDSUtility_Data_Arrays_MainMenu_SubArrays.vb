@@ -186,7 +186,7 @@ Module NTDSUtility_SecAcctMgmt_ConnToServer
                 ' This is a parameter item
                 .Index = 0
                 .DisplayName = "Server Name"
-                .InputControlType = InputControlTypeEnumeration.ibdTextBoxEX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' Parameter items use SyntaxPosition 3 in every builder here, while menu keyword
@@ -228,7 +228,7 @@ Module NTDSUtility_SecAcctMgmt_LogFile
                 ' A save dialog is used for browsing because this names a file the log is written
                 ' to, which may not exist yet.
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
-                .InputControlType = InputControlTypeEnumeration.ibdTextBoxEX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -347,7 +347,7 @@ Module NTDSUtility_SetDSRMPwd_ResetPwdOnSrv
                 ' This is a parameter item
                 .Index = 0
                 .DisplayName = "Domain Controler"
-                .InputControlType = InputControlTypeEnumeration.ibdTextBoxEX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 3
@@ -379,11 +379,11 @@ Module NTDSUtility_SetDSRMPwd
             .ExtractDataOfSelectedItemOnly = True
             .CurrentlySelectedItemIndex = -1
 
-            ' globalSyntaxPositioN_ stays raised while this menu is built and is lowered again at
+            ' globalNextSyntaxPosition_ stays raised while this menu is built and is lowered again at
             ' the end, so the nested builders called in between run with the raised value. The
             ' decrement must run on every path that ran this increment, or menus built later start
             ' one position too high.
-            globalSyntaxPositioN_ = globalSyntaxPositioN_ + 1
+            globalNextSyntaxPosition_ = globalNextSyntaxPosition_ + 1
 
             .Item(0).DisplayName = ">Launch>"
             .Item(0).FullName = "Launch Set Directory Services Restore Mode (DSRM) Password context"
@@ -426,9 +426,9 @@ Module NTDSUtility_SetDSRMPwd
             .Item(4).ExecuteOnDBLClick = True
             .Item(4).IsLeaf = True
 
-            ' Restores globalSyntaxPositioN_ to its value on entry; keep it after the last nested
+            ' Restores globalNextSyntaxPosition_ to its value on entry; keep it after the last nested
             ' builder call above.
-            globalSyntaxPositioN_ = globalSyntaxPositioN_ - 1
+            globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 1
 
         End With
 
@@ -460,7 +460,7 @@ Module NTDSUtility_SmticDBAnalysis_GetRecord
                 ' This is a parameter item
                 .Index = 0
                 .DisplayName = "Record"
-                .InputControlType = InputControlTypeEnumeration.ibdTextBoxEX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 3
@@ -499,7 +499,7 @@ Module NTDSUtility_SmticDBAnalysis_VerboseMode
                 .Index = 0
                 .DisplayName = "Setting"
                 .ComboBoxItems = onOffCombO_
-                .InputControlType = InputControlTypeEnumeration.ibdComboBoxEX
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 3
@@ -532,7 +532,7 @@ Module NTDSUtility_SmticDBAnalysis
 
             ' Same raise-and-restore bracket as the DSRM password menu, but here every entry also
             ' copies the raised value: with 2 on entry, each entry below gets SyntaxPosition 3.
-            globalSyntaxPositioN_ = globalSyntaxPositioN_ + 1
+            globalNextSyntaxPosition_ = globalNextSyntaxPosition_ + 1
 
             ItemIndex = ItemIndex + 1
             ' ReDim Preserve grows the array by one element and keeps the earlier entries.
@@ -542,7 +542,7 @@ Module NTDSUtility_SmticDBAnalysis
             .Item(ItemIndex).DisplayName = ">Launch>"
             .Item(ItemIndex).FullName = "Launch Semantic database analysis"
             .Item(ItemIndex).Switch = "Semantic database analysis"
-            .Item(ItemIndex).SyntaxPosition = globalSyntaxPositioN_
+            .Item(ItemIndex).SyntaxPosition = globalNextSyntaxPosition_
             .Item(ItemIndex).Index = ItemIndex
             .Item(ItemIndex).IsLeaf = True
             .Item(ItemIndex).ExecuteOnDBLClick = True
@@ -552,7 +552,7 @@ Module NTDSUtility_SmticDBAnalysis
             .Item(ItemIndex).DisplayName = "Check quota"
             .Item(ItemIndex).Description = "Integrity check the quota tracking table"
             .Item(ItemIndex).Switch = "Check quota"
-            .Item(ItemIndex).SyntaxPosition = globalSyntaxPositioN_
+            .Item(ItemIndex).SyntaxPosition = globalNextSyntaxPosition_
             .Item(ItemIndex).Index = ItemIndex
             .Item(ItemIndex).ExecuteOnDBLClick = True
 
@@ -563,7 +563,7 @@ Module NTDSUtility_SmticDBAnalysis
             ' The command keyword is Get while the label reads Get record; the Switch text, not
             ' the label, is what the entry contributes.
             .Item(ItemIndex).Switch = "Get"
-            .Item(ItemIndex).SyntaxPosition = globalSyntaxPositioN_
+            .Item(ItemIndex).SyntaxPosition = globalNextSyntaxPosition_
             .Item(ItemIndex).Index = ItemIndex
             .Item(ItemIndex).SubCommandsCollection = InitializeNTDSUtilitySmticDBAnalysisGetRecordData()
 
@@ -572,7 +572,7 @@ Module NTDSUtility_SmticDBAnalysis
             .Item(ItemIndex).DisplayName = "Go"
             .Item(ItemIndex).Description = "Start semantic checker with no fixup"
             .Item(ItemIndex).Switch = "Go"
-            .Item(ItemIndex).SyntaxPosition = globalSyntaxPositioN_
+            .Item(ItemIndex).SyntaxPosition = globalNextSyntaxPosition_
             .Item(ItemIndex).Index = ItemIndex
             .Item(ItemIndex).ExecuteOnDBLClick = True
 
@@ -581,7 +581,7 @@ Module NTDSUtility_SmticDBAnalysis
             .Item(ItemIndex).DisplayName = "Go fixup"
             .Item(ItemIndex).Description = "Start semantic checker with fixup"
             .Item(ItemIndex).Switch = "Go fixup"
-            .Item(ItemIndex).SyntaxPosition = globalSyntaxPositioN_
+            .Item(ItemIndex).SyntaxPosition = globalNextSyntaxPosition_
             .Item(ItemIndex).Index = ItemIndex
             .Item(ItemIndex).ExecuteOnDBLClick = True
 
@@ -590,7 +590,7 @@ Module NTDSUtility_SmticDBAnalysis
             .Item(ItemIndex).DisplayName = "Rebuild quota"
             .Item(ItemIndex).Description = "Force asynchronous rebuild of quota tracking table"
             .Item(ItemIndex).Switch = "Rebuild quota"
-            .Item(ItemIndex).SyntaxPosition = globalSyntaxPositioN_
+            .Item(ItemIndex).SyntaxPosition = globalNextSyntaxPosition_
             .Item(ItemIndex).Index = ItemIndex
             .Item(ItemIndex).ExecuteOnDBLClick = True
 
@@ -598,7 +598,7 @@ Module NTDSUtility_SmticDBAnalysis
             ReDim Preserve .Item(ItemIndex)
             .Item(ItemIndex).DisplayName = "Help"
             .Item(ItemIndex).Switch = "Help"
-            .Item(ItemIndex).SyntaxPosition = globalSyntaxPositioN_
+            .Item(ItemIndex).SyntaxPosition = globalNextSyntaxPosition_
             .Item(ItemIndex).Index = ItemIndex
             .Item(ItemIndex).ExecuteOnDBLClick = True
             .Item(ItemIndex).IsLeaf = True
@@ -608,7 +608,7 @@ Module NTDSUtility_SmticDBAnalysis
             .Item(ItemIndex).DisplayName = "Verbose mode"
             .Item(ItemIndex).Description = "Toggle verbose mode on or off"
             .Item(ItemIndex).Switch = "Verbose"
-            .Item(ItemIndex).SyntaxPosition = globalSyntaxPositioN_
+            .Item(ItemIndex).SyntaxPosition = globalNextSyntaxPosition_
             .Item(ItemIndex).Index = ItemIndex
             .Item(ItemIndex).IsLeaf = True
             .Item(ItemIndex).SubCommandsCollection = InitializeNTDSUtilitySmticDBAnalysisVerboseModeData()
@@ -617,7 +617,7 @@ Module NTDSUtility_SmticDBAnalysis
             ReDim Preserve .Item(ItemIndex)
             .Item(ItemIndex).DisplayName = "<-Quit<"
             .Item(ItemIndex).Switch = "Quit"
-            .Item(ItemIndex).SyntaxPosition = globalSyntaxPositioN_
+            .Item(ItemIndex).SyntaxPosition = globalNextSyntaxPosition_
             .Item(ItemIndex).Index = ItemIndex
             .Item(ItemIndex).ExecuteOnDBLClick = True
             .Item(ItemIndex).IsLeaf = True
@@ -628,7 +628,7 @@ Module NTDSUtility_SmticDBAnalysis
 
             ' Restores the value the global held on entry; keep it after the Get record and
             ' Verbose mode builder calls so they run inside the bracket.
-            globalSyntaxPositioN_ = globalSyntaxPositioN_ - 1
+            globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 1
 
         End With
 

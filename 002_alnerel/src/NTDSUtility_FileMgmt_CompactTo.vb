@@ -6,9 +6,9 @@ Module NTDSUtility_FileMgmt_CompactTo
 ''' <summary>
 ''' Builds the one required field of compact: a target folder.
 ''' </summary>
-Friend Function InitializeNTDSUtilityFileMgmtCompactToData() As Declarations.MyCommandItemCollection
+Friend Function InitializeNTDSUtilityFileMgmtCompactToData() As alnerel.MyCommandItemCollection
 
-    Dim Item As Declarations.MyCommandItemCollection
+    Dim Item As alnerel.MyCommandItemCollection
 
     With Item
 
@@ -19,7 +19,7 @@ Friend Function InitializeNTDSUtilityFileMgmtCompactToData() As Declarations.MyC
         .IsEndOfBranch = True
         .CurrentlySelectedItemIndex = -1
 
-        Dim NewArgument As Declarations.MyCommandItem
+        Dim NewArgument As alnerel.MyCommandItem
 
         With NewArgument
 

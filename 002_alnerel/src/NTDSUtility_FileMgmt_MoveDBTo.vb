@@ -6,9 +6,9 @@ Module NTDSUtility_FileMgmt_MoveDBTo
 ''' <summary>
 ''' Builds the one required field of the database move: a target folder.
 ''' </summary>
-Friend Function InitializeNTDSUtilityFileMgmtMoveDBToData() As Declarations.MyCommandItemCollection
+Friend Function InitializeNTDSUtilityFileMgmtMoveDBToData() As alnerel.MyCommandItemCollection
 
-    Dim Item As Declarations.MyCommandItemCollection
+    Dim Item As alnerel.MyCommandItemCollection
 
     With Item
 
@@ -19,7 +19,7 @@ Friend Function InitializeNTDSUtilityFileMgmtMoveDBToData() As Declarations.MyCo
         .IsEndOfBranch = True
         .CurrentlySelectedItemIndex = -1
 
-        Dim NewArgument As Declarations.MyCommandItem
+        Dim NewArgument As alnerel.MyCommandItem
 
         With NewArgument
 

@@ -6,9 +6,9 @@ Module NTDSUtility_FileMgmt_MoveLogsTo
 ''' <summary>
 ''' Builds the one required field of the log move: a target folder.
 ''' </summary>
-Friend Function InitializeNTDSUtilityFileMgmtMoveLogsToData() As Declarations.MyCommandItemCollection
+Friend Function InitializeNTDSUtilityFileMgmtMoveLogsToData() As alnerel.MyCommandItemCollection
 
-    Dim Item As Declarations.MyCommandItemCollection
+    Dim Item As alnerel.MyCommandItemCollection
 
     With Item
 
@@ -19,7 +19,7 @@ Friend Function InitializeNTDSUtilityFileMgmtMoveLogsToData() As Declarations.My
         .IsEndOfBranch = True
         .CurrentlySelectedItemIndex = -1
 
-        Dim NewArgument As Declarations.MyCommandItem
+        Dim NewArgument As alnerel.MyCommandItem
 
         With NewArgument
 

@@ -34,7 +34,7 @@ Module NetDom_Trust
         tmpCommandItem.IsRequired = True
         ' Only the two domain name options set AutoQuote. The other text options in this list
         ' leave it at whatever InitializeMyCommandItem gives.
-        tmpCommandItem.InputControlType = InputControlsE.TextBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpCommandItem.AutoQuote = True
         tmpCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         tmpCommandItem.SyntaxPosition = k
@@ -53,7 +53,7 @@ Module NetDom_Trust
         ' Both domain names are required. Trusted Domain User, Trusting Domain User and several
         ' options after them depend on one of these two.
         tmpCommandItem.IsRequired = True
-        tmpCommandItem.InputControlType = InputControlsE.TextBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpCommandItem.AutoQuote = True
         tmpCommandItem.ConcatenateTextValueToPrevText = True
         tmpCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -71,7 +71,7 @@ Module NetDom_Trust
         ' The dependency is named by switch text, here the Trusted Domain Name option's
         ' "/domain:". Changing that switch means updating every policy that names it.
         tmpCommandItem.DependencyPolicies = "/domain:^14~24"
-        tmpCommandItem.InputControlType = InputControlsE.TextBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpCommandItem.ConcatenateTextValueToPrevText = True
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpCommandItem.SyntaxPosition = k
@@ -86,7 +86,7 @@ Module NetDom_Trust
         tmpCommandItem.DisplayName = "Trusted Domain Password"
         tmpCommandItem.Switch = "/passwordD:"
         tmpCommandItem.DependencyPolicies = "/userd:^14~24"
-        tmpCommandItem.InputControlType = InputControlsE.TextBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpCommandItem.IsPassword = True
         tmpCommandItem.ConcatenateTextValueToPrevText = True
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -105,7 +105,7 @@ Module NetDom_Trust
         ' to refer to. If "Trusting Domain Name" is renamed there, this text has to change with
         ' it.
         tmpCommandItem.DependencyPolicies = "Trusting Domain Name^14~24"
-        tmpCommandItem.InputControlType = InputControlsE.TextBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpCommandItem.ConcatenateTextValueToPrevText = True
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpCommandItem.SyntaxPosition = k
@@ -120,7 +120,7 @@ Module NetDom_Trust
         tmpCommandItem.DisplayName = "Trusting Domain Password"
         tmpCommandItem.Switch = "/passwordO:"
         tmpCommandItem.DependencyPolicies = "/usero:^14~24"
-        tmpCommandItem.InputControlType = InputControlsE.TextBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpCommandItem.IsPassword = True
         tmpCommandItem.ConcatenateTextValueToPrevText = True
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -135,7 +135,7 @@ Module NetDom_Trust
         tmpCommandItem.Index = i
         tmpCommandItem.DisplayName = "Verify"
         tmpCommandItem.Switch = "/verify"
-        tmpCommandItem.InputControlType = InputControlsE.SwitchOnlyE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpCommandItem.SyntaxPosition = k
         ReDim Preserve InitializeNetDomTrustData.Item(i)
@@ -148,7 +148,7 @@ Module NetDom_Trust
         tmpCommandItem.Index = i
         tmpCommandItem.DisplayName = "Reset Trust Passwords"
         tmpCommandItem.Switch = "/reset"
-        tmpCommandItem.InputControlType = InputControlsE.SwitchOnlyE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpCommandItem.SyntaxPosition = k
         ReDim Preserve InitializeNetDomTrustData.Item(i)
@@ -165,7 +165,7 @@ Module NetDom_Trust
         ' switches named here are "/add", "/oneside:", "/reset" and "/realm", so renaming any of
         ' them means updating this string.
         tmpCommandItem.DependencyPolicies = "/add+/oneside:^13~24,/add^14~24,/reset^14~24,/add+/realm^13~24"
-        tmpCommandItem.InputControlType = InputControlsE.TextBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpCommandItem.IsPassword = True
         tmpCommandItem.ConcatenateTextValueToPrevText = True
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -183,7 +183,7 @@ Module NetDom_Trust
         ' Add and Remove exclude each other, and each lists the other's switch. Changing either
         ' switch means updating both lists.
         tmpCommandItem.ExclusiveList = "/remove-"
-        tmpCommandItem.InputControlType = InputControlsE.SwitchOnlyE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpCommandItem.SyntaxPosition = k
         ReDim Preserve InitializeNetDomTrustData.Item(i)
@@ -198,7 +198,7 @@ Module NetDom_Trust
         tmpCommandItem.Switch = "/remove"
         ' This mirrors the ExclusiveList on Add Trust. Both entries have to stay in step.
         tmpCommandItem.ExclusiveList = "/add-"
-        tmpCommandItem.InputControlType = InputControlsE.SwitchOnlyE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpCommandItem.SyntaxPosition = k
         ReDim Preserve InitializeNetDomTrustData.Item(i)
@@ -211,7 +211,7 @@ Module NetDom_Trust
         tmpCommandItem.Index = i
         tmpCommandItem.DisplayName = "Two Way"
         tmpCommandItem.Switch = "/twoway"
-        tmpCommandItem.InputControlType = InputControlsE.SwitchOnlyE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpCommandItem.SyntaxPosition = k
         ReDim Preserve InitializeNetDomTrustData.Item(i)
@@ -225,7 +225,7 @@ Module NetDom_Trust
         tmpCommandItem.DisplayName = "Realm"
         tmpCommandItem.Switch = "/realm"
         tmpCommandItem.DependencyPolicies = "/add^14~24"
-        tmpCommandItem.InputControlType = InputControlsE.SwitchOnlyE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpCommandItem.SyntaxPosition = k
         ReDim Preserve InitializeNetDomTrustData.Item(i)
@@ -238,7 +238,7 @@ Module NetDom_Trust
         tmpCommandItem.Index = i
         tmpCommandItem.DisplayName = "Kerberos"
         tmpCommandItem.Switch = "/kerberos"
-        tmpCommandItem.InputControlType = InputControlsE.SwitchOnlyE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpCommandItem.SyntaxPosition = k
         ReDim Preserve InitializeNetDomTrustData.Item(i)
@@ -254,7 +254,7 @@ Module NetDom_Trust
         ' Unlike the text options, whose Switch ends in a colon, here the colon is kept out of
         ' Switch and given in ComboboxOnlySwitch.
         tmpCommandItem.ComboboxOnlySwitch = ":"
-        tmpCommandItem.InputControlType = InputControlsE.ComboBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' The same yesNoCombO_ list serves every yes/no option in this file. Those are Transitive,
         ' Quarantine, Enable SID History, Forest Transitive, Selective Authentication, Cross
         ' Organization and Enable TGT delegation.
@@ -275,7 +275,7 @@ Module NetDom_Trust
         ' One Side names both "/add" and "/remove" in its policy, unlike Forcefully Remove Trust,
         ' which names only "/remove".
         tmpCommandItem.DependencyPolicies = "/add^14~24,/remove^14~24"
-        tmpCommandItem.InputControlType = InputControlsE.SingleComboBoxTextBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Count and the array bound have to agree. ReDim with upper bound 1 gives slots 0 and 1,
         ' which matches Count = 2, so adding a third choice means raising both.
         tmpCommandItem.ComboBoxItems.Count = 2
@@ -300,7 +300,7 @@ Module NetDom_Trust
         tmpCommandItem.DisplayName = "Forcefully Remove Trust"
         tmpCommandItem.Switch = "/force"
         tmpCommandItem.DependencyPolicies = "/remove^14~24"
-        tmpCommandItem.InputControlType = InputControlsE.SwitchOnlyE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpCommandItem.SyntaxPosition = k
         ReDim Preserve InitializeNetDomTrustData.Item(i)
@@ -314,7 +314,7 @@ Module NetDom_Trust
         tmpCommandItem.DisplayName = "Quarantine"
         tmpCommandItem.Switch = "/quarantine"
         tmpCommandItem.ComboboxOnlySwitch = ":"
-        tmpCommandItem.InputControlType = InputControlsE.ComboBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         tmpCommandItem.ComboBoxItems = yesNoCombO_
         tmpCommandItem.ConcatenateTextValueToPrevText = True
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -329,7 +329,7 @@ Module NetDom_Trust
         tmpCommandItem.Index = i
         tmpCommandItem.DisplayName = "Name Suffixes"
         tmpCommandItem.Switch = "/namesuffixes:"
-        tmpCommandItem.InputControlType = InputControlsE.TextBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpCommandItem.ConcatenateTextValueToPrevText = True
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpCommandItem.SyntaxPosition = k
@@ -346,7 +346,7 @@ Module NetDom_Trust
         ' Toggle Suffix depends on Name Suffixes through its "/namesuffixes:" switch, so that
         ' switch text must stay unchanged for the link to hold.
         tmpCommandItem.DependencyPolicies = "/namesuffixes:^14~24"
-        tmpCommandItem.InputControlType = InputControlsE.TextBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpCommandItem.ConcatenateTextValueToPrevText = True
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpCommandItem.SyntaxPosition = k
@@ -361,7 +361,7 @@ Module NetDom_Trust
         tmpCommandItem.DisplayName = "Enable SID History"
         tmpCommandItem.Switch = "/enablesidhistory"
         tmpCommandItem.ComboboxOnlySwitch = ":"
-        tmpCommandItem.InputControlType = InputControlsE.ComboBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         tmpCommandItem.ComboBoxItems = yesNoCombO_
         tmpCommandItem.ConcatenateTextValueToPrevText = True
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -377,7 +377,7 @@ Module NetDom_Trust
         tmpCommandItem.DisplayName = "Forest Transitive"
         tmpCommandItem.Switch = "/foresttransitive"
         tmpCommandItem.ComboboxOnlySwitch = ":"
-        tmpCommandItem.InputControlType = InputControlsE.ComboBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         tmpCommandItem.ComboBoxItems = yesNoCombO_
         tmpCommandItem.ConcatenateTextValueToPrevText = True
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -393,7 +393,7 @@ Module NetDom_Trust
         tmpCommandItem.DisplayName = "Selective Authentication"
         tmpCommandItem.Switch = "/selectiveauth"
         tmpCommandItem.ComboboxOnlySwitch = ":"
-        tmpCommandItem.InputControlType = InputControlsE.ComboBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         tmpCommandItem.ComboBoxItems = yesNoCombO_
         tmpCommandItem.ConcatenateTextValueToPrevText = True
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -409,7 +409,7 @@ Module NetDom_Trust
         tmpCommandItem.DisplayName = "Cross Organization"
         tmpCommandItem.Switch = "/crossorganization"
         tmpCommandItem.ComboboxOnlySwitch = ":"
-        tmpCommandItem.InputControlType = InputControlsE.ComboBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         tmpCommandItem.ComboBoxItems = yesNoCombO_
         tmpCommandItem.ConcatenateTextValueToPrevText = True
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -424,7 +424,7 @@ Module NetDom_Trust
         tmpCommandItem.Index = i
         tmpCommandItem.DisplayName = "Add Top Level Name"
         tmpCommandItem.Switch = "/addtln:"
-        tmpCommandItem.InputControlType = InputControlsE.TextBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpCommandItem.ConcatenateTextValueToPrevText = True
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpCommandItem.SyntaxPosition = k
@@ -438,7 +438,7 @@ Module NetDom_Trust
         tmpCommandItem.Index = i
         tmpCommandItem.DisplayName = "Add Top Level Name Exclusion"
         tmpCommandItem.Switch = "/addtlnex:"
-        tmpCommandItem.InputControlType = InputControlsE.TextBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpCommandItem.ConcatenateTextValueToPrevText = True
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpCommandItem.SyntaxPosition = k
@@ -452,7 +452,7 @@ Module NetDom_Trust
         tmpCommandItem.Index = i
         tmpCommandItem.DisplayName = "Remove Top Level Name"
         tmpCommandItem.Switch = "/removetln:"
-        tmpCommandItem.InputControlType = InputControlsE.TextBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpCommandItem.ConcatenateTextValueToPrevText = True
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpCommandItem.SyntaxPosition = k
@@ -466,7 +466,7 @@ Module NetDom_Trust
         tmpCommandItem.Index = i
         tmpCommandItem.DisplayName = "Remove Top Level Name Exclusion"
         tmpCommandItem.Switch = "/removetlnex:"
-        tmpCommandItem.InputControlType = InputControlsE.TextBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpCommandItem.ConcatenateTextValueToPrevText = True
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpCommandItem.SyntaxPosition = k
@@ -480,7 +480,7 @@ Module NetDom_Trust
         tmpCommandItem.Index = i
         tmpCommandItem.DisplayName = "Use secure credentials popup"
         tmpCommandItem.Switch = "/securepasswordprompt"
-        tmpCommandItem.InputControlType = InputControlsE.SwitchOnlyE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpCommandItem.SyntaxPosition = k
         ReDim Preserve InitializeNetDomTrustData.Item(i)
@@ -494,7 +494,7 @@ Module NetDom_Trust
         tmpCommandItem.DisplayName = "Enable TGT delegation"
         tmpCommandItem.Switch = "/enabletgtdelegation"
         tmpCommandItem.ComboboxOnlySwitch = ":"
-        tmpCommandItem.InputControlType = InputControlsE.ComboBoxE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         tmpCommandItem.ComboBoxItems = yesNoCombO_
         tmpCommandItem.ConcatenateTextValueToPrevText = True
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -54,7 +54,7 @@ Module NetDom_Verify
         tmpCommandItem.Index = i
         tmpCommandItem.DisplayName = "Use secure credentials popup"
         tmpCommandItem.Switch = "/securepasswordprompt"
-        tmpCommandItem.InputControlType = InputControlsE.SwitchOnlyE
+        tmpCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpCommandItem.SyntaxPosition = k
         ReDim Preserve InitializeNetDomVerifyData.Item(i)

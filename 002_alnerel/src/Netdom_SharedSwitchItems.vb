@@ -22,7 +22,7 @@ Friend Module _Netdom_Domain_Shared_Switch
                 ' value straight after it, e.g. "/domain:" and "example" give "/domain:example".
                 .Switch = "/domain:"
                 .SharedValuesGroupIndex = SharedItemIndex
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -51,7 +51,7 @@ Friend Module _Netdom_DomainPassword_Shared_Switch
                 ' Refers to the /userD: switch, tying this password to the domain user entry.
                 .DependencyPolicies = "/userD:^14~24"
                 .SharedValuesGroupIndex = SharedItemIndex
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsPassword = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -78,7 +78,7 @@ Friend Module _Netdom_DomainUser_Shared_Switch
                 .DisplayName = "Domain User"
                 .Switch = "/UserD:"
                 .SharedValuesGroupIndex = SharedItemIndex
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Users
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -110,7 +110,7 @@ Friend Module _Netdom_Machine_Shared_Switch
                 .Index = 0
                 .DisplayName = "Machine"
                 .SharedValuesGroupIndex = SharedItemIndex
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = 0
@@ -137,7 +137,7 @@ Friend Module _Netdom_MachinePassword_Shared_Switch
                 ' Refers to the /userO: switch, tying this password to the machine user entry.
                 .DependencyPolicies = "/userO:^14~24"
                 .SharedValuesGroupIndex = SharedItemIndex
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsPassword = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -165,7 +165,7 @@ Friend Module _Netdom_MachineUser_Shared_Switch
                 .DisplayName = "Machine User"
                 .Switch = "/UserO:"
                 .SharedValuesGroupIndex = SharedItemIndex
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Users
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_

@@ -22,7 +22,7 @@ Module RepAdmin
         ' records the raised value, and every nested sub-collection initializer runs while it is
         ' raised. The matching decrement sits just before the Return, so any early exit added
         ' between the two would leave the counter one higher.
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
 
         '------
         CurrentMyCommandItem = InitializeMyCommandItem()
@@ -40,7 +40,7 @@ Module RepAdmin
 
         ' The sub-collection is already built at this point, while the syntax position is raised.
         ' SyntaxPosition records that same raised value.
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ' Grows the array by exactly one slot and keeps the items already stored. Upper bound
         ' ItemIndex means length ItemIndex + 1, so the array has length 1 after the first block.
         ReDim Preserve MyCI.Item(ItemIndex)
@@ -57,7 +57,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = Initialize_RepAdmin_Write_SPN_Data.InitializeRepAdminWriteSPNData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -72,7 +72,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = Initialize_RepAdmin_Update_Repsto_Data.InitializeRepAdminUpdateRepstoData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -87,7 +87,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = Initialize_RepAdmin_Unhost_Data.InitializeRepAdminUnhostData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -103,7 +103,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = Initialize_RepAdmin_Add_Data.InitializeRepAdminAddData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -118,7 +118,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = Initialize_RepAdmin_DNS_Lookup_Data.InitializeRepAdminDNSLookupData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
 
@@ -134,7 +134,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = Initialize_RepAdmin_Delete_Data.InitializeRepAdminDeleteData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -152,7 +152,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = RepAdmin_Bind.InitializeRepAdminBindData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -168,7 +168,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = RepAdmin_BridgeHeads.InitializeRepAdminBridgeHeadsData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -183,7 +183,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = RepAdmin_CheckProp.InitializeRepAdminCheckPropData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
 
@@ -200,7 +200,7 @@ Module RepAdmin
 
         '-----
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
 
@@ -217,7 +217,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = RepAdmin_DSAGUID.InitializeRepAdminDSAGUIDData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -233,7 +233,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = RepAdmin_FailCache.InitializeRepAdminFailCacheData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -246,7 +246,7 @@ Module RepAdmin
         CurrentMyCommandItem.Switch = "/?"
         CurrentMyCommandItem.ExecuteOnDBLClick = True
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
 
@@ -262,7 +262,7 @@ Module RepAdmin
         CurrentMyCommandItem.Switch = "/experthelp"
         CurrentMyCommandItem.ExecuteOnDBLClick = True
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
 
@@ -276,7 +276,7 @@ Module RepAdmin
         CurrentMyCommandItem.Switch = "/oldhelp"
         CurrentMyCommandItem.ExecuteOnDBLClick = True
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
 
@@ -293,7 +293,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = RepAdmin_ISTG.InitializeRepAdminISTGData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -309,7 +309,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = RepAdmin_KCC.InitializeRepAdminKCCData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -325,7 +325,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = RepAdmin_Latency.InitializeRepAdminLatencyData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -340,7 +340,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = Initialize_RepAdmin_Modify_Data.InitializeRepAdminModifyData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -356,7 +356,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = Initialize_RepAdmin_Options_Data.InitializeRepAdminOptionsData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -370,7 +370,7 @@ Module RepAdmin
 
         '-----
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
 
@@ -386,7 +386,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = RepAdmin_NotifyOpt.InitializeRepAdminNotifyOptData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -402,7 +402,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = RepAdmin_Queue.InitializeRepAdminQueueData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -417,7 +417,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = RepAdmin_QuerySites.InitializeRepAdminQuerySitesData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -432,7 +432,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = Initialize_RepAdmin_ReHost_Data.InitializeRepAdminReHostData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -447,7 +447,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = Initialize_RepAdmin_Remove_Data.InitializeRepAdminRemoveData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
 
@@ -463,7 +463,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = Initialize_RepAdmin_Replication_Data.InitializeRepAdminReplicationData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
 
@@ -479,7 +479,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = Initialize_RepAdmin_Replicate_Data.InitializeRepAdminReplicateData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
 
@@ -495,7 +495,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = Initialize_RepAdmin_Set_Attribute_Data.InitializeRepAdminSetAttributeData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -511,7 +511,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = Initialize_RepAdmin_Site_Options_Data.InitializeRepAdminSiteOptionsData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -526,7 +526,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = Initialize_RepAdmin_Registry_Key_Data.InitializeRepAdminRegistryKeyData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -541,7 +541,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = Initialize_RepAdmin_Rebuild_GC_Data.InitializeRepAdminRebuildGCData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -556,7 +556,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = RepAdmin_Show.InitializeRepAdminShowData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -571,7 +571,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = RepAdmin_Syncall.InitializeRepAdminSyncallData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
         '------
@@ -587,7 +587,7 @@ Module RepAdmin
 
         CurrentMyCommandItem.SubCommandsCollection = RepAdmin_ViewList.InitializeRepAdminViewListData
 
-        CurrentMyCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        CurrentMyCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCI.Item(ItemIndex)
         MyCI.Item(ItemIndex) = CurrentMyCommandItem
 
@@ -597,7 +597,7 @@ Module RepAdmin
 
         ' Puts the counter back to its value on entry. It must stay after the last sub-collection
         ' is built, or the later initializers would run at the lower value.
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
         Return MyCI
     End Function
 End Module

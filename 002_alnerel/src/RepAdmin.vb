@@ -27,7 +27,7 @@ Module RepAdmin_ReplSummary
             ' gets base + n + 1; for example, option 0 gets base + 1 and option 11 gets base + 12.
             ' Inserting an option in the middle moves the Index and SyntaxPosition of every later
             ' option up by one.
-            Dim mySyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim mySyntaxPosition As Integer = globalNextSyntaxPosition_
 
             '<INDEX 0>
             item = InitializeMyCommandItem()
@@ -44,7 +44,7 @@ Module RepAdmin_ReplSummary
             '******************************************
 
             '>COMBO BOX
-            item.InputControlType = InputControlTypeStruct.ComboBox
+            item.InputControlType = InputControlTypeEnum.ComboBox
             item.AutoQuote = True
 
             '>POPULATE COMBO BOX
@@ -93,7 +93,7 @@ Module RepAdmin_ReplSummary
             '******************************************
 
             '>TEXT BOX
-            item.InputControlType = InputControlTypeStruct.TextBox
+            item.InputControlType = InputControlTypeEnum.TextBox
             item.AutoQuote = True
 
             '******************************************
@@ -126,7 +126,7 @@ Module RepAdmin_ReplSummary
             '******************************************
 
             '>TEXT BOX
-            item.InputControlType = InputControlTypeStruct.TextBox
+            item.InputControlType = InputControlTypeEnum.TextBox
             item.AutoQuote = True
 
             '******************************************
@@ -159,7 +159,7 @@ Module RepAdmin_ReplSummary
             '******************************************
 
             '>TEXT BOX
-            item.InputControlType = InputControlTypeStruct.TextBox
+            item.InputControlType = InputControlTypeEnum.TextBox
             item.AutoQuote = True
 
             item.ConcatenateTextValueToPrevText = True
@@ -184,7 +184,7 @@ Module RepAdmin_ReplSummary
             '******************************************
 
             '>CHECK BOX
-            item.InputControlType = InputControlTypeStruct.CheckBox
+            item.InputControlType = InputControlTypeEnum.CheckBox
 
             '******************************************
 
@@ -209,7 +209,7 @@ Module RepAdmin_ReplSummary
             '******************************************
 
             '>CHECK BOX
-            item.InputControlType = InputControlTypeStruct.CheckBox
+            item.InputControlType = InputControlTypeEnum.CheckBox
 
             '******************************************
 
@@ -234,7 +234,7 @@ Module RepAdmin_ReplSummary
             '******************************************
 
             '>CHECK BOX
-            item.InputControlType = InputControlTypeStruct.CheckBox
+            item.InputControlType = InputControlTypeEnum.CheckBox
 
             '******************************************
 
@@ -259,7 +259,7 @@ Module RepAdmin_ReplSummary
             '******************************************
 
             '>COMBO BOX
-            item.InputControlType = InputControlTypeStruct.ComboBox
+            item.InputControlType = InputControlTypeEnum.ComboBox
             item.AutoQuote = True
 
             '******************************************
@@ -300,7 +300,7 @@ Module RepAdmin_ReplSummary
             '******************************************
 
             '>HOME SERVER SELECTOR
-            item.InputControlType = InputControlTypeStruct.HomeServer
+            item.InputControlType = InputControlTypeEnum.TextBox
 
             '******************************************
 
@@ -335,7 +335,7 @@ Module RepAdmin_ReplSummary
             item.ConcatenateTextValueToPrevText = True
 
             '>TEXT BOX
-            item.InputControlType = InputControlTypeStruct.TextBox
+            item.InputControlType = InputControlTypeEnum.TextBox
             item.BrowseDialogType = BrowseDialogTypeStruct.Users
 
             '******************************************
@@ -375,7 +375,7 @@ Module RepAdmin_ReplSummary
 
             '>TEXT BOX
             '>PASSWORD
-            item.InputControlType = InputControlTypeStruct.TextBox
+            item.InputControlType = InputControlTypeEnum.TextBox
             item.IsPassword = True
 
             '******************************************
@@ -401,7 +401,7 @@ Module RepAdmin_ReplSummary
             '******************************************
 
             '>CHECK BOX
-            item.InputControlType = InputControlTypeStruct.CheckBox
+            item.InputControlType = InputControlTypeEnum.CheckBox
 
             '******************************************
 
@@ -441,10 +441,10 @@ Module RepAdmin_ReplSummary
 
             helpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
             helpItem.IsHelpItem = True
-            ' The help item takes the base value globalSyntaxPositioN_ itself, not
+            ' The help item takes the base value globalNextSyntaxPosition_ itself, not
             ' mySyntaxPosition. Its position is therefore lower than every other option here,
             ' whose positions start at the base plus one.
-            helpItem.SyntaxPosition = globalSyntaxPositioN_
+            helpItem.SyntaxPosition = globalNextSyntaxPosition_
 
             ReDim Preserve .Item(myIndex)
             .Item(myIndex) = helpItem
@@ -479,7 +479,7 @@ Module RepAdmin_Show_Attributes
             Dim item As New MyCommandItem
             Dim helpItem As New MyCommandItem
             Dim myIndex As Integer = -1
-            Dim mySyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim mySyntaxPosition As Integer = globalNextSyntaxPosition_
 
             '<INDEX 0>
             item = InitializeMyCommandItem()
@@ -501,7 +501,7 @@ Module RepAdmin_Show_Attributes
             '******************************************
 
             '>COMBO BOX
-            item.InputControlType = InputControlTypeStruct.ComboBox
+            item.InputControlType = InputControlTypeEnum.ComboBox
             item.AutoQuote = True
 
             '>POPULATE COMBO BOX
@@ -545,7 +545,7 @@ Module RepAdmin_Show_Attributes
             '******************************************
 
             '>TEXT BOX
-            item.InputControlType = InputControlTypeStruct.TextBox
+            item.InputControlType = InputControlTypeEnum.TextBox
             item.AutoQuote = True
 
             '******************************************
@@ -578,7 +578,7 @@ Module RepAdmin_Show_Attributes
             '******************************************
 
             '>TEXT BOX
-            item.InputControlType = InputControlTypeStruct.TextBox
+            item.InputControlType = InputControlTypeEnum.TextBox
             item.AutoQuote = True
 
             '******************************************
@@ -610,7 +610,7 @@ Module RepAdmin_Show_Attributes
             '******************************************
 
             '>TEXT BOX
-            item.InputControlType = InputControlTypeStruct.TextBox
+            item.InputControlType = InputControlTypeEnum.TextBox
             item.AutoQuote = True
 
             item.ConcatenateTextValueToPrevText = True
@@ -642,7 +642,7 @@ Module RepAdmin_Show_Attributes
             '*** INPUT CONTROL TYPE
             '******************************************
 
-            item.InputControlType = InputControlTypeStruct.TextBox
+            item.InputControlType = InputControlTypeEnum.TextBox
 
             item.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             item.SyntaxPosition = mySyntaxPosition
@@ -665,7 +665,7 @@ Module RepAdmin_Show_Attributes
             '******************************************
 
             '>TEXT BOX
-            item.InputControlType = InputControlTypeStruct.TextBox
+            item.InputControlType = InputControlTypeEnum.TextBox
 
             '******************************************
 
@@ -691,7 +691,7 @@ Module RepAdmin_Show_Attributes
             '******************************************
 
             item.ConcatenateTextValueToPrevText = True
-            item.InputControlType = InputControlTypeStruct.TextBox
+            item.InputControlType = InputControlTypeEnum.TextBox
 
             '******************************************
 
@@ -716,7 +716,7 @@ Module RepAdmin_Show_Attributes
             '******************************************
 
             '>CHECK BOX
-            item.InputControlType = InputControlTypeStruct.CheckBox
+            item.InputControlType = InputControlTypeEnum.CheckBox
 
             '******************************************
 
@@ -741,7 +741,7 @@ Module RepAdmin_Show_Attributes
             '******************************************
 
             '>CHECK BOX
-            item.InputControlType = InputControlTypeStruct.CheckBox
+            item.InputControlType = InputControlTypeEnum.CheckBox
 
             '******************************************
 
@@ -766,7 +766,7 @@ Module RepAdmin_Show_Attributes
             '******************************************
 
             '>CHECK BOX
-            item.InputControlType = InputControlTypeStruct.CheckBox
+            item.InputControlType = InputControlTypeEnum.CheckBox
 
             '******************************************
 
@@ -792,7 +792,7 @@ Module RepAdmin_Show_Attributes
             '******************************************
 
             '>HOME SERVER SELECTOR
-            item.InputControlType = InputControlTypeStruct.HomeServer
+            item.InputControlType = InputControlTypeEnum.TextBox
 
             '******************************************
 
@@ -827,7 +827,7 @@ Module RepAdmin_Show_Attributes
             item.ConcatenateTextValueToPrevText = True
 
             '>TEXT BOX
-            item.InputControlType = InputControlTypeStruct.TextBox
+            item.InputControlType = InputControlTypeEnum.TextBox
             item.BrowseDialogType = BrowseDialogTypeStruct.Users
 
             '******************************************
@@ -865,7 +865,7 @@ Module RepAdmin_Show_Attributes
 
             '>TEXT BOX
             '>PASSWORD
-            item.InputControlType = InputControlTypeStruct.TextBox
+            item.InputControlType = InputControlTypeEnum.TextBox
             item.IsPassword = True
 
             '******************************************
@@ -891,7 +891,7 @@ Module RepAdmin_Show_Attributes
             '******************************************
 
             '>CHECK BOX
-            item.InputControlType = InputControlTypeStruct.CheckBox
+            item.InputControlType = InputControlTypeEnum.CheckBox
 
             '******************************************
 
@@ -929,7 +929,7 @@ Module RepAdmin_Show_Attributes
             helpItem.IsHelpItem = True
             ' As in /replsummary, the help item takes the unraised base position, which is below
             ' every other option in this set.
-            helpItem.SyntaxPosition = globalSyntaxPositioN_
+            helpItem.SyntaxPosition = globalNextSyntaxPosition_
 
             ReDim Preserve .Item(myIndex)
             .Item(myIndex) = helpItem

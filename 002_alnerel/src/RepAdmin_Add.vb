@@ -19,9 +19,9 @@ Module Initialize_RepAdmin_Add_Data
         Dim ItemIndex As Int32 = -1
 
         ' Raised before the child lists are built, because each child builder takes
-        ' globalSyntaxPositioN_ as the base for its own positions. It must be lowered again before
+        ' globalNextSyntaxPosition_ as the base for its own positions. It must be lowered again before
         ' returning, or every later menu shifts by one.
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
 
         '     REPSFROM
         Item2 = InitializeMyCommandItem()
@@ -34,7 +34,7 @@ Module Initialize_RepAdmin_Add_Data
         ' value was 2, both top entries sit at 3, and the RepsFrom options run from 4 upward.
         Item2.SubCommandsCollection = InitializeRepAdminAddRepsFromData()
 
-        Item2.SyntaxPosition = globalSyntaxPositioN_
+        Item2.SyntaxPosition = globalNextSyntaxPosition_
         ' ReDim Preserve grows the array by one slot and keeps the items already stored. It must
         ' run before the assignment, or the write goes past the end of the array.
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -49,7 +49,7 @@ Module Initialize_RepAdmin_Add_Data
         Item2.Switch = "/addrepsto"
         Item2.SubCommandsCollection = InitializeRepAdminAddRepsToData()
         ' Both top entries share one position because only one of them is ever chosen.
-        Item2.SyntaxPosition = globalSyntaxPositioN_
+        Item2.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
         CommandItemsCollection2.Item(ItemIndex) = Item2
 
@@ -59,7 +59,7 @@ Module Initialize_RepAdmin_Add_Data
 
         ' Undoes the increment made above. The enclosing level then sees the value it had before
         ' this call.
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
 
         Return CommandItemsCollection2
     End Function
@@ -79,7 +79,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         Dim HelpItem As MyCommandItem
         ' Works on a local copy, so these increments never change the global level that the caller
         ' restores.
-        Dim tmpSyntaxPositioN_ As Int32 = globalSyntaxPositioN_
+        Dim tmpSyntaxPositioN_ As Int32 = globalNextSyntaxPosition_
 
         '     NAMING CONTEXT
         Item2 = InitializeMyCommandItem()
@@ -92,7 +92,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         Item2.DisplayName = "Naming context"
         Item2.AutoQuote = True
         Item2.IsRequired = True
-        Item2.InputControlType = CntrlTypeStruct.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.ComboBox
         Item2.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -106,7 +106,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         Item2.DisplayName = "Destination DSA"
         Item2.AutoQuote = True
         Item2.IsRequired = True
-        Item2.InputControlType = CntrlTypeStruct.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.ComboBox
         Item2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -120,7 +120,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         Item2.DisplayName = "Source DSA"
         Item2.AutoQuote = True
         Item2.IsRequired = True
-        Item2.InputControlType = CntrlTypeStruct.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.ComboBox
         Item2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -133,7 +133,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         Item2.Index = ItemIndex
         Item2.DisplayName = "Queue and return control"
         Item2.Switch = "/asyncrep"
-        Item2.InputControlType = CntrlTypeStruct.CheckBox
+        Item2.InputControlType = InputControlTypeEnum.CheckBox
         Item2.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -146,7 +146,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         Item2.Index = ItemIndex
         Item2.DisplayName = "Add but do not replicate"
         Item2.Switch = "/syncdisable"
-        Item2.InputControlType = CntrlTypeStruct.CheckBox
+        Item2.InputControlType = InputControlTypeEnum.CheckBox
         Item2.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
         ' This line is swapped with the ReDim compared to the other blocks, which has no effect.
@@ -165,7 +165,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         ' Every switch in these lists that ends in a colon also sets this flag. Keep the two
         ' together when adding such a switch.
         Item2.ConcatenateTextValueToPrevText = True
-        Item2.InputControlType = CntrlTypeStruct.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.ComboBox
         Item2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -180,7 +180,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         Item2.Switch = "/transportdn:"
         Item2.AutoQuote = True
         Item2.ConcatenateTextValueToPrevText = True
-        Item2.InputControlType = CntrlTypeStruct.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.ComboBox
         Item2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -193,7 +193,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         Item2.Index = ItemIndex
         Item2.DisplayName = "Mail based replication"
         Item2.Switch = "/mail"
-        Item2.InputControlType = CntrlTypeStruct.CheckBox
+        Item2.InputControlType = InputControlTypeEnum.CheckBox
         Item2.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -206,7 +206,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         Item2.Index = ItemIndex
         Item2.DisplayName = "Queue without interruping current replication and return control"
         Item2.Switch = "/async"
-        Item2.InputControlType = CntrlTypeStruct.CheckBox
+        Item2.InputControlType = InputControlTypeEnum.CheckBox
         Item2.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -219,7 +219,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         Item2.Index = ItemIndex
         Item2.DisplayName = "Read-only partition"
         Item2.Switch = "/readonly"
-        Item2.InputControlType = CntrlTypeStruct.CheckBox
+        Item2.InputControlType = InputControlTypeEnum.CheckBox
         Item2.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -232,7 +232,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         Item2.Index = ItemIndex
         Item2.DisplayName = "Destination DC is read-only"
         Item2.Switch = "/selsecrets"
-        Item2.InputControlType = CntrlTypeStruct.CheckBox
+        Item2.InputControlType = InputControlTypeEnum.CheckBox
         Item2.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -246,7 +246,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         Item2.Index = ItemIndex
         Item2.DisplayName = "Home server DNS name"
         Item2.Switch = "/homeserver:"
-        Item2.InputControlType = CntrlTypeStruct.TextBoxWithBrowseButtonToPick_Domain_OR_ComputerNames
+        Item2.InputControlType = InputControlTypeEnum.TextBox
         Item2.ConcatenateTextValueToPrevText = True
         Item2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
@@ -266,7 +266,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         ' the same field in every list.
         Item2.SharedValuesGroupIndex = 5
         Item2.ConcatenateTextValueToPrevText = True
-        Item2.InputControlType = CntrlTypeStruct.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.ComboBox
         Item2.BrowseDialogType = BrowseDialogTypeStruct.Users
         Item2.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
@@ -288,7 +288,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         Item2.SharedValuesGroupIndex = 6
         Item2.IsRequired = True
         Item2.ConcatenateTextValueToPrevText = True
-        Item2.InputControlType = CntrlTypeStruct.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.ComboBox
         Item2.IsPassword = True
         Item2.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
@@ -302,7 +302,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         Item2.Index = ItemIndex
         Item2.DisplayName = "Retry failed DC binding"
         Item2.Switch = "/retry"
-        Item2.InputControlType = CntrlTypeStruct.CheckBox
+        Item2.InputControlType = InputControlTypeEnum.CheckBox
         ' Group 74 is shared with the retry option of the Reps-To list.
         Item2.SharedValuesGroupIndex = 74
         Item2.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -323,7 +323,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         HelpItem.IsHelpItem = True
         ' Uses the base level, not tmpSyntaxPositioN_. The help entry therefore does not follow
         ' the options in position order.
-        HelpItem.SyntaxPosition = globalSyntaxPositioN_
+        HelpItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
         CommandItemsCollection2.Item(ItemIndex) = HelpItem
 
@@ -347,7 +347,7 @@ Module Initialize_RepAdmin_Add_RepsTo_Data
 
         Dim HelpItem As MyCommandItem
         ' Same base as the RepsFrom list: both lists sit at the same level below the top menu.
-        Dim tmpSyntaxPositioN_ As Int32 = globalSyntaxPositioN_
+        Dim tmpSyntaxPositioN_ As Int32 = globalNextSyntaxPosition_
 
         '     NAMING CONTEXT
         Item2 = InitializeMyCommandItem()
@@ -358,7 +358,7 @@ Module Initialize_RepAdmin_Add_RepsTo_Data
         Item2.DisplayName = "Naming context"
         Item2.AutoQuote = True
         Item2.IsRequired = True
-        Item2.InputControlType = CntrlTypeStruct.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.ComboBox
         Item2.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -372,7 +372,7 @@ Module Initialize_RepAdmin_Add_RepsTo_Data
         Item2.DisplayName = "DSA"
         Item2.AutoQuote = True
         Item2.IsRequired = True
-        Item2.InputControlType = CntrlTypeStruct.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.ComboBox
         Item2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -387,7 +387,7 @@ Module Initialize_RepAdmin_Add_RepsTo_Data
         Item2.DisplayName = "Reps to DSA"
         Item2.AutoQuote = True
         Item2.IsRequired = True
-        Item2.InputControlType = CntrlTypeStruct.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.ComboBox
         Item2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -401,7 +401,7 @@ Module Initialize_RepAdmin_Add_RepsTo_Data
         Item2.DisplayName = "Reps to DSA GUID"
         Item2.AutoQuote = True
         Item2.IsRequired = True
-        Item2.InputControlType = CntrlTypeStruct.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.ComboBox
         Item2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -414,7 +414,7 @@ Module Initialize_RepAdmin_Add_RepsTo_Data
         Item2.Index = ItemIndex
         Item2.DisplayName = "Destination DC is read-only"
         Item2.Switch = "/selsecrets"
-        Item2.InputControlType = CntrlTypeStruct.CheckBox
+        Item2.InputControlType = InputControlTypeEnum.CheckBox
         Item2.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -427,7 +427,7 @@ Module Initialize_RepAdmin_Add_RepsTo_Data
         Item2.Index = ItemIndex
         Item2.DisplayName = "Home server DNS name"
         Item2.Switch = "/homeserver:"
-        Item2.InputControlType = CntrlTypeStruct.TextBoxWithBrowseButtonToPick_Domain_OR_ComputerNames
+        Item2.InputControlType = InputControlTypeEnum.TextBox
         Item2.ConcatenateTextValueToPrevText = True
         Item2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
@@ -445,7 +445,7 @@ Module Initialize_RepAdmin_Add_RepsTo_Data
         ' Group 5 must match the user field of the RepsFrom list.
         Item2.SharedValuesGroupIndex = 5
         Item2.ConcatenateTextValueToPrevText = True
-        Item2.InputControlType = CntrlTypeStruct.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.ComboBox
         Item2.BrowseDialogType = BrowseDialogTypeStruct.Users
         Item2.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
@@ -463,7 +463,7 @@ Module Initialize_RepAdmin_Add_RepsTo_Data
         Item2.SharedValuesGroupIndex = 6
         Item2.IsRequired = True
         Item2.ConcatenateTextValueToPrevText = True
-        Item2.InputControlType = CntrlTypeStruct.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.ComboBox
         Item2.IsPassword = True
         Item2.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
@@ -477,7 +477,7 @@ Module Initialize_RepAdmin_Add_RepsTo_Data
         Item2.Index = ItemIndex
         Item2.DisplayName = "Retry failed DC binding"
         Item2.Switch = "/retry"
-        Item2.InputControlType = CntrlTypeStruct.CheckBox
+        Item2.InputControlType = InputControlTypeEnum.CheckBox
         Item2.SharedValuesGroupIndex = 74
         Item2.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
@@ -495,7 +495,7 @@ Module Initialize_RepAdmin_Add_RepsTo_Data
         HelpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
         HelpItem.IsHelpItem = True
         ' Placed at the base level, as in the RepsFrom list.
-        HelpItem.SyntaxPosition = globalSyntaxPositioN_
+        HelpItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
         CommandItemsCollection2.Item(ItemIndex) = HelpItem
 
@@ -518,9 +518,9 @@ Module _RepAdmin_RPC_Shared_Switch
             MyCommandItem.SharedItems.Item(7).Switch = ("/rpc")
             ' The group number matches the slot number 7 in SharedItems.
             MyCommandItem.SharedItems.Item(7).SharedValuesGroupIndex = 7
-            MyCommandItem.SharedItems.Item(7).InputControlType = CntrlTypeStruct.CheckBox
+            MyCommandItem.SharedItems.Item(7).InputControlType = InputControlTypeEnum.CheckBox
             MyCommandItem.SharedItems.Item(7).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
-            ' A fixed position, not derived from globalSyntaxPositioN_. It does not move when
+            ' A fixed position, not derived from globalNextSyntaxPosition_. It does not move when
             ' menus are nested.
             MyCommandItem.SharedItems.Item(7).SyntaxPosition = 22
             IsFirstRun = False

@@ -16,7 +16,7 @@ Module RepAdmin_Bind
         ' -1 so the first increment gives index 0 and each Index matches its slot in Item.
         Dim ParamCounter As Integer = -1
         ' Each item adds one before use, so DSA_List gets base+1 and Retry gets base+9.
-        Dim Syntax As Integer = globalSyntaxPositioN_
+        Dim Syntax As Integer = globalNextSyntaxPosition_
 
         '//NAMING CONVENSION FOR THINGS IN THE INTERFASE
         '//Name of command: this is what the user sees,usually a space between words instead of underscores
@@ -33,7 +33,7 @@ Module RepAdmin_Bind
             '//name of command this will be usually text
             .DisplayName = "DSA_List"
             '//it is not actually an inputcontroltype but a ExtendedInputControlType
-            .InputControlType = ExtendedInputControlTypeStruct.FlatComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             ' One IncrementComboIndex(True, True) call comes before the entries, and each entry
             ' takes the value of an IncrementComboIndex(False, False) call.
@@ -70,7 +70,7 @@ Module RepAdmin_Bind
             ' Keep this item right after DSA_List: it is marked ConcatenateTextValueToPrevText and
             ' its syntax position follows DSA_List's.
             .DependencyPolicies = "site:^1~2"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -88,7 +88,7 @@ Module RepAdmin_Bind
             .Index = ParamCounter
             .DisplayName = "NC"
             .DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -106,7 +106,7 @@ Module RepAdmin_Bind
             .Index = ParamCounter
             .DisplayName = "FSMO DN/RDN"
             .DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -124,7 +124,7 @@ Module RepAdmin_Bind
             .Index = ParamCounter
             .DisplayName = "SPN"
             .AutoQuote = True
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = Syntax
         End With
@@ -138,7 +138,7 @@ Module RepAdmin_Bind
             .Index = ParamCounter
             .DisplayName = "Home server DNS name"
             .Switch = "/homeserver:"
-            .InputControlType = InputControlTypeStruct.ComboBox_DropDown
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = Syntax
@@ -158,7 +158,7 @@ Module RepAdmin_Bind
             ' sharing a group must agree in name, type and required flag.
             .SharedValuesGroupIndex = 5
             .ConcatenateTextValueToPrevText = True
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.Users
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = Syntax
@@ -178,7 +178,7 @@ Module RepAdmin_Bind
             .SharedValuesGroupIndex = 6
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = Syntax
@@ -193,7 +193,7 @@ Module RepAdmin_Bind
             .Index = ParamCounter
             .DisplayName = "Retry failed DC binding"
             .Switch = "/retry"
-            .InputControlType = InputControlTypeStruct.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .SharedValuesGroupIndex = 74
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = Syntax
@@ -213,7 +213,7 @@ Module RepAdmin_Bind
             .PermanentBgColor = globalHelpItemBackgroundColoR_
             .IsHelpItem = True
             ' Base position, one below DSA_List, not the running Syntax value.
-            .SyntaxPosition = globalSyntaxPositioN_
+            .SyntaxPosition = globalNextSyntaxPosition_
         End With
 
         ReDim Preserve RepAdminBindDataCollection.Item(ParamCounter)

@@ -21,7 +21,7 @@ Module RepAdmin_BridgeHeads
         Dim i As Integer = -1
         ' Items take consecutive positions after this base. Here the nine non-help items get
         ' base+1 through base+9.
-        Dim lngSyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim lngSyntaxPosition As Integer = globalNextSyntaxPosition_
         ' -----------------------
         ' DSA_List to enumerate
         ' -----------------------
@@ -29,7 +29,7 @@ Module RepAdmin_BridgeHeads
         i += 1 : lngSyntaxPosition += 1
         anItem.Index = i
         anItem.DisplayName = "DSA_List"
-        anItem.InputControlType = UIControlType.Combo
+        anItem.InputControlType = InputControlTypeEnum.ComboBox
         anItem.AutoQuote = True
 
         ' Called once with True, True before the entries. Each entry then takes the value
@@ -67,7 +67,7 @@ Module RepAdmin_BridgeHeads
         anItem.DisplayName = "Site name"
         ' "site:" must match the combo value above exactly.
         anItem.DependencyPolicies = "site:^1~2"
-        anItem.InputControlType = UIControlType.Text
+        anItem.InputControlType = InputControlTypeEnum.TextBox
         anItem.AutoQuote = True
         anItem.IsRequired = True
         anItem.ConcatenateTextValueToPrevText = True
@@ -83,7 +83,7 @@ Module RepAdmin_BridgeHeads
         anItem.Index = i
         anItem.DisplayName = "NC"
         anItem.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-        anItem.InputControlType = UIControlType.Text
+        anItem.InputControlType = InputControlTypeEnum.TextBox
         anItem.AutoQuote = True
         anItem.IsRequired = True
         anItem.ConcatenateTextValueToPrevText = True
@@ -101,7 +101,7 @@ Module RepAdmin_BridgeHeads
         ' Names four of the six fsmo_ values; fsmo_dnm and fsmo_schema are not listed. Unlike Site
         ' name and NC, this item is not marked required.
         anItem.DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-        anItem.InputControlType = UIControlType.Text
+        anItem.InputControlType = InputControlTypeEnum.TextBox
         anItem.AutoQuote = True
         anItem.ConcatenateTextValueToPrevText = True
         anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -116,7 +116,7 @@ Module RepAdmin_BridgeHeads
         anItem.Index = i
         anItem.DisplayName = "verbose"
         anItem.Switch = "/verbose"
-        anItem.InputControlType = UIControlType.CheckBox
+        anItem.InputControlType = InputControlTypeEnum.CheckBox
         anItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         anItem.SyntaxPosition = lngSyntaxPosition
         ReDim Preserve aCollection.Item(i)
@@ -129,7 +129,7 @@ Module RepAdmin_BridgeHeads
         anItem.Index = i
         anItem.DisplayName = "Home server DNS name"
         anItem.Switch = "/homeserver:"
-        anItem.InputControlType = UIControlType.DsaList
+        anItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         anItem.ConcatenateTextValueToPrevText = True
         anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         anItem.SyntaxPosition = lngSyntaxPosition
@@ -147,7 +147,7 @@ Module RepAdmin_BridgeHeads
         ' The checkprop command sets the same group indexes 5, 6 and 74 on its matching items.
         anItem.SharedValuesGroupIndex = 5
         anItem.ConcatenateTextValueToPrevText = True
-        anItem.InputControlType = UIControlType.Text
+        anItem.InputControlType = InputControlTypeEnum.TextBox
         anItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         anItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         anItem.SyntaxPosition = lngSyntaxPosition
@@ -167,7 +167,7 @@ Module RepAdmin_BridgeHeads
         anItem.SharedValuesGroupIndex = 6
         anItem.IsRequired = True
         anItem.ConcatenateTextValueToPrevText = True
-        anItem.InputControlType = UIControlType.Text
+        anItem.InputControlType = InputControlTypeEnum.TextBox
         anItem.IsPassword = True
         anItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         anItem.SyntaxPosition = lngSyntaxPosition
@@ -181,7 +181,7 @@ Module RepAdmin_BridgeHeads
         anItem.Index = i
         anItem.DisplayName = "Retry failed DC binding"
         anItem.Switch = "/retry"
-        anItem.InputControlType = UIControlType.CheckBox
+        anItem.InputControlType = InputControlTypeEnum.CheckBox
         anItem.SharedValuesGroupIndex = 74
         anItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         anItem.SyntaxPosition = lngSyntaxPosition
@@ -202,7 +202,7 @@ Module RepAdmin_BridgeHeads
         helpItem.IsHelpItem = True
         ' Uses the base value rather than lngSyntaxPosition. Its position is below every other
         ' item's, which start at base+1.
-        helpItem.SyntaxPosition = globalSyntaxPositioN_
+        helpItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve aCollection.Item(i)
         aCollection.Item(i) = helpItem
 

@@ -20,7 +20,7 @@ Module RepAdmin_CheckProp
         Dim i As Integer = -1
         ' Items take consecutive positions after this base. Here the eleven non-help items get
         ' base+1 through base+11.
-        Dim lngSyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim lngSyntaxPosition As Integer = globalNextSyntaxPosition_
         ' -----------------------
         ' DSA_List to enumerate
         ' -----------------------
@@ -28,7 +28,7 @@ Module RepAdmin_CheckProp
         i += 1 : lngSyntaxPosition += 1
         anItem.Index = i
         anItem.DisplayName = "DSA_List to enumerate host DSAs from"
-        anItem.InputControlType = UIControlType.Combo
+        anItem.InputControlType = InputControlTypeEnum.ComboBox
         anItem.AutoQuote = True
 
         ' Called once with True, True before the entries. Each entry then takes the value
@@ -66,7 +66,7 @@ Module RepAdmin_CheckProp
         anItem.DisplayName = "Site name"
         ' "site:" must match the combo value above exactly.
         anItem.DependencyPolicies = "site:^1~2"
-        anItem.InputControlType = UIControlType.Text
+        anItem.InputControlType = InputControlTypeEnum.TextBox
         anItem.AutoQuote = True
         anItem.IsRequired = True
         anItem.ConcatenateTextValueToPrevText = True
@@ -82,7 +82,7 @@ Module RepAdmin_CheckProp
         anItem.Index = i
         anItem.DisplayName = "NC"
         anItem.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-        anItem.InputControlType = UIControlType.Text
+        anItem.InputControlType = InputControlTypeEnum.TextBox
         anItem.AutoQuote = True
         anItem.IsRequired = True
         anItem.ConcatenateTextValueToPrevText = True
@@ -100,7 +100,7 @@ Module RepAdmin_CheckProp
         ' Names four of the six fsmo_ values; fsmo_dnm and fsmo_schema are not listed. Unlike Site
         ' name and NC, this item is not marked required.
         anItem.DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-        anItem.InputControlType = UIControlType.Text
+        anItem.InputControlType = InputControlTypeEnum.TextBox
         anItem.AutoQuote = True
         anItem.ConcatenateTextValueToPrevText = True
         anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -119,7 +119,7 @@ Module RepAdmin_CheckProp
         anItem.DisplayName = "Naming context"
         anItem.AutoQuote = True
         anItem.IsRequired = True
-        anItem.InputControlType = UIControlType.Text
+        anItem.InputControlType = InputControlTypeEnum.TextBox
         anItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         anItem.SyntaxPosition = lngSyntaxPosition
         ReDim Preserve aCollection.Item(i)
@@ -135,7 +135,7 @@ Module RepAdmin_CheckProp
         anItem.DisplayName = "Originating DSA invocation ID"
         anItem.AutoQuote = True
         anItem.IsRequired = True
-        anItem.InputControlType = UIControlType.Text
+        anItem.InputControlType = InputControlTypeEnum.TextBox
         anItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         anItem.SyntaxPosition = lngSyntaxPosition
         ReDim Preserve aCollection.Item(i)
@@ -149,7 +149,7 @@ Module RepAdmin_CheckProp
         anItem.DisplayName = "Originating USN"
         anItem.AutoQuote = True
         anItem.IsRequired = True
-        anItem.InputControlType = UIControlType.Text
+        anItem.InputControlType = InputControlTypeEnum.TextBox
         anItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         anItem.SyntaxPosition = lngSyntaxPosition
         ReDim Preserve aCollection.Item(i)
@@ -162,7 +162,7 @@ Module RepAdmin_CheckProp
         anItem.Index = i
         anItem.DisplayName = "Home server DNS name"
         anItem.Switch = "/homeserver:"
-        anItem.InputControlType = UIControlType.DsaList
+        anItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         anItem.ConcatenateTextValueToPrevText = True
         anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         anItem.SyntaxPosition = lngSyntaxPosition
@@ -180,7 +180,7 @@ Module RepAdmin_CheckProp
         ' The bridgeheads command sets the same group indexes 5, 6 and 74 on its matching items.
         anItem.SharedValuesGroupIndex = 5
         anItem.ConcatenateTextValueToPrevText = True
-        anItem.InputControlType = UIControlType.Text
+        anItem.InputControlType = InputControlTypeEnum.TextBox
         anItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         anItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         anItem.SyntaxPosition = lngSyntaxPosition
@@ -200,7 +200,7 @@ Module RepAdmin_CheckProp
         anItem.SharedValuesGroupIndex = 6
         anItem.IsRequired = True
         anItem.ConcatenateTextValueToPrevText = True
-        anItem.InputControlType = UIControlType.Text
+        anItem.InputControlType = InputControlTypeEnum.TextBox
         anItem.IsPassword = True
         anItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         anItem.SyntaxPosition = lngSyntaxPosition
@@ -214,7 +214,7 @@ Module RepAdmin_CheckProp
         anItem.Index = i
         anItem.DisplayName = "Retry failed DC binding"
         anItem.Switch = "/retry"
-        anItem.InputControlType = UIControlType.CheckBox
+        anItem.InputControlType = InputControlTypeEnum.CheckBox
         anItem.SharedValuesGroupIndex = 74
         anItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         anItem.SyntaxPosition = lngSyntaxPosition
@@ -233,7 +233,7 @@ Module RepAdmin_CheckProp
         helpItem.IsHelpItem = True
         ' Uses the base value rather than lngSyntaxPosition. Its position is below every other
         ' item's, which start at base+1.
-        helpItem.SyntaxPosition = globalSyntaxPositioN_
+        helpItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve aCollection.Item(i)
         aCollection.Item(i) = helpItem
 

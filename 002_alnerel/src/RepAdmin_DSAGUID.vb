@@ -20,7 +20,7 @@ Module RepAdmin_DSAGUID
         Dim myCmdIndex As Integer = -1
         ' Option positions count up from this base. With a base of 10, DSA_List gets 11 and Retry
         ' gets 19.
-        Dim mySyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim mySyntaxPosition As Integer = globalNextSyntaxPosition_
         'NTDSGUID------------------------------------------------------------------------------------------------------>
         myCmdItem = InitializeMyCommandItem
         myCmdIndex += 1
@@ -121,7 +121,7 @@ Module RepAdmin_DSAGUID
         myCmdItem.Index = myCmdIndex
         myCmdItem.DisplayName = "Home server DNS name"
         myCmdItem.Switch = "/homeserver:"
-        myCmdItem.InputControlType = InputControlTypeEnum.ServerTextBox
+        myCmdItem.InputControlType = InputControlTypeEnum.TextBox
         myCmdItem.ConcatenateTextValueToPrevText = True '<-- after / !!!!
         myCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCmdItem.SyntaxPosition = mySyntaxPosition
@@ -189,7 +189,7 @@ Module RepAdmin_DSAGUID
         myNewCmdItem.IsHelpItem = True
         ' Help takes the base position itself, not the running counter. Every other item is at
         ' base + 1 or higher, so Help always sits lowest.
-        myNewCmdItem.SyntaxPosition = globalSyntaxPositioN_
+        myNewCmdItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve myCmdCollection.Item(myCmdIndex)
         myCmdCollection.Item(myCmdIndex) = myNewCmdItem
         '------------------------------------------------------------->

@@ -19,7 +19,7 @@ Module RepAdmin_FailCache
         Dim myCmdIndex As Integer = -1
         ' Positions run from this base. With a base of 10, DSA_List is 11 and Retry, the eighth
         ' item, is 18.
-        Dim mySyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim mySyntaxPosition As Integer = globalNextSyntaxPosition_
         'FAILCACHE------------------------------------------------------------------------------------------------------>
         myCmdItem = InitializeMyCommandItem
         myCmdIndex += 1
@@ -105,7 +105,7 @@ Module RepAdmin_FailCache
         myCmdItem.Index = myCmdIndex
         myCmdItem.DisplayName = "Home server DNS name"
         myCmdItem.Switch = "/homeserver:"
-        myCmdItem.InputControlType = InputControlTypeEnum.ServerTextBox
+        myCmdItem.InputControlType = InputControlTypeEnum.TextBox
         myCmdItem.ConcatenateTextValueToPrevText = True '<-- after / !!!!
         myCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCmdItem.SyntaxPosition = mySyntaxPosition
@@ -172,7 +172,7 @@ Module RepAdmin_FailCache
         myNewCmdItem.PermanentBgColor = globalHelpItemBackgroundColoR_
         myNewCmdItem.IsHelpItem = True
         ' Help uses the base position, not the counter, so it ranks below every other item.
-        myNewCmdItem.SyntaxPosition = globalSyntaxPositioN_
+        myNewCmdItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve myCmdCollection.Item(myCmdIndex)
         myCmdCollection.Item(myCmdIndex) = myNewCmdItem
         '------------------------------------------------------------->

@@ -17,7 +17,7 @@ Module RepAdmin_ISTG
         ' Starting at -1 puts the first item in slot 0. Count is this value plus one at the end.
         Dim myCmdIndex As Integer = -1
         ' Items take positions base + 1 upward. With a base of 10, Verbose is 15 and Retry is 19.
-        Dim mySyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim mySyntaxPosition As Integer = globalNextSyntaxPosition_
         'ISTG------------------------------------------------------------------------------------------------------>
         myCmdItem = InitializeMyCommandItem
         myCmdIndex += 1
@@ -117,7 +117,7 @@ Module RepAdmin_ISTG
         myCmdItem.Index = myCmdIndex
         myCmdItem.DisplayName = "Home server DNS name"
         myCmdItem.Switch = "/homeserver:"
-        myCmdItem.InputControlType = InputControlTypeEnum.ServerTextBox
+        myCmdItem.InputControlType = InputControlTypeEnum.TextBox
         myCmdItem.ConcatenateTextValueToPrevText = True '<-- after / !!!!
         myCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCmdItem.SyntaxPosition = mySyntaxPosition
@@ -185,7 +185,7 @@ Module RepAdmin_ISTG
         myNewCmdItem.IsHelpItem = True
         ' Help keeps the base position rather than mySyntaxPosition, so it stays below every item
         ' above it.
-        myNewCmdItem.SyntaxPosition = globalSyntaxPositioN_
+        myNewCmdItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve myCmdCollection.Item(myCmdIndex)
         myCmdCollection.Item(myCmdIndex) = myNewCmdItem
         '------------------------------------------------------------->

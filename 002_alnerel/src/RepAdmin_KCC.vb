@@ -15,7 +15,7 @@ Module RepAdmin_KCC
         Dim yIndex As Int32 = -1
         ' ySalt counts syntax positions up from the global base. With a base of 100, DSA_List gets
         ' 101 and Retry gets 109.
-        Dim ySalt As Int32 = globalSyntaxPositioN_
+        Dim ySalt As Int32 = globalNextSyntaxPosition_
 
         ' First Item in the collection
         yItem = InitializeMyCommandItem()
@@ -25,7 +25,7 @@ Module RepAdmin_KCC
         yIndex = yIndex + 1 : ySalt = ySalt + 1
         yItem.Index = yIndex
         yItem.DisplayName = "DSA_List"
-        yItem.InputControlType = InputControlTypeStruct.ComboBoxWithEditableTextValue
+        yItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         yItem.AutoQuote = True
         ' The reset has to run before the first SetComboBoxData, otherwise the numbering carries
         ' on from the list built before this one.
@@ -59,7 +59,7 @@ Module RepAdmin_KCC
         yItem.DisplayName = "Site name"
         ' The key must match the "site:" value in DSA_List exactly.
         yItem.DependencyPolicies = "site:^1~2"
-        yItem.InputControlType = InputControlTypeStruct.TextBox
+        yItem.InputControlType = InputControlTypeEnum.TextBox
         yItem.AutoQuote = True
         yItem.IsRequired = True
         yItem.ConcatenateTextValueToPrevText = True
@@ -76,7 +76,7 @@ Module RepAdmin_KCC
         ' The keys match the "nc:", "pnc:" and "mnc:" values in DSA_List, so changing one of those
         ' values means changing it here too.
         yItem.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-        yItem.InputControlType = InputControlTypeStruct.TextBox
+        yItem.InputControlType = InputControlTypeEnum.TextBox
         yItem.AutoQuote = True
         yItem.IsRequired = True
         yItem.ConcatenateTextValueToPrevText = True
@@ -92,7 +92,7 @@ Module RepAdmin_KCC
         yItem.DisplayName = "FSMO DN/RDN"
         ' The keys match FSMO values offered in DSA_List.
         yItem.DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-        yItem.InputControlType = InputControlTypeStruct.TextBox
+        yItem.InputControlType = InputControlTypeEnum.TextBox
         yItem.AutoQuote = True
         yItem.ConcatenateTextValueToPrevText = True
         yItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -106,7 +106,7 @@ Module RepAdmin_KCC
         yItem.Index = yIndex
         yItem.DisplayName = "Home server DNS name"
         yItem.Switch = "/homeserver:"
-        yItem.InputControlType = InputControlTypeStruct.ConstantDefinedTextValues
+        yItem.InputControlType = InputControlTypeEnum.TextBox
         yItem.ConcatenateTextValueToPrevText = True
         yItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         yItem.SyntaxPosition = ySalt
@@ -119,7 +119,7 @@ Module RepAdmin_KCC
         yItem.Index = yIndex
         yItem.DisplayName = "Asynchronous replication"
         yItem.Switch = "/async"
-        yItem.InputControlType = InputControlTypeStruct.CheckBox
+        yItem.InputControlType = InputControlTypeEnum.CheckBox
         yItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         yItem.SyntaxPosition = ySalt
         ReDim Preserve yCollection.Item(yIndex)
@@ -136,7 +136,7 @@ Module RepAdmin_KCC
         ' RepAdmin_Latency.
         yItem.SharedValuesGroupIndex = 5
         yItem.ConcatenateTextValueToPrevText = True
-        yItem.InputControlType = InputControlTypeStruct.TextBox
+        yItem.InputControlType = InputControlTypeEnum.TextBox
         yItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         yItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         yItem.SyntaxPosition = ySalt
@@ -155,7 +155,7 @@ Module RepAdmin_KCC
         yItem.SharedValuesGroupIndex = 6
         yItem.IsRequired = True
         yItem.ConcatenateTextValueToPrevText = True
-        yItem.InputControlType = InputControlTypeStruct.TextBox
+        yItem.InputControlType = InputControlTypeEnum.TextBox
         yItem.IsPassword = True
         yItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         yItem.SyntaxPosition = ySalt
@@ -168,7 +168,7 @@ Module RepAdmin_KCC
         yItem.Index = yIndex
         yItem.DisplayName = "Retry failed DC binding"
         yItem.Switch = "/retry"
-        yItem.InputControlType = InputControlTypeStruct.CheckBox
+        yItem.InputControlType = InputControlTypeEnum.CheckBox
         yItem.SharedValuesGroupIndex = 74
         yItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         yItem.SyntaxPosition = ySalt
@@ -189,7 +189,7 @@ Module RepAdmin_KCC
         yHelpItem.IsHelpItem = True
         ' Help takes the base position, not ySalt. With a base of 100, the other entries use 101
         ' to 109 and help uses 100.
-        yHelpItem.SyntaxPosition = globalSyntaxPositioN_
+        yHelpItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve yCollection.Item(yIndex)
         yCollection.Item(yIndex) = yHelpItem
 

@@ -22,10 +22,10 @@ Module RepAdmin_NotifyOpt
         r_item = New MyCommandItem
 
         Dim i As Integer = -1
-        ' Item k gets SyntaxPosition globalSyntaxPositioN_ + k + 1. Naming context is item 4, so
-        ' it gets globalSyntaxPositioN_ + 5, after the four DSA fields. Reordering the blocks
+        ' Item k gets SyntaxPosition globalNextSyntaxPosition_ + k + 1. Naming context is item 4, so
+        ' it gets globalNextSyntaxPosition_ + 5, after the four DSA fields. Reordering the blocks
         ' changes where each argument lands.
-        Dim j As Integer = globalSyntaxPositioN_
+        Dim j As Integer = globalNextSyntaxPosition_
         '------notifyopt   {  [<srcdsa>|*|with: [pdc] [, [rid|im|istg] | nc:<domain>)  [/to:<destdsa>]
         '                    |
         '                   <DsName> /sync:<NamingContext>[:<DsaGuid>] [/force] [/e] [/p] } ]
@@ -44,7 +44,7 @@ Module RepAdmin_NotifyOpt
         '------------------------------
         r_item.Index = i
         r_item.DisplayName = "DSA_List"
-        r_item.InputControlType = InputControlTypeStruct.ComboBox
+        r_item.InputControlType = InputControlTypeEnum.ComboBox
         '------------------------------
         r_item.AutoQuote = True
         'set and increment index == 0
@@ -91,7 +91,7 @@ Module RepAdmin_NotifyOpt
         r_item.DisplayName = "Site name"
         'WARNING: any non null dependent policy character should be set as dependent policy for ALL dependent items otherwise this behaviour is undefined.
         r_item.DependencyPolicies = "site:^1~2"
-        r_item.InputControlType = InputControlTypeStruct.TextBox
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         r_item.AutoQuote = True
         'It isn't required by repadmin but its presence associated to the combobox above improves overall safety
         r_item.IsRequired = True
@@ -115,7 +115,7 @@ Module RepAdmin_NotifyOpt
         r_item.DisplayName = "NC"
         'WARNING: any non null dependent policy character should be set as dependent policy for ALL dependent items otherwise this behaviour is undefined.
         r_item.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-        r_item.InputControlType = InputControlTypeStruct.TextBox
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         r_item.AutoQuote = True
         'It isn't required by repadmin but its presence associated to the combobox above improves overall safety
         r_item.IsRequired = True
@@ -139,7 +139,7 @@ Module RepAdmin_NotifyOpt
         r_item.DisplayName = "FSMO DN/RDN"
         'WARNING: any non null dependent policy character should be set as dependent policy for ALL dependent items otherwise this behaviour is undefined.
         r_item.DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-        r_item.InputControlType = InputControlTypeStruct.TextBox
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         r_item.AutoQuote = True
         r_item.ConcatenateTextValueToPrevText = True
         'set item background color
@@ -163,7 +163,7 @@ Module RepAdmin_NotifyOpt
         r_item.DisplayName = "Naming context"
         r_item.AutoQuote = True
         r_item.IsRequired = True
-        r_item.InputControlType = InputControlTypeStruct.TextBox
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         'set item background color
         r_item.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         '------------------------------
@@ -186,7 +186,7 @@ Module RepAdmin_NotifyOpt
         ' what InitializeMyCommandItem gives it.
         r_item.Switch = "/first:"
         r_item.ConcatenateTextValueToPrevText = True
-        r_item.InputControlType = InputControlTypeStruct.TextBox
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         'set item background color
         r_item.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         '------------------------------
@@ -208,7 +208,7 @@ Module RepAdmin_NotifyOpt
         ' positions too.
         r_item.Switch = "/subs:"
         r_item.ConcatenateTextValueToPrevText = True
-        r_item.InputControlType = InputControlTypeStruct.TextBox
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         'set item background color
         r_item.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         '------------------------------
@@ -229,7 +229,7 @@ Module RepAdmin_NotifyOpt
         r_item.DisplayName = "Home server DNS name"
         r_item.Switch = "/homeserver:"
         '------------------------------
-        r_item.InputControlType = InputControlTypeStruct.IpDns
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         '------------------------------
         r_item.ConcatenateTextValueToPrevText = True
         'set item background color
@@ -255,7 +255,7 @@ Module RepAdmin_NotifyOpt
         ' numbers in the querysites and queue builders. Keep them in step.
         r_item.SharedValuesGroupIndex = 5
         r_item.ConcatenateTextValueToPrevText = True
-        r_item.InputControlType = InputControlTypeStruct.TextBox
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         r_item.BrowseDialogType = BrowseDialogTypeStruct.Users
         'set item background color
         r_item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -280,7 +280,7 @@ Module RepAdmin_NotifyOpt
         r_item.SharedValuesGroupIndex = 6
         r_item.IsRequired = True
         r_item.ConcatenateTextValueToPrevText = True
-        r_item.InputControlType = InputControlTypeStruct.TextBox
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         r_item.IsPassword = True
         'set item background color
         r_item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -300,7 +300,7 @@ Module RepAdmin_NotifyOpt
         r_item.Index = i
         r_item.DisplayName = "Retry failed DC binding"
         r_item.Switch = "/retry"
-        r_item.InputControlType = InputControlTypeStruct.CheckBox
+        r_item.InputControlType = InputControlTypeEnum.CheckBox
         'shared values group 74 = (other) Repadmin check box group
         r_item.SharedValuesGroupIndex = 74
         r_item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -323,11 +323,11 @@ Module RepAdmin_NotifyOpt
         r_item.Switch = "/help:notifyopt"
         r_item.ExecuteOnDBLClick = True
         r_item.PermanentBgColor = globalHelpItemBackgroundColoR_
-        ' The help item takes globalSyntaxPositioN_, one below the first field, so it sits ahead
+        ' The help item takes globalNextSyntaxPosition_, one below the first field, so it sits ahead
         ' of every other argument. j still moves on and is not used here.
         r_item.IsHelpItem = True
         'unique case!
-        r_item.SyntaxPosition = globalSyntaxPositioN_
+        r_item.SyntaxPosition = globalNextSyntaxPosition_
         '------------------------------
         'add the item to the collection
         ReDim Preserve r_col.Item(i)

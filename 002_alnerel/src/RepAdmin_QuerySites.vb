@@ -21,10 +21,10 @@ Module RepAdmin_QuerySites
         r_item = New MyCommandItem
 
         Dim i As Integer = -1
-        ' j stays one step ahead of i. Item k gets SyntaxPosition globalSyntaxPositioN_ + k + 1,
-        ' so the home server (k = 2) gets globalSyntaxPositioN_ + 3. Reordering the blocks changes
+        ' j stays one step ahead of i. Item k gets SyntaxPosition globalNextSyntaxPosition_ + k + 1,
+        ' so the home server (k = 2) gets globalNextSyntaxPosition_ + 3. Reordering the blocks changes
         ' where each argument lands.
-        Dim j As Integer = globalSyntaxPositioN_
+        Dim j As Integer = globalNextSyntaxPosition_
         '------------------------------
         'Source site:
         '------------------------------
@@ -37,7 +37,7 @@ Module RepAdmin_QuerySites
         r_item.DisplayName = "From-Site-RDN"
         r_item.AutoQuote = True
         r_item.IsRequired = True
-        r_item.InputControlType = InputControlTypeStruct.TextBox
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         'set item background color
         r_item.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         '------------------------------
@@ -60,7 +60,7 @@ Module RepAdmin_QuerySites
         ' what InitializeMyCommandItem gives it.
         r_item.DisplayName = "To-Site-RDN(s)"
         r_item.IsRequired = True
-        r_item.InputControlType = InputControlTypeStruct.TextBox
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         'set item background color
         r_item.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         '------------------------------
@@ -80,7 +80,7 @@ Module RepAdmin_QuerySites
         r_item.DisplayName = "Home server DNS name"
         r_item.Switch = "/homeserver:"
         '------------------------------
-        r_item.InputControlType = InputControlTypeStruct.IpDns
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         r_item.ConcatenateTextValueToPrevText = True
         'set item background color
         r_item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -105,7 +105,7 @@ Module RepAdmin_QuerySites
         ' numbers in the queue and notifyopt builders. Keep them in step.
         r_item.SharedValuesGroupIndex = 5
         r_item.ConcatenateTextValueToPrevText = True
-        r_item.InputControlType = InputControlTypeStruct.TextBox
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         r_item.BrowseDialogType = BrowseDialogTypeStruct.Users
         'set item background color
         r_item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -130,7 +130,7 @@ Module RepAdmin_QuerySites
         r_item.SharedValuesGroupIndex = 6
         r_item.IsRequired = True
         r_item.ConcatenateTextValueToPrevText = True
-        r_item.InputControlType = InputControlTypeStruct.TextBox
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         r_item.IsPassword = True
         'set item background color
         r_item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -150,7 +150,7 @@ Module RepAdmin_QuerySites
         r_item.Index = i
         r_item.DisplayName = "Retry failed DC binding"
         r_item.Switch = "/retry"
-        r_item.InputControlType = InputControlTypeStruct.CheckBox
+        r_item.InputControlType = InputControlTypeEnum.CheckBox
         'shared values group 74 = (other) Repadmin check box group
         r_item.SharedValuesGroupIndex = 74
         r_item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -172,11 +172,11 @@ Module RepAdmin_QuerySites
         r_item.Switch = "/help:querysites"
         r_item.ExecuteOnDBLClick = True
         r_item.PermanentBgColor = globalHelpItemBackgroundColoR_
-        ' The help item takes globalSyntaxPositioN_ itself, one below the first field, while j
+        ' The help item takes globalNextSyntaxPosition_ itself, one below the first field, while j
         ' keeps counting and is not used here.
         r_item.IsHelpItem = True
         'unique case!
-        r_item.SyntaxPosition = globalSyntaxPositioN_
+        r_item.SyntaxPosition = globalNextSyntaxPosition_
         '------------------------------
         'add the item to the collection
         ReDim Preserve r_col.Item(i)

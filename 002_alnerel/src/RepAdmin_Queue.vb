@@ -24,10 +24,10 @@ Module RepAdmin_Queue
         r_item = New MyCommandItem
 
         Dim i As Integer = -1
-        ' Item k gets SyntaxPosition globalSyntaxPositioN_ + k + 1; for example, the NC box (k =
-        ' 2) gets globalSyntaxPositioN_ + 3. Only the help item takes globalSyntaxPositioN_
+        ' Item k gets SyntaxPosition globalNextSyntaxPosition_ + k + 1; for example, the NC box (k =
+        ' 2) gets globalNextSyntaxPosition_ + 3. Only the help item takes globalNextSyntaxPosition_
         ' itself.
-        Dim j As Integer = globalSyntaxPositioN_
+        Dim j As Integer = globalNextSyntaxPosition_
         '------syntax: repadmin /queue dsaname\dsa/gc
         '   OR: repadmin /queue
         '------------------------------
@@ -42,7 +42,7 @@ Module RepAdmin_Queue
         '------------------------------
         r_item.Index = i
         r_item.DisplayName = "DSA_List"
-        r_item.InputControlType = InputControlTypeStruct.ComboBox
+        r_item.InputControlType = InputControlTypeEnum.ComboBox
         '------------------------------
         r_item.AutoQuote = True
         'set and increment index == 0
@@ -89,7 +89,7 @@ Module RepAdmin_Queue
         r_item.DisplayName = "Site name"
         'WARNING: any non null dependent policy character should be set as dependent policy for ALL dependent items otherwise this behaviour is undefined.
         r_item.DependencyPolicies = "site:^1~2"
-        r_item.InputControlType = InputControlTypeStruct.TextBox
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         r_item.AutoQuote = True
         'It isn't required by repadmin but its presence associated to the combobox above improves overall safety
         r_item.IsRequired = True
@@ -113,7 +113,7 @@ Module RepAdmin_Queue
         r_item.DisplayName = "NC"
         'WARNING: any non null dependent policy character should be set as dependent policy for ALL dependent items otherwise this behaviour is undefined.
         r_item.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-        r_item.InputControlType = InputControlTypeStruct.TextBox
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         r_item.AutoQuote = True
         'It isn't required by repadmin but its presence associated to the combobox above improves overall safety
         r_item.IsRequired = True
@@ -137,7 +137,7 @@ Module RepAdmin_Queue
         r_item.DisplayName = "FSMO DN/RDN"
         'WARNING: any non null dependent policy character should be set as dependent policy for ALL dependent items otherwise this behaviour is undefined.
         r_item.DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-        r_item.InputControlType = InputControlTypeStruct.TextBox
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         r_item.AutoQuote = True
         r_item.ConcatenateTextValueToPrevText = True
         'set item background color
@@ -161,7 +161,7 @@ Module RepAdmin_Queue
         r_item.DisplayName = "Home server DNS name"
         r_item.Switch = "/homeserver:"
         '------------------------------
-        r_item.InputControlType = InputControlTypeStruct.IpDns
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         '------------------------------
         r_item.ConcatenateTextValueToPrevText = True
         'set item background color
@@ -187,7 +187,7 @@ Module RepAdmin_Queue
         ' numbers in the querysites and notifyopt builders. Keep them in step.
         r_item.SharedValuesGroupIndex = 5
         r_item.ConcatenateTextValueToPrevText = True
-        r_item.InputControlType = InputControlTypeStruct.TextBox
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         r_item.BrowseDialogType = BrowseDialogTypeStruct.Users
         'set item background color
         r_item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -212,7 +212,7 @@ Module RepAdmin_Queue
         r_item.SharedValuesGroupIndex = 6
         r_item.IsRequired = True
         r_item.ConcatenateTextValueToPrevText = True
-        r_item.InputControlType = InputControlTypeStruct.TextBox
+        r_item.InputControlType = InputControlTypeEnum.TextBox
         r_item.IsPassword = True
         'set item background color
         r_item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -232,7 +232,7 @@ Module RepAdmin_Queue
         r_item.Index = i
         r_item.DisplayName = "Retry failed DC binding"
         r_item.Switch = "/retry"
-        r_item.InputControlType = InputControlTypeStruct.CheckBox
+        r_item.InputControlType = InputControlTypeEnum.CheckBox
         'shared values group 74 = (other) Repadmin check box group
         r_item.SharedValuesGroupIndex = 74
         r_item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -255,11 +255,11 @@ Module RepAdmin_Queue
         r_item.Switch = "/help:queue"
         r_item.ExecuteOnDBLClick = True
         r_item.PermanentBgColor = globalHelpItemBackgroundColoR_
-        ' The help item takes globalSyntaxPositioN_, one below the first field, so it sits ahead
+        ' The help item takes globalNextSyntaxPosition_, one below the first field, so it sits ahead
         ' of every other argument. j still moves on and is not used here.
         r_item.IsHelpItem = True
         'unique case!
-        r_item.SyntaxPosition = globalSyntaxPositioN_
+        r_item.SyntaxPosition = globalNextSyntaxPosition_
         '------------------------------
         'add the item to the collection
         ReDim Preserve r_col.Item(i)

@@ -19,15 +19,15 @@ Module RepAdmin_ReplSingleObj
         Dim MyHelpItem As New MyCommandItem
         ' Runs from 0 to 10 across the ten options and the help entry. Count ends as 11.
         Dim intNewItemIndex As Integer = -1
-        ' Options take globalSyntaxPositioN_ + 1 through + 10. With a base of 10, that is 11 to
+        ' Options take globalNextSyntaxPosition_ + 1 through + 10. With a base of 10, that is 11 to
         ' 20. Block order decides the position.
-        Dim intSyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim intSyntaxPosition As Integer = globalNextSyntaxPosition_
         MyCommandItem_ = InitializeMyCommandItem()
         intNewItemIndex += 1
         intSyntaxPosition += 1
         MyCommandItem_.Index = intNewItemIndex
         MyCommandItem_.DisplayName = "DSA_List"
-        MyCommandItem_.InputControlType = cxInputControlType.ComboBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.ComboBox
         MyCommandItem_.IsRequired = True
         MyCommandItem_.AutoQuote = True
         ' Entry numbers come from IncrementComboIndex(False, False) in call order after the (True,
@@ -59,7 +59,7 @@ Module RepAdmin_ReplSingleObj
         MyCommandItem_.DisplayName = "Site name"
         ' "site:" matches the "All DSAs in site" value of the list above.
         MyCommandItem_.DependencyPolicies = "site:^1~2"
-        MyCommandItem_.InputControlType = cxInputControlType.TextBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem_.AutoQuote = True
         MyCommandItem_.IsRequired = True
         MyCommandItem_.ConcatenateTextValueToPrevText = True
@@ -74,7 +74,7 @@ Module RepAdmin_ReplSingleObj
         MyCommandItem_.Index = intNewItemIndex
         MyCommandItem_.DisplayName = "NC"
         MyCommandItem_.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-        MyCommandItem_.InputControlType = cxInputControlType.TextBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem_.AutoQuote = True
         MyCommandItem_.IsRequired = True
         MyCommandItem_.ConcatenateTextValueToPrevText = True
@@ -91,7 +91,7 @@ Module RepAdmin_ReplSingleObj
         ' Names only four fsmo_ values; fsmo_dnm and fsmo_schema are not listed. This item does
         ' not set IsRequired.
         MyCommandItem_.DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-        MyCommandItem_.InputControlType = cxInputControlType.TextBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem_.AutoQuote = True
         MyCommandItem_.ConcatenateTextValueToPrevText = True
         MyCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -106,7 +106,7 @@ Module RepAdmin_ReplSingleObj
         MyCommandItem_.DisplayName = "Source DSA name"
         MyCommandItem_.AutoQuote = True
         MyCommandItem_.IsRequired = True
-        MyCommandItem_.InputControlType = cxInputControlType.TextBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommandItem_.SyntaxPosition = intSyntaxPosition
         ReDim Preserve MyCommandItemCollection_.Item(intNewItemIndex)
@@ -119,7 +119,7 @@ Module RepAdmin_ReplSingleObj
         MyCommandItem_.DisplayName = "Object DN"
         MyCommandItem_.AutoQuote = True
         MyCommandItem_.IsRequired = True
-        MyCommandItem_.InputControlType = cxInputControlType.TextBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         ' Object DN is the only group 4 item in this list.
         MyCommandItem_.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         MyCommandItem_.SyntaxPosition = intSyntaxPosition
@@ -132,7 +132,7 @@ Module RepAdmin_ReplSingleObj
         MyCommandItem_.Index = intNewItemIndex
         MyCommandItem_.DisplayName = "Home server DNS name"
         MyCommandItem_.Switch = "/homeserver:"
-        MyCommandItem_.InputControlType = cxInputControlType.AutoCompleteServers
+        MyCommandItem_.InputControlType = InputControlTypeEnum.TextAndComboBox
         MyCommandItem_.ConcatenateTextValueToPrevText = True
         MyCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommandItem_.SyntaxPosition = intSyntaxPosition
@@ -149,7 +149,7 @@ Module RepAdmin_ReplSingleObj
         ' The partition list uses the same groups: 5, 6 and 74 for user, password and retry.
         MyCommandItem_.SharedValuesGroupIndex = 5
         MyCommandItem_.ConcatenateTextValueToPrevText = True
-        MyCommandItem_.InputControlType = cxInputControlType.TextBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem_.BrowseDialogType = BrowseDialogTypeStruct.Users
         MyCommandItem_.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         MyCommandItem_.SyntaxPosition = intSyntaxPosition
@@ -167,7 +167,7 @@ Module RepAdmin_ReplSingleObj
         MyCommandItem_.SharedValuesGroupIndex = 6
         MyCommandItem_.IsRequired = True
         MyCommandItem_.ConcatenateTextValueToPrevText = True
-        MyCommandItem_.InputControlType = cxInputControlType.TextBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem_.IsPassword = True
         MyCommandItem_.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         MyCommandItem_.SyntaxPosition = intSyntaxPosition
@@ -180,7 +180,7 @@ Module RepAdmin_ReplSingleObj
         MyCommandItem_.Index = intNewItemIndex
         MyCommandItem_.DisplayName = "Retry failed DC binding"
         MyCommandItem_.Switch = "/retry"
-        MyCommandItem_.InputControlType = cxInputControlType.CheckBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.CheckBox
         MyCommandItem_.SharedValuesGroupIndex = 74
         MyCommandItem_.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         MyCommandItem_.SyntaxPosition = intSyntaxPosition
@@ -198,8 +198,8 @@ Module RepAdmin_ReplSingleObj
         MyHelpItem.ExecuteOnDBLClick = True
         MyHelpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
         MyHelpItem.IsHelpItem = True
-        ' Uses globalSyntaxPositioN_ itself, one below the first option, not the running counter.
-        MyHelpItem.SyntaxPosition = globalSyntaxPositioN_
+        ' Uses globalNextSyntaxPosition_ itself, one below the first option, not the running counter.
+        MyHelpItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCommandItemCollection_.Item(intNewItemIndex)
         MyCommandItemCollection_.Item(intNewItemIndex) = MyHelpItem
         'END OF 'ADD HELP ITEM

@@ -21,15 +21,15 @@ Module RepAdmin_Replicate
         ' help entry gets 15. Count at the end is that last index plus one, which gives 16.
         Dim intNewItemIndex As Integer = -1
         ' Raised before each option, so positions follow block order starting at
-        ' globalSyntaxPositioN_ + 1. With a base of 10 the options take 11 through 25. Moving a
+        ' globalNextSyntaxPosition_ + 1. With a base of 10 the options take 11 through 25. Moving a
         ' block moves its place in the built command.
-        Dim intSyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim intSyntaxPosition As Integer = globalNextSyntaxPosition_
         MyCommandItem_ = InitializeMyCommandItem()
         intNewItemIndex += 1
         intSyntaxPosition += 1
         MyCommandItem_.Index = intNewItemIndex
         MyCommandItem_.DisplayName = "Destination DSA_List"
-        MyCommandItem_.InputControlType = cxInputControlType.ComboBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.ComboBox
         MyCommandItem_.IsRequired = True
         MyCommandItem_.AutoQuote = True
         ' The (True, True) call comes before the entries. Each entry then takes its number from
@@ -66,7 +66,7 @@ Module RepAdmin_Replicate
         MyCommandItem_.DisplayName = "Site name"
         ' "site:" before the caret is the value of the "All DSAs in site" entry of the list above.
         MyCommandItem_.DependencyPolicies = "site:^1~2"
-        MyCommandItem_.InputControlType = cxInputControlType.TextBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem_.AutoQuote = True
         MyCommandItem_.IsRequired = True
         MyCommandItem_.ConcatenateTextValueToPrevText = True
@@ -82,7 +82,7 @@ Module RepAdmin_Replicate
         MyCommandItem_.DisplayName = "NC"
         ' Names the three NC values from the list above: "nc:", "pnc:" and "mnc:".
         MyCommandItem_.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-        MyCommandItem_.InputControlType = cxInputControlType.TextBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem_.AutoQuote = True
         MyCommandItem_.IsRequired = True
         MyCommandItem_.ConcatenateTextValueToPrevText = True
@@ -99,7 +99,7 @@ Module RepAdmin_Replicate
         ' Names four of the six fsmo_ values; fsmo_dnm and fsmo_schema are not among them. Site
         ' name and NC set IsRequired, but this item does not.
         MyCommandItem_.DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-        MyCommandItem_.InputControlType = cxInputControlType.TextBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem_.AutoQuote = True
         MyCommandItem_.ConcatenateTextValueToPrevText = True
         MyCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -114,7 +114,7 @@ Module RepAdmin_Replicate
         MyCommandItem_.DisplayName = "Source DSA name"
         MyCommandItem_.AutoQuote = True
         MyCommandItem_.IsRequired = True
-        MyCommandItem_.InputControlType = cxInputControlType.TextBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommandItem_.SyntaxPosition = intSyntaxPosition
         ReDim Preserve MyCommandItemCollection_.Item(intNewItemIndex)
@@ -127,7 +127,7 @@ Module RepAdmin_Replicate
         MyCommandItem_.DisplayName = "Naming context"
         MyCommandItem_.AutoQuote = True
         MyCommandItem_.IsRequired = True
-        MyCommandItem_.InputControlType = cxInputControlType.TextBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         ' Naming context and the checkbox switches after it use group 4. The home server item goes
         ' back to group 1, and the credential items use group 3.
         MyCommandItem_.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -141,7 +141,7 @@ Module RepAdmin_Replicate
         MyCommandItem_.Index = intNewItemIndex
         MyCommandItem_.DisplayName = "Force"
         MyCommandItem_.Switch = "/force"
-        MyCommandItem_.InputControlType = cxInputControlType.CheckBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.CheckBox
         MyCommandItem_.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         MyCommandItem_.SyntaxPosition = intSyntaxPosition
         ReDim Preserve MyCommandItemCollection_.Item(intNewItemIndex)
@@ -153,7 +153,7 @@ Module RepAdmin_Replicate
         MyCommandItem_.Index = intNewItemIndex
         MyCommandItem_.DisplayName = "Asynchronous"
         MyCommandItem_.Switch = "/async"
-        MyCommandItem_.InputControlType = cxInputControlType.CheckBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.CheckBox
         MyCommandItem_.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         MyCommandItem_.SyntaxPosition = intSyntaxPosition
         ReDim Preserve MyCommandItemCollection_.Item(intNewItemIndex)
@@ -165,7 +165,7 @@ Module RepAdmin_Replicate
         MyCommandItem_.Index = intNewItemIndex
         MyCommandItem_.DisplayName = "Full replication"
         MyCommandItem_.Switch = "/full"
-        MyCommandItem_.InputControlType = cxInputControlType.CheckBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.CheckBox
         MyCommandItem_.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         MyCommandItem_.SyntaxPosition = intSyntaxPosition
         ReDim Preserve MyCommandItemCollection_.Item(intNewItemIndex)
@@ -177,7 +177,7 @@ Module RepAdmin_Replicate
         MyCommandItem_.Index = intNewItemIndex
         MyCommandItem_.DisplayName = "Add ref"
         MyCommandItem_.Switch = "/addref"
-        MyCommandItem_.InputControlType = cxInputControlType.CheckBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.CheckBox
         MyCommandItem_.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         MyCommandItem_.SyntaxPosition = intSyntaxPosition
         ReDim Preserve MyCommandItemCollection_.Item(intNewItemIndex)
@@ -189,7 +189,7 @@ Module RepAdmin_Replicate
         MyCommandItem_.Index = intNewItemIndex
         MyCommandItem_.DisplayName = "Read only"
         MyCommandItem_.Switch = "/readonly"
-        MyCommandItem_.InputControlType = cxInputControlType.CheckBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.CheckBox
         MyCommandItem_.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         MyCommandItem_.SyntaxPosition = intSyntaxPosition
         ReDim Preserve MyCommandItemCollection_.Item(intNewItemIndex)
@@ -201,7 +201,7 @@ Module RepAdmin_Replicate
         MyCommandItem_.Index = intNewItemIndex
         MyCommandItem_.DisplayName = "Home server DNS name"
         MyCommandItem_.Switch = "/homeserver:"
-        MyCommandItem_.InputControlType = cxInputControlType.AutoCompleteServers
+        MyCommandItem_.InputControlType = InputControlTypeEnum.TextAndComboBox
         MyCommandItem_.ConcatenateTextValueToPrevText = True
         MyCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommandItem_.SyntaxPosition = intSyntaxPosition
@@ -219,7 +219,7 @@ Module RepAdmin_Replicate
         ' for retry.
         MyCommandItem_.SharedValuesGroupIndex = 5
         MyCommandItem_.ConcatenateTextValueToPrevText = True
-        MyCommandItem_.InputControlType = cxInputControlType.TextBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem_.BrowseDialogType = BrowseDialogTypeStruct.Users
         MyCommandItem_.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         MyCommandItem_.SyntaxPosition = intSyntaxPosition
@@ -238,7 +238,7 @@ Module RepAdmin_Replicate
         MyCommandItem_.SharedValuesGroupIndex = 6
         MyCommandItem_.IsRequired = True
         MyCommandItem_.ConcatenateTextValueToPrevText = True
-        MyCommandItem_.InputControlType = cxInputControlType.TextBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem_.IsPassword = True
         MyCommandItem_.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         MyCommandItem_.SyntaxPosition = intSyntaxPosition
@@ -251,7 +251,7 @@ Module RepAdmin_Replicate
         MyCommandItem_.Index = intNewItemIndex
         MyCommandItem_.DisplayName = "Retry failed DC binding"
         MyCommandItem_.Switch = "/retry"
-        MyCommandItem_.InputControlType = cxInputControlType.CheckBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.CheckBox
         MyCommandItem_.SharedValuesGroupIndex = 74
         MyCommandItem_.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         MyCommandItem_.SyntaxPosition = intSyntaxPosition
@@ -270,9 +270,9 @@ Module RepAdmin_Replicate
         MyHelpItem.ExecuteOnDBLClick = True
         MyHelpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
         MyHelpItem.IsHelpItem = True
-        ' The help entry takes globalSyntaxPositioN_ itself, one below the first option's
+        ' The help entry takes globalNextSyntaxPosition_ itself, one below the first option's
         ' position, and not the running counter.
-        MyHelpItem.SyntaxPosition = globalSyntaxPositioN_
+        MyHelpItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve MyCommandItemCollection_.Item(intNewItemIndex)
         MyCommandItemCollection_.Item(intNewItemIndex) = MyHelpItem
         'END OF 'ADD HELP ITEM

@@ -196,7 +196,7 @@ Module RepAdmin_Show
         nItem.FullName = "Display the values of the type, last modified time, originating DC, and distinguished name of an object"
         nItem.Switch = "/showvalue"
         ' The items of this sub-collection number their syntax positions from
-        ' globalSyntaxPositioN_ + 1, not from 2.
+        ' globalNextSyntaxPosition_ + 1, not from 2.
         nItem.SubCommandsCollection = InitializeRepAdminShowValueData()
         nItem.SyntaxPosition = 2
         r.Item(nItem.Index) = nItem

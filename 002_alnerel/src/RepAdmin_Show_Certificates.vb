@@ -19,7 +19,7 @@ Module RepAdmin_Show_Certificates
         ' Each field increments this before use, so fields get consecutive positions above the
         ' base. Example: with a base of 10, DSA_List gets 11 and Retry gets 18, while the help
         ' entry stays at 10.
-        Dim mySyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim mySyntaxPosition As Integer = globalNextSyntaxPosition_
 
         '****************************************************************************************************
 
@@ -28,7 +28,7 @@ Module RepAdmin_Show_Certificates
         mySyntaxPosition += 1
         myCommandItem.Index = myArrayIndex
         myCommandItem.DisplayName = "DSA_List"
-        myCommandItem.InputControlType = ControlTypes.Combobox
+        myCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         myCommandItem.AutoQuote = True
         ' Each entry below takes its index from IncrementComboIndex(False, False). Reordering
         ' these calls changes which index each value gets.
@@ -63,7 +63,7 @@ Module RepAdmin_Show_Certificates
         myCommandItem.DisplayName = "Site name"
         ' Keyed on the "site:" value of DSA_List. Keep the two strings identical.
         myCommandItem.DependencyPolicies = "site:^1~2"
-        myCommandItem.InputControlType = ControlTypes.Textbox
+        myCommandItem.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem.AutoQuote = True
         ' Required, but only as far as the dependency on the "site:" choice brings this field into
         ' play.
@@ -83,7 +83,7 @@ Module RepAdmin_Show_Certificates
         myCommandItem.DependencyPolicies = "nc:^1~2," & _
                                                     "pnc:^1~2," & _
                                                     "mnc:^1~2"
-        myCommandItem.InputControlType = ControlTypes.Textbox
+        myCommandItem.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem.AutoQuote = True
         myCommandItem.IsRequired = True
         myCommandItem.ConcatenateTextValueToPrevText = True
@@ -103,7 +103,7 @@ Module RepAdmin_Show_Certificates
                                                     "fsmo_rid:^1~2," & _
                                                     "fsmo_im:^1~2," & _
                                                     "fsmo_istg:^1~2"
-        myCommandItem.InputControlType = ControlTypes.Textbox
+        myCommandItem.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem.AutoQuote = True
         myCommandItem.ConcatenateTextValueToPrevText = True
         myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -117,7 +117,7 @@ Module RepAdmin_Show_Certificates
         myCommandItem.Index = myArrayIndex
         myCommandItem.DisplayName = "Home server DNS name"
         myCommandItem.Switch = "/homeserver:"
-        myCommandItem.InputControlType = ControlTypes.DsServer
+        myCommandItem.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem.ConcatenateTextValueToPrevText = True
         myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCommandItem.SyntaxPosition = mySyntaxPosition
@@ -135,7 +135,7 @@ Module RepAdmin_Show_Certificates
         ' index the same in both.
         myCommandItem.SharedValuesGroupIndex = 5
         myCommandItem.ConcatenateTextValueToPrevText = True
-        myCommandItem.InputControlType = ControlTypes.Textbox
+        myCommandItem.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         myCommandItem.SyntaxPosition = mySyntaxPosition
@@ -154,7 +154,7 @@ Module RepAdmin_Show_Certificates
         myCommandItem.SharedValuesGroupIndex = 6
         myCommandItem.IsRequired = True
         myCommandItem.ConcatenateTextValueToPrevText = True
-        myCommandItem.InputControlType = ControlTypes.Textbox
+        myCommandItem.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem.IsPassword = True
         myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         myCommandItem.SyntaxPosition = mySyntaxPosition
@@ -167,7 +167,7 @@ Module RepAdmin_Show_Certificates
         myCommandItem.Index = myArrayIndex
         myCommandItem.DisplayName = "Retry failed DC binding"
         myCommandItem.Switch = "/retry"
-        myCommandItem.InputControlType = ControlTypes.Checkbox
+        myCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         ' Group 74 matches the Retry field of the show-changes command.
         myCommandItem.SharedValuesGroupIndex = 74
         myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -187,7 +187,7 @@ Module RepAdmin_Show_Certificates
         myAddtionalCommandItem.PermanentBgColor = globalHelpItemBackgroundColoR_
         myAddtionalCommandItem.IsHelpItem = True
         ' Uses the base position rather than mySyntaxPosition, one below the first field.
-        myAddtionalCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        myAddtionalCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve myCommandItems.Item(myArrayIndex)
         myCommandItems.Item(myArrayIndex) = myAddtionalCommandItem
         ' Set after the last item is stored. It is one more than the last index used.

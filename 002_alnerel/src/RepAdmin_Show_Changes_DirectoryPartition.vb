@@ -15,7 +15,7 @@ Module RepAdmin_Show_Changes_DirectoryPartition
         Dim myArrayIndex As Integer = -1
         ' Example: with a base of 10, Source DSA gets 11 and Retry gets 19, while the help entry
         ' stays at 10.
-        Dim mySyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim mySyntaxPosition As Integer = globalNextSyntaxPosition_
 
         '****************************************************************************************************
 
@@ -26,7 +26,7 @@ Module RepAdmin_Show_Changes_DirectoryPartition
         ' No switch is set, so the value is given without a prefix. The field is required.
         myCommandItem.DisplayName = "Source DSA"
         myCommandItem.IsRequired = True
-        myCommandItem.InputControlType = ControlTypes.Textbox
+        myCommandItem.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCommandItem.SyntaxPosition = mySyntaxPosition
         ' Resize before storing; earlier items are kept.
@@ -40,7 +40,7 @@ Module RepAdmin_Show_Changes_DirectoryPartition
         ' Also has no switch and is required. It keeps its position right after Source DSA.
         myCommandItem.DisplayName = "Naming Context"
         myCommandItem.IsRequired = True
-        myCommandItem.InputControlType = ControlTypes.Textbox
+        myCommandItem.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCommandItem.SyntaxPosition = mySyntaxPosition
         ReDim Preserve myCommandItems.Item(myArrayIndex)
@@ -54,7 +54,7 @@ Module RepAdmin_Show_Changes_DirectoryPartition
         myCommandItem.Switch = "/cookie:"
         myCommandItem.AutoQuote = True
         myCommandItem.ConcatenateTextValueToPrevText = True
-        myCommandItem.InputControlType = ControlTypes.Textbox
+        myCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ' Opens a save-file dialog, so a path that does not exist yet can be picked.
         myCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
         myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -69,7 +69,7 @@ Module RepAdmin_Show_Changes_DirectoryPartition
         myCommandItem.DisplayName = "Attributes"
         myCommandItem.Switch = "/atts:"
         myCommandItem.ConcatenateTextValueToPrevText = True
-        myCommandItem.InputControlType = ControlTypes.Textbox
+        myCommandItem.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCommandItem.SyntaxPosition = mySyntaxPosition
         ReDim Preserve myCommandItems.Item(myArrayIndex)
@@ -82,7 +82,7 @@ Module RepAdmin_Show_Changes_DirectoryPartition
         myCommandItem.DisplayName = "Long"
         ' A checkbox with no value; only the switch is emitted.
         myCommandItem.Switch = "/long"
-        myCommandItem.InputControlType = ControlTypes.Checkbox
+        myCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCommandItem.SyntaxPosition = mySyntaxPosition
         ReDim Preserve myCommandItems.Item(myArrayIndex)
@@ -94,7 +94,7 @@ Module RepAdmin_Show_Changes_DirectoryPartition
         myCommandItem.Index = myArrayIndex
         myCommandItem.DisplayName = "Home server DNS name"
         myCommandItem.Switch = "/homeserver:"
-        myCommandItem.InputControlType = ControlTypes.DsServer
+        myCommandItem.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem.ConcatenateTextValueToPrevText = True
         myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCommandItem.SyntaxPosition = mySyntaxPosition
@@ -111,7 +111,7 @@ Module RepAdmin_Show_Changes_DirectoryPartition
         ' Group 5 matches the Domain\User field of the showcert command.
         myCommandItem.SharedValuesGroupIndex = 5
         myCommandItem.ConcatenateTextValueToPrevText = True
-        myCommandItem.InputControlType = ControlTypes.Textbox
+        myCommandItem.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         myCommandItem.SyntaxPosition = mySyntaxPosition
@@ -130,7 +130,7 @@ Module RepAdmin_Show_Changes_DirectoryPartition
         myCommandItem.SharedValuesGroupIndex = 6
         myCommandItem.IsRequired = True
         myCommandItem.ConcatenateTextValueToPrevText = True
-        myCommandItem.InputControlType = ControlTypes.Textbox
+        myCommandItem.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem.IsPassword = True
         myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         myCommandItem.SyntaxPosition = mySyntaxPosition
@@ -143,7 +143,7 @@ Module RepAdmin_Show_Changes_DirectoryPartition
         myCommandItem.Index = myArrayIndex
         myCommandItem.DisplayName = "Retry failed DC binding"
         myCommandItem.Switch = "/retry"
-        myCommandItem.InputControlType = ControlTypes.Checkbox
+        myCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         ' Group 74 matches the showcert Retry field.
         myCommandItem.SharedValuesGroupIndex = 74
         myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -163,7 +163,7 @@ Module RepAdmin_Show_Changes_DirectoryPartition
         myAddtionalCommandItem.PermanentBgColor = globalHelpItemBackgroundColoR_
         myAddtionalCommandItem.IsHelpItem = True
         ' Takes the base position, below every field.
-        myAddtionalCommandItem.SyntaxPosition = globalSyntaxPositioN_
+        myAddtionalCommandItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve myCommandItems.Item(myArrayIndex)
         myCommandItems.Item(myArrayIndex) = myAddtionalCommandItem
         ' Must come after the last item is stored. It equals the last index plus one.

@@ -19,12 +19,12 @@ Module RepAdmin_Show_Changes_Object
 			Dim mItem As New MyCommandItem
 			Dim aHelpItem As New MyCommandItem
 
-			' Index starts at -1 and syntax position at globalSyntaxPositioN_, so the first
-			' increments give item 0 index 0 and position globalSyntaxPositioN_ + 1. Every option
-			' then keeps SyntaxPosition = globalSyntaxPositioN_ + Index + 1; for example, item 4
-			' sits at globalSyntaxPositioN_ + 5.
+			' Index starts at -1 and syntax position at globalNextSyntaxPosition_, so the first
+			' increments give item 0 index 0 and position globalNextSyntaxPosition_ + 1. Every option
+			' then keeps SyntaxPosition = globalNextSyntaxPosition_ + Index + 1; for example, item 4
+			' sits at globalNextSyntaxPosition_ + 5.
 			Dim aNextIndex As Integer = -1
-			Dim aSyntaxPosition As Integer = globalSyntaxPositioN_
+			Dim aSyntaxPosition As Integer = globalNextSyntaxPosition_
 			' ---------------------------------------------------------
 			' item 0
 			' ---------------------------------------------------------
@@ -39,7 +39,7 @@ Module RepAdmin_Show_Changes_Object
 			' Required and without a switch. Its choices supply the values that items 1 to 3 use
 			' as keys in their DependencyPolicies.
 			mItem.DisplayName = "Destination DSA_List"
-			mItem.InputControlType = EnInputControlType.ComboBox
+			mItem.InputControlType = InputControlTypeEnum.ComboBox
 			mItem.IsRequired = True
 			mItem.AutoQuote = True
 
@@ -92,7 +92,7 @@ Module RepAdmin_Show_Changes_Object
 			' Keyed on the "site:" value from item 0's list. The two strings must stay identical
 			' for the dependency to match.
 			mItem.DependencyPolicies = "site:^1~2"
-			mItem.InputControlType = EnInputControlType.TextBox
+			mItem.InputControlType = InputControlTypeEnum.TextBox
 			mItem.AutoQuote = True
 			mItem.IsRequired = True
 			mItem.ConcatenateTextValueToPrevText = True
@@ -121,7 +121,7 @@ Module RepAdmin_Show_Changes_Object
 			' One text field serves all three NC choices. Each key carries the same ^1~2 suffix as
 			' the other dependencies in this list.
 			mItem.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-			mItem.InputControlType = EnInputControlType.TextBox
+			mItem.InputControlType = InputControlTypeEnum.TextBox
 			mItem.AutoQuote = True
 			mItem.IsRequired = True
 			mItem.ConcatenateTextValueToPrevText = True
@@ -150,7 +150,7 @@ Module RepAdmin_Show_Changes_Object
 			' Only four of the six fsmo_ values from item 0 are keys here; fsmo_dnm and
 			' fsmo_schema are not. Unlike items 1 and 2, this item is not marked required.
 			mItem.DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-			mItem.InputControlType = EnInputControlType.TextBox
+			mItem.InputControlType = InputControlTypeEnum.TextBox
 			mItem.AutoQuote = True
 			mItem.ConcatenateTextValueToPrevText = True
 
@@ -178,7 +178,7 @@ Module RepAdmin_Show_Changes_Object
 			' apart from the target group above.
 			mItem.DisplayName = "Source DSA Object GUID"
 			mItem.IsRequired = True
-			mItem.InputControlType = EnInputControlType.TextBox
+			mItem.InputControlType = InputControlTypeEnum.TextBox
 
 			' cell appearance
 			' background color 
@@ -203,7 +203,7 @@ Module RepAdmin_Show_Changes_Object
 
 			mItem.DisplayName = "Naming Context"
 			mItem.IsRequired = True
-			mItem.InputControlType = EnInputControlType.TextBox
+			mItem.InputControlType = InputControlTypeEnum.TextBox
 
 			' cell appearance
 			' background color 
@@ -231,7 +231,7 @@ Module RepAdmin_Show_Changes_Object
 			' Checkbox options set a switch but neither a text value nor
 			' ConcatenateTextValueToPrevText.
 			mItem.Switch = "/verbose"
-			mItem.InputControlType = EnInputControlType.CheckBox
+			mItem.InputControlType = InputControlTypeEnum.CheckBox
 
 			' cell appearance
 			' background color 
@@ -257,7 +257,7 @@ Module RepAdmin_Show_Changes_Object
 
 			mItem.DisplayName = "Statistics"
 			mItem.Switch = "/statistics"
-			mItem.InputControlType = EnInputControlType.CheckBox
+			mItem.InputControlType = InputControlTypeEnum.CheckBox
 
 			' cell appearance
 			' background color 
@@ -283,7 +283,7 @@ Module RepAdmin_Show_Changes_Object
 
 			mItem.DisplayName = "No Incremental"
 			mItem.Switch = "/noincremental"
-			mItem.InputControlType = EnInputControlType.CheckBox
+			mItem.InputControlType = InputControlTypeEnum.CheckBox
 
 			' cell appearance
 			' background color 
@@ -309,7 +309,7 @@ Module RepAdmin_Show_Changes_Object
 
 			mItem.DisplayName = "Object Security"
 			mItem.Switch = "/objectsecurity"
-			mItem.InputControlType = EnInputControlType.CheckBox
+			mItem.InputControlType = InputControlTypeEnum.CheckBox
 
 			' cell appearance
 			' background color 
@@ -335,7 +335,7 @@ Module RepAdmin_Show_Changes_Object
 
 			mItem.DisplayName = "Ancestors"
 			mItem.Switch = "/ancestors"
-			mItem.InputControlType = EnInputControlType.CheckBox
+			mItem.InputControlType = InputControlTypeEnum.CheckBox
 
 			' cell appearance
 			' background color 
@@ -365,7 +365,7 @@ Module RepAdmin_Show_Changes_Object
 			' switch.
 			mItem.Switch = "/atts:"
 			mItem.ConcatenateTextValueToPrevText = True
-			mItem.InputControlType = EnInputControlType.TextBox
+			mItem.InputControlType = InputControlTypeEnum.TextBox
 
 			' cell appearance
 			' background color 
@@ -392,7 +392,7 @@ Module RepAdmin_Show_Changes_Object
 			mItem.DisplayName = "LDAP Filter"
 			mItem.Switch = "/filter:"
 			mItem.ConcatenateTextValueToPrevText = True
-			mItem.InputControlType = EnInputControlType.TextBox
+			mItem.InputControlType = InputControlTypeEnum.TextBox
 
 			' cell appearance
 			' background color 
@@ -420,7 +420,7 @@ Module RepAdmin_Show_Changes_Object
 			mItem.Switch = "/homeserver:"
 			' Uses ServerComboBox rather than a plain ComboBox. It takes the group 1 colour of the
 			' target options even though it carries a switch.
-			mItem.InputControlType = EnInputControlType.ServerComboBox
+			mItem.InputControlType = InputControlTypeEnum.TextAndComboBox
 			mItem.ConcatenateTextValueToPrevText = True
 
 			' cell appearance
@@ -452,7 +452,7 @@ Module RepAdmin_Show_Changes_Object
 			' below likewise match the /pw: and /retry items there.
 			mItem.SharedValuesGroupIndex = 5
 			mItem.ConcatenateTextValueToPrevText = True
-			mItem.InputControlType = EnInputControlType.TextBox
+			mItem.InputControlType = InputControlTypeEnum.TextBox
 			mItem.BrowseDialogType = BrowseDialogTypeStruct.Users
 			mItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
@@ -482,7 +482,7 @@ Module RepAdmin_Show_Changes_Object
 			mItem.SharedValuesGroupIndex = 6
 			mItem.IsRequired = True
 			mItem.ConcatenateTextValueToPrevText = True
-			mItem.InputControlType = EnInputControlType.TextBox
+			mItem.InputControlType = InputControlTypeEnum.TextBox
 			mItem.IsPassword = True
 			mItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
@@ -506,7 +506,7 @@ Module RepAdmin_Show_Changes_Object
 
 			mItem.DisplayName = "Retry failed DC binding"
 			mItem.Switch = "/retry"
-			mItem.InputControlType = EnInputControlType.CheckBox
+			mItem.InputControlType = InputControlTypeEnum.CheckBox
 			mItem.SharedValuesGroupIndex = 74
 
 			' cell appearance
@@ -527,7 +527,7 @@ Module RepAdmin_Show_Changes_Object
 			' command index
 			aNextIndex = aNextIndex + 1
 			' The help entry takes index 17. Its SyntaxPosition is set below from
-			' globalSyntaxPositioN_ itself, one less than item 0's position.
+			' globalNextSyntaxPosition_ itself, one less than item 0's position.
 			aSyntaxPosition = aSyntaxPosition + 1
 
 			aHelpItem.Index = aNextIndex
@@ -544,7 +544,7 @@ Module RepAdmin_Show_Changes_Object
 
 			' syntax position is the position of the item left to right in syntax representation
 			' cell syntax position
-			aHelpItem.SyntaxPosition = globalSyntaxPositioN_
+			aHelpItem.SyntaxPosition = globalNextSyntaxPosition_
 
 			ReDim Preserve .Item(aNextIndex)
 			.Item(aNextIndex) = aHelpItem

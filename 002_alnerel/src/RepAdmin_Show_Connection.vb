@@ -17,10 +17,10 @@ Module RepAdmin_Show_Connection
 			Dim aHelpItem As New MyCommandItem
 
 			Dim aNextIndex As Integer = -1
-			' The first option lands at globalSyntaxPositioN_ + 1, and each option keeps
-			' SyntaxPosition = globalSyntaxPositioN_ + Index + 1. For example, item 7 sits at
-			' globalSyntaxPositioN_ + 8.
-			Dim aSyntaxPosition As Integer = globalSyntaxPositioN_
+			' The first option lands at globalNextSyntaxPosition_ + 1, and each option keeps
+			' SyntaxPosition = globalNextSyntaxPosition_ + Index + 1. For example, item 7 sits at
+			' globalNextSyntaxPosition_ + 8.
+			Dim aSyntaxPosition As Integer = globalNextSyntaxPosition_
 			' ---------------------------------------------------------
 			' item 0
 			' ---------------------------------------------------------
@@ -35,7 +35,7 @@ Module RepAdmin_Show_Connection
 			' Unlike the show-changes object list, this target list is not marked required. Its
 			' values are still the keys that items 1 to 3 depend on.
 			mItem.DisplayName = "DSA_List"
-			mItem.InputControlType = EnInputControlType.ComboBox
+			mItem.InputControlType = InputControlTypeEnum.ComboBox
 			mItem.AutoQuote = True
 
 			' Called before the entries, with its return value discarded. Each entry takes its
@@ -82,7 +82,7 @@ Module RepAdmin_Show_Connection
 			mItem.DisplayName = "Site name"
 			' Keyed on the "site:" value from item 0's list. The two strings must stay identical.
 			mItem.DependencyPolicies = "site:^1~2"
-			mItem.InputControlType = EnInputControlType.TextBox
+			mItem.InputControlType = InputControlTypeEnum.TextBox
 			mItem.AutoQuote = True
 			mItem.IsRequired = True
 			mItem.ConcatenateTextValueToPrevText = True
@@ -109,7 +109,7 @@ Module RepAdmin_Show_Connection
 
 			mItem.DisplayName = "NC"
 			mItem.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-			mItem.InputControlType = EnInputControlType.TextBox
+			mItem.InputControlType = InputControlTypeEnum.TextBox
 			mItem.AutoQuote = True
 			mItem.IsRequired = True
 			mItem.ConcatenateTextValueToPrevText = True
@@ -139,7 +139,7 @@ Module RepAdmin_Show_Connection
 			' fsmo_dnm and fsmo_schema from item 0 are not among these keys. Unlike items 1 and 2,
 			' this item is not marked required.
 			mItem.DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-			mItem.InputControlType = EnInputControlType.TextBox
+			mItem.InputControlType = InputControlTypeEnum.TextBox
 			mItem.AutoQuote = True
 			mItem.ConcatenateTextValueToPrevText = True
 
@@ -168,7 +168,7 @@ Module RepAdmin_Show_Connection
 			' 5 is an optional /from: switch.
 			mItem.DisplayName = "Server RDN/Container DN/DSA GUID"
 			mItem.IsRequired = True
-			mItem.InputControlType = EnInputControlType.TextBox
+			mItem.InputControlType = InputControlTypeEnum.TextBox
 			'The user must type the server name here.
 
 			' cell appearance
@@ -197,7 +197,7 @@ Module RepAdmin_Show_Connection
 			' ConcatenateTextValueToPrevText.
 			mItem.Switch = "/from:"
 			mItem.ConcatenateTextValueToPrevText = True
-			mItem.InputControlType = EnInputControlType.TextBox
+			mItem.InputControlType = InputControlTypeEnum.TextBox
 			'The user must type the server name here.
 
 			' cell appearance
@@ -224,7 +224,7 @@ Module RepAdmin_Show_Connection
 
 			mItem.DisplayName = "Intersite"
 			mItem.Switch = "/intersite"
-			mItem.InputControlType = EnInputControlType.CheckBox
+			mItem.InputControlType = InputControlTypeEnum.CheckBox
 
 			' cell appearance
 			' background color 
@@ -250,7 +250,7 @@ Module RepAdmin_Show_Connection
 
 			mItem.DisplayName = "Home server DNS name"
 			mItem.Switch = "/homeserver:"
-			mItem.InputControlType = EnInputControlType.ServerComboBox
+			mItem.InputControlType = InputControlTypeEnum.TextAndComboBox
 			mItem.ConcatenateTextValueToPrevText = True
 
 			' cell appearance
@@ -282,7 +282,7 @@ Module RepAdmin_Show_Connection
 			' RepAdmin_Show_Changes_Object.vb.
 			mItem.SharedValuesGroupIndex = 5
 			mItem.ConcatenateTextValueToPrevText = True
-			mItem.InputControlType = EnInputControlType.TextBox
+			mItem.InputControlType = InputControlTypeEnum.TextBox
 			mItem.BrowseDialogType = BrowseDialogTypeStruct.Users
 			mItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
@@ -312,7 +312,7 @@ Module RepAdmin_Show_Connection
 			mItem.SharedValuesGroupIndex = 6
 			mItem.IsRequired = True
 			mItem.ConcatenateTextValueToPrevText = True
-			mItem.InputControlType = EnInputControlType.TextBox
+			mItem.InputControlType = InputControlTypeEnum.TextBox
 			mItem.IsPassword = True
 			mItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
@@ -336,7 +336,7 @@ Module RepAdmin_Show_Connection
 
 			mItem.DisplayName = "Retry failed DC binding"
 			mItem.Switch = "/retry"
-			mItem.InputControlType = EnInputControlType.CheckBox
+			mItem.InputControlType = InputControlTypeEnum.CheckBox
 			mItem.SharedValuesGroupIndex = 74
 
 			' cell appearance
@@ -351,7 +351,7 @@ Module RepAdmin_Show_Connection
 			.Item(aNextIndex) = mItem
 
 			' Built with New rather than InitializeMyCommandItem(). Its SyntaxPosition is
-			' globalSyntaxPositioN_, one below item 0's.
+			' globalNextSyntaxPosition_, one below item 0's.
 			aHelpItem = New MyCommandItem
 
 			' command index
@@ -372,7 +372,7 @@ Module RepAdmin_Show_Connection
 
 			' syntax position is the position of the item left to right in syntax representation
 			' cell syntax position
-			aHelpItem.SyntaxPosition = globalSyntaxPositioN_
+			aHelpItem.SyntaxPosition = globalNextSyntaxPosition_
 
 			ReDim Preserve .Item(aNextIndex)
 			.Item(aNextIndex) = aHelpItem

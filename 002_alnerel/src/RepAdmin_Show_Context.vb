@@ -16,13 +16,13 @@ Module RepAdmin_Show_Context
             Dim itemCounter As Integer = -1
             ' Each item takes the next position above this shared base, so the first option gets
             ' base + 1.
-            Dim syntaxPosition As Integer = globalSyntaxPositioN_
+            Dim syntaxPosition As Integer = globalNextSyntaxPosition_
             tmpItem = InitializeMyCommandItem()
             itemCounter += 1
             syntaxPosition += 1
             tmpItem.Index = itemCounter
             tmpItem.DisplayName = "DSA_List"
-            tmpItem.InputControlType = InputControlTypes.ComboBox
+            tmpItem.InputControlType = InputControlTypeEnum.ComboBox
             tmpItem.AutoQuote = True
             ' This call comes once, before the entries. Each entry then takes its index from the
             ' IncrementComboIndex(False, False) call in its own argument list, so the order of the
@@ -73,7 +73,7 @@ Module RepAdmin_Show_Context
             ' The policy names the "site:" combo value, so the two strings must match exactly. The
             ' typed name is joined to the preceding text.
             tmpItem.DependencyPolicies = "site:^1~2"
-            tmpItem.InputControlType = InputControlTypes.TextBox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.AutoQuote = True
             tmpItem.IsRequired = True
             tmpItem.ConcatenateTextValueToPrevText = True
@@ -89,7 +89,7 @@ Module RepAdmin_Show_Context
             ' Keyed to the nc:, pnc: and mnc: combo values, so one text box serves all three
             ' entries.
             tmpItem.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-            tmpItem.InputControlType = InputControlTypes.TextBox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.AutoQuote = True
             tmpItem.IsRequired = True
             tmpItem.ConcatenateTextValueToPrevText = True
@@ -105,7 +105,7 @@ Module RepAdmin_Show_Context
             ' Lists four of the six FSMO combo values. fsmo_dnm: and fsmo_schema: are not listed.
             tmpItem.DependencyPolicies = _
             "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-            tmpItem.InputControlType = InputControlTypes.TextBox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.AutoQuote = True
             tmpItem.ConcatenateTextValueToPrevText = True
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -118,7 +118,7 @@ Module RepAdmin_Show_Context
             tmpItem.Index = itemCounter
             tmpItem.DisplayName = "No Cache"
             tmpItem.Switch = "/nocache"
-            tmpItem.InputControlType = InputControlTypes.CheckBox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpItem.SyntaxPosition = syntaxPosition
             ReDim Preserve .Item(itemCounter)
@@ -146,7 +146,7 @@ Module RepAdmin_Show_Context
             ' Keep these values equal.
             tmpItem.SharedValuesGroupIndex = 5
             tmpItem.ConcatenateTextValueToPrevText = True
-            tmpItem.InputControlType = InputControlTypes.TextBox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.BrowseDialogType = BrowseDialogTypeStruct.Users
             tmpItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             tmpItem.SyntaxPosition = syntaxPosition
@@ -164,7 +164,7 @@ Module RepAdmin_Show_Context
             tmpItem.SharedValuesGroupIndex = 6
             tmpItem.IsRequired = True
             tmpItem.ConcatenateTextValueToPrevText = True
-            tmpItem.InputControlType = InputControlTypes.TextBox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.IsPassword = True
             tmpItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             tmpItem.SyntaxPosition = syntaxPosition
@@ -195,7 +195,7 @@ Module RepAdmin_Show_Context
             HelpItem.IsHelpItem = True
             ' Takes the base position itself, one below the first option's position, rather than
             ' the incremented syntaxPosition.
-            HelpItem.SyntaxPosition = globalSyntaxPositioN_
+            HelpItem.SyntaxPosition = globalNextSyntaxPosition_
             ReDim Preserve .Item(itemCounter)
             .Item(itemCounter) = HelpItem
             ' Count is one past the last index. Nine options plus help occupy indices 0 to 9, so

@@ -16,13 +16,13 @@ Module RepAdmin_Show_HighestUSN
             Dim itemCounter As Integer = -1
             ' Each item takes the next position above this shared base, so the first option gets
             ' base + 1.
-            Dim syntaxPosition As Integer = globalSyntaxPositioN_
+            Dim syntaxPosition As Integer = globalNextSyntaxPosition_
             tmpItem = InitializeMyCommandItem()
             itemCounter += 1
             syntaxPosition += 1
             tmpItem.Index = itemCounter
             tmpItem.DisplayName = "DSA_List"
-            tmpItem.InputControlType = InputControlTypes.ComboBox
+            tmpItem.InputControlType = InputControlTypeEnum.ComboBox
             ' Required here, while the show-context list leaves this combo optional.
             tmpItem.IsRequired = True
             tmpItem.AutoQuote = True
@@ -74,7 +74,7 @@ Module RepAdmin_Show_HighestUSN
             tmpItem.DisplayName = "Site name"
             ' The policy names the "site:" combo value, so the two strings must match exactly.
             tmpItem.DependencyPolicies = "site:^1~2"
-            tmpItem.InputControlType = InputControlTypes.TextBox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.AutoQuote = True
             tmpItem.IsRequired = True
             tmpItem.ConcatenateTextValueToPrevText = True
@@ -89,7 +89,7 @@ Module RepAdmin_Show_HighestUSN
             tmpItem.DisplayName = "NC"
             ' One text box serves the nc:, pnc: and mnc: entries, keyed by those exact values.
             tmpItem.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-            tmpItem.InputControlType = InputControlTypes.TextBox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.AutoQuote = True
             tmpItem.IsRequired = True
             tmpItem.ConcatenateTextValueToPrevText = True
@@ -105,7 +105,7 @@ Module RepAdmin_Show_HighestUSN
             ' Lists four of the six FSMO combo values. fsmo_dnm: and fsmo_schema: are not listed.
             tmpItem.DependencyPolicies = _
             "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-            tmpItem.InputControlType = InputControlTypes.TextBox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.AutoQuote = True
             tmpItem.ConcatenateTextValueToPrevText = True
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -121,7 +121,7 @@ Module RepAdmin_Show_HighestUSN
             tmpItem.DisplayName = "Naming context"
             tmpItem.AutoQuote = True
             tmpItem.IsRequired = True
-            tmpItem.InputControlType = InputControlTypes.TextBox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             tmpItem.SyntaxPosition = syntaxPosition
             ReDim Preserve .Item(itemCounter)
@@ -132,7 +132,7 @@ Module RepAdmin_Show_HighestUSN
             tmpItem.Index = itemCounter
             tmpItem.DisplayName = "No Cache"
             tmpItem.Switch = "/nocache"
-            tmpItem.InputControlType = InputControlTypes.CheckBox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpItem.SyntaxPosition = syntaxPosition
             ReDim Preserve .Item(itemCounter)
@@ -143,7 +143,7 @@ Module RepAdmin_Show_HighestUSN
             tmpItem.Index = itemCounter
             tmpItem.DisplayName = "Latency"
             tmpItem.Switch = "/latency"
-            tmpItem.InputControlType = InputControlTypes.CheckBox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpItem.SyntaxPosition = syntaxPosition
             ReDim Preserve .Item(itemCounter)
@@ -170,7 +170,7 @@ Module RepAdmin_Show_HighestUSN
             ' Group index 5 matches the /u: item of the other show commands here.
             tmpItem.SharedValuesGroupIndex = 5
             tmpItem.ConcatenateTextValueToPrevText = True
-            tmpItem.InputControlType = InputControlTypes.TextBox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.BrowseDialogType = BrowseDialogTypeStruct.Users
             tmpItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             tmpItem.SyntaxPosition = syntaxPosition
@@ -188,7 +188,7 @@ Module RepAdmin_Show_HighestUSN
             tmpItem.SharedValuesGroupIndex = 6
             tmpItem.IsRequired = True
             tmpItem.ConcatenateTextValueToPrevText = True
-            tmpItem.InputControlType = InputControlTypes.TextBox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.IsPassword = True
             tmpItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             tmpItem.SyntaxPosition = syntaxPosition
@@ -218,7 +218,7 @@ Module RepAdmin_Show_HighestUSN
             HelpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
             HelpItem.IsHelpItem = True
             ' Takes the base position itself, one below the first option's position.
-            HelpItem.SyntaxPosition = globalSyntaxPositioN_
+            HelpItem.SyntaxPosition = globalNextSyntaxPosition_
             ReDim Preserve .Item(itemCounter)
             .Item(itemCounter) = HelpItem
             ' Eleven options plus help occupy indices 0 to 11, so Count is 12.

@@ -14,14 +14,14 @@ Module RepAdmin_Show_ISM
             ' Starts at -1 so the first increment gives index 0. After each item is stored,
             ' itemCounter equals the highest index in .Item.
             Dim itemCounter As Integer = -1
-            Dim syntaxPosition As Integer = globalSyntaxPositioN_
+            Dim syntaxPosition As Integer = globalNextSyntaxPosition_
             tmpItem = InitializeMyCommandItem()
             itemCounter += 1
             syntaxPosition += 1
             tmpItem.Index = itemCounter
             tmpItem.DisplayName = "Transport DN"
             ' There is no Switch and no IsRequired, so the value is optional and is used as typed.
-            tmpItem.InputControlType = InputControlTypes.TextBox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             tmpItem.SyntaxPosition = syntaxPosition
             ' ReDim Preserve grows the array by one slot and keeps earlier items. Every item below
@@ -34,7 +34,7 @@ Module RepAdmin_Show_ISM
             tmpItem.Index = itemCounter
             tmpItem.DisplayName = "Verbose"
             tmpItem.Switch = "/verbose"
-            tmpItem.InputControlType = InputControlTypes.CheckBox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = syntaxPosition
             ReDim Preserve .Item(itemCounter)
@@ -61,7 +61,7 @@ Module RepAdmin_Show_ISM
             ' Group index 5 matches the /u: item of the other show commands here.
             tmpItem.SharedValuesGroupIndex = 5
             tmpItem.ConcatenateTextValueToPrevText = True
-            tmpItem.InputControlType = InputControlTypes.TextBox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.BrowseDialogType = BrowseDialogTypeStruct.Users
             tmpItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             tmpItem.SyntaxPosition = syntaxPosition
@@ -79,7 +79,7 @@ Module RepAdmin_Show_ISM
             tmpItem.SharedValuesGroupIndex = 6
             tmpItem.IsRequired = True
             tmpItem.ConcatenateTextValueToPrevText = True
-            tmpItem.InputControlType = InputControlTypes.TextBox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.IsPassword = True
             tmpItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             tmpItem.SyntaxPosition = syntaxPosition
@@ -109,7 +109,7 @@ Module RepAdmin_Show_ISM
             HelpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
             HelpItem.IsHelpItem = True
             ' Takes the base position, one below the first option's position.
-            HelpItem.SyntaxPosition = globalSyntaxPositioN_
+            HelpItem.SyntaxPosition = globalNextSyntaxPosition_
             ReDim Preserve .Item(itemCounter)
             .Item(itemCounter) = HelpItem
             ' Six options plus help occupy indices 0 to 6, so Count is 7.

@@ -11,7 +11,7 @@ Module RepAdmin_Show_Message
             Dim HelpItem As MyCommandItem = Nothing
             Dim tmpItem As MyCommandItem = Nothing
             Dim itemCounter As Integer = -1
-            Dim syntaxPosition As Integer = globalSyntaxPositioN_
+            Dim syntaxPosition As Integer = globalNextSyntaxPosition_
             tmpItem = InitializeMyCommandItem()
             itemCounter += 1
             syntaxPosition += 1
@@ -19,7 +19,7 @@ Module RepAdmin_Show_Message
             tmpItem.DisplayName = "Win32 error/DS event ID"
             ' There is no Switch, so only the typed value is used. This is the only required item.
             tmpItem.IsRequired = True
-            tmpItem.InputControlType = InputControlTypes.TextBox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = syntaxPosition
             ReDim Preserve .Item(itemCounter)
@@ -47,7 +47,7 @@ Module RepAdmin_Show_Message
             HelpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
             HelpItem.IsHelpItem = True
             ' Takes the base position, one below the first option's position.
-            HelpItem.SyntaxPosition = globalSyntaxPositioN_
+            HelpItem.SyntaxPosition = globalNextSyntaxPosition_
             ReDim Preserve .Item(itemCounter)
             .Item(itemCounter) = HelpItem
             ' Two options plus help occupy indices 0 to 2, so Count is 3.

@@ -17,7 +17,7 @@ Module RepAdmin_Show_NCSigList
         Dim My_Item_Number As Integer = -1
         ' Regular items take base+1 through base+8 in the order added. The help item uses the base
         ' value itself.
-        Dim my_current_syntax_position As Integer = globalSyntaxPositioN_
+        Dim my_current_syntax_position As Integer = globalNextSyntaxPosition_
 
         '========================
         '********************************* item #
@@ -27,7 +27,7 @@ Module RepAdmin_Show_NCSigList
 
         '*** ITEM DATA
         myItem.DisplayName = "DSA_List"
-        myItem.InputControlType = InputControlTypeStruct.Combo
+        myItem.InputControlType = InputControlTypeEnum.ComboBox
         myItem.AutoQuote = True
 
         ' Called once with True, True before the entries. Each entry then gets its index from its
@@ -63,7 +63,7 @@ Module RepAdmin_Show_NCSigList
         ' The text before ^ must match a DSA_List combo value exactly, here "site:". Renaming that
         ' combo value without changing this string breaks the link.
         myItem.DependencyPolicies = "site:^1~2"
-        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.IsRequired = True
         myItem.ConcatenateTextValueToPrevText = True
@@ -82,7 +82,7 @@ Module RepAdmin_Show_NCSigList
         ' Names the three NC-based combo values. "nc:", "pnc:" and "mnc:" must stay identical to
         ' their DSA_List entries.
         myItem.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.IsRequired = True
         myItem.ConcatenateTextValueToPrevText = True
@@ -101,7 +101,7 @@ Module RepAdmin_Show_NCSigList
         ' Only four FSMO values are listed. fsmo_dnm: and fsmo_schema: do not appear, so this
         ' field is not tied to those two choices.
         myItem.DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.ConcatenateTextValueToPrevText = True
         '*** ITEM APPEARANCE
@@ -117,7 +117,7 @@ Module RepAdmin_Show_NCSigList
         '*** ITEM DATA
         myItem.DisplayName = "Home server DNS name"
         myItem.Switch = "/homeserver:"
-        myItem.InputControlType = InputControlTypeStruct.DCTextBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.ConcatenateTextValueToPrevText = True
         '*** ITEM APPEARANCE
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -136,7 +136,7 @@ Module RepAdmin_Show_NCSigList
         ' The other RepAdmin builders here use the same number for /u:, so keep them in step.
         myItem.SharedValuesGroupIndex = 5 ' 5 reserved for u: switch
         myItem.ConcatenateTextValueToPrevText = True
-        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         '*** ITEM APPEARANCE
         myItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -156,7 +156,7 @@ Module RepAdmin_Show_NCSigList
         myItem.SharedValuesGroupIndex = 6 ' 6 reserved for pw: switch
         myItem.IsRequired = True
         myItem.ConcatenateTextValueToPrevText = True
-        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.IsPassword = True
         '*** ITEM APPEARANCE
         myItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -171,7 +171,7 @@ Module RepAdmin_Show_NCSigList
         '*** ITEM DATA
         myItem.DisplayName = "Retry failed DC binding"
         myItem.Switch = "/retry"
-        myItem.InputControlType = InputControlTypeStruct.CheckBox
+        myItem.InputControlType = InputControlTypeEnum.CheckBox
         myItem.SharedValuesGroupIndex = 74 ' 74 reserved for /retry switch
         '*** ITEM APPEARANCE
         myItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -193,7 +193,7 @@ Module RepAdmin_Show_NCSigList
         helpItem.IsHelpItem = True
         ' Uses the base position, not my_current_syntax_position, so it stays outside the running
         ' sequence.
-        helpItem.SyntaxPosition = globalSyntaxPositioN_
+        helpItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve myCommandItemCollection.Item(My_Item_Number)
         myCommandItemCollection.Item(My_Item_Number) = helpItem
         '********************************* item #

@@ -16,7 +16,7 @@ Module RepAdmin_Show_ObjectMetadata
         ' to 11.
         Dim My_Item_Number As Integer = -1
         ' Regular items take base+1 through base+11. The help item uses the base itself.
-        Dim my_current_syntax_position As Integer = globalSyntaxPositioN_
+        Dim my_current_syntax_position As Integer = globalNextSyntaxPosition_
 
         '========================
         '********************************* item #
@@ -26,7 +26,7 @@ Module RepAdmin_Show_ObjectMetadata
 
         '*** ITEM DATA
         myItem.DisplayName = "DSA_List"
-        myItem.InputControlType = InputControlTypeStruct.Combo
+        myItem.InputControlType = InputControlTypeEnum.ComboBox
         myItem.AutoQuote = True
 
         ' Called once with True, True before the entries. Each entry takes its index from its own
@@ -61,7 +61,7 @@ Module RepAdmin_Show_ObjectMetadata
         myItem.DisplayName = "Site name"
         ' The text before ^ must match the "site:" combo value of DSA_List exactly.
         myItem.DependencyPolicies = "site:^1~2"
-        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.IsRequired = True
         myItem.ConcatenateTextValueToPrevText = True
@@ -79,7 +79,7 @@ Module RepAdmin_Show_ObjectMetadata
         myItem.DisplayName = "NC"
         ' "nc:", "pnc:" and "mnc:" must stay identical to their DSA_List combo values.
         myItem.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.IsRequired = True
         myItem.ConcatenateTextValueToPrevText = True
@@ -97,7 +97,7 @@ Module RepAdmin_Show_ObjectMetadata
         myItem.DisplayName = "FSMO DN/RDN"
         ' Only four FSMO values are listed. fsmo_dnm: and fsmo_schema: do not appear here.
         myItem.DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.ConcatenateTextValueToPrevText = True
         '*** ITEM APPEARANCE
@@ -114,7 +114,7 @@ Module RepAdmin_Show_ObjectMetadata
         myItem.DisplayName = "Object DN"
         myItem.AutoQuote = True
         myItem.IsRequired = True
-        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         '*** ITEM APPEARANCE
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = my_current_syntax_position
@@ -130,7 +130,7 @@ Module RepAdmin_Show_ObjectMetadata
         ' This and /linked are only in this builder. They use group 4 colouring and take no
         ' SharedValuesGroupIndex.
         myItem.Switch = "/nocache"
-        myItem.InputControlType = InputControlTypeStruct.CheckBox
+        myItem.InputControlType = InputControlTypeEnum.CheckBox
         '*** ITEM APPEARANCE
         myItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         myItem.SyntaxPosition = my_current_syntax_position
@@ -144,7 +144,7 @@ Module RepAdmin_Show_ObjectMetadata
         '*** ITEM DATA
         myItem.DisplayName = "Linked"
         myItem.Switch = "/linked"
-        myItem.InputControlType = InputControlTypeStruct.CheckBox
+        myItem.InputControlType = InputControlTypeEnum.CheckBox
         '*** ITEM APPEARANCE
         myItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         myItem.SyntaxPosition = my_current_syntax_position
@@ -158,7 +158,7 @@ Module RepAdmin_Show_ObjectMetadata
         '*** ITEM DATA
         myItem.DisplayName = "Home server DNS name"
         myItem.Switch = "/homeserver:"
-        myItem.InputControlType = InputControlTypeStruct.DCTextBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.ConcatenateTextValueToPrevText = True
         '*** ITEM APPEARANCE
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -177,7 +177,7 @@ Module RepAdmin_Show_ObjectMetadata
         ' Same group number as the /u: item in the other RepAdmin builders here.
         myItem.SharedValuesGroupIndex = 5 ' 5 reserved for u: switch
         myItem.ConcatenateTextValueToPrevText = True
-        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         '*** ITEM APPEARANCE
         myItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -197,7 +197,7 @@ Module RepAdmin_Show_ObjectMetadata
         myItem.SharedValuesGroupIndex = 6 ' 6 reserved for pw: switch
         myItem.IsRequired = True
         myItem.ConcatenateTextValueToPrevText = True
-        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.IsPassword = True
         '*** ITEM APPEARANCE
         myItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -212,7 +212,7 @@ Module RepAdmin_Show_ObjectMetadata
         '*** ITEM DATA
         myItem.DisplayName = "Retry failed DC binding"
         myItem.Switch = "/retry"
-        myItem.InputControlType = InputControlTypeStruct.CheckBox
+        myItem.InputControlType = InputControlTypeEnum.CheckBox
         myItem.SharedValuesGroupIndex = 74 ' 74 reserved for /retry switch
         '*** ITEM APPEARANCE
         myItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -233,7 +233,7 @@ Module RepAdmin_Show_ObjectMetadata
         helpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
         helpItem.IsHelpItem = True
         ' Uses the base position rather than the running one.
-        helpItem.SyntaxPosition = globalSyntaxPositioN_
+        helpItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve myCommandItemCollection.Item(My_Item_Number)
         myCommandItemCollection.Item(My_Item_Number) = helpItem
         '********************************* item #

@@ -15,7 +15,7 @@ Module RepAdmin_Show_OutCalls
         ' Starts at -1 because each block increments before use. The nine items here get 0 to 8.
         Dim My_Item_Number As Integer = -1
         ' Regular items get base+1 through base+8. The help item keeps the base value.
-        Dim my_current_syntax_position As Integer = globalSyntaxPositioN_
+        Dim my_current_syntax_position As Integer = globalNextSyntaxPosition_
 
         '========================
         '********************************* item #
@@ -25,7 +25,7 @@ Module RepAdmin_Show_OutCalls
 
         '*** ITEM DATA
         myItem.DisplayName = "DSA_List"
-        myItem.InputControlType = InputControlTypeStruct.Combo
+        myItem.InputControlType = InputControlTypeEnum.ComboBox
         myItem.AutoQuote = True
 
         ' Called once with True, True before the entries. Each entry's index then comes from a
@@ -61,7 +61,7 @@ Module RepAdmin_Show_OutCalls
         ' "site:" must match the DSA_List combo value exactly, or this field loses its link to
         ' that choice.
         myItem.DependencyPolicies = "site:^1~2"
-        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.IsRequired = True
         myItem.ConcatenateTextValueToPrevText = True
@@ -79,7 +79,7 @@ Module RepAdmin_Show_OutCalls
         myItem.DisplayName = "NC"
         ' The three NC-based combo values, spelled exactly as in DSA_List.
         myItem.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.IsRequired = True
         myItem.ConcatenateTextValueToPrevText = True
@@ -97,7 +97,7 @@ Module RepAdmin_Show_OutCalls
         myItem.DisplayName = "FSMO DN/RDN"
         ' Only four FSMO values are listed. fsmo_dnm: and fsmo_schema: do not appear here.
         myItem.DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.ConcatenateTextValueToPrevText = True
         '*** ITEM APPEARANCE
@@ -113,7 +113,7 @@ Module RepAdmin_Show_OutCalls
         '*** ITEM DATA
         myItem.DisplayName = "Home server DNS name"
         myItem.Switch = "/homeserver:"
-        myItem.InputControlType = InputControlTypeStruct.DCTextBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.ConcatenateTextValueToPrevText = True
         '*** ITEM APPEARANCE
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -133,7 +133,7 @@ Module RepAdmin_Show_OutCalls
         ' step.
         myItem.SharedValuesGroupIndex = 5 ' 5 reserved for u: switch
         myItem.ConcatenateTextValueToPrevText = True
-        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         '*** ITEM APPEARANCE
         myItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -153,7 +153,7 @@ Module RepAdmin_Show_OutCalls
         myItem.SharedValuesGroupIndex = 6 ' 6 reserved for pw: switch
         myItem.IsRequired = True
         myItem.ConcatenateTextValueToPrevText = True
-        myItem.InputControlType = InputControlTypeStruct.Textbox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.IsPassword = True
         '*** ITEM APPEARANCE
         myItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -168,7 +168,7 @@ Module RepAdmin_Show_OutCalls
         '*** ITEM DATA
         myItem.DisplayName = "Retry failed DC binding"
         myItem.Switch = "/retry"
-        myItem.InputControlType = InputControlTypeStruct.CheckBox
+        myItem.InputControlType = InputControlTypeEnum.CheckBox
         myItem.SharedValuesGroupIndex = 74 ' 74 reserved for /retry switch
         '*** ITEM APPEARANCE
         myItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -189,7 +189,7 @@ Module RepAdmin_Show_OutCalls
         helpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
         helpItem.IsHelpItem = True
         ' Uses the base position, not my_current_syntax_position.
-        helpItem.SyntaxPosition = globalSyntaxPositioN_
+        helpItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve myCommandItemCollection.Item(My_Item_Number)
         myCommandItemCollection.Item(My_Item_Number) = helpItem
         '********************************* item #

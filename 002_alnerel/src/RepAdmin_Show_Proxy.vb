@@ -15,16 +15,16 @@ Module RepAdmin_Show_Proxy
             ' Starts at -1 because each option raises it before use, which puts the first option
             ' in slot 0.
             Dim itemIndex As Integer = -1
-            ' Positions run upward from globalSyntaxPositioN_. The first option gets base + 1 and
+            ' Positions run upward from globalNextSyntaxPosition_. The first option gets base + 1 and
             ' the retry option gets base + 11. Inserting an option shifts every later position by
             ' one.
-            Dim tmpSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim tmpSyntaxPosition As Integer = globalNextSyntaxPosition_
 
             '/showproxy
             newMyCommandItem = InitializeMyCommandItem()
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
-                .Index = itemIndex : .DisplayName = "DSA_List" : .InputControlType = ControlType.combobox : .AutoQuote = True
+                .Index = itemIndex : .DisplayName = "DSA_List" : .InputControlType = InputControlTypeEnum.ComboBox : .AutoQuote = True
                 ' This call with True arguments runs once before the entries, and its result is
                 ' discarded. Each entry then takes its index from a call with False arguments, so
                 ' the entries are numbered in the order they are listed.
@@ -58,7 +58,7 @@ Module RepAdmin_Show_Proxy
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
                 'Specifies a site by name (site:) for the purposes of a replication.
-                .Index = itemIndex : .DisplayName = "Site name" : .DependencyPolicies = "site:^1~2" : .InputControlType = ControlType.textbox : .AutoQuote = True : .IsRequired = True : .ConcatenateTextValueToPrevText = True
+                .Index = itemIndex : .DisplayName = "Site name" : .DependencyPolicies = "site:^1~2" : .InputControlType = InputControlTypeEnum.TextBox : .AutoQuote = True : .IsRequired = True : .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -68,7 +68,7 @@ Module RepAdmin_Show_Proxy
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
                 'Specifies the naming context (nc:) from the selected DC.
-                .Index = itemIndex : .DisplayName = "NC" : .DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2" : .InputControlType = ControlType.textbox : .AutoQuote = True : .IsRequired = True : .ConcatenateTextValueToPrevText = True
+                .Index = itemIndex : .DisplayName = "NC" : .DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2" : .InputControlType = InputControlTypeEnum.TextBox : .AutoQuote = True : .IsRequired = True : .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -78,7 +78,7 @@ Module RepAdmin_Show_Proxy
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
                 'Specifies the Flexible Single Master Operation (FSMO-PDC|FSMO-DNM|FSMO-Schema|FSMO-RID|FSMO-IM|FSMO-ISTG) name (fsmo_pdc:). Use this option to select all objects that are FSMOs.
-                .Index = itemIndex : .DisplayName = "FSMO DN/RDN" : .DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2" : .InputControlType = ControlType.textbox : .AutoQuote = True : .ConcatenateTextValueToPrevText = True
+                .Index = itemIndex : .DisplayName = "FSMO DN/RDN" : .DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2" : .InputControlType = InputControlTypeEnum.TextBox : .AutoQuote = True : .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -88,7 +88,7 @@ Module RepAdmin_Show_Proxy
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
                 'Naming context/Server object DN
-                .Index = itemIndex : .DisplayName = "Naming context/Object DN" : .InputControlType = ControlType.textbox
+                .Index = itemIndex : .DisplayName = "Naming context/Object DN" : .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -98,7 +98,7 @@ Module RepAdmin_Show_Proxy
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
                 'Match string
-                .Index = itemIndex : .DisplayName = "Match string" : .InputControlType = ControlType.textbox
+                .Index = itemIndex : .DisplayName = "Match string" : .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -107,7 +107,7 @@ Module RepAdmin_Show_Proxy
             newMyCommandItem = InitializeMyCommandItem()
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
-                .Index = itemIndex : .DisplayName = "Moved object" : .Switch = "/movedobject" : .InputControlType = ControlType.checkbox
+                .Index = itemIndex : .DisplayName = "Moved object" : .Switch = "/movedobject" : .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -117,7 +117,7 @@ Module RepAdmin_Show_Proxy
             newMyCommandItem = InitializeMyCommandItem()
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
-                .Index = itemIndex : .DisplayName = "Home server DNS name" : .Switch = "/homeserver:" : .InputControlType = ControlType.browse_DNS_FQHN : .ConcatenateTextValueToPrevText = True
+                .Index = itemIndex : .DisplayName = "Home server DNS name" : .Switch = "/homeserver:" : .InputControlType = InputControlTypeEnum.TextBox : .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -131,7 +131,7 @@ Module RepAdmin_Show_Proxy
                 ' numbers the replication partners list uses. Changing one in only one file makes
                 ' the two lists differ.
                 .Index = itemIndex : .DisplayName = "Domain\User" : .Switch = "/u:" : .AutoQuote = True : .SharedValuesGroupIndex = 5 : .ConcatenateTextValueToPrevText = True
-                .InputControlType = ControlType.textbox : .BrowseDialogType = BrowseDialogTypeStruct.Users
+                .InputControlType = InputControlTypeEnum.TextBox : .BrowseDialogType = BrowseDialogTypeStruct.Users
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -145,7 +145,7 @@ Module RepAdmin_Show_Proxy
                 ' Its policy names "/u:", the switch of the Domain\User option above, which ties
                 ' the password field to that option.
                 .Index = itemIndex : .DisplayName = "User's password" : .DependencyPolicies = "/u:^1~2" : .Switch = "/pw:" : .SharedValuesGroupIndex = 6 : .IsRequired = True : .ConcatenateTextValueToPrevText = True
-                .InputControlType = ControlType.textbox : .IsPassword = True
+                .InputControlType = InputControlTypeEnum.TextBox : .IsPassword = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -154,7 +154,7 @@ Module RepAdmin_Show_Proxy
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
                 'Retry failed DC binding
-                .Index = itemIndex : .DisplayName = "Retry failed DC binding" : .Switch = "/retry" : .InputControlType = ControlType.checkbox : .SharedValuesGroupIndex = 74
+                .Index = itemIndex : .DisplayName = "Retry failed DC binding" : .Switch = "/retry" : .InputControlType = InputControlTypeEnum.CheckBox : .SharedValuesGroupIndex = 74
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -164,10 +164,10 @@ Module RepAdmin_Show_Proxy
             itemIndex += 1 : tmpSyntaxPosition += 1
             With helpItem
                 .Index = itemIndex : .DisplayName = "Help" : .Switch = "/help:showproxy" : .ExecuteOnDBLClick = True
-                ' Uses globalSyntaxPositioN_ itself rather than tmpSyntaxPosition. Help therefore
+                ' Uses globalNextSyntaxPosition_ itself rather than tmpSyntaxPosition. Help therefore
                 ' sits at the base position, ahead of base + 1, even though it takes the last
                 ' index.
-                .PermanentBgColor = globalHelpItemBackgroundColoR_ : .IsHelpItem = True : .SyntaxPosition = globalSyntaxPositioN_
+                .PermanentBgColor = globalHelpItemBackgroundColoR_ : .IsHelpItem = True : .SyntaxPosition = globalNextSyntaxPosition_
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = helpItem
 

@@ -16,16 +16,16 @@ Module RepAdmin_Show_ReplPartners
             ' Starts at -1 because each option raises it before use, which puts the first option
             ' in slot 0.
             Dim itemIndex As Integer = -1
-            ' Positions run upward from globalSyntaxPositioN_. The first option gets base + 1 and
+            ' Positions run upward from globalNextSyntaxPosition_. The first option gets base + 1 and
             ' the retry option gets base + 18. Inserting an option shifts every later position by
             ' one.
-            Dim tmpSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim tmpSyntaxPosition As Integer = globalNextSyntaxPosition_
 
             newMyCommandItem = InitializeMyCommandItem()
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
                 '/showrepl
-                .Index = itemIndex : .DisplayName = "DSA_List" : .InputControlType = ControlType.combobox : .IsRequired = True : .AutoQuote = True
+                .Index = itemIndex : .DisplayName = "DSA_List" : .InputControlType = InputControlTypeEnum.ComboBox : .IsRequired = True : .AutoQuote = True
                 ' This call with True arguments runs once before the entries, and its result is
                 ' discarded. Each entry then takes its index from a call with False arguments, so
                 ' the entries are numbered in the order they are listed.
@@ -59,7 +59,7 @@ Module RepAdmin_Show_ReplPartners
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
                 'Specifies a site by name (site:) for the purposes of a replication.
-                .Index = itemIndex : .DisplayName = "Site name" : .DependencyPolicies = "site:^1~2" : .InputControlType = ControlType.textbox : .AutoQuote = True : .IsRequired = True : .ConcatenateTextValueToPrevText = True
+                .Index = itemIndex : .DisplayName = "Site name" : .DependencyPolicies = "site:^1~2" : .InputControlType = InputControlTypeEnum.TextBox : .AutoQuote = True : .IsRequired = True : .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -69,7 +69,7 @@ Module RepAdmin_Show_ReplPartners
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
                 'Specifies the naming context (nc:) from the selected DC.
-                .Index = itemIndex : .DisplayName = "NC" : .DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2" : .InputControlType = ControlType.textbox : .AutoQuote = True : .IsRequired = True : .ConcatenateTextValueToPrevText = True
+                .Index = itemIndex : .DisplayName = "NC" : .DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2" : .InputControlType = InputControlTypeEnum.TextBox : .AutoQuote = True : .IsRequired = True : .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -79,7 +79,7 @@ Module RepAdmin_Show_ReplPartners
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
                 'Specifies the Flexible Single Master Operation (FSMO-PDC|FSMO-DNM|FSMO-Schema|FSMO-RID|FSMO-IM|FSMO-ISTG) name (fsmo_pdc:). Use this option to select all objects that are FSMOs.
-                .Index = itemIndex : .DisplayName = "FSMO DN/RDN" : .DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2" : .InputControlType = ControlType.textbox : .AutoQuote = True : .ConcatenateTextValueToPrevText = True
+                .Index = itemIndex : .DisplayName = "FSMO DN/RDN" : .DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2" : .InputControlType = InputControlTypeEnum.TextBox : .AutoQuote = True : .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -89,7 +89,7 @@ Module RepAdmin_Show_ReplPartners
             newMyCommandItem = InitializeMyCommandItem()
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
-                .Index = itemIndex : .DisplayName = "Source DSA object GUID" : .InputControlType = ControlType.textbox : .AutoQuote = True
+                .Index = itemIndex : .DisplayName = "Source DSA object GUID" : .InputControlType = InputControlTypeEnum.TextBox : .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -99,7 +99,7 @@ Module RepAdmin_Show_ReplPartners
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
                 'Naming context
-                .Index = itemIndex : .DisplayName = "Naming context" : .InputControlType = ControlType.textbox
+                .Index = itemIndex : .DisplayName = "Naming context" : .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -109,7 +109,7 @@ Module RepAdmin_Show_ReplPartners
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
                 'Verbose
-                .Index = itemIndex : .DisplayName = "Verbose" : .Switch = "/verbose" : .InputControlType = ControlType.checkbox
+                .Index = itemIndex : .DisplayName = "Verbose" : .Switch = "/verbose" : .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -117,7 +117,7 @@ Module RepAdmin_Show_ReplPartners
             'No cache
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
-                .Index = itemIndex : .DisplayName = "No cache" : .Switch = "/nocache" : .InputControlType = ControlType.checkbox
+                .Index = itemIndex : .DisplayName = "No cache" : .Switch = "/nocache" : .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -127,7 +127,7 @@ Module RepAdmin_Show_ReplPartners
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
                 'Replicates To
-                .Index = itemIndex : .DisplayName = "Replicates to" : .Switch = "/repsto" : .InputControlType = ControlType.checkbox
+                .Index = itemIndex : .DisplayName = "Replicates to" : .Switch = "/repsto" : .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -137,7 +137,7 @@ Module RepAdmin_Show_ReplPartners
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
                 'Display Connection Objects
-                .Index = itemIndex : .DisplayName = "Display Connection Objects" : .Switch = "/conn" : .InputControlType = ControlType.checkbox
+                .Index = itemIndex : .DisplayName = "Display Connection Objects" : .Switch = "/conn" : .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -147,7 +147,7 @@ Module RepAdmin_Show_ReplPartners
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
                 'Display All Replication Partners
-                .Index = itemIndex : .DisplayName = "Display All Replication Partners" : .Switch = "/all" : .InputControlType = ControlType.checkbox
+                .Index = itemIndex : .DisplayName = "Display All Replication Partners" : .Switch = "/all" : .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -157,7 +157,7 @@ Module RepAdmin_Show_ReplPartners
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
                 'Errors Only
-                .Index = itemIndex : .DisplayName = "Errors Only" : .Switch = "/errorsonly" : .InputControlType = ControlType.checkbox
+                .Index = itemIndex : .DisplayName = "Errors Only" : .Switch = "/errorsonly" : .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -167,7 +167,7 @@ Module RepAdmin_Show_ReplPartners
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
                 'Inter Site
-                .Index = itemIndex : .DisplayName = "Inter Site" : .Switch = "/intersite" : .InputControlType = ControlType.checkbox
+                .Index = itemIndex : .DisplayName = "Inter Site" : .Switch = "/intersite" : .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -177,7 +177,7 @@ Module RepAdmin_Show_ReplPartners
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
                 'csv
-                .Index = itemIndex : .DisplayName = "csv format" : .Switch = "/csv" : .InputControlType = ControlType.checkbox
+                .Index = itemIndex : .DisplayName = "csv format" : .Switch = "/csv" : .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -187,7 +187,7 @@ Module RepAdmin_Show_ReplPartners
             newMyCommandItem = InitializeMyCommandItem()
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
-                .Index = itemIndex : .DisplayName = "Home server DNS name" : .Switch = "/homeserver:" : .InputControlType = ControlType.browse_DNS_FQHN : .ConcatenateTextValueToPrevText = True
+                .Index = itemIndex : .DisplayName = "Home server DNS name" : .Switch = "/homeserver:" : .InputControlType = InputControlTypeEnum.TextBox : .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -201,7 +201,7 @@ Module RepAdmin_Show_ReplPartners
                 ' numbers the proxy list uses. Changing one in only one file makes the two lists
                 ' differ.
                 .Index = itemIndex : .DisplayName = "Domain\User" : .Switch = "/u:" : .AutoQuote = True : .SharedValuesGroupIndex = 5 : .ConcatenateTextValueToPrevText = True
-                .InputControlType = ControlType.textbox : .BrowseDialogType = BrowseDialogTypeStruct.Users
+                .InputControlType = InputControlTypeEnum.TextBox : .BrowseDialogType = BrowseDialogTypeStruct.Users
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -215,7 +215,7 @@ Module RepAdmin_Show_ReplPartners
                 ' Its policy names "/u:", the switch of the Domain\User option above, which ties
                 ' the password field to that option.
                 .Index = itemIndex : .DisplayName = "User's password" : .DependencyPolicies = "/u:^1~2" : .Switch = "/pw:" : .SharedValuesGroupIndex = 6 : .IsRequired = True : .ConcatenateTextValueToPrevText = True
-                .InputControlType = ControlType.textbox : .IsPassword = True
+                .InputControlType = InputControlTypeEnum.TextBox : .IsPassword = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -224,7 +224,7 @@ Module RepAdmin_Show_ReplPartners
             itemIndex += 1 : tmpSyntaxPosition += 1
             With newMyCommandItem
                 'Retry failed DC binding
-                .Index = itemIndex : .DisplayName = "Retry failed DC binding" : .Switch = "/retry" : .InputControlType = ControlType.checkbox : .SharedValuesGroupIndex = 74
+                .Index = itemIndex : .DisplayName = "Retry failed DC binding" : .Switch = "/retry" : .InputControlType = InputControlTypeEnum.CheckBox : .SharedValuesGroupIndex = 74
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_ : .SyntaxPosition = tmpSyntaxPosition
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = newMyCommandItem
@@ -234,10 +234,10 @@ Module RepAdmin_Show_ReplPartners
             itemIndex += 1 : tmpSyntaxPosition += 1
             With helpItem
                 .Index = itemIndex : .DisplayName = "Help" : .Switch = "/help:showrepl" : .ExecuteOnDBLClick = True
-                ' Uses globalSyntaxPositioN_ itself rather than tmpSyntaxPosition. Help therefore
+                ' Uses globalNextSyntaxPosition_ itself rather than tmpSyntaxPosition. Help therefore
                 ' sits at the base position, ahead of base + 1, even though it takes the last
                 ' index.
-                .PermanentBgColor = globalHelpItemBackgroundColoR_ : .IsHelpItem = True : .SyntaxPosition = globalSyntaxPositioN_
+                .PermanentBgColor = globalHelpItemBackgroundColoR_ : .IsHelpItem = True : .SyntaxPosition = globalNextSyntaxPosition_
             End With
             ReDim Preserve .Item(itemIndex) : .Item(itemIndex) = helpItem
 

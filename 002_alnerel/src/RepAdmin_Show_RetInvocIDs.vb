@@ -22,7 +22,7 @@ Module RepAdmin_Show_RetInvocIDs
         i = -1
         ' Syntax positions run on from the shared base: the first field gets base + 1, the second
         ' base + 2, and so on.
-        MySyntaxId = globalSyntaxPositioN_
+        MySyntaxId = globalNextSyntaxPosition_
 
         cmdItem = InitializeMyCommandItem()
         i = i + 1
@@ -206,7 +206,7 @@ Module RepAdmin_Show_RetInvocIDs
             .PermanentBgColor = globalHelpItemBackgroundColoR_
             .IsHelpItem = True
             ' Takes the base position itself rather than the next counter value.
-            .SyntaxPosition = globalSyntaxPositioN_
+            .SyntaxPosition = globalNextSyntaxPosition_
         End With
         ReDim Preserve cmdCollection.Item(i)
         cmdCollection.Item(i) = ReturnCmd

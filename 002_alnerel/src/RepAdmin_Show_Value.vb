@@ -13,14 +13,14 @@ Module RepAdmin_Show_Value
         Dim nItem As New MyCommandItem
         Dim nHelpItem As MyCommandItem
         ' Both counters are raised before use. The first item gets Index 0 and SyntaxPosition
-        ' globalSyntaxPositioN_ + 1, and each later item gets one more.
+        ' globalNextSyntaxPosition_ + 1, and each later item gets one more.
         Dim idx As Integer = -1
-        Dim i As Integer = globalSyntaxPositioN_
+        Dim i As Integer = globalNextSyntaxPosition_
 
         nItem = InitializeMyCommandItem()
         idx += 1 : i += 1
         nItem.Index = idx : nItem.DisplayName = "DSA_List"
-        nItem.InputControlType = InputControlTypeStruct.Combo : nItem.AutoQuote = True
+        nItem.InputControlType = InputControlTypeEnum.ComboBox : nItem.AutoQuote = True
         IncrementComboIndex(True, True)
         ' Each entry pairs the display text with the value written to the command. The values
         ' ending in a colon are completed by the text items below, which join their typed value
@@ -50,7 +50,7 @@ Module RepAdmin_Show_Value
         ' The keys in DependencyPolicies match combo values of DSA_List above. Renaming a combo
         ' value without changing these keys breaks the link.
         nItem.Index = idx : nItem.DisplayName = "Site name" : nItem.DependencyPolicies = "site:^1~2"
-        nItem.InputControlType = InputControlTypeStruct.Text : nItem.AutoQuote = True : nItem.IsRequired = True
+        nItem.InputControlType = InputControlTypeEnum.TextBox : nItem.AutoQuote = True : nItem.IsRequired = True
         ' Joins the typed name to the preceding text. Choosing site: and typing a name gives one
         ' token, not two.
         nItem.ConcatenateTextValueToPrevText = True
@@ -62,7 +62,7 @@ Module RepAdmin_Show_Value
         nItem = InitializeMyCommandItem()
         idx += 1 : i += 1
         nItem.Index = idx : nItem.DisplayName = "NC" : nItem.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-        nItem.InputControlType = InputControlTypeStruct.Text : nItem.AutoQuote = True : nItem.IsRequired = True
+        nItem.InputControlType = InputControlTypeEnum.TextBox : nItem.AutoQuote = True : nItem.IsRequired = True
         nItem.ConcatenateTextValueToPrevText = True
         nItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         nItem.SyntaxPosition = i
@@ -72,7 +72,7 @@ Module RepAdmin_Show_Value
         nItem = InitializeMyCommandItem()
         idx += 1 : i += 1
         nItem.Index = idx : nItem.DisplayName = "FSMO DN/RDN" : nItem.DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-        nItem.InputControlType = InputControlTypeStruct.Text : nItem.AutoQuote = True
+        nItem.InputControlType = InputControlTypeEnum.TextBox : nItem.AutoQuote = True
         nItem.ConcatenateTextValueToPrevText = True
         nItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         nItem.SyntaxPosition = i
@@ -84,7 +84,7 @@ Module RepAdmin_Show_Value
         nItem.Index = idx : nItem.DisplayName = "Object DN"
         nItem.AutoQuote = True
         nItem.IsRequired = True
-        nItem.InputControlType = InputControlTypeStruct.Text
+        nItem.InputControlType = InputControlTypeEnum.TextBox
         nItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         nItem.SyntaxPosition = i
         ReDim Preserve r.Item(idx)
@@ -94,7 +94,7 @@ Module RepAdmin_Show_Value
         nItem = InitializeMyCommandItem()
         idx += 1 : i += 1
         nItem.Index = idx : nItem.DisplayName = "Attribute Name"
-        nItem.InputControlType = InputControlTypeStruct.Text
+        nItem.InputControlType = InputControlTypeEnum.TextBox
         nItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         nItem.SyntaxPosition = i
         ReDim Preserve r.Item(idx)
@@ -104,7 +104,7 @@ Module RepAdmin_Show_Value
         idx += 1 : i += 1
         nItem.Index = idx : nItem.DisplayName = "Value DN"
         nItem.AutoQuote = True
-        nItem.InputControlType = InputControlTypeStruct.Text
+        nItem.InputControlType = InputControlTypeEnum.TextBox
         nItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         nItem.SyntaxPosition = i
         ReDim Preserve r.Item(idx)
@@ -113,7 +113,7 @@ Module RepAdmin_Show_Value
         nItem = InitializeMyCommandItem()
         idx += 1 : i += 1
         nItem.Index = idx : nItem.DisplayName = "No cache" : nItem.Switch = "/nocache"
-        nItem.InputControlType = InputControlTypeStruct.CheckBox
+        nItem.InputControlType = InputControlTypeEnum.CheckBox
         nItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         nItem.SyntaxPosition = i
         ReDim Preserve r.Item(idx)
@@ -124,7 +124,7 @@ Module RepAdmin_Show_Value
         ' Textbox2 input with concatenation means the typed server name follows the colon of
         ' /homeserver: directly.
         nItem.Index = idx : nItem.DisplayName = "Home server DNS name" : nItem.Switch = "/homeserver:"
-        nItem.InputControlType = InputControlTypeStruct.Textbox2
+        nItem.InputControlType = InputControlTypeEnum.TextBox
         nItem.ConcatenateTextValueToPrevText = True
         nItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         nItem.SyntaxPosition = i
@@ -137,7 +137,7 @@ Module RepAdmin_Show_Value
         nItem.AutoQuote = True
         nItem.SharedValuesGroupIndex = 5
         nItem.ConcatenateTextValueToPrevText = True
-        nItem.InputControlType = InputControlTypeStruct.Text : nItem.BrowseDialogType = BrowseDialogTypeStruct.Users
+        nItem.InputControlType = InputControlTypeEnum.TextBox : nItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         nItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         nItem.SyntaxPosition = i
         ReDim Preserve r.Item(idx)
@@ -152,7 +152,7 @@ Module RepAdmin_Show_Value
         nItem.Switch = "/pw:" : nItem.SharedValuesGroupIndex = 6
         nItem.IsRequired = True
         nItem.ConcatenateTextValueToPrevText = True
-        nItem.InputControlType = InputControlTypeStruct.Text : nItem.IsPassword = True
+        nItem.InputControlType = InputControlTypeEnum.TextBox : nItem.IsPassword = True
         nItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         nItem.SyntaxPosition = i
         ReDim Preserve r.Item(idx)
@@ -161,7 +161,7 @@ Module RepAdmin_Show_Value
         nItem = InitializeMyCommandItem()
         idx += 1 : i += 1
         nItem.Index = idx : nItem.DisplayName = "Retry failed DC binding" : nItem.Switch = "/retry"
-        nItem.InputControlType = InputControlTypeStruct.CheckBox : nItem.SharedValuesGroupIndex = 74
+        nItem.InputControlType = InputControlTypeEnum.CheckBox : nItem.SharedValuesGroupIndex = 74
         nItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         nItem.SyntaxPosition = i
         ReDim Preserve r.Item(idx)
@@ -175,7 +175,7 @@ Module RepAdmin_Show_Value
         nHelpItem.PermanentBgColor = globalHelpItemBackgroundColoR_ : nHelpItem.IsHelpItem = True
         ' The help item takes the base position, not i, so it does not sit after the last option.
         ' The increment of i above affects no item.
-        nHelpItem.SyntaxPosition = globalSyntaxPositioN_
+        nHelpItem.SyntaxPosition = globalNextSyntaxPosition_
         ReDim Preserve r.Item(idx)
         r.Item(idx) = nHelpItem
 

@@ -31,7 +31,7 @@ Module RepAdmin_Syncall
         Dim ii As Integer
         ' Option positions count up from the shared base. With a base of B, DSA gets B + 1 and the
         ' retry item gets B + 20; only the help item takes B itself.
-        ii = Declarations.globalSyntaxPositioN_
+        ii = Declarations.globalNextSyntaxPosition_
 
 
         c = Functions.InitializeMyCommandItem()
@@ -309,7 +309,7 @@ Module RepAdmin_Syncall
         defItem.PermanentBgColor = Declarations.globalHelpItemBackgroundColoR_
         defItem.IsHelpItem = True
         ' Uses the unincremented base, one below the position of the first option.
-        defItem.SyntaxPosition = Declarations.globalSyntaxPositioN_
+        defItem.SyntaxPosition = Declarations.globalNextSyntaxPosition_
         ReDim Preserve InitializeRepAdminSyncallData.Item(i)
         InitializeRepAdminSyncallData.Item(i) = defItem
 

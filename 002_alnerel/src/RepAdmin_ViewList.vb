@@ -27,7 +27,7 @@ Module RepAdmin_ViewList
         Dim ii As Integer
         ' With a base of B, DSA_List gets B + 1 and the retry item gets B + 9; the help item gets
         ' B.
-        ii = Declarations.globalSyntaxPositioN_
+        ii = Declarations.globalNextSyntaxPosition_
 
         c = Functions.InitializeMyCommandItem()
         i += 1
@@ -198,7 +198,7 @@ Module RepAdmin_ViewList
         defItem.PermanentBgColor = Declarations.globalHelpItemBackgroundColoR_
         defItem.IsHelpItem = True
         ' Takes the base position, one below DSA_List.
-        defItem.SyntaxPosition = Declarations.globalSyntaxPositioN_
+        defItem.SyntaxPosition = Declarations.globalNextSyntaxPosition_
         ReDim Preserve InitializeRepAdminViewListData.Item(i)
         InitializeRepAdminViewListData.Item(i) = defItem
 

@@ -14,7 +14,7 @@ Module _NLTest_Domain_Shared_Switch
             MyCommandItem.SharedItems.Item(iCounter).Index = 0
             MyCommandItem.SharedItems.Item(iCounter).DisplayName = "Domain Name"
             MyCommandItem.SharedItems.Item(iCounter).SharedValuesGroupIndex = iCounter
-            MyCommandItem.SharedItems.Item(iCounter).InputControlType = MyCommandItem.ControlsTypes.enuTextBoxControl ' comboBoxes are visually enabled/disabled the same way as textboxes 
+            MyCommandItem.SharedItems.Item(iCounter).InputControlType = Declarations.InputControlTypeEnum.TextBox ' comboBoxes are visually enabled/disabled the same way as textboxes 
             ' No Switch is set here. Each caller supplies its own, such as /dcname: or /domain:.
             MyCommandItem.SharedItems.Item(iCounter).IsRequired = True
             MyCommandItem.SharedItems.Item(iCounter).ConcatenateTextValueToPrevText = True

@@ -16,7 +16,7 @@ Module _NLTest_server_Shared_Switch
             MyCommandItem.SharedItems.Item(iCounter).DisplayName = "Target Server"
             MyCommandItem.SharedItems.Item(iCounter).Switch = "/server:"
             MyCommandItem.SharedItems.Item(iCounter).SharedValuesGroupIndex = iCounter
-            MyCommandItem.SharedItems.Item(iCounter).InputControlType = MyCommandItem.ControlsTypes.enuTextBoxControl ' comboBoxes are visually enabled/disabled the same way as textboxes 
+            MyCommandItem.SharedItems.Item(iCounter).InputControlType = Declarations.InputControlTypeEnum.TextBox ' comboBoxes are visually enabled/disabled the same way as textboxes 
             ' Not marked required, unlike the shared domain switch in slot 23.
             MyCommandItem.SharedItems.Item(iCounter).ConcatenateTextValueToPrevText = True
             MyCommandItem.SharedItems.Item(iCounter).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -14,7 +14,7 @@ Public Function InitializeW32TimeComputerSharedSwitchData() As MyCommandItem
         MyCommandItem.SharedItems.Item(ItemNumber).DisplayName = "Computer"
         MyCommandItem.SharedItems.Item(ItemNumber).Switch = "/computer:"
         MyCommandItem.SharedItems.Item(ItemNumber).SharedValuesGroupIndex = ItemNumber
-        MyCommandItem.SharedItems.Item(ItemNumber).InputControlType = InputControlTypeConstants.TextEditBox
+        MyCommandItem.SharedItems.Item(ItemNumber).InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem.SharedItems.Item(ItemNumber).ConcatenateTextValueToPrevText = True
         MyCommandItem.SharedItems.Item(ItemNumber).PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         MyCommandItem.SharedItems.Item(ItemNumber).SyntaxPosition = 3

@@ -15,7 +15,7 @@ Module _Browstat_Domain_Shared_Switch
             MyCommandItem.SharedItems.Item(mIndex).Index = 0
             MyCommandItem.SharedItems.Item(mIndex).DisplayName = "Domain"
             MyCommandItem.SharedItems.Item(mIndex).SharedValuesGroupIndex = mIndex
-            MyCommandItem.SharedItems.Item(mIndex).InputControlType = inputControlTypesEnum.inputbox_
+            MyCommandItem.SharedItems.Item(mIndex).InputControlType = InputControlTypeEnum.TextBox
             MyCommandItem.SharedItems.Item(mIndex).IsRequired = True
             MyCommandItem.SharedItems.Item(mIndex).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             MyCommandItem.SharedItems.Item(mIndex).SyntaxPosition = 4     '# syntax position indicator

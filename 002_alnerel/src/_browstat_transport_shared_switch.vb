@@ -16,7 +16,7 @@ Module _Browstat_Transport_Shared_Switch
             MyCommandItem.SharedItems.Item(mIndex).DisplayName = "Transport"
             ' The group index equals the slot number, so the item points back to slot 41.
             MyCommandItem.SharedItems.Item(mIndex).SharedValuesGroupIndex = mIndex
-            MyCommandItem.SharedItems.Item(mIndex).InputControlType = inputControlTypesEnum.inputbox_
+            MyCommandItem.SharedItems.Item(mIndex).InputControlType = InputControlTypeEnum.TextBox
             MyCommandItem.SharedItems.Item(mIndex).IsRequired = True
             MyCommandItem.SharedItems.Item(mIndex).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             MyCommandItem.SharedItems.Item(mIndex).SyntaxPosition = 3 '# syntax position indicator

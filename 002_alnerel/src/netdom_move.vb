@@ -59,7 +59,7 @@ Module NetDom_Move
         Cmd.Index = Ctr
         Cmd.DisplayName = "OU"
         Cmd.Switch = "/ou:"
-        Cmd.InputControlType = InputControlTypes.Textbox
+        Cmd.InputControlType = InputControlTypeEnum.TextBox
         Cmd.AutoQuote = True
         Cmd.ConcatenateTextValueToPrevText = True
         Cmd.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -105,7 +105,7 @@ Module NetDom_Move
         Cmd.Index = Ctr
         Cmd.DisplayName = "Former Domain User"
         Cmd.Switch = "/userF:"
-        Cmd.InputControlType = InputControlTypes.Textbox
+        Cmd.InputControlType = InputControlTypeEnum.TextBox
         Cmd.ConcatenateTextValueToPrevText = True
         Cmd.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         Cmd.SyntaxPosition = SyntaxCtr
@@ -119,7 +119,7 @@ Module NetDom_Move
         Cmd.Index = Ctr
         Cmd.DisplayName = "Former Domain Password"
         Cmd.Switch = "/passwordF:"
-        Cmd.InputControlType = InputControlTypes.Textbox
+        Cmd.InputControlType = InputControlTypeEnum.TextBox
         Cmd.IsPassword = True
         Cmd.ConcatenateTextValueToPrevText = True
         Cmd.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -134,7 +134,7 @@ Module NetDom_Move
         Cmd.DisplayName = "Re-Boot"
         Cmd.Switch = "/reboot"
         Cmd.TextboxOnlySwitch = ":"
-        Cmd.InputControlType = InputControlTypes.switch_only
+        Cmd.InputControlType = InputControlTypeEnum.CheckBox
         Cmd.ConcatenateTextValueToPrevText = True
         Cmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Cmd.SyntaxPosition = SyntaxCtr
@@ -148,7 +148,7 @@ Module NetDom_Move
         Cmd.Index = Ctr
         Cmd.DisplayName = "Use secure credentials popup"
         Cmd.Switch = "/securepasswordprompt"
-        Cmd.InputControlType = InputControlTypes.switch_no_value
+        Cmd.InputControlType = InputControlTypeEnum.CheckBox
         Cmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Cmd.SyntaxPosition = SyntaxCtr
         ReDim Preserve CmdColl.Item(Ctr)

@@ -51,7 +51,7 @@ Module NetDom_MoveNT4BDC
         Cmd.DisplayName = "Re-Boot"
         Cmd.Switch = "/reboot"
         Cmd.TextboxOnlySwitch = ":"
-        Cmd.InputControlType = InputControlTypes.switch_only
+        Cmd.InputControlType = InputControlTypeEnum.CheckBox
         Cmd.ConcatenateTextValueToPrevText = True
         Cmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Cmd.SyntaxPosition = SyntaxCtr

@@ -41,7 +41,7 @@ Module NetDom_Query
         Cmd.Index = Ctr
         Cmd.DisplayName = "Server"
         Cmd.Switch = "/server:"
-        Cmd.InputControlType = InputControlTypes.Textbox
+        Cmd.InputControlType = InputControlTypeEnum.TextBox
         Cmd.AutoQuote = True
         Cmd.ConcatenateTextValueToPrevText = True
         Cmd.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -77,7 +77,7 @@ Module NetDom_Query
         ' Verify lists both reset and direct. Each of those two lists only verify, so reset and
         ' direct do not name each other.
         Cmd.ExclusiveList = "/direct-/reset-"
-        Cmd.InputControlType = InputControlTypes.switch_no_value
+        Cmd.InputControlType = InputControlTypeEnum.CheckBox
         Cmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Cmd.SyntaxPosition = SyntaxCtr
         ReDim Preserve CmdColl.Item(Ctr)
@@ -92,7 +92,7 @@ Module NetDom_Query
         ' Must stay in step with the verify entry's list. A switch renamed in one place has to be
         ' renamed in the others.
         Cmd.ExclusiveList = "/verify-"
-        Cmd.InputControlType = InputControlTypes.switch_no_value
+        Cmd.InputControlType = InputControlTypeEnum.CheckBox
         Cmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Cmd.SyntaxPosition = SyntaxCtr
         ReDim Preserve CmdColl.Item(Ctr)
@@ -105,7 +105,7 @@ Module NetDom_Query
         Cmd.DisplayName = "Direct Trust Links Listing Only"
         Cmd.Switch = "/direct"
         Cmd.ExclusiveList = "/verify-"
-        Cmd.InputControlType = InputControlTypes.switch_no_value
+        Cmd.InputControlType = InputControlTypeEnum.CheckBox
         Cmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Cmd.SyntaxPosition = SyntaxCtr
         ReDim Preserve CmdColl.Item(Ctr)
@@ -117,7 +117,7 @@ Module NetDom_Query
         Cmd.Index = Ctr
         Cmd.DisplayName = "Use secure credentials popup"
         Cmd.Switch = "/securepasswordprompt"
-        Cmd.InputControlType = InputControlTypes.switch_no_value
+        Cmd.InputControlType = InputControlTypeEnum.CheckBox
         Cmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Cmd.SyntaxPosition = SyntaxCtr
         ReDim Preserve CmdColl.Item(Ctr)
@@ -132,7 +132,7 @@ Module NetDom_Query
         Cmd.DisplayName = "Type Of Listing"
         ' No Switch of its own is set. Each choice carries its text in its item's Switch, which
         ' here equals its DisplayName.
-        Cmd.InputControlType = InputControlTypes.combobox
+        Cmd.InputControlType = InputControlTypeEnum.ComboBox
         ' Count and the ReDim bound must agree. Seven items need upper bound 6, because the array
         ' is zero-based.
         Cmd.ComboBoxItems.Count = 7

@@ -89,7 +89,7 @@ Module NetDom_Remove
         Cmd.DisplayName = "Re-Boot"
         Cmd.Switch = "/reboot"
         Cmd.TextboxOnlySwitch = ":"
-        Cmd.InputControlType = InputControlTypes.switch_only
+        Cmd.InputControlType = InputControlTypeEnum.CheckBox
         Cmd.ConcatenateTextValueToPrevText = True
         Cmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Cmd.SyntaxPosition = SyntaxCtr
@@ -103,7 +103,7 @@ Module NetDom_Remove
         Cmd.Index = Ctr
         Cmd.DisplayName = "Forcefully unjoin the machine"
         Cmd.Switch = "/force"
-        Cmd.InputControlType = InputControlTypes.switch_no_value
+        Cmd.InputControlType = InputControlTypeEnum.CheckBox
         Cmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Cmd.SyntaxPosition = SyntaxCtr
         ReDim Preserve CmdColl.Item(Ctr)
@@ -116,7 +116,7 @@ Module NetDom_Remove
         Cmd.Index = Ctr
         Cmd.DisplayName = "Use secure credentials popup"
         Cmd.Switch = "/securepasswordprompt"
-        Cmd.InputControlType = InputControlTypes.switch_no_value
+        Cmd.InputControlType = InputControlTypeEnum.CheckBox
         Cmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Cmd.SyntaxPosition = SyntaxCtr
         ReDim Preserve CmdColl.Item(Ctr)

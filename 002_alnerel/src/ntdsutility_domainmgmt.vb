@@ -8,9 +8,9 @@ Module NTDSUtility_DomainMgmt
 ''' Builds the domain management menu. Launch at slot 0 and Quit at slot 14 bracket thirteen entries
 ''' in alphabetical order of label.
 ''' </summary>
-Friend Function InitializeNTDSUtilityDomainMgmtData() As Declarations.MyCommandItemCollection
+Friend Function InitializeNTDSUtilityDomainMgmtData() As alnerel.MyCommandItemCollection
 
-    Dim Item As Declarations.MyCommandItemCollection
+    Dim Item As alnerel.MyCommandItemCollection
 
     With Item
 

@@ -7,9 +7,9 @@ Module NTDSUtility_DomainMgmt_CreateNC
 ''' Builds the two required input fields of the create partition command. The collection is marked
 ''' as end of branch, and none of its fields has a sub-collection.
 ''' </summary>
-Friend Function InitializeNTDSUtilityDomainMgmtCreateNCData() As Declarations.MyCommandItemCollection
+Friend Function InitializeNTDSUtilityDomainMgmtCreateNCData() As alnerel.MyCommandItemCollection
 
-    Dim Item As Declarations.MyCommandItemCollection
+    Dim Item As alnerel.MyCommandItemCollection
 
     With Item
 
@@ -22,7 +22,7 @@ Friend Function InitializeNTDSUtilityDomainMgmtCreateNCData() As Declarations.My
         ' -1 lies below the first index 0, so no field starts selected.
         .CurrentlySelectedItemIndex = -1
 
-        Dim NewArgument As Declarations.MyCommandItem
+        Dim NewArgument As alnerel.MyCommandItem
 
         With NewArgument
 

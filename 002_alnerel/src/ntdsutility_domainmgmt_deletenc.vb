@@ -7,9 +7,9 @@ Module NTDSUtility_DomainMgmt_DeleteNC
 ''' Builds the single required input field of the delete partition command. The collection is marked
 ''' as end of branch.
 ''' </summary>
-Friend Function InitializeNTDSUtilityDomainMgmtDeleteNCData() As Declarations.MyCommandItemCollection
+Friend Function InitializeNTDSUtilityDomainMgmtDeleteNCData() As alnerel.MyCommandItemCollection
 
-    Dim Item As Declarations.MyCommandItemCollection
+    Dim Item As alnerel.MyCommandItemCollection
 
     With Item
 
@@ -22,7 +22,7 @@ Friend Function InitializeNTDSUtilityDomainMgmtDeleteNCData() As Declarations.My
         ' -1 is below index 0, so nothing starts selected.
         .CurrentlySelectedItemIndex = -1
 
-        Dim NewArgument As Declarations.MyCommandItem
+        Dim NewArgument As alnerel.MyCommandItem
 
         With NewArgument
 

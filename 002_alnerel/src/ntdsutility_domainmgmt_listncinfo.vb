@@ -7,9 +7,9 @@ Module NTDSUtility_DomainMgmt_ListNCInfo
 ''' Builds the single required input field of the partition information command. The collection is
 ''' marked as end of branch.
 ''' </summary>
-Friend Function InitializeNTDSUtilityDomainMgmtListNCInfoData() As Declarations.MyCommandItemCollection
+Friend Function InitializeNTDSUtilityDomainMgmtListNCInfoData() As alnerel.MyCommandItemCollection
 
-    Dim Item As Declarations.MyCommandItemCollection
+    Dim Item As alnerel.MyCommandItemCollection
 
     With Item
 
@@ -22,7 +22,7 @@ Friend Function InitializeNTDSUtilityDomainMgmtListNCInfoData() As Declarations.
         ' -1 is below index 0, so nothing starts selected.
         .CurrentlySelectedItemIndex = -1
 
-        Dim NewArgument As Declarations.MyCommandItem
+        Dim NewArgument As alnerel.MyCommandItem
 
         With NewArgument
 

@@ -6,9 +6,9 @@ Module NTDSUtility_DomainMgmt_Precreate
 ''' <summary>
 ''' Builds the two required fields of the precreate command: a partition DN and a server DNS name.
 ''' </summary>
-Friend Function InitializeNTDSUtilityDomainMgmtPrecreateData() As Declarations.MyCommandItemCollection
+Friend Function InitializeNTDSUtilityDomainMgmtPrecreateData() As alnerel.MyCommandItemCollection
 
-    Dim Item As Declarations.MyCommandItemCollection
+    Dim Item As alnerel.MyCommandItemCollection
 
     With Item
 
@@ -20,7 +20,7 @@ Friend Function InitializeNTDSUtilityDomainMgmtPrecreateData() As Declarations.M
         .IsEndOfBranch = True
         .CurrentlySelectedItemIndex = -1
 
-        Dim NewArgument As Declarations.MyCommandItem
+        Dim NewArgument As alnerel.MyCommandItem
 
         With NewArgument
 

@@ -6,9 +6,9 @@ Module NTDSUtility_DomainMgmt_RemNCReplica
 ''' <summary>
 ''' Builds the two required fields of the remove replica command: a partition DN and a DC DNS name.
 ''' </summary>
-Friend Function InitializeNTDSUtilityDomainMgmtRemNCReplicaData() As Declarations.MyCommandItemCollection
+Friend Function InitializeNTDSUtilityDomainMgmtRemNCReplicaData() As alnerel.MyCommandItemCollection
 
-    Dim Item As Declarations.MyCommandItemCollection
+    Dim Item As alnerel.MyCommandItemCollection
 
     With Item
 
@@ -20,7 +20,7 @@ Friend Function InitializeNTDSUtilityDomainMgmtRemNCReplicaData() As Declaration
         .IsEndOfBranch = True
         .CurrentlySelectedItemIndex = -1
 
-        Dim NewArgument As Declarations.MyCommandItem
+        Dim NewArgument As alnerel.MyCommandItem
 
         With NewArgument
 

@@ -7,9 +7,9 @@ Module NTDSUtility_DomainMgmt_SelOpTarget
 ''' Builds the operation target menu. Launch at slot 0 and Quit at slot 5 bracket four entries in
 ''' alphabetical order.
 ''' </summary>
-Friend Function InitializeNTDSUtilityDomainMgmtSelOpTargetData() As Declarations.MyCommandItemCollection
+Friend Function InitializeNTDSUtilityDomainMgmtSelOpTargetData() As alnerel.MyCommandItemCollection
 
-    Dim Item As Declarations.MyCommandItemCollection
+    Dim Item As alnerel.MyCommandItemCollection
 
     With Item
 

@@ -8,9 +8,9 @@ Module NTDSUtility_DomainMgmt_SelOpTarget_List
 ''' Builds the List menu under the operation target menu. It has eight entries, each a leaf set to
 ''' execute on double click.
 ''' </summary>
-Friend Function InitializeNTDSUtilityDomainMgmtSelOpTargetListData() As Declarations.MyCommandItemCollection
+Friend Function InitializeNTDSUtilityDomainMgmtSelOpTargetListData() As alnerel.MyCommandItemCollection
 
-    Dim Item As Declarations.MyCommandItemCollection
+    Dim Item As alnerel.MyCommandItemCollection
 
     With Item
 

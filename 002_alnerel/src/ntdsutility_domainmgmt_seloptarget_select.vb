@@ -7,9 +7,9 @@ Module NTDSUtility_DomainMgmt_SelOpTarget_Select
 ''' Builds the Select menu: four entries, each holding a sub-collection from its own single-field
 ''' builder.
 ''' </summary>
-Friend Function InitializeNTDSUtilityDomainMgmtSelOpTargetSelectData() As Declarations.MyCommandItemCollection
+Friend Function InitializeNTDSUtilityDomainMgmtSelOpTargetSelectData() As alnerel.MyCommandItemCollection
 
-    Dim Item As Declarations.MyCommandItemCollection
+    Dim Item As alnerel.MyCommandItemCollection
 
     With Item
 

@@ -7,9 +7,9 @@ Module NTDSUtility_DomainMgmt_SelOpTarget_Select_Domain
 ''' Builds one Name/Index field. The domain, naming context, server and site Select forms build
 ''' identical fields and differ only in the function name.
 ''' </summary>
-Friend Function InitializeNTDSUtilityDomainMgmtSelOpTargetSelectDomainData() As Declarations.MyCommandItemCollection
+Friend Function InitializeNTDSUtilityDomainMgmtSelOpTargetSelectDomainData() As alnerel.MyCommandItemCollection
 
-    Dim Item As Declarations.MyCommandItemCollection
+    Dim Item As alnerel.MyCommandItemCollection
 
     With Item
 
@@ -22,7 +22,7 @@ Friend Function InitializeNTDSUtilityDomainMgmtSelOpTargetSelectDomainData() As 
         ' -1 is below index 0, so nothing starts selected.
         .CurrentlySelectedItemIndex = -1
 
-        Dim NewArgument As Declarations.MyCommandItem
+        Dim NewArgument As alnerel.MyCommandItem
 
         With NewArgument
 

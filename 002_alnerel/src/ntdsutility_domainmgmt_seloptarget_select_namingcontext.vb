@@ -7,9 +7,9 @@ Module NTDSUtility_DomainMgmt_SelOpTarget_Select_NamingContext
 ''' Builds one Name/Index field. The domain, naming context, server and site Select forms build
 ''' identical fields and differ only in the function name.
 ''' </summary>
-Friend Function InitializeNTDSUtilityDomainMgmtSelOpTargetSelectNamingContextData() As Declarations.MyCommandItemCollection
+Friend Function InitializeNTDSUtilityDomainMgmtSelOpTargetSelectNamingContextData() As alnerel.MyCommandItemCollection
 
-    Dim Item As Declarations.MyCommandItemCollection
+    Dim Item As alnerel.MyCommandItemCollection
 
     With Item
 
@@ -22,7 +22,7 @@ Friend Function InitializeNTDSUtilityDomainMgmtSelOpTargetSelectNamingContextDat
         ' -1 is below index 0, so nothing starts selected.
         .CurrentlySelectedItemIndex = -1
 
-        Dim NewArgument As Declarations.MyCommandItem
+        Dim NewArgument As alnerel.MyCommandItem
 
         With NewArgument
 

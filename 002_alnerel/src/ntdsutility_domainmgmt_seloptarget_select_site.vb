@@ -7,9 +7,9 @@ Module NTDSUtility_DomainMgmt_SelOpTarget_Select_Site
 ''' Builds one Name/Index field. The domain, naming context, server and site Select forms build
 ''' identical fields and differ only in the function name.
 ''' </summary>
-Friend Function InitializeNTDSUtilityDomainMgmtSelOpTargetSelectSiteData() As Declarations.MyCommandItemCollection
+Friend Function InitializeNTDSUtilityDomainMgmtSelOpTargetSelectSiteData() As alnerel.MyCommandItemCollection
 
-    Dim Item As Declarations.MyCommandItemCollection
+    Dim Item As alnerel.MyCommandItemCollection
 
     With Item
 
@@ -22,7 +22,7 @@ Friend Function InitializeNTDSUtilityDomainMgmtSelOpTargetSelectSiteData() As De
         ' -1 is below index 0, so nothing starts selected.
         .CurrentlySelectedItemIndex = -1
 
-        Dim NewArgument As Declarations.MyCommandItem
+        Dim NewArgument As alnerel.MyCommandItem
 
         With NewArgument
 

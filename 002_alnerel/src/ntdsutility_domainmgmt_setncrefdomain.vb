@@ -6,9 +6,9 @@ Module NTDSUtility_DomainMgmt_SetNCRefDomain
 ''' <summary>
 ''' Builds the two required fields of the reference domain command: a partition DN and a domain DN.
 ''' </summary>
-Friend Function InitializeNTDSUtilityDomainMgmtSetNCRefDomainData() As Declarations.MyCommandItemCollection
+Friend Function InitializeNTDSUtilityDomainMgmtSetNCRefDomainData() As alnerel.MyCommandItemCollection
 
-    Dim Item As Declarations.MyCommandItemCollection
+    Dim Item As alnerel.MyCommandItemCollection
 
     With Item
 
@@ -20,7 +20,7 @@ Friend Function InitializeNTDSUtilityDomainMgmtSetNCRefDomainData() As Declarati
         .IsEndOfBranch = True
         .CurrentlySelectedItemIndex = -1
 
-        Dim NewArgument As Declarations.MyCommandItem
+        Dim NewArgument As alnerel.MyCommandItem
 
         With NewArgument
 

@@ -7,9 +7,9 @@ Module NTDSUtility_DomainMgmt_SetNCReplNotDelay
 ''' Builds the three required fields of the notification delay command: a partition DN and two
 ''' delays.
 ''' </summary>
-Friend Function InitializeNTDSUtilityDomainMgmtSetNCReplNotDelayData() As Declarations.MyCommandItemCollection
+Friend Function InitializeNTDSUtilityDomainMgmtSetNCReplNotDelayData() As alnerel.MyCommandItemCollection
 
-    Dim Item As Declarations.MyCommandItemCollection
+    Dim Item As alnerel.MyCommandItemCollection
 
     With Item
 
@@ -21,7 +21,7 @@ Friend Function InitializeNTDSUtilityDomainMgmtSetNCReplNotDelayData() As Declar
         .IsEndOfBranch = True
         .CurrentlySelectedItemIndex = -1
 
-        Dim NewArgument As Declarations.MyCommandItem
+        Dim NewArgument As alnerel.MyCommandItem
 
         With NewArgument
 

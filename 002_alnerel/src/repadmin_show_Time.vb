@@ -20,7 +20,7 @@ Module RepAdmin_Show_Time
         ' i starts at -1 so the first field gets index 0. Syntax positions count on from the
         ' shared base, with base + 1 first.
         i = -1
-        MySyntaxId = globalSyntaxPositioN_
+        MySyntaxId = globalNextSyntaxPosition_
 
         cmdItem = InitializeMyCommandItem()
         i = i + 1
@@ -123,7 +123,7 @@ Module RepAdmin_Show_Time
             .PermanentBgColor = globalHelpItemBackgroundColoR_
             .IsHelpItem = True
             ' Takes the base position itself, not the next counter value.
-            .SyntaxPosition = globalSyntaxPositioN_
+            .SyntaxPosition = globalNextSyntaxPosition_
         End With
         ReDim Preserve cmdCollection.Item(i)
         cmdCollection.Item(i) = ReturnCmd

@@ -21,7 +21,7 @@ Module RepAdmin_Show_Trust
         ' i starts one below zero so the first field lands at index 0. Syntax positions start at
         ' the shared base + 1 and rise by one per field.
         i = -1
-        MySyntaxId = globalSyntaxPositioN_
+        MySyntaxId = globalNextSyntaxPosition_
 
         cmdItem = InitializeMyCommandItem()
         i = i + 1
@@ -204,7 +204,7 @@ Module RepAdmin_Show_Trust
             .PermanentBgColor = globalHelpItemBackgroundColoR_
             .IsHelpItem = True
             ' Takes the base position itself rather than the next counter value.
-            .SyntaxPosition = globalSyntaxPositioN_
+            .SyntaxPosition = globalNextSyntaxPosition_
         End With
         ReDim Preserve cmdCollection.Item(i)
         cmdCollection.Item(i) = ReturnCmd

@@ -118,7 +118,7 @@ Module DSADD_OU_Declarations
         ' Left empty because each combo entry below carries its own switch text.
         item7_.Switch = ""
         item7_.Index = 7
-        item7_.InputControlType = InputControlTypeEnum.TextAndComboBox
+        item7_.InputControlType = InputControlTypeEnum.ComboBox
         item7_.ForceTextValueColorToSwitchColor = True
         item7_.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         item7_.SyntaxPosition = 10

@@ -40,7 +40,7 @@ Module DSADD_Group_declarations
         item1_.DisplayName = "Security Group"
         item1_.Switch = "-secgrp"
         item1_.Index = 1
-        item1_.InputControlType = InputControlTypeEnum.TextAndComboBox
+        item1_.InputControlType = InputControlTypeEnum.ComboBox
         item1_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item1_.AutoQuote = True
         item1_.SyntaxPosition = 4
@@ -54,7 +54,7 @@ Module DSADD_Group_declarations
         item2_.DisplayName = "Scope"
         item2_.Switch = "-scope"
         item2_.Index = 2
-        item2_.InputControlType = InputControlTypeEnum.TextAndComboBox
+        item2_.InputControlType = InputControlTypeEnum.ComboBox
         item2_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item2_.AutoQuote = True
         item2_.SyntaxPosition = 5
@@ -192,7 +192,7 @@ Module DSADD_Group_declarations
         ' Left empty because each combo entry below carries its own switch text.
         item12_.Switch = ""
         item12_.Index = 12
-        item12_.InputControlType = InputControlTypeEnum.TextAndComboBox
+        item12_.InputControlType = InputControlTypeEnum.ComboBox
         item12_.ForceTextValueColorToSwitchColor = True
         item12_.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item12_.SyntaxPosition = 15

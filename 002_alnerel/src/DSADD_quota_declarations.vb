@@ -160,7 +160,7 @@ Module DSADD_Quota_declarations
 		' Left empty because each combo entry below carries its own switch text.
 		item10_.Switch = ""
 		item10_.Index = 10
-		item10_.InputControlType = InputControlTypeEnum.TextAndComboBox
+		item10_.InputControlType = InputControlTypeEnum.ComboBox
 		item10_.ForceTextValueColorToSwitchColor = True
 		item10_.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
 		item10_.SyntaxPosition = 13

@@ -6,7 +6,7 @@ Module DSMOD_Quota_Declarations
     Public Function InitializeDSMODQuota(ByVal parentIndeX_ As Int32) As MyCommandItemCollection
         ' This block must run before the option blocks. Assigning .Item creates a new array and
         ' discards anything set earlier.
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection
             ' Must equal the array size below. An upper bound of 10 gives 11 slots, numbered 0
             ' through 10.
             .Count = 11
@@ -19,7 +19,7 @@ Module DSMOD_Quota_Declarations
         End With
 
         ' The quota DN is positional and has no switch. It is the only required option.
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0)
             .DisplayName = "Quota DN(s)"
             ' Index always equals the array slot. Syntax positions run from 3 to 13 in slot order,
             ' so inserting an option means renumbering both.
@@ -31,7 +31,7 @@ Module DSMOD_Quota_Declarations
             .IsRequired = True
         End With
 
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(1)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(1)
             .DisplayName = "Quota Limit"
             .Switch = "-qlimit"
             .Index = 1
@@ -42,7 +42,7 @@ Module DSMOD_Quota_Declarations
         End With
 
 
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(2)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(2)
             .DisplayName = "Description"
             .Switch = "-desc"
             .Index = 2
@@ -52,7 +52,7 @@ Module DSMOD_Quota_Declarations
             .SyntaxPosition = 5
         End With
 
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(3)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(3)
             .DisplayName = "Server"
             .Switch = "-s"
             .Index = 3
@@ -68,7 +68,7 @@ Module DSMOD_Quota_Declarations
             .SyntaxPosition = 6
         End With
 
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(4)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(4)
             .DisplayName = "Domain"
             .Switch = "-d"
             .Index = 4
@@ -80,7 +80,7 @@ Module DSMOD_Quota_Declarations
             .SyntaxPosition = 7
         End With
 
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(5)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(5)
             .DisplayName = "Connect as User"
             .Switch = "-u"
             .Index = 5
@@ -93,7 +93,7 @@ Module DSMOD_Quota_Declarations
             .SyntaxPosition = 8
         End With
 
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(6)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(6)
             .DisplayName = "Password"
             .Switch = "-p"
             .Index = 6
@@ -105,7 +105,7 @@ Module DSMOD_Quota_Declarations
             .SyntaxPosition = 9
         End With
 
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(7)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(7)
             .DisplayName = "Continuous Mode"
             .Switch = "-c"
             .Index = 7
@@ -114,7 +114,7 @@ Module DSMOD_Quota_Declarations
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 10
         End With
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(8)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(8)
             .DisplayName = "Quiet Mode"
             .Switch = "-q"
             .Index = 8
@@ -123,13 +123,13 @@ Module DSMOD_Quota_Declarations
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 11
         End With
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(9)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(9)
             .DisplayName = "Input/Output Format"
             ' The switch is left empty because the chosen combo entry supplies it. Its text
             ' therefore takes the switch colour.
             .Switch = ""
             .Index = 9
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ForceTextValueColorToSwitchColor = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 12
@@ -142,7 +142,7 @@ Module DSMOD_Quota_Declarations
                 .Item(2).DisplayName = "UCI" : .Item(2).Switch = "-uci"
             End With
         End With
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(10)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(10)
             .DisplayName = "Help"
             .Switch = "/?"
             .Index = 10

@@ -7,7 +7,7 @@ Module DSMOD_Server_Declarations
     Public Function InitializeDSMODServer(ByVal parentIndeX_ As Int32) As MyCommandItemCollection
         ' This block must run before the option blocks. Assigning .Item creates a new array, so
         ' any option set earlier would be discarded.
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection
             ' Must equal the array size below. An upper bound of 10 gives 11 slots, numbered 0
             ' through 10.
             .Count = 11
@@ -21,7 +21,7 @@ Module DSMOD_Server_Declarations
 
         ' The target DN is a positional argument, so it has no switch. It is the only required
         ' option.
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(0)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(0)
             .DisplayName = "Server DN(s)"
             ' Index always equals the array slot. Syntax positions run from 3 to 13 in slot order,
             ' so inserting an option means renumbering both.
@@ -32,7 +32,7 @@ Module DSMOD_Server_Declarations
             .SyntaxPosition = 3
             .IsRequired = True
         End With
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(1)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(1)
             .DisplayName = "Description"
             .Switch = "-desc"
             .Index = 1
@@ -41,18 +41,18 @@ Module DSMOD_Server_Declarations
             .AutoQuote = True
             .SyntaxPosition = 4
         End With
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(2)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(2)
             .DisplayName = "Global Catalog Server"
             .Switch = "-isgc"
             .Index = 2
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Reuses the shared yes/no list instead of building its own entries.
             .ComboBoxItems = yesNoCombO_
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 5
         End With
 
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(3)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(3)
             .DisplayName = "Server"
             .Switch = "-s"
             .Index = 3
@@ -66,7 +66,7 @@ Module DSMOD_Server_Declarations
             .AutoQuote = True
             .SyntaxPosition = 6
         End With
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(4)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(4)
             .DisplayName = "Domain"
             .Switch = "-d"
             .Index = 4
@@ -78,7 +78,7 @@ Module DSMOD_Server_Declarations
             .SyntaxPosition = 7
         End With
 
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(5)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(5)
             .DisplayName = "Connect as User"
             .Switch = "-u"
             .Index = 5
@@ -89,7 +89,7 @@ Module DSMOD_Server_Declarations
             .SyntaxPosition = 8
         End With
 
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(6)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(6)
             .DisplayName = "Password"
             .Switch = "-p"
             .IsPassword = True
@@ -102,7 +102,7 @@ Module DSMOD_Server_Declarations
         End With
 
 
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(7)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(7)
             .DisplayName = "Continuous Mode"
             .Switch = "-c"
             .Index = 7
@@ -110,7 +110,7 @@ Module DSMOD_Server_Declarations
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = 10
         End With
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(8)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(8)
             .DisplayName = "Quiet Mode"
             .Switch = "-q"
             .Index = 8
@@ -119,13 +119,13 @@ Module DSMOD_Server_Declarations
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = 11
         End With
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(9)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(9)
             .DisplayName = "Input/Output Format"
             ' The switch is left empty because the chosen combo entry supplies it. That is why its
             ' text takes the switch colour.
             .Switch = ""
             .Index = 9
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ForceTextValueColorToSwitchColor = True
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = 12
@@ -139,7 +139,7 @@ Module DSMOD_Server_Declarations
             End With
         End With
 
-        With ADCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(10)
+        With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(10)
             .DisplayName = "Help"
             .Switch = "/?"
             .Index = 10

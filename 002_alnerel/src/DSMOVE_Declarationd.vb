@@ -21,7 +21,7 @@ Module DSMOVE_Declarationd
             ' this list marked IsRequired.
             .DisplayName = "Object DN"
             .Index = 0
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             ' SyntaxPosition runs from 3 to 12 in slot order, always slot plus 3. Shift the later
@@ -35,7 +35,7 @@ Module DSMOVE_Declarationd
             .DisplayName = "New Parent DN"
             .Switch = "-newparent"
             .Index = 1
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 4
@@ -46,7 +46,7 @@ Module DSMOVE_Declarationd
             .DisplayName = "New Name"
             .Switch = "-newname"
             .Index = 2
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 5
@@ -61,7 +61,7 @@ Module DSMOVE_Declarationd
             ' its server, domain, user, password and quiet items. Change them in both files
             ' together.
             .SharedValuesGroupIndex = 68
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' This names the domain switch, and the domain item names "-s-" back. Edit the pair
             ' together so each still points at the other.
             .ExclusiveList = "-d-"
@@ -76,7 +76,7 @@ Module DSMOVE_Declarationd
             .Switch = "-d"
             .Index = 4
             .SharedValuesGroupIndex = 69
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveList = "-s-"
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
@@ -90,7 +90,7 @@ Module DSMOVE_Declarationd
             .Index = 5
             .SharedValuesGroupIndex = 70
             .BrowseDialogType = Declarations.BrowseDialogTypeStruct.Users
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 8
@@ -102,7 +102,7 @@ Module DSMOVE_Declarationd
             .Switch = "-p"
             .Index = 6
             .SharedValuesGroupIndex = 71
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True

@@ -86,7 +86,7 @@ Module DSQUERY_Computer_Declarations
             .DisplayName = "Computer Name"
             .Switch = "-name"
             .Index = 3
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 6
@@ -98,7 +98,7 @@ Module DSQUERY_Computer_Declarations
             .DisplayName = "Description"
             .Switch = "-desc"
             .Index = 4
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 7
@@ -109,7 +109,7 @@ Module DSQUERY_Computer_Declarations
             .DisplayName = "SAM Name"
             .Switch = "-samid"
             .Index = 5
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 8
@@ -121,7 +121,7 @@ Module DSQUERY_Computer_Declarations
             .DisplayName = "Inactive (Number of Weeks)"
             .Switch = "-inactive"
             .Index = 6
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 9
@@ -134,7 +134,7 @@ Module DSQUERY_Computer_Declarations
             .DisplayName = "Stale Password (Number of Days)"
             .Switch = "-stalepwd"
             .Index = 7
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 10
@@ -159,7 +159,7 @@ Module DSQUERY_Computer_Declarations
             ' Groups 68 to 72 match the DSMOVE list's server, domain, user, password and quiet
             ' items. Keep the numbers equal across both files.
             .SharedValuesGroupIndex = 68
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Server and domain name each other's switch in ExclusiveList, "-d-" here and "-s-"
             ' there. Change both when renaming either switch.
             .ExclusiveList = "-d-"
@@ -174,7 +174,7 @@ Module DSQUERY_Computer_Declarations
             .Switch = "-d"
             .Index = 10
             .SharedValuesGroupIndex = 69
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveList = "-s-"
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
@@ -189,7 +189,7 @@ Module DSQUERY_Computer_Declarations
             .SharedValuesGroupIndex = 70
             ' Only the user item sets BrowseDialogType, and it uses the Users dialog.
             .BrowseDialogType = Declarations.BrowseDialogTypeStruct.Users
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 14
@@ -201,7 +201,7 @@ Module DSQUERY_Computer_Declarations
             .Switch = "-p"
             .Index = 12
             .SharedValuesGroupIndex = 71
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' IsPassword is set only on this item.
             .IsPassword = True
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
@@ -247,7 +247,7 @@ Module DSQUERY_Computer_Declarations
             .DisplayName = "Result Limit"
             .Switch = "-limit"
             .Index = 16
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Group 4 colours only the result limit item.
             .PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True

@@ -32,7 +32,7 @@ Module Initialize_RepAdmin_Remove_Sources_Data
 
         oItem.Index = counter
         oItem.DisplayName = "DSA_List"
-        oItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        oItem.InputControlType = InputControlTypeEnum.ComboBox
         oItem.IsRequired = True
         oItem.AutoQuote = True
 
@@ -145,7 +145,7 @@ Module Initialize_RepAdmin_Remove_Sources_Data
         oItem.Index = counter
         oItem.DisplayName = "Home server DNS name"
         oItem.Switch = "/homeserver:"
-        oItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        oItem.InputControlType = InputControlTypeEnum.TextBox
         oItem.ConcatenateTextValueToPrevText = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = syntaxpos

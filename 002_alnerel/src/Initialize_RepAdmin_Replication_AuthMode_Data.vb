@@ -31,7 +31,7 @@ Module Initialize_RepAdmin_Replication_AuthMode_Data
 
         oItem.Index = counter
         oItem.DisplayName = "DSA_List"
-        oItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        oItem.InputControlType = InputControlTypeEnum.ComboBox
         oItem.AutoQuote = True
 
         ' The entries evaluate IncrementComboIndex one by one, so their listing order fixes the
@@ -141,7 +141,7 @@ Module Initialize_RepAdmin_Replication_AuthMode_Data
         oItem.Index = counter
         oItem.DisplayName = "Home server DNS name"
         oItem.Switch = "/homeserver:"
-        oItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        oItem.InputControlType = InputControlTypeEnum.TextBox
         oItem.ConcatenateTextValueToPrevText = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = syntaxpos

@@ -191,7 +191,7 @@ Module Initialize_RepAdmin_Write_SPN_Data
             .Index = ParamCounter
             .DisplayName = "Home server DNS name"
             .Switch = "/homeserver:"
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = Syntax

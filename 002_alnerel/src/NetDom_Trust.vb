@@ -275,7 +275,7 @@ Module NetDom_Trust
         ' One Side names both "/add" and "/remove" in its policy, unlike Forcefully Remove Trust,
         ' which names only "/remove".
         tmpCommandItem.DependencyPolicies = "/add^14~24,/remove^14~24"
-        tmpCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tmpCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' Count and the array bound have to agree. ReDim with upper bound 1 gives slots 0 and 1,
         ' which matches Count = 2, so adding a third choice means raising both.
         tmpCommandItem.ComboBoxItems.Count = 2

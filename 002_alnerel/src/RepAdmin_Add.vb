@@ -92,7 +92,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         Item2.DisplayName = "Naming context"
         Item2.AutoQuote = True
         Item2.IsRequired = True
-        Item2.InputControlType = InputControlTypeEnum.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.TextBox
         Item2.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -106,7 +106,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         Item2.DisplayName = "Destination DSA"
         Item2.AutoQuote = True
         Item2.IsRequired = True
-        Item2.InputControlType = InputControlTypeEnum.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.TextBox
         Item2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -120,7 +120,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         Item2.DisplayName = "Source DSA"
         Item2.AutoQuote = True
         Item2.IsRequired = True
-        Item2.InputControlType = InputControlTypeEnum.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.TextBox
         Item2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -165,7 +165,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         ' Every switch in these lists that ends in a colon also sets this flag. Keep the two
         ' together when adding such a switch.
         Item2.ConcatenateTextValueToPrevText = True
-        Item2.InputControlType = InputControlTypeEnum.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.TextBox
         Item2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -180,7 +180,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         Item2.Switch = "/transportdn:"
         Item2.AutoQuote = True
         Item2.ConcatenateTextValueToPrevText = True
-        Item2.InputControlType = InputControlTypeEnum.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.TextBox
         Item2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -266,7 +266,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         ' the same field in every list.
         Item2.SharedValuesGroupIndex = 5
         Item2.ConcatenateTextValueToPrevText = True
-        Item2.InputControlType = InputControlTypeEnum.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.TextBox
         Item2.BrowseDialogType = BrowseDialogTypeStruct.Users
         Item2.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
@@ -288,7 +288,7 @@ Module Initialize_RepAdmin_Add_RepsFrom_Data
         Item2.SharedValuesGroupIndex = 6
         Item2.IsRequired = True
         Item2.ConcatenateTextValueToPrevText = True
-        Item2.InputControlType = InputControlTypeEnum.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.TextBox
         Item2.IsPassword = True
         Item2.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
@@ -358,7 +358,7 @@ Module Initialize_RepAdmin_Add_RepsTo_Data
         Item2.DisplayName = "Naming context"
         Item2.AutoQuote = True
         Item2.IsRequired = True
-        Item2.InputControlType = InputControlTypeEnum.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.TextBox
         Item2.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -372,7 +372,7 @@ Module Initialize_RepAdmin_Add_RepsTo_Data
         Item2.DisplayName = "DSA"
         Item2.AutoQuote = True
         Item2.IsRequired = True
-        Item2.InputControlType = InputControlTypeEnum.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.TextBox
         Item2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -387,7 +387,7 @@ Module Initialize_RepAdmin_Add_RepsTo_Data
         Item2.DisplayName = "Reps to DSA"
         Item2.AutoQuote = True
         Item2.IsRequired = True
-        Item2.InputControlType = InputControlTypeEnum.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.TextBox
         Item2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -401,7 +401,7 @@ Module Initialize_RepAdmin_Add_RepsTo_Data
         Item2.DisplayName = "Reps to DSA GUID"
         Item2.AutoQuote = True
         Item2.IsRequired = True
-        Item2.InputControlType = InputControlTypeEnum.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.TextBox
         Item2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
         ReDim Preserve CommandItemsCollection2.Item(ItemIndex)
@@ -445,7 +445,7 @@ Module Initialize_RepAdmin_Add_RepsTo_Data
         ' Group 5 must match the user field of the RepsFrom list.
         Item2.SharedValuesGroupIndex = 5
         Item2.ConcatenateTextValueToPrevText = True
-        Item2.InputControlType = InputControlTypeEnum.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.TextBox
         Item2.BrowseDialogType = BrowseDialogTypeStruct.Users
         Item2.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_
@@ -463,7 +463,7 @@ Module Initialize_RepAdmin_Add_RepsTo_Data
         Item2.SharedValuesGroupIndex = 6
         Item2.IsRequired = True
         Item2.ConcatenateTextValueToPrevText = True
-        Item2.InputControlType = InputControlTypeEnum.ComboBox
+        Item2.InputControlType = InputControlTypeEnum.TextBox
         Item2.IsPassword = True
         Item2.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         Item2.SyntaxPosition = tmpSyntaxPositioN_

@@ -138,7 +138,7 @@ Module RepAdmin_Bind
             .Index = ParamCounter
             .DisplayName = "Home server DNS name"
             .Switch = "/homeserver:"
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = Syntax

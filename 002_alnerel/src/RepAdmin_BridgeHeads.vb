@@ -129,7 +129,7 @@ Module RepAdmin_BridgeHeads
         anItem.Index = i
         anItem.DisplayName = "Home server DNS name"
         anItem.Switch = "/homeserver:"
-        anItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        anItem.InputControlType = InputControlTypeEnum.TextBox
         anItem.ConcatenateTextValueToPrevText = True
         anItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         anItem.SyntaxPosition = lngSyntaxPosition

@@ -25,7 +25,7 @@ Module RepAdmin_KCC
         yIndex = yIndex + 1 : ySalt = ySalt + 1
         yItem.Index = yIndex
         yItem.DisplayName = "DSA_List"
-        yItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+        yItem.InputControlType = InputControlTypeEnum.ComboBox
         yItem.AutoQuote = True
         ' The reset has to run before the first SetComboBoxData, otherwise the numbering carries
         ' on from the list built before this one.

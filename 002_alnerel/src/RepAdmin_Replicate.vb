@@ -201,7 +201,7 @@ Module RepAdmin_Replicate
         MyCommandItem_.Index = intNewItemIndex
         MyCommandItem_.DisplayName = "Home server DNS name"
         MyCommandItem_.Switch = "/homeserver:"
-        MyCommandItem_.InputControlType = InputControlTypeEnum.TextAndComboBox
+        MyCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem_.ConcatenateTextValueToPrevText = True
         MyCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommandItem_.SyntaxPosition = intSyntaxPosition

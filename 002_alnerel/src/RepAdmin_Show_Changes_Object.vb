@@ -420,7 +420,7 @@ Module RepAdmin_Show_Changes_Object
 			mItem.Switch = "/homeserver:"
 			' Uses ServerComboBox rather than a plain ComboBox. It takes the group 1 colour of the
 			' target options even though it carries a switch.
-			mItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+			mItem.InputControlType = InputControlTypeEnum.TextBox
 			mItem.ConcatenateTextValueToPrevText = True
 
 			' cell appearance

@@ -250,7 +250,7 @@ Module RepAdmin_Show_Connection
 
 			mItem.DisplayName = "Home server DNS name"
 			mItem.Switch = "/homeserver:"
-			mItem.InputControlType = InputControlTypeEnum.TextAndComboBox
+			mItem.InputControlType = InputControlTypeEnum.TextBox
 			mItem.ConcatenateTextValueToPrevText = True
 
 			' cell appearance

@@ -375,6 +375,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(8).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(9).Index = 9
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(9).InputControlType = InputControlTypeEnum.TextBox
         ' This is the same -a pair as on export: the DN at position 11 and the password, with an
         ' empty switch, at 12.
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(9).DisplayName = "Simple bind Password"

@@ -4,13 +4,13 @@ Module IPv6_6to4
     ''' tree. It goes through parentIndeX_ and then the fixed slots 8, 6 and 0. There are five
     ''' entries in slots 0 to 4: dump, help, reset, set and show.
     ''' </summary>
-    Public Function InitializeNetshInterfaceIPv66to4Data(ByVal parentIndeX_ As Int32) As CommandStruct.MyCommandItemCollection
+    Public Function InitializeNetshInterfaceIPv66to4Data(ByVal parentIndeX_ As Int32) As alnerel.MyCommandItemCollection
 
         ' Assigning a new array replaces every slot under this node, so anything written there
         ' before this line is lost. The set and show builders called below must therefore run
         ' after it. Bounds are inclusive, so (4) gives five slots.
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item = _
-            New CommandStruct.MyCommandItem(4) {}
+            New alnerel.MyCommandItem(4) {}
         ' Count has to match the array length of five.
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Count = 5
 

@@ -33,7 +33,7 @@ Module IPv6_6to4_Show_Interface
             ' The switch ends in "=", and the entry is flagged to join its value to the preceding
             ' text and to auto-quote it.
             .Switch = "name="
-            .InputControlType = Declarations.ItemControlType.BrowseDialogInputControl
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             .BrowseDialogType = Declarations.BrowseDialogTypeStruct.NicName
             .AutoQuote = True
             .SharedValuesGroupIndex = 43

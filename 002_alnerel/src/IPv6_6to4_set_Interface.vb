@@ -6,26 +6,26 @@ Module IPv6_6to4_set_Interface
     ''' level is built here.
     ''' </summary>
     Public Function InitializeNetshInterfaceIPv66to4SetInterfaceData(ByVal parentIndeX_ As Integer) As MyCommandItemCollection
-        With (NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0).SubCommandsCollection)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0).SubCommandsCollection
             ' Count must match the array size: ReDim .Item(2) makes slots 0 to 2, so three
             ' options.
             .Count = 3
             ' ReDim without Preserve drops earlier items, so a second call rebuilds this list from
             ' scratch.
             ReDim .Item(2)
-            With (NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0).SubCommandsCollection)
+            With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0).SubCommandsCollection
                 .ExtractDataOfSelectedItemOnly = False
                 .IsEndOfBranch = True
                 ' -1 means no option is selected yet.
                 .CurrentlySelectedItemIndex = -1
                 .ParentName = "Netsh Interface IPv6 6to4 Set Interface"
             End With
-            With (NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0))
+            With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0)
                 ' Index mirrors the array slot; keep them equal when reordering.
                 .Index = 0
                 .DisplayName = "Name"
                 .Switch = "name="
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = Declarations.BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .SharedValuesGroupIndex = 43
@@ -37,11 +37,11 @@ Module IPv6_6to4_set_Interface
                 ' last.
                 .SyntaxPosition = 7
             End With
-            With (NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1))
+            With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1)
                 .Index = 1
                 .DisplayName = "Routing"
                 .Switch = "routing="
-                .InputControlType = InputControlType.ComboBoxFixedList ' inputcontrol-clike
+                .InputControlType = InputControlTypeEnum.ComboBox ' inputcontrol-clike
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -55,7 +55,7 @@ Module IPv6_6to4_set_Interface
                 .ComboBoxItems.Item(2).Switch = "disabled"
                 .SyntaxPosition = 8
             End With
-            With (NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2))
+            With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2)
                 .Index = 2
                 .DisplayName = "Help"
                 .Switch = "?"

@@ -5,24 +5,24 @@ Module IPv6_6to4_set_Routing
     ''' parentIndeX_ must be valid, and the path must already exist down to that level.
     ''' </summary>
     Public Function InitializeNetshInterfaceIPv66to4SetRoutingData(ByVal parentIndeX_ As Integer) As MyCommandItemCollection
-        With (NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(2).SubCommandsCollection)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(2).SubCommandsCollection
             ' Three options (routing, sitelocals, help) fill slots 0 to 2 created by ReDim
             ' .Item(2).
             .Count = 3
             ' Without Preserve, any earlier items are discarded, so repeated calls rebuild the
             ' list.
             ReDim .Item(2)
-            With (NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(2).SubCommandsCollection)
+            With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(2).SubCommandsCollection
                 .ExtractDataOfSelectedItemOnly = False
                 .IsEndOfBranch = True
                 .CurrentlySelectedItemIndex = -1
                 .ParentName = "Netsh Interface IPv6 6to4 Set Routing"
             End With
-            With (NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(2).SubCommandsCollection.Item(0))
+            With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(2).SubCommandsCollection.Item(0)
                 .Index = 0
                 .DisplayName = "Routing"
                 .Switch = "routing="
-                .InputControlType = InputControlType.ComboBoxFixedList ' inputcontrol-clike
+                .InputControlType = InputControlTypeEnum.ComboBox ' inputcontrol-clike
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -39,11 +39,11 @@ Module IPv6_6to4_set_Routing
                 .ComboBoxItems.Item(3).Switch = "default"
                 .SyntaxPosition = 7
             End With
-            With (NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(2).SubCommandsCollection.Item(1))
+            With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(2).SubCommandsCollection.Item(1)
                 .Index = 1
                 .DisplayName = "Site Locals"
                 .Switch = "sitelocals="
-                .InputControlType = InputControlType.ComboBoxFixedList ' inputcontrol-clike
+                .InputControlType = InputControlTypeEnum.ComboBox ' inputcontrol-clike
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -60,7 +60,7 @@ Module IPv6_6to4_set_Routing
                 ' Routing (7), then sitelocals (8), then help (9).
                 .SyntaxPosition = 8
             End With
-            With (NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2))
+            With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2)
                 .Index = 2
                 .DisplayName = "Help"
                 .Switch = "/?"

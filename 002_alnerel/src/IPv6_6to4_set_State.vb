@@ -5,22 +5,22 @@ Module IPv6_6to4_set_State
     ''' Set. parentIndeX_ must be valid, and the path must already exist down to that level.
     ''' </summary>
     Public Function InitializeNetshInterfaceIPv66to4SetStateData(ByVal parentIndeX_ As Integer) As MyCommandItemCollection
-        With (NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(3).SubCommandsCollection)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(3).SubCommandsCollection
             ' Three options (state, undoonstop, help), so ReDim .Item(2) gives slots 0 to 2.
             .Count = 3
             ' Without Preserve, any earlier items are discarded here.
             ReDim .Item(2)
-            With (NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(3).SubCommandsCollection)
+            With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(3).SubCommandsCollection
                 .ExtractDataOfSelectedItemOnly = False
                 .IsEndOfBranch = True
                 .CurrentlySelectedItemIndex = -1
                 .ParentName = "Netsh Interface IPv6 6to4 Set State"
             End With
-            With (NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0))
+            With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0)
                 .Index = 0
                 .DisplayName = "State"
                 .Switch = "state="
-                .InputControlType = InputControlType.ComboBoxFixedList ' inputcontrol-clike
+                .InputControlType = InputControlTypeEnum.ComboBox ' inputcontrol-clike
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -41,11 +41,11 @@ Module IPv6_6to4_set_State
                 ' State (7) comes before undoonstop (8) and help (10).
                 .SyntaxPosition = 7
             End With
-            With (NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(3).SubCommandsCollection.Item(1))
+            With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(3).SubCommandsCollection.Item(1)
                 .Index = 1
                 .DisplayName = "Undo On Stop"
                 .Switch = "undoonstop="
-                .InputControlType = InputControlType.ComboBoxFixedList ' inputcontrol-clike
+                .InputControlType = InputControlTypeEnum.ComboBox ' inputcontrol-clike
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -60,7 +60,7 @@ Module IPv6_6to4_set_State
                 .ComboBoxItems.Item(2).Switch = "default"
                 .SyntaxPosition = 8
             End With
-            With (NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(3).SubCommandsCollection.Item(2))
+            With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(3).SubCommandsCollection.Item(2)
                 .Index = 2
                 .DisplayName = "Help"
                 .Switch = "/?"

@@ -3,17 +3,17 @@ Module IPv6_Add_Neighbors
     ''' Builds the six-entry argument list for the add neighbors form: interface, address, neighbor,
     ''' subinterface, store and help. IsEndOfBranch marks the list as a final level.
     ''' </summary>
-    Public Function InitializeNetshInterfaceIPv6AddNeighborsData() As CommandStruct.MyCommandItemCollection
+    Public Function InitializeNetshInterfaceIPv6AddNeighborsData() As alnerel.MyCommandItemCollection
 
-        Dim IPv6_Add_Neighbors As CommandStruct.MyCommandItemCollection
-        IPv6_Add_Neighbors = New CommandStruct.MyCommandItemCollection
+        Dim IPv6_Add_Neighbors As alnerel.MyCommandItemCollection
+        IPv6_Add_Neighbors = New alnerel.MyCommandItemCollection
 
         IPv6_Add_Neighbors.ExtractDataOfSelectedItemOnly = False
         IPv6_Add_Neighbors.IsEndOfBranch = True
         IPv6_Add_Neighbors.CurrentlySelectedItemIndex = -1
 
-        Dim COMMAND_ As CommandStruct.MyCommandItem
-        COMMAND_ = New CommandStruct.MyCommandItem
+        Dim COMMAND_ As alnerel.MyCommandItem
+        COMMAND_ = New alnerel.MyCommandItem
 
         ' Both counters are bumped before each entry. The first entry gets index 0 and syntax
         ' position 7, and the sixth gets index 5 and position 12.
@@ -40,7 +40,7 @@ Module IPv6_Add_Neighbors
         COMMAND_.Index = currentIndeX
         COMMAND_.DisplayName = "IPv6 Address Of Neighbor"
         COMMAND_.Switch = "address="
-        COMMAND_.InputControlType = _InputControlType.TextInput_
+        COMMAND_.InputControlType = InputControlTypeEnum.TextBox
         ' Only address and neighbor are marked required; subinterface and store stay optional.
         COMMAND_.IsRequired = True
         COMMAND_.ConcatenateTextValueToPrevText = True
@@ -56,7 +56,7 @@ Module IPv6_Add_Neighbors
         COMMAND_.Index = currentIndeX
         COMMAND_.DisplayName = "Link Layer Address Of Neighbor"
         COMMAND_.Switch = "neighbor="
-        COMMAND_.InputControlType = _InputControlType.TextInput_
+        COMMAND_.InputControlType = InputControlTypeEnum.TextBox
         COMMAND_.IsRequired = True
         COMMAND_.ConcatenateTextValueToPrevText = True
         COMMAND_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -71,7 +71,7 @@ Module IPv6_Add_Neighbors
         COMMAND_.Index = currentIndeX
         COMMAND_.DisplayName = "LUID of Sub-interface"
         COMMAND_.Switch = "subinterface="
-        COMMAND_.InputControlType = _InputControlType.TextInput_
+        COMMAND_.InputControlType = InputControlTypeEnum.TextBox
         COMMAND_.ConcatenateTextValueToPrevText = True
         COMMAND_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         COMMAND_.SyntaxPosition = displaysyntax_position
@@ -85,7 +85,7 @@ Module IPv6_Add_Neighbors
         COMMAND_.Index = currentIndeX
         COMMAND_.DisplayName = "Store"
         COMMAND_.Switch = "store="
-        COMMAND_.InputControlType = _InputControlType.COMBOBOX_
+        COMMAND_.InputControlType = InputControlTypeEnum.ComboBox
         ' Bounds are inclusive, so (1) gives the two slots 0 and 1, matching Count = 2.
         COMMAND_.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         COMMAND_.ComboBoxItems.Count = 2
@@ -101,10 +101,10 @@ Module IPv6_Add_Neighbors
         IPv6_Add_Neighbors.Item(currentIndeX) = COMMAND_
 
         '5. help 
-        Dim _Help As CommandStruct.MyCommandItem
+        Dim _Help As alnerel.MyCommandItem
         ' Help is built with New instead of InitializeMyCommandItem and uses the help background
         ' color. It stays last so it gets the highest syntax position.
-        _Help = New CommandStruct.MyCommandItem
+        _Help = New alnerel.MyCommandItem
         currentIndeX += 1
         displaysyntax_position += 1
         _Help.Index = currentIndeX

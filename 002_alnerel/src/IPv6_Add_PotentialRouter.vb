@@ -4,17 +4,17 @@ Module IPv6_Add_PotentialRouter
     ''' They get indexes 0 to 2 and syntax positions 7 to 9, since both counters are bumped before
     ''' each entry.
     ''' </summary>
-    Public Function InitializeNetshInterfaceIPv6AddPotentialRouterData() As CommandStruct.MyCommandItemCollection
+    Public Function InitializeNetshInterfaceIPv6AddPotentialRouterData() As alnerel.MyCommandItemCollection
 
-        Dim IPv6_Add_PotentialRouter As CommandStruct.MyCommandItemCollection
-        IPv6_Add_PotentialRouter = New CommandStruct.MyCommandItemCollection
+        Dim IPv6_Add_PotentialRouter As alnerel.MyCommandItemCollection
+        IPv6_Add_PotentialRouter = New alnerel.MyCommandItemCollection
 
         IPv6_Add_PotentialRouter.ExtractDataOfSelectedItemOnly = False
         IPv6_Add_PotentialRouter.IsEndOfBranch = True
         IPv6_Add_PotentialRouter.CurrentlySelectedItemIndex = -1
 
-        Dim COMMAND_ As CommandStruct.MyCommandItem
-        COMMAND_ = New CommandStruct.MyCommandItem
+        Dim COMMAND_ As alnerel.MyCommandItem
+        COMMAND_ = New alnerel.MyCommandItem
 
         Dim currentIndeX As Int32 = -1
         Dim displaysyntax_position As Int32 = 6
@@ -37,7 +37,7 @@ Module IPv6_Add_PotentialRouter
         COMMAND_.DisplayName = "IPv6 Address"
         COMMAND_.Switch = "address="
         ' Unlike the address in the add neighbors form, this address is not marked required.
-        COMMAND_.InputControlType = _InputControlType.TextInput_
+        COMMAND_.InputControlType = InputControlTypeEnum.TextBox
         COMMAND_.ConcatenateTextValueToPrevText = True
         COMMAND_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         COMMAND_.SyntaxPosition = displaysyntax_position
@@ -45,8 +45,8 @@ Module IPv6_Add_PotentialRouter
         IPv6_Add_PotentialRouter.Item(currentIndeX) = COMMAND_
 
         '2. help 
-        Dim _Help As CommandStruct.MyCommandItem
-        _Help = New CommandStruct.MyCommandItem
+        Dim _Help As alnerel.MyCommandItem
+        _Help = New alnerel.MyCommandItem
         currentIndeX += 1
         displaysyntax_position += 1
         _Help.Index = currentIndeX

@@ -3,10 +3,10 @@ Module IPv6_IPv6
     ''' Fills the IPv6 command group entries in the shared tree under parentIndeX_, at slots 8 and
     ''' 6. The array has twelve slots, 0 to 11, and nine of them get an entry below.
     ''' </summary>
-    Public Function InitializeNetshInterfaceIPv6IPv6Data(ByVal parentIndeX_ As Int32) As CommandStruct.MyCommandItemCollection
+    Public Function InitializeNetshInterfaceIPv6IPv6Data(ByVal parentIndeX_ As Int32) As alnerel.MyCommandItemCollection
 
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Item = _
-            New CommandStruct.MyCommandItem(11) {}
+            New alnerel.MyCommandItem(11) {}
 
         ' Count is 9, the number of entries filled below, not the array length of 12.
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6).SubCommandsCollection.Count = 9

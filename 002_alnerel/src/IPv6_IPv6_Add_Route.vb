@@ -24,7 +24,7 @@ Module IPv6_IPv6_Add_Route
             .Index = 0
             .DisplayName = "Prefix"
             .Switch = "prefix="
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -38,7 +38,7 @@ Module IPv6_IPv6_Add_Route
             .Index = 1
             .DisplayName = "Interface"
             .Switch = "interface="
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' Only this Interface has a browse dialog and a shared values group. The tunnel
             ' command's Interface has neither.
@@ -54,7 +54,7 @@ Module IPv6_IPv6_Add_Route
             .Index = 2
             .DisplayName = "Next Hop"
             .Switch = "nexthop="
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -65,7 +65,7 @@ Module IPv6_IPv6_Add_Route
             .Index = 3
             .DisplayName = "Site Prefix Length"
             .Switch = "siteprefixlength="
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -76,7 +76,7 @@ Module IPv6_IPv6_Add_Route
             .Index = 4
             .DisplayName = "Metric"
             .Switch = "metric="
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -87,7 +87,7 @@ Module IPv6_IPv6_Add_Route
             .Index = 5
             .DisplayName = "Publish"
             .Switch = "publish="
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -111,7 +111,7 @@ Module IPv6_IPv6_Add_Route
             .Index = 6
             .DisplayName = "Valid Life Time"
             .Switch = "validlifetime="
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
 
             .AutoQuote = True
 
@@ -133,7 +133,7 @@ Module IPv6_IPv6_Add_Route
             .Index = 7
             .DisplayName = "Preferred Life Time"
             .Switch = "preferredlifetime="
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
 
             ' As above, there is a single slot, so both indices used below must be 0.
             .ComboBoxItems.Item = New MyComboBoxItemStruct(0) {}
@@ -153,7 +153,7 @@ Module IPv6_IPv6_Add_Route
             .Index = 8
             .DisplayName = "Store"
             .Switch = "store="
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -19,7 +19,7 @@ Module IPv6_IPv6_Add_v6v4Tunnel
             .Index = 0
             .DisplayName = "Interface"
             .Switch = "interface="
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' Interface, local address and remote address are the required parameters here.
             .IsRequired = True
@@ -32,7 +32,7 @@ Module IPv6_IPv6_Add_v6v4Tunnel
             .Index = 1
             .DisplayName = "Local IPv4 Address"
             .Switch = "localaddress="
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .IsRequired = True
@@ -44,7 +44,7 @@ Module IPv6_IPv6_Add_v6v4Tunnel
             .Index = 2
             .DisplayName = "Remote IPv4 Address"
             .Switch = "remoteaddress="
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .IsRequired = True
@@ -59,7 +59,7 @@ Module IPv6_IPv6_Add_v6v4Tunnel
             ' Only this parameter carries an unsupported-OS string. The rest of the command has
             ' none.
             .UnSupportedOSString = osKeyStringS_.WindowsVistaAllEditions
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -79,7 +79,7 @@ Module IPv6_IPv6_Add_v6v4Tunnel
             .Index = 4
             .DisplayName = "Store"
             .Switch = "store="
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

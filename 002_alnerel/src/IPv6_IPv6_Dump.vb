@@ -14,7 +14,7 @@ With oItem
 .Index = 0
 .DisplayName = "Output To File"
 .Switch = "> "
-.InputControlType = NextControlType_enum_.TextBox
+.InputControlType = InputControlTypeEnum.TextBox
 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
 .AutoQuote = True
 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -16,7 +16,7 @@ With oItem
 ' The switch ends in '=', so the typed name is set to join it directly rather than follow as a
 ' separate word.
 .Switch = "interface="
-.InputControlType = NextControlType_enum_.TextBox
+.InputControlType = InputControlTypeEnum.TextBox
 .BrowseDialogType = BrowseDialogTypeStruct.NicName
 .AutoQuote = True
 .ConcatenateTextValueToPrevText = True

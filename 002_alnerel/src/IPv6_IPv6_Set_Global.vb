@@ -33,7 +33,7 @@ Module IPv6_IPv6_Set_Global
             .Index = index
             ' The four limits take a text box, so their values are typed in rather than picked
             ' from a fixed list like the options further down.
-            .InputControlType = ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .SyntaxPosition = synPos
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -52,7 +52,7 @@ Module IPv6_IPv6_Set_Global
             .DisplayName = "Neighbor Cache Limit"
             .Switch = "neighborcachelimit="
             .Index = index
-            .InputControlType = ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .SyntaxPosition = synPos
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -69,7 +69,7 @@ Module IPv6_IPv6_Set_Global
             .DisplayName = "Route Cache Limit"
             .Switch = "routecachelimit="
             .Index = index
-            .InputControlType = ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .SyntaxPosition = synPos
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -86,7 +86,7 @@ Module IPv6_IPv6_Set_Global
             .DisplayName = "Reassembly Limit"
             .Switch = "reassemblylimit="
             .Index = index
-            .InputControlType = ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .SyntaxPosition = synPos
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -103,7 +103,7 @@ Module IPv6_IPv6_Set_Global
             .DisplayName = "ICMP Redirects"
             .Switch = "icmpredirects="
             .Index = index
-            .InputControlType = ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Upper bound 1 gives two slots. Count must equal the number of DisplayName/Switch
             ' pairs written below, two here.
             ReDim .ComboBoxItems.Item(1)
@@ -134,7 +134,7 @@ Module IPv6_IPv6_Set_Global
             .DisplayName = "Source Routing Behavior"
             .Switch = "sourceroutingbehavior="
             .Index = index
-            .InputControlType = ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Upper bound 2 gives three slots, matching Count = 3 and the three pairs below.
             ReDim .ComboBoxItems.Item(2)
             With .ComboBoxItems
@@ -163,7 +163,7 @@ Module IPv6_IPv6_Set_Global
             .DisplayName = "Task Off-load"
             .Switch = "taskoffload="
             .Index = index
-            .InputControlType = ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ReDim .ComboBoxItems.Item(1)
             With .ComboBoxItems
                 .Count = 2
@@ -189,7 +189,7 @@ Module IPv6_IPv6_Set_Global
             .DisplayName = "Media Sense"
             .Switch = "mediasense="
             .Index = index
-            .InputControlType = ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ReDim .ComboBoxItems.Item(1)
             With .ComboBoxItems
                 .Count = 2
@@ -215,7 +215,7 @@ Module IPv6_IPv6_Set_Global
             .DisplayName = "Media Sense Event Log"
             .Switch = "mediasenseeventlog="
             .Index = index
-            .InputControlType = ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ReDim .ComboBoxItems.Item(1)
             With .ComboBoxItems
                 .Count = 2
@@ -243,7 +243,7 @@ Module IPv6_IPv6_Set_Global
             ' switch is what belongs in the command.
             .Switch = "mldlevel="
             .Index = index
-            .InputControlType = ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Three slots here as well, one for each of the none, sendonly and all choices.
             ReDim .ComboBoxItems.Item(2)
             With .ComboBoxItems
@@ -272,7 +272,7 @@ Module IPv6_IPv6_Set_Global
             .DisplayName = "Maximum MLD Version Supported By Host"
             .Switch = "mldversion="
             .Index = index
-            .InputControlType = ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Three slots for the three MLD versions, in the same order as their switches.
             ReDim .ComboBoxItems.Item(2)
             With .ComboBoxItems
@@ -301,7 +301,7 @@ Module IPv6_IPv6_Set_Global
             .DisplayName = "Multicast Forwarding"
             .Switch = "multicastforwarding="
             .Index = index
-            .InputControlType = ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ReDim .ComboBoxItems.Item(1)
             With .ComboBoxItems
                 .Count = 2
@@ -327,7 +327,7 @@ Module IPv6_IPv6_Set_Global
             .DisplayName = "Group Forwarded Fragments"
             .Switch = "groupforwardedfragments="
             .Index = index
-            .InputControlType = ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ReDim .ComboBoxItems.Item(1)
             With .ComboBoxItems
                 .Count = 2
@@ -353,7 +353,7 @@ Module IPv6_IPv6_Set_Global
             .DisplayName = "Randomize Identifiers"
             .Switch = "randomizeidentifiers="
             .Index = index
-            .InputControlType = ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ReDim .ComboBoxItems.Item(1)
             With .ComboBoxItems
                 .Count = 2
@@ -381,7 +381,7 @@ Module IPv6_IPv6_Set_Global
             .Index = index
             .DisplayName = "Store"
             .Switch = "store="
-            .InputControlType = ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ReDim .ComboBoxItems.Item(1)
             With .ComboBoxItems
                 .Count = 2
@@ -409,7 +409,7 @@ Module IPv6_IPv6_Set_Global
             .DisplayName = "Address Mask Reply"
             .Switch = "addressmaskreply="
             .Index = index
-            .InputControlType = ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ReDim .ComboBoxItems.Item(1)
             With .ComboBoxItems
                 .Count = 2

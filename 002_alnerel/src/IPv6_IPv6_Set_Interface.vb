@@ -52,7 +52,7 @@ Module IPv6_IPv6_Set_Interface
             ' integer boxes join the same way, for example mtu= with 1280 gives mtu=1280.
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "forwarding="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.ComboBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.ComboBox
             ' ReDim with upper bound 1 gives two slots, 0 and 1. That must match the Count on the
             ' next line and the two choices filled below, so adding a choice means raising both
             ' numbers.
@@ -82,7 +82,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "Router Advertisments"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "advertise="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.ComboBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.ComboBox
             ReDim netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Item(1)
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)
@@ -105,7 +105,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "MTU"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "mtu="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.IntTextBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.TextBox
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ConcatenateTextValueToPrevText = True
             netshInterfaceIPv6IPv6SetInterfaceDataItem.SyntaxPosition = netshInterfaceIPv6IPv6SetInterfaceDataSyntaxPosition
             netshInterfaceIPv6IPv6SetInterfaceDataItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -119,7 +119,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "Site ID"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "siteid="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.IntTextBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.TextBox
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ConcatenateTextValueToPrevText = True
             netshInterfaceIPv6IPv6SetInterfaceDataItem.SyntaxPosition = netshInterfaceIPv6IPv6SetInterfaceDataSyntaxPosition
             netshInterfaceIPv6IPv6SetInterfaceDataItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -133,7 +133,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "Metric"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "metric="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.ComboBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.ComboBox
             ' Only one choice here, so the upper bound is 0, giving one slot, and Count is 1.
             ' These match the single Automatic pair below.
             ReDim netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Item(0)
@@ -154,7 +154,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "Firewall"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "firewall="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.ComboBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.ComboBox
             ReDim netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Item(1)
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)
@@ -175,7 +175,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "Site Prefix Length"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "siteprefixlength="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.IntTextBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.TextBox
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ConcatenateTextValueToPrevText = True
             netshInterfaceIPv6IPv6SetInterfaceDataItem.SyntaxPosition = netshInterfaceIPv6IPv6SetInterfaceDataSyntaxPosition
             netshInterfaceIPv6IPv6SetInterfaceDataItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -189,7 +189,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "Neighbor Un-reachability Detection"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "nud="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.ComboBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.ComboBox
             ReDim netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Item(1)
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)
@@ -210,7 +210,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "Base Reachable Time"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "basereachabletime="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.IntTextBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.TextBox
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ConcatenateTextValueToPrevText = True
             netshInterfaceIPv6IPv6SetInterfaceDataItem.SyntaxPosition = netshInterfaceIPv6IPv6SetInterfaceDataSyntaxPosition
             netshInterfaceIPv6IPv6SetInterfaceDataItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -224,7 +224,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "Re-Transmit Time"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "retransmittime="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.IntTextBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.TextBox
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ConcatenateTextValueToPrevText = True
             netshInterfaceIPv6IPv6SetInterfaceDataItem.SyntaxPosition = netshInterfaceIPv6IPv6SetInterfaceDataSyntaxPosition
             netshInterfaceIPv6IPv6SetInterfaceDataItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -238,7 +238,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "Duplicate Address Detection Transmits"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "dadtransmits="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.IntTextBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.TextBox
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ConcatenateTextValueToPrevText = True
             netshInterfaceIPv6IPv6SetInterfaceDataItem.SyntaxPosition = netshInterfaceIPv6IPv6SetInterfaceDataSyntaxPosition
             netshInterfaceIPv6IPv6SetInterfaceDataItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -252,7 +252,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "Router Discovery"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "routerdiscovery="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.ComboBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.ComboBox
             ' Three choices: upper bound 2 gives slots 0 to 2, and Count is 3. This is the only
             ' option in the list with a third choice, dhcp.
             ReDim netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Item(2)
@@ -277,7 +277,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "Managed Address"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "managedaddress="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.ComboBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.ComboBox
             ReDim netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Item(1)
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)
@@ -298,7 +298,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "Other Stateful"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "otherstateful="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.ComboBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.ComboBox
             ReDim netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Item(1)
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)
@@ -319,7 +319,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "Weak Host Send"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "weakhostsend="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.ComboBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.ComboBox
             ReDim netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Item(1)
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)
@@ -340,7 +340,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "Weak Host Receive"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "weakhostreceive="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.ComboBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.ComboBox
             ReDim netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Item(1)
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)
@@ -361,7 +361,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "Ignore Default Routes"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "ignoredefaultroutes="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.ComboBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.ComboBox
             ReDim netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Item(1)
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)
@@ -382,7 +382,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "advertised router life time"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "advertisedrouterlifetime="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.IntTextBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.TextBox
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ConcatenateTextValueToPrevText = True
             netshInterfaceIPv6IPv6SetInterfaceDataItem.SyntaxPosition = netshInterfaceIPv6IPv6SetInterfaceDataSyntaxPosition
             netshInterfaceIPv6IPv6SetInterfaceDataItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -396,7 +396,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "advertise default route"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "advertisedefaultroute="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.ComboBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.ComboBox
             ReDim netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Item(1)
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)
@@ -417,7 +417,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "current hop limit"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "currenthoplimit="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.IntTextBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.TextBox
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ConcatenateTextValueToPrevText = True
             netshInterfaceIPv6IPv6SetInterfaceDataItem.SyntaxPosition = netshInterfaceIPv6IPv6SetInterfaceDataSyntaxPosition
             netshInterfaceIPv6IPv6SetInterfaceDataItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -434,7 +434,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "Store"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "store="
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.ComboBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.ComboBox
             ReDim netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Item(1)
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)
@@ -457,7 +457,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "force ARP NDWOL pattern"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "forcearpndwolpattern="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.ComboBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.ComboBox
             ReDim netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Item(1)
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)
@@ -478,7 +478,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "enable directed MACWOL pattern"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "enabledirectedmacwolpattern="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.ComboBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.ComboBox
             ReDim netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Item(1)
             netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)
@@ -500,7 +500,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "ECN capability"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "ecncapability="
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = ControlType.ComboBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.ComboBox
             ' Only this option sets AutoQuote.
             netshInterfaceIPv6IPv6SetInterfaceDataItem.AutoQuote = True
             ' Unlike the other combo options, this one neither ReDims ComboBoxItems nor sets its

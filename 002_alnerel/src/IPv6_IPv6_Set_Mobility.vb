@@ -34,7 +34,7 @@ Module IPv6_IPv6_Set_Mobility
             .Index = 0
             .DisplayName = "Security"
             .Switch = "security="
-            .InputControlType = InputControlType.IsSelectionItem
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -55,7 +55,7 @@ Module IPv6_IPv6_Set_Mobility
             .Index = 1
             .DisplayName = "Binding CacheLimit"
             .Switch = "bindingcachelimit="
-            .InputControlType = InputControlType.IsTextBoxInteger
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -66,7 +66,7 @@ Module IPv6_IPv6_Set_Mobility
             .Index = 2
             .DisplayName = "Correspondent Node"
             .Switch = "correspondentnode="
-            .InputControlType = InputControlType.IsSelectionItem
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -83,7 +83,7 @@ Module IPv6_IPv6_Set_Mobility
             .Index = 3
             .DisplayName = "Store"
             .Switch = "store="
-            .InputControlType = InputControlType.IsSelectionItem
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

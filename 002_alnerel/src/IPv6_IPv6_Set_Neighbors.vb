@@ -42,7 +42,7 @@ Module IPv6_IPv6_Set_Neighbors
             .Index = IfLen
             .DisplayName = "IPv6 Address Of Neighbor"
             .Switch = "address="
-            .InputControlType = InputControlType.IsTextBoxInteger
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -58,7 +58,7 @@ Module IPv6_IPv6_Set_Neighbors
             .Index = IfLen
             .DisplayName = "Link Layer Address Of Neighbor"
             .Switch = "neighbor="
-            .InputControlType = InputControlType.IsTextBoxInteger
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -74,7 +74,7 @@ Module IPv6_IPv6_Set_Neighbors
             .Index = IfLen
             .DisplayName = "Store"
             .Switch = "store="
-            .InputControlType = InputControlType.IsSelectionItem
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Only slots 0 and 1 exist, so the indices returned by the calls below must stay
             ' within them.
             ReDim .ComboBoxItems.Item(1)

@@ -34,7 +34,7 @@ Module IPv6_IPv6_Set_PrefixPolicy
             .Index = 0
             .DisplayName = "Prefix"
             .Switch = "prefix="
-            .InputControlType = InputControlType.IsTextBoxInteger
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -48,7 +48,7 @@ Module IPv6_IPv6_Set_PrefixPolicy
             .Index = 1
             .DisplayName = "Precedence"
             .Switch = "precedence="
-            .InputControlType = InputControlType.IsTextBoxInteger
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -60,7 +60,7 @@ Module IPv6_IPv6_Set_PrefixPolicy
             .Index = 2
             .DisplayName = "Label"
             .Switch = "label="
-            .InputControlType = InputControlType.IsTextBoxInteger
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -72,7 +72,7 @@ Module IPv6_IPv6_Set_PrefixPolicy
             .Index = 3
             .DisplayName = "Store"
             .Switch = "store="
-            .InputControlType = InputControlType.IsSelectionItem
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

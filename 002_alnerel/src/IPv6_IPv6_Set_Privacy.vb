@@ -34,7 +34,7 @@ Module IPv6_IPv6_Set_Privacy
             .Index = 0
             .DisplayName = "State"
             .Switch = "state="
-            .InputControlType = InputControlType.IsSelectionItem
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -55,7 +55,7 @@ Module IPv6_IPv6_Set_Privacy
             .Index = 1
             .DisplayName = "Maximum DAD Attempts"
             .Switch = "maxdadattempts="
-            .InputControlType = InputControlType.IsTextBoxInteger
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -66,7 +66,7 @@ Module IPv6_IPv6_Set_Privacy
             .Index = 2
             .DisplayName = "Maximum Valid Life Time"
             .Switch = "maxvalidlifetime="
-            .InputControlType = InputControlType.IsTextBoxInteger
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -77,7 +77,7 @@ Module IPv6_IPv6_Set_Privacy
             .Index = 3
             .DisplayName = "Maximum Preferred Life Time"
             .Switch = "maxpreferredlifetime="
-            .InputControlType = InputControlType.IsTextBoxInteger
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -88,7 +88,7 @@ Module IPv6_IPv6_Set_Privacy
             .Index = 4
             .DisplayName = "Regenerate Time"
             .Switch = "regeneratetime="
-            .InputControlType = InputControlType.IsTextBoxInteger
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -101,7 +101,7 @@ Module IPv6_IPv6_Set_Privacy
             .Index = 5
             .DisplayName = "Maximum Random Time"
             .Switch = "maxrandomtime="
-            .InputControlType = InputControlType.IsTextBoxInteger
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -112,7 +112,7 @@ Module IPv6_IPv6_Set_Privacy
             .Index = 6
             .DisplayName = "Random Time"
             .Switch = "randomtime="
-            .InputControlType = InputControlType.IsTextBoxInteger
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -125,7 +125,7 @@ Module IPv6_IPv6_Set_Privacy
             .Index = 7
             .DisplayName = "Store"
             .Switch = "store="
-            .InputControlType = InputControlType.IsSelectionItem
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -26,11 +26,11 @@ Module IPv6_IPv6_Show_Address
         CurrentSubItem_.Index = 0
         CurrentSubItem_.DisplayName = "Interface"
         CurrentSubItem_.Switch = "interface="
-        CurrentSubItem_.InputControlType = alnerel.Declarations.MyItemTypeEnum.TextBoxYPE
+        CurrentSubItem_.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
         ' The interface name can be picked from a browse dialog of NIC names. It shares its values
         ' with other options in the interface name group.
         CurrentSubItem_.BrowseDialogType = alnerel.Declarations.BrowseDialogTypeStruct.NicName
-        CurrentSubItem_.SharedValuesGroupIndex = alnerel.Declarations.SharedValuesGroupIndex.InterfaceNameGroup
+        CurrentSubItem_.SharedValuesGroupIndex = SharedValuesGroupStruct.NicName
         CurrentSubItem_.AutoQuote = True
         CurrentSubItem_.ConcatenateTextValueToPrevText = True
         CurrentSubItem_.PermanentBgColor = alnerel.Declarations.globalItemGroup_1_BackgroundColoR_
@@ -43,7 +43,7 @@ Module IPv6_IPv6_Show_Address
         CurrentSubItem_.Index = 1
         CurrentSubItem_.DisplayName = "Level"
         CurrentSubItem_.Switch = "level="
-        CurrentSubItem_.InputControlType = alnerel.Declarations.MyItemTypeEnum.ComboBoxYPE
+        CurrentSubItem_.InputControlType = alnerel.Declarations.InputControlTypeEnum.ComboBox
         CurrentSubItem_.AutoQuote = True
         CurrentSubItem_.ConcatenateTextValueToPrevText = True
         CurrentSubItem_.PermanentBgColor = alnerel.Declarations.globalItemGroup_1_BackgroundColoR_
@@ -62,7 +62,7 @@ Module IPv6_IPv6_Show_Address
         CurrentSubItem_.Index = 2
         CurrentSubItem_.DisplayName = "Store"
         CurrentSubItem_.Switch = "store="
-        CurrentSubItem_.InputControlType = alnerel.Declarations.MyItemTypeEnum.ComboBoxYPE
+        CurrentSubItem_.InputControlType = alnerel.Declarations.InputControlTypeEnum.ComboBox
         CurrentSubItem_.AutoQuote = True
         CurrentSubItem_.ConcatenateTextValueToPrevText = True
         CurrentSubItem_.PermanentBgColor = alnerel.Declarations.globalItemGroup_1_BackgroundColoR_

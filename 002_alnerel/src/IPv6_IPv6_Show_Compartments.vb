@@ -17,13 +17,13 @@ Module IPv6_IPv6_Show_Compartments
         Dim iIndeX As Integer = -1, iCmd As Integer = 6
         tmpMyCmdItemObject = Functions.InitializeMyCommandItem() : iIndeX += 1 : iCmd += 1
         tmpMyCmdItemObject.DisplayName = "Compartment ID" : tmpMyCmdItemObject.Switch = "compartment="
-        tmpMyCmdItemObject.Index = iIndeX : tmpMyCmdItemObject.InputControlType = alnerel.Declarations.MyItemTypeEnum.TextBoxYPE : tmpMyCmdItemObject.ConcatenateTextValueToPrevText = True : tmpMyCmdItemObject.AutoQuote = True : tmpMyCmdItemObject.SyntaxPosition = iCmd : tmpMyCmdItemObject.PermanentBgColor = alnerel.Declarations.globalItemGroup_1_BackgroundColoR_
+        tmpMyCmdItemObject.Index = iIndeX : tmpMyCmdItemObject.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox : tmpMyCmdItemObject.ConcatenateTextValueToPrevText = True : tmpMyCmdItemObject.AutoQuote = True : tmpMyCmdItemObject.SyntaxPosition = iCmd : tmpMyCmdItemObject.PermanentBgColor = alnerel.Declarations.globalItemGroup_1_BackgroundColoR_
         ' ReDim Preserve grows the array by one slot and keeps the items already stored. The new
         ' upper bound always equals iIndeX.
         ReDim Preserve RetCol.Item(iIndeX)
         RetCol.Item(iIndeX) = tmpMyCmdItemObject
         tmpMyCmdItemObject = Functions.InitializeMyCommandItem() : iIndeX += 1 : iCmd += 1
-        tmpMyCmdItemObject.Index = iIndeX : tmpMyCmdItemObject.DisplayName = "Display Level" : tmpMyCmdItemObject.Switch = "level=" : tmpMyCmdItemObject.InputControlType = alnerel.Declarations.MyItemTypeEnum.ComboBoxYPE
+        tmpMyCmdItemObject.Index = iIndeX : tmpMyCmdItemObject.DisplayName = "Display Level" : tmpMyCmdItemObject.Switch = "level=" : tmpMyCmdItemObject.InputControlType = alnerel.Declarations.InputControlTypeEnum.ComboBox
         ' Bound 1 means two entries, matching Count 2. The four writes below fill both entries'
         ' text and switch.
         tmpMyCmdItemObject.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {} : tmpMyCmdItemObject.ComboBoxItems.Count = 2
@@ -37,7 +37,7 @@ Module IPv6_IPv6_Show_Compartments
         ReDim Preserve RetCol.Item(iIndeX)
         RetCol.Item(iIndeX) = tmpMyCmdItemObject
         tmpMyCmdItemObject = Functions.InitializeMyCommandItem() : iIndeX += 1 : iCmd += 1
-        tmpMyCmdItemObject.Index = iIndeX : tmpMyCmdItemObject.DisplayName = "Store" : tmpMyCmdItemObject.Switch = "store=" : tmpMyCmdItemObject.InputControlType = alnerel.Declarations.MyItemTypeEnum.ComboBoxYPE
+        tmpMyCmdItemObject.Index = iIndeX : tmpMyCmdItemObject.DisplayName = "Store" : tmpMyCmdItemObject.Switch = "store=" : tmpMyCmdItemObject.InputControlType = alnerel.Declarations.InputControlTypeEnum.ComboBox
         tmpMyCmdItemObject.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {} : tmpMyCmdItemObject.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)
         tmpMyCmdItemObject.ComboBoxItems.Item(IncrementComboIndex(False, True)).DisplayName = "Show compartments in the stack (default)"

@@ -24,11 +24,11 @@ Module IPv6_IPv6_Show_DNS
         CurrentSubItem_.Index = 0
         CurrentSubItem_.DisplayName = "Interface"
         CurrentSubItem_.Switch = "interface="
-        CurrentSubItem_.InputControlType = alnerel.Declarations.MyItemTypeEnum.TextBoxYPE
+        CurrentSubItem_.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
         ' Interface can be chosen from a NIC-name browse dialog. Its values are shared through the
         ' interface name group with other commands' interface options.
         CurrentSubItem_.BrowseDialogType = alnerel.Declarations.BrowseDialogTypeStruct.NicName
-        CurrentSubItem_.SharedValuesGroupIndex = alnerel.Declarations.SharedValuesGroupIndex.InterfaceNameGroup
+        CurrentSubItem_.SharedValuesGroupIndex = SharedValuesGroupStruct.NicName
         CurrentSubItem_.AutoQuote = True
         CurrentSubItem_.ConcatenateTextValueToPrevText = True
         CurrentSubItem_.PermanentBgColor = alnerel.Declarations.globalItemGroup_1_BackgroundColoR_

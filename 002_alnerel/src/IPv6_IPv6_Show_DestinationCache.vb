@@ -17,11 +17,11 @@ Module IPv6_IPv6_Show_DestinationCache
         ' it give it this command's index, position and switch, and make it optional here.
         iIndeX += 1 : iCmd += 1 : ReDim Preserve RetCol.Item(iIndeX) : RetCol.Item(iIndeX) = _Netsh_InterfaceName_Shared_Switch.InitializeNesthInterfaceNameSharedSwitchData() : RetCol.Item(iIndeX).Index = iIndeX : RetCol.Item(iIndeX).SyntaxPosition = iCmd : RetCol.Item(iIndeX).IsRequired = False : RetCol.Item(iIndeX).Switch = "interface="
         tmpMyCmdItemObject = Functions.InitializeMyCommandItem() : iIndeX += 1 : iCmd += 1
-        tmpMyCmdItemObject.DisplayName = "IPv6 Address Of Destination" : tmpMyCmdItemObject.Index = iIndeX : tmpMyCmdItemObject.InputControlType = alnerel.Declarations.MyItemTypeEnum.TextBoxYPE : tmpMyCmdItemObject.ConcatenateTextValueToPrevText = True : tmpMyCmdItemObject.AutoQuote = True : tmpMyCmdItemObject.Switch = "address=" : tmpMyCmdItemObject.SyntaxPosition = iCmd : tmpMyCmdItemObject.PermanentBgColor = alnerel.Declarations.globalItemGroup_1_BackgroundColoR_
+        tmpMyCmdItemObject.DisplayName = "IPv6 Address Of Destination" : tmpMyCmdItemObject.Index = iIndeX : tmpMyCmdItemObject.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox : tmpMyCmdItemObject.ConcatenateTextValueToPrevText = True : tmpMyCmdItemObject.AutoQuote = True : tmpMyCmdItemObject.Switch = "address=" : tmpMyCmdItemObject.SyntaxPosition = iCmd : tmpMyCmdItemObject.PermanentBgColor = alnerel.Declarations.globalItemGroup_1_BackgroundColoR_
         ReDim Preserve RetCol.Item(iIndeX)
         RetCol.Item(iIndeX) = tmpMyCmdItemObject
         tmpMyCmdItemObject = Functions.InitializeMyCommandItem() : iIndeX += 1 : iCmd += 1
-        tmpMyCmdItemObject.Index = iIndeX : tmpMyCmdItemObject.DisplayName = "Display Level" : tmpMyCmdItemObject.Switch = "level=" : tmpMyCmdItemObject.InputControlType = alnerel.Declarations.MyItemTypeEnum.ComboBoxYPE
+        tmpMyCmdItemObject.Index = iIndeX : tmpMyCmdItemObject.DisplayName = "Display Level" : tmpMyCmdItemObject.Switch = "level=" : tmpMyCmdItemObject.InputControlType = alnerel.Declarations.InputControlTypeEnum.ComboBox
         ' Two drop-down entries, normal and verbose; the bound 1 and Count 2 must change together.
         tmpMyCmdItemObject.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {} : tmpMyCmdItemObject.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)

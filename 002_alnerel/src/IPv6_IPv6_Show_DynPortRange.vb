@@ -17,7 +17,7 @@ Module IPv6_IPv6_Show_DynPortRange
         tmpMyCmdItemObject.DisplayName = "Protocol" : tmpMyCmdItemObject.Switch = "protocol="
         ' Protocol is the only option here marked required; store and help are left without that
         ' flag.
-        tmpMyCmdItemObject.Index = iIndeX : tmpMyCmdItemObject.InputControlType = alnerel.Declarations.MyItemTypeEnum.ComboBoxYPE : tmpMyCmdItemObject.IsRequired = True : tmpMyCmdItemObject.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {} : tmpMyCmdItemObject.ComboBoxItems.Count = 2
+        tmpMyCmdItemObject.Index = iIndeX : tmpMyCmdItemObject.InputControlType = alnerel.Declarations.InputControlTypeEnum.ComboBox : tmpMyCmdItemObject.IsRequired = True : tmpMyCmdItemObject.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {} : tmpMyCmdItemObject.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)
         tmpMyCmdItemObject.ComboBoxItems.Item(IncrementComboIndex(False, True)).DisplayName = "TCP"
         tmpMyCmdItemObject.ComboBoxItems.Item(IncrementComboIndex(False, True)).Switch = "tcp"
@@ -28,7 +28,7 @@ Module IPv6_IPv6_Show_DynPortRange
         ReDim Preserve RetCol.Item(iIndeX)
         RetCol.Item(iIndeX) = tmpMyCmdItemObject
         tmpMyCmdItemObject = Functions.InitializeMyCommandItem() : iIndeX += 1 : iCmd += 1
-        tmpMyCmdItemObject.Index = iIndeX : tmpMyCmdItemObject.DisplayName = "Store" : tmpMyCmdItemObject.Switch = "store=" : tmpMyCmdItemObject.InputControlType = alnerel.Declarations.MyItemTypeEnum.ComboBoxYPE
+        tmpMyCmdItemObject.Index = iIndeX : tmpMyCmdItemObject.DisplayName = "Store" : tmpMyCmdItemObject.Switch = "store=" : tmpMyCmdItemObject.InputControlType = alnerel.Declarations.InputControlTypeEnum.ComboBox
         ' Two store entries, active and persistent. The bound 1 and Count 2 have to be changed
         ' together.
         tmpMyCmdItemObject.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {} : tmpMyCmdItemObject.ComboBoxItems.Count = 2

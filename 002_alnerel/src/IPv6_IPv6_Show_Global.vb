@@ -24,7 +24,7 @@ Module IPv6_IPv6_Show_Global
         CurrentSubItem_.Index = 0
         CurrentSubItem_.DisplayName = "Store"
         CurrentSubItem_.Switch = "store="
-        CurrentSubItem_.InputControlType = alnerel.Declarations.MyItemTypeEnum.ComboBoxYPE
+        CurrentSubItem_.InputControlType = alnerel.Declarations.InputControlTypeEnum.ComboBox
         CurrentSubItem_.AutoQuote = True
         CurrentSubItem_.ConcatenateTextValueToPrevText = True
         CurrentSubItem_.PermanentBgColor = alnerel.Declarations.globalItemGroup_1_BackgroundColoR_

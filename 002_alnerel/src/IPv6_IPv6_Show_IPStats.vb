@@ -19,7 +19,7 @@ Module IPv6_IPv6_Show_IPStats
             mcmdItem.DisplayName = "Refresh Rate"
             mcmdItem.Switch = "rr="
             mcmdItem.Index = index
-            mcmdItem.InputControlType = inputControlType.textType
+            mcmdItem.InputControlType = InputControlTypeEnum.TextBox
             mcmdItem.ConcatenateTextValueToPrevText = True
             mcmdItem.AutoQuote = True
             mcmdItem.SyntaxPosition = syntaxposition

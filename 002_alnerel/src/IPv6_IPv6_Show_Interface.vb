@@ -34,7 +34,7 @@ Module IPv6_IPv6_Show_Interface
             mcmdItem.DisplayName = "Refresh Rate"
             mcmdItem.Switch = "rr="
             mcmdItem.Index = index
-            mcmdItem.InputControlType = inputControlType.textType
+            mcmdItem.InputControlType = InputControlTypeEnum.TextBox
             mcmdItem.ConcatenateTextValueToPrevText = True
             mcmdItem.AutoQuote = True
             mcmdItem.SyntaxPosition = syntaxposition
@@ -50,7 +50,7 @@ Module IPv6_IPv6_Show_Interface
             mcmdItem.Index = index
             mcmdItem.DisplayName = "Display Level"
             mcmdItem.Switch = "level="
-            mcmdItem.InputControlType = inputControlType.comboboxType
+            mcmdItem.InputControlType = InputControlTypeEnum.ComboBox
             ' An upper bound of 1 gives exactly two slots, which matches Count. Adding a choice
             ' means changing both.
             mcmdItem.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
@@ -74,7 +74,7 @@ Module IPv6_IPv6_Show_Interface
             mcmdItem.Index = index
             mcmdItem.DisplayName = "Store"
             mcmdItem.Switch = "store="
-            mcmdItem.InputControlType = inputControlType.comboboxType
+            mcmdItem.InputControlType = InputControlTypeEnum.ComboBox
             mcmdItem.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
             mcmdItem.ComboBoxItems.Count = 2
             'first

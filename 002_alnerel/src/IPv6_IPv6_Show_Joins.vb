@@ -26,9 +26,9 @@ Module IPv6_IPv6_Show_Joins
             .Index = 0
             .DisplayName = "Interface"
             .Switch = "interface="
-            .InputControlType = inputControlType.textType
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.NicName
-            .SharedValuesGroupIndex = SharedValuesGroup.NicNames
+            .SharedValuesGroupIndex = SharedValuesGroupStruct.NicName
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -45,7 +45,7 @@ Module IPv6_IPv6_Show_Joins
             .Index = 1
             .DisplayName = "Display Level"
             .Switch = "level="
-            .InputControlType = inputControlType.comboboxType
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

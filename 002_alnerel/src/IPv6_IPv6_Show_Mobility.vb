@@ -22,7 +22,7 @@ Module IPv6_IPv6_Show_Mobility
             .Index = 0
             .DisplayName = "Store"
             .Switch = "store="
-            .InputControlType = inputControlType.comboboxType
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

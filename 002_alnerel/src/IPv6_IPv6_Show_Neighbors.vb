@@ -36,7 +36,7 @@ Module IPv6_IPv6_Show_Neighbors
             mcmdItem.Index = index
             mcmdItem.DisplayName = "IPv6 Address Of Neighbor"
             mcmdItem.Switch = "address="
-            mcmdItem.InputControlType = inputControlType.textType
+            mcmdItem.InputControlType = InputControlTypeEnum.TextBox
             mcmdItem.ConcatenateTextValueToPrevText = True
             mcmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             mcmdItem.SyntaxPosition = syntaxposition
@@ -49,7 +49,7 @@ Module IPv6_IPv6_Show_Neighbors
             mcmdItem.Index = index
             mcmdItem.DisplayName = "Sub-interface LUID"
             mcmdItem.Switch = "subinterface="
-            mcmdItem.InputControlType = inputControlType.textType
+            mcmdItem.InputControlType = InputControlTypeEnum.TextBox
             mcmdItem.ConcatenateTextValueToPrevText = True
             mcmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             mcmdItem.SyntaxPosition = syntaxposition
@@ -63,7 +63,7 @@ Module IPv6_IPv6_Show_Neighbors
             mcmdItem.Index = index
             mcmdItem.DisplayName = "Display Level"
             mcmdItem.Switch = "level="
-            mcmdItem.InputControlType = inputControlType.comboboxType
+            mcmdItem.InputControlType = InputControlTypeEnum.ComboBox
             ' The upper bound of 1 gives two slots, one for normal and one for verbose. Count must
             ' stay equal to the slot count.
             mcmdItem.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
@@ -87,7 +87,7 @@ Module IPv6_IPv6_Show_Neighbors
             mcmdItem.Index = index
             mcmdItem.DisplayName = "Store"
             mcmdItem.Switch = "store="
-            mcmdItem.InputControlType = inputControlType.comboboxType
+            mcmdItem.InputControlType = InputControlTypeEnum.ComboBox
             mcmdItem.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
             mcmdItem.ComboBoxItems.Count = 2
             'first

@@ -26,7 +26,7 @@ Module IPv6_IPv6_Show_PotentialRouters
             mcmdItem.Index = index
             mcmdItem.DisplayName = "Display Level"
             mcmdItem.Switch = "level="
-            mcmdItem.InputControlType = inputControlType.comboboxType
+            mcmdItem.InputControlType = InputControlTypeEnum.ComboBox
             mcmdItem.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
             mcmdItem.ComboBoxItems.Count = 2
             'first

@@ -20,7 +20,7 @@ Module IPv6_IPv6_Show_PrefixPolicy
             mcmdItem.Index = index
             mcmdItem.DisplayName = "Store"
             mcmdItem.Switch = "store="
-            mcmdItem.InputControlType = inputControlType.comboboxType
+            mcmdItem.InputControlType = InputControlTypeEnum.ComboBox
             ' The upper bound of 1 allocates two slots, one for active and one for persistent.
             ' Count must match the slot count.
             mcmdItem.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}

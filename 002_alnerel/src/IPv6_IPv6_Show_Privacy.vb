@@ -34,7 +34,7 @@ Module IPv6_IPv6_Show_Privacy
         y.DisplayName = "Store"
         y.Switch = "store="
 
-        y.InputControlType = ClsTypes.enumInputControlTypes.iCOMBOBOX_
+        y.InputControlType = InputControlTypeEnum.ComboBox
         y.AutoQuote = True
         y.ConcatenateTextValueToPrevText = True
         y.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_

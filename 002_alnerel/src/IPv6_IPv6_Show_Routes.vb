@@ -30,7 +30,7 @@ Module IPv6_IPv6_Show_Routes
         y.Index = 0
         y.DisplayName = "Display Level"
         y.Switch = "level="
-        y.InputControlType = ClsTypes.enumInputControlTypes.iCOMBOBOX_
+        y.InputControlType = InputControlTypeEnum.ComboBox
         y.AutoQuote = True
         y.ConcatenateTextValueToPrevText = True
         y.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -60,7 +60,7 @@ Module IPv6_IPv6_Show_Routes
         I_.DisplayName = "Store"
         I_.Switch = "store="
 
-        I_.InputControlType = ClsTypes.enumInputControlTypes.iCOMBOBOX_
+        I_.InputControlType = InputControlTypeEnum.ComboBox
         I_.AutoQuote = True
         I_.ConcatenateTextValueToPrevText = True
         I_.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_

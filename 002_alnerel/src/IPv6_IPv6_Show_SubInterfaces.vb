@@ -40,7 +40,7 @@ Module IPv6_IPv6_Show_SubInterfaces
         x.DisplayName = "Sub-interface LUID"
         x.Switch = "subinterface="
         x.Index = y
-        x.InputControlType = ClsTypes.enumInputControlTypes.iTEXTBOX_
+        x.InputControlType = InputControlTypeEnum.TextBox
         x.ConcatenateTextValueToPrevText = True
         x.AutoQuote = True
         x.SyntaxPosition = z
@@ -57,7 +57,7 @@ Module IPv6_IPv6_Show_SubInterfaces
         x.Index = y
         x.DisplayName = "Display Level"
         x.Switch = "level="
-        x.InputControlType = ClsTypes.enumInputControlTypes.iCOMBOBOX_
+        x.InputControlType = InputControlTypeEnum.ComboBox
         ' Two option slots, 0 and 1, which matches Count = 2.
         x.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         x.ComboBoxItems.Count = 2
@@ -82,7 +82,7 @@ Module IPv6_IPv6_Show_SubInterfaces
         x.Index = y
         x.DisplayName = "Store"
         x.Switch = "store="
-        x.InputControlType = ClsTypes.enumInputControlTypes.iCOMBOBOX_
+        x.InputControlType = InputControlTypeEnum.ComboBox
         x.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         x.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)

@@ -21,7 +21,7 @@ Module ISATAP_Set_Router
         ' The switch ends in "=" and ConcatenateTextValueToPrevText is set, so the typed or chosen
         ' value follows it directly.
         o.Switch = "name="
-        o.InputControlType = ControlType.TextBoxWithItem
+        o.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' One combo slot at index 0, matching Count 1.
         ReDim o.ComboBoxItems.Item(0)
         o.ComboBoxItems.Count = 1
@@ -41,7 +41,7 @@ Module ISATAP_Set_Router
         o.Index = m_TotalItems
         o.DisplayName = "State"
         o.Switch = "state="
-        o.InputControlType = ControlType.TextBoxWithItem
+        o.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Three slots, bounds 0 to 2, for the three choices. The bound and Count must change
         ' together when a choice is added.
         ReDim o.ComboBoxItems.Item(2)
@@ -65,7 +65,7 @@ Module ISATAP_Set_Router
         o.DisplayName = "Resolution Interval (Minutes)"
         o.Switch = "interval="
         ' A plain text box with no choices, so no combo slots are allocated.
-        o.InputControlType = ControlType.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         o.SyntaxPosition = SyntaxPosition

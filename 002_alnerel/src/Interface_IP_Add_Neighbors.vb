@@ -37,7 +37,7 @@ Module Interface_IP_Add_Neighbors
                 .Switch = "address="
                 ' Address and neighbor are required and, unlike the name fields elsewhere, are not
                 ' auto-quoted.
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -52,7 +52,7 @@ Module Interface_IP_Add_Neighbors
                 .Index = ItemIndex
                 .DisplayName = "Link Layer Address Of Neighbor"
                 .Switch = "neighbor="
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -67,7 +67,7 @@ Module Interface_IP_Add_Neighbors
                 .Index = ItemIndex
                 .DisplayName = "LUID of Sub-interface"
                 .Switch = "subinterface="
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = SyntaxPos
@@ -81,7 +81,7 @@ Module Interface_IP_Add_Neighbors
                 .Index = ItemIndex
                 .DisplayName = "Store"
                 .Switch = "store="
-                .InputControlType = InputControlTypeStruct.DropDownCombo
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' ReDim 1 and Count 2 size the list for the two store choices. Keep them in step
                 ' if a choice is added.
                 ReDim .ComboBoxItems.Item(1)

@@ -24,7 +24,7 @@ Module Interface_IP_Set_Compartment
             tempItem.DisplayName = "Compartment ID"
             tempItem.Switch = "compartment="
             tempItem.Index = arrItemCount
-            tempItem.InputControlType = MyCommandTypeEnum.Textbox '"Textbox"
+            tempItem.InputControlType = InputControlTypeEnum.TextBox '"Textbox"
             ' Only the compartment ID is marked required. The other options are optional.
             tempItem.IsRequired = True
             tempItem.ConcatenateTextValueToPrevText = True
@@ -40,7 +40,7 @@ Module Interface_IP_Set_Compartment
             tempItem.DisplayName = "Default Hop Limit"
             tempItem.Switch = "defaultcurhoplimit="
             tempItem.Index = arrItemCount
-            tempItem.InputControlType = MyCommandTypeEnum.Textbox
+            tempItem.InputControlType = InputControlTypeEnum.TextBox
             tempItem.ConcatenateTextValueToPrevText = True
             tempItem.AutoQuote = True
             tempItem.SyntaxPosition = syntaxPos

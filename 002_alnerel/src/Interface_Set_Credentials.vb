@@ -22,7 +22,7 @@ Module Interface_Set_Credentials
                 .Index = 0
                 .DisplayName = "Interface Name"
                 .Switch = "name="
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True
@@ -36,7 +36,7 @@ Module Interface_Set_Credentials
                 .Index = 1
                 .DisplayName = "User"
                 .Switch = "user="
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True
@@ -49,7 +49,7 @@ Module Interface_Set_Credentials
                 .Index = 2
                 .DisplayName = "Domain"
                 .Switch = "domain="
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True
@@ -61,7 +61,7 @@ Module Interface_Set_Credentials
                 .Index = 3
                 .DisplayName = "Password"
                 .Switch = "password="
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' IsPassword marks this as a password entry, and AutoQuote still wraps whatever is
                 ' typed.
                 .IsPassword = True

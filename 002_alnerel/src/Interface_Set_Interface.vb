@@ -19,7 +19,7 @@ Module Interface_Set_Interface
                 .Index = 0
                 .DisplayName = "Name"
                 .Switch = "name="
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' This uses the NicName browse type, the same one the show interface name field
                 ' uses.
@@ -37,7 +37,7 @@ Module Interface_Set_Interface
                 .Index = 1
                 .DisplayName = "Administer"
                 .Switch = "admin="
-                .InputControlType = InputControlTypeStruct.DropDownCombo
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' The list has two entries, so ReDim 1 and Count 2 must change together. Switch is
                 ' what reaches the command line, and DisplayName is the visible label.
                 ReDim .ComboBoxItems.Item(1)
@@ -61,7 +61,7 @@ Module Interface_Set_Interface
                 .Index = 2
                 .DisplayName = "Connect"
                 .Switch = "connect="
-                .InputControlType = InputControlTypeStruct.DropDownCombo
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Count = 2
                 .ComboBoxItems.Item(0).DisplayName = "Connected"
@@ -82,7 +82,7 @@ Module Interface_Set_Interface
                 .DisplayName = "New Name"
                 .Switch = "newname="
                 ' New name is the only optional field in this menu apart from help.
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True

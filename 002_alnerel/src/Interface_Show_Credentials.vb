@@ -21,7 +21,7 @@ Module Interface_Show_Credentials
                 .Index = 0
                 .DisplayName = "Interface Name"
                 .Switch = "name="
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True

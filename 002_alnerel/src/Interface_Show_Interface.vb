@@ -21,7 +21,7 @@ Module Interface_Show_Interface
                 .Index = 0
                 .DisplayName = "Interface Name"
                 .Switch = "name="
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' This uses the same NicName browse type as set interface, so both name fields are
                 ' browsed the same way.

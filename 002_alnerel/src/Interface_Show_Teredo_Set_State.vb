@@ -29,7 +29,7 @@ Module Interface_Show_Teredo_Set_State
             mm.DisplayName = "Type"
             mm.Switch = "type="
             mm.Index = i
-            mm.InputControlType = ControlType.ComboBoxKeyValue
+            mm.InputControlType = InputControlTypeEnum.ComboBox
             ' Four slots (upper bound 3). Count must match, and four DisplayName/Switch pairs
             ' follow.
             mm.ComboBoxItems.Item = New MyComboBoxItemStruct(3) {}
@@ -61,7 +61,7 @@ Module Interface_Show_Teredo_Set_State
             mm.DisplayName = "Server name (Host name/IPv4 Address)"
             mm.Switch = "servername="
             mm.Index = i
-            mm.InputControlType = ControlType.ComboBoxKeyValue
+            mm.InputControlType = InputControlTypeEnum.ComboBox
             ' One slot and Count 1, so "default" is the only prepared entry.
             mm.ComboBoxItems.Item = New MyComboBoxItemStruct(0) {}
             mm.ComboBoxItems.Count = 1
@@ -81,7 +81,7 @@ Module Interface_Show_Teredo_Set_State
             mm.Switch = "refreshinterval="
             mm.Index = i
             ' A plain text box, so no combo entries are prepared for this parameter.
-            mm.InputControlType = ControlType.TextBox
+            mm.InputControlType = InputControlTypeEnum.TextBox
             mm.ConcatenateTextValueToPrevText = True
             mm.SyntaxPosition = syntaxpos
             mm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -94,7 +94,7 @@ Module Interface_Show_Teredo_Set_State
             mm.DisplayName = "Client UDP Port"
             mm.Switch = "clientport="
             mm.Index = i
-            mm.InputControlType = ControlType.TextBox
+            mm.InputControlType = InputControlTypeEnum.TextBox
             mm.ConcatenateTextValueToPrevText = True
             mm.SyntaxPosition = syntaxpos
             mm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -107,7 +107,7 @@ Module Interface_Show_Teredo_Set_State
             mm.DisplayName = "server virtual IP"
             mm.Switch = "servervirtualip="
             mm.Index = i
-            mm.InputControlType = ControlType.ComboBoxKeyValue
+            mm.InputControlType = InputControlTypeEnum.ComboBox
             mm.ComboBoxItems.Item = New MyComboBoxItemStruct(0) {}
             mm.ComboBoxItems.Count = 1
             Call IncrementComboIndex(True, True)
@@ -125,7 +125,7 @@ Module Interface_Show_Teredo_Set_State
             mm.DisplayName = "Super Node (Host name/IPv4 Address)"
             mm.Switch = "supernode="
             mm.Index = i
-            mm.InputControlType = ControlType.ComboBoxKeyValue
+            mm.InputControlType = InputControlTypeEnum.ComboBox
             mm.ComboBoxItems.Item = New MyComboBoxItemStruct(0) {}
             mm.ComboBoxItems.Count = 1
             Call IncrementComboIndex(True, True)

@@ -32,7 +32,7 @@ Module Interface_TCP_Set_Global
         ' The switch ends in "=" because the chosen value is joined straight onto it, giving for
         ' example rss=enabled.
         TempItem.Switch = "rss="
-        TempItem.InputControlType = MyInputControlType.ComboBox
+        TempItem.InputControlType = InputControlTypeEnum.ComboBox
         ' An upper bound of 2 gives slots 0 to 2. The bound and Count must change together when a
         ' value is added or removed.
         ReDim TempItem.ComboBoxItems.Item(2)
@@ -79,7 +79,7 @@ Module Interface_TCP_Set_Global
         ' Second option, at index 1 and position 7.
         TempItem.DisplayName = "Chimney Off load"
         TempItem.Switch = "chimney="
-        TempItem.InputControlType = MyInputControlType.ComboBox
+        TempItem.InputControlType = InputControlTypeEnum.ComboBox
         ReDim TempItem.ComboBoxItems.Item(2)
         TempItem.ComboBoxItems.Count = 3
 
@@ -113,7 +113,7 @@ Module Interface_TCP_Set_Global
         TempItem.Index = ItemIndex
         TempItem.DisplayName = "Automatic Tuning Level"
         TempItem.Switch = "autotuninglevel="
-        TempItem.InputControlType = MyInputControlType.ComboBox
+        TempItem.InputControlType = InputControlTypeEnum.ComboBox
         ' This option has five values, so the bound is 4 and Count is 5.
         ReDim TempItem.ComboBoxItems.Item(4)
         TempItem.ComboBoxItems.Count = 5
@@ -153,7 +153,7 @@ Module Interface_TCP_Set_Global
         TempItem.Index = ItemIndex
         TempItem.DisplayName = "Congestion Provider"
         TempItem.Switch = "congestionprovider="
-        TempItem.InputControlType = MyInputControlType.ComboBox
+        TempItem.InputControlType = InputControlTypeEnum.ComboBox
         ReDim TempItem.ComboBoxItems.Item(2)
         TempItem.ComboBoxItems.Count = 3
 
@@ -185,7 +185,7 @@ Module Interface_TCP_Set_Global
         TempItem.Index = ItemIndex
         TempItem.DisplayName = "Net DMA"
         TempItem.Switch = "netdma="
-        TempItem.InputControlType = MyInputControlType.ComboBox
+        TempItem.InputControlType = InputControlTypeEnum.ComboBox
         TempItem.AutoQuote = True
 
         ' The values below go through SetComboBoxData with one IncrementComboIndex call each,
@@ -214,7 +214,7 @@ Module Interface_TCP_Set_Global
         TempItem.Index = ItemIndex
         TempItem.DisplayName = "DCA"
         TempItem.Switch = "dca="
-        TempItem.InputControlType = MyInputControlType.ComboBox
+        TempItem.InputControlType = InputControlTypeEnum.ComboBox
         TempItem.AutoQuote = True
 
         IncrementComboIndex(True, True)
@@ -240,7 +240,7 @@ Module Interface_TCP_Set_Global
         TempItem.Index = ItemIndex
         TempItem.DisplayName = "ECN Capability"
         TempItem.Switch = "ecncapability="
-        TempItem.InputControlType = MyInputControlType.ComboBox
+        TempItem.InputControlType = InputControlTypeEnum.ComboBox
         ReDim TempItem.ComboBoxItems.Item(2)
         TempItem.ComboBoxItems.Count = 3
 
@@ -272,7 +272,7 @@ Module Interface_TCP_Set_Global
         TempItem.Index = ItemIndex
         TempItem.DisplayName = "Time Stamps"
         TempItem.Switch = "timestamps="
-        TempItem.InputControlType = MyInputControlType.ComboBox
+        TempItem.InputControlType = InputControlTypeEnum.ComboBox
         ReDim TempItem.ComboBoxItems.Item(2)
         TempItem.ComboBoxItems.Count = 3
 
@@ -306,7 +306,7 @@ Module Interface_TCP_Set_Global
         TempItem.Switch = "initialrto="
         ' Free text instead of a list, so no combo slots are set up. The typed value follows
         ' "initialrto=" directly.
-        TempItem.InputControlType = MyInputControlType.TextBox
+        TempItem.InputControlType = InputControlTypeEnum.TextBox
         TempItem.AutoQuote = True
 
         TempItem.ConcatenateTextValueToPrevText = True
@@ -326,7 +326,7 @@ Module Interface_TCP_Set_Global
         TempItem.Index = ItemIndex
         TempItem.DisplayName = "recieve segment coalescing"
         TempItem.Switch = "rsc="
-        TempItem.InputControlType = MyInputControlType.ComboBox
+        TempItem.InputControlType = InputControlTypeEnum.ComboBox
         TempItem.AutoQuote = True
 
         IncrementComboIndex(True, True)
@@ -352,7 +352,7 @@ Module Interface_TCP_Set_Global
         TempItem.Index = ItemIndex
         TempItem.DisplayName = "non sack RTT resiliency"
         TempItem.Switch = "nonsackrttresiliency="
-        TempItem.InputControlType = MyInputControlType.ComboBox
+        TempItem.InputControlType = InputControlTypeEnum.ComboBox
         TempItem.AutoQuote = True
 
         IncrementComboIndex(True, True)
@@ -379,7 +379,7 @@ Module Interface_TCP_Set_Global
         TempItem.DisplayName = "max SYN retransmissions"
         TempItem.Switch = "maxsynretransmissions="
         ' Also free text. The typed count follows "maxsynretransmissions=".
-        TempItem.InputControlType = MyInputControlType.TextBox
+        TempItem.InputControlType = InputControlTypeEnum.TextBox
         TempItem.AutoQuote = True
 
         TempItem.ConcatenateTextValueToPrevText = True

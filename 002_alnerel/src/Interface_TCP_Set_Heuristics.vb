@@ -24,7 +24,7 @@ Module Interface_TCP_Set_Heuristics
         TempItem.Index = ItemIndex
         TempItem.DisplayName = "windows scaling heuristics"
         TempItem.Switch = "wsh="
-        TempItem.InputControlType = MyInputControlType.ComboBox
+        TempItem.InputControlType = InputControlTypeEnum.ComboBox
         TempItem.AutoQuote = True
 
         ' Must come before this option's SetComboBoxData lines, which take their slots from the
@@ -53,7 +53,7 @@ Module Interface_TCP_Set_Heuristics
         TempItem.DisplayName = "force window scaling"
         ' The value is appended straight after "forcews=", for example forcews=enabled.
         TempItem.Switch = "forcews="
-        TempItem.InputControlType = MyInputControlType.ComboBox
+        TempItem.InputControlType = InputControlTypeEnum.ComboBox
         TempItem.AutoQuote = True
 
         IncrementComboIndex(True, True)

@@ -25,7 +25,7 @@ Module Interface_TCP_Set_Security
         TempItem.Index = ItemIndex
         TempItem.DisplayName = "memory pressure protection"
         TempItem.Switch = "mpp="
-        TempItem.InputControlType = MyInputControlType.ComboBox
+        TempItem.InputControlType = InputControlTypeEnum.ComboBox
         TempItem.AutoQuote = True
 
         ' Must come before this option's SetComboBoxData lines, which take their slots from the
@@ -55,7 +55,7 @@ Module Interface_TCP_Set_Security
         TempItem.Switch = "startport="
         ' Free text with no combo slots. The typed port follows "startport=" directly because the
         ' value is appended to the text before it.
-        TempItem.InputControlType = MyInputControlType.TextBox
+        TempItem.InputControlType = InputControlTypeEnum.TextBox
         TempItem.AutoQuote = True
 
         TempItem.ConcatenateTextValueToPrevText = True
@@ -75,7 +75,7 @@ Module Interface_TCP_Set_Security
         TempItem.DisplayName = "number of ports"
         TempItem.Switch = "numberofports="
         ' Free text like startport. The typed count follows "numberofports=".
-        TempItem.InputControlType = MyInputControlType.TextBox
+        TempItem.InputControlType = InputControlTypeEnum.TextBox
         TempItem.AutoQuote = True
 
         TempItem.ConcatenateTextValueToPrevText = True
@@ -94,7 +94,7 @@ Module Interface_TCP_Set_Security
         TempItem.Index = ItemIndex
         TempItem.DisplayName = "profile usage for memory"
         TempItem.Switch = "profiles="
-        TempItem.InputControlType = MyInputControlType.ComboBox
+        TempItem.InputControlType = InputControlTypeEnum.ComboBox
         TempItem.AutoQuote = True
 
         ' Same ordering rule as for mpp: this call comes before the value lines of this option.

@@ -22,7 +22,7 @@ Module Interface_TCP_Set_Supplemental
         aNewItem.Index = cIData
         aNewItem.DisplayName = "template"
         aNewItem.Switch = "template="
-        aNewItem.InputControlType = ctrlDropDownList
+        aNewItem.InputControlType = InputControlTypeEnum.ComboBox
         ' Only the template entry is marked required in this list.
         aNewItem.IsRequired = True
         aNewItem.AutoQuote = True
@@ -50,7 +50,7 @@ Module Interface_TCP_Set_Supplemental
         aNewItem.Index = cIData
         aNewItem.DisplayName = "retransmission timeout"
         aNewItem.Switch = "minrto="
-        aNewItem.InputControlType = ctrlTextBox
+        aNewItem.InputControlType = InputControlTypeEnum.TextBox
         aNewItem.AutoQuote = True
         aNewItem.ConcatenateTextValueToPrevText = True
         aNewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -65,7 +65,7 @@ Module Interface_TCP_Set_Supplemental
         aNewItem.Index = cIData
         aNewItem.DisplayName = "initial congestion window"
         aNewItem.Switch = "icw="
-        aNewItem.InputControlType = ctrlTextBox
+        aNewItem.InputControlType = InputControlTypeEnum.TextBox
         aNewItem.AutoQuote = True
         aNewItem.ConcatenateTextValueToPrevText = True
         aNewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -80,7 +80,7 @@ Module Interface_TCP_Set_Supplemental
         aNewItem.Index = cIData
         aNewItem.DisplayName = "congestion provider"
         aNewItem.Switch = "congestionprovider="
-        aNewItem.InputControlType = ctrlDropDownList
+        aNewItem.InputControlType = InputControlTypeEnum.ComboBox
         aNewItem.AutoQuote = True
         ' A new list starts here, so the starting call is repeated before its first item.
         Declarations.IncrementComboIndex(True, True)
@@ -101,7 +101,7 @@ Module Interface_TCP_Set_Supplemental
         aNewItem.Index = cIData
         aNewItem.DisplayName = "congestion window restart"
         aNewItem.Switch = "enablecwndrestart="
-        aNewItem.InputControlType = ctrlDropDownList
+        aNewItem.InputControlType = InputControlTypeEnum.ComboBox
         aNewItem.AutoQuote = True
         Declarations.IncrementComboIndex(True, True)
         SetComboBoxData(aNewItem.ComboBoxItems, "Enabled", "enabled", Declarations.IncrementComboIndex)
@@ -121,7 +121,7 @@ Module Interface_TCP_Set_Supplemental
         aNewItem.Index = cIData
         aNewItem.DisplayName = "delayed ack timeout"
         aNewItem.Switch = "delayedacktimeout="
-        aNewItem.InputControlType = ctrlTextBox
+        aNewItem.InputControlType = InputControlTypeEnum.TextBox
         aNewItem.AutoQuote = True
         aNewItem.ConcatenateTextValueToPrevText = True
         aNewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -18,7 +18,7 @@ Module Interface_TCP_Show_ChimneyApp
         aNewItem.Index = cIData
         aNewItem.DisplayName = "Display Level"
         aNewItem.Switch = "level="
-        aNewItem.InputControlType = ctrlDropDownList
+        aNewItem.InputControlType = InputControlTypeEnum.ComboBox
         ' Two slots, at indices 0 and 1. Count must match the array length, so adding a level
         ' means enlarging both.
         aNewItem.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}

@@ -19,7 +19,7 @@ Module Interface_TCP_Show_ChimneyStats
         aNewItem.Index = cIData
         aNewItem.DisplayName = "interface"
         aNewItem.Switch = "interface="
-        aNewItem.InputControlType = ctrlTextBox
+        aNewItem.InputControlType = InputControlTypeEnum.TextBox
         ' The NicName browse type is paired with a text box input, so the value still ends up as
         ' text after "interface=".
         aNewItem.BrowseDialogType = BrowseDialogTypeStruct.NicName

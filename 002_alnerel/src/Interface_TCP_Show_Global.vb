@@ -20,7 +20,7 @@ Module Interface_TCP_Show_Global
         aNewItem.Index = cIData
         aNewItem.DisplayName = "Store"
         aNewItem.Switch = "store="
-        aNewItem.InputControlType = ctrlDropDownList
+        aNewItem.InputControlType = InputControlTypeEnum.ComboBox
         ' Two slots, for active and persistent. The array length and Count must change together.
         aNewItem.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         aNewItem.ComboBoxItems.Count = 2

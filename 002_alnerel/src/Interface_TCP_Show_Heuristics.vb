@@ -20,7 +20,7 @@ Module Interface_TCP_Show_Heuristics
         aNewItem.Index = cIData
         aNewItem.DisplayName = "heuristics"
         aNewItem.Switch = "heuristics="
-        aNewItem.InputControlType = ctrlDropDownList
+        aNewItem.InputControlType = InputControlTypeEnum.ComboBox
         aNewItem.AutoQuote = True
         ' Called before the list so that both SetComboBoxData calls below get their indices from
         ' the same starting call.

@@ -20,7 +20,7 @@ Module Interface_TCP_Show_Supplemental
         aNewItem.Index = cIData
         aNewItem.DisplayName = "template"
         aNewItem.Switch = "template="
-        aNewItem.InputControlType = ctrlDropDownList
+        aNewItem.InputControlType = InputControlTypeEnum.ComboBox
         aNewItem.AutoQuote = True
         ' Called before the list so that the five template choices below get their indices from
         ' the same starting call.

@@ -20,7 +20,7 @@ Module Interface_TCP_Show_SupplementalPorts
         aNewItem.DisplayName = "Level of display"
         aNewItem.Switch = "level="
         aNewItem.SharedValuesGroupIndex = 44
-        aNewItem.InputControlType = ctrlDropDownList
+        aNewItem.InputControlType = InputControlTypeEnum.ComboBox
         ' Two slots, for normal and verbose. Count must match the array length.
         aNewItem.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         aNewItem.ComboBoxItems.Count = 2

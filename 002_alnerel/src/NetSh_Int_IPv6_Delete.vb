@@ -46,7 +46,7 @@ Module IPv6_IPv6_Delete_Address
             ' is on. An adapter name containing spaces, such as Ethernet 2, stays one argument:
             ' interface="Ethernet 2".
             .Switch = "interface="
-            .InputControlType = InputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .BrowseDialogType = BrowseDialogTypeStruct.NicName
             ' Group 43 is also used by the interface item of delete destinationcache. Keep the two
@@ -68,7 +68,7 @@ Module IPv6_IPv6_Delete_Address
             .Index = 1
             .DisplayName = "IPv6 Address"
             .Switch = "address="
-            .InputControlType = InputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .IsRequired = True
@@ -82,7 +82,7 @@ Module IPv6_IPv6_Delete_Address
             .Index = 2
             .DisplayName = "Store"
             .Switch = "store="
-            .InputControlType = InputControlType.DropDownList
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
 
@@ -151,7 +151,7 @@ Module IPv6_IPv6_Delete_DestinationCache
             .Index = 0
             .DisplayName = "Interface"
             .Switch = "interface="
-            .InputControlType = InputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Same shared values group as the interface item of delete address.
             .SharedValuesGroupIndex = 43
             .AutoQuote = True
@@ -169,7 +169,7 @@ Module IPv6_IPv6_Delete_DestinationCache
             .Index = 1
             .DisplayName = "Sub-Interface LUID"
             .Switch = "subinterface="
-            .InputControlType = InputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -183,7 +183,7 @@ Module IPv6_IPv6_Delete_DestinationCache
             .Index = 2
             .DisplayName = "IPv6 Address"
             .Switch = "address="
-            .InputControlType = InputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -426,7 +426,7 @@ Module NetIO_Add_BindingFilter
         [MyCommandItem].Index = j
         [MyCommandItem].DisplayName = "network programming interface (GUID/Name)"
         [MyCommandItem].Switch = "npi="
-        [MyCommandItem].InputControlType = Declarations.eInputControlType.eTextBox
+        [MyCommandItem].InputControlType = Declarations.InputControlTypeEnum.TextBox
         ' The three GUID/Name fields are required. Type and Store are not, and their option text
         ' marks which value is the default.
         [MyCommandItem].IsRequired = True
@@ -445,7 +445,7 @@ Module NetIO_Add_BindingFilter
         [MyCommandItem].Index = j
         [MyCommandItem].DisplayName = "Client (GUID/Name)"
         [MyCommandItem].Switch = "client="
-        [MyCommandItem].InputControlType = Declarations.eInputControlType.eTextBox
+        [MyCommandItem].InputControlType = Declarations.InputControlTypeEnum.TextBox
         [MyCommandItem].IsRequired = True
         [MyCommandItem].AutoQuote = True
         [MyCommandItem].ConcatenateTextValueToPrevText = True
@@ -462,7 +462,7 @@ Module NetIO_Add_BindingFilter
         [MyCommandItem].Index = j
         [MyCommandItem].DisplayName = "Provider (GUID/Name)"
         [MyCommandItem].Switch = "provider="
-        [MyCommandItem].InputControlType = Declarations.eInputControlType.eTextBox
+        [MyCommandItem].InputControlType = Declarations.InputControlTypeEnum.TextBox
         [MyCommandItem].IsRequired = True
         [MyCommandItem].AutoQuote = True
         [MyCommandItem].ConcatenateTextValueToPrevText = True
@@ -479,7 +479,7 @@ Module NetIO_Add_BindingFilter
         [MyCommandItem].Index = j
         [MyCommandItem].DisplayName = "Type"
         [MyCommandItem].Switch = "type="
-        [MyCommandItem].InputControlType = Declarations.eInputControlType.eComboBox
+        [MyCommandItem].InputControlType = Declarations.InputControlTypeEnum.ComboBox
         ' The two options use slots 0 and 1, so the upper bound is 1 and Count is 2. Adding an
         ' option means raising both numbers.
         ReDim [MyCommandItem].ComboBoxItems.Item(1)
@@ -505,7 +505,7 @@ Module NetIO_Add_BindingFilter
         [MyCommandItem].Index = j
         [MyCommandItem].DisplayName = "Store"
         [MyCommandItem].Switch = "store="
-        [MyCommandItem].InputControlType = Declarations.eInputControlType.eComboBox
+        [MyCommandItem].InputControlType = Declarations.InputControlTypeEnum.ComboBox
         ' The same sizing applies here: two options, upper bound 1, Count 2.
         ReDim [MyCommandItem].ComboBoxItems.Item(1)
         [MyCommandItem].ComboBoxItems.Count = 2

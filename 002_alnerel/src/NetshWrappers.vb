@@ -1,5 +1,12 @@
 Module WLAN_Connect
     ''' <summary>
+    ''' Shared-values group ids used by the netsh builders of this part: 43 is the interface (NIC)
+    ''' name group, the id that the sibling builders set literally.
+    ''' </summary>
+    Public Enum SharedValuesGroupStruct
+        NicName = 43
+    End Enum
+    ''' <summary>
     ''' Builds a new leaf collection on each call. The shared globalNextSyntaxPosition_ is advanced
     ''' by exactly one, and the per-entry positions after that are counted locally and never written
     ''' back.
@@ -28,7 +35,7 @@ Module WLAN_Connect
         tempCmdItm.Index = tempLastItemIndex
         tempCmdItm.DisplayName = "SSID/Wireless Network Name"
         tempCmdItm.Switch = "ssid="
-        tempCmdItm.InputControlType = InputControlTypeEnum.InputBox
+        tempCmdItm.InputControlType = InputControlTypeEnum.TextBox
         ' All three inputs in the connect list are marked IsRequired.
         tempCmdItm.IsRequired = True
         tempCmdItm.AutoQuote = True
@@ -45,7 +52,7 @@ Module WLAN_Connect
         tempCmdItm.Index = tempLastItemIndex
         tempCmdItm.DisplayName = "wireless profile name"
         tempCmdItm.Switch = "name="
-        tempCmdItm.InputControlType = InputControlTypeEnum.InputBox
+        tempCmdItm.InputControlType = InputControlTypeEnum.TextBox
         tempCmdItm.IsRequired = True
         tempCmdItm.AutoQuote = True
         tempCmdItm.ConcatenateTextValueToPrevText = True
@@ -62,7 +69,7 @@ Module WLAN_Connect
         ' The interface field in every list here sets both the shared values group and the browse
         ' dialog to NicName.
         tempCmdItm.SharedValuesGroupIndex = SharedValuesGroupStruct.NicName
-        tempCmdItm.InputControlType = InputControlTypeEnum.InputBox
+        tempCmdItm.InputControlType = InputControlTypeEnum.TextBox
         tempCmdItm.BrowseDialogType = BrowseDialogTypeStruct.NicName
         tempCmdItm.IsRequired = True
         tempCmdItm.AutoQuote = True
@@ -115,7 +122,7 @@ Module WLAN_Delete_Profile
         tempCmdItm.Index = tempLastItemIndex
         tempCmdItm.DisplayName = "profile name"
         tempCmdItm.Switch = "name="
-        tempCmdItm.InputControlType = InputControlTypeEnum.InputBox
+        tempCmdItm.InputControlType = InputControlTypeEnum.TextBox
         tempCmdItm.IsRequired = True
         tempCmdItm.AutoQuote = True
         tempCmdItm.ConcatenateTextValueToPrevText = True
@@ -130,7 +137,7 @@ Module WLAN_Delete_Profile
         tempCmdItm.DisplayName = "interface name"
         tempCmdItm.Switch = "interface="
         tempCmdItm.SharedValuesGroupIndex = SharedValuesGroupStruct.NicName
-        tempCmdItm.InputControlType = InputControlTypeEnum.InputBox
+        tempCmdItm.InputControlType = InputControlTypeEnum.TextBox
         tempCmdItm.BrowseDialogType = BrowseDialogTypeStruct.NicName
         tempCmdItm.AutoQuote = True
         tempCmdItm.ConcatenateTextValueToPrevText = True
@@ -242,7 +249,7 @@ Module WLAN_Disconnect
         tempCmdItm.DisplayName = "interface name"
         tempCmdItm.Switch = "interface="
         tempCmdItm.SharedValuesGroupIndex = SharedValuesGroupStruct.NicName
-        tempCmdItm.InputControlType = InputControlTypeEnum.InputBox
+        tempCmdItm.InputControlType = InputControlTypeEnum.TextBox
         tempCmdItm.BrowseDialogType = BrowseDialogTypeStruct.NicName
         tempCmdItm.AutoQuote = True
         tempCmdItm.ConcatenateTextValueToPrevText = True
@@ -290,7 +297,7 @@ Module WLAN_Export_Profile
         tempCmdItm.Index = tempLastItemIndex
         tempCmdItm.DisplayName = "folder"
         tempCmdItm.Switch = "folder="
-        tempCmdItm.InputControlType = InputControlTypeEnum.InputBox
+        tempCmdItm.InputControlType = InputControlTypeEnum.TextBox
         ' This uses a folder browse dialog instead of NicName, but the value is still typed into a
         ' plain InputBox.
         tempCmdItm.BrowseDialogType = BrowseDialogTypeStruct.Folder
@@ -306,7 +313,7 @@ Module WLAN_Export_Profile
         tempCmdItm.Index = tempLastItemIndex
         tempCmdItm.DisplayName = "profile name"
         tempCmdItm.Switch = "name="
-        tempCmdItm.InputControlType = InputControlTypeEnum.InputBox
+        tempCmdItm.InputControlType = InputControlTypeEnum.TextBox
         tempCmdItm.AutoQuote = True
         tempCmdItm.ConcatenateTextValueToPrevText = True
         tempCmdItm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -320,7 +327,7 @@ Module WLAN_Export_Profile
         tempCmdItm.DisplayName = "interface name"
         tempCmdItm.Switch = "interface="
         tempCmdItm.SharedValuesGroupIndex = SharedValuesGroupStruct.NicName
-        tempCmdItm.InputControlType = InputControlTypeEnum.InputBox
+        tempCmdItm.InputControlType = InputControlTypeEnum.TextBox
         tempCmdItm.BrowseDialogType = BrowseDialogTypeStruct.NicName
         tempCmdItm.AutoQuote = True
         tempCmdItm.ConcatenateTextValueToPrevText = True
@@ -369,7 +376,7 @@ Module WLAN_Set_AutoConfig
         tempCmdItm.Switch = "enabled="
         ' ComboBoxNoEdit restricts this field to the listed entries, which is why both choices
         ' must be added below.
-        tempCmdItm.InputControlType = InputControlTypeEnum.ComboBoxNoEdit
+        tempCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
         tempCmdItm.IsRequired = True
         ' IncrementComboIndex(True, True) is called before the entries. Each SetComboBoxData call
         ' then takes its index from IncrementComboIndex(False, False) as an argument, so the order
@@ -390,7 +397,7 @@ Module WLAN_Set_AutoConfig
         tempCmdItm.DisplayName = "interface name"
         tempCmdItm.Switch = "interface="
         tempCmdItm.SharedValuesGroupIndex = SharedValuesGroupStruct.NicName
-        tempCmdItm.InputControlType = InputControlTypeEnum.InputBox
+        tempCmdItm.InputControlType = InputControlTypeEnum.TextBox
         tempCmdItm.BrowseDialogType = BrowseDialogTypeStruct.NicName
         tempCmdItm.IsRequired = True
         tempCmdItm.AutoQuote = True
@@ -437,7 +444,7 @@ Module WLAN_Set_BlockedNetworks
         tempCmdItm.Index = tempLastItemIndex
         tempCmdItm.DisplayName = "display"
         tempCmdItm.Switch = "display="
-        tempCmdItm.InputControlType = InputControlTypeEnum.ComboBoxNoEdit
+        tempCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
         tempCmdItm.IsRequired = True
         ' The same combo index sequence as in the auto-config list is started again here before
         ' its two entries.
@@ -488,7 +495,7 @@ Module WLAN_Set_CreateAllUserProfile
         tempCmdItm.Index = tempLastItemIndex
         tempCmdItm.DisplayName = "enabled"
         tempCmdItm.Switch = "enabled="
-        tempCmdItm.InputControlType = InputControlTypeEnum.ComboBoxNoEdit
+        tempCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
         tempCmdItm.IsRequired = True
         ' The combo index sequence is started again before this list's own entries.
         IncrementComboIndex(True, True)
@@ -538,7 +545,7 @@ Module WLAN_Set_ProfileOrder
         tempCmdItm.Index = tempLastItemIndex
         tempCmdItm.DisplayName = "Profile Name"
         tempCmdItm.Switch = "name="
-        tempCmdItm.InputControlType = InputControlTypeEnum.InputBox
+        tempCmdItm.InputControlType = InputControlTypeEnum.TextBox
         tempCmdItm.IsRequired = True
         tempCmdItm.AutoQuote = True
         tempCmdItm.ConcatenateTextValueToPrevText = True
@@ -553,7 +560,7 @@ Module WLAN_Set_ProfileOrder
         tempCmdItm.DisplayName = "priority"
         tempCmdItm.Switch = "priority="
         ' Priority is free text in an InputBox, and nothing in this list restricts it to a number.
-        tempCmdItm.InputControlType = InputControlTypeEnum.InputBox
+        tempCmdItm.InputControlType = InputControlTypeEnum.TextBox
         tempCmdItm.IsRequired = True
         tempCmdItm.AutoQuote = True
         tempCmdItm.ConcatenateTextValueToPrevText = True
@@ -568,7 +575,7 @@ Module WLAN_Set_ProfileOrder
         tempCmdItm.DisplayName = "interface name"
         tempCmdItm.Switch = "interface="
         tempCmdItm.SharedValuesGroupIndex = SharedValuesGroupStruct.NicName
-        tempCmdItm.InputControlType = InputControlTypeEnum.InputBox
+        tempCmdItm.InputControlType = InputControlTypeEnum.TextBox
         tempCmdItm.BrowseDialogType = BrowseDialogTypeStruct.NicName
         tempCmdItm.IsRequired = True
         tempCmdItm.AutoQuote = True

@@ -19,7 +19,7 @@ Module Netsh_AAAA_Show_ServerSettings
                 .Index = 0
                 .DisplayName = "Output To File"
                 .Switch = "> "
-                .InputControlType = CommandInputControlType.textbox_normal_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True

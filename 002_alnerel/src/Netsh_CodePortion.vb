@@ -26,7 +26,7 @@ Module IPv6_IPv6_Add_6over4Tunnel
                 .Index = 0
                 .DisplayName = "Interface"
                 .Switch = "interface="
-                .InputControlType = InputControlType.InputControlType_FreeFormAstextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .SharedValuesGroupIndex = 43
@@ -43,7 +43,7 @@ Module IPv6_IPv6_Add_6over4Tunnel
                 .Index = 1
                 .DisplayName = "Local IPv4 Address"
                 .Switch = "localaddress="
-                .InputControlType = InputControlType.InputControlType_FreeFormAstextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -55,7 +55,7 @@ Module IPv6_IPv6_Add_6over4Tunnel
                 .Index = 2
                 .DisplayName = "Store"
                 .Switch = "store="
-                .InputControlType = InputControlType.InputControlType_ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -132,7 +132,7 @@ Module IPv6_IPv6_Add_Address
             syntaxPos += 1
             ipvsix.DisplayName = "IPv6 Address"
             ipvsix.Index = index
-            ipvsix.InputControlType = InputControlType.InputControlType_FreeFormAstextBox
+            ipvsix.InputControlType = InputControlTypeEnum.TextBox
             ipvsix.IsRequired = True
             ipvsix.ConcatenateTextValueToPrevText = True
             ipvsix.AutoQuote = True
@@ -148,7 +148,7 @@ Module IPv6_IPv6_Add_Address
             _type.Index = index
             _type.DisplayName = "Type"
             _type.Switch = "type="
-            _type.InputControlType = InputControlType.InputControlType_ComboBox
+            _type.InputControlType = InputControlTypeEnum.ComboBox
             ' Upper bound 1 means two choices, matching Count = 2.
             ReDim _type.ComboBoxItems.Item(1)
             _type.ComboBoxItems.Count = 2
@@ -174,7 +174,7 @@ Module IPv6_IPv6_Add_Address
             validLife.Index = index
             validLife.DisplayName = "Valid Life time"
             validLife.Switch = "validlifetime="
-            validLife.InputControlType = InputControlType.InputControlType_ComboBox
+            validLife.InputControlType = InputControlTypeEnum.ComboBox
             ' Upper bound 0 means a single choice, "infinite". Any other value has to be typed in.
             ReDim validLife.ComboBoxItems.Item(0)
             validLife.ComboBoxItems.Count = 1
@@ -193,7 +193,7 @@ Module IPv6_IPv6_Add_Address
             preferredLife.Index = index
             preferredLife.DisplayName = "Preferred Life time"
             preferredLife.Switch = "preferredlifetime="
-            preferredLife.InputControlType = InputControlType.InputControlType_ComboBox
+            preferredLife.InputControlType = InputControlTypeEnum.ComboBox
             ReDim preferredLife.ComboBoxItems.Item(0)
             preferredLife.ComboBoxItems.Count = 1
             IncrementComboIndex(True, True)
@@ -211,7 +211,7 @@ Module IPv6_IPv6_Add_Address
             _store.Index = index
             _store.DisplayName = "Store"
             _store.Switch = "store="
-            _store.InputControlType = InputControlType.InputControlType_ComboBox
+            _store.InputControlType = InputControlTypeEnum.ComboBox
             ReDim _store.ComboBoxItems.Item(1)
             _store.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)
@@ -231,7 +231,7 @@ Module IPv6_IPv6_Add_Address
             skipAssource.Index = index
             skipAssource.DisplayName = "skip as source"
             skipAssource.Switch = "skipassource="
-            skipAssource.InputControlType = InputControlType.InputControlType_ComboBox
+            skipAssource.InputControlType = InputControlTypeEnum.ComboBox
             ReDim skipAssource.ComboBoxItems.Item(1)
             skipAssource.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)
@@ -316,7 +316,7 @@ Module IPv6_IPv6_Add_DNS
             syntaxPos += 1
             ipvsix.DisplayName = "IPv6 Address"
             ipvsix.Index = _index
-            ipvsix.InputControlType = InputControlType.InputControlType_FreeFormAstextBox
+            ipvsix.InputControlType = InputControlTypeEnum.TextBox
             ipvsix.IsRequired = True
             ipvsix.ConcatenateTextValueToPrevText = True
             ipvsix.AutoQuote = True
@@ -333,7 +333,7 @@ Module IPv6_IPv6_Add_DNS
             index.Index = _index
             index.DisplayName = "Index"
             index.Switch = "index="
-            index.InputControlType = InputControlType.InputControlType_FreeFormAstextBox
+            index.InputControlType = InputControlTypeEnum.TextBox
             index.ConcatenateTextValueToPrevText = True
             index.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             index.SyntaxPosition = syntaxPos
@@ -346,7 +346,7 @@ Module IPv6_IPv6_Add_DNS
             validate.Index = _index
             validate.DisplayName = "Validate"
             validate.Switch = "validate="
-            validate.InputControlType = InputControlType.InputControlType_ComboBox
+            validate.InputControlType = InputControlTypeEnum.ComboBox
             validate.AutoQuote = True
             ' Choices are taken from yesNoCombO_ instead of being built here.
             validate.ComboBoxItems = yesNoCombO_
@@ -404,7 +404,7 @@ Module IPv6_IPv6_Add_PrefixPolicy
                 .Index = 0
                 .DisplayName = "Prefix"
                 .Switch = "prefix="
-                .InputControlType = InputControlType.InputControlType_FreeFormAstextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -417,7 +417,7 @@ Module IPv6_IPv6_Add_PrefixPolicy
                 .Index = 1
                 .DisplayName = "Precedence"
                 .Switch = "precedence="
-                .InputControlType = InputControlType.InputControlType_FreeFormAstextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -430,7 +430,7 @@ Module IPv6_IPv6_Add_PrefixPolicy
                 .Index = 2
                 .DisplayName = "Label"
                 .Switch = "label="
-                .InputControlType = InputControlType.InputControlType_FreeFormAstextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -442,7 +442,7 @@ Module IPv6_IPv6_Add_PrefixPolicy
                 .Index = 3
                 .DisplayName = "Store"
                 .Switch = "store="
-                .InputControlType = InputControlType.InputControlType_ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -20,7 +20,7 @@ Module Netsh_Execute
             With scriptfile
                 .Index = 0
                 .DisplayName = "Script File"
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 .AutoQuote = True
                 .IsRequired = True

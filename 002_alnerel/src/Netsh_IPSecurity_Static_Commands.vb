@@ -28,7 +28,7 @@ Module IPSecurity_Static_Delete_Filter
             .Index = 0
             .DisplayName = "Filter List"
             .Switch = "filterlist="
-            .InputControlType = enumInputControlType.nonCombo
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -42,7 +42,7 @@ Module IPSecurity_Static_Delete_Filter
             .Index = 1
             .DisplayName = "Source Address"
             .Switch = "srcaddr="
-            .InputControlType = enumInputControlType.nonCombo
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -56,7 +56,7 @@ Module IPSecurity_Static_Delete_Filter
             .Index = 2
             .DisplayName = "Source Mask"
             .Switch = "srcmask="
-            .InputControlType = enumInputControlType.nonCombo
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -73,7 +73,7 @@ Module IPSecurity_Static_Delete_Filter
             .Index = 3
             .DisplayName = "Destination Address"
             .Switch = "dstaddr="
-            .InputControlType = enumInputControlType.nonCombo
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -88,7 +88,7 @@ Module IPSecurity_Static_Delete_Filter
             .Index = 4
             .DisplayName = "Destination Mask"
             .Switch = "dstmask="
-            .InputControlType = enumInputControlType.nonCombo
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -101,7 +101,7 @@ Module IPSecurity_Static_Delete_Filter
             .Index = 5
             .DisplayName = "Protocol"
             .Switch = "protocol="
-            .InputControlType = enumInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' An upper bound of 4 gives five slots, matching Count = 5. Change both together when
             ' adding a protocol.
             .ComboBoxItems.Item = New MyComboBoxItemStruct(4) {}
@@ -128,7 +128,7 @@ Module IPSecurity_Static_Delete_Filter
             .Index = 6
             .DisplayName = "Source Port"
             .Switch = "srcport="
-            .InputControlType = enumInputControlType.nonCombo
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -141,7 +141,7 @@ Module IPSecurity_Static_Delete_Filter
             .Index = 7
             .DisplayName = "Destination Port"
             .Switch = "dstport="
-            .InputControlType = enumInputControlType.nonCombo
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -154,7 +154,7 @@ Module IPSecurity_Static_Delete_Filter
             .Index = 8
             .DisplayName = "Mirrored"
             .Switch = "mirrored="
-            .InputControlType = enumInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems = yesNoCombO_
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -195,7 +195,7 @@ Module IPSecurity_Static_Delete_FilterAction
         With tempVar
             .Index = 0
             .DisplayName = "Name"
-            .InputControlType = enumInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .IsRequired = True
             ' The name prefix is held in TextboxOnlySwitch, not Switch. The single combo entry
@@ -252,7 +252,7 @@ Module IPSecurity_Static_Delete_FilterList
             .Index = 0
             .DisplayName = "Name"
             .TextboxOnlySwitch = "name="
-            .InputControlType = enumInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .IsRequired = True
             .ComboBoxItems.Item = New MyComboBoxItemStruct(0) {}
@@ -301,7 +301,7 @@ Module IPSecurity_Static_Delete_Policy
             .Index = 0
             .DisplayName = "Name"
             .TextboxOnlySwitch = "name="
-            .InputControlType = enumInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .IsRequired = True
             ' One slot only, so the combo lookups below must resolve to index 0.
@@ -355,7 +355,7 @@ Module IPSecurity_Static_Delete_Rule
             ' Each of the three alternatives names the other two in DependencyPolicies. Renaming
             ' any of these switches means editing the other two strings.
             .DependencyPolicies = "id=^14~0,all^14~0"
-            .InputControlType = enumInputControlType.nonCombo
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             ' ExclusiveToAll is set on exactly the three alternatives and on no other item.
@@ -372,7 +372,7 @@ Module IPSecurity_Static_Delete_Rule
             .DisplayName = "Rule ID"
             .Switch = "id="
             .DependencyPolicies = "name=^14~0,all^14~0"
-            .InputControlType = enumInputControlType.nonCombo
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ExclusiveToAll = True
@@ -390,7 +390,7 @@ Module IPSecurity_Static_Delete_Rule
             .DependencyPolicies = "name=^14~0,id=^14~0"
             ' A non-switchable check box, so its switch is the bare word "all" with no "=" and no
             ' value.
-            .InputControlType = enumInputControlType.nonSwitchableCheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .AutoQuote = True
             .IsRequired = True
             .ExclusiveToAll = True
@@ -405,7 +405,7 @@ Module IPSecurity_Static_Delete_Rule
             .Index = 3
             .DisplayName = "Policy"
             .Switch = "policy="
-            .InputControlType = enumInputControlType.nonCombo
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             ' Policy is the only item carrying this exemption, which sets it apart from the three
@@ -451,7 +451,7 @@ Module IPSecurity_Static_ExportPolicy
             .Index = 0
             .DisplayName = "File"
             .Switch = "file="
-            .InputControlType = enumInputControlType.nonCombo
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             ' A save dialog, because export writes the file; import below uses an open dialog.
@@ -496,7 +496,7 @@ Module IPSecurity_Static_ImportPolicy
             .Index = 0
             .DisplayName = "File"
             .Switch = "file="
-            .InputControlType = enumInputControlType.nonCombo
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
@@ -539,7 +539,7 @@ Module IPSecurity_Static_RestorePolicyExamples
             .Index = 0
             .DisplayName = "Release"
             .Switch = "release="
-            .InputControlType = enumInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .IsRequired = True
             ' Two slots matching Count = 2. Grow both together when adding a release.

@@ -29,7 +29,7 @@ Module IPSecurity_Static_Set_Batch
             .Index = i
             .DisplayName = "Mode"
             .Switch = "mode="
-            .InputControlType = enumInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .IsRequired = True
             .ComboBoxItems = enableDisableCombo_
             .ConcatenateTextValueToPrevText = True
@@ -85,7 +85,7 @@ Module IPSecurity_Static_Set_DefaultRule
             .Index = 0
             .DisplayName = "Policy"
             .Switch = "policy="
-            .InputControlType = enumInputControlType.nonCombo
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -101,7 +101,7 @@ Module IPSecurity_Static_Set_DefaultRule
             .Index = 1
             .DisplayName = "QM Perfect Forward Secrecy"
             .Switch = "qmpfs="
-            .InputControlType = enumInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ComboBoxItems = yesNoCombO_
             .ConcatenateTextValueToPrevText = True
@@ -115,7 +115,7 @@ Module IPSecurity_Static_Set_DefaultRule
             .Index = 2
             .DisplayName = "Activate"
             .Switch = "activate="
-            .InputControlType = enumInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems = yesNoCombO_
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -129,7 +129,7 @@ Module IPSecurity_Static_Set_DefaultRule
             .Index = 3
             .DisplayName = "QM Security Methods"
             .Switch = "qmsecmethods="
-            .InputControlType = enumInputControlType.nonCombo
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -143,7 +143,7 @@ Module IPSecurity_Static_Set_DefaultRule
             .Index = 4
             .DisplayName = "Provide Kerberos Authentication"
             .Switch = "kerberos="
-            .InputControlType = enumInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems = yesNoCombO_
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -156,7 +156,7 @@ Module IPSecurity_Static_Set_DefaultRule
             .Index = 5
             .DisplayName = "Provide Authentication Using Preshared Key"
             .Switch = "psk="
-            .InputControlType = enumInputControlType.nonCombo
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -169,7 +169,7 @@ Module IPSecurity_Static_Set_DefaultRule
             .Index = 6
             .DisplayName = "Provide Authentication Using Root Certificate"
             .Switch = "rootca="
-            .InputControlType = enumInputControlType.nonCombo
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

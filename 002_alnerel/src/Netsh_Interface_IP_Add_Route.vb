@@ -24,7 +24,7 @@ Module Netsh_Interface_IP_Add_Route
             tempItem.Index = arrItemCount
             tempItem.DisplayName = "Prefix"
             tempItem.Switch = "prefix="
-            tempItem.InputControlType = MyCommandTypeEnum.Textbox '"Textbox"
+            tempItem.InputControlType = InputControlTypeEnum.TextBox '"Textbox"
             ' This is the only entry marked required in this list.
             tempItem.IsRequired = True
             tempItem.ConcatenateTextValueToPrevText = True
@@ -113,7 +113,7 @@ Module Netsh_Interface_IP_Add_Route
             tempItem.Index = arrItemCount
             tempItem.DisplayName = "Valid Life time"
             tempItem.Switch = "validlifetime="
-            tempItem.InputControlType = MyCommandTypeEnum.ComboBox
+            tempItem.InputControlType = InputControlTypeEnum.ComboBox
             ' Without Preserve this allocates a single fresh slot for the one choice. Count is set
             ' to 1 to match.
             ReDim tempItem.ComboBoxItems.Item(0)
@@ -133,7 +133,7 @@ Module Netsh_Interface_IP_Add_Route
             tempItem.Index = arrItemCount
             tempItem.DisplayName = "Preferred Life time"
             tempItem.Switch = "preferredlifetime="
-            tempItem.InputControlType = MyCommandTypeEnum.ComboBox
+            tempItem.InputControlType = InputControlTypeEnum.ComboBox
             ReDim tempItem.ComboBoxItems.Item(0)
             tempItem.ComboBoxItems.Count = 1
             IncrementComboIndex(True, True)

@@ -15,7 +15,7 @@ Module Netsh_Interface_IP_Delete_ARPCache
         ' Starting at -1 and FIRST_ROW - 1 means the first increment gives index 0 and row
         ' FIRST_ROW.
         Dim ItemIndex As Integer = -1
-        Dim ItemDisplayPosition As Integer = Declarations.FIRST_ROW - 1
+        Dim ItemDisplayPosition As Integer = FIRST_ROW - 1
 
         ItemIndex += 1 : ItemDisplayPosition += 1
         ReDim Preserve InitializeNetshInterfaceIPDeleteARPCacheData.Item(ItemIndex)
@@ -30,7 +30,7 @@ Module Netsh_Interface_IP_Delete_ARPCache
 
         CommandItem = InitializeMyCommandItem()
         ItemIndex += 1 : ItemDisplayPosition += 1 : CommandItem.Index = ItemIndex : CommandItem.DisplayName = "IP Address"
-        CommandItem.Switch = "address=" : CommandItem.InputControlType = TEXTBOX
+        CommandItem.Switch = "address=" : CommandItem.InputControlType = InputControlTypeEnum.TextBox
         CommandItem.ConcatenateTextValueToPrevText = True : CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         CommandItem.SyntaxPosition = ItemDisplayPosition
 
@@ -40,7 +40,7 @@ Module Netsh_Interface_IP_Delete_ARPCache
 
         CommandItem = InitializeMyCommandItem()
         ItemIndex += 1 : ItemDisplayPosition += 1 : CommandItem.Index = ItemIndex : CommandItem.DisplayName = "LUID of Sub-Interface"
-        CommandItem.Switch = "subinterface=" : CommandItem.InputControlType = TEXTBOX
+        CommandItem.Switch = "subinterface=" : CommandItem.InputControlType = InputControlTypeEnum.TextBox
         CommandItem.ConcatenateTextValueToPrevText = True : CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         CommandItem.SyntaxPosition = ItemDisplayPosition
 
@@ -49,7 +49,7 @@ Module Netsh_Interface_IP_Delete_ARPCache
 
         CommandItem = InitializeMyCommandItem()
         ItemIndex += 1 : ItemDisplayPosition += 1 : CommandItem.Index = ItemIndex : CommandItem.DisplayName = "Store"
-        CommandItem.Switch = "store=" : CommandItem.InputControlType = COMBOBOX
+        CommandItem.Switch = "store=" : CommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' There are two slots (upper bound 1) for the two store choices. Count must stay equal to
         ' the number of slots.
         ReDim CommandItem.ComboBoxItems.Item(1) : CommandItem.ComboBoxItems.Count = 2

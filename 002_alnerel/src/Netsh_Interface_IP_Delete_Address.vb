@@ -3,6 +3,13 @@
 ''' gateway, store, then Help.
 ''' </summary>
 Module Netsh_Interface_IP_Delete_Address
+    ' Shared by the Netsh_Interface_IP_Delete_* builders: the reset flag of IncrementComboIndex,
+    ' no selected option yet, the syntax position of the first option, and the two help switches.
+    Public Const INITIALIZE_COMBO_INDEX As Boolean = True
+    Public Const NOT_SPECIFIED As Integer = -1
+    Public Const FIRST_ROW As Integer = 6
+    Public Const HELP_SWITCH_1 As String = "/?"
+    Public Const HELP_SWITCH_2 As String = "?"
     '=================================================================================================================================================================================================
 
     Function InitializeNetshInterfaceIPDeleteAddressData() As MyCommandItemCollection    'v1.9
@@ -17,7 +24,7 @@ Module Netsh_Interface_IP_Delete_Address
         ' Both counters go up before each option is added. The first option therefore gets index 0
         ' and row FIRST_ROW.
         Dim ItemIndex As Integer = -1
-        Dim ItemDisplayPosition As Integer = Declarations.FIRST_ROW - 1
+        Dim ItemDisplayPosition As Integer = FIRST_ROW - 1
 
         ItemIndex += 1 : ItemDisplayPosition += 1
         ' ReDim Preserve grows the array by one slot and keeps the options already stored. A plain
@@ -33,7 +40,7 @@ Module Netsh_Interface_IP_Delete_Address
         ' over.
         CommandItem = InitializeMyCommandItem()
         ItemIndex += 1 : ItemDisplayPosition += 1 : CommandItem.DisplayName = "IP Address" : CommandItem.Index = ItemIndex
-        CommandItem.InputControlType = TEXTBOX : CommandItem.IsRequired = True : CommandItem.ConcatenateTextValueToPrevText = True
+        CommandItem.InputControlType = InputControlTypeEnum.TextBox : CommandItem.IsRequired = True : CommandItem.ConcatenateTextValueToPrevText = True
         CommandItem.AutoQuote = True : CommandItem.Switch = "addr="
         CommandItem.SyntaxPosition = ItemDisplayPosition : CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ReDim Preserve InitializeNetshInterfaceIPDeleteAddressData.Item(ItemIndex)
@@ -41,7 +48,7 @@ Module Netsh_Interface_IP_Delete_Address
 
         CommandItem = InitializeMyCommandItem()
         ItemIndex += 1 : ItemDisplayPosition += 1 : CommandItem.DisplayName = "Default Gateway" : CommandItem.Switch = "gateway="
-        CommandItem.Index = ItemIndex : CommandItem.InputControlType = COMBOBOX
+        CommandItem.Index = ItemIndex : CommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' An upper bound of 0 gives one slot, which matches Count = 1 for the single "all" choice.
         ReDim CommandItem.ComboBoxItems.Item(0) : CommandItem.ComboBoxItems.Count = 1
         IncrementComboIndex(INITIALIZE_COMBO_INDEX)
@@ -53,7 +60,7 @@ Module Netsh_Interface_IP_Delete_Address
 
         CommandItem = InitializeMyCommandItem()
         ItemIndex += 1 : ItemDisplayPosition += 1 : CommandItem.Index = ItemIndex : CommandItem.DisplayName = "Store"
-        CommandItem.Switch = "store=" : CommandItem.InputControlType = COMBOBOX
+        CommandItem.Switch = "store=" : CommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' An upper bound of 1 gives slots 0 and 1, matching Count = 2. Adding a choice means
         ' raising both.
         ReDim CommandItem.ComboBoxItems.Item(1) : CommandItem.ComboBoxItems.Count = 2

@@ -12,7 +12,7 @@ Module Netsh_Interface_IP_Delete_DNS
         Dim CommandItem As New MyCommandItem
 
         Dim ItemIndex As Integer = -1
-        Dim ItemDisplayPosition As Integer = Declarations.FIRST_ROW - 1
+        Dim ItemDisplayPosition As Integer = FIRST_ROW - 1
 
         ItemIndex += 1 : ItemDisplayPosition += 1
         ReDim Preserve InitializeNetshInterfaceIPDeleteDNSData.Item(ItemIndex)
@@ -24,7 +24,7 @@ Module Netsh_Interface_IP_Delete_DNS
 
         CommandItem = InitializeMyCommandItem()
         ItemIndex += 1 : ItemDisplayPosition += 1 : CommandItem.Index = ItemIndex : CommandItem.DisplayName = "IP Address" : CommandItem.Switch = "address="
-        CommandItem.InputControlType = COMBOBOX
+        CommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' One slot holds the single "all" choice. This option is marked required below.
         ReDim CommandItem.ComboBoxItems.Item(0) : CommandItem.ComboBoxItems.Count = 1
         IncrementComboIndex(INITIALIZE_COMBO_INDEX)
@@ -36,7 +36,7 @@ Module Netsh_Interface_IP_Delete_DNS
 
         CommandItem = InitializeMyCommandItem()
         ItemIndex += 1 : ItemDisplayPosition += 1 : CommandItem.Index = ItemIndex : CommandItem.DisplayName = "Validate"
-        CommandItem.Switch = "validate=" : CommandItem.InputControlType = COMBOBOX
+        CommandItem.Switch = "validate=" : CommandItem.InputControlType = InputControlTypeEnum.ComboBox
         CommandItem.AutoQuote = True
         ' The whole yes/no list is assigned in one step, so this option needs no ReDim and no
         ' IncrementComboIndex calls.

@@ -14,7 +14,7 @@ Module Netsh_Interface_IP_Delete_DestCache
 
         Dim ItemIndex As Integer = -1
         ' With the row starting at FIRST_ROW - 1, the interface option lands on FIRST_ROW.
-        Dim ItemDisplayPosition As Integer = Declarations.FIRST_ROW - 1
+        Dim ItemDisplayPosition As Integer = FIRST_ROW - 1
 
         ItemIndex += 1 : ItemDisplayPosition += 1
         ReDim Preserve InitializeNetshInterfaceIPDeleteDestCacheData.Item(ItemIndex)
@@ -29,7 +29,7 @@ Module Netsh_Interface_IP_Delete_DestCache
 
         CommandItem = InitializeMyCommandItem()
         ItemIndex += 1 : ItemDisplayPosition += 1 : CommandItem.Index = ItemIndex : CommandItem.DisplayName = "LUID of Sub-Interface"
-        CommandItem.Switch = "subinterface=" : CommandItem.InputControlType = TEXTBOX
+        CommandItem.Switch = "subinterface=" : CommandItem.InputControlType = InputControlTypeEnum.TextBox
         CommandItem.ConcatenateTextValueToPrevText = True : CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         CommandItem.SyntaxPosition = ItemDisplayPosition
 
@@ -38,7 +38,7 @@ Module Netsh_Interface_IP_Delete_DestCache
 
         CommandItem = InitializeMyCommandItem()
         ItemIndex += 1 : ItemDisplayPosition += 1 : CommandItem.Index = ItemIndex : CommandItem.DisplayName = "IP Address"
-        CommandItem.Switch = "address=" : CommandItem.InputControlType = TEXTBOX
+        CommandItem.Switch = "address=" : CommandItem.InputControlType = InputControlTypeEnum.TextBox
         CommandItem.ConcatenateTextValueToPrevText = True : CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         CommandItem.SyntaxPosition = ItemDisplayPosition
 

@@ -15,7 +15,7 @@ Module Netsh_Interface_IP_Delete_ExcludedPortRange
         Dim ItemIndex As Integer = -1
         ' The row starts at FIRST_ROW, not FIRST_ROW - 1, so after the first increment protocol
         ' sits on row FIRST_ROW + 1 while its index is still 0.
-        Dim ItemDisplayPosition As Integer = Declarations.FIRST_ROW
+        Dim ItemDisplayPosition As Integer = FIRST_ROW
 
         'netsh interface ip delete excludedportrange [protocol=] {tcp | udp} startport=<StartPort> numberofports=<NumberOfPorts> [[store=] {active | persistent}]
 
@@ -54,7 +54,7 @@ Module Netsh_Interface_IP_Delete_ExcludedPortRange
 
         CommandItem = InitializeMyCommandItem()
         ItemIndex += 1 : ItemDisplayPosition += 1
-        CommandItem.Index = ItemIndex : CommandItem.DisplayName = "Store" : CommandItem.Switch = "store=" : CommandItem.InputControlType = COMBOBOX
+        CommandItem.Index = ItemIndex : CommandItem.DisplayName = "Store" : CommandItem.Switch = "store=" : CommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' An upper bound of 1 gives the two store slots. Count = 2 has to match it.
         ReDim CommandItem.ComboBoxItems.Item(1) : CommandItem.ComboBoxItems.Count = 2
         IncrementComboIndex(INITIALIZE_COMBO_INDEX)

@@ -14,7 +14,7 @@ Module Netsh_Interface_IP_Delete_Neighbors
 
         Dim ItemIndex As Integer = -1
         ' The first increment moves the counters to index 0 and row FIRST_ROW.
-        Dim ItemDisplayPosition As Integer = Declarations.FIRST_ROW - 1
+        Dim ItemDisplayPosition As Integer = FIRST_ROW - 1
 
         ItemIndex += 1 : ItemDisplayPosition += 1
         ReDim Preserve InitializeNetshInterfaceIPDeleteNeighborsData.Item(ItemIndex)
@@ -27,7 +27,7 @@ Module Netsh_Interface_IP_Delete_Neighbors
 
         CommandItem = InitializeMyCommandItem()
         ItemIndex += 1 : ItemDisplayPosition += 1 : CommandItem.Index = ItemIndex : CommandItem.DisplayName = "IP Address"
-        CommandItem.Switch = "address=" : CommandItem.InputControlType = TEXTBOX
+        CommandItem.Switch = "address=" : CommandItem.InputControlType = InputControlTypeEnum.TextBox
         CommandItem.ConcatenateTextValueToPrevText = True : CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         CommandItem.SyntaxPosition = ItemDisplayPosition
 
@@ -37,7 +37,7 @@ Module Netsh_Interface_IP_Delete_Neighbors
 
         CommandItem = InitializeMyCommandItem()
         ItemIndex += 1 : ItemDisplayPosition += 1 : CommandItem.Index = ItemIndex : CommandItem.DisplayName = "LUID of Sub-Interface"
-        CommandItem.Switch = "subinterface=" : CommandItem.InputControlType = TEXTBOX
+        CommandItem.Switch = "subinterface=" : CommandItem.InputControlType = InputControlTypeEnum.TextBox
         CommandItem.ConcatenateTextValueToPrevText = True : CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         CommandItem.SyntaxPosition = ItemDisplayPosition
 
@@ -46,7 +46,7 @@ Module Netsh_Interface_IP_Delete_Neighbors
 
         CommandItem = InitializeMyCommandItem()
         ItemIndex += 1 : ItemDisplayPosition += 1 : CommandItem.Index = ItemIndex : CommandItem.DisplayName = "Store"
-        CommandItem.Switch = "store=" : CommandItem.InputControlType = COMBOBOX
+        CommandItem.Switch = "store=" : CommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' An upper bound of 1 gives two slots, one for each store choice. Count = 2 must stay in
         ' step with it.
         ReDim CommandItem.ComboBoxItems.Item(1) : CommandItem.ComboBoxItems.Count = 2

@@ -34,7 +34,7 @@ Module Netsh_Interface_IP_Delete_Route
         tempCommandItem.Index = itemIndex
         tempCommandItem.DisplayName = "Prefix"
         tempCommandItem.Switch = "prefix="
-        tempCommandItem.InputControlType = ControlType.TextBoxControl
+        tempCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tempCommandItem.IsRequired = True
         tempCommandItem.ConcatenateTextValueToPrevText = True
         tempCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -64,7 +64,7 @@ Module Netsh_Interface_IP_Delete_Route
         tempCommandItem.Index = itemIndex
         tempCommandItem.DisplayName = "Next Hop"
         tempCommandItem.Switch = "nexthop="
-        tempCommandItem.InputControlType = ControlType.TextBoxControl
+        tempCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tempCommandItem.ConcatenateTextValueToPrevText = True
         tempCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -80,7 +80,7 @@ Module Netsh_Interface_IP_Delete_Route
         tempCommandItem.Index = itemIndex
         tempCommandItem.DisplayName = "Store"
         tempCommandItem.Switch = "store="
-        tempCommandItem.InputControlType = ControlType.ComboBoxControl
+        tempCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' ReDim Item(1) gives two slots, which matches Count = 2 and the two DisplayName/Switch
         ' pairs below. All three must change together when a choice is added.
         ReDim tempCommandItem.ComboBoxItems.Item(1)

@@ -53,7 +53,7 @@ Module Netsh_Interface_IP_Set_Address
         tempCommandItem.Index = itemIndex
         tempCommandItem.DisplayName = "Source"
         tempCommandItem.Switch = "source="
-        tempCommandItem.InputControlType = ControlType.ComboBoxControl
+        tempCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' ReDim Item(1), Count = 2 and the two pairs below must match.
         ReDim tempCommandItem.ComboBoxItems.Item(1)
         tempCommandItem.ComboBoxItems.Count = 2
@@ -82,7 +82,7 @@ Module Netsh_Interface_IP_Set_Address
         ' with them.
         tempCommandItem.DependencyPolicies = "source=static^14~24"
         tempCommandItem.Index = itemIndex
-        tempCommandItem.InputControlType = ControlType.TextBoxControl
+        tempCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tempCommandItem.IsRequired = True
         tempCommandItem.ConcatenateTextValueToPrevText = True
         tempCommandItem.AutoQuote = True
@@ -103,7 +103,7 @@ Module Netsh_Interface_IP_Set_Address
         ' to the address item rather than directly to the source choice.
         tempCommandItem.DependencyPolicies = "addr=^14~24"
         tempCommandItem.Index = itemIndex
-        tempCommandItem.InputControlType = ControlType.TextBoxControl
+        tempCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tempCommandItem.ConcatenateTextValueToPrevText = True
         tempCommandItem.AutoQuote = True
         tempCommandItem.SyntaxPosition = syntaxPosition
@@ -122,7 +122,7 @@ Module Netsh_Interface_IP_Set_Address
         ' The gateway uses the same source=static reference as the IP Address item.
         tempCommandItem.DependencyPolicies = "source=static^14~24"
         tempCommandItem.Index = itemIndex
-        tempCommandItem.InputControlType = ControlType.ComboBoxControl
+        tempCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' This item has a single "None" choice, so ReDim Item(0) must stay in step with Count = 1.
         ReDim tempCommandItem.ComboBoxItems.Item(0)
         tempCommandItem.ComboBoxItems.Count = 1
@@ -148,7 +148,7 @@ Module Netsh_Interface_IP_Set_Address
         ' item, and that item is in turn tied to source=static.
         tempCommandItem.DependencyPolicies = "gateway=^14~24"
         tempCommandItem.Index = itemIndex
-        tempCommandItem.InputControlType = ControlType.TextBoxControl
+        tempCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tempCommandItem.ConcatenateTextValueToPrevText = True
         tempCommandItem.AutoQuote = True
         tempCommandItem.SyntaxPosition = syntaxPosition
@@ -165,7 +165,7 @@ Module Netsh_Interface_IP_Set_Address
         tempCommandItem.Index = itemIndex
         tempCommandItem.DisplayName = "Type"
         tempCommandItem.Switch = "type="
-        tempCommandItem.InputControlType = ControlType.ComboBoxControl
+        tempCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' Two choices need two slots, so ReDim Item(1) goes with Count = 2.
         ReDim tempCommandItem.ComboBoxItems.Item(1)
         tempCommandItem.ComboBoxItems.Count = 2
@@ -189,7 +189,7 @@ Module Netsh_Interface_IP_Set_Address
         tempCommandItem.Index = itemIndex
         tempCommandItem.DisplayName = "LUID of Sub-Interface"
         tempCommandItem.Switch = "subinterface="
-        tempCommandItem.InputControlType = ControlType.TextBoxControl
+        tempCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tempCommandItem.ConcatenateTextValueToPrevText = True
         tempCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -205,7 +205,7 @@ Module Netsh_Interface_IP_Set_Address
         tempCommandItem.Index = itemIndex
         tempCommandItem.DisplayName = "Store"
         tempCommandItem.Switch = "store="
-        tempCommandItem.InputControlType = ControlType.ComboBoxControl
+        tempCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' This store list must stay in step with ReDim Item(1) and Count = 2, like the one in the
         ' delete route builder.
         ReDim tempCommandItem.ComboBoxItems.Item(1)

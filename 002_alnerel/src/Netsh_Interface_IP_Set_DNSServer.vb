@@ -49,7 +49,7 @@ Module Netsh_Interface_IP_Set_DNSServer
         tempCommandItem.Index = itemIndex
         tempCommandItem.DisplayName = "Source"
         tempCommandItem.Switch = "source="
-        tempCommandItem.InputControlType = ControlType.ComboBoxControl
+        tempCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' In this command Source is marked required, unlike the Source item in the set address
         ' builder.
         tempCommandItem.IsRequired = True
@@ -79,7 +79,7 @@ Module Netsh_Interface_IP_Set_DNSServer
         ' The text before ^ names the Source item's switch and its static value.
         tempCommandItem.DependencyPolicies = "source=static^13~24"
         tempCommandItem.Index = itemIndex
-        tempCommandItem.InputControlType = ControlType.ComboBoxControl
+        tempCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' This item has a single "none" choice, so ReDim Item(0) must stay in step with Count = 1.
         ReDim tempCommandItem.ComboBoxItems.Item(0)
         tempCommandItem.ComboBoxItems.Count = 1
@@ -102,7 +102,7 @@ Module Netsh_Interface_IP_Set_DNSServer
         tempCommandItem.Index = itemIndex
         tempCommandItem.DisplayName = "DNS Dynamic Registration"
         tempCommandItem.Switch = "register="
-        tempCommandItem.InputControlType = ControlType.ComboBoxControl
+        tempCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' Three choices need three slots: ReDim Item(2) gives slots 0 to 2, which matches Count =
         ' 3 and the three pairs below.
         ReDim tempCommandItem.ComboBoxItems.Item(2)
@@ -129,7 +129,7 @@ Module Netsh_Interface_IP_Set_DNSServer
         tempCommandItem.Index = itemIndex
         tempCommandItem.DisplayName = "Validate"
         tempCommandItem.Switch = "validate="
-        tempCommandItem.InputControlType = ControlType.ComboBoxControl
+        tempCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         tempCommandItem.AutoQuote = True
         ' The choices come from yesNoCombO_, so no ReDim, Count or IncrementComboIndex calls are
         ' made for this item.

@@ -34,7 +34,7 @@ Module Netsh_Interface_IP_Set_DynPortRange
             .DisplayName = "Protocol"
             .Switch = "protocol="
             .Index = index
-            .InputControlType = InputContolTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .IsRequired = True
             ' Upper bound 1 gives two slots, and Count and the number of DisplayName and Switch
             ' pairs below must match it.
@@ -65,7 +65,7 @@ Module Netsh_Interface_IP_Set_DynPortRange
             .DisplayName = "Start Port"
             .Switch = "startport="
             .Index = index
-            .InputControlType = InputContolTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
             .SyntaxPosition = Position
@@ -86,7 +86,7 @@ Module Netsh_Interface_IP_Set_DynPortRange
             ' 16384 - 1 = 65535.
             .Switch = "numberofports="
             .Index = index
-            .InputControlType = InputContolTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
             .SyntaxPosition = Position
@@ -111,7 +111,7 @@ Module Netsh_Interface_IP_Set_DynPortRange
             .Switch = "store="
             ' IsRequired is not set here, so Store keeps the starting value from
             ' InitializeMyCommandItem, unlike the three fields above.
-            .InputControlType = InputContolTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
             .ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)

@@ -66,7 +66,7 @@ Module Netsh_Interface_IP_Set_Global
             .Index = index
             ' The three size fields share one layout and differ only in DisplayName and Switch, so
             ' a new size field can copy this block along with its counter line.
-            .InputControlType = InputContolTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .SyntaxPosition = Position
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -86,7 +86,7 @@ Module Netsh_Interface_IP_Set_Global
             ' Re-assembly Limit at 9.
             .Switch = "routecachelimit="
             .Index = index
-            .InputControlType = InputContolTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .SyntaxPosition = Position
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -104,7 +104,7 @@ Module Netsh_Interface_IP_Set_Global
             .DisplayName = "Re-assembly Limit"
             .Switch = "reassemblylimit="
             .Index = index
-            .InputControlType = InputContolTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .SyntaxPosition = Position
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -120,7 +120,7 @@ Module Netsh_Interface_IP_Set_Global
             ' free text.
             .Switch = "icmpredirects="
             .Index = index
-            .InputControlType = InputContolTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Upper bound 1 gives two slots. Count 2 and the two DisplayName and Switch pairs
             ' below must all agree.
             .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
@@ -151,7 +151,7 @@ Module Netsh_Interface_IP_Set_Global
             .DisplayName = "Source Routing Behavior"
             .Switch = "sourceroutingbehavior="
             .Index = index
-            .InputControlType = InputContolTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Upper bound 2 gives three slots for the three source routing choices. Adding a
             ' choice means raising the bound and Count and adding one more pair.
             .ComboBoxItems.Item = New MyComboBoxItemStruct(2) {}
@@ -186,7 +186,7 @@ Module Netsh_Interface_IP_Set_Global
             .DisplayName = "Task Off-load"
             .Switch = "taskoffload="
             .Index = index
-            .InputControlType = InputContolTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Enabled takes slot 0 and Disabled slot 1, the same order as every other on/off list
             ' in this command.
             .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
@@ -215,7 +215,7 @@ Module Netsh_Interface_IP_Set_Global
             .DisplayName = "Media Sense"
             .Switch = "mediasense="
             .Index = index
-            .InputControlType = InputContolTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' This uses the same two-slot layout as Task Off-load. Changing the number of choices
             ' here also means changing Count on the next line.
             .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
@@ -243,7 +243,7 @@ Module Netsh_Interface_IP_Set_Global
             .DisplayName = "Media Sense Event Log"
             .Switch = "mediasenseeventlog="
             .Index = index
-            .InputControlType = InputContolTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
             ' The values enabled and disabled repeat across many lists. Only the switch name above
             ' decides which setting they apply to.
@@ -275,7 +275,7 @@ Module Netsh_Interface_IP_Set_Global
             ' Support Level is only shown to the user.
             .Switch = "mldlevel="
             .Index = index
-            .InputControlType = InputContolTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Three slots hold none at 0, sendonly at 1 and all at 2. The bound 2 and Count 3 must
             ' change together.
             .ComboBoxItems.Item = New MyComboBoxItemStruct(2) {}
@@ -308,7 +308,7 @@ Module Netsh_Interface_IP_Set_Global
             .DisplayName = "Maximum MLD Version Supported By Host"
             .Switch = "mldversion="
             .Index = index
-            .InputControlType = InputContolTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Versions 1 to 3 sit in slots 0 to 2, so each slot number is one less than its
             ' version number.
             .ComboBoxItems.Item = New MyComboBoxItemStruct(2) {}
@@ -341,7 +341,7 @@ Module Netsh_Interface_IP_Set_Global
             .DisplayName = "Multicast Forwarding"
             .Switch = "multicastforwarding="
             .Index = index
-            .InputControlType = InputContolTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' A new array is assigned here rather than resized, so no entries carry over from an
             ' earlier assignment to ComboBoxItems.Item.
             .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
@@ -370,7 +370,7 @@ Module Netsh_Interface_IP_Set_Global
             .DisplayName = "Group Forwarded Fragments"
             .Switch = "groupforwardedfragments="
             .Index = index
-            .InputControlType = InputContolTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' This is another two-slot on/off list. Its reset call must stay before the first
             ' DisplayName line, as in the lists above.
             .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
@@ -399,7 +399,7 @@ Module Netsh_Interface_IP_Set_Global
             .DisplayName = "Randomize Identifiers"
             .Switch = "randomizeidentifiers="
             .Index = index
-            .InputControlType = InputContolTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Randomize Identifiers is at position 19, the last on/off list before Store.
             .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
             .ComboBoxItems.Count = 2
@@ -432,7 +432,7 @@ Module Netsh_Interface_IP_Set_Global
             ' Store sits between Randomize Identifiers and Address Mask Reply, so store= gets
             ' position 20, ahead of addressmaskreply= at 21.
             .Switch = "store="
-            .InputControlType = InputContolTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
             .ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)
@@ -461,7 +461,7 @@ Module Netsh_Interface_IP_Set_Global
             .DisplayName = "Address Mask Reply"
             .Switch = "addressmaskreply="
             .Index = index
-            .InputControlType = InputContolTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' This is the last field before Help, and its position of 21 is the highest any field
             ' reaches in this list.
             .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}

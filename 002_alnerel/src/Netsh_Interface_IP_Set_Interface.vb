@@ -44,7 +44,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.Switch = "forwarding="
         ' Index must match the slot the entry is stored in below. Both use the same N.
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.ComboBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         ' VB array bounds are upper bounds, so (1) gives two elements. Count must be set to match:
         ' 2 here.
         obj.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
@@ -73,7 +73,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "Router Advertisments"
         obj.Switch = "advertise="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.ComboBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         obj.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         obj.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)
@@ -94,7 +94,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.Index = N
         ' A TextBox entry has no ComboBoxItems. Whatever text is typed is used as the value, with
         ' no range check in this file.
-        obj.InputControlType = Declarations.ControlType.TextBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.TextBox
         obj.ConcatenateTextValueToPrevText = True
         obj.SyntaxPosition = SyntaxPosition
         obj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -106,7 +106,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "Site ID"
         obj.Switch = "siteid="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.TextBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.TextBox
         obj.ConcatenateTextValueToPrevText = True
         obj.SyntaxPosition = SyntaxPosition
         obj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -118,7 +118,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "Metric"
         obj.Switch = "metric="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.ComboBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         ' (0) gives a single element, so Count is 1 and the list offers only "automatic".
         obj.ComboBoxItems.Item = New MyComboBoxItemStruct(0) {}
         obj.ComboBoxItems.Count = 1
@@ -137,7 +137,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "Firewall"
         obj.Switch = "firewall="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.ComboBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         ' Same two-value enabled/disabled list as Forwarding.
         obj.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         obj.ComboBoxItems.Count = 2
@@ -157,7 +157,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "Site Prefix Length"
         obj.Switch = "siteprefixlength="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.TextBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.TextBox
         obj.ConcatenateTextValueToPrevText = True
         obj.SyntaxPosition = SyntaxPosition
         obj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -169,7 +169,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "Neighbor Un-reachability Detection"
         obj.Switch = "nud="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.ComboBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         obj.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         obj.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)
@@ -188,7 +188,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "Base Reachable Time"
         obj.Switch = "basereachabletime="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.TextBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.TextBox
         obj.ConcatenateTextValueToPrevText = True
         obj.SyntaxPosition = SyntaxPosition
         obj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -200,7 +200,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "Re-Transmit Time"
         obj.Switch = "retransmittime="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.TextBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.TextBox
         obj.ConcatenateTextValueToPrevText = True
         obj.SyntaxPosition = SyntaxPosition
         obj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -212,7 +212,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "Duplicate Address Detection Transmits"
         obj.Switch = "dadtransmits="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.TextBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.TextBox
         obj.ConcatenateTextValueToPrevText = True
         obj.SyntaxPosition = SyntaxPosition
         obj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -224,7 +224,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "Router Discovery"
         obj.Switch = "routerdiscovery="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.ComboBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         ' (2) gives three elements, and Count 3 covers the extra DHCP option. Adding a fourth
         ' option needs both the bound and Count raised.
         obj.ComboBoxItems.Item = New MyComboBoxItemStruct(2) {}
@@ -248,7 +248,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "Managed Address"
         obj.Switch = "managedaddress="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.ComboBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         obj.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         obj.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)
@@ -267,7 +267,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "Other Stateful"
         obj.Switch = "otherstateful="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.ComboBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         obj.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         obj.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)
@@ -286,7 +286,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "Weak Host Send"
         obj.Switch = "weakhostsend="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.ComboBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         obj.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         obj.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)
@@ -305,7 +305,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "Weak Host Receive"
         obj.Switch = "weakhostreceive="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.ComboBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         obj.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         obj.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)
@@ -324,7 +324,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "Ignore Default Routes"
         obj.Switch = "ignoredefaultroutes="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.ComboBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         obj.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         obj.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)
@@ -343,7 +343,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "advertised router life time"
         obj.Switch = "advertisedrouterlifetime="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.TextBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.TextBox
         obj.ConcatenateTextValueToPrevText = True
         obj.SyntaxPosition = SyntaxPosition
         obj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -355,7 +355,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "advertise default route"
         obj.Switch = "advertisedefaultroute="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.ComboBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         obj.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         obj.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)
@@ -374,7 +374,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "current hop limit"
         obj.Switch = "currenthoplimit="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.TextBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.TextBox
         obj.ConcatenateTextValueToPrevText = True
         obj.SyntaxPosition = SyntaxPosition
         obj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -388,7 +388,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.Index = N
         obj.DisplayName = "Store"
         obj.Switch = "store="
-        obj.InputControlType = Declarations.ControlType.ComboBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         ' Two storage choices for the setting.
         obj.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         obj.ComboBoxItems.Count = 2
@@ -410,7 +410,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "force ARP NDWOL pattern"
         obj.Switch = "forcearpndwolpattern="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.ComboBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         obj.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         obj.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)
@@ -429,7 +429,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "enable directed MACWOL pattern"
         obj.Switch = "enabledirectedmacwolpattern="
         obj.Index = N
-        obj.InputControlType = Declarations.ControlType.ComboBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         obj.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         obj.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)
@@ -451,7 +451,7 @@ Module Netsh_Interface_IP_Set_Interface
         ' Unlike the other lists, this one sets no array and no Count here. Its four options go
         ' through SetComboBoxData, with one IncrementComboIndex(False, False) call per option
         ' instead of one per field.
-        obj.InputControlType = Declarations.ControlType.ComboBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         ' Only this option sets AutoQuote.
         obj.AutoQuote = True
         ' Called with True before the four SetComboBoxData calls, as for the other lists.

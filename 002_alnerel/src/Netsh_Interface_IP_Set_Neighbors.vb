@@ -45,7 +45,7 @@ Module Netsh_Interface_IP_Set_Neighbors
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Network Address Of Neighbor"
         m_CmdItm_c.Switch = "address="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.CtrlType_ComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
         m_CmdItm_c.IsRequired = True
         m_CmdItm_c.ConcatenateTextValueToPrevText = True
 
@@ -62,7 +62,7 @@ Module Netsh_Interface_IP_Set_Neighbors
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Link Layer Address Of Neighbor"
         m_CmdItm_c.Switch = "neighbor="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.CtrlType_ComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
         m_CmdItm_c.IsRequired = True
         m_CmdItm_c.ConcatenateTextValueToPrevText = True
 
@@ -79,7 +79,7 @@ Module Netsh_Interface_IP_Set_Neighbors
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Store"
         m_CmdItm_c.Switch = "store="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.CtrlType_ComboListBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.ComboBox
         ' ReDim to Count - 1 gives exactly Count slots (here 0 and 1); the bound, Count and the
         ' number of DisplayName/Switch pairs below must stay in step.
         ReDim m_CmdItm_c.ComboBoxItems.Item(2 - 1)

@@ -35,7 +35,7 @@ Module Netsh_Interface_IP_Set_Route
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Prefix"
         m_CmdItm_c.Switch = "prefix="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.CtrlType_ComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Of the items built here, only Prefix sets IsRequired.
         m_CmdItm_c.IsRequired = True
         m_CmdItm_c.ConcatenateTextValueToPrevText = True
@@ -67,7 +67,7 @@ Module Netsh_Interface_IP_Set_Route
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Next Hop"
         m_CmdItm_c.Switch = "nexthop="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.CtrlType_ComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
         m_CmdItm_c.ConcatenateTextValueToPrevText = True
 
         m_CmdItm_c.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -83,7 +83,7 @@ Module Netsh_Interface_IP_Set_Route
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Site Prefix Length"
         m_CmdItm_c.Switch = "siteprefixlength="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.CtrlType_ComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
         m_CmdItm_c.ConcatenateTextValueToPrevText = True
 
         m_CmdItm_c.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -99,7 +99,7 @@ Module Netsh_Interface_IP_Set_Route
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Metric"
         m_CmdItm_c.Switch = "metric="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.CtrlType_ComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
         m_CmdItm_c.ConcatenateTextValueToPrevText = True
 
         m_CmdItm_c.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -117,7 +117,7 @@ Module Netsh_Interface_IP_Set_Route
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Route Advertisements"
         m_CmdItm_c.Switch = "publish="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.CtrlType_ComboListBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.ComboBox
         ' ReDim to Count - 1 gives three slots, 0 to 2, one for each DisplayName/Switch pair
         ' below; the bound, Count and the pairs must stay in step.
         ReDim m_CmdItm_c.ComboBoxItems.Item(3 - 1)
@@ -148,7 +148,7 @@ Module Netsh_Interface_IP_Set_Route
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Valid Life time"
         m_CmdItm_c.Switch = "validlifetime="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.CtrlType_ComboListBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.ComboBox
         ' A one-entry list: bound 0, Count 1, one DisplayName/Switch pair.
         ReDim m_CmdItm_c.ComboBoxItems.Item(1 - 1)
         m_CmdItm_c.ComboBoxItems.Count = 1
@@ -172,7 +172,7 @@ Module Netsh_Interface_IP_Set_Route
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Preferred Life time"
         m_CmdItm_c.Switch = "preferredlifetime="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.CtrlType_ComboListBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.ComboBox
         ' Same one-entry layout as Valid Life time; bound, Count and pairs must still match.
         ReDim m_CmdItm_c.ComboBoxItems.Item(1 - 1)
         m_CmdItm_c.ComboBoxItems.Count = 1
@@ -195,7 +195,7 @@ Module Netsh_Interface_IP_Set_Route
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Store"
         m_CmdItm_c.Switch = "store="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.CtrlType_ComboListBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.ComboBox
         ' Two slots, 0 and 1, for the two store choices.
         ReDim m_CmdItm_c.ComboBoxItems.Item(2 - 1)
         m_CmdItm_c.ComboBoxItems.Count = 2

@@ -43,7 +43,7 @@ Module Netsh_Interface_IP_Set_SubInterface
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "MTU"
         m_CmdItm_c.Switch = "mtu="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.CtrlType_ComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
         m_CmdItm_c.ConcatenateTextValueToPrevText = True
 
         m_CmdItm_c.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -59,7 +59,7 @@ Module Netsh_Interface_IP_Set_SubInterface
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "LUID of Sub-interface"
         m_CmdItm_c.Switch = "subinterface="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.CtrlType_ComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
         m_CmdItm_c.ConcatenateTextValueToPrevText = True
 
         m_CmdItm_c.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -75,7 +75,7 @@ Module Netsh_Interface_IP_Set_SubInterface
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Store"
         m_CmdItm_c.Switch = "store="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.CtrlType_ComboListBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.ComboBox
         ' ReDim to Count - 1 gives two slots, 0 and 1; the bound, Count and the DisplayName/Switch
         ' pairs below must stay in step.
         ReDim m_CmdItm_c.ComboBoxItems.Item(2 - 1)

@@ -41,7 +41,7 @@ Module Netsh_Interface_IP_Set_WINSServer
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Source"
         m_CmdItm_c.Switch = "source="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.CtrlType_ComboListBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.ComboBox
         ' Source is marked required.
         m_CmdItm_c.IsRequired = True
         ' Two slots, 0 and 1, for the two source choices; the bound, Count and the pairs below
@@ -72,7 +72,7 @@ Module Netsh_Interface_IP_Set_WINSServer
         ' renamed, this string must change with it.
         m_CmdItm_c.DependencyPolicies = "source=static^13~24"
         m_CmdItm_c.Index = mciIndx_
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.CtrlType_ComboListBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.ComboBox
         ' A one-entry list: bound 0, Count 1. A value typed in the box can still be used instead.
         ReDim m_CmdItm_c.ComboBoxItems.Item(1 - 1)
         m_CmdItm_c.ComboBoxItems.Count = 1

@@ -32,7 +32,7 @@ Module Netsh_Interface_IP_Show_Compartments
         m_CmdItm_c.DisplayName = "Compartment ID"
         m_CmdItm_c.Switch = "compartment="
         m_CmdItm_c.Index = mciIndx_
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.CtrlType_ComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
         m_CmdItm_c.ConcatenateTextValueToPrevText = True
         m_CmdItm_c.AutoQuote = True
 
@@ -53,7 +53,7 @@ Module Netsh_Interface_IP_Show_Compartments
         m_CmdItm_c.DisplayName = "Level Of Display"
         m_CmdItm_c.Switch = "level="
         m_CmdItm_c.SharedValuesGroupIndex = 44
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.CtrlType_ComboListBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.ComboBox
         ' ReDim to Count - 1 gives two slots, 0 and 1; the bound, Count and the DisplayName/Switch
         ' pairs below must stay in step.
         ReDim m_CmdItm_c.ComboBoxItems.Item(2 - 1)
@@ -80,7 +80,7 @@ Module Netsh_Interface_IP_Show_Compartments
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Store"
         m_CmdItm_c.Switch = "store="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.CtrlType_ComboListBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.ComboBox
         ' Two slots for the two store choices. Here they pick which compartments are shown, not
         ' how long an address lasts.
         ReDim m_CmdItm_c.ComboBoxItems.Item(2 - 1)

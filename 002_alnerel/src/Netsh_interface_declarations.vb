@@ -17,17 +17,17 @@ Module Netsh_interface_declarations
 
         ' ReDim without Preserve drops any existing subcommands, so it must run before the fifteen
         ' items and the nested initializers below. An upper bound of 14 gives slots 0 to 14.
-        ReDim NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(14)
+        ReDim NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(14)
         ' Count must match the array length of 15. Add a subcommand by raising both this and the
         ' ReDim bound.
-        NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Count = 15
+        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Count = 15
         ' True at this level, while the v4tov4 parameter list sets False.
-        NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.ExtractDataOfSelectedItemOnly = True
-        NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.CurrentlySelectedItemIndex = -1
+        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.ExtractDataOfSelectedItemOnly = True
+        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.CurrentlySelectedItemIndex = -1
 
 
         'Item 0  // 6To4
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(0)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(0)
             .DisplayName = "IPv6 to IPv4"
             .FullName = "IP v6 Tunnel Through IP v4"
             .Switch = "6to4"
@@ -40,7 +40,7 @@ Module Netsh_interface_declarations
         End With
 
         'Item 1
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(1)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(1)
             .DisplayName = "Add interface"
             .FullName = "Add Interface To The Router"
             ' The switch holds both words, "add interface", as a single value.
@@ -51,7 +51,7 @@ Module Netsh_interface_declarations
         End With
 
         'Item 2
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(2)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(2)
             .DisplayName = "Delete interface"
             .FullName = "Delete Interface From The Router"
             .Switch = "delete interface"
@@ -61,7 +61,7 @@ Module Netsh_interface_declarations
         End With
 
         'Item 3
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(3)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(3)
             .DisplayName = "Dump"
             .Switch = "dump"
             .SyntaxPosition = 3
@@ -72,7 +72,7 @@ Module Netsh_interface_declarations
 
 
         'Item 4
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(4)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(4)
             .DisplayName = "Help"
             ' Help uses "?" here, while the v4tov4 help item uses "/?". It has no
             ' SubCommandsCollection and runs on double-click.
@@ -84,7 +84,7 @@ Module Netsh_interface_declarations
 
 
         'Item 5 
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5)
             .DisplayName = "IP v4"
             .FullName = "Internet Protocol Version 4"
             .Switch = "ip"
@@ -98,7 +98,7 @@ Module Netsh_interface_declarations
 
 
         'Item 6
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(6)
             .DisplayName = "IP v6"
             .FullName = "Internet Protocol Version 6"
             .Switch = "ipv6"
@@ -114,7 +114,7 @@ Module Netsh_interface_declarations
 
 
         'Item 7
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(7)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(7)
             .DisplayName = "ISATAP"
             .FullName = "Intra-Site Automatic Tunnel Addressing Protocol"
             .Switch = "isatap"
@@ -125,7 +125,7 @@ Module Netsh_interface_declarations
 
 
         'Item 8
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(8)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(8)
             .DisplayName = "Port proxy"
             .FullName = "Proxy Between IPv4 and IPv6 Networks"
             .Switch = "portproxy"
@@ -139,7 +139,7 @@ Module Netsh_interface_declarations
 
 
         'Item 9
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(9)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(9)
             .DisplayName = "Reset"
             .FullName = "Reset All Configurations"
             .Switch = "reset all"
@@ -153,7 +153,7 @@ Module Netsh_interface_declarations
 
 
         'Item 10
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(10)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(10)
             .DisplayName = "Set"
             .FullName = "Set Configuration"
             .Switch = "set"
@@ -164,7 +164,7 @@ Module Netsh_interface_declarations
 
 
         'Item 11
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(11)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(11)
             .DisplayName = "Show"
             .FullName = "Show Configuration"
             .Switch = "show"
@@ -175,7 +175,7 @@ Module Netsh_interface_declarations
 
 
         'Item 12
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(12)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(12)
             .DisplayName = "TCP"
             .FullName = "Transmission Control Protocol"
             .Switch = "tcp"
@@ -186,7 +186,7 @@ Module Netsh_interface_declarations
 
 
         'Item 13
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(13)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(13)
             .DisplayName = "Teredo"
             .Switch = "teredo"
             .SyntaxPosition = 3
@@ -197,7 +197,7 @@ Module Netsh_interface_declarations
 
       
         'Item 14
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(14)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(14)
             .DisplayName = "HTTPS tunnel"
             .Switch = "httpstunnel"
             .SyntaxPosition = 3

@@ -29,7 +29,7 @@ Module Netsh_interface_ip_Dump
         ' The switch is the output redirection operator. The path that is typed or picked in the
         ' save dialog follows it.
         tempCommandItem.Switch = "> "
-        tempCommandItem.InputControlType = ControlType.TextBoxControl
+        tempCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tempCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
         tempCommandItem.AutoQuote = True
         tempCommandItem.ConcatenateTextValueToPrevText = True

@@ -11,7 +11,7 @@ Module PortProxy_Add_v4tov4
 	Public Function InitializeNetshInterfacePortProxyAddv4tov4Data(ByVal parentIndeX_ As Integer) As alnerel.MyCommandItemCollection
 
 
-		With NetCommandsVirtualListviewTrEE_(parentIndeX_)
+		With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_)
 
 
 			' 8 is interface command

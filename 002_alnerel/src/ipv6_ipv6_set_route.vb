@@ -36,7 +36,7 @@ Module IPv6_IPv6_Set_Route
             .Index = 0
             .DisplayName = "Prefix"
             .Switch = "prefix="
-            .InputControlType = ctrInputControlType.TextBoxType
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' Prefix and interface are the only options marked required in this list.
             .IsRequired = True
@@ -49,7 +49,7 @@ Module IPv6_IPv6_Set_Route
             .Index = 1
             .DisplayName = "Interface"
             .Switch = "interface="
-            .InputControlType = ctrInputControlType.TextBoxType
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.NicName
             .SharedValuesGroupIndex = 43
             .IsRequired = True
@@ -63,7 +63,7 @@ Module IPv6_IPv6_Set_Route
             .Index = 2
             .DisplayName = "Next Hop"
             .Switch = "nexthop="
-            .InputControlType = ctrInputControlType.TextBoxType
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -74,7 +74,7 @@ Module IPv6_IPv6_Set_Route
             .Index = 3
             .DisplayName = "SitePrefixLength"
             .Switch = "siteprefixlength="
-            .InputControlType = ctrInputControlType.TextBoxType
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -85,7 +85,7 @@ Module IPv6_IPv6_Set_Route
             .Index = 4
             .DisplayName = "Metric"
             .Switch = "metric="
-            .InputControlType = ctrInputControlType.TextBoxType
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -96,7 +96,7 @@ Module IPv6_IPv6_Set_Route
             .Index = 5
             .DisplayName = "Publish"
             .Switch = "publish="
-            .InputControlType = ctrInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -119,7 +119,7 @@ Module IPv6_IPv6_Set_Route
             .Index = 6
             .DisplayName = "Valid Life Time"
             .Switch = "validlifetime="
-            .InputControlType = ctrInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' This list is addressed through IncrementComboIndex rather than fixed slot numbers.
             ' The bound of 0 and Count of 1 leave room for one entry only, the "Infinite" pair.
             ReDim .ComboBoxItems.Item(0)
@@ -137,7 +137,7 @@ Module IPv6_IPv6_Set_Route
             .Index = 7
             .DisplayName = "Preferred Life Time"
             .Switch = "preferredlifetime="
-            .InputControlType = ctrInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Same one-entry layout as the valid lifetime list.
             ReDim .ComboBoxItems.Item(0)
             .ComboBoxItems.Count = 1
@@ -154,7 +154,7 @@ Module IPv6_IPv6_Set_Route
             .Index = 8
             .DisplayName = "Store"
             .Switch = "store="
-            .InputControlType = ctrInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -25,7 +25,7 @@ Module IPv6_IPv6_Set_State
             .Index = 0
             .DisplayName = "Create 6 over 4 Interfaces"
             .Switch = "6over4="
-            .InputControlType = ctrInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -49,7 +49,7 @@ Module IPv6_IPv6_Set_State
             .Index = 1
             .DisplayName = "v4 Compatibility"
             .Switch = "v4compat="
-            .InputControlType = ctrInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

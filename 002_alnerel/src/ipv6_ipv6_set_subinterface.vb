@@ -44,7 +44,7 @@ Module IPv6_IPv6_Set_SubInterface
             .DisplayName = "MTU"
             .Switch = "mtu="
             .Index = itemIndeX
-            .InputControlType = ctrInputControlType.TextBoxType
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .SyntaxPosition = syntaxPosition
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -65,7 +65,7 @@ Module IPv6_IPv6_Set_SubInterface
             .DisplayName = "Sub-Interface LUID"
             .Switch = "subinterface="
             .Index = itemIndeX
-            .InputControlType = ctrInputControlType.TextBoxType
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .SyntaxPosition = syntaxPosition
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -85,7 +85,7 @@ Module IPv6_IPv6_Set_SubInterface
             .Index = itemIndeX
             .DisplayName = "Store"
             .Switch = "store="
-            .InputControlType = ctrInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ReDim .ComboBoxItems.Item(1)
             .ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)

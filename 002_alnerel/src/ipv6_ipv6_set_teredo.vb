@@ -33,7 +33,7 @@ Module IPv6_IPv6_Set_Teredo
             .DisplayName = "Type"
             .Switch = "type="
             .Index = itemIndeX
-            .InputControlType = ctrInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' ReDim Item(3) gives slots 0 to 3 for the four type entries, so Count = 4. Adding an
             ' entry means raising both.
             ReDim .ComboBoxItems.Item(3)
@@ -68,7 +68,7 @@ Module IPv6_IPv6_Set_Teredo
             .DisplayName = "Server name (Hostname/IPv4 Address)"
             .Switch = "servername="
             .Index = itemIndeX
-            .InputControlType = ctrInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' One slot only, holding the "Default" entry, so the Count of 1 stays in step with the
             ' bound of 0. The server virtual IP and super node options use the same layout.
             ReDim .ComboBoxItems.Item(0)
@@ -96,7 +96,7 @@ Module IPv6_IPv6_Set_Teredo
             .DisplayName = "Client Refresh Interval"
             .Switch = "refreshinterval="
             .Index = itemIndeX
-            .InputControlType = ctrInputControlType.TextBoxType
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .SyntaxPosition = syntaxPosition
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -117,7 +117,7 @@ Module IPv6_IPv6_Set_Teredo
             .DisplayName = "Client UDP Port"
             .Switch = "clientport="
             .Index = itemIndeX
-            .InputControlType = ctrInputControlType.TextBoxType
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .SyntaxPosition = syntaxPosition
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -137,7 +137,7 @@ Module IPv6_IPv6_Set_Teredo
             .DisplayName = "server virtual IP"
             .Switch = "servervirtualip="
             .Index = itemIndeX
-            .InputControlType = ctrInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ReDim .ComboBoxItems.Item(0)
             .ComboBoxItems.Count = 1
             IncrementComboIndex(True, True)
@@ -162,7 +162,7 @@ Module IPv6_IPv6_Set_Teredo
             .DisplayName = "Super Node (Host name/IPv4 Address)"
             .Switch = "supernode="
             .Index = itemIndeX
-            .InputControlType = ctrInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ReDim .ComboBoxItems.Item(0)
             .ComboBoxItems.Count = 1
             IncrementComboIndex(True, True)

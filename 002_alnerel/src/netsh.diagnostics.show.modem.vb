@@ -47,7 +47,7 @@ Module Diagnostics_Show_Modem
             ' Adapter is typed as free text. The header allows either the friendly name or the
             ' device instance ID.
             .Item(i).DisplayName = "Adapter"
-            .Item(i).InputControlType = InputDataControlsTypeENUM._Free_Text
+            .Item(i).InputControlType = InputControlTypeEnum.TextBox
             .Item(i).AutoQuote = True
             .Item(i).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Position 5 puts the adapter name ahead of the /v or /p switch, as in the syntax line
@@ -57,7 +57,7 @@ Module Diagnostics_Show_Modem
             .Item(i) = New MyCommandItem
             .Item(i).Index = i
             .Item(i).DisplayName = "Display"
-            .Item(i).InputControlType = InputDataControlsTypeENUM._Both
+            .Item(i).InputControlType = InputControlTypeEnum.TextAndComboBox
             .Item(i).AutoQuote = True
             .Item(i).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Bound 1 holds the two choices, /v and /p.

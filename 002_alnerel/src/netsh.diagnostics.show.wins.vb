@@ -48,7 +48,7 @@ Module Diagnostics_Show_WINS
             .Item(i) = New MyCommandItem
             .Item(i).Index = i
             .Item(i).DisplayName = "Adapter"
-            .Item(i).InputControlType = InputDataControlsTypeENUM._Free_Text
+            .Item(i).InputControlType = InputControlTypeEnum.TextBox
             ' A NIC-name browse dialog is attached to the free-text entry. The header requires the
             ' LAN connection name exactly as it appears in the Network window.
             .Item(i).BrowseDialogType = BrowseDialogTypeStruct.NicName
@@ -61,7 +61,7 @@ Module Diagnostics_Show_WINS
             .Item(i) = New MyCommandItem
             .Item(i).Index = i
             .Item(i).DisplayName = "Display"
-            .Item(i).InputControlType = InputDataControlsTypeENUM._Both
+            .Item(i).InputControlType = InputControlTypeEnum.TextAndComboBox
             .Item(i).AutoQuote = True
             .Item(i).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Bound 1 holds the two choices, /v and /p.

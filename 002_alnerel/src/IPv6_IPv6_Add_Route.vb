@@ -111,7 +111,7 @@ Module IPv6_IPv6_Add_Route
             .Index = 6
             .DisplayName = "Valid Life Time"
             .Switch = "validlifetime="
-            .InputControlType = InputControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
 
             .AutoQuote = True
 
@@ -133,7 +133,7 @@ Module IPv6_IPv6_Add_Route
             .Index = 7
             .DisplayName = "Preferred Life Time"
             .Switch = "preferredlifetime="
-            .InputControlType = InputControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
 
             ' As above, there is a single slot, so both indices used below must be 0.
             .ComboBoxItems.Item = New MyComboBoxItemStruct(0) {}

@@ -133,7 +133,7 @@ Module IPv6_IPv6_Set_Interface
             netshInterfaceIPv6IPv6SetInterfaceDataItem.DisplayName = "Metric"
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Switch = "metric="
             netshInterfaceIPv6IPv6SetInterfaceDataItem.Index = netshInterfaceIPv6IPv6SetInterfaceDataIndex
-            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.ComboBox
+            netshInterfaceIPv6IPv6SetInterfaceDataItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Only one choice here, so the upper bound is 0, giving one slot, and Count is 1.
             ' These match the single Automatic pair below.
             ReDim netshInterfaceIPv6IPv6SetInterfaceDataItem.ComboBoxItems.Item(0)

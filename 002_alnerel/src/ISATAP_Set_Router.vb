@@ -41,7 +41,7 @@ Module ISATAP_Set_Router
         o.Index = m_TotalItems
         o.DisplayName = "State"
         o.Switch = "state="
-        o.InputControlType = InputControlTypeEnum.TextAndComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
         ' Three slots, bounds 0 to 2, for the three choices. The bound and Count must change
         ' together when a choice is added.
         ReDim o.ComboBoxItems.Item(2)

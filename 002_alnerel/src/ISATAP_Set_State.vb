@@ -18,7 +18,7 @@ Module ISATAP_Set_State
         o.Index = m_TotalItems
         o.DisplayName = "State"
         o.Switch = "state="
-        o.InputControlType = InputControlTypeEnum.TextAndComboBox
+        o.InputControlType = InputControlTypeEnum.ComboBox
         o.IsRequired = True
         ' Three slots, bounds 0 to 2. These match Count 3 and the three DisplayName and Switch
         ' pairs below.

@@ -61,7 +61,7 @@ Module Interface_Show_Teredo_Set_State
             mm.DisplayName = "Server name (Host name/IPv4 Address)"
             mm.Switch = "servername="
             mm.Index = i
-            mm.InputControlType = InputControlTypeEnum.ComboBox
+            mm.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' One slot and Count 1, so "default" is the only prepared entry.
             mm.ComboBoxItems.Item = New MyComboBoxItemStruct(0) {}
             mm.ComboBoxItems.Count = 1
@@ -107,7 +107,7 @@ Module Interface_Show_Teredo_Set_State
             mm.DisplayName = "server virtual IP"
             mm.Switch = "servervirtualip="
             mm.Index = i
-            mm.InputControlType = InputControlTypeEnum.ComboBox
+            mm.InputControlType = InputControlTypeEnum.TextAndComboBox
             mm.ComboBoxItems.Item = New MyComboBoxItemStruct(0) {}
             mm.ComboBoxItems.Count = 1
             Call IncrementComboIndex(True, True)
@@ -125,7 +125,7 @@ Module Interface_Show_Teredo_Set_State
             mm.DisplayName = "Super Node (Host name/IPv4 Address)"
             mm.Switch = "supernode="
             mm.Index = i
-            mm.InputControlType = InputControlTypeEnum.ComboBox
+            mm.InputControlType = InputControlTypeEnum.TextAndComboBox
             mm.ComboBoxItems.Item = New MyComboBoxItemStruct(0) {}
             mm.ComboBoxItems.Count = 1
             Call IncrementComboIndex(True, True)

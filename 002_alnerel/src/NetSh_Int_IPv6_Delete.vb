@@ -46,7 +46,7 @@ Module IPv6_IPv6_Delete_Address
             ' is on. An adapter name containing spaces, such as Ethernet 2, stays one argument:
             ' interface="Ethernet 2".
             .Switch = "interface="
-            .InputControlType = InputControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .BrowseDialogType = BrowseDialogTypeStruct.NicName
             ' Group 43 is also used by the interface item of delete destinationcache. Keep the two
@@ -68,7 +68,7 @@ Module IPv6_IPv6_Delete_Address
             .Index = 1
             .DisplayName = "IPv6 Address"
             .Switch = "address="
-            .InputControlType = InputControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .IsRequired = True
@@ -151,7 +151,7 @@ Module IPv6_IPv6_Delete_DestinationCache
             .Index = 0
             .DisplayName = "Interface"
             .Switch = "interface="
-            .InputControlType = InputControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Same shared values group as the interface item of delete address.
             .SharedValuesGroupIndex = 43
             .AutoQuote = True
@@ -169,7 +169,7 @@ Module IPv6_IPv6_Delete_DestinationCache
             .Index = 1
             .DisplayName = "Sub-Interface LUID"
             .Switch = "subinterface="
-            .InputControlType = InputControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -183,7 +183,7 @@ Module IPv6_IPv6_Delete_DestinationCache
             .Index = 2
             .DisplayName = "IPv6 Address"
             .Switch = "address="
-            .InputControlType = InputControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -374,9 +374,9 @@ Module WLAN_Set_AutoConfig
         tempCmdItm.Index = tempLastItemIndex
         tempCmdItm.DisplayName = "enabled"
         tempCmdItm.Switch = "enabled="
-        ' ComboBoxNoEdit restricts this field to the listed entries, which is why both choices
+        ' ComboBox restricts this field to the listed entries, which is why both choices
         ' must be added below.
-        tempCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tempCmdItm.InputControlType = InputControlTypeEnum.ComboBox
         tempCmdItm.IsRequired = True
         ' IncrementComboIndex(True, True) is called before the entries. Each SetComboBoxData call
         ' then takes its index from IncrementComboIndex(False, False) as an argument, so the order
@@ -444,7 +444,7 @@ Module WLAN_Set_BlockedNetworks
         tempCmdItm.Index = tempLastItemIndex
         tempCmdItm.DisplayName = "display"
         tempCmdItm.Switch = "display="
-        tempCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tempCmdItm.InputControlType = InputControlTypeEnum.ComboBox
         tempCmdItm.IsRequired = True
         ' The same combo index sequence as in the auto-config list is started again here before
         ' its two entries.
@@ -495,7 +495,7 @@ Module WLAN_Set_CreateAllUserProfile
         tempCmdItm.Index = tempLastItemIndex
         tempCmdItm.DisplayName = "enabled"
         tempCmdItm.Switch = "enabled="
-        tempCmdItm.InputControlType = InputControlTypeEnum.TextAndComboBox
+        tempCmdItm.InputControlType = InputControlTypeEnum.ComboBox
         tempCmdItm.IsRequired = True
         ' The combo index sequence is started again before this list's own entries.
         IncrementComboIndex(True, True)

@@ -174,7 +174,7 @@ Module IPv6_IPv6_Add_Address
             validLife.Index = index
             validLife.DisplayName = "Valid Life time"
             validLife.Switch = "validlifetime="
-            validLife.InputControlType = InputControlTypeEnum.ComboBox
+            validLife.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Upper bound 0 means a single choice, "infinite". Any other value has to be typed in.
             ReDim validLife.ComboBoxItems.Item(0)
             validLife.ComboBoxItems.Count = 1
@@ -193,7 +193,7 @@ Module IPv6_IPv6_Add_Address
             preferredLife.Index = index
             preferredLife.DisplayName = "Preferred Life time"
             preferredLife.Switch = "preferredlifetime="
-            preferredLife.InputControlType = InputControlTypeEnum.ComboBox
+            preferredLife.InputControlType = InputControlTypeEnum.TextAndComboBox
             ReDim preferredLife.ComboBoxItems.Item(0)
             preferredLife.ComboBoxItems.Count = 1
             IncrementComboIndex(True, True)

@@ -195,7 +195,7 @@ Module IPSecurity_Static_Delete_FilterAction
         With tempVar
             .Index = 0
             .DisplayName = "Name"
-            .InputControlType = InputControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
             .IsRequired = True
             ' The name prefix is held in TextboxOnlySwitch, not Switch. The single combo entry
@@ -252,7 +252,7 @@ Module IPSecurity_Static_Delete_FilterList
             .Index = 0
             .DisplayName = "Name"
             .TextboxOnlySwitch = "name="
-            .InputControlType = InputControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
             .IsRequired = True
             .ComboBoxItems.Item = New MyComboBoxItemStruct(0) {}
@@ -301,7 +301,7 @@ Module IPSecurity_Static_Delete_Policy
             .Index = 0
             .DisplayName = "Name"
             .TextboxOnlySwitch = "name="
-            .InputControlType = InputControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
             .IsRequired = True
             ' One slot only, so the combo lookups below must resolve to index 0.

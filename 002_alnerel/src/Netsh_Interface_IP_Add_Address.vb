@@ -126,7 +126,7 @@ Module Netsh_Interface_IP_Add_Address
             tempItem.Index = arrItemCount
             tempItem.DisplayName = "Valid Life time"
             tempItem.Switch = "validlifetime="
-            tempItem.InputControlType = InputControlTypeEnum.ComboBox
+            tempItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Without Preserve this allocates a fresh array with a single slot (upper bound 0) for
             ' the one choice. Count is set to 1 to match.
             ReDim tempItem.ComboBoxItems.Item(0)
@@ -146,7 +146,7 @@ Module Netsh_Interface_IP_Add_Address
             tempItem.Index = arrItemCount
             tempItem.DisplayName = "Preferred Life time"
             tempItem.Switch = "preferredlifetime="
-            tempItem.InputControlType = InputControlTypeEnum.ComboBox
+            tempItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             ReDim tempItem.ComboBoxItems.Item(0)
             tempItem.ComboBoxItems.Count = 1
             IncrementComboIndex(True, True)

@@ -113,7 +113,7 @@ Module Netsh_Interface_IP_Add_Route
             tempItem.Index = arrItemCount
             tempItem.DisplayName = "Valid Life time"
             tempItem.Switch = "validlifetime="
-            tempItem.InputControlType = InputControlTypeEnum.ComboBox
+            tempItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Without Preserve this allocates a single fresh slot for the one choice. Count is set
             ' to 1 to match.
             ReDim tempItem.ComboBoxItems.Item(0)
@@ -133,7 +133,7 @@ Module Netsh_Interface_IP_Add_Route
             tempItem.Index = arrItemCount
             tempItem.DisplayName = "Preferred Life time"
             tempItem.Switch = "preferredlifetime="
-            tempItem.InputControlType = InputControlTypeEnum.ComboBox
+            tempItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             ReDim tempItem.ComboBoxItems.Item(0)
             tempItem.ComboBoxItems.Count = 1
             IncrementComboIndex(True, True)

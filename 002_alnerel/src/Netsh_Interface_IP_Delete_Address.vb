@@ -48,7 +48,7 @@ Module Netsh_Interface_IP_Delete_Address
 
         CommandItem = InitializeMyCommandItem()
         ItemIndex += 1 : ItemDisplayPosition += 1 : CommandItem.DisplayName = "Default Gateway" : CommandItem.Switch = "gateway="
-        CommandItem.Index = ItemIndex : CommandItem.InputControlType = InputControlTypeEnum.ComboBox
+        CommandItem.Index = ItemIndex : CommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' An upper bound of 0 gives one slot, which matches Count = 1 for the single "all" choice.
         ReDim CommandItem.ComboBoxItems.Item(0) : CommandItem.ComboBoxItems.Count = 1
         IncrementComboIndex(INITIALIZE_COMBO_INDEX)

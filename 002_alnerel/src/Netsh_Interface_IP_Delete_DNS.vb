@@ -24,7 +24,7 @@ Module Netsh_Interface_IP_Delete_DNS
 
         CommandItem = InitializeMyCommandItem()
         ItemIndex += 1 : ItemDisplayPosition += 1 : CommandItem.Index = ItemIndex : CommandItem.DisplayName = "IP Address" : CommandItem.Switch = "address="
-        CommandItem.InputControlType = InputControlTypeEnum.ComboBox
+        CommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' One slot holds the single "all" choice. This option is marked required below.
         ReDim CommandItem.ComboBoxItems.Item(0) : CommandItem.ComboBoxItems.Count = 1
         IncrementComboIndex(INITIALIZE_COMBO_INDEX)

@@ -42,7 +42,7 @@ Module Netsh_Interface_IP_Delete_WINSServer
         tempCommandItem.Index = itemIndex
         tempCommandItem.DisplayName = "IP Address"
         tempCommandItem.Switch = "address="
-        tempCommandItem.InputControlType = InputControlTypeEnum.ComboBox
+        tempCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' This item has a single "all" choice. ReDim Item(0) gives one slot, so it must stay in
         ' step with Count = 1 and the one DisplayName/Switch pair.
         ReDim tempCommandItem.ComboBoxItems.Item(0)

@@ -122,7 +122,7 @@ Module Netsh_Interface_IP_Set_Address
         ' The gateway uses the same source=static reference as the IP Address item.
         tempCommandItem.DependencyPolicies = "source=static^14~24"
         tempCommandItem.Index = itemIndex
-        tempCommandItem.InputControlType = InputControlTypeEnum.ComboBox
+        tempCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' This item has a single "None" choice, so ReDim Item(0) must stay in step with Count = 1.
         ReDim tempCommandItem.ComboBoxItems.Item(0)
         tempCommandItem.ComboBoxItems.Count = 1

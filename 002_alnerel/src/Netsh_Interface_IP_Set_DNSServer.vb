@@ -79,7 +79,7 @@ Module Netsh_Interface_IP_Set_DNSServer
         ' The text before ^ names the Source item's switch and its static value.
         tempCommandItem.DependencyPolicies = "source=static^13~24"
         tempCommandItem.Index = itemIndex
-        tempCommandItem.InputControlType = InputControlTypeEnum.ComboBox
+        tempCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' This item has a single "none" choice, so ReDim Item(0) must stay in step with Count = 1.
         ReDim tempCommandItem.ComboBoxItems.Item(0)
         tempCommandItem.ComboBoxItems.Count = 1

@@ -118,7 +118,7 @@ Module Netsh_Interface_IP_Set_Interface
         obj.DisplayName = "Metric"
         obj.Switch = "metric="
         obj.Index = N
-        obj.InputControlType = Declarations.InputControlTypeEnum.ComboBox
+        obj.InputControlType = Declarations.InputControlTypeEnum.TextAndComboBox
         ' (0) gives a single element, so Count is 1 and the list offers only "automatic".
         obj.ComboBoxItems.Item = New MyComboBoxItemStruct(0) {}
         obj.ComboBoxItems.Count = 1

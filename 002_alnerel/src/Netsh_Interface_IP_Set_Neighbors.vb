@@ -45,7 +45,7 @@ Module Netsh_Interface_IP_Set_Neighbors
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Network Address Of Neighbor"
         m_CmdItm_c.Switch = "address="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextBox
         m_CmdItm_c.IsRequired = True
         m_CmdItm_c.ConcatenateTextValueToPrevText = True
 
@@ -62,7 +62,7 @@ Module Netsh_Interface_IP_Set_Neighbors
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Link Layer Address Of Neighbor"
         m_CmdItm_c.Switch = "neighbor="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextBox
         m_CmdItm_c.IsRequired = True
         m_CmdItm_c.ConcatenateTextValueToPrevText = True
 

@@ -35,7 +35,7 @@ Module Netsh_Interface_IP_Set_Route
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Prefix"
         m_CmdItm_c.Switch = "prefix="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextBox
         ' Of the items built here, only Prefix sets IsRequired.
         m_CmdItm_c.IsRequired = True
         m_CmdItm_c.ConcatenateTextValueToPrevText = True
@@ -67,7 +67,7 @@ Module Netsh_Interface_IP_Set_Route
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Next Hop"
         m_CmdItm_c.Switch = "nexthop="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextBox
         m_CmdItm_c.ConcatenateTextValueToPrevText = True
 
         m_CmdItm_c.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -83,7 +83,7 @@ Module Netsh_Interface_IP_Set_Route
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Site Prefix Length"
         m_CmdItm_c.Switch = "siteprefixlength="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextBox
         m_CmdItm_c.ConcatenateTextValueToPrevText = True
 
         m_CmdItm_c.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -99,7 +99,7 @@ Module Netsh_Interface_IP_Set_Route
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Metric"
         m_CmdItm_c.Switch = "metric="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextBox
         m_CmdItm_c.ConcatenateTextValueToPrevText = True
 
         m_CmdItm_c.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -148,7 +148,7 @@ Module Netsh_Interface_IP_Set_Route
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Valid Life time"
         m_CmdItm_c.Switch = "validlifetime="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.ComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' A one-entry list: bound 0, Count 1, one DisplayName/Switch pair.
         ReDim m_CmdItm_c.ComboBoxItems.Item(1 - 1)
         m_CmdItm_c.ComboBoxItems.Count = 1
@@ -172,7 +172,7 @@ Module Netsh_Interface_IP_Set_Route
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "Preferred Life time"
         m_CmdItm_c.Switch = "preferredlifetime="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.ComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Same one-entry layout as Valid Life time; bound, Count and pairs must still match.
         ReDim m_CmdItm_c.ComboBoxItems.Item(1 - 1)
         m_CmdItm_c.ComboBoxItems.Count = 1

@@ -43,7 +43,7 @@ Module Netsh_Interface_IP_Set_SubInterface
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "MTU"
         m_CmdItm_c.Switch = "mtu="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextBox
         m_CmdItm_c.ConcatenateTextValueToPrevText = True
 
         m_CmdItm_c.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -59,7 +59,7 @@ Module Netsh_Interface_IP_Set_SubInterface
         m_CmdItm_c.Index = mciIndx_
         m_CmdItm_c.DisplayName = "LUID of Sub-interface"
         m_CmdItm_c.Switch = "subinterface="
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextBox
         m_CmdItm_c.ConcatenateTextValueToPrevText = True
 
         m_CmdItm_c.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

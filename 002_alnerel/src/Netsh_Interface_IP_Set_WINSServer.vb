@@ -72,7 +72,7 @@ Module Netsh_Interface_IP_Set_WINSServer
         ' renamed, this string must change with it.
         m_CmdItm_c.DependencyPolicies = "source=static^13~24"
         m_CmdItm_c.Index = mciIndx_
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.ComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' A one-entry list: bound 0, Count 1. A value typed in the box can still be used instead.
         ReDim m_CmdItm_c.ComboBoxItems.Item(1 - 1)
         m_CmdItm_c.ComboBoxItems.Count = 1

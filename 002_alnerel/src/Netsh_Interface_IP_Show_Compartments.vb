@@ -32,7 +32,7 @@ Module Netsh_Interface_IP_Show_Compartments
         m_CmdItm_c.DisplayName = "Compartment ID"
         m_CmdItm_c.Switch = "compartment="
         m_CmdItm_c.Index = mciIndx_
-        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextAndComboBox
+        m_CmdItm_c.InputControlType = InputControlTypeEnum.TextBox
         m_CmdItm_c.ConcatenateTextValueToPrevText = True
         m_CmdItm_c.AutoQuote = True
 

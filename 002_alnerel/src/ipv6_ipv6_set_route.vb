@@ -119,7 +119,7 @@ Module IPv6_IPv6_Set_Route
             .Index = 6
             .DisplayName = "Valid Life Time"
             .Switch = "validlifetime="
-            .InputControlType = InputControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' This list is addressed through IncrementComboIndex rather than fixed slot numbers.
             ' The bound of 0 and Count of 1 leave room for one entry only, the "Infinite" pair.
             ReDim .ComboBoxItems.Item(0)
@@ -137,7 +137,7 @@ Module IPv6_IPv6_Set_Route
             .Index = 7
             .DisplayName = "Preferred Life Time"
             .Switch = "preferredlifetime="
-            .InputControlType = InputControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Same one-entry layout as the valid lifetime list.
             ReDim .ComboBoxItems.Item(0)
             .ComboBoxItems.Count = 1

@@ -68,7 +68,7 @@ Module IPv6_IPv6_Set_Teredo
             .DisplayName = "Server name (Hostname/IPv4 Address)"
             .Switch = "servername="
             .Index = itemIndeX
-            .InputControlType = InputControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' One slot only, holding the "Default" entry, so the Count of 1 stays in step with the
             ' bound of 0. The server virtual IP and super node options use the same layout.
             ReDim .ComboBoxItems.Item(0)
@@ -137,7 +137,7 @@ Module IPv6_IPv6_Set_Teredo
             .DisplayName = "server virtual IP"
             .Switch = "servervirtualip="
             .Index = itemIndeX
-            .InputControlType = InputControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ReDim .ComboBoxItems.Item(0)
             .ComboBoxItems.Count = 1
             IncrementComboIndex(True, True)
@@ -162,7 +162,7 @@ Module IPv6_IPv6_Set_Teredo
             .DisplayName = "Super Node (Host name/IPv4 Address)"
             .Switch = "supernode="
             .Index = itemIndeX
-            .InputControlType = InputControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ReDim .ComboBoxItems.Item(0)
             .ComboBoxItems.Count = 1
             IncrementComboIndex(True, True)

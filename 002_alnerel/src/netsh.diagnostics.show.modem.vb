@@ -57,7 +57,7 @@ Module Diagnostics_Show_Modem
             .Item(i) = New MyCommandItem
             .Item(i).Index = i
             .Item(i).DisplayName = "Display"
-            .Item(i).InputControlType = InputControlTypeEnum.TextAndComboBox
+            .Item(i).InputControlType = InputControlTypeEnum.ComboBox
             .Item(i).AutoQuote = True
             .Item(i).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Bound 1 holds the two choices, /v and /p.

@@ -45,7 +45,7 @@ Module Diagnostics_Show_News
             ' Index has to equal the slot number.
             .Item(i).Index = i
             .Item(i).DisplayName = "Display"
-            .Item(i).InputControlType = InputControlTypeEnum.TextAndComboBox
+            .Item(i).InputControlType = InputControlTypeEnum.ComboBox
             .Item(i).AutoQuote = True
             .Item(i).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Two choices, /v and /p, fit in bound 1.

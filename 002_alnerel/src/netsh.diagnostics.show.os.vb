@@ -45,7 +45,7 @@ Module Diagnostics_Show_OS
             ' Index must match the slot the item is stored in.
             .Item(i).Index = i
             .Item(i).DisplayName = "Display"
-            .Item(i).InputControlType = InputControlTypeEnum.TextAndComboBox
+            .Item(i).InputControlType = InputControlTypeEnum.ComboBox
             .Item(i).AutoQuote = True
             .Item(i).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ReDim .Item(i).ComboBoxItems.Item(1)

@@ -48,7 +48,7 @@ Module Diagnostics_Show_Test
             ' Index must equal the slot number used for the item.
             .Item(i).Index = i
             .Item(i).DisplayName = "Display"
-            .Item(i).InputControlType = InputControlTypeEnum.TextAndComboBox
+            .Item(i).InputControlType = InputControlTypeEnum.ComboBox
             .Item(i).AutoQuote = True
             .Item(i).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Two combo entries, /v and /p, need bound 1, and Count must stay 2.

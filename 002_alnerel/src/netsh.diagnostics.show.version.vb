@@ -45,7 +45,7 @@ Module Diagnostics_Show_Version
             ' Index must match the item's slot.
             .Item(i).Index = i
             .Item(i).DisplayName = "Display"
-            .Item(i).InputControlType = InputControlTypeEnum.TextAndComboBox
+            .Item(i).InputControlType = InputControlTypeEnum.ComboBox
             .Item(i).AutoQuote = True
             .Item(i).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Bound 1 fits the two choices, /v and /p.

@@ -166,8 +166,8 @@ Module Netsh_Set
     ''' </summary>
     Function InitializeNetshSetData() As MyCommandItemCollection
         Dim result As MyCommandItemCollection
-        ReDim result.Item(13)
-        result.Count = 14
+        ReDim result.Item(2)
+        result.Count = 3
         result.ExtractDataOfSelectedItemOnly = True
         result.CurrentlySelectedItemIndex = -1
         result.ParentName = "Netsh Set"

@@ -108,6 +108,10 @@ NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8)
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).AutoQuote = True
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).Switch = "index="
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).SyntaxPosition = 8
+' helpIteM1_ is declared empty in Declarations; it is filled here as the help entry of the DNS
+' and WINS lists, so that those slots get a name, a switch and the help flags.
+helpIteM1_.DisplayName = "Help" : helpIteM1_.Switch = "?" : helpIteM1_.IsHelpItem = True : helpIteM1_.ExecuteOnDBLClick = True
+helpIteM1_.PermanentBgColor = globalHelpItemBackgroundColoR_
 ' As with the interface-name slot, assigning helpIteM1_ replaces the slot. Its SyntaxPosition and
 ' Index must come after this line.
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3) = helpIteM1_

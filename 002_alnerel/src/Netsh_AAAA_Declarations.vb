@@ -37,6 +37,7 @@ Module Netsh_AAAA_Declarations
 				.Item(0).DisplayName = "Dump"
 				.Item(0).Switch = "dump"
 				.Item(0).ExecuteOnDBLClick = True
+				.Item(0).SubCommandsCollection = InitializeNetshAAAADumpData()
 				' Dump, Set and Show all share position 3 because they are alternatives, and only
 				' the selected one supplies its data.
 				.Item(0).SyntaxPosition = 3

@@ -5,15 +5,15 @@ Module Netsh_Declarations
     ''' children and their selection state are dropped.
     ''' </summary>
     Public Function InitializeNetshData(ByVal parentIndeX_ As Integer) As MyCommandItemCollection
-        ' Upper bound 26 gives 27 slots, 0 through 26. Adding or removing a context means changing
-        ' this bound, the Count below and the later slot numbers together. Writing Item(27) throws
+        ' Upper bound 27 gives 28 slots, 0 through 27. Adding or removing a context means changing
+        ' this bound, the Count below and the later slot numbers together. Writing Item(28) throws
         ' IndexOutOfRangeException.
-        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item = New MyCommandItem(26) {}
+        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item = New MyCommandItem(27) {}
         ' Count is set by hand rather than read from the array length, so it must stay equal to
-        ' the slot count, here 27.
-        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Count = 27
+        ' the slot count, here 28.
+        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Count = 28
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.ExtractDataOfSelectedItemOnly = True
-        ' -1 means no slot is selected, since valid selections run from 0 to 26.
+        ' -1 means no slot is selected, since valid selections run from 0 to 27.
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.CurrentlySelectedItemIndex = -1
 
 
@@ -23,7 +23,7 @@ Module Netsh_Declarations
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).DisplayName = "AAAA"
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).FullName = "Authentication, Authorization, Accounting, and Auditing"
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).Switch = "aaaa"
-        ' All 27 siblings share SyntaxPosition 2, because whichever one is picked fills the same
+        ' All 28 siblings share SyntaxPosition 2, because whichever one is picked fills the same
         ' place in the command. The exec children use 3 and 4, one step past their parent.
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).SyntaxPosition = 2
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(0).Index = 0
@@ -230,13 +230,21 @@ Module Netsh_Declarations
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(25).Index = 25
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(25).SubCommandsCollection = NetshHelper.InitializeNetshHelperData()
 
-        ' Show sits in slot 26, the array's upper bound. Appending after it needs the bound and
-        ' Count raised first.
+        ' Show sits in slot 26 and Set in slot 27, the array's upper bound. Appending after it needs
+        ' the bound and Count raised first.
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(26).DisplayName = "Show"
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(26).Switch = "show"
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(26).SyntaxPosition = 2
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(26).Index = 26
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(26).SubCommandsCollection = Netsh_Show.InitializeNetshShowData()
+
+        ' Set (file, machine, mode) comes from its own builder, like Show above.
+        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(27).DisplayName = "Set"
+        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(27).FullName = "Set Configuration Information"
+        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(27).Switch = "set"
+        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(27).SyntaxPosition = 2
+        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(27).Index = 27
+        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(27).SubCommandsCollection = Netsh_Set.InitializeNetshSetData()
 
 
     End Function

@@ -92,7 +92,7 @@ NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8)
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0).SyntaxPosition = 6
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).DisplayName = "DNS Address"
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).Index = 1
-NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).InputControlType = InputControlType_.Text
+NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).InputControlType = InputControlTypeEnum.TextBox
 ' Only addr= is marked IsRequired. The index= entry below has no such flag and may be left empty.
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).IsRequired = True
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).ConcatenateTextValueToPrevText = True
@@ -103,11 +103,15 @@ NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8)
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SyntaxPosition = 7
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).DisplayName = "DNS Index"
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).Index = 2
-NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).InputControlType = InputControlType_.Text
+NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).InputControlType = InputControlTypeEnum.TextBox
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).ConcatenateTextValueToPrevText = True
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).AutoQuote = True
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).Switch = "index="
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).SyntaxPosition = 8
+' helpIteM1_ is declared empty in Declarations; it is filled here as the help entry of the DNS
+' and WINS lists, so that those slots get a name, a switch and the help flags.
+helpIteM1_.DisplayName = "Help" : helpIteM1_.Switch = "?" : helpIteM1_.IsHelpItem = True : helpIteM1_.ExecuteOnDBLClick = True
+helpIteM1_.PermanentBgColor = globalHelpItemBackgroundColoR_
 ' As with the interface-name slot, assigning helpIteM1_ replaces the slot. Its SyntaxPosition and
 ' Index must come after this line.
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3) = helpIteM1_
@@ -159,7 +163,7 @@ NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8)
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SyntaxPosition = 6
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).SubCommandsCollection.Item(1).DisplayName = "WINS Address"
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).SubCommandsCollection.Item(1).Index = 1
-NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).SubCommandsCollection.Item(1).InputControlType = InputControlType_.Text
+NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).SubCommandsCollection.Item(1).InputControlType = InputControlTypeEnum.TextBox
 ' As for DNS, addr= is required and index= is not.
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).SubCommandsCollection.Item(1).IsRequired = True
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).SubCommandsCollection.Item(1).ConcatenateTextValueToPrevText = True
@@ -168,7 +172,7 @@ NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8)
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).SubCommandsCollection.Item(1).SyntaxPosition = 7
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).SubCommandsCollection.Item(2).DisplayName = "WINS Index"
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).SubCommandsCollection.Item(2).Index = 2
-NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).SubCommandsCollection.Item(2).InputControlType = InputControlType_.Text
+NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).SubCommandsCollection.Item(2).InputControlType = InputControlTypeEnum.TextBox
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).SubCommandsCollection.Item(2).ConcatenateTextValueToPrevText = True
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).SubCommandsCollection.Item(2).AutoQuote = True
 NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(8).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0).SubCommandsCollection.Item(5).SubCommandsCollection.Item(2).Switch = "index="

@@ -18,7 +18,7 @@ Module Assoc_Delete
         iTmpItem.Index = iTmpIndex
         iTmpItem.DisplayName = "Extension (.ext)"
         iTmpItem.IsRequired = True
-        iTmpItem.InputControlType = enumControlType.TextBox
+        iTmpItem.InputControlType = InputControlTypeEnum.TextBox
         iTmpItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos
         ReDim Preserve oRet.Item(iTmpIndex)
@@ -34,7 +34,7 @@ Module Assoc_Delete
         iTmpItem.TextValue = "= "
         iTmpItem.IsCheckedInListview = True
         iTmpItem.IsReadOnly = True
-        iTmpItem.InputControlType = enumControlType.TextBox
+        iTmpItem.InputControlType = InputControlTypeEnum.TextBox
         iTmpItem.ConcatenateTextValueToPrevText = True
         iTmpItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos

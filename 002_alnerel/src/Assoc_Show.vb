@@ -17,7 +17,7 @@ Module Assoc_Show
         iTmpIndex += 1 : iTmpSyntaxPos += 1
         iTmpItem.Index = iTmpIndex
         iTmpItem.DisplayName = "Extension (.ext)"
-        iTmpItem.InputControlType = enumControlType.TextBox
+        iTmpItem.InputControlType = InputControlTypeEnum.TextBox
         iTmpItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos
         ReDim Preserve oRet.Item(iTmpIndex)

@@ -26,7 +26,7 @@ Module At_Add
         With Item
             .Index = counter
             .DisplayName = "Computer Name"
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
         End With
@@ -40,7 +40,7 @@ Module At_Add
             .Index = counter
             .DisplayName = "Time (hh:mm)"
             .IsRequired = True
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
         End With
@@ -54,7 +54,7 @@ Module At_Add
             .Index = counter
             .DisplayName = "Interactive"
             .Switch = "/INTERACTIVE"
-            .InputControlType = InputControlTypes.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
         End With
@@ -74,7 +74,7 @@ Module At_Add
             ' The switch ends in a colon, and the day list is set to be joined to the text before
             ' it.
             .ConcatenateTextValueToPrevText = True
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
         End With
@@ -90,7 +90,7 @@ Module At_Add
             .Switch = "/next:"
             .ExclusiveList = "-/every:-"
             .ConcatenateTextValueToPrevText = True
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
         End With
@@ -108,7 +108,7 @@ Module At_Add
             ' Only the command entry is auto-quoted, which matters when a browsed path contains
             ' spaces.
             .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
         End With

@@ -25,7 +25,7 @@ Module At_Delete
         With Item
             .Index = counter
             .DisplayName = "Computer Name"
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
         End With
@@ -40,7 +40,7 @@ Module At_Delete
             .DisplayName = "ID"
             ' ID and Yes exclude each other. This list names /YES, the switch of the Yes entry.
             .ExclusiveList = "-/YES-"
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
         End With
@@ -54,7 +54,7 @@ Module At_Delete
             .Index = counter
             .DisplayName = "Delete"
             .Switch = "/DELETE"
-            .InputControlType = InputControlTypes.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
         End With
@@ -71,7 +71,7 @@ Module At_Delete
             ' ID has no switch, so this list names it by its display name. Renaming ID breaks the
             ' pairing.
             .ExclusiveList = "-ID-"
-            .InputControlType = InputControlTypes.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
         End With

@@ -24,7 +24,7 @@ Module At_Show
         With Item
             .Index = counter
             .DisplayName = "ID"
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
         End With

@@ -16,7 +16,7 @@ Module Attrib
         iTmpIndex += 1 : iTmpSyntaxPos += 1
         iTmpItem.Index = iTmpIndex
         iTmpItem.DisplayName = "Archive Attribute"
-        iTmpItem.InputControlType = enumControlType.ComboBox
+        iTmpItem.InputControlType = InputControlTypeEnum.ComboBox
         ' Upper bound 1 gives exactly the two entries Set and Clear, and Count must be kept at 2
         ' to match.
         ReDim iTmpItem.ComboBoxItems.Item(1)
@@ -39,7 +39,7 @@ Module Attrib
         iTmpIndex += 1 : iTmpSyntaxPos += 1
         iTmpItem.Index = iTmpIndex
         iTmpItem.DisplayName = "Hidden Attribute"
-        iTmpItem.InputControlType = enumControlType.ComboBox
+        iTmpItem.InputControlType = InputControlTypeEnum.ComboBox
         ' This item has the same two-entry layout as the Archive item. The bound and the Count
         ' must change together.
         ReDim iTmpItem.ComboBoxItems.Item(1)
@@ -59,7 +59,7 @@ Module Attrib
         iTmpIndex += 1 : iTmpSyntaxPos += 1
         iTmpItem.Index = iTmpIndex
         iTmpItem.DisplayName = "Read Only Attribute"
-        iTmpItem.InputControlType = enumControlType.ComboBox
+        iTmpItem.InputControlType = InputControlTypeEnum.ComboBox
         ReDim iTmpItem.ComboBoxItems.Item(1)
         iTmpItem.ComboBoxItems.Count = 2
         iTmpItem.ComboBoxItems.Item(0).DisplayName = "Set"
@@ -76,7 +76,7 @@ Module Attrib
         iTmpIndex += 1 : iTmpSyntaxPos += 1
         iTmpItem.Index = iTmpIndex
         iTmpItem.DisplayName = "System Attribute"
-        iTmpItem.InputControlType = enumControlType.ComboBox
+        iTmpItem.InputControlType = InputControlTypeEnum.ComboBox
         ReDim iTmpItem.ComboBoxItems.Item(1)
         iTmpItem.ComboBoxItems.Count = 2
         iTmpItem.ComboBoxItems.Item(0).DisplayName = "Set"
@@ -96,7 +96,7 @@ Module Attrib
         ' for that. The browse dialog accepts a file or a folder.
         iTmpItem.DisplayName = "Drive:/Path/File name"
         iTmpItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen_Folder
-        iTmpItem.InputControlType = enumControlType.TextBox
+        iTmpItem.InputControlType = InputControlTypeEnum.TextBox
         iTmpItem.AutoQuote = True
         iTmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos
@@ -108,7 +108,7 @@ Module Attrib
         iTmpItem.Index = iTmpIndex
         iTmpItem.DisplayName = "Process Matching Files In Current Folder And All Sub-folders"
         iTmpItem.Switch = "/s"
-        iTmpItem.InputControlType = enumControlType.CheckBox
+        iTmpItem.InputControlType = InputControlTypeEnum.CheckBox
         iTmpItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos
         ReDim Preserve oRet.Item(iTmpIndex)
@@ -121,7 +121,7 @@ Module Attrib
         iTmpItem.Switch = "/d"
         ' The policy names "/s", the item just above. /d only has an effect together with /s.
         iTmpItem.DependencyPolicies = "/s^14~24"
-        iTmpItem.InputControlType = enumControlType.CheckBox
+        iTmpItem.InputControlType = InputControlTypeEnum.CheckBox
         iTmpItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos
         ReDim Preserve oRet.Item(iTmpIndex)
@@ -132,7 +132,7 @@ Module Attrib
         iTmpItem.Index = iTmpIndex
         iTmpItem.DisplayName = "Work On Attributes Of Symbolic Link"
         iTmpItem.Switch = "/l"
-        iTmpItem.InputControlType = enumControlType.CheckBox
+        iTmpItem.InputControlType = InputControlTypeEnum.CheckBox
         iTmpItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos
         ReDim Preserve oRet.Item(iTmpIndex)

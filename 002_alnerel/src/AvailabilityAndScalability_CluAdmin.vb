@@ -34,7 +34,7 @@ Module AvailabilityAndScalability_CluAdmin
             .Index = PointerToLastCreatedItem
             .DisplayName = "NoReconnect"
             .Switch = "/noreconnect"
-            .InputControlType = MyCommandItem.eInputControlType.CheckBox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurrentSyntaxLevel
 
@@ -55,7 +55,7 @@ Module AvailabilityAndScalability_CluAdmin
             .DisplayName = "IPAddress"
             ' No Switch is set for this textbox, unlike the checkboxes. What it contributes is the
             ' typed value.
-            .InputControlType = MyCommandItem.eInputControlType.Textbox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurrentSyntaxLevel
 
@@ -77,7 +77,7 @@ Module AvailabilityAndScalability_CluAdmin
             ' The switch is a single dot. Because the item is a checkbox, selecting it contributes
             ' "." at position 4.
             .Switch = "."
-            .InputControlType = MyCommandItem.eInputControlType.CheckBox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurrentSyntaxLevel
 
@@ -98,7 +98,7 @@ Module AvailabilityAndScalability_CluAdmin
             .DisplayName = "ClusterName | NodeName"
             ' Like IPAddress, this textbox has no Switch set, so only the typed value is placed at
             ' position 5.
-            .InputControlType = MyCommandItem.eInputControlType.Textbox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurrentSyntaxLevel
 

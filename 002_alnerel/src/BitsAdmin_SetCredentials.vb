@@ -46,7 +46,7 @@ Module BitsAdmin_SetCredentials
             myItem.ComboBoxItems.Item(1).DisplayName = "Server"
             myItem.ComboBoxItems.Item(1).Switch = "server"
             myItem.IsRequired = True
-            myItem.InputControlType = MyControlType.ComboBox
+            myItem.InputControlType = InputControlTypeEnum.ComboBox
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myItem.SyntaxPosition = mySyntaxPos
             ReDim Preserve .Item(myInd)
@@ -70,7 +70,7 @@ Module BitsAdmin_SetCredentials
             myItem.ComboBoxItems.Item(4).DisplayName = "Passport"
             myItem.ComboBoxItems.Item(4).Switch = "passport"
             myItem.IsRequired = True
-            myItem.InputControlType = MyControlType.ComboBox
+            myItem.InputControlType = InputControlTypeEnum.ComboBox
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myItem.SyntaxPosition = mySyntaxPos
             ReDim Preserve .Item(myInd)
@@ -82,7 +82,7 @@ Module BitsAdmin_SetCredentials
             myItem.DisplayName = "User Name"
             myItem.BrowseDialogType = BrowseDialogTypeStruct.Users
             myItem.IsRequired = True
-            myItem.InputControlType = MyControlType.TextBx
+            myItem.InputControlType = InputControlTypeEnum.TextBox
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myItem.SyntaxPosition = mySyntaxPos
             ReDim Preserve .Item(myInd)
@@ -93,7 +93,7 @@ Module BitsAdmin_SetCredentials
             myItem.Index = myInd
             myItem.DisplayName = "Password"
             myItem.IsRequired = True
-            myItem.InputControlType = MyControlType.TextBx
+            myItem.InputControlType = InputControlTypeEnum.TextBox
             myItem.IsPassword = True
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myItem.SyntaxPosition = mySyntaxPos

@@ -34,7 +34,7 @@ Module BitsAdmin_SetDisplayName
             myItem.Index = myInd
             myItem.DisplayName = "Display Name"
             myItem.IsRequired = True
-            myItem.InputControlType = MyControlType.TextBx
+            myItem.InputControlType = InputControlTypeEnum.TextBox
             ' Free text, so AutoQuote is on. The retry delay and timeout fields leave it off.
             myItem.AutoQuote = True
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -35,7 +35,7 @@ Module BitsAdmin_SetMinRetryDelay
             ' here.
             myItem.DisplayName = "Retry Delay"
             myItem.IsRequired = True
-            myItem.InputControlType = MyControlType.TextBx
+            myItem.InputControlType = InputControlTypeEnum.TextBox
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myItem.SyntaxPosition = mySyntaxPos
             ReDim Preserve .Item(myInd)

@@ -36,7 +36,7 @@ Module BitsAdmin_SetNoProgressTimeout
             ' here.
             myItem.DisplayName = "Timeout"
             myItem.IsRequired = True
-            myItem.InputControlType = MyControlType.TextBx
+            myItem.InputControlType = InputControlTypeEnum.TextBox
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myItem.SyntaxPosition = mySyntaxPos
             ReDim Preserve .Item(myInd)

@@ -36,7 +36,7 @@ Module BitsAdmin_SetNotifyCMDLine
             ' A file-open dialog can fill this field.
             myItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             myItem.IsRequired = True
-            myItem.InputControlType = MyControlType.TextBx
+            myItem.InputControlType = InputControlTypeEnum.TextBox
             ' The program name and the parameters below both set AutoQuote and are both required.
             myItem.AutoQuote = True
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -51,7 +51,7 @@ Module BitsAdmin_SetNotifyCMDLine
             myItem.Index = myInd
             myItem.DisplayName = "Program Parameters"
             myItem.IsRequired = True
-            myItem.InputControlType = MyControlType.TextBx
+            myItem.InputControlType = InputControlTypeEnum.TextBox
             myItem.AutoQuote = True
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myItem.SyntaxPosition = mySyntaxPos

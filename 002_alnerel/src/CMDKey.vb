@@ -31,7 +31,7 @@ Module CMDKey
         iItem.Index = i
         iItem.DisplayName = "add / delete / list"
         iItem.ForceTextValueColorToSwitchColor = True
-        iItem.InputControlType = eMyControlType.Combobox_1_
+        iItem.InputControlType = InputControlTypeEnum.ComboBox
         iItem.IsRequired = True
 
         'When Adding A Combobox Item, Always make sure the the Combobox item's SyntaxIndex (3rd param) is unique
@@ -61,7 +61,7 @@ Module CMDKey
         iItem.DependencyPolicies = "/list^14~2,/add^13~2,/generic^13~2,/delete^1~2,/ras^4~0"
         ' This pairs with ":-" on the /ras item, so the target name and /ras exclude each other.
         iItem.ExclusiveList = "/ras-"
-        iItem.InputControlType = eMyControlType.Textbox_1_
+        iItem.InputControlType = InputControlTypeEnum.TextBox
         iItem.IsRequired = True
         iItem.AutoQuote = True
         iItem.ConcatenateTextValueToPrevText = True
@@ -83,7 +83,7 @@ Module CMDKey
         iItem.Switch = "/ras"
         iItem.DependencyPolicies = "/delete^1~2,:^4~0"
         iItem.ExclusiveList = ":-"
-        iItem.InputControlType = eMyControlType.Checkbox_1_
+        iItem.InputControlType = InputControlTypeEnum.CheckBox
         iItem.IsRequired = True
         iItem.AutoQuote = True
         iItem.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
@@ -102,7 +102,7 @@ Module CMDKey
         iItem.DependencyPolicies = "/add^1~2,/generic^1~2,/user:^4~0"
         ' This pairs with "/smartcard-" on the user name item, so only one of the two can be used.
         iItem.ExclusiveList = "/user:-"
-        iItem.InputControlType = eMyControlType.Checkbox_1_
+        iItem.InputControlType = InputControlTypeEnum.CheckBox
         iItem.IsRequired = True
         iItem.AutoQuote = True
         iItem.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
@@ -119,7 +119,7 @@ Module CMDKey
         iItem.Switch = "/user:"
         iItem.DependencyPolicies = "/add^1~2,/generic^1~2,/smartcard^4~0"
         iItem.ExclusiveList = "/smartcard-"
-        iItem.InputControlType = eMyControlType.Textbox_1_
+        iItem.InputControlType = InputControlTypeEnum.TextBox
         iItem.IsRequired = True
         iItem.AutoQuote = True
         iItem.ConcatenateTextValueToPrevText = True
@@ -137,7 +137,7 @@ Module CMDKey
         iItem.Switch = "/pass"
         iItem.DependencyPolicies = "/add^1~2,/generic^1~2"
         iItem.TextboxOnlySwitch = ":"
-        iItem.InputControlType = eMyControlType.Editbox_and_Textbox_1_
+        iItem.InputControlType = InputControlTypeEnum.TextBox
         iItem.IsPassword = True
         iItem.AutoQuote = True
         iItem.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_

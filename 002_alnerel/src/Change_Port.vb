@@ -30,7 +30,7 @@ Module Change_Port
 		currComItem = InitializeMyCommandItem()
 		currComItem.Index = currCount
 		currComItem.DisplayName = "operation"
-		currComItem.InputControlType = ItemControlType.ComboItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.ComboBox
         currComItem.ForceTextValueColorToSwitchColor = True
 		' The True, True call comes before the entries, which each take their index from a False,
 		' False call in display order.
@@ -55,7 +55,7 @@ Module Change_Port
         ' The text before ^ matches the first combo value above, as the COM Port policy below
         ' matches the second, so editing a combo value means editing these strings too.
         currComItem.DependencyPolicies = "port^13~24"
-        currComItem.InputControlType = ItemControlType.TextBoxItemControlType
+        currComItem.InputControlType = InputControlTypeEnum.TextBox
         currComItem.IsRequired = True
         currComItem.AutoQuote = True
         currComItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -71,7 +71,7 @@ Module Change_Port
 		currComItem.Index = currCount
 		currComItem.DisplayName = "COM Port"
         currComItem.DependencyPolicies = "port /d^13~24"
-        currComItem.InputControlType = ItemControlType.TextBoxItemControlType
+        currComItem.InputControlType = InputControlTypeEnum.TextBox
         currComItem.IsRequired = True
         currComItem.AutoQuote = True
         currComItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -27,7 +27,7 @@ Module Change_User
 		currComItem = InitializeMyCommandItem()
 		currComItem.Index = currCount
 		currComItem.DisplayName = "operation"
-		currComItem.InputControlType = ItemControlType.ComboItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.ComboBox
 		' This combo is required, while the operation combo under port is not.
 		currComItem.IsRequired = True
         currComItem.ForceTextValueColorToSwitchColor = True

@@ -28,7 +28,7 @@ Module ChkNTFS
             tmpItem.DisplayName = "Volume"
             tmpItem.ExclusiveList = "/d-/t-"
             tmpItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
-            tmpItem.InputControlType = enuInputControlType.CommandTextbox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
             ' SyntaxPosition does not follow the index here. On the command line the order is /x
             ' (2), /d (3), /t (4), /c (5), then the volume (6) and Help (7).
@@ -44,7 +44,7 @@ Module ChkNTFS
 
             tmpItem.DisplayName = "Restore default behaviour"
             tmpItem.Switch = "/d"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             ' Exclusions are listed from both ends. /d and /t each exclude the volume, each other,
             ' /x and /c, and those entries list /d and /t back. /x and /c also exclude each other.
             ' Editing one list without its partners leaves a one-sided rule.
@@ -64,7 +64,7 @@ Module ChkNTFS
             tmpItem.Switch = "/t"
             tmpItem.ExclusiveList = "-volume-/d-/x-/c-"
             tmpItem.TextboxOnlySwitch = ":"
-            tmpItem.InputControlType = enuInputControlType.CommandTextboxWithLabel
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.ConcatenateTextValueToPrevText = True
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = 4
@@ -80,7 +80,7 @@ Module ChkNTFS
 
             tmpItem.DisplayName = "Exclude drive from default boot-time check"
             tmpItem.Switch = "/x"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.ExclusiveList = "/d-/t-/c-"
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = 2
@@ -95,7 +95,7 @@ Module ChkNTFS
 
             tmpItem.DisplayName = "Check at boot"
             tmpItem.Switch = "/c"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.ExclusiveList = "/d-/t-/x-"
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = 5

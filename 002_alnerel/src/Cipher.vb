@@ -40,7 +40,7 @@ Module Cipher
         ' each other; edit both lists together.
         iItem.ExclusiveList = "-/D-"
         iItem.Switch = "/E"
-        iItem.InputControlType = eMyControlType.Checkbox_1_
+        iItem.InputControlType = InputControlTypeEnum.CheckBox
         iItem.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         iItem.SyntaxPosition = SyntaxPos
         InitializeCipherData.Item(i) = iItem
@@ -52,7 +52,7 @@ Module Cipher
         iItem.DisplayName = " Decrypt Specified Directories"
         iItem.ExclusiveList = "-/E-"
         iItem.Switch = "/D"
-        iItem.InputControlType = eMyControlType.Checkbox_1_
+        iItem.InputControlType = InputControlTypeEnum.CheckBox
         iItem.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         iItem.SyntaxPosition = SyntaxPos
         InitializeCipherData.Item(i) = iItem
@@ -68,7 +68,7 @@ Module Cipher
         iItem.AutoQuote = True
         iItem.ConcatenateTextValueToPrevText = True
         iItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
-        iItem.InputControlType = eMyControlType.Textbox_1_
+        iItem.InputControlType = InputControlTypeEnum.TextBox
         iItem.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         iItem.SyntaxPosition = SyntaxPos
         InitializeCipherData.Item(i) = iItem
@@ -79,7 +79,7 @@ Module Cipher
         iItem.Index = i
         iItem.DisplayName = "Operate On Files And Directories"
         iItem.Switch = "/A"
-        iItem.InputControlType = eMyControlType.Checkbox_1_
+        iItem.InputControlType = InputControlTypeEnum.CheckBox
         iItem.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         iItem.SyntaxPosition = SyntaxPos
         InitializeCipherData.Item(i) = iItem
@@ -90,7 +90,7 @@ Module Cipher
         iItem.Index = i
         iItem.DisplayName = "Continue On Errors"
         iItem.Switch = "/I"
-        iItem.InputControlType = eMyControlType.Checkbox_1_
+        iItem.InputControlType = InputControlTypeEnum.CheckBox
         iItem.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         iItem.SyntaxPosition = SyntaxPos
         InitializeCipherData.Item(i) = iItem
@@ -101,7 +101,7 @@ Module Cipher
         iItem.Index = i
         iItem.DisplayName = "Force Operation On All Specified Objects"
         iItem.Switch = "/F"
-        iItem.InputControlType = eMyControlType.Checkbox_1_
+        iItem.InputControlType = InputControlTypeEnum.CheckBox
         iItem.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         iItem.SyntaxPosition = SyntaxPos
         InitializeCipherData.Item(i) = iItem
@@ -112,7 +112,7 @@ Module Cipher
         iItem.Index = i
         iItem.DisplayName = "Report Most Essential Information Only"
         iItem.Switch = "/Q"
-        iItem.InputControlType = eMyControlType.Checkbox_1_
+        iItem.InputControlType = InputControlTypeEnum.CheckBox
         iItem.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         iItem.SyntaxPosition = SyntaxPos
         InitializeCipherData.Item(i) = iItem
@@ -123,7 +123,7 @@ Module Cipher
         iItem.Index = i
         iItem.DisplayName = "Display Files With Hidden/System Attributes"
         iItem.Switch = "/H"
-        iItem.InputControlType = eMyControlType.Checkbox_1_
+        iItem.InputControlType = InputControlTypeEnum.CheckBox
         iItem.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         iItem.SyntaxPosition = SyntaxPos
         InitializeCipherData.Item(i) = iItem
@@ -135,7 +135,7 @@ Module Cipher
         ' No Switch is set, so this item supplies only the path text at its syntax position.
         iItem.DisplayName = "Path name"
         iItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
-        iItem.InputControlType = eMyControlType.Textbox_1_
+        iItem.InputControlType = InputControlTypeEnum.TextBox
         iItem.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         iItem.SyntaxPosition = SyntaxPos
         InitializeCipherData.Item(i) = iItem
@@ -146,7 +146,7 @@ Module Cipher
         iItem.Index = i
         iItem.DisplayName = "Create New File Encryption Key"
         iItem.Switch = "/K"
-        iItem.InputControlType = eMyControlType.Checkbox_1_
+        iItem.InputControlType = InputControlTypeEnum.CheckBox
         ' Colour groups 2, 3, 5 and 6 set apart options that do not belong to the main group 1
         ' operations.
         iItem.PermanentBgColor = GlobalItemGroup_3_BackgroundColoR_
@@ -162,7 +162,7 @@ Module Cipher
         iItem.AutoQuote = True
         iItem.ConcatenateTextValueToPrevText = True
         iItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
-        iItem.InputControlType = eMyControlType.Textbox_1_
+        iItem.InputControlType = InputControlTypeEnum.TextBox
         iItem.PermanentBgColor = GlobalItemGroup_2_BackgroundColoR_
         iItem.SyntaxPosition = SyntaxPos
         InitializeCipherData.Item(i) = iItem
@@ -173,7 +173,7 @@ Module Cipher
         iItem.Index = i
         iItem.DisplayName = "Touch All Encrypted Files On Local Drives (/U)"
         iItem.Switch = "/U"
-        iItem.InputControlType = eMyControlType.Checkbox_1_
+        iItem.InputControlType = InputControlTypeEnum.CheckBox
         iItem.PermanentBgColor = GlobalItemGroup_3_BackgroundColoR_
         iItem.SyntaxPosition = SyntaxPos
         InitializeCipherData.Item(i) = iItem
@@ -184,7 +184,7 @@ Module Cipher
         iItem.Index = i
         iItem.DisplayName = "Prevent Keys From Being Updated"
         iItem.Switch = "/N"
-        iItem.InputControlType = eMyControlType.Checkbox_1_
+        iItem.InputControlType = InputControlTypeEnum.CheckBox
         iItem.PermanentBgColor = GlobalItemGroup_3_BackgroundColoR_
         iItem.SyntaxPosition = SyntaxPos
         InitializeCipherData.Item(i) = iItem
@@ -198,7 +198,7 @@ Module Cipher
         iItem.AutoQuote = True
         iItem.ConcatenateTextValueToPrevText = True
         iItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
-        iItem.InputControlType = eMyControlType.Textbox_1_
+        iItem.InputControlType = InputControlTypeEnum.TextBox
         iItem.PermanentBgColor = GlobalItemGroup_6_BackgroundColoR_
         iItem.SyntaxPosition = SyntaxPos
         InitializeCipherData.Item(i) = iItem
@@ -215,7 +215,7 @@ Module Cipher
         iItem.AutoQuote = True
         iItem.ConcatenateTextValueToPrevText = True
         iItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        iItem.InputControlType = eMyControlType.Editbox_and_Textbox_1_
+        iItem.InputControlType = InputControlTypeEnum.TextBox
         iItem.PermanentBgColor = GlobalItemGroup_5_BackgroundColoR_
         iItem.SyntaxPosition = SyntaxPos
         InitializeCipherData.Item(i) = iItem
@@ -229,7 +229,7 @@ Module Cipher
         iItem.DisplayName = "File name"
         iItem.AutoQuote = True
         iItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
-        iItem.InputControlType = eMyControlType.Textbox_1_
+        iItem.InputControlType = InputControlTypeEnum.TextBox
         iItem.PermanentBgColor = GlobalItemGroup_5_BackgroundColoR_
         iItem.SyntaxPosition = SyntaxPos
         InitializeCipherData.Item(i) = iItem

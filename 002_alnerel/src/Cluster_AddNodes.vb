@@ -50,7 +50,7 @@ Module Cluster_AddNodes
             ' text before them. Keep this item directly after the ClusterName entry, whose switch
             ' "/cluster:" it follows.
             .Switch = ":"
-            .InputControlType = MyCommandItem.eInputControlType.Textbox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .ConcatenateSwitchToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -80,7 +80,7 @@ Module Cluster_AddNodes
             ' /wizard, and Wizard names both of them, so every exclusion is listed on both sides.
             ' A new conflicting switch must be added to each list it conflicts with.
             .ExclusiveList = "/wizard-"
-            .InputControlType = MyCommandItem.eInputControlType.CheckBox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurrentSyntaxLevel
 
@@ -103,7 +103,7 @@ Module Cluster_AddNodes
             .DisplayName = "UnAttended"
             .Switch = "/unattended"
             .ExclusiveList = "/wizard-"
-            .InputControlType = MyCommandItem.eInputControlType.CheckBox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurrentSyntaxLevel
 
@@ -126,7 +126,7 @@ Module Cluster_AddNodes
             ' This list has two entries, "/verbose-" and "/unattended-", matching the two items
             ' that name "/wizard-".
             .ExclusiveList = "/verbose-/unattended-"
-            .InputControlType = MyCommandItem.eInputControlType.CheckBox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurrentSyntaxLevel
 
@@ -148,7 +148,7 @@ Module Cluster_AddNodes
             .Switch = "/minimum"
             ' Minimum sets no ExclusiveList, so it can be combined with any of the three mode
             ' switches.
-            .InputControlType = MyCommandItem.eInputControlType.CheckBox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurrentSyntaxLevel
 
@@ -168,7 +168,7 @@ Module Cluster_AddNodes
             .Index = PointerToLastCreatedItem
             .DisplayName = "ServiceAccountPassword"
             .Switch = "/password:"
-            .InputControlType = MyCommandItem.eInputControlType.Textbox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             ' IsPassword marks this textbox as holding a password. Like the shared "/cluster:"
             ' item, the switch ends in a colon and ConcatenateTextValueToPrevText is set.
             .IsPassword = True

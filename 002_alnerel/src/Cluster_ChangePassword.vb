@@ -54,7 +54,7 @@ Module Cluster_ChangePassword
             ' before it. For that reason this item has to stay directly after the ClusterName
             ' entry.
             .Switch = ":"
-            .InputControlType = MyCommandItem.eInputControlType.Textbox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .ConcatenateSwitchToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -84,7 +84,7 @@ Module Cluster_ChangePassword
             ' This policy names the NewPassword item by its DisplayName, so renaming that item
             ' requires the same change in this string.
             .DependencyPolicies = "NewPassword^14~24"
-            .InputControlType = MyCommandItem.eInputControlType.Textbox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .ConcatenateSwitchToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -110,7 +110,7 @@ Module Cluster_ChangePassword
             ' This checkbox and the five that follow each add one fixed switch and carry no
             ' ExclusiveList, so any combination of them can be selected.
             .Switch = "/force"
-            .InputControlType = MyCommandItem.eInputControlType.CheckBox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurrentSyntaxLevel
 
@@ -132,7 +132,7 @@ Module Cluster_ChangePassword
             .Index = PointerToLastCreatedItem
             .DisplayName = "NoOutputUnlessErrorOccurs"
             .Switch = "/quiet"
-            .InputControlType = MyCommandItem.eInputControlType.CheckBox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurrentSyntaxLevel
 
@@ -154,7 +154,7 @@ Module Cluster_ChangePassword
             .Index = PointerToLastCreatedItem
             .DisplayName = "SkipDomaninController"
             .Switch = "/skipdc"
-            .InputControlType = MyCommandItem.eInputControlType.CheckBox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurrentSyntaxLevel
 
@@ -176,7 +176,7 @@ Module Cluster_ChangePassword
             .Index = PointerToLastCreatedItem
             .DisplayName = "ValidateAvailabilityOfClusterNodesOnly"
             .Switch = "/test"
-            .InputControlType = MyCommandItem.eInputControlType.CheckBox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurrentSyntaxLevel
 
@@ -201,7 +201,7 @@ Module Cluster_ChangePassword
             ' exclude /wizard. This collection has no /wizard item and sets no ExclusiveList on
             ' them.
             .Switch = "/verbose"
-            .InputControlType = MyCommandItem.eInputControlType.CheckBox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurrentSyntaxLevel
 
@@ -225,7 +225,7 @@ Module Cluster_ChangePassword
             ' This uses the same "/unattended" switch as Add Nodes, here shown under a different
             ' display name.
             .Switch = "/unattended"
-            .InputControlType = MyCommandItem.eInputControlType.CheckBox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurrentSyntaxLevel
 

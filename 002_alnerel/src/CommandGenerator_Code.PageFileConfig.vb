@@ -22,7 +22,7 @@ Module PageFileConfig
         Dim lvIndex As Integer = -1
         ' All four sub-commands share position 2, since only one of them appears in a command
         ' line.
-        Dim lvSyntaxPosition As SyntaxPositionStruct = 2
+        Dim lvSyntaxPosition As Integer = 2
         '**********************************************************
         lvDATAITEM = InitializeMyCommandItem()
         lvIndex += 1
@@ -98,7 +98,7 @@ Module PageFileCfg_Create
         Dim lvIndex As Integer = -1
         ' Base position. Each option adds 1 before use, so Initial Size gets 8, Maximum Size 9,
         ' System Managed 10, Volume Letter(s) 11 and Help 12.
-        Dim lvSyntaxPosition As SyntaxPositionStruct = 7
+        Dim lvSyntaxPosition As Integer = 7
         '----------------------------
         lvIndex += 1
         ' The three shared switches fill slots 0 to 2 ahead of the options, so Initial Size starts
@@ -125,7 +125,7 @@ Module PageFileCfg_Create
             ' chosen together. Keep both directions in step when a switch text changes.
             .ExclusiveList = "-/SYS-"
             .IsRequired = True
-            .InputControlType = MyDataItemControlTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = lvSyntaxPosition
         End With
@@ -140,7 +140,7 @@ Module PageFileCfg_Create
             .Switch = "/M"
             .ExclusiveList = "-/SYS-"
             .IsRequired = True
-            .InputControlType = MyDataItemControlTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = lvSyntaxPosition
         End With
@@ -155,7 +155,7 @@ Module PageFileCfg_Create
             .Switch = "/SYS"
             .ExclusiveList = "-/M-/I-"
             .IsRequired = True
-            .InputControlType = MyDataItemControlTypeEnum.RadioButton
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = lvSyntaxPosition
         End With
@@ -170,7 +170,7 @@ Module PageFileCfg_Create
             .Switch = "/VO"
             ' No ExclusiveList here, so volume letters combine with either sizing choice.
             .IsRequired = True
-            .InputControlType = MyDataItemControlTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = lvSyntaxPosition
         End With
@@ -215,7 +215,7 @@ Module PageFileCfg_Change
         '-------------------------------
         Dim lvDATAITEM As MyCommandItem = Nothing
         Dim lvIndex As Integer = -1
-        Dim lvSyntaxPosition As SyntaxPositionStruct = 7
+        Dim lvSyntaxPosition As Integer = 7
         '----------------------------
         lvIndex += 1
         ' Shared switches again occupy slots 0 to 2, so Initial Size is index 3 and position 8.
@@ -238,7 +238,7 @@ Module PageFileCfg_Change
             ' one-way.
             .ExclusiveList = "-/SYS-"
             .IsRequired = True
-            .InputControlType = MyDataItemControlTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = lvSyntaxPosition
         End With
@@ -253,7 +253,7 @@ Module PageFileCfg_Change
             .Switch = "/M"
             .ExclusiveList = "-/SYS-"
             .IsRequired = True
-            .InputControlType = MyDataItemControlTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = lvSyntaxPosition
         End With
@@ -268,7 +268,7 @@ Module PageFileCfg_Change
             .Switch = "/SYS"
             .ExclusiveList = "-/M-/I-"
             .IsRequired = True
-            .InputControlType = MyDataItemControlTypeEnum.RadioButton
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = lvSyntaxPosition
         End With
@@ -282,7 +282,7 @@ Module PageFileCfg_Change
             .DisplayName = "Volume Letter(s)"
             .Switch = "/VO"
             .IsRequired = True
-            .InputControlType = MyDataItemControlTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = lvSyntaxPosition
         End With
@@ -327,7 +327,7 @@ Module PageFileCfg_Query
         Dim lvDATAITEM As MyCommandItem = Nothing
         Dim lvIndex As Integer = -1
         ' Same base as the other leaf lists: Output Format gets 8 and No ColumnHeader 9.
-        Dim lvSyntaxPosition As SyntaxPositionStruct = 7
+        Dim lvSyntaxPosition As Integer = 7
         '----------------------------
         lvIndex += 1
         lvData.Item(lvIndex) = _Bootcfg_System_Shared_Switch.InitializeBootcfgSystemSharedSwitchData()
@@ -356,7 +356,7 @@ Module PageFileCfg_Query
             .ComboBoxItems.Item(1).Switch = "LIST"
             .ComboBoxItems.Item(2).DisplayName = "CSV"
             .ComboBoxItems.Item(2).Switch = "CSV"
-            .InputControlType = MyDataItemControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = lvSyntaxPosition
         End With
@@ -369,7 +369,7 @@ Module PageFileCfg_Query
             .Index = lvIndex
             .DisplayName = "No ColumnHeader"
             .Switch = "/NH"
-            .InputControlType = MyDataItemControlTypeEnum.RadioButton
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = lvSyntaxPosition
         End With
@@ -416,7 +416,7 @@ Module PageFileCfg_Delete
         '-------------------------------
         Dim lvDATAITEM As MyCommandItem = Nothing
         Dim lvIndex As Integer = -1
-        Dim lvSyntaxPosition As SyntaxPositionStruct = 7
+        Dim lvSyntaxPosition As Integer = 7
         '----------------------------
         lvIndex += 1
         lvData.Item(lvIndex) = _Bootcfg_System_Shared_Switch.InitializeBootcfgSystemSharedSwitchData()
@@ -435,7 +435,7 @@ Module PageFileCfg_Delete
             .DisplayName = "Volume Letter(s)"
             .Switch = "/VO"
             .IsRequired = True
-            .InputControlType = MyDataItemControlTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = lvSyntaxPosition
         End With

@@ -19,7 +19,7 @@ Module Path
         ' Advances the shared global counter on every call, so positions depend on call order. For
         ' example, a counter of 10 becomes 11 and path(s) gets 12.
         globalNextSyntaxPosition_ += 1
-        Dim lvSyntaxPosition As SyntaxPositionStruct = globalNextSyntaxPosition_
+        Dim lvSyntaxPosition As Integer = globalNextSyntaxPosition_
 
         '**********************************************************
         lvDATAITEM = InitializeMyCommandItem()
@@ -31,7 +31,7 @@ Module Path
             ' ";" is the clear item's switch. Listing it here and on the append item makes both
             ' exclude the clear option.
             .ExclusiveList = ";-"
-            .InputControlType = MyDataItemControlTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.Folder
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = lvSyntaxPosition
@@ -48,7 +48,7 @@ Module Path
             .Switch = ";%path%"
             .DependencyPolicies = "path(s)^1~2"
             .ExclusiveList = ";-"
-            .InputControlType = MyDataItemControlTypeEnum.RadioButton
+            .InputControlType = InputControlTypeEnum.CheckBox
             .ConcatenateSwitchToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = lvSyntaxPosition
@@ -66,7 +66,7 @@ Module Path
             ' Names path(s) by its display name, since it has no switch, and the append item by
             ' its switch ";%path%".
             .ExclusiveList = "-path(s)-;%path%-"
-            .InputControlType = MyDataItemControlTypeEnum.RadioButton
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = lvSyntaxPosition
         End With

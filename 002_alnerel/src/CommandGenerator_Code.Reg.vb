@@ -16,7 +16,7 @@ Module Reg_Add
         ' Uses the same global counter as the search-path list. Each call advances it, so
         ' positions depend on how many lists were built earlier.
         globalNextSyntaxPosition_ += 1
-        Dim lvSyntaxPosition As SyntaxPositionStruct = globalNextSyntaxPosition_
+        Dim lvSyntaxPosition As Integer = globalNextSyntaxPosition_
 
         '**********************************************************
         lvDATAITEM = InitializeMyCommandItem()
@@ -34,7 +34,7 @@ Module Reg_Add
             .SharedValuesGroupIndex = 62
             .QuotingGroup = 1
             .TextValueAppendage = "\"
-            .InputControlType = MyDataItemControlTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AppendToNextText = True
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -57,7 +57,7 @@ Module Reg_Add
             .ForceTextValueColorToSwitchColor = True
             .QuotingGroup = 1
             .SharedValuesGroupIndex = 63
-            .InputControlType = MyDataItemControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .IsRequired = True
             .AutoQuote = True
             ' Each combo calls IncrementComboIndex(True, True) before its first entry. The (False,
@@ -84,7 +84,7 @@ Module Reg_Add
             .DependencyPolicies = "{0003-000001}^1~2"
             .QuotingGroup = 1
             .SharedValuesGroupIndex = 64
-            .InputControlType = MyDataItemControlTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -105,7 +105,7 @@ Module Reg_Add
             ' text breaks that dependency.
             .GUID = "0003-000002"
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = MyDataItemControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             IncrementComboIndex(True, True)
             SetComboBoxData(.ComboBoxItems, "specify value name", "/v", IncrementComboIndex(False, False))
@@ -124,7 +124,7 @@ Module Reg_Add
             .Index = lvIndex
             .DisplayName = "Value Name"
             .DependencyPolicies = "/v{0003-000002}^14~2,{0003-000003}^4~3"
-            .InputControlType = MyDataItemControlTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = lvSyntaxPosition
@@ -144,7 +144,7 @@ Module Reg_Add
             ' The REG_MULTI_SZ separator depends on this GUID.
             .GUID = "0003-000004"
             .Switch = "/t"
-            .InputControlType = MyDataItemControlTypeEnum.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(.ComboBoxItems, "REG_SZ", "reg_sz", IncrementComboIndex(False, False))
             SetComboBoxData(.ComboBoxItems, "REG_MULTI_SZ", "reg_multi_sz", IncrementComboIndex(False, False))
@@ -170,7 +170,7 @@ Module Reg_Add
             ' The condition joins the /t switch and the reg_multi_sz entry switch with the data
             ' type's GUID. It must match all three exactly.
             .DependencyPolicies = "/t reg_multi_sz{0003-000004}^1~2"
-            .InputControlType = MyDataItemControlTypeEnum.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = lvSyntaxPosition
@@ -186,7 +186,7 @@ Module Reg_Add
             .DisplayName = "data to asign"
             .Switch = "/d"
             .ExclusiveList = "/k-"
-            .InputControlType = MyDataItemControlTypeEnum.RadioButton
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = lvSyntaxPosition
         End With
@@ -201,7 +201,7 @@ Module Reg_Add
             .Index = lvIndex
             .DisplayName = "Forcefully Overwrite Existing value"
             .Switch = "/f"
-            .InputControlType = MyDataItemControlTypeEnum.RadioButton
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = lvSyntaxPosition
         End With

@@ -19,7 +19,7 @@ Module Compare
         iTmpItem.Index = iTmpIndex
         iTmpItem.DisplayName = "Data 1 (File(s))"
         iTmpItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        iTmpItem.InputControlType = enumControlType.TextBox
+        iTmpItem.InputControlType = InputControlTypeEnum.TextBox
         iTmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos
         ' ReDim Preserve grows the array by one slot and keeps the earlier items. Without Preserve
@@ -32,7 +32,7 @@ Module Compare
         iTmpItem.Index = iTmpIndex
         iTmpItem.DisplayName = "Data 2 (File(s))"
         iTmpItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        iTmpItem.InputControlType = enumControlType.TextBox
+        iTmpItem.InputControlType = InputControlTypeEnum.TextBox
         iTmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos
         ReDim Preserve oRet.Item(iTmpIndex)
@@ -43,7 +43,7 @@ Module Compare
         iTmpItem.Index = iTmpIndex
         iTmpItem.DisplayName = "Display Differences In Decimal Format"
         iTmpItem.Switch = "/d"
-        iTmpItem.InputControlType = enumControlType.CheckBox
+        iTmpItem.InputControlType = InputControlTypeEnum.CheckBox
         iTmpItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos
         ReDim Preserve oRet.Item(iTmpIndex)
@@ -54,7 +54,7 @@ Module Compare
         iTmpItem.Index = iTmpIndex
         iTmpItem.DisplayName = "Display Differences In ASCII Characters"
         iTmpItem.Switch = "/a"
-        iTmpItem.InputControlType = enumControlType.CheckBox
+        iTmpItem.InputControlType = InputControlTypeEnum.CheckBox
         iTmpItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos
         ReDim Preserve oRet.Item(iTmpIndex)
@@ -65,7 +65,7 @@ Module Compare
         iTmpItem.Index = iTmpIndex
         iTmpItem.DisplayName = "Display Line Numbers For Differences"
         iTmpItem.Switch = "/l"
-        iTmpItem.InputControlType = enumControlType.CheckBox
+        iTmpItem.InputControlType = InputControlTypeEnum.CheckBox
         iTmpItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos
         ReDim Preserve oRet.Item(iTmpIndex)
@@ -78,7 +78,7 @@ Module Compare
         ' The switch ends in "=" and the typed number is joined to it with no space, so "/n=" and
         ' 10 give "/n=10".
         iTmpItem.Switch = "/n="
-        iTmpItem.InputControlType = enumControlType.TextBox
+        iTmpItem.InputControlType = InputControlTypeEnum.TextBox
         iTmpItem.ConcatenateTextValueToPrevText = True
         iTmpItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos
@@ -90,7 +90,7 @@ Module Compare
         iTmpItem.Index = iTmpIndex
         iTmpItem.DisplayName = "Ignore Case Of ASCII Letters"
         iTmpItem.Switch = "/c"
-        iTmpItem.InputControlType = enumControlType.CheckBox
+        iTmpItem.InputControlType = InputControlTypeEnum.CheckBox
         iTmpItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos
         ReDim Preserve oRet.Item(iTmpIndex)
@@ -101,7 +101,7 @@ Module Compare
         iTmpItem.Index = iTmpIndex
         iTmpItem.DisplayName = "Do Not Skip Offline Files"
         iTmpItem.Switch = "/offline"
-        iTmpItem.InputControlType = enumControlType.CheckBox
+        iTmpItem.InputControlType = InputControlTypeEnum.CheckBox
         iTmpItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos
         ReDim Preserve oRet.Item(iTmpIndex)

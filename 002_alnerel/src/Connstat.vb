@@ -28,8 +28,8 @@ Module Connstat
             Dim i As Integer = -1
             Dim SyntaxPosition As Integer
             ' Positions continue from the global counter. The first item gets
-            ' globalSyntaxPositioN_ + 1, and each later item gets one more.
-            SyntaxPosition = globalSyntaxPositioN_
+            ' globalNextSyntaxPosition_ + 1, and each later item gets one more.
+            SyntaxPosition = globalNextSyntaxPosition_
             '-----------------------------------------------------------------------------
             MyCommandItem = InitializeMyCommandItem() ' Initialize all command fields for each command
             i += 1
@@ -40,7 +40,7 @@ Module Connstat
                 ' The trailing "=" works with ConcatenateTextValueToPrevText so the chosen value
                 ' attaches to the switch, as in -sort=name.
                 .Switch = "-sort="
-                .InputControlType = Declarations.InputControlTypeStruct.ComboBox
+                .InputControlType = Declarations.InputControlTypeEnum.ComboBox
                 ' Count and the ReDim bound are set separately. Both must match the six entries
                 ' below.
                 .ComboBoxItems.Count = 6
@@ -80,7 +80,7 @@ Module Connstat
                 .Index = i
                 .DisplayName = "Data File"
                 .IsRequired = True
-                .InputControlType = Declarations.InputControlTypeStruct.File_Open_Text_Box
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileOpen
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition

@@ -53,7 +53,7 @@ Module ConvLog
                 .ComboBoxItems.Item(2).DisplayName = "W3C Extended log file format"
                 .ComboBoxItems.Item(2).Switch = "e"
 
-                .InputControlType = InputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Set on the two single-letter lists in this file (-i and -l) and on none of the
                 ' hex-valued httpcfg lists.
                 .ConcatenateTextValueToPrevText = True
@@ -92,7 +92,7 @@ Module ConvLog
                 ' be left empty.
                 .IsRequired = True
 
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 ' The two path options, this one and the output directory, are the ones marked
                 ' AutoQuote.
@@ -123,7 +123,7 @@ Module ConvLog
                 .DisplayName = "Output Type Default"
                 .Switch = "-t"
 
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -164,7 +164,7 @@ Module ConvLog
                 .ComboBoxItems.Item(2).DisplayName = "DD.MM.YY (German date format)"
                 .ComboBoxItems.Item(2).Switch = "2"
 
-                .InputControlType = InputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ConcatenateTextValueToPrevText = True
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -195,7 +195,7 @@ Module ConvLog
                 ' Same text box as the input file, but with a folder browser and no filter string.
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
 
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .AutoQuote = True
 
@@ -224,7 +224,7 @@ Module ConvLog
                 .DisplayName = "Save Non-HTTP Transaction Entries To .dmpFile"
                 .Switch = "-x"
 
-                .InputControlType = InputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -251,7 +251,7 @@ Module ConvLog
                 .DisplayName = "Enable DNS Replacement Of User IP During Conversion"
                 .Switch = "-d"
 
-                .InputControlType = InputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -278,7 +278,7 @@ Module ConvLog
                 .DisplayName = "Continue Logging If Incorrectly Formatted Line Is Found"
                 .Switch = "-c"
 
-                .InputControlType = InputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 

@@ -24,7 +24,7 @@ Module DCGPOFix
             .Index = 0
             .DisplayName = "Target GPO"
             .Switch = "/target:"
-            .InputControlType = globalInputControlTypeComboBox_
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' The three choices fill slots 0 to 2, and the Count on the next line must match that
             ' length.
             ReDim .ComboBoxItems.Item(2)
@@ -47,7 +47,7 @@ Module DCGPOFix
             .Index = 1
             .DisplayName = "Ignore Schema Version"
             .Switch = "/ignoreschema"
-            .InputControlType = globalInputControlTypeCheckBox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 2
         End With

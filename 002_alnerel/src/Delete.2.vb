@@ -18,7 +18,7 @@ Module Interface_Delete_Interface
             .Item(0).Index = 0
             .Item(0).DisplayName = "Name"
             .Item(0).Switch = "name="
-            .Item(0).InputControlType = InputControlTypeStruct.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(0).ConcatenateTextValueToPrevText = True
             .Item(0).AutoQuote = True

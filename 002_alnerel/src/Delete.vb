@@ -26,7 +26,7 @@ Module Delete
                 .Index = mvIndex
                 .DisplayName = "Prompt For Confirmation"
                 .Switch = "/p"
-                .InputControlType = SWITCH_TYPE
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition
             End With
@@ -41,7 +41,7 @@ Module Delete
                 .Index = mvIndex
                 .DisplayName = "Force Deleting Of Read-Only Files"
                 .Switch = "/f"
-                .InputControlType = SWITCH_TYPE
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition
             End With
@@ -54,7 +54,7 @@ Module Delete
                 .Index = mvIndex
                 .DisplayName = "Delete Specified Files From All Sub-directories"
                 .Switch = "/s"
-                .InputControlType = SWITCH_TYPE
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition
             End With
@@ -67,7 +67,7 @@ Module Delete
                 .Index = mvIndex
                 .DisplayName = "Quiet Mode"
                 .Switch = "/q"
-                .InputControlType = SWITCH_TYPE
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition
             End With
@@ -82,7 +82,7 @@ Module Delete
                 .Switch = "/a:"
                 ' This switch ends in a colon and is flagged to have its value joined to the
                 ' preceding text.
-                .InputControlType = MANDATORY_VALUEONLY
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition
@@ -99,7 +99,7 @@ Module Delete
                 ' given as a bare value.
                 .IsRequired = True
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen_Folder
-                .InputControlType = MANDATORY_VALUEONLY
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition

@@ -47,7 +47,7 @@ Module DeviceConsole_ClassFilter
         Item.Index = iIndex
         Item.DisplayName = "Class"
         Item.IsRequired = True
-        Item.InputControlType = MyControlTypes.COMBOBOX_CONTROL
+        Item.InputControlType = InputControlTypeEnum.ComboBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' The first increment of iSyntaxPos happens above, so this position is 5.
         Item.SyntaxPosition = iSyntaxPos
@@ -278,7 +278,7 @@ Module DeviceConsole_ClassFilter
         Item.ComboBoxItems.Item(1).DisplayName = "Lower"
         Item.ComboBoxItems.Item(1).Switch = "lower"
         Item.IsRequired = True
-        Item.InputControlType = MyControlTypes.COMBOBOX_CONTROL
+        Item.InputControlType = InputControlTypeEnum.ComboBox
         Item.ForceTextValueColorToSwitchColor = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = iSyntaxPos
@@ -297,7 +297,7 @@ Module DeviceConsole_ClassFilter
         iSyntaxPos += 1
         Item.Index = iIndex
         Item.DisplayName = "SubCommands"
-        Item.InputControlType = MyControlTypes.HELP_SHARED_CONTROL
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = iSyntaxPos
         '=============================================

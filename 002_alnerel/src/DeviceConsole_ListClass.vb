@@ -36,7 +36,7 @@ Module DeviceConsole_ListClass
             ' This is the only item in the collection flagged as required.
             .IsRequired = True
             ' The choice is made through a combo box filled from ComboBoxItems below.
-            .InputControlType = ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' LogicalMap has just gone from 4 to 5, so the class choice takes syntax position 5.
             ' Help keeps the fixed position 2 even though it sits after this item in the array.

@@ -4,7 +4,7 @@ Module DmDiag
 
     ''' <summary>
     ''' Uses the same counter pattern as the other option lists: three entries in slots 0 to 2, with
-    ''' positions continuing from globalSyntaxPositioN_.
+    ''' positions continuing from globalNextSyntaxPosition_.
     ''' </summary>
     Public Function InitializeDmDiagData() As MyCommandItemCollection
         Dim TempDmDiagCollection As MyCommandItemCollection
@@ -15,7 +15,7 @@ Module DmDiag
         Dim TempCommandItem As MyCommandItem
         TempCommandItem = New MyCommandItem()
 
-        Dim IdxCnt As Integer = -1, SyntPosCnt As Integer = globalSyntaxPositioN_
+        Dim IdxCnt As Integer = -1, SyntPosCnt As Integer = globalNextSyntaxPosition_
 
 
         TempCommandItem = InitializeMyCommandItem()

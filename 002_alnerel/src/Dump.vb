@@ -14,7 +14,7 @@ Module Interface_Dump
             ' The switch is the redirection token with a trailing space, so the chosen path
             ' follows "> " rather than touching it.
             .Item(0).Switch = "> "
-            .Item(0).InputControlType = InputControlTypeStruct.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).BrowseDialogType = BrowseDialogTypeStruct.FileSave
             .Item(0).AutoQuote = True
             .Item(0).ConcatenateTextValueToPrevText = True

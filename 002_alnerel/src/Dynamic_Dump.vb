@@ -23,7 +23,7 @@ Module Dynamic_Dump
                 ' "> " redirects output into the path chosen with the file-save browser, with
                 ' AutoQuote set for that path.
                 x.Switch = "> "
-                x.InputControlType = ControlType.TextBox
+                x.InputControlType = InputControlTypeEnum.TextBox
                 x.BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 x.AutoQuote = True
                 x.ConcatenateTextValueToPrevText = True

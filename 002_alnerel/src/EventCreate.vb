@@ -24,7 +24,7 @@ Module EventCreate
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "remote system"
         dummyCommandItem.Switch = "/s"
-        dummyCommandItem.InputControlType = inputEditBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition
         ' ReDim Preserve grows the array by one slot and keeps the items already stored.
@@ -37,7 +37,7 @@ Module EventCreate
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "run as user"
         dummyCommandItem.Switch = "/u"
-        dummyCommandItem.InputControlType = inputEditBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         dummyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition
@@ -53,7 +53,7 @@ Module EventCreate
         ' "/u" in the policy must match the Switch of the run-as-user item above, so renaming that
         ' switch means updating this text.
         dummyCommandItem.DependencyPolicies = "/u^14~24"
-        dummyCommandItem.InputControlType = inputEditBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         dummyCommandItem.IsPassword = True
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition
@@ -66,7 +66,7 @@ Module EventCreate
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "event log name"
         dummyCommandItem.Switch = "/l"
-        dummyCommandItem.InputControlType = inputEditBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition
         ReDim Preserve NewMyCommandItemCollection.Item(headerIndex)
@@ -78,7 +78,7 @@ Module EventCreate
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "event type"
         dummyCommandItem.Switch = "/t"
-        dummyCommandItem.InputControlType = inputComboBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' Marked as required even though it is picked from a fixed list.
         dummyCommandItem.IsRequired = True
         IncrementComboIndex(True, True) ' reset the combobox index to Zero before calling this SetComboBoxData routine below
@@ -100,7 +100,7 @@ Module EventCreate
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "event source"
         dummyCommandItem.Switch = "/so"
-        dummyCommandItem.InputControlType = inputEditBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition
         ReDim Preserve NewMyCommandItemCollection.Item(headerIndex)
@@ -112,7 +112,7 @@ Module EventCreate
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "event id"
         dummyCommandItem.Switch = "/id"
-        dummyCommandItem.InputControlType = inputEditBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ' Required, and quoted on output like the description below.
         dummyCommandItem.IsRequired = True
         dummyCommandItem.AutoQuote = True         ' Enclose text in quotes - especially important if a "," comma mark is in the string
@@ -127,7 +127,7 @@ Module EventCreate
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "description"
         dummyCommandItem.Switch = "/d"
-        dummyCommandItem.InputControlType = inputEditBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         dummyCommandItem.IsRequired = True
         dummyCommandItem.AutoQuote = True         ' Enclose text in quotes - especially important if a "," comma mark is in the string
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

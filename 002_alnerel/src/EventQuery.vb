@@ -20,7 +20,7 @@ Module EventQuery
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "remote system"
         dummyCommandItem.Switch = "/s"
-        dummyCommandItem.InputControlType = inputEditBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         dummyCommandItem.AutoQuote = True                                                           ' Enclose text in quotes - especially important if a "," comma mark is in the string
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition
@@ -34,7 +34,7 @@ Module EventQuery
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "run as user"
         dummyCommandItem.Switch = "/u"
-        dummyCommandItem.InputControlType = inputEditBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         dummyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         dummyCommandItem.AutoQuote = True
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -50,7 +50,7 @@ Module EventQuery
         dummyCommandItem.Switch = "/p"
         ' "/u" in the policy must match the Switch of the run-as-user item above exactly.
         dummyCommandItem.DependencyPolicies = "/u^14~24"
-        dummyCommandItem.InputControlType = inputEditBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         dummyCommandItem.IsPassword = True
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition
@@ -63,7 +63,7 @@ Module EventQuery
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "verbose display"
         dummyCommandItem.Switch = "/v"
-        dummyCommandItem.InputControlType = inputCheckBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition
         ReDim Preserve NewMyCommandItemCollection.Item(headerIndex)
@@ -75,7 +75,7 @@ Module EventQuery
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "filter events"
         dummyCommandItem.Switch = "/fi"
-        dummyCommandItem.InputControlType = inputEditBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         dummyCommandItem.AutoQuote = True         ' Enclose text in quotes - especially important if a "," comma mark is in the string
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition
@@ -88,7 +88,7 @@ Module EventQuery
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "output format"
         dummyCommandItem.Switch = "/fo"
-        dummyCommandItem.InputControlType = inputComboBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True) ' reset the combobox index to Zero before calling this SetComboBoxData routine below
         ' Each format takes its index from the counter reset just above, in the order these calls
         ' run.
@@ -107,7 +107,7 @@ Module EventQuery
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "range of events to list"
         dummyCommandItem.Switch = "/r"
-        dummyCommandItem.InputControlType = inputEditBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         dummyCommandItem.AutoQuote = True                                                           ' Enclose text in quotes - especially important if a "," comma mark is in the string
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition
@@ -124,7 +124,7 @@ Module EventQuery
         ' equal to the values set on the output format item above, or the policy no longer matches
         ' them.
         dummyCommandItem.DependencyPolicies = "/fo table^14~24,/fo csv^14~24"
-        dummyCommandItem.InputControlType = inputCheckBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition
         ReDim Preserve NewMyCommandItemCollection.Item(headerIndex)
@@ -136,7 +136,7 @@ Module EventQuery
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "log(s) to query"
         dummyCommandItem.Switch = "/l"
-        dummyCommandItem.InputControlType = inputEditBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         dummyCommandItem.AutoQuote = True      ' Enclose text in quotes - especially important if a "," comma mark is in the string
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition

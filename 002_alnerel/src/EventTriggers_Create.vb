@@ -44,7 +44,7 @@ Module EventTriggers_Create
                 ' Group numbers 10, 11 and 12 for /s, /u and /p match those in the delete list, so
                 ' change them together.
                 .SharedValuesGroupIndex = 10
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSYNTAX_POSITION
@@ -65,7 +65,7 @@ Module EventTriggers_Create
 
                 .Switch = "/u"
                 .SharedValuesGroupIndex = 11
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Users
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSYNTAX_POSITION
@@ -88,7 +88,7 @@ Module EventTriggers_Create
                 ' link.
                 .DependencyPolicies = "/u^14~24"
                 .SharedValuesGroupIndex = 12
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsPassword = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSYNTAX_POSITION
@@ -106,7 +106,7 @@ Module EventTriggers_Create
                 .Index = CurrentItemIndex
                 .DisplayName = "trigger name"
                 .Switch = "/tr"
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 ' Trigger name and task to execute are the only items here marked required.
                 .IsRequired = True
@@ -128,7 +128,7 @@ Module EventTriggers_Create
                 .DisplayName = "task to execute"
                 .Switch = "/tk"
 
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 .IsRequired = True
                 .AutoQuote = True
@@ -148,7 +148,7 @@ Module EventTriggers_Create
                 .Index = CurrentItemIndex
                 .DisplayName = "event trigger description"
                 .Switch = "/d"
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -167,7 +167,7 @@ Module EventTriggers_Create
                 .Index = CurrentItemIndex
                 .DisplayName = "Event Log(s) to monitor"
                 .Switch = "/l"
-                .InputControlType = MenuTypeStruct.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 ' Keep this call ahead of the first SetComboBoxData. Each later call hands out the
                 ' next entry index, so the entries are numbered in the order listed.
@@ -204,7 +204,7 @@ Module EventTriggers_Create
                 .Index = CurrentItemIndex
                 .DisplayName = "Event ID to monitor"
                 .Switch = "/eid"
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -222,7 +222,7 @@ Module EventTriggers_Create
                 .Index = CurrentItemIndex
                 .DisplayName = "Event type monitor"
                 .Switch = "/t"
-                .InputControlType = MenuTypeStruct.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 ' The same ordering rule as for the log list applies: this call stays before the
                 ' entries.
@@ -256,7 +256,7 @@ Module EventTriggers_Create
                 .Index = CurrentItemIndex
                 .DisplayName = "event source to monitor"
                 .Switch = "/so"
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSYNTAX_POSITION
             End With
@@ -274,7 +274,7 @@ Module EventTriggers_Create
 
                 .Switch = "/ru"
 
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -297,7 +297,7 @@ Module EventTriggers_Create
                 ' Ties /rp to /ru by switch text, in the same form that /p uses for /u.
                 .DependencyPolicies = "/ru^14~24"
 
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsPassword = True
                 .AutoQuote = True
 

@@ -37,7 +37,7 @@ Module EventTriggers_Delete
 
                 ' Uses the same group numbers 10, 11 and 12 as /s, /u and /p in the create list.
                 .SharedValuesGroupIndex = 10
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSYNTAX_POSITION
@@ -58,7 +58,7 @@ Module EventTriggers_Delete
                 .Switch = "/u"
                 .SharedValuesGroupIndex = 11
                 .BrowseDialogType = BrowseDialogTypeStruct.Users
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSYNTAX_POSITION
@@ -81,7 +81,7 @@ Module EventTriggers_Delete
                 ' Refers to the /u item by its switch text, so keep the two in step.
                 .DependencyPolicies = "/u^14~24"
                 .SharedValuesGroupIndex = 12
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsPassword = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSYNTAX_POSITION
@@ -98,7 +98,7 @@ Module EventTriggers_Delete
                 .Index = CurrentItemIndex
                 .DisplayName = "trigger ID(s)"
                 .Switch = "/tid"
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' The trigger ID is the only required value here.
                 .IsRequired = True
 

@@ -1,5 +1,14 @@
 Module EventTriggers_Query
     ''' <summary>
+    ''' Shared-values group ids of /s, /u and /p, the ids that EventTriggers_Create and
+    ''' EventTriggers_Delete set for the same switches.
+    ''' </summary>
+    Private Enum SharedValuesIndexEnum
+        RemoteSystem = 10
+        RunasAndAuthorUser = 11
+        PasswordAndUserPassword = 12
+    End Enum
+    ''' <summary>
     ''' Builds the flat option list for the query sub-command. Items are appended in the order of
     ''' the blocks below. Each item's Index equals its array slot, and each item takes the next
     ''' syntax position, so moving a block changes both.
@@ -25,7 +34,7 @@ Module EventTriggers_Query
         dummyCommandItem.DisplayName = "remote system"
         dummyCommandItem.Switch = "/s"
         dummyCommandItem.SharedValuesGroupIndex = SharedValuesIndexEnum.RemoteSystem
-        dummyCommandItem.InputControlType = inputEditBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition
         ' ReDim Preserve grows the array by exactly one slot per item and keeps the items already
@@ -39,7 +48,7 @@ Module EventTriggers_Query
         dummyCommandItem.DisplayName = "run command as user"
         dummyCommandItem.Switch = "/u"
         dummyCommandItem.SharedValuesGroupIndex = SharedValuesIndexEnum.RunasAndAuthorUser
-        dummyCommandItem.InputControlType = inputEditBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         dummyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition
@@ -55,7 +64,7 @@ Module EventTriggers_Query
         ' renaming one means renaming the other.
         dummyCommandItem.DependencyPolicies = "/u^14~24"
         dummyCommandItem.SharedValuesGroupIndex = SharedValuesIndexEnum.PasswordAndUserPassword
-        dummyCommandItem.InputControlType = inputEditBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         dummyCommandItem.IsPassword = True
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition
@@ -67,7 +76,7 @@ Module EventTriggers_Query
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "output format"
         dummyCommandItem.Switch = "/fo"
-        dummyCommandItem.InputControlType = inputComboBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True) ' reset the combobox index to Zero before calling this SetComboBoxData routine below
         ' Each choice takes its index from the counter reset just above, in the order these calls
         ' run.
@@ -88,7 +97,7 @@ Module EventTriggers_Query
         ' Each comma-separated entry pairs "/fo" with one choice. "table" and "csv" must stay
         ' equal to the values set on the output format item.
         dummyCommandItem.DependencyPolicies = "/fo table^14~24,/fo csv^14~24"
-        dummyCommandItem.InputControlType = inputCheckBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition
         ReDim Preserve NewMyCommandItemCollection.Item(headerIndex)
@@ -99,7 +108,7 @@ Module EventTriggers_Query
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "verbose output"
         dummyCommandItem.Switch = "/v"
-        dummyCommandItem.InputControlType = inputCheckBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition
         ReDim Preserve NewMyCommandItemCollection.Item(headerIndex)
@@ -110,7 +119,7 @@ Module EventTriggers_Query
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "Event ID"
         dummyCommandItem.Switch = "/id"
-        dummyCommandItem.InputControlType = inputEditBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         dummyCommandItem.AutoQuote = True      ' Enclose text in quotes - especially important if a "," comma mark is in the string
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition

@@ -19,7 +19,7 @@ Module Expand
             tmpCmdItem.Index = indexTemp
             tmpCmdItem.DisplayName = "Rename Expanded Files"
             tmpCmdItem.Switch = "-r"
-            tmpCmdItem.InputControlType = TextControlTypeStruct.CheckBoxControl
+            tmpCmdItem.InputControlType = InputControlTypeEnum.CheckBox
             ' The -r and -d items each name the other in ExclusiveList, so change both together.
             tmpCmdItem.ExclusiveList = "-d-"
             tmpCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -31,7 +31,7 @@ Module Expand
             tmpCmdItem.Index = indexTemp
             tmpCmdItem.DisplayName = "Display List Of Files In Source Location"
             tmpCmdItem.Switch = "-d"
-            tmpCmdItem.InputControlType = TextControlTypeStruct.CheckBoxControl
+            tmpCmdItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpCmdItem.ExclusiveList = "-r-"
             tmpCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpCmdItem.SyntaxPosition = synpos
@@ -42,7 +42,7 @@ Module Expand
             tmpCmdItem.DisplayName = "Source/Source.cab"
             tmpCmdItem.IsRequired = True
             tmpCmdItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen_Folder
-            tmpCmdItem.InputControlType = TextControlTypeStruct.TextBoxControl
+            tmpCmdItem.InputControlType = InputControlTypeEnum.TextBox
             tmpCmdItem.AutoQuote = True
             tmpCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpCmdItem.SyntaxPosition = synpos
@@ -56,7 +56,7 @@ Module Expand
             ' -d. Keep the two in step.
             tmpCmdItem.DependencyPolicies = "-r^24~0,-d^14~0"
             tmpCmdItem.IsRequired = True
-            tmpCmdItem.InputControlType = TextControlTypeStruct.TextBoxControl
+            tmpCmdItem.InputControlType = InputControlTypeEnum.TextBox
             tmpCmdItem.ConcatenateTextValueToPrevText = True
             tmpCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpCmdItem.SyntaxPosition = synpos
@@ -68,7 +68,7 @@ Module Expand
             tmpCmdItem.DependencyPolicies = "-r^14~0,-d^24~0"
             tmpCmdItem.IsRequired = True
             tmpCmdItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave_Folder
-            tmpCmdItem.InputControlType = TextControlTypeStruct.TextBoxControl
+            tmpCmdItem.InputControlType = InputControlTypeEnum.TextBox
             tmpCmdItem.AutoQuote = True
             tmpCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpCmdItem.SyntaxPosition = synpos

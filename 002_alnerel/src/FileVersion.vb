@@ -31,7 +31,7 @@ Module FileVersion '< Control ID 158 >
             Syntaxpos += 1
             ' No item in this list sets DependencyPolicies.
             MyItem.Index = Index : MyItem.DisplayName = "Display Files In Specified Directory And All Sub-directories" : MyItem.Switch = "/s"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox
             MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
@@ -43,7 +43,7 @@ Module FileVersion '< Control ID 158 >
             Index += 1
             Syntaxpos += 1
             MyItem.Index = Index : MyItem.DisplayName = "Display Verbose Information" : MyItem.Switch = "/v"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox
             MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
@@ -55,7 +55,7 @@ Module FileVersion '< Control ID 158 >
             Index += 1
             Syntaxpos += 1
             MyItem.Index = Index : MyItem.DisplayName = "List Executables Only" : MyItem.Switch = "/e"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox
             MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
@@ -67,7 +67,7 @@ Module FileVersion '< Control ID 158 >
             Index += 1
             Syntaxpos += 1
             MyItem.Index = Index : MyItem.DisplayName = "Display Short Names Generated For Non-8dot3 File Names" : MyItem.Switch = "/x"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox
             MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
@@ -80,7 +80,7 @@ Module FileVersion '< Control ID 158 >
             Syntaxpos += 1
             ' This second "B" block adds /b. The one above it adds /v.
             MyItem.Index = Index : MyItem.DisplayName = "Use Bare Format (No Dir Listing)" : MyItem.Switch = "/b"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox
             MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
@@ -93,7 +93,7 @@ Module FileVersion '< Control ID 158 >
             Index += 1
             Syntaxpos += 1
             MyItem.Index = Index : MyItem.DisplayName = "Do Not Display File Attributes" : MyItem.Switch = "/a"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox
             MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
@@ -105,7 +105,7 @@ Module FileVersion '< Control ID 158 >
             Index += 1
             Syntaxpos += 1
             MyItem.Index = Index : MyItem.DisplayName = "Do Not Display File Date And Time" : MyItem.Switch = "/d"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox
             MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
@@ -123,7 +123,7 @@ Module FileVersion '< Control ID 158 >
             ' FileOpen_Folder is used here, unlike the FileOpen used by the file inputs of the
             ' other two lists.
             MyItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen_Folder
-            MyItem.InputControlType = CommandItemInputControlType.TextBox
+            MyItem.InputControlType = InputControlTypeEnum.TextBox
             ' This uses group 1, the switch colour, where the file inputs of the other lists use
             ' group 2.
             MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

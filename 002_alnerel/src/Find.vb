@@ -39,7 +39,7 @@ Module Find  '< Control ID 70 >
             Syntaxpos += 1
             ' No switch here sets DependencyPolicies.
             MyItem.Index = Index : MyItem.DisplayName = "Display All Lines NOT Containing Specified String" : MyItem.Switch = "/v"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton : MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox : MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
             ReDim Preserve .Item(Index)
@@ -50,7 +50,7 @@ Module Find  '< Control ID 70 >
             Index += 1
             Syntaxpos += 1
             MyItem.Index = Index : MyItem.DisplayName = "Display Only Count Of Lines Containing Specified String" : MyItem.Switch = "/c"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton : MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox : MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
             ReDim Preserve .Item(Index)
@@ -61,7 +61,7 @@ Module Find  '< Control ID 70 >
             Index += 1
             Syntaxpos += 1
             MyItem.Index = Index : MyItem.DisplayName = "Display Line Numbers" : MyItem.Switch = "/n"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton : MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox : MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
             ReDim Preserve .Item(Index)
@@ -72,7 +72,7 @@ Module Find  '< Control ID 70 >
             Index += 1
             Syntaxpos += 1
             MyItem.Index = Index : MyItem.DisplayName = "Ignore Character Case" : MyItem.Switch = "/i"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton : MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox : MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
             ReDim Preserve .Item(Index)
@@ -83,7 +83,7 @@ Module Find  '< Control ID 70 >
             Index += 1
             Syntaxpos += 1
             MyItem.Index = Index : MyItem.DisplayName = "Dont Skip Files With Offline Attribute" : MyItem.Switch = "/offline"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton : MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox : MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
             ReDim Preserve .Item(Index)
@@ -104,7 +104,7 @@ Module Find  '< Control ID 70 >
             Syntaxpos += 1
             ' Required and has no Switch, so only the typed text goes into the command.
             MyItem.Index = Index : MyItem.DisplayName = "Text String To Find" : MyItem.IsRequired = True
-            MyItem.InputControlType = CommandItemInputControlType.TextBox
+            MyItem.InputControlType = InputControlTypeEnum.TextBox
             ' AlwaysQuote rather than the AutoQuote used on paths, because find takes its search
             ' string only inside double quotes, spaces or not.
             MyItem.AlwaysQuote = True
@@ -121,7 +121,7 @@ Module Find  '< Control ID 70 >
             MyItem.Index = Index : MyItem.DisplayName = "File(s) To Search" : MyItem.IsRequired = True
             ' Single-file FileOpen browsing, though the argument also takes a set of files.
             MyItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-            MyItem.InputControlType = CommandItemInputControlType.TextBox
+            MyItem.InputControlType = InputControlTypeEnum.TextBox
             MyItem.AutoQuote = True
             ' Group 2 colour marks the file input, apart from the group 1 switches and search
             ' text.

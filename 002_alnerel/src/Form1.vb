@@ -25,7 +25,7 @@ Module DiskRAID_Detail
         ' Index always equals the item's array slot, because both are taken from the same i.
         MyCmd.Index = i
         MyCmd.DisplayName = "object"
-        MyCmd.InputControlType = InputControlTypeStruct.ComboBox_List
+        MyCmd.InputControlType = InputControlTypeEnum.ComboBox
         MyCmd.IsRequired = True
         ' This is called once before each list's entries. Every entry then takes its index from
         ' its own IncrementComboIndex(False, False) call, and those calls run in line order, so
@@ -62,7 +62,7 @@ Module DiskRAID_Detail
         ' The text before "^" is "lun", one of the keywords offered in the object list above. The
         ' policy is tied to that keyword only by text, so renaming either one breaks the link.
         MyCmd.DependencyPolicies = "lun^14~24"
-        MyCmd.InputControlType = InputControlTypeStruct.Checkbox
+        MyCmd.InputControlType = InputControlTypeEnum.CheckBox
         MyCmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCmd.SyntaxPosition = tempglobalNextSyntaxPosition
         ReDim Preserve DiskRAIDDetailData.Item(i)
@@ -95,7 +95,7 @@ Module DiskRAID_Dissociate_Controllers
         tempglobalNextSyntaxPosition += 1
         MyCmd.Index = i
         MyCmd.DisplayName = "controller number(s)"
-        MyCmd.InputControlType = InputControlTypeStruct.TextBox_Single_Line
+        MyCmd.InputControlType = InputControlTypeEnum.TextBox
         MyCmd.IsRequired = True
         MyCmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCmd.SyntaxPosition = tempglobalNextSyntaxPosition
@@ -126,7 +126,7 @@ Module DiskRAID_Dissociate_Ports
         tempglobalNextSyntaxPosition += 1
         MyCmd.Index = i
         MyCmd.DisplayName = "controller - port number pair(s)"
-        MyCmd.InputControlType = InputControlTypeStruct.TextBox_Single_Line
+        MyCmd.InputControlType = InputControlTypeEnum.TextBox
         MyCmd.IsRequired = True
         MyCmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCmd.SyntaxPosition = tempglobalNextSyntaxPosition
@@ -216,7 +216,7 @@ Module DiskRAID_Extend
         ' two items refer to each other by switch text, so changing one switch means changing the
         ' other item's policy too.
         MyCmd.DependencyPolicies = "drives=^14~0"
-        MyCmd.InputControlType = InputControlTypeStruct.TextBox_Single_Line
+        MyCmd.InputControlType = InputControlTypeEnum.TextBox
         MyCmd.IsRequired = True
         MyCmd.AutoQuote = True
         ' The Switch ends in "=", so the value is joined to it without a space, as in size=500.
@@ -235,7 +235,7 @@ Module DiskRAID_Extend
         MyCmd.DisplayName = "drive number(s)"
         MyCmd.Switch = "drives="
         MyCmd.DependencyPolicies = "size=^14~0"
-        MyCmd.InputControlType = InputControlTypeStruct.TextBox_Single_Line
+        MyCmd.InputControlType = InputControlTypeEnum.TextBox
         MyCmd.IsRequired = True
         MyCmd.AutoQuote = True
         MyCmd.ConcatenateTextValueToPrevText = True
@@ -252,7 +252,7 @@ Module DiskRAID_Extend
         MyCmd.Index = i
         MyCmd.DisplayName = "ignore errors"
         MyCmd.Switch = "noerr"
-        MyCmd.InputControlType = InputControlTypeStruct.Checkbox
+        MyCmd.InputControlType = InputControlTypeEnum.CheckBox
         MyCmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCmd.SyntaxPosition = tempglobalNextSyntaxPosition
         ReDim Preserve DiskRAIDExtendData.Item(i)
@@ -283,7 +283,7 @@ Module DiskRAID_ImportTarget
         MyCmd.Index = i
         MyCmd.DisplayName = "set target"
         MyCmd.Switch = "set target"
-        MyCmd.InputControlType = InputControlTypeStruct.Checkbox
+        MyCmd.InputControlType = InputControlTypeEnum.CheckBox
         MyCmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCmd.SyntaxPosition = tempglobalNextSyntaxPosition
         ReDim Preserve DiskRAIDImportTargetData.Item(i)
@@ -314,7 +314,7 @@ Module DiskRAID_LAUNCH
         MyCmd.Index = i
         MyCmd.DisplayName = "run script file"
         MyCmd.Switch = "-s"
-        MyCmd.InputControlType = InputControlTypeStruct.TextBox_Single_Line
+        MyCmd.InputControlType = InputControlTypeEnum.TextBox
         ' A path picked in the file-open dialog can contain spaces, and a command line splits
         ' arguments on spaces unless the value is quoted.
         MyCmd.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
@@ -370,7 +370,7 @@ Module DiskRAID_LBPolicy
         ' This pairs with item 2 in the same way as "size=" and "drives=": "paths=" is that item's
         ' Switch, and its policy names "type=".
         MyCmd.DependencyPolicies = "paths=^14~0"
-        MyCmd.InputControlType = InputControlTypeStruct.ComboBox_List
+        MyCmd.InputControlType = InputControlTypeEnum.ComboBox
         MyCmd.IsRequired = True
         IncrementComboIndex(True, True)
         SetComboBoxData(MyCmd.ComboBoxItems, "Use one primary path with other paths being backup paths", "failover", IncrementComboIndex(False, False))
@@ -394,7 +394,7 @@ Module DiskRAID_LBPolicy
         MyCmd.DisplayName = "path(s)"
         MyCmd.Switch = "paths="
         MyCmd.DependencyPolicies = "type=^14~0"
-        MyCmd.InputControlType = InputControlTypeStruct.TextBox_Single_Line
+        MyCmd.InputControlType = InputControlTypeEnum.TextBox
         MyCmd.IsRequired = True
         MyCmd.AutoQuote = True
         MyCmd.ConcatenateTextValueToPrevText = True
@@ -427,7 +427,7 @@ Module DiskRAID_List
         tempglobalNextSyntaxPosition += 1
         MyCmd.Index = i
         MyCmd.DisplayName = "object"
-        MyCmd.InputControlType = InputControlTypeStruct.ComboBox_List
+        MyCmd.InputControlType = InputControlTypeEnum.ComboBox
         MyCmd.IsRequired = True
         ' This object has no Switch. The chosen keyword is itself the command word, and this
         ' setting colours it the way a switch would be coloured.
@@ -476,7 +476,7 @@ Module DiskRAID_Login
         MyCmd.DisplayName = "initiator adapter"
         ' The adapter value follows "iadapter=" directly, so it is entered as a single token.
         MyCmd.Switch = "iadapter="
-        MyCmd.InputControlType = InputControlTypeStruct.TextBox_Single_Line
+        MyCmd.InputControlType = InputControlTypeEnum.TextBox
         MyCmd.IsRequired = True
         MyCmd.AutoQuote = True
         MyCmd.ConcatenateTextValueToPrevText = True
@@ -492,7 +492,7 @@ Module DiskRAID_Login
         MyCmd.Index = i
         MyCmd.DisplayName = "login type"
         MyCmd.Switch = "type="
-        MyCmd.InputControlType = InputControlTypeStruct.ComboBox_List
+        MyCmd.InputControlType = InputControlTypeEnum.ComboBox
         MyCmd.AutoQuote = True
         IncrementComboIndex(True, True)
         SetComboBoxData(MyCmd.ComboBoxItems, "Login manually", "manual", IncrementComboIndex(False, False))
@@ -510,7 +510,7 @@ Module DiskRAID_Login
         MyCmd.Index = i
         MyCmd.DisplayName = "CHAP"
         MyCmd.Switch = "chap="
-        MyCmd.InputControlType = InputControlTypeStruct.ComboBox_List
+        MyCmd.InputControlType = InputControlTypeEnum.ComboBox
         MyCmd.AutoQuote = True
         IncrementComboIndex(True, True)
         SetComboBoxData(MyCmd.ComboBoxItems, "none", "none", IncrementComboIndex(False, False))
@@ -529,7 +529,7 @@ Module DiskRAID_Login
         MyCmd.Index = i
         MyCmd.DisplayName = "initiator portal"
         MyCmd.Switch = "iportal="
-        MyCmd.InputControlType = InputControlTypeStruct.TextBox_Single_Line
+        MyCmd.InputControlType = InputControlTypeEnum.TextBox
         MyCmd.AutoQuote = True
         MyCmd.ConcatenateTextValueToPrevText = True
         MyCmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -544,7 +544,7 @@ Module DiskRAID_Login
         MyCmd.Index = i
         MyCmd.DisplayName = "target portal"
         MyCmd.Switch = "tportal="
-        MyCmd.InputControlType = InputControlTypeStruct.TextBox_Single_Line
+        MyCmd.InputControlType = InputControlTypeEnum.TextBox
         MyCmd.AutoQuote = True
         MyCmd.ConcatenateTextValueToPrevText = True
         MyCmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -561,7 +561,7 @@ Module DiskRAID_Login
         MyCmd.DisplayName = "flag(s)"
         ' The flags item has no Switch. The chosen flag keyword is written on its own and is
         ' coloured as a switch.
-        MyCmd.InputControlType = InputControlTypeStruct.ComboBox_List
+        MyCmd.InputControlType = InputControlTypeEnum.ComboBox
         MyCmd.AutoQuote = True
         MyCmd.ForceTextValueColorToSwitchColor = True
         IncrementComboIndex(True, True)

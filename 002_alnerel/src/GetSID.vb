@@ -33,7 +33,7 @@ Module GetSID
         getsidItem.Index = itemIndex
         getsidItem.DisplayName = "Server1"
         getsidItem.IsRequired = True
-        getsidItem.InputControlType = MyControlType.TextBox
+        getsidItem.InputControlType = InputControlTypeEnum.TextBox
         getsidItem.AutoQuote = True
         getsidItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         getsidItem.SyntaxPosition = itemSyntaxPositioN_
@@ -48,7 +48,7 @@ Module GetSID
         getsidItem.Index = itemIndex
         getsidItem.DisplayName = "Account1"
         getsidItem.IsRequired = True
-        getsidItem.InputControlType = MyControlType.TextBox
+        getsidItem.InputControlType = InputControlTypeEnum.TextBox
         getsidItem.AutoQuote = True
         getsidItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         getsidItem.SyntaxPosition = itemSyntaxPositioN_
@@ -62,7 +62,7 @@ Module GetSID
         getsidItem.Index = itemIndex
         getsidItem.DisplayName = "Server2"
         getsidItem.IsRequired = True
-        getsidItem.InputControlType = MyControlType.TextBox
+        getsidItem.InputControlType = InputControlTypeEnum.TextBox
         getsidItem.AutoQuote = True
         getsidItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         getsidItem.SyntaxPosition = itemSyntaxPositioN_
@@ -76,7 +76,7 @@ Module GetSID
         getsidItem.Index = itemIndex
         getsidItem.DisplayName = "Account2"
         getsidItem.IsRequired = True
-        getsidItem.InputControlType = MyControlType.TextBox
+        getsidItem.InputControlType = InputControlTypeEnum.TextBox
         getsidItem.AutoQuote = True
         getsidItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         getsidItem.SyntaxPosition = itemSyntaxPositioN_

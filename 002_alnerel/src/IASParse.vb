@@ -26,7 +26,7 @@ Module IASParse
             ' The switch ends in ':', and only this item sets ConcatenateTextValueToPrevText.
             ' Change the two together.
             AnItem.Switch = "-f:"
-            AnItem.InputControlType = alnerel.ControlTypeEnum.TextBoxControl
+            AnItem.InputControlType = alnerel.InputControlTypeEnum.TextBox
             AnItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             AnItem.AutoQuote = True
             AnItem.ConcatenateTextValueToPrevText = True
@@ -45,7 +45,7 @@ Module IASParse
             AnItem.Index = lvarItemIndex
             AnItem.DisplayName = "Send Output Directly To Screen "
             AnItem.Switch = "-p"
-            AnItem.InputControlType = alnerel.ControlTypeEnum.CheckBoxControl
+            AnItem.InputControlType = alnerel.InputControlTypeEnum.CheckBox
 
             AnItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             AnItem.SyntaxPosition = lvarItemSyntaxPosition

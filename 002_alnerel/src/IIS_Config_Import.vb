@@ -32,7 +32,7 @@ Module IIS_Config_Import
                 .DisplayName = "Decrypt Password"
                 .Switch = "/d"
                 .IsPassword = True
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6
@@ -46,7 +46,7 @@ Module IIS_Config_Import
                 .Switch = "/f"
                 ' The file is required and auto-quoted, so a path with spaces stays one argument.
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -61,7 +61,7 @@ Module IIS_Config_Import
                 .DisplayName = "Source Metabase Path"
                 .Switch = "/sp"
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -75,7 +75,7 @@ Module IIS_Config_Import
                 .DisplayName = "Destination Metabase Path"
                 .Switch = "/dp"
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -90,7 +90,7 @@ Module IIS_Config_Import
                 .Switch = "/inherited"
                 ' The three checkbox options take no typed value, so none of them sets AutoQuote
                 ' or a browse dialog.
-                .InputControlType = InputControlTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 10
             End With
@@ -102,7 +102,7 @@ Module IIS_Config_Import
                 .Index = 8
                 .DisplayName = "Import Child Node Config"
                 .Switch = "/children"
-                .InputControlType = InputControlTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 11
             End With
@@ -113,7 +113,7 @@ Module IIS_Config_Import
                 .Index = 9
                 .DisplayName = "Merge Imported With Existing"
                 .Switch = "/merge"
-                .InputControlType = InputControlTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 12
             End With

@@ -25,7 +25,7 @@ Module IIS_Extensions_AddDependency
                 .Index = 3
                 ' Neither this item nor ID(s) sets a Switch, so only SyntaxPosition orders them.
                 .DisplayName = "Application Name"
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -39,7 +39,7 @@ Module IIS_Extensions_AddDependency
                 .DisplayName = "ID(s)"
 
                 ' ID(s) is left unquoted, while the application name is auto-quoted.
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 7

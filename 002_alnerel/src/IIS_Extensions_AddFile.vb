@@ -25,7 +25,7 @@ Module IIS_Extensions_AddFile
                 .Index = 3
                 .DisplayName = "File Path"
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -48,7 +48,7 @@ Module IIS_Extensions_AddFile
                 .ComboBoxItems.Item(1).DisplayName = "Disable"
                 .ComboBoxItems.Item(1).Switch = "0"
 
-                .InputControlType = InputControlTypeStruct.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -62,7 +62,7 @@ Module IIS_Extensions_AddFile
                 .DisplayName = "ID"
 
                 ' ID sets no Switch and no AutoQuote, so position 8 alone places it.
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 8
@@ -76,7 +76,7 @@ Module IIS_Extensions_AddFile
                 .Index = 6
                 .DisplayName = "Delete From Restriction List"
 
-                .InputControlType = InputControlTypeStruct.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Yes maps to "1" and No to "0", the same scheme as Access.
                 .ComboBoxItems.Count = 2
                 ReDim .ComboBoxItems.Item(.ComboBoxItems.Count - 1)
@@ -99,7 +99,7 @@ Module IIS_Extensions_AddFile
                 .DisplayName = "Short Description"
 
                 ' Free text may hold spaces, so the description is auto-quoted.
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

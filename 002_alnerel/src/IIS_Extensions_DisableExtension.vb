@@ -26,7 +26,7 @@ Module IIS_Extensions_DisableExtension
 
                 ' The ID sets no Switch, so position 6 alone places it, right after the shared
                 ' switches.
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6

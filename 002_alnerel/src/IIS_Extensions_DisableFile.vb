@@ -29,7 +29,7 @@ Module IIS_Extensions_DisableFile
                 ' The file is picked with an open-file dialog and auto-quoted, so a path with
                 ' spaces stays one argument.
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

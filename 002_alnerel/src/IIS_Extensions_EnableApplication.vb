@@ -25,7 +25,7 @@ Module IIS_Extensions_EnableApplication
                 ' The application name is chosen as a file and auto-quoted, so a path with spaces
                 ' stays one argument.
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

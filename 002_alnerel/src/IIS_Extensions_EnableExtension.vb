@@ -26,7 +26,7 @@ Module IIS_Extensions_EnableExtension
                 .DisplayName = "ID"
 
                 ' The ID sets no Switch and no AutoQuote, so position 6 alone places it.
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6

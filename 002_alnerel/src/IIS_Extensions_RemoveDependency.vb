@@ -27,7 +27,7 @@ Module IIS_Extensions_RemoveDependency
                 ' Unlike the add form, the application name here opens a file dialog. It is
                 ' auto-quoted, so a path with spaces stays one argument.
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -41,7 +41,7 @@ Module IIS_Extensions_RemoveDependency
                 .DisplayName = "ID(s)"
 
                 ' ID(s) sets no Switch and no AutoQuote, so position 7 alone places it.
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 7

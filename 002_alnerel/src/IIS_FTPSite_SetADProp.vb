@@ -21,7 +21,7 @@ Public Function InitializeIISFTPSiteSetADPropData() As MyCommandItemCollection
     With collection.Item(3)
         .Index = 3
         .DisplayName = "User ID"
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .IsRequired = True
         .SyntaxPosition = 6
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -38,7 +38,7 @@ Public Function InitializeIISFTPSiteSetADPropData() As MyCommandItemCollection
         .ComboBoxItems.Item(1).DisplayName = "FTPRoot"
         .ComboBoxItems.Item(1).Switch = "ftproot"
         .ComboBoxItems.Count = 2
-        .InputControlType = cmdInputControlsEnum.ComboBox
+        .InputControlType = InputControlTypeEnum.ComboBox
         .IsRequired = True
         .AutoQuote = True
         .SyntaxPosition = 7
@@ -50,7 +50,7 @@ Public Function InitializeIISFTPSiteSetADPropData() As MyCommandItemCollection
         .Index = 5
         .DisplayName = "Property Value"
         .BrowseDialogType = BrowseDialogTypeStruct.Folder
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .IsRequired = True
         .SyntaxPosition = 8

@@ -21,7 +21,7 @@ Public Function InitializeIISFTPSiteStopData() As MyCommandItemCollection
     With collection.Item(3)
         .Index = 3
         .DisplayName = "FTP Site(s)"
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .IsRequired = True
         .SyntaxPosition = 6
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

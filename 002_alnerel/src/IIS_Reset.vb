@@ -21,7 +21,7 @@ Public Function InitializeIISResetData() As MyCommandItemCollection
     With collection.Item(0)
         .Index = 0
         .DisplayName = "Computer Name"
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .SyntaxPosition = 14
         .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -30,7 +30,7 @@ Public Function InitializeIISResetData() As MyCommandItemCollection
         .Index = 1
         .DisplayName = "Enable"
         .Switch = "/enable"
-        .InputControlType = cmdInputControlsEnum.CheckBox
+        .InputControlType = InputControlTypeEnum.CheckBox
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         .SyntaxPosition = 3
     End With
@@ -38,7 +38,7 @@ Public Function InitializeIISResetData() As MyCommandItemCollection
         .Index = 2
         .DisplayName = "Disable"
         .Switch = "/disable"
-        .InputControlType = cmdInputControlsEnum.CheckBox
+        .InputControlType = InputControlTypeEnum.CheckBox
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         .SyntaxPosition = 4
     End With
@@ -46,7 +46,7 @@ Public Function InitializeIISResetData() As MyCommandItemCollection
         .Index = 3
         .DisplayName = "No Force"
         .Switch = "/noforce"
-        .InputControlType = cmdInputControlsEnum.CheckBox
+        .InputControlType = InputControlTypeEnum.CheckBox
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         .SyntaxPosition = 5
     End With
@@ -54,7 +54,7 @@ Public Function InitializeIISResetData() As MyCommandItemCollection
         .Index = 4
         .DisplayName = "Re-boot"
         .Switch = "/reboot"
-        .InputControlType = cmdInputControlsEnum.CheckBox
+        .InputControlType = InputControlTypeEnum.CheckBox
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         .SyntaxPosition = 6
     End With
@@ -62,7 +62,7 @@ Public Function InitializeIISResetData() As MyCommandItemCollection
         .Index = 5
         .DisplayName = "Re-boot On Error"
         .Switch = "/rebootonerror"
-        .InputControlType = cmdInputControlsEnum.CheckBox
+        .InputControlType = InputControlTypeEnum.CheckBox
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         .SyntaxPosition = 7
     End With
@@ -70,7 +70,7 @@ Public Function InitializeIISResetData() As MyCommandItemCollection
         .Index = 6
         .DisplayName = "Restart"
         .Switch = "/restart"
-        .InputControlType = cmdInputControlsEnum.CheckBox
+        .InputControlType = InputControlTypeEnum.CheckBox
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         .SyntaxPosition = 8
     End With
@@ -78,7 +78,7 @@ Public Function InitializeIISResetData() As MyCommandItemCollection
         .Index = 7
         .DisplayName = "Start"
         .Switch = "/start"
-        .InputControlType = cmdInputControlsEnum.CheckBox
+        .InputControlType = InputControlTypeEnum.CheckBox
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         .SyntaxPosition = 9
     End With
@@ -86,7 +86,7 @@ Public Function InitializeIISResetData() As MyCommandItemCollection
         .Index = 8
         .DisplayName = "Status"
         .Switch = "/status"
-        .InputControlType = cmdInputControlsEnum.CheckBox
+        .InputControlType = InputControlTypeEnum.CheckBox
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         .SyntaxPosition = 10
     End With
@@ -94,7 +94,7 @@ Public Function InitializeIISResetData() As MyCommandItemCollection
         .Index = 9
         .DisplayName = "Stop"
         .Switch = "/stop"
-        .InputControlType = cmdInputControlsEnum.CheckBox
+        .InputControlType = InputControlTypeEnum.CheckBox
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         .SyntaxPosition = 11
     End With
@@ -104,7 +104,7 @@ Public Function InitializeIISResetData() As MyCommandItemCollection
         .Index = 10
         .DisplayName = "Timeout"
         .Switch = "/timeout:"
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .ConcatenateTextValueToPrevText = True
         .SyntaxPosition = 12
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -22,7 +22,7 @@ Public Function InitializeIISVirtualDirectoryCreateData() As MyCommandItemCollec
     With collection.Item(3)
         .Index = 3
         .DisplayName = "Web Site"
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .IsRequired = True
         .SyntaxPosition = 6
@@ -33,7 +33,7 @@ Public Function InitializeIISVirtualDirectoryCreateData() As MyCommandItemCollec
     With collection.Item(4)
         .Index = 4
         .DisplayName = "Parent Virtual Path"
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .ConcatenateTextValueToPrevText = True
         .SyntaxPosition = 7
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -42,7 +42,7 @@ Public Function InitializeIISVirtualDirectoryCreateData() As MyCommandItemCollec
     With collection.Item(5)
         .Index = 5
         .DisplayName = "Virtual Directory Name"
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .IsRequired = True
         .AutoQuote = True
         .SyntaxPosition = 8
@@ -54,7 +54,7 @@ Public Function InitializeIISVirtualDirectoryCreateData() As MyCommandItemCollec
         .Index = 6
         .DisplayName = "Virutual Dir Physical Path"
         .BrowseDialogType = BrowseDialogTypeStruct.Folder
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .IsRequired = True
         .AutoQuote = True
         .SyntaxPosition = 9

@@ -22,7 +22,7 @@ Public Function InitializeIISVirtualDirectoryDeleteData() As MyCommandItemCollec
     With collection.Item(3)
         .Index = 3
         .DisplayName = "Web Site"
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .IsRequired = True
         .SyntaxPosition = 6
@@ -32,7 +32,7 @@ Public Function InitializeIISVirtualDirectoryDeleteData() As MyCommandItemCollec
     With collection.Item(4)
         .Index = 4
         .DisplayName = "Parent Virtual Path"
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .ConcatenateTextValueToPrevText = True
         .SyntaxPosition = 7
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -43,7 +43,7 @@ Public Function InitializeIISVirtualDirectoryDeleteData() As MyCommandItemCollec
     With collection.Item(5)
         .Index = 5
         .DisplayName = "Virtual Directory Name"
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .IsRequired = True
         .ConcatenateTextValueToPrevText = True
         .SyntaxPosition = 8

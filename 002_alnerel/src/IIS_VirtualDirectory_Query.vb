@@ -22,7 +22,7 @@ Public Function InitializeIISVirtualDirectoryQueryData() As MyCommandItemCollect
     With collection.Item(3)
         .Index = 3
         .DisplayName = "Web Site"
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .IsRequired = True
         .SyntaxPosition = 6
@@ -33,7 +33,7 @@ Public Function InitializeIISVirtualDirectoryQueryData() As MyCommandItemCollect
     With collection.Item(4)
         .Index = 4
         .DisplayName = "Parent Virtual Path"
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .ConcatenateTextValueToPrevText = True
         .SyntaxPosition = 7
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -23,7 +23,7 @@ Public Function InitializeIISWebSiteCreateData() As MyCommandItemCollection
         .Index = 3
         .DisplayName = "Root Directory"
         .BrowseDialogType = BrowseDialogTypeStruct.Folder
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .AutoQuote = True
         .IsRequired = True
         .SyntaxPosition = 6
@@ -33,7 +33,7 @@ Public Function InitializeIISWebSiteCreateData() As MyCommandItemCollection
     With collection.Item(4)
         .Index = 4
         .DisplayName = "Name"
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .IsRequired = True
         .AutoQuote = True
         .SyntaxPosition = 7
@@ -46,7 +46,7 @@ Public Function InitializeIISWebSiteCreateData() As MyCommandItemCollection
         .Index = 5
         .DisplayName = "Host Name"
         .Switch = "/d"
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .SyntaxPosition = 8
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     End With
@@ -55,7 +55,7 @@ Public Function InitializeIISWebSiteCreateData() As MyCommandItemCollection
         .Index = 6
         .DisplayName = "Port"
         .Switch = "/b"
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .SyntaxPosition = 9
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     End With
@@ -64,7 +64,7 @@ Public Function InitializeIISWebSiteCreateData() As MyCommandItemCollection
         .Index = 7
         .DisplayName = "IP Address"
         .Switch = "/i"
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .SyntaxPosition = 10
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     End With
@@ -74,7 +74,7 @@ Public Function InitializeIISWebSiteCreateData() As MyCommandItemCollection
         .Index = 8
         .DisplayName = "Dont Sart"
         .Switch = "/dontstart"
-        .InputControlType = cmdInputControlsEnum.CheckBox
+        .InputControlType = InputControlTypeEnum.CheckBox
         .SyntaxPosition = 11
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     End With

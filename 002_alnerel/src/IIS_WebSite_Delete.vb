@@ -20,7 +20,7 @@ Public Function InitializeIISWebSiteDeleteData() As MyCommandItemCollection
     With collection.Item(3)
         .Index = 3
         .DisplayName = "Web Site(s)"
-        .InputControlType = cmdInputControlsEnum.TextBox
+        .InputControlType = InputControlTypeEnum.TextBox
         .IsRequired = True
         .SyntaxPosition = 6
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -26,7 +26,7 @@ Module KeyTabPass
         newItem.DisplayName = "output File Name"
         newItem.Switch = "/out"    '! we don't want to send the display name to the cmd line, we want the value : 'newItem.ValueToAppend = mValue'
 
-        newItem.InputControlType = InputControlTypeStruct.Textbox
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave ' needed to show save file dialog, instead of file.. and extensions data
         newItem.AutoQuote = True
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -42,7 +42,7 @@ Module KeyTabPass
         newItem.DisplayName = "Principal name (user@REALM)"
         newItem.Switch = "/princ"    '! we don't want to send the display name to the cmd line, we want the value : 'newItem.ValueToAppend = mValue'
 
-        newItem.InputControlType = InputControlTypeStruct.Textbox
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         newItem.SyntaxPosition = syntaxPosition
@@ -54,7 +54,7 @@ Module KeyTabPass
         newItem.Index = itemIndex
         newItem.DisplayName = "password to use"
         newItem.Switch = "/pass"    '! we don't want to send the display name to the cmd line, we want the value : 'newItem.ValueToAppend = mValue'
-        newItem.InputControlType = InputControlTypeStruct.Textbox
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         ' Marks the value as a password. It is still AutoQuoted like the other text entries.
         newItem.IsPassword = True
         newItem.AutoQuote = True
@@ -68,7 +68,7 @@ Module KeyTabPass
         newItem.Index = itemIndex
         newItem.DisplayName = "map principal to user account"
         newItem.Switch = "/mapuser"    '! we don't want to send the display name to the cmd line, we want the value : 'newItem.ValueToAppend = mValue'
-        newItem.InputControlType = InputControlTypeStruct.Textbox
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         newItem.SyntaxPosition = syntaxPosition
@@ -83,7 +83,7 @@ Module KeyTabPass
         ' /mapop, /crypto and /ptype keep their own Switch, and the combo gives only the value
         ' after it. That is why these combos do not force switch colour.
         newItem.Switch = "/mapop"    '! we don't want to send the display name to the cmd line, we want the value : 'newItem.ValueToAppend = mValue'
-        newItem.InputControlType = InputControlTypeStruct.Combobox
+        newItem.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(newItem.ComboBoxItems, "add value (default)", "add", IncrementComboIndex())
         SetComboBoxData(newItem.ComboBoxItems, "set value", "set", IncrementComboIndex())
@@ -101,7 +101,7 @@ Module KeyTabPass
         ' The values +desonly and -desonly carry their own sign and are the switch themselves, so
         ' this entry has no Switch.
         newItem.ForceTextValueColorToSwitchColor = True
-        newItem.InputControlType = InputControlTypeStruct.Combobox
+        newItem.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(newItem.ComboBoxItems, "Set account for DES-only encryption", "+desonly", IncrementComboIndex())
         SetComboBoxData(newItem.ComboBoxItems, "Release restriction on an account for DES-only encryption", "-desonly", IncrementComboIndex())
@@ -119,7 +119,7 @@ Module KeyTabPass
         newItem.DisplayName = "Keytab file to read/digest"
         newItem.Switch = "/in"    '! we don't want to send the display name to the cmd line, we want the value : 'newItem.ValueToAppend = mValue'
 
-        newItem.InputControlType = InputControlTypeStruct.Textbox
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         ' Open dialog, since this file is read. /out above uses the save dialog.
         newItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen ' needed to show open file dialog, instead of file.. and extensions data
         newItem.AutoQuote = True
@@ -133,7 +133,7 @@ Module KeyTabPass
         newItem.Index = itemIndex
         newItem.DisplayName = "Crypto system to use"
         newItem.Switch = "/crypto"    '! we don't want to send the display name to the cmd line, we want the value : 'newItem.ValueToAppend = mValue'
-        newItem.InputControlType = InputControlTypeStruct.Combobox
+        newItem.InputControlType = InputControlTypeEnum.ComboBox
         ' The "default" wording is label text only. Nothing in this list preselects a choice.
         IncrementComboIndex(True, True)
         SetComboBoxData(newItem.ComboBoxItems, "DES-CBC-CRC : for compatibility", "des-cbc-crc", IncrementComboIndex())
@@ -149,7 +149,7 @@ Module KeyTabPass
         newItem.Index = itemIndex
         newItem.DisplayName = "principal type"
         newItem.Switch = "/ptype"    '! we don't want to send the display name to the cmd line, we want the value : 'newItem.ValueToAppend = mValue'
-        newItem.InputControlType = InputControlTypeStruct.Combobox
+        newItem.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(newItem.ComboBoxItems, "KRB5_NT_PRINCIPAL : The general ptype - recommended", "krb5_nt_principal", IncrementComboIndex())
         SetComboBoxData(newItem.ComboBoxItems, "KRB5_NT_SRV_INST : user service instance", "krb5_nt_srv_inst", IncrementComboIndex())
@@ -166,7 +166,7 @@ Module KeyTabPass
         newItem.DisplayName = "Key Version Number"
         newItem.Switch = "/kvno"    '! we don't want to send the display name to the cmd line, we want the value : 'newItem.ValueToAppend = mValue'
 
-        newItem.InputControlType = InputControlTypeStruct.Textbox
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         newItem.SyntaxPosition = syntaxPosition
@@ -180,7 +180,7 @@ Module KeyTabPass
         ' Same pattern as the DES combo: +answer and -answer act as the switch, so no Switch is
         ' set.
         newItem.ForceTextValueColorToSwitchColor = True
-        newItem.InputControlType = InputControlTypeStruct.Combobox
+        newItem.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(newItem.ComboBoxItems, "Answer YES to prompts", "+answer", IncrementComboIndex())
         SetComboBoxData(newItem.ComboBoxItems, "Answer NO to prompts", "-answer", IncrementComboIndex())
@@ -196,7 +196,7 @@ Module KeyTabPass
         newItem.DisplayName = "target domain controller"
         newItem.Switch = "/target"    '! we don't want to send the display name to the cmd line, we want the value : 'newItem.ValueToAppend = mValue'
 
-        newItem.InputControlType = InputControlTypeStruct.Textbox
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         newItem.SyntaxPosition = syntaxPosition

@@ -21,7 +21,7 @@ Module LogMan
         ' No Switch is assigned to this item. Instead its chosen operation word is flagged to take
         ' the switch colour.
         dummyCommandItem.ForceTextValueColorToSwitchColor = True
-        dummyCommandItem.InputControlType = inputComboBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True) ' reset the combobox index to Zero before calling this SetComboBoxData routine below
         ' Each operation takes its index from the counter reset just above, in the order these
         ' calls run.
@@ -46,7 +46,7 @@ Module LogMan
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "remote computer"
         dummyCommandItem.Switch = "-s"
-        dummyCommandItem.InputControlType = inputEditBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         dummyCommandItem.AutoQuote = True
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition
@@ -59,7 +59,7 @@ Module LogMan
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "Settings file"
         dummyCommandItem.Switch = "-config"
-        dummyCommandItem.InputControlType = inputEditBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         dummyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         dummyCommandItem.AutoQuote = True
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -73,7 +73,7 @@ Module LogMan
         dummyCommandItem.Index = headerIndex
         dummyCommandItem.DisplayName = "Send to Event Trace Sessions"
         dummyCommandItem.Switch = "-ets"
-        dummyCommandItem.InputControlType = inputCheckBox
+        dummyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         dummyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         dummyCommandItem.SyntaxPosition = commandSyntaxPosition
         ReDim Preserve NewMyCommandItemCollection.Item(headerIndex)

@@ -26,7 +26,7 @@ Module Relog
             counterSyntaxPosition += 1
             newObj.Index = counterIndex
             newObj.DisplayName = "Performance log file(s)"
-            newObj.InputControlType = CommandItemInputControlType.Text
+            newObj.InputControlType = InputControlTypeEnum.TextBox
             newObj.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             newObj.IsRequired = True
             newObj.AutoQuote = True
@@ -45,7 +45,7 @@ Module Relog
             newObj.Index = counterIndex
             newObj.DisplayName = "Append output to existing binary file"
             newObj.Switch = "-a"
-            newObj.InputControlType = CommandItemInputControlType.Checkbox
+            newObj.InputControlType = InputControlTypeEnum.CheckBox
             newObj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             newObj.SyntaxPosition = counterSyntaxPosition
             ReDim Preserve .Item(counterIndex)
@@ -58,7 +58,7 @@ Module Relog
             newObj.Index = counterIndex
             newObj.DisplayName = "counter path to log"
             newObj.Switch = "-c"
-            newObj.InputControlType = CommandItemInputControlType.Text
+            newObj.InputControlType = InputControlTypeEnum.TextBox
             newObj.BrowseDialogType = BrowseDialogTypeStruct.Folder
             newObj.AutoQuote = True
             newObj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -73,7 +73,7 @@ Module Relog
             newObj.Index = counterIndex
             newObj.DisplayName = "counters filter File"
             newObj.Switch = "-cf"
-            newObj.InputControlType = CommandItemInputControlType.Text
+            newObj.InputControlType = InputControlTypeEnum.TextBox
             newObj.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             newObj.AutoQuote = True
             newObj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -89,7 +89,7 @@ Module Relog
             newObj.DisplayName = "Output file format"
             newObj.Switch = "-f"
             newObj.ForceTextValueColorToSwitchColor = True
-            newObj.InputControlType = CommandItemInputControlType.Combobox
+            newObj.InputControlType = InputControlTypeEnum.ComboBox
             ' The call with True arguments runs before any entry is added. Each entry then takes
             ' its value from IncrementComboIndex(False, False) in call order, so reordering these
             ' four lines changes which value each format gets.
@@ -111,7 +111,7 @@ Module Relog
             newObj.Index = counterIndex
             newObj.DisplayName = "write every nth record Only"
             newObj.Switch = "-t"
-            newObj.InputControlType = CommandItemInputControlType.Text
+            newObj.InputControlType = InputControlTypeEnum.TextBox
             newObj.AutoQuote = True
             newObj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             newObj.SyntaxPosition = counterSyntaxPosition
@@ -125,7 +125,7 @@ Module Relog
             newObj.Index = counterIndex
             newObj.DisplayName = "Output file path / SQL database"
             newObj.Switch = "-o"
-            newObj.InputControlType = CommandItemInputControlType.Text
+            newObj.InputControlType = InputControlTypeEnum.TextBox
             newObj.BrowseDialogType = BrowseDialogTypeStruct.FileOpen_Folder
             newObj.AutoQuote = True
             newObj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -140,7 +140,7 @@ Module Relog
             newObj.Index = counterIndex
             newObj.DisplayName = "first record Begin time"
             newObj.Switch = "-b"
-            newObj.InputControlType = CommandItemInputControlType.Text
+            newObj.InputControlType = InputControlTypeEnum.TextBox
             newObj.AutoQuote = True
             newObj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             newObj.SyntaxPosition = counterSyntaxPosition
@@ -154,7 +154,7 @@ Module Relog
             newObj.Index = counterIndex
             newObj.DisplayName = "last record end time"
             newObj.Switch = "-e"
-            newObj.InputControlType = CommandItemInputControlType.Text
+            newObj.InputControlType = InputControlTypeEnum.TextBox
             newObj.AutoQuote = True
             newObj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             newObj.SyntaxPosition = counterSyntaxPosition
@@ -168,7 +168,7 @@ Module Relog
             newObj.Index = counterIndex
             newObj.DisplayName = "command options configuration file"
             newObj.Switch = "-config"
-            newObj.InputControlType = CommandItemInputControlType.Text
+            newObj.InputControlType = InputControlTypeEnum.TextBox
             newObj.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             newObj.AutoQuote = True
             newObj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -183,7 +183,7 @@ Module Relog
             newObj.Index = counterIndex
             newObj.DisplayName = "List counters in input file"
             newObj.Switch = "-q"
-            newObj.InputControlType = CommandItemInputControlType.Checkbox
+            newObj.InputControlType = InputControlTypeEnum.CheckBox
             newObj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             newObj.SyntaxPosition = counterSyntaxPosition
             ReDim Preserve .Item(counterIndex)
@@ -196,7 +196,7 @@ Module Relog
             newObj.Index = counterIndex
             newObj.DisplayName = "Answer yes to all prompts"
             newObj.Switch = "-y"
-            newObj.InputControlType = CommandItemInputControlType.Checkbox
+            newObj.InputControlType = InputControlTypeEnum.CheckBox
             newObj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             newObj.SyntaxPosition = counterSyntaxPosition
             ReDim Preserve .Item(counterIndex)

@@ -1,3 +1,5 @@
+' ScheduleTasks_Create and ScheduleTasks_Change stand twice: ScheduleTasks_Create.vb and ScheduleTasks_Change.vb are built
+#If False Then
 Module ScheduleTasks_Create
 
     ''' <summary>
@@ -238,6 +240,7 @@ Module ScheduleTasks_Change
     End Function
 
 End Module
+#End If
 Module ScheduleTasks_Delete
 
     ''' <summary>
@@ -266,7 +269,7 @@ Module ScheduleTasks_Delete
         LocalMyCommandItem.DisplayName = "remote system"
         LocalMyCommandItem.Switch = "/s"
         LocalMyCommandItem.SharedValuesGroupIndex = SharedGroups.Systems
-        LocalMyCommandItem.InputControlType = InputControlTypeStruct.Text
+        LocalMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         LocalMyCommandItem.AutoQuote = True
         LocalMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         LocalMyCommandItem.SyntaxPosition = tempGlobalNextSyntaxPosition
@@ -280,7 +283,7 @@ Module ScheduleTasks_Delete
         LocalMyCommandItem.DisplayName = "user name to run command with"
         LocalMyCommandItem.Switch = "/u"
         LocalMyCommandItem.SharedValuesGroupIndex = SharedGroups.Users
-        LocalMyCommandItem.InputControlType = InputControlTypeStruct.Text
+        LocalMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         LocalMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         LocalMyCommandItem.AutoQuote = True
         LocalMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -296,7 +299,7 @@ Module ScheduleTasks_Delete
         LocalMyCommandItem.Switch = "/p"
         LocalMyCommandItem.DependencyPolicies = "/U^0~24"
         LocalMyCommandItem.SharedValuesGroupIndex = SharedGroups.Passwords
-        LocalMyCommandItem.InputControlType = InputControlTypeStruct.Text
+        LocalMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         LocalMyCommandItem.IsPassword = True
         LocalMyCommandItem.AutoQuote = True
         LocalMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -310,7 +313,7 @@ Module ScheduleTasks_Delete
         LocalMyCommandItem.Index = localItemCount
         LocalMyCommandItem.DisplayName = "task name"
         LocalMyCommandItem.Switch = "/tn"
-        LocalMyCommandItem.InputControlType = InputControlTypeStruct.Text
+        LocalMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ' Required, as in the create, change and run lists.
         LocalMyCommandItem.IsRequired = True
         LocalMyCommandItem.AutoQuote = True
@@ -325,7 +328,7 @@ Module ScheduleTasks_Delete
         LocalMyCommandItem.Index = localItemCount
         LocalMyCommandItem.DisplayName = "Forcefully delete task (Suppress warnings)"
         LocalMyCommandItem.Switch = "/f"
-        LocalMyCommandItem.InputControlType = InputControlTypeStruct.CheckBox
+        LocalMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         LocalMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         LocalMyCommandItem.SyntaxPosition = tempGlobalNextSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(localItemCount)
@@ -384,7 +387,7 @@ Module ScheduleTasks_Query
         LocalMyCommandItem.DisplayName = "remote system"
         LocalMyCommandItem.Switch = "/s"
         LocalMyCommandItem.SharedValuesGroupIndex = SharedGroups.Systems
-        LocalMyCommandItem.InputControlType = InputControlTypeStruct.Text
+        LocalMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         LocalMyCommandItem.AutoQuote = True
         LocalMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         LocalMyCommandItem.SyntaxPosition = tempGlobalNextSyntaxPosition
@@ -398,7 +401,7 @@ Module ScheduleTasks_Query
         LocalMyCommandItem.DisplayName = "user name to run command with"
         LocalMyCommandItem.Switch = "/u"
         LocalMyCommandItem.SharedValuesGroupIndex = SharedGroups.Users
-        LocalMyCommandItem.InputControlType = InputControlTypeStruct.Text
+        LocalMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         LocalMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         LocalMyCommandItem.AutoQuote = True
         LocalMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -414,7 +417,7 @@ Module ScheduleTasks_Query
         LocalMyCommandItem.Switch = "/p"
         LocalMyCommandItem.DependencyPolicies = "/U^0~24"
         LocalMyCommandItem.SharedValuesGroupIndex = SharedGroups.Passwords
-        LocalMyCommandItem.InputControlType = InputControlTypeStruct.Text
+        LocalMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         LocalMyCommandItem.IsPassword = True
         LocalMyCommandItem.AutoQuote = True
         LocalMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -431,7 +434,7 @@ Module ScheduleTasks_Query
         ' The exclusion is stated from both sides: /fo and /v each list /xml, and /xml lists /v
         ' and /fo. If one side changes, the other must follow.
         LocalMyCommandItem.ExclusiveList = "/xml-"
-        LocalMyCommandItem.InputControlType = InputControlTypeStruct.ComboBox
+        LocalMyCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' The (True, True) call must come before the entries. Each entry then takes the value of a
         ' (False, False) call, in the order the entries are listed.
         IncrementComboIndex(True, True)
@@ -455,7 +458,7 @@ Module ScheduleTasks_Query
         ' Lists two /fo entries separated by a comma, one for table and one for csv. The list
         ' value is not among them.
         LocalMyCommandItem.DependencyPolicies = "/fo table^14~24,/fo csv^14~24"
-        LocalMyCommandItem.InputControlType = InputControlTypeStruct.CheckBox
+        LocalMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         LocalMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         LocalMyCommandItem.SyntaxPosition = tempGlobalNextSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(localItemCount)
@@ -469,7 +472,7 @@ Module ScheduleTasks_Query
         LocalMyCommandItem.Switch = "/v"
         ' Excluded with /xml, mirroring the /xml row's own list.
         LocalMyCommandItem.ExclusiveList = "/xml-"
-        LocalMyCommandItem.InputControlType = InputControlTypeStruct.CheckBox
+        LocalMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         LocalMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         LocalMyCommandItem.SyntaxPosition = tempGlobalNextSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(localItemCount)
@@ -482,7 +485,7 @@ Module ScheduleTasks_Query
         LocalMyCommandItem.DisplayName = "task name"
         LocalMyCommandItem.Switch = "/tn"
         ' IsRequired is not set here, unlike in the create, change, delete and run lists.
-        LocalMyCommandItem.InputControlType = InputControlTypeStruct.Text
+        LocalMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         LocalMyCommandItem.AutoQuote = True
         LocalMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         LocalMyCommandItem.SyntaxPosition = tempGlobalNextSyntaxPosition
@@ -496,7 +499,7 @@ Module ScheduleTasks_Query
         LocalMyCommandItem.DisplayName = " Display task definitions in XML format"
         LocalMyCommandItem.Switch = "/xml"
         LocalMyCommandItem.ExclusiveList = "/v-/fo-"
-        LocalMyCommandItem.InputControlType = InputControlTypeStruct.CheckBox
+        LocalMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         LocalMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         LocalMyCommandItem.SyntaxPosition = tempGlobalNextSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(localItemCount)
@@ -554,7 +557,7 @@ Module ScheduleTasks_Run
         LocalMyCommandItem.DisplayName = "remote system"
         LocalMyCommandItem.Switch = "/s"
         LocalMyCommandItem.SharedValuesGroupIndex = SharedGroups.Systems
-        LocalMyCommandItem.InputControlType = InputControlTypeStruct.Text
+        LocalMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         LocalMyCommandItem.AutoQuote = True
         LocalMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         LocalMyCommandItem.SyntaxPosition = tempGlobalNextSyntaxPosition
@@ -568,7 +571,7 @@ Module ScheduleTasks_Run
         LocalMyCommandItem.DisplayName = "user name to run command with"
         LocalMyCommandItem.Switch = "/u"
         LocalMyCommandItem.SharedValuesGroupIndex = SharedGroups.Users
-        LocalMyCommandItem.InputControlType = InputControlTypeStruct.Text
+        LocalMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         LocalMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         LocalMyCommandItem.AutoQuote = True
         LocalMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -584,7 +587,7 @@ Module ScheduleTasks_Run
         LocalMyCommandItem.Switch = "/p"
         LocalMyCommandItem.DependencyPolicies = "/U^0~24"
         LocalMyCommandItem.SharedValuesGroupIndex = SharedGroups.Passwords
-        LocalMyCommandItem.InputControlType = InputControlTypeStruct.Text
+        LocalMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         LocalMyCommandItem.IsPassword = True
         LocalMyCommandItem.AutoQuote = True
         LocalMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -598,7 +601,7 @@ Module ScheduleTasks_Run
         LocalMyCommandItem.Index = localItemCount
         LocalMyCommandItem.DisplayName = "task name"
         LocalMyCommandItem.Switch = "/tn"
-        LocalMyCommandItem.InputControlType = InputControlTypeStruct.Text
+        LocalMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ' Required, as in the create, change and delete lists.
         LocalMyCommandItem.IsRequired = True
         LocalMyCommandItem.AutoQuote = True
@@ -632,6 +635,15 @@ Module ScheduleTasks_Run
 
 End Module
 Module ScheduleTasks
+    ''' <summary>
+    ''' Shared-values group ids of /s, /u and /p for the schtasks lists, the ids that
+    ''' ScheduleTasks_Create and ScheduleTasks_Change set for the same switches.
+    ''' </summary>
+    Public Enum SharedGroups
+        Systems = 59
+        Users = 60
+        Passwords = 61
+    End Enum
 
     ''' <summary>
     ''' Builds the top-level task menu: six actions, each with its own option list, then Help. The

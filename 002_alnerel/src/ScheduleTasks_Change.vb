@@ -32,7 +32,7 @@ Module ScheduleTasks_Change
             .DisplayName = "remote system"
             .Switch = "/s"
             .SharedValuesGroupIndex = 59
-            .InputControlType = ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = CurSyntaxPos
@@ -48,7 +48,7 @@ Module ScheduleTasks_Change
             .DisplayName = "user name to run command with"
             .Switch = "/u"
             .SharedValuesGroupIndex = 60
-            .InputControlType = ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.Users
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -68,7 +68,7 @@ Module ScheduleTasks_Change
             ' string too.
             .DependencyPolicies = "/U^0~24"
             .SharedValuesGroupIndex = 61
-            .InputControlType = ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -84,7 +84,7 @@ Module ScheduleTasks_Change
             .Index = index
             .DisplayName = "task name"
             .Switch = "/tn"
-            .InputControlType = ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -100,7 +100,7 @@ Module ScheduleTasks_Change
             .Index = index
             .DisplayName = "user name under which the task will run"
             .Switch = "/ru"
-            .InputControlType = ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.Users
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
@@ -118,7 +118,7 @@ Module ScheduleTasks_Change
             .Switch = "/rp"
             ' The policy names the /ru option above, so keep the two in step.
             .DependencyPolicies = "/RU^14~24"
-            .InputControlType = ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
@@ -134,7 +134,7 @@ Module ScheduleTasks_Change
             .Index = index
             .DisplayName = "new program to be run at scheduled time"
             .Switch = "/tr"
-            .InputControlType = ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -150,7 +150,7 @@ Module ScheduleTasks_Change
             .Index = index
             .DisplayName = "start time to run task (hh:mm)"
             .Switch = "/st"
-            .InputControlType = ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurSyntaxPos
@@ -165,7 +165,7 @@ Module ScheduleTasks_Change
             .Index = index
             .DisplayName = "repetition interval (minutes)"
             .Switch = "/ri"
-            .InputControlType = ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurSyntaxPos
@@ -183,7 +183,7 @@ Module ScheduleTasks_Change
             ' /et and /du each name the other in ExclusiveList. Change both strings together when
             ' renaming either switch.
             .ExclusiveList = "/du-"
-            .InputControlType = ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurSyntaxPos
@@ -199,7 +199,7 @@ Module ScheduleTasks_Change
             .DisplayName = "duration to run task (hh:mm)"
             .Switch = "/du"
             .ExclusiveList = "/et-"
-            .InputControlType = ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurSyntaxPos
@@ -217,7 +217,7 @@ Module ScheduleTasks_Change
             ' Names both /et and /du, separated by a comma. Keep it in step with their switch
             ' names.
             .DependencyPolicies = "/et^14~24,/du^14~24"
-            .InputControlType = ControlType.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurSyntaxPos
             ReDim Preserve myCommandItemCollection_.Item(index)
@@ -232,7 +232,7 @@ Module ScheduleTasks_Change
             .DisplayName = "start date on which task runs (mm/dd/yyyy)"
             .Switch = "/sd"
             .AutoQuote = True
-            .InputControlType = ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurSyntaxPos
             ReDim Preserve myCommandItemCollection_.Item(index)
@@ -246,7 +246,7 @@ Module ScheduleTasks_Change
             .Index = index
             .DisplayName = "end date of running task (mm/dd/yyyy)"
             .Switch = "/ed"
-            .InputControlType = ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurSyntaxPos
@@ -262,7 +262,7 @@ Module ScheduleTasks_Change
             .DisplayName = "run interactively"
             .Switch = "/it"
             .ExclusiveList = "/np-"
-            .InputControlType = ControlType.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurSyntaxPos
             ReDim Preserve myCommandItemCollection_.Item(index)
@@ -277,7 +277,7 @@ Module ScheduleTasks_Change
             .DisplayName = "job Run Level"
             .Switch = "/rl"
 
-            .InputControlType = ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' The (True, True) call must come before the items. Each item then takes its index
             ' from a (False, False) call, so the order of the SetComboBoxData lines is the order
             ' of the indices.
@@ -299,7 +299,7 @@ Module ScheduleTasks_Change
             ' The switch text is only "/". The option words come from enableDisableCombo_, which
             ' is built elsewhere, not here.
             .Switch = "/"
-            .InputControlType = ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems = enableDisableCombo_
             .ConcatenateTextValueToPrevText = True
             .ForceTextValueColorToSwitchColor = True
@@ -316,7 +316,7 @@ Module ScheduleTasks_Change
             .Index = index
             .DisplayName = "Mark task for deletion after final run"
             .Switch = "/z"
-            .InputControlType = ControlType.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurSyntaxPos
             ReDim Preserve myCommandItemCollection_.Item(index)
@@ -330,7 +330,7 @@ Module ScheduleTasks_Change
             .Index = index
             .DisplayName = "delay running of task (mmmm:ss)"
             .Switch = "/delay"
-            .InputControlType = ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = CurSyntaxPos

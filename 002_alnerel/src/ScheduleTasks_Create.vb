@@ -48,7 +48,7 @@ Module ScheduleTasks_Create
                 .Switch = "/s"
                 ' Only /s, /u and /p set SharedValuesGroupIndex, and each uses its own number.
                 .SharedValuesGroupIndex = 59
-                .InputControlType = eInputControlType.InputBoxOrComboBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' /s, /u and /p share the group 3 colour, /ru and /rp use group 5, and all other
                 ' switches use group 1. This keeps the remote-connection switches visually apart
@@ -80,7 +80,7 @@ Module ScheduleTasks_Create
                 .DisplayName = "user name to run command with"
                 .Switch = "/u"
                 .SharedValuesGroupIndex = 60
-                .InputControlType = eInputControlType.InputBoxOrComboBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Users
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -108,7 +108,7 @@ Module ScheduleTasks_Create
                 ' n~24.
                 .DependencyPolicies = "/U^0~24"
                 .SharedValuesGroupIndex = 61
-                .InputControlType = eInputControlType.InputBoxOrComboBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsPassword = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -140,7 +140,7 @@ Module ScheduleTasks_Create
                 .Index = itemIndex
                 .DisplayName = "user name under which the task will run"
                 .Switch = "/ru"
-                .InputControlType = eInputControlType.InputBoxOrComboBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Users
                 .AutoQuote = True
                 ' Group 5 colour marks the run-as account switches, /ru and /rp.
@@ -168,7 +168,7 @@ Module ScheduleTasks_Create
                 .Switch = "/rp"
                 ' /rp lists two entries, one for /RU and one for /XML.
                 .DependencyPolicies = "/RU^14~24,/XML^14~24"
-                .InputControlType = eInputControlType.InputBoxOrComboBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsPassword = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
@@ -190,7 +190,7 @@ Module ScheduleTasks_Create
                 .Index = itemIndex
                 .DisplayName = "schedule frequency"
                 .Switch = "/sc"
-                .InputControlType = eInputControlType.ComboBoxSelectionOnly
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 ' Every combo list in this file opens with IncrementComboIndex(True, True) and
                 ' passes IncrementComboIndex(False, False) for each entry. Keep that pattern when
@@ -236,7 +236,7 @@ Module ScheduleTasks_Create
                 ' /mo names five schedule types by their /sc values. Adding a schedule type to /sc
                 ' that should enable /mo needs a matching entry here.
                 .DependencyPolicies = "/sc minute^14~24,/sc hourly^14~24,/sc daily^14~24,/sc weekly^14~24,/sc monthly^14~24"
-                .InputControlType = eInputControlType.InputBoxOrComboBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = nextSyntaxPosition
@@ -261,7 +261,7 @@ Module ScheduleTasks_Create
                 .DisplayName = "day(s) of the week to run the task"
                 .Switch = "/d"
                 .DependencyPolicies = "/sc daily^14~24,/sc weekly^14~24"
-                .InputControlType = eInputControlType.ComboBoxSelectionOnly
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 IncrementComboIndex(True, True)
                 ' "*" is passed as the value for all days and is listed first.
@@ -297,7 +297,7 @@ Module ScheduleTasks_Create
                 .DisplayName = "month(s) of year to run the task"
                 .Switch = "/m"
                 .DependencyPolicies = "/sc monthly^0~24"
-                .InputControlType = eInputControlType.ComboBoxSelectionOnly
+                .InputControlType = InputControlTypeEnum.ComboBox
                 IncrementComboIndex(True, True)
                 ' "*" is passed as the value for all months and is listed first.
                 SetComboBoxData(.ComboBoxItems, "all months", "*", IncrementComboIndex(False, False))
@@ -336,7 +336,7 @@ Module ScheduleTasks_Create
                 .Switch = "/i"
                 ' /i depends only on the onidle schedule and is also marked required.
                 .DependencyPolicies = "/sc onidle^0~24"
-                .InputControlType = eInputControlType.InputBoxOrComboBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -355,7 +355,7 @@ Module ScheduleTasks_Create
                 .Index = itemIndex
                 .DisplayName = "task name"
                 .Switch = "/tn"
-                .InputControlType = eInputControlType.InputBoxOrComboBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -374,7 +374,7 @@ Module ScheduleTasks_Create
                 .Index = itemIndex
                 .DisplayName = "program to be run at scheduled time"
                 .Switch = "/tr"
-                .InputControlType = eInputControlType.InputBoxOrComboBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 .IsRequired = True
                 .AutoQuote = True
@@ -403,7 +403,7 @@ Module ScheduleTasks_Create
                 ' The once entry uses ^13~24 while the other schedule types use ^14~24. Keep that
                 ' difference when editing this list.
                 .DependencyPolicies = "/sc once^13~24,/sc minute^14~24,/sc hourly^14~24,/sc daily^14~24,/sc weekly^14~24,/sc monthly^14~24"
-                .InputControlType = eInputControlType.InputBoxOrComboBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = nextSyntaxPosition
@@ -427,7 +427,7 @@ Module ScheduleTasks_Create
                 .DisplayName = "repetition interval (minutes)"
                 .Switch = "/ri"
                 .DependencyPolicies = "/sc daily^14~24,/sc weekly^14~24,/sc monthly^14~24,/sc once^14~24"
-                .InputControlType = eInputControlType.InputBoxOrComboBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = nextSyntaxPosition
@@ -454,7 +454,7 @@ Module ScheduleTasks_Create
                 ' The exclusion between /et and /du is declared on both items. Change both
                 ' together, or the two sides will disagree.
                 .ExclusiveList = "/du-"
-                .InputControlType = eInputControlType.InputBoxOrComboBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = nextSyntaxPosition
@@ -484,7 +484,7 @@ Module ScheduleTasks_Create
                 .DependencyPolicies = "/sc minute^14~24,/sc hourly^14~24,/sc daily^14~24,/sc weekly^14~24,/sc monthly^14~24,/sc once^14~24"
                 ' Counterpart of the /du- entry on /et.
                 .ExclusiveList = "/et-"
-                .InputControlType = eInputControlType.InputBoxOrComboBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = nextSyntaxPosition
@@ -511,7 +511,7 @@ Module ScheduleTasks_Create
                 ' most one of these entries can be met at a time.
                 .DependencyPolicies = "/et^14~24,/du^14~24"
                 ' Check box items carry no value, so AutoQuote is not set for them.
-                .InputControlType = eInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = nextSyntaxPosition
             End With
@@ -533,7 +533,7 @@ Module ScheduleTasks_Create
                 .DisplayName = "start date on which task runs (mm/dd/yyyy)"
                 .Switch = "/sd"
                 .DependencyPolicies = "/sc minute^14~24,/sc hourly^14~24,/sc daily^14~24,/sc weekly^14~24,/sc monthly^14~24,/sc once^14~24"
-                .InputControlType = eInputControlType.InputBoxOrComboBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = nextSyntaxPosition
@@ -558,7 +558,7 @@ Module ScheduleTasks_Create
                 .DisplayName = "end date of running task (mm/dd/yyyy)"
                 .Switch = "/ed"
                 .DependencyPolicies = "/sc minute^14~24,/sc hourly^14~24,/sc daily^14~24,/sc weekly^14~24,/sc monthly^14~24"
-                .InputControlType = eInputControlType.InputBoxOrComboBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = nextSyntaxPosition
@@ -579,7 +579,7 @@ Module ScheduleTasks_Create
                 .DisplayName = "event channel name"
                 .Switch = "/ec"
                 .DependencyPolicies = "/sc onevent^14~24"
-                .InputControlType = eInputControlType.InputBoxOrComboBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = nextSyntaxPosition
@@ -609,7 +609,7 @@ Module ScheduleTasks_Create
                 .Switch = "/it"
                 ' /it and /np list each other as exclusive. Keep both entries in step.
                 .ExclusiveList = "/np-"
-                .InputControlType = eInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = nextSyntaxPosition
             End With
@@ -637,7 +637,7 @@ Module ScheduleTasks_Create
                 .Switch = "/np"
                 ' Counterpart of the /np- entry on /it.
                 .ExclusiveList = "/it-"
-                .InputControlType = eInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = nextSyntaxPosition
             End With
@@ -654,7 +654,7 @@ Module ScheduleTasks_Create
                 .Index = itemIndex
                 .DisplayName = "Mark task for deletion after final run"
                 .Switch = "/z"
-                .InputControlType = eInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = nextSyntaxPosition
             End With
@@ -673,7 +673,7 @@ Module ScheduleTasks_Create
                 .Switch = "/xml"
                 ' /xml and /v1 list each other as exclusive. Keep both entries in step.
                 .ExclusiveList = "/v1-"
-                .InputControlType = eInputControlType.InputBoxOrComboBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 .AutoQuote = True
                 ' The filter is a description, a pipe, then a pattern, the form the .NET file
@@ -697,7 +697,7 @@ Module ScheduleTasks_Create
                 .Switch = "/v1"
                 ' Counterpart of the /v1- entry on /xml.
                 .ExclusiveList = "/xml-"
-                .InputControlType = eInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = nextSyntaxPosition
             End With
@@ -714,7 +714,7 @@ Module ScheduleTasks_Create
                 .Index = itemIndex
                 .DisplayName = "Forcefully create task (Suppress warnings)"
                 .Switch = "/f"
-                .InputControlType = eInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = nextSyntaxPosition
             End With
@@ -733,7 +733,7 @@ Module ScheduleTasks_Create
                 .DisplayName = "job Run Level"
                 .Switch = "/rl"
                 ' Only LIMITED and HIGHEST can be chosen, because the list is selection-only.
-                .InputControlType = eInputControlType.ComboBoxSelectionOnly
+                .InputControlType = InputControlTypeEnum.ComboBox
                 IncrementComboIndex(True, True)
                 SetComboBoxData(.ComboBoxItems, "LIMITED", "limited", IncrementComboIndex(False, False))
                 SetComboBoxData(.ComboBoxItems, "HIGHEST", "highest", IncrementComboIndex(False, False))
@@ -758,7 +758,7 @@ Module ScheduleTasks_Create
                 .DisplayName = "delay running of task (mmmm:ss)"
                 .Switch = "/delay"
                 .DependencyPolicies = "/sc onstart^14~24,/sc onlogon^14~24,/sc onevent^14~24"
-                .InputControlType = eInputControlType.InputBoxOrComboBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = nextSyntaxPosition

@@ -28,7 +28,7 @@ Module ServiceController_Boot
         tempGlobalNextSyntaxPosition += 1
         LocalMyCommandItem.Index = localItemCount
         LocalMyCommandItem.DisplayName = "setting"
-        LocalMyCommandItem.InputControlType = InputControlTypeStruct.ComboBox ' ComboBox
+        LocalMyCommandItem.InputControlType = InputControlTypeEnum.ComboBox ' ComboBox
         LocalMyCommandItem.IsRequired = True
         LocalMyCommandItem.AutoQuote = True
         IncrementComboIndex(True, True)

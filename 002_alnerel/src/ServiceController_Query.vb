@@ -38,7 +38,7 @@ Module ServiceController_Query
         ' Server Name uses group 57 and service name uses group 58 in every service form in this
         ' set. Keep these numbers the same across the modules.
         tempMyCommandItem.SharedValuesGroupIndex = 57
-        tempMyCommandItem.InputControlType = InputControlTypes.TextBox   'Use TextBox for string data entry
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox   'Use TextBox for string data entry
         tempMyCommandItem.AutoQuote = True      ' server name
         tempMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_  ' REQUIRED!        
         tempMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -61,7 +61,7 @@ Module ServiceController_Query
         tempMyCommandItem.Index = tempCmdItemIndex
         tempMyCommandItem.DisplayName = "service name"
         tempMyCommandItem.SharedValuesGroupIndex = 58
-        tempMyCommandItem.InputControlType = InputControlTypes.TextBox   'Use TextBox for string data entry
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox   'Use TextBox for string data entry
         ' Unlike the other service forms, the service name is not marked IsRequired here.
         tempMyCommandItem.AutoQuote = True      ' service name
         tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_  ' REQUIRED!        
@@ -79,7 +79,7 @@ Module ServiceController_Query
         tempMyCommandItem.Switch = "type="
         ' The text before the caret matches the DisplayName given to the service name item above.
         tempMyCommandItem.DependencyPolicies = "service name^24~0"     ' REQUIRED to set DependencyPolicies array value
-        tempMyCommandItem.InputControlType = InputControlTypes.ComboBox
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         tempMyCommandItem.AutoQuote = True
         ' The index passed to each SetComboBoxData comes from this counter in call order, so the
         ' list order follows the order of the lines below.
@@ -104,7 +104,7 @@ Module ServiceController_Query
         tempMyCommandItem.DisplayName = "State of services to enumerate"
         tempMyCommandItem.Switch = "state="
         tempMyCommandItem.DependencyPolicies = "service name^24~0"     ' REQUIRED to set DependencyPolicies array value
-        tempMyCommandItem.InputControlType = InputControlTypes.ComboBox
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         tempMyCommandItem.AutoQuote = True
         IncrementComboIndex(True, True)  '  ItemsListComboIndex Initialized to -1
         SetComboBoxData(tempMyCommandItem.ComboBoxItems, "active ( default)", "active", IncrementComboIndex(False, False))
@@ -125,7 +125,7 @@ Module ServiceController_Query
         tempMyCommandItem.DisplayName = "enumeration buffer size (bytes)"
         tempMyCommandItem.Switch = "bufsize="
         tempMyCommandItem.DependencyPolicies = "service name^24~0"     ' REQUIRED to set DependencyPolicies array value
-        tempMyCommandItem.InputControlType = InputControlTypes.TextBox
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tempMyCommandItem.AutoQuote = True
         tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_  ' REQUIRED!        
         tempMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -142,7 +142,7 @@ Module ServiceController_Query
         tempMyCommandItem.DisplayName = "resume index number at which to begin enumeration"
         tempMyCommandItem.Switch = "ri="
         tempMyCommandItem.DependencyPolicies = "service name^24~0"     ' REQUIRED to set DependencyPolicies array value
-        tempMyCommandItem.InputControlType = InputControlTypes.TextBox
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tempMyCommandItem.AutoQuote = True
         tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_  ' REQUIRED!        
         tempMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -159,7 +159,7 @@ Module ServiceController_Query
         tempMyCommandItem.DisplayName = "Service group to enumerate"
         tempMyCommandItem.Switch = "group="
         tempMyCommandItem.DependencyPolicies = "service name^24~0"     ' REQUIRED to set DependencyPolicies array value
-        tempMyCommandItem.InputControlType = InputControlTypes.ComboBox
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         tempMyCommandItem.AutoQuote = True
         IncrementComboIndex(True, True)  '  ItemsListComboIndex Initialized to -1
         SetComboBoxData(tempMyCommandItem.ComboBoxItems, "all groups", "", IncrementComboIndex(False, False))

@@ -32,7 +32,7 @@ Module ServiceController_QueryConfig
         tempMyCommandItem.Index = tempCmdItemIndex
         tempMyCommandItem.DisplayName = "Server Name"
         tempMyCommandItem.SharedValuesGroupIndex = 57
-        tempMyCommandItem.InputControlType = InputControlTypes.TextBox   'Use TextBox for string data entry
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox   'Use TextBox for string data entry
         tempMyCommandItem.AutoQuote = True      ' server name
         tempMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_  ' REQUIRED!        
         tempMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -50,7 +50,7 @@ Module ServiceController_QueryConfig
         tempMyCommandItem.Index = tempCmdItemIndex
         tempMyCommandItem.DisplayName = "service name"
         tempMyCommandItem.SharedValuesGroupIndex = 58
-        tempMyCommandItem.InputControlType = InputControlTypes.TextBox   'Use TextBox for string data entry
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox   'Use TextBox for string data entry
         tempMyCommandItem.IsRequired = True
         tempMyCommandItem.AutoQuote = True      ' service name
         tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_  ' REQUIRED!        
@@ -66,7 +66,7 @@ Module ServiceController_QueryConfig
         tempMyCommandItem.Index = tempCmdItemIndex
         tempMyCommandItem.DisplayName = "buffer Size (Bytes)"
         ' No Switch is set here, unlike the bufsize= field on the query form.
-        tempMyCommandItem.InputControlType = InputControlTypes.TextBox
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tempMyCommandItem.AutoQuote = True
         tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_  ' REQUIRED!        
         tempMyCommandItem.SyntaxPosition = iSyntaxPosition

@@ -30,7 +30,7 @@ Module ServiceController_SDShow
         tempMyCommandItem.Index = tempCmdItemIndex
         tempMyCommandItem.DisplayName = "Server Name"
         tempMyCommandItem.SharedValuesGroupIndex = 57
-        tempMyCommandItem.InputControlType = InputControlTypes.TextBox   'Use TextBox for string data entry
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox   'Use TextBox for string data entry
         tempMyCommandItem.AutoQuote = True      ' server name
         tempMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_  ' REQUIRED!        
         tempMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -49,7 +49,7 @@ Module ServiceController_SDShow
         tempMyCommandItem.Index = tempCmdItemIndex
         tempMyCommandItem.DisplayName = "service name"
         tempMyCommandItem.SharedValuesGroupIndex = 58
-        tempMyCommandItem.InputControlType = InputControlTypes.TextBox   'Use TextBox for string data entry
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox   'Use TextBox for string data entry
         ' The service name is not marked IsRequired on this form, unlike Start, SDSet, SIDType,
         ' QueryConfig and ShowSID.
         tempMyCommandItem.AutoQuote = True      ' service name
@@ -69,7 +69,7 @@ Module ServiceController_SDShow
         tempMyCommandItem.Switch = "showrights"
         ' A CheckBox that carries its own Switch and sets no AutoQuote, unlike the text fields on
         ' this form.
-        tempMyCommandItem.InputControlType = InputControlTypes.CheckBox
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_  ' REQUIRED!        
         tempMyCommandItem.SyntaxPosition = iSyntaxPosition
         With tempMyCommandItemCollection

@@ -32,7 +32,7 @@ Module ServiceController_SIDType
         tempMyCommandItem.Index = tempCmdItemIndex
         tempMyCommandItem.DisplayName = "Server Name"
         tempMyCommandItem.SharedValuesGroupIndex = 57
-        tempMyCommandItem.InputControlType = InputControlTypes.TextBox   'Use TextBox for string data entry
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox   'Use TextBox for string data entry
         tempMyCommandItem.AutoQuote = True      ' server name
         tempMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_  ' REQUIRED!        
         tempMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -51,7 +51,7 @@ Module ServiceController_SIDType
         tempMyCommandItem.Index = tempCmdItemIndex
         tempMyCommandItem.DisplayName = "service name"
         tempMyCommandItem.SharedValuesGroupIndex = 58
-        tempMyCommandItem.InputControlType = InputControlTypes.TextBox   'Use TextBox for string data entry
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox   'Use TextBox for string data entry
         tempMyCommandItem.IsRequired = True
         tempMyCommandItem.AutoQuote = True      ' service name
         tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_  ' REQUIRED!        
@@ -67,7 +67,7 @@ Module ServiceController_SIDType
 
         tempMyCommandItem.Index = tempCmdItemIndex
         tempMyCommandItem.DisplayName = "type"
-        tempMyCommandItem.InputControlType = InputControlTypes.ComboBox
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' Both the service name and the type must be given. The combo offers only none,
         ' unrestricted and restricted, and each value is the same as its label.
         tempMyCommandItem.IsRequired = True

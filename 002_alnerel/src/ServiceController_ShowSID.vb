@@ -36,7 +36,7 @@ Module ServiceController_ShowSID
         tempMyCommandItem.Index = tempCmdItemIndex
         tempMyCommandItem.DisplayName = "service name"
         tempMyCommandItem.SharedValuesGroupIndex = 58
-        tempMyCommandItem.InputControlType = InputControlTypes.TextBox   'Use TextBox for string data entry
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox   'Use TextBox for string data entry
 
         tempMyCommandItem.IsRequired = True
         tempMyCommandItem.AutoQuote = True      ' service name

@@ -31,7 +31,7 @@ Module ServiceController_Start
         tempMyCommandItem.Index = tempCmdItemIndex
         tempMyCommandItem.DisplayName = "Server Name"
         tempMyCommandItem.SharedValuesGroupIndex = 57
-        tempMyCommandItem.InputControlType = InputControlTypes.TextBox   'Use TextBox for string data entry
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox   'Use TextBox for string data entry
         tempMyCommandItem.AutoQuote = True      ' server name
         tempMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_  ' REQUIRED!        
         tempMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -50,7 +50,7 @@ Module ServiceController_Start
         tempMyCommandItem.Index = tempCmdItemIndex
         tempMyCommandItem.DisplayName = "service name"
         tempMyCommandItem.SharedValuesGroupIndex = 58
-        tempMyCommandItem.InputControlType = InputControlTypes.TextBox   'Use TextBox for string data entry
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox   'Use TextBox for string data entry
         tempMyCommandItem.IsRequired = True
         tempMyCommandItem.AutoQuote = True      ' service name
         tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_  ' REQUIRED!        
@@ -67,7 +67,7 @@ Module ServiceController_Start
 
         tempMyCommandItem.Index = tempCmdItemIndex
         tempMyCommandItem.DisplayName = "Service Arguments"
-        tempMyCommandItem.InputControlType = InputControlTypes.TextBox   'Use TextBox for string data entry
+        tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox   'Use TextBox for string data entry
         ' All arguments share this one TextBox. It has no Switch and takes the position right
         ' after the service name.
         tempMyCommandItem.AutoQuote = True

@@ -94,7 +94,7 @@ Module Tracerpt
         commandItem.Index = i
         commandItem.DisplayName = "Answer yes to all prompts"
         commandItem.Switch = "-y"
-        commandItem.InputControlType = inputControlTypeEnum.OptionButtonBox
+        commandItem.InputControlType = InputControlTypeEnum.CheckBox
         commandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         commandItem.SyntaxPosition = n
         ReDim Preserve command.Item(i)
@@ -192,7 +192,7 @@ Module Tracerpt
         ' This option names -o in its dependency policy, tying it to the text output file item
         ' below. Renaming -o means updating this string as well.
         commandItem.DependencyPolicies = "-o^14~24"
-        commandItem.InputControlType = inputControlTypeEnum.OptionButtonBox
+        commandItem.InputControlType = InputControlTypeEnum.CheckBox
         commandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         commandItem.SyntaxPosition = n
         ReDim Preserve command.Item(i)
@@ -280,7 +280,7 @@ Module Tracerpt
         commandItem.Index = i
         commandItem.DisplayName = "Convert WPP payload time stamps to GMT time"
         commandItem.Switch = "-gmt"
-        commandItem.InputControlType = inputControlTypeEnum.OptionButtonBox
+        commandItem.InputControlType = InputControlTypeEnum.CheckBox
         commandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         commandItem.SyntaxPosition = n
         ReDim Preserve command.Item(i)
@@ -314,7 +314,7 @@ Module Tracerpt
         commandItem.Index = i
         commandItem.DisplayName = "Summary report text file"
         commandItem.Switch = "-summary"
-        commandItem.InputControlType = inputControlTypeEnum.OutputDocument
+        commandItem.InputControlType = InputControlTypeEnum.TextBox
         commandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         commandItem.AutoQuote = True
         commandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -332,7 +332,7 @@ Module Tracerpt
         commandItem.Index = i
         commandItem.DisplayName = "Text output file"
         commandItem.Switch = "-o"
-        commandItem.InputControlType = inputControlTypeEnum.OutputDocument
+        commandItem.InputControlType = InputControlTypeEnum.TextBox
         commandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         commandItem.AutoQuote = True
         commandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -350,7 +350,7 @@ Module Tracerpt
         commandItem.Index = i
         commandItem.DisplayName = "Text output report file"
         commandItem.Switch = "-report"
-        commandItem.InputControlType = inputControlTypeEnum.OutputDocument
+        commandItem.InputControlType = InputControlTypeEnum.TextBox
         commandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         commandItem.AutoQuote = True
         commandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -368,7 +368,7 @@ Module Tracerpt
         commandItem.Index = i
         commandItem.DisplayName = "Less restrictive"
         commandItem.Switch = "-lr"
-        commandItem.InputControlType = inputControlTypeEnum.OptionButtonBox
+        commandItem.InputControlType = InputControlTypeEnum.CheckBox
         commandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         commandItem.SyntaxPosition = n
         ReDim Preserve command.Item(i)
@@ -384,7 +384,7 @@ Module Tracerpt
         commandItem.Index = i
         commandItem.DisplayName = "Event Schema export file"
         commandItem.Switch = "-export"
-        commandItem.InputControlType = inputControlTypeEnum.OutputDocument
+        commandItem.InputControlType = InputControlTypeEnum.TextBox
         commandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         commandItem.AutoQuote = True
         commandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

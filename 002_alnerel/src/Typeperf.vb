@@ -73,7 +73,7 @@ Module Typeperf
         ' Besides the other sources, -q also excludes -sc, -si and -f. Those three list -q and -qx
         ' back in their own ExclusiveList, so both sides need changing together.
         commandItem.ExclusiveList = "-sc-si-f-qx-cf-PerformanceCountersToMonitor-"
-        commandItem.InputControlType = inputControlTypeEnum.OutputDocument
+        commandItem.InputControlType = InputControlTypeEnum.TextBox
         commandItem.IsRequired = True
         commandItem.AutoQuote = True
         commandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -94,7 +94,7 @@ Module Typeperf
         commandItem.DependencyPolicies = "-q^14~0,-cf^14~0,Performance Counters To Monitor^14~0"
         ' These are the same exclusions as -q, with -q in place of -qx.
         commandItem.ExclusiveList = "-sc-si-f-q-cf-Performance Counters To Monitor-"
-        commandItem.InputControlType = inputControlTypeEnum.OutputDocument
+        commandItem.InputControlType = InputControlTypeEnum.TextBox
         commandItem.IsRequired = True
         commandItem.AutoQuote = True
         commandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -229,7 +229,7 @@ Module Typeperf
         commandItem.Index = i
         commandItem.DisplayName = "Answer yes to all prompts"
         commandItem.Switch = "-y"
-        commandItem.InputControlType = inputControlTypeEnum.OptionButtonBox
+        commandItem.InputControlType = InputControlTypeEnum.CheckBox
         commandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         commandItem.SyntaxPosition = n
         ReDim Preserve command.Item(i)

@@ -85,7 +85,7 @@ Module Wecutil
         ' cannot be renamed on their own. This item and 0005-000003 name each other with ^4~0,
         ' while the command entries use ^1~2.
         newItem.DependencyPolicies = "get-subscription{0005-000001}^1~2,retry-subscription{0005-000001}^1~2,get-subscriptionruntimestatus{0005-000001}^1~2,delete-subscription{0005-000001}^1~2,set-subscription{0005-000001}^1~2,{0005-000003}^4~0"
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.IsRequired = True
         newItem.AutoQuote = True
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -107,7 +107,7 @@ Module Wecutil
         newItem.GUID = "0005-000003"
         newItem.ExclusiveList = "-Subscription ID-"
         newItem.DependencyPolicies = "set-subscription{0005-000001}^1~2,{0005-000002}^4~0"
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         newItem.IsRequired = True
         newItem.AutoQuote = True
@@ -134,7 +134,7 @@ Module Wecutil
         ' create-subscription.
         newItem.GUID = "0005-000006"
         newItem.DependencyPolicies = "create-subscription{0005-000001}^1~2"
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         newItem.IsRequired = True
         newItem.AutoQuote = True
@@ -159,7 +159,7 @@ Module Wecutil
         ' create-subscription item by GUID 0005-000006, since that item has no switch.
         newItem.DependencyPolicies = "/c:^1~2,{0005-000006}^1~2"
 
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
 
         newItem.ConcatenateTextValueToPrevText = True
@@ -182,7 +182,7 @@ Module Wecutil
         ' Changing that switch string breaks the link.
         newItem.DependencyPolicies = "/cun:^1~2"
 
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
         newItem.IsPassword = True
         newItem.ConcatenateTextValueToPrevText = True
@@ -228,7 +228,7 @@ Module Wecutil
         newItem.Switch = "/d:"
         newItem.DependencyPolicies = "{0005-000002}+set-subscription{0005-000001}^1~2"
 
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
 
         newItem.ConcatenateTextValueToPrevText = True
@@ -248,7 +248,7 @@ Module Wecutil
         newItem.DisplayName = "expiration time"
         newItem.Switch = "/ex:"
         newItem.DependencyPolicies = "{0005-000002}+set-subscription{0005-000001}^1~2"
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
 
 
@@ -269,7 +269,7 @@ Module Wecutil
         newItem.DisplayName = "URI- string"
         newItem.Switch = "/uri:"
         newItem.DependencyPolicies = "{0005-000002}+set-subscription{0005-000001}^1~2"
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
 
         newItem.ConcatenateTextValueToPrevText = True
@@ -346,7 +346,7 @@ Module Wecutil
         newItem.DisplayName = "Delivery Max Items"
         newItem.Switch = "/dmi:"
         newItem.DependencyPolicies = "/cm:custom{0005-000004}^1~2"
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
 
         newItem.ConcatenateTextValueToPrevText = True
@@ -366,7 +366,7 @@ Module Wecutil
         newItem.DisplayName = "Heartbeat Interval"
         newItem.Switch = "/hi:"
         newItem.DependencyPolicies = "/cm:custom{0005-000004}^1~2"
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
 
         newItem.ConcatenateTextValueToPrevText = True
@@ -386,7 +386,7 @@ Module Wecutil
         newItem.DisplayName = "Delivery Max Latency Time"
         newItem.Switch = "/dmlt:"
         newItem.DependencyPolicies = "/cm:custom{0005-000004}^1~2"
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
 
         newItem.ConcatenateTextValueToPrevText = True
@@ -409,7 +409,7 @@ Module Wecutil
         newItem.Switch = "/q:"
         newItem.GUID = "0005-000007"
         newItem.DependencyPolicies = "{0005-000002}+set-subscription{0005-000001}^1~2"
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
 
         newItem.ConcatenateTextValueToPrevText = True
@@ -429,7 +429,7 @@ Module Wecutil
         newItem.DisplayName = "Dialect"
         newItem.Switch = "/dia:"
         newItem.DependencyPolicies = "{0005-000007}^1~2"
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
 
         newItem.ConcatenateTextValueToPrevText = True
@@ -477,7 +477,7 @@ Module Wecutil
         ' "renderedtext" must match the combo value under Content Format (0005-000005), not its
         ' label "Rendered Text".
         newItem.DependencyPolicies = "/cf:renderedtext{0005-000005}^1~2"
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
 
         newItem.ConcatenateTextValueToPrevText = True
@@ -520,7 +520,7 @@ Module Wecutil
         newItem.DisplayName = "Log File"
         newItem.Switch = "/lf:"
         newItem.DependencyPolicies = "{0005-000002}+set-subscription{0005-000001}^1~2"
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         ' The log file is an output path, so it opens a save dialog rather than the open dialog
         ' used by the configuration files.
         newItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
@@ -543,7 +543,7 @@ Module Wecutil
         newItem.Switch = "/pn:"
         newItem.DependencyPolicies = "{0005-000002}+set-subscription{0005-000001}^1~2"
 
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
 
         newItem.ConcatenateTextValueToPrevText = True
@@ -587,7 +587,7 @@ Module Wecutil
         newItem.DisplayName = "event source machine address"
         newItem.Switch = "/esa:"
         newItem.DependencyPolicies = "{0005-000002}+set-subscription{0005-000001}^1~2"
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
 
 
@@ -672,7 +672,7 @@ Module Wecutil
         newItem.DisplayName = "user name"
         newItem.Switch = "/un:"
         newItem.DependencyPolicies = "/esa:^1~2"
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         newItem.AutoQuote = True
 
@@ -697,7 +697,7 @@ Module Wecutil
         ' levels below the set-subscription condition.
         newItem.DependencyPolicies = "/un:^1~2"
 
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
         newItem.IsPassword = True
         newItem.ConcatenateTextValueToPrevText = True
@@ -718,7 +718,7 @@ Module Wecutil
         newItem.DisplayName = "Transport Port"
         newItem.Switch = "/tp:"
         newItem.DependencyPolicies = "{0005-000002}+set-subscription{0005-000001}^1~2"
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
 
 
@@ -740,7 +740,7 @@ Module Wecutil
         newItem.Switch = "/hn:"
         newItem.DependencyPolicies = "{0005-000002}+set-subscription{0005-000001}^1~2"
 
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
 
         newItem.ConcatenateTextValueToPrevText = True
@@ -788,7 +788,7 @@ Module Wecutil
         newItem.Index = newIndex
         newItem.DisplayName = "event source machines"
         newItem.DependencyPolicies = "get-subscriptionruntimestatus{0005-000001}^1~2,retry-subscription{0005-000001}^1~2"
-        newItem.InputControlType = InputControlTypeEnum.Text
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         newItem.SyntaxPosition = newSyntaxPosition

@@ -37,7 +37,7 @@ Module WEvtUtil_InstallManifest
         ' This first option has no Switch and is required, so it is the bare argument rather than
         ' a /x: option.
         Item.DisplayName = "manifest file name" 'main text to be displayed for this item
-        Item.InputControlType = Declarations.InputControlTypeStruct.TextBox  'textbox is the default input control type
+        Item.InputControlType = Declarations.InputControlTypeEnum.TextBox  'textbox is the default input control type
         Item.BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileOpen
         Item.IsRequired = True
         Item.AutoQuote = True
@@ -65,7 +65,7 @@ Module WEvtUtil_InstallManifest
         ' Remote computer, user name, password, authentication type and Unicode use groups 54, 52,
         ' 53, 55 and 56 in both builders. Keep the numbers matched when changing either copy.
         Item.SharedValuesGroupIndex = 54
-        Item.InputControlType = Declarations.InputControlTypeStruct.TextBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         ' The /r: switch ends in a colon and the entered text is joined directly after it. Every
         ' switched option here sets this flag, while the first, unswitched option does not.
@@ -94,7 +94,7 @@ Module WEvtUtil_InstallManifest
         ' switches means updating every dependency string that names it.
         Item.DependencyPolicies = "/r:^14~24"
         Item.SharedValuesGroupIndex = 52
-        Item.InputControlType = Declarations.InputControlTypeStruct.TextBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
@@ -115,7 +115,7 @@ Module WEvtUtil_InstallManifest
         Item.Switch = "/p:"
         Item.DependencyPolicies = "/u:^14~24"
         Item.SharedValuesGroupIndex = 53
-        Item.InputControlType = Declarations.InputControlTypeStruct.TextBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.TextBox
         Item.IsPassword = True
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
@@ -136,7 +136,7 @@ Module WEvtUtil_InstallManifest
         Item.Switch = "/a:"
         Item.DependencyPolicies = "/r:^14~24"
         Item.SharedValuesGroupIndex = 55
-        Item.InputControlType = Declarations.InputControlTypeStruct.ComboBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         'Add combobox items
         '-----------------------------
         Call IncrementComboIndex(True, True)
@@ -167,7 +167,7 @@ Module WEvtUtil_InstallManifest
         'the item's switch
         Item.Switch = "/uni:"
         Item.SharedValuesGroupIndex = 56
-        Item.InputControlType = Declarations.InputControlTypeStruct.ComboBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         'Add combobox items
         '-----------------------------
         Call IncrementComboIndex(True, True)
@@ -241,7 +241,7 @@ Module WEvtUtil_QueryEvents
         ' As in the manifest builder, the first option has no Switch and is required, and it takes
         ' the lowest position of this list.
         Item.DisplayName = "log name/path" 'main text to be displayed for this item
-        Item.InputControlType = Declarations.InputControlTypeStruct.TextBox  'textbox is the default input control type
+        Item.InputControlType = Declarations.InputControlTypeEnum.TextBox  'textbox is the default input control type
         Item.BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileOpen
         Item.IsRequired = True
         Item.AutoQuote = True
@@ -262,7 +262,7 @@ Module WEvtUtil_QueryEvents
         ' This option sets no Switch because each combo value is already a complete switch,
         ' /lf:true or /sq:true. The XPath dependency below refers to one of these values.
         Item.ForceTextValueColorToSwitchColor = True
-        Item.InputControlType = Declarations.InputControlTypeStruct.ComboBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         'Add combobox items
         '-----------------------------  
         '=====================================
@@ -292,7 +292,7 @@ Module WEvtUtil_QueryEvents
         ' which has no Switch of its own. Keep this string matched to that value if either one
         ' changes.
         Item.DependencyPolicies = "/sq:true^24~0"
-        Item.InputControlType = Declarations.InputControlTypeStruct.TextBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -311,7 +311,7 @@ Module WEvtUtil_QueryEvents
         Item.DisplayName = "previous query bookmark file"
         'the item's switch
         Item.Switch = "/bm:"
-        Item.InputControlType = Declarations.InputControlTypeStruct.TextBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.TextBox
         Item.BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileOpen
         Item.AutoQuote = True
         Item.FileFilterString = "XML files(*.xml)|*.xml"
@@ -332,7 +332,7 @@ Module WEvtUtil_QueryEvents
         Item.DisplayName = "save bookmark of this query to file"
         'the item's switch
         Item.Switch = "/sbm:"
-        Item.InputControlType = Declarations.InputControlTypeStruct.TextBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.TextBox
         ' This uses a save dialog rather than an open dialog because the bookmark file is written
         ' by the query and may not exist yet. The /bm: option above reads an existing file and
         ' uses FileOpen.
@@ -356,7 +356,7 @@ Module WEvtUtil_QueryEvents
         Item.DisplayName = "direction of reading Events"
         'the item's switch
         Item.Switch = "/rd:"
-        Item.InputControlType = Declarations.InputControlTypeStruct.ComboBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         'Add combobox items
         '-----------------------------
         '=====================================
@@ -381,7 +381,7 @@ Module WEvtUtil_QueryEvents
         Item.DisplayName = "output format"
         'the item's switch
         Item.Switch = "/format:"
-        Item.InputControlType = Declarations.InputControlTypeStruct.ComboBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         Item.AutoQuote = True
         'Add combobox items
         '-----------------------------
@@ -412,7 +412,7 @@ Module WEvtUtil_QueryEvents
         Item.Switch = "/l:"
         'this corresponds to the (dependency_control_index negation = false) which means that execute only if these controls has valid value
         Item.DependencyPolicies = "/format:text^14~24"
-        Item.InputControlType = Declarations.InputControlTypeStruct.TextBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -431,7 +431,7 @@ Module WEvtUtil_QueryEvents
         Item.DisplayName = "Maximum number of events to read"
         'the item's switch
         Item.Switch = "/c:"
-        Item.InputControlType = Declarations.InputControlTypeStruct.TextBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.TextBox
 
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
@@ -455,7 +455,7 @@ Module WEvtUtil_QueryEvents
         ' column and not the label "XML (default)". The /l: option below uses the value "text" the
         ' same way.
         Item.DependencyPolicies = "/format:xml^14~24"
-        Item.InputControlType = Declarations.InputControlTypeStruct.TextBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -477,7 +477,7 @@ Module WEvtUtil_QueryEvents
         ' These group numbers (54 here, then 52, 53, 55 and 56 below) are the same ones the
         ' install-manifest builder uses for the same options.
         Item.SharedValuesGroupIndex = 54
-        Item.InputControlType = Declarations.InputControlTypeStruct.TextBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
@@ -500,7 +500,7 @@ Module WEvtUtil_QueryEvents
         ' type depend on /u: and /r: the same way as in the install-manifest builder.
         Item.DependencyPolicies = "/r:^14~24"
         Item.SharedValuesGroupIndex = 52
-        Item.InputControlType = Declarations.InputControlTypeStruct.TextBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
@@ -521,7 +521,7 @@ Module WEvtUtil_QueryEvents
         Item.Switch = "/p:"
         Item.DependencyPolicies = "/u:^14~24"
         Item.SharedValuesGroupIndex = 53
-        Item.InputControlType = Declarations.InputControlTypeStruct.TextBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.TextBox
         Item.IsPassword = True
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
@@ -542,7 +542,7 @@ Module WEvtUtil_QueryEvents
         Item.Switch = "/a:"
         Item.DependencyPolicies = "/r:^14~24"
         Item.SharedValuesGroupIndex = 55
-        Item.InputControlType = Declarations.InputControlTypeStruct.ComboBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         'Add combobox items
         '-----------------------------
         Call IncrementComboIndex(True, True)
@@ -569,7 +569,7 @@ Module WEvtUtil_QueryEvents
         'the item's switch
         Item.Switch = "/uni:"
         Item.SharedValuesGroupIndex = 56
-        Item.InputControlType = Declarations.InputControlTypeStruct.ComboBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         'Add combobox items
         '-----------------------------
         Call IncrementComboIndex(True, True)

@@ -20,7 +20,7 @@ Module _BitsAdmin_Job_Shared_Switch
                 ' Set to the slot number itself, which ties the item back to its place in
                 ' SharedItems.
                 .SharedValuesGroupIndex = myConst_SharedItemsIndex
-                .InputControlType = Text
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 ' Callers may override this. BitsAdmin_AddFile sets it to 5.
@@ -42,7 +42,7 @@ Module _BitsAdmin_NoWrap_Shared_Switch
                 .DisplayName = "No Wrap"
                 .Switch = "/nowrap"
                 .SharedValuesGroupIndex = myConst_SharedItemsIndex
-                .InputControlType = CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxPosition = 3
                 blnFirstPass = False
@@ -63,7 +63,7 @@ Module _BitsAdmin_RawReturn_Shared_Switch
                 .DisplayName = "Raw Return"
                 .Switch = "/rawreturn"
                 .SharedValuesGroupIndex = myConst_SharedItemsIndex
-                .InputControlType = CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxPosition = 2
                 blnFirstPass = False
@@ -120,7 +120,7 @@ Module BitsAdmin_AddFile
             oT.Index = i
             oT.DisplayName = "Remote URL"
             oT.IsRequired = True
-            oT.InputControlType = Text
+            oT.InputControlType = InputControlTypeEnum.TextBox
             oT.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             oT.SyntaxPosition = myConst_SyntaxPositionValue
             ReDim Preserve .Item(i)
@@ -132,7 +132,7 @@ Module BitsAdmin_AddFile
             oT.Index = i
             oT.DisplayName = "Local Name"
             oT.IsRequired = True
-            oT.InputControlType = Text
+            oT.InputControlType = InputControlTypeEnum.TextBox
             oT.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             oT.SyntaxPosition = myConst_SyntaxPositionValue
             ReDim Preserve .Item(i)

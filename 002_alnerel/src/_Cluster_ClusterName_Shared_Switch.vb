@@ -16,7 +16,7 @@ Module _Cluster_ClusterName_Shared_Switch
                 .DisplayName = "ClusterName"
                 .Switch = "/cluster:"
                 .SharedValuesGroupIndex = SharedItemIndex
-                .InputControlType = MyCommandItem.eInputControlType.Textbox
+                .InputControlType = Declarations.InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_

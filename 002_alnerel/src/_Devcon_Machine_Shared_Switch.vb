@@ -31,7 +31,7 @@ Module _Devcon_Machine_Shared_Switch
             ' directly.
             MyCommandItem.SharedItems.Item(cnt).Switch = "-m:\\"
             MyCommandItem.SharedItems.Item(cnt).SharedValuesGroupIndex = cnt
-            MyCommandItem.SharedItems.Item(cnt).InputControlType = MyCommandItem.InputControlTypes.Textbox
+            MyCommandItem.SharedItems.Item(cnt).InputControlType = Declarations.InputControlTypeEnum.TextBox
             MyCommandItem.SharedItems.Item(cnt).ConcatenateTextValueToPrevText = True
             MyCommandItem.SharedItems.Item(cnt).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             MyCommandItem.SharedItems.Item(cnt).SyntaxPosition = 3

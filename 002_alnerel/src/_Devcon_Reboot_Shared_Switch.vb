@@ -29,7 +29,7 @@ Module _Devcon_Reboot_Shared_Switch
             MyCommandItem.SharedItems.Item(cnt).DisplayName = "Reboot After Completing Command"
             MyCommandItem.SharedItems.Item(cnt).Switch = "-r"
             MyCommandItem.SharedItems.Item(cnt).SharedValuesGroupIndex = cnt
-            MyCommandItem.SharedItems.Item(cnt).InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            MyCommandItem.SharedItems.Item(cnt).InputControlType = Declarations.InputControlTypeEnum.CheckBox
             MyCommandItem.SharedItems.Item(cnt).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             ' This is the same syntax position 2 that the Devcon help item uses.
             MyCommandItem.SharedItems.Item(cnt).SyntaxPosition = 2

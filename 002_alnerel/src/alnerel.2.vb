@@ -38,7 +38,7 @@ Module WEvtUtil_ArchiveLog
         iSyntaxPosition += 1
         objCommandItem.Index = iCtr
         objCommandItem.DisplayName = "log file to be archived"
-        objCommandItem.InputControlType = StandardInputControlType.FileName
+        objCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         objCommandItem.IsRequired = True
         objCommandItem.AutoQuote = True
@@ -59,7 +59,7 @@ Module WEvtUtil_ArchiveLog
         ' Every switch ending in a colon in these builders sets
         ' ConcatenateTextValueToPrevText. Keep that pairing when adding one.
         objCommandItem.Switch = "/l:"
-        objCommandItem.InputControlType = StandardInputControlType.FileName
+        objCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objCommandItem.AutoQuote = True
         objCommandItem.ConcatenateTextValueToPrevText = True
         objCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -78,7 +78,7 @@ Module WEvtUtil_ArchiveLog
         ' /u:, 53 for /p:, 54 for /r:, 55 for /a: and 56 for /uni:. Keep them matched when
         ' adding or editing a builder.
         objCommandItem.SharedValuesGroupIndex = 54
-        objCommandItem.InputControlType = StandardInputControlType.FileName
+        objCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objCommandItem.AutoQuote = True
         objCommandItem.ConcatenateTextValueToPrevText = True
         objCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -96,7 +96,7 @@ Module WEvtUtil_ArchiveLog
         ' entry of this list. The same string is used in all three WEvtUtil builders.
         objCommandItem.DependencyPolicies = "/r:^14~24"
         objCommandItem.SharedValuesGroupIndex = 52
-        objCommandItem.InputControlType = StandardInputControlType.FileName
+        objCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objCommandItem.AutoQuote = True
         objCommandItem.ConcatenateTextValueToPrevText = True
         objCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -115,7 +115,7 @@ Module WEvtUtil_ArchiveLog
         ' /r:.
         objCommandItem.DependencyPolicies = "/u:^14~24"
         objCommandItem.SharedValuesGroupIndex = 53
-        objCommandItem.InputControlType = StandardInputControlType.FileName
+        objCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ' IsPassword is set only on the /p: item in these builders.
         objCommandItem.IsPassword = True
         objCommandItem.ConcatenateTextValueToPrevText = True
@@ -135,7 +135,7 @@ Module WEvtUtil_ArchiveLog
         ' Like the user name, the authentication type is tied to /r:, not to /u:.
         objCommandItem.DependencyPolicies = "/r:^14~24"
         objCommandItem.SharedValuesGroupIndex = 55
-        objCommandItem.InputControlType = StandardInputControlType.ComboBox
+        objCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' Each combo box calls IncrementComboIndex(True, True) once before its entries and
         ' IncrementComboIndex(False, False) once per entry. Keep that order when adding
         ' entries.
@@ -158,7 +158,7 @@ Module WEvtUtil_ArchiveLog
         objCommandItem.DisplayName = "Display output in Unicode"
         objCommandItem.Switch = "/uni:"
         objCommandItem.SharedValuesGroupIndex = 56
-        objCommandItem.InputControlType = StandardInputControlType.ComboBox
+        objCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(objCommandItem.ComboBoxItems, "true", "true", IncrementComboIndex(False, False))
         SetComboBoxData(objCommandItem.ComboBoxItems, "false", "false", IncrementComboIndex(False, False))
@@ -226,7 +226,7 @@ Module WEvtUtil_ClearLogData
         iSyntaxPosition += 1
         objCommandItem.Index = iCtr
         objCommandItem.DisplayName = "log name"
-        objCommandItem.InputControlType = StandardInputControlType.FileName
+        objCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objCommandItem.IsRequired = True
         objCommandItem.AutoQuote = True
         objCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -240,7 +240,7 @@ Module WEvtUtil_ClearLogData
         objCommandItem.Index = iCtr
         objCommandItem.DisplayName = "Backup the cleared events to file"
         objCommandItem.Switch = "/bu:"
-        objCommandItem.InputControlType = StandardInputControlType.FileName
+        objCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ' FileSave is used because the backup is a file to be written, unlike the log name
         ' above.
         objCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
@@ -261,7 +261,7 @@ Module WEvtUtil_ClearLogData
         objCommandItem.DisplayName = "Remote computer"
         objCommandItem.Switch = "/r:"
         objCommandItem.SharedValuesGroupIndex = 54
-        objCommandItem.InputControlType = StandardInputControlType.FileName
+        objCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objCommandItem.AutoQuote = True
         objCommandItem.ConcatenateTextValueToPrevText = True
         objCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -279,7 +279,7 @@ Module WEvtUtil_ClearLogData
         ' The policy is the same /r: one as in the other builders.
         objCommandItem.DependencyPolicies = "/r:^14~24"
         objCommandItem.SharedValuesGroupIndex = 52
-        objCommandItem.InputControlType = StandardInputControlType.FileName
+        objCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objCommandItem.AutoQuote = True
         objCommandItem.ConcatenateTextValueToPrevText = True
         objCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -297,7 +297,7 @@ Module WEvtUtil_ClearLogData
         ' The password depends on /u:, as in the archive builder.
         objCommandItem.DependencyPolicies = "/u:^14~24"
         objCommandItem.SharedValuesGroupIndex = 53
-        objCommandItem.InputControlType = StandardInputControlType.FileName
+        objCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objCommandItem.IsPassword = True
         objCommandItem.ConcatenateTextValueToPrevText = True
         objCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -315,7 +315,7 @@ Module WEvtUtil_ClearLogData
         objCommandItem.Switch = "/a:"
         objCommandItem.DependencyPolicies = "/r:^14~24"
         objCommandItem.SharedValuesGroupIndex = 55
-        objCommandItem.InputControlType = StandardInputControlType.ComboBox
+        objCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(objCommandItem.ComboBoxItems, "default", "default", IncrementComboIndex(False, False))
         SetComboBoxData(objCommandItem.ComboBoxItems, "Negotiate", "negotiate", IncrementComboIndex(False, False))
@@ -335,7 +335,7 @@ Module WEvtUtil_ClearLogData
         objCommandItem.DisplayName = "Display output in Unicode"
         objCommandItem.Switch = "/uni:"
         objCommandItem.SharedValuesGroupIndex = 56
-        objCommandItem.InputControlType = StandardInputControlType.ComboBox
+        objCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(objCommandItem.ComboBoxItems, "true", "true", IncrementComboIndex(False, False))
         SetComboBoxData(objCommandItem.ComboBoxItems, "false", "false", IncrementComboIndex(False, False))
@@ -398,7 +398,7 @@ Module WEvtUtil_ExportLog
         iSyntaxPosition += 1
         objCommandItem.Index = iCtr
         objCommandItem.DisplayName = "path (log name)"
-        objCommandItem.InputControlType = StandardInputControlType.FileName
+        objCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         objCommandItem.IsRequired = True
         objCommandItem.AutoQuote = True
@@ -412,7 +412,7 @@ Module WEvtUtil_ExportLog
         iSyntaxPosition += 1
         objCommandItem.Index = iCtr
         objCommandItem.DisplayName = "file to store exported events"
-        objCommandItem.InputControlType = StandardInputControlType.FileName
+        objCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ' FileSave is used here because the export writes this file, while the path above uses
         ' FileOpen.
         objCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
@@ -429,7 +429,7 @@ Module WEvtUtil_ExportLog
         objCommandItem.Index = iCtr
         objCommandItem.DisplayName = "type of path"
         objCommandItem.ForceTextValueColorToSwitchColor = True
-        objCommandItem.InputControlType = StandardInputControlType.ComboBox
+        objCommandItem.InputControlType = InputControlTypeEnum.ComboBox
 
         ' This list carries no Switch, so the chosen value alone decides which of /lf:true or
         ' /sq:true goes into the command.
@@ -455,7 +455,7 @@ Module WEvtUtil_ExportLog
         ' the type of path list above. Change both strings together or the query loses its
         ' link to that choice.
         objCommandItem.DependencyPolicies = "/sq:true^24~0"
-        objCommandItem.InputControlType = StandardInputControlType.FileName
+        objCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objCommandItem.AutoQuote = True
         objCommandItem.ConcatenateTextValueToPrevText = True
         objCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -469,7 +469,7 @@ Module WEvtUtil_ExportLog
         objCommandItem.Index = iCtr
         objCommandItem.DisplayName = "overwrite"
         objCommandItem.Switch = "/ow:"
-        objCommandItem.InputControlType = StandardInputControlType.ComboBox
+        objCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True)
         ' The labels describe the effect, and the values are the true and false text that
         ' follows /ow:.
@@ -492,7 +492,7 @@ Module WEvtUtil_ExportLog
         ' This switch takes group 54, the same as the Remote computer entry in the archive and
         ' clear builders.
         objCommandItem.SharedValuesGroupIndex = 54
-        objCommandItem.InputControlType = StandardInputControlType.FileName
+        objCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objCommandItem.AutoQuote = True
         objCommandItem.ConcatenateTextValueToPrevText = True
         objCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -511,7 +511,7 @@ Module WEvtUtil_ExportLog
         ' Like the other builders, the user name depends on /r:.
         objCommandItem.DependencyPolicies = "/r:^14~24"
         objCommandItem.SharedValuesGroupIndex = 52
-        objCommandItem.InputControlType = StandardInputControlType.FileName
+        objCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objCommandItem.AutoQuote = True
         objCommandItem.ConcatenateTextValueToPrevText = True
         objCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -529,7 +529,7 @@ Module WEvtUtil_ExportLog
         ' The password depends on /u:, so it follows the user name entry above.
         objCommandItem.DependencyPolicies = "/u:^14~24"
         objCommandItem.SharedValuesGroupIndex = 53
-        objCommandItem.InputControlType = StandardInputControlType.FileName
+        objCommandItem.InputControlType = InputControlTypeEnum.TextBox
         objCommandItem.IsPassword = True
         objCommandItem.ConcatenateTextValueToPrevText = True
         objCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -548,7 +548,7 @@ Module WEvtUtil_ExportLog
         ' The authentication type depends on /r:, matching the archive and clear builders.
         objCommandItem.DependencyPolicies = "/r:^14~24"
         objCommandItem.SharedValuesGroupIndex = 55
-        objCommandItem.InputControlType = StandardInputControlType.ComboBox
+        objCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(objCommandItem.ComboBoxItems, "default", "default", IncrementComboIndex(False, False))
         SetComboBoxData(objCommandItem.ComboBoxItems, "Negotiate", "negotiate", IncrementComboIndex(False, False))
@@ -568,7 +568,7 @@ Module WEvtUtil_ExportLog
         objCommandItem.DisplayName = "Display output in Unicode"
         objCommandItem.Switch = "/uni:"
         objCommandItem.SharedValuesGroupIndex = 56
-        objCommandItem.InputControlType = StandardInputControlType.ComboBox
+        objCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(objCommandItem.ComboBoxItems, "true", "true", IncrementComboIndex(False, False))
         SetComboBoxData(objCommandItem.ComboBoxItems, "false", "false", IncrementComboIndex(False, False))

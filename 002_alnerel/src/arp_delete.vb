@@ -25,7 +25,7 @@ Module ARP_Delete
             With inetAddress
                 .Index = 0
                 .DisplayName = "Internet Address"
-                .InputControlType = inputControlTypesEnum.inputbox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Only the Internet address is required. The interface address below stays
                 ' optional.
                 .IsRequired = True
@@ -39,7 +39,7 @@ Module ARP_Delete
             With interfaceAddress
                 .Index = 1
                 .DisplayName = "Interface Address"
-                .InputControlType = inputControlTypesEnum.inputbox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4       ' Syntax: APR [...] -d inet_addr ...
             End With

@@ -54,7 +54,7 @@ Module ARP_Show
             With intfAddress
                 .Index = 0
                 .DisplayName = "Internet Address"
-                .InputControlType = inputControlTypesEnum.inputbox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 3
             End With
@@ -66,7 +66,7 @@ Module ARP_Show
                 .Index = 1
                 .DisplayName = "Interface Address"
                 .Switch = "-N"              ' Default toggle switch
-                .InputControlType = inputControlTypesEnum.inputbox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
             End With
@@ -79,7 +79,7 @@ Module ARP_Show
             toggleVerbose.DisplayName = "verbose mode"
             toggleVerbose.Switch = "/n"          ' Default toggle switch
             toggleVerbose.ExclusiveList = "/output-"
-            toggleVerbose.InputControlType = inputControlTypesEnum.toggle_
+            toggleVerbose.InputControlType = InputControlTypeEnum.CheckBox
             toggleVerbose.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             toggleVerbose.SyntaxPosition = 5
             ARPShowSubCommands.Item(2) = toggleVerbose

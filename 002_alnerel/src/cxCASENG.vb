@@ -40,7 +40,7 @@ Module DiskRAID_Logout
         MyCommandItemOBJ.Index = intLocalIndex
         MyCommandItemOBJ.DisplayName = "initiator adapter"
         MyCommandItemOBJ.Switch = "iadapter="
-        MyCommandItemOBJ.InputControlType = ControlTypeEnum.TextBoxControlType
+        MyCommandItemOBJ.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItemOBJ.IsRequired = True
         MyCommandItemOBJ.AutoQuote = True
         ' In this file, every field whose switch ends in "=" also sets this flag; the "noerr"
@@ -93,7 +93,7 @@ Module DiskRAID_Maintenance
         'initialize MyCommandItem with index=
         MyCommandItemOBJ.Index = intLocalIndex
         MyCommandItemOBJ.DisplayName = "object"
-        MyCommandItemOBJ.InputControlType = ControlTypeEnum.ComboBoxControlType
+        MyCommandItemOBJ.InputControlType = InputControlTypeEnum.ComboBox
 
         ' This is called with True, True before the first option of each list. Each option
         ' then takes the next value returned by IncrementComboIndex(False, False), so
@@ -124,7 +124,7 @@ Module DiskRAID_Maintenance
         'initialize MyCommandItem with index=
         MyCommandItemOBJ.Index = intLocalIndex
         MyCommandItemOBJ.DisplayName = "operation"
-        MyCommandItemOBJ.InputControlType = ControlTypeEnum.ComboBoxControlType
+        MyCommandItemOBJ.InputControlType = InputControlTypeEnum.ComboBox
 
         ' A separate IncrementComboIndex(True, True) call starts the operation list, apart
         ' from the object list above.
@@ -154,7 +154,7 @@ Module DiskRAID_Maintenance
         MyCommandItemOBJ.Switch = "count="
         ' IsRequired is not set here, so it keeps the value InitializeMyCommandItem gave it,
         ' unlike the two lists above.
-        MyCommandItemOBJ.InputControlType = ControlTypeEnum.TextBoxControlType
+        MyCommandItemOBJ.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItemOBJ.AutoQuote = True
         MyCommandItemOBJ.ConcatenateTextValueToPrevText = True
         MyCommandItemOBJ.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -199,7 +199,7 @@ Module DiskRAID_Name
         'initialize MyCommandItem with index=
         MyCommandItemOBJ.Index = intLocalIndex
         MyCommandItemOBJ.DisplayName = "object"
-        MyCommandItemOBJ.InputControlType = ControlTypeEnum.ComboBoxControlType
+        MyCommandItemOBJ.InputControlType = InputControlTypeEnum.ComboBox
 
         IncrementComboIndex(True, True)
         SetComboBoxData(MyCommandItemOBJ.ComboBoxItems, "subsystem", "subsystem", IncrementComboIndex(False, False))
@@ -224,7 +224,7 @@ Module DiskRAID_Name
         MyCommandItemOBJ.DisplayName = "name"
         ' IsRequired is left at the default from InitializeMyCommandItem, unlike the object
         ' list above.
-        MyCommandItemOBJ.InputControlType = ControlTypeEnum.TextBoxControlType
+        MyCommandItemOBJ.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItemOBJ.AutoQuote = True
         MyCommandItemOBJ.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommandItemOBJ.SyntaxPosition = intLocalSyntaxPosition
@@ -268,7 +268,7 @@ Module DiskRAID_Offline
         'initialize MyCommandItem with index=
         MyCommandItemOBJ.Index = intLocalIndex
         MyCommandItemOBJ.DisplayName = "object"
-        MyCommandItemOBJ.InputControlType = ControlTypeEnum.ComboBoxControlType
+        MyCommandItemOBJ.InputControlType = InputControlTypeEnum.ComboBox
 
         IncrementComboIndex(True, True)
         SetComboBoxData(MyCommandItemOBJ.ComboBoxItems, "subsystem", "subsystem", IncrementComboIndex(False, False))
@@ -321,7 +321,7 @@ Module DiskRAID_Online
         'initialize MyCommandItem with index=
         MyCommandItemOBJ.Index = intLocalIndex
         MyCommandItemOBJ.DisplayName = "object"
-        MyCommandItemOBJ.InputControlType = ControlTypeEnum.ComboBoxControlType
+        MyCommandItemOBJ.InputControlType = InputControlTypeEnum.ComboBox
 
         IncrementComboIndex(True, True)
         SetComboBoxData(MyCommandItemOBJ.ComboBoxItems, "subsystem", "subsystem", IncrementComboIndex(False, False))
@@ -376,7 +376,7 @@ Module DiskRAID_Recover
         'initialize MyCommandItem with index=
         MyCommandItemOBJ.Index = intLocalIndex
         MyCommandItemOBJ.DisplayName = "Logical unit number"
-        MyCommandItemOBJ.InputControlType = ControlTypeEnum.TextBoxControlType
+        MyCommandItemOBJ.InputControlType = InputControlTypeEnum.TextBox
 
         ' AutoQuote is not set, so it keeps the default from InitializeMyCommandItem.
         MyCommandItemOBJ.IsRequired = True
@@ -421,7 +421,7 @@ Module DiskRAID_Reenumerate
         'initialize MyCommandItem with index=
         MyCommandItemOBJ.Index = intLocalIndex
         MyCommandItemOBJ.DisplayName = "object"
-        MyCommandItemOBJ.InputControlType = ControlTypeEnum.ComboBoxControlType
+        MyCommandItemOBJ.InputControlType = InputControlTypeEnum.ComboBox
 
         IncrementComboIndex(True, True)
         ' Only the second string, "subsystems", is the option's value. The long first string
@@ -478,7 +478,7 @@ Module DiskRAID_Remove
         ' The switch ends in "=" and the value is joined to it through
         ' ConcatenateTextValueToPrevText below.
         MyCommandItemOBJ.Switch = "tportal="
-        MyCommandItemOBJ.InputControlType = ControlTypeEnum.TextBoxControlType
+        MyCommandItemOBJ.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItemOBJ.IsRequired = True
         MyCommandItemOBJ.AutoQuote = True
         MyCommandItemOBJ.ConcatenateTextValueToPrevText = True
@@ -498,7 +498,7 @@ Module DiskRAID_Remove
         ' This switch has no "=" and ConcatenateTextValueToPrevText is not set, unlike the
         ' text field above. IsRequired and AutoQuote are also left at their defaults.
         MyCommandItemOBJ.Switch = "noerr"
-        MyCommandItemOBJ.InputControlType = ControlTypeEnum.CheckBoxControlType
+        MyCommandItemOBJ.InputControlType = InputControlTypeEnum.CheckBox
         MyCommandItemOBJ.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommandItemOBJ.SyntaxPosition = intLocalSyntaxPosition
         'copy MyCommandItemOBJ to MyCommandItemCollectionOBJ.Item array
@@ -541,7 +541,7 @@ Module DiskRAID_Replace
         MyCommandItemOBJ.Index = intLocalIndex
         MyCommandItemOBJ.DisplayName = "drive number"
         MyCommandItemOBJ.Switch = "drive="
-        MyCommandItemOBJ.InputControlType = ControlTypeEnum.TextBoxControlType
+        MyCommandItemOBJ.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItemOBJ.IsRequired = True
         MyCommandItemOBJ.AutoQuote = True
         MyCommandItemOBJ.ConcatenateTextValueToPrevText = True
@@ -585,7 +585,7 @@ Module DiskRAID_Reset
         'initialize MyCommandItem with index=
         MyCommandItemOBJ.Index = intLocalIndex
         MyCommandItemOBJ.DisplayName = "object"
-        MyCommandItemOBJ.InputControlType = ControlTypeEnum.ComboBoxControlType
+        MyCommandItemOBJ.InputControlType = InputControlTypeEnum.ComboBox
 
         ' This list starts with its own IncrementComboIndex(True, True) call, like every other
         ' list here.
@@ -637,7 +637,7 @@ Module DiskRAID_Select
         'initialize MyCommandItem with index=
         MyCommandItemOBJ.Index = intLocalIndex
         MyCommandItemOBJ.DisplayName = "object"
-        MyCommandItemOBJ.InputControlType = ControlTypeEnum.ComboBoxControlType
+        MyCommandItemOBJ.InputControlType = InputControlTypeEnum.ComboBox
 
         IncrementComboIndex(True, True)
         ' In the first four options, the display text ends with a space. The second string,
@@ -673,7 +673,7 @@ Module DiskRAID_Select
         MyCommandItemOBJ.DisplayName = "object number"
         ' IsRequired is left at the default from InitializeMyCommandItem, unlike the object
         ' list above.
-        MyCommandItemOBJ.InputControlType = ControlTypeEnum.TextBoxControlType
+        MyCommandItemOBJ.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItemOBJ.AutoQuote = True
 
         MyCommandItemOBJ.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -721,7 +721,7 @@ Module DiskRAID_SetFlag
         MyCommandItemOBJ.Switch = "hotspare="
         ' This list is given a switch ending in "=", and it sets
         ' ConcatenateTextValueToPrevText below like the text fields with such switches.
-        MyCommandItemOBJ.InputControlType = ControlTypeEnum.ComboBoxControlType
+        MyCommandItemOBJ.InputControlType = InputControlTypeEnum.ComboBox
 
         IncrementComboIndex(True, True)
         ' The display texts "true " and "false " end with a space. The values "true" and
@@ -776,7 +776,7 @@ Module DiskRAID_Shrink
         ' The switch ends in "=" and ConcatenateTextValueToPrevText below is set, as for the
         ' other text fields with such switches.
         MyCommandItemOBJ.Switch = "size="
-        MyCommandItemOBJ.InputControlType = ControlTypeEnum.TextBoxControlType
+        MyCommandItemOBJ.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItemOBJ.IsRequired = True
         MyCommandItemOBJ.AutoQuote = True
         MyCommandItemOBJ.ConcatenateTextValueToPrevText = True
@@ -796,7 +796,7 @@ Module DiskRAID_Shrink
         ' This switch has no "=" and sets no ConcatenateTextValueToPrevText, matching the
         ' "noerr" check box of the remove command.
         MyCommandItemOBJ.Switch = "noerr"
-        MyCommandItemOBJ.InputControlType = ControlTypeEnum.CheckBoxControlType
+        MyCommandItemOBJ.InputControlType = InputControlTypeEnum.CheckBox
         MyCommandItemOBJ.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommandItemOBJ.SyntaxPosition = intLocalSyntaxPosition
         'copy MyCommandItemOBJ to MyCommandItemCollectionOBJ.Item array

@@ -32,7 +32,7 @@ Module DNSCMDConfigZone
             ' equal. Keep them equal when inserting or reordering items.
             .Index = 1
             .DisplayName = "Zone Name"
-            .InputControlType = MyInputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             ' Each setting switch below is marked ExclusiveToAll. The zone name is exempt so it
             ' can be entered together with whichever single setting is chosen.
@@ -47,7 +47,7 @@ Module DNSCMDConfigZone
             .Index = 2
             .DisplayName = "Aging"
             .Switch = "/aging"
-            .InputControlType = MyInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems.Count = 2
             ReDim .ComboBoxItems.Item(1)
             .ComboBoxItems.Item(0).DisplayName = "0-Disable"
@@ -65,7 +65,7 @@ Module DNSCMDConfigZone
             .Index = 3
             .DisplayName = "Allow NS Records Auto Creation"
             .Switch = "/allownsrecordsautocreation"
-            .InputControlType = MyInputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveToAll = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 7
@@ -76,7 +76,7 @@ Module DNSCMDConfigZone
             .Index = 4
             .DisplayName = "Allow Update"
             .Switch = "/allowupdate"
-            .InputControlType = MyInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems.Count = 3
             ' There are three entries, so the bound is 2. Keep ComboBoxItems.Count and the ReDim
             ' bound in step, as for the item array.
@@ -98,7 +98,7 @@ Module DNSCMDConfigZone
             .Index = 5
             .DisplayName = "Forwarder Slave"
             .Switch = "/forwarderslave"
-            .InputControlType = MyInputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveToAll = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 9
@@ -109,7 +109,7 @@ Module DNSCMDConfigZone
             .Index = 6
             .DisplayName = "Forwarder Timeout"
             .Switch = "/forwardertimeout"
-            .InputControlType = MyInputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveToAll = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 10
@@ -120,7 +120,7 @@ Module DNSCMDConfigZone
             .Index = 7
             .DisplayName = "No Refresh Interval"
             .Switch = "/norefreshinterval"
-            .InputControlType = MyInputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveToAll = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 11
@@ -131,7 +131,7 @@ Module DNSCMDConfigZone
             .Index = 8
             .DisplayName = "Refresh Interval"
             .Switch = "/refreshinterval"
-            .InputControlType = MyInputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveToAll = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 12
@@ -142,7 +142,7 @@ Module DNSCMDConfigZone
             .Index = 9
             .DisplayName = "Secure Secondaries"
             .Switch = "/securesecondaries"
-            .InputControlType = MyInputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveToAll = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 13
@@ -226,7 +226,7 @@ Module DNSCMDCreateBuiltInDirPartitions
             .Index = 1
             .DisplayName = "Domain"
             .Switch = "/domain"
-            .InputControlType = MyInputControlType.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             ' ExclusiveList names the excluded switches, each followed by "-". Domain, forest and
             ' all domains each list the other two. Keep the three lists symmetric when adding or
             ' renaming one.
@@ -242,7 +242,7 @@ Module DNSCMDCreateBuiltInDirPartitions
             .Index = 2
             .DisplayName = "Forest"
             .Switch = "/forest"
-            .InputControlType = MyInputControlType.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .ExclusiveList = "/domain-/alldomains-"
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -253,7 +253,7 @@ Module DNSCMDCreateBuiltInDirPartitions
             .Index = 3
             .DisplayName = "All Domains"
             .Switch = "/alldomains"
-            .InputControlType = MyInputControlType.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .ExclusiveList = "/domain-/forest-"
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -296,7 +296,7 @@ Module DNSCMDCreateDirectoryPartition
         With aDNSCMD_Create_Directory_Partition.Item(1)
             .Index = 1
             .DisplayName = "Partition FQDN"
-            .InputControlType = MyInputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' No Switch is set, so the partition FQDN is a bare value at position 4. That is
             ' directly after position 3, where DNSCMDCreate places /createdirectorypartition.
             .AutoQuote = True
@@ -340,7 +340,7 @@ Module DNSCMDDeleteDirectoryPartition
         With aDNSCMD_Delete_Directory_Partition.Item(1)
             .Index = 1
             .DisplayName = "Partition FQDN"
-            .InputControlType = MyInputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' This uses the same layout as the create variant: a bare FQDN value with no switch,
             ' placed before help.
             .AutoQuote = True
@@ -385,7 +385,7 @@ Module DNSCMDDirectoryPartitionInfo
         With aDNSCMDDirPartitionInfo.Item(1)
             .Index = 1
             .DisplayName = "Partition FQDN"
-            .InputControlType = MyInputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' This is a bare FQDN value with no switch. It sits at position 4, so it precedes
             ' /detail at 5.
             .AutoQuote = True
@@ -400,7 +400,7 @@ Module DNSCMDDirectoryPartitionInfo
             .Switch = "/detail"
             ' This is a checkbox with a switch, so it contributes only /detail and carries no
             ' typed value.
-            .InputControlType = MyInputControlType.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 5
         End With
@@ -439,7 +439,7 @@ Module DNSCMDEnlistDirectoryPartition
         With aDNSCMD_Enlist_Directory_Partition.Item(1)
             .Index = 1
             .DisplayName = "Partition FQDN"
-            .InputControlType = MyInputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -482,7 +482,7 @@ Module DNSCMDEnumDirectoryPartitions
             .Index = 1
             .DisplayName = "Custom"
             .Switch = "/custom"
-            .InputControlType = MyInputControlType.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
         End With
@@ -526,7 +526,7 @@ Module DNSCMDEnumRecords
             .DisplayName = "Zone Name"
             ' The preset entries put a switch ("/roothints" or "/cache") in the slot where a zone
             ' name would otherwise go.
-            .InputControlType = MyInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems.Count = 2
             ReDim .ComboBoxItems.Item(1)
             .ComboBoxItems.Item(0).DisplayName = "Root Hints enumeration."
@@ -542,7 +542,7 @@ Module DNSCMDEnumRecords
         With aDNSCMDEnumRecords.Item(2)
             .Index = 2
             .DisplayName = "Node Name"
-            .InputControlType = MyInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems.Count = 1
             ReDim .ComboBoxItems.Item(0)
             .ComboBoxItems.Item(0).DisplayName = "Zone Root"
@@ -559,7 +559,7 @@ Module DNSCMDEnumRecords
             .Index = 3
             .DisplayName = "Resource Record Type"
             .Switch = "/type"
-            .InputControlType = MyInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' There are five entries, numbered 0 to 4. Switch holds the record type mnemonic
             ' written after /type; for example, "Mail Exchange (MX)" writes MX.
             .ComboBoxItems.Count = 5
@@ -584,7 +584,7 @@ Module DNSCMDEnumRecords
             .Index = 4
             .DisplayName = "Include Authoritative Data"
             .Switch = "/authority"
-            .InputControlType = MyInputControlType.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             ' The group 2 colour gathers the three include-data checkboxes (/authority, /glue,
             ' /additional) at positions 8 to 10.
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -595,7 +595,7 @@ Module DNSCMDEnumRecords
             .Index = 5
             .DisplayName = "Include Glue Data"
             .Switch = "/glue"
-            .InputControlType = MyInputControlType.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 9
         End With
@@ -604,7 +604,7 @@ Module DNSCMDEnumRecords
             .Index = 6
             .DisplayName = "Include All Additional Record Data"
             .Switch = "/additional"
-            .InputControlType = MyInputControlType.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 10
         End With
@@ -613,7 +613,7 @@ Module DNSCMDEnumRecords
             .Index = 7
             .DisplayName = "List Only Specified Node Records"
             .Switch = "/node"
-            .InputControlType = MyInputControlType.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             ' The group 3 colour gathers the node scope options (/node, /child, /startchild) at
             ' positions 11 to 13.
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -624,7 +624,7 @@ Module DNSCMDEnumRecords
             .Index = 8
             .DisplayName = "List Only Records Of Children Of Specified Node"
             .Switch = "/child"
-            .InputControlType = MyInputControlType.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 12
         End With
@@ -634,7 +634,7 @@ Module DNSCMDEnumRecords
             .DisplayName = "Start Listing After Child"
             .Switch = "/startchild"
             ' This is a text box, so the child name typed here follows /startchild in the command.
-            .InputControlType = MyInputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 13
         End With
@@ -643,7 +643,7 @@ Module DNSCMDEnumRecords
             .Index = 10
             .DisplayName = "Continue Enumeration Until End Of Records"
             .Switch = "/continue"
-            .InputControlType = MyInputControlType.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             ' /continue and /detail return to the group 1 colour and sit after the scope options,
             ' just before help.
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -654,7 +654,7 @@ Module DNSCMDEnumRecords
             .Index = 11
             .DisplayName = "Print Detailed Record Node Information"
             .Switch = "/detail"
-            .InputControlType = MyInputControlType.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 15
         End With

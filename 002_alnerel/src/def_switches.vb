@@ -43,7 +43,7 @@ Module Mode_TypematicRate
       ' Rate and delay each name the other in their DependencyPolicies. Changing either switch
       ' text means changing the other item's policy string too.
       .DependencyPolicies = "delay=^3~0"
-      .InputControlType = MyInputControlType.TextBox
+      .InputControlType = InputControlTypeEnum.TextBox
       .AutoQuote = True
       ' The typed value is joined onto the switch text ("rate=") rather than set apart from it.
       .ConcatenateTextValueToPrevText = True
@@ -63,7 +63,7 @@ Module Mode_TypematicRate
       .DisplayName = "time that will elapse after pressing and holding down a key before character output repeats"
       .Switch = "delay="
       .DependencyPolicies = "rate=^3~0"
-      .InputControlType = MyInputControlType.TextBox
+      .InputControlType = InputControlTypeEnum.TextBox
       .AutoQuote = True
       .ConcatenateTextValueToPrevText = True
       .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -251,7 +251,7 @@ Module MSIExec
       ' /uninstall, /f) and the property item each list all the others. A new main action has to
       ' be added to every one of these lists.
       .ExclusiveList = "/a-/j-/x-/update-/uninstall-/f-Set Public Property (Property = Property Value)-"
-      .InputControlType = MyInputControlType.TextBox
+      .InputControlType = InputControlTypeEnum.TextBox
       .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
       .AutoQuote = True
       .FileFilterString = "Windows Installer package files (*.msi)|*.msi"
@@ -269,7 +269,7 @@ Module MSIExec
       .DisplayName = "Administrative install (Install product on the network)"
       .Switch = "/a"
       .ExclusiveList = "/i-/j-/x-/update-/uninstall-/f-Set Public Property (Property = Property Value)-"
-      .InputControlType = MyInputControlType.TextBox
+      .InputControlType = InputControlTypeEnum.TextBox
       .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
       .AutoQuote = True
       .FileFilterString = "Windows Installer package files (*.msi)|*.msi"
@@ -287,7 +287,7 @@ Module MSIExec
       .DisplayName = "Advertise product"
       .Switch = "/j"
       .ExclusiveList = "/i-/a-/x-/update-/uninstall-/f-Set Public Property (Property = Property Value)-"
-      .InputControlType = MyInputControlType.ComboBox
+      .InputControlType = InputControlTypeEnum.ComboBox
       .AutoQuote = True
       ' Every combo list starts with IncrementComboIndex(True, True). Each entry then takes its
       ' index from IncrementComboIndex(False, False), evaluated in call order.
@@ -311,7 +311,7 @@ Module MSIExec
       .Index = index
       .DisplayName = "Product.msi file"
       .DependencyPolicies = "/j^1~2"
-      .InputControlType = MyInputControlType.TextBox
+      .InputControlType = InputControlTypeEnum.TextBox
       .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
       .IsRequired = True
       .AutoQuote = True
@@ -331,7 +331,7 @@ Module MSIExec
       .Switch = "/t"
       ' /t and /g carry the same dependency on /j as the package path above.
       .DependencyPolicies = "/j^1~2"
-      .InputControlType = MyInputControlType.TextBox
+      .InputControlType = InputControlTypeEnum.TextBox
       .AutoQuote = True
       .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
       .SyntaxPosition = currentSyntaxBarrierPosition
@@ -347,7 +347,7 @@ Module MSIExec
       .DisplayName = "Language ID"
       .Switch = "/g"
       .DependencyPolicies = "/j^1~2"
-      .InputControlType = MyInputControlType.TextBox
+      .InputControlType = InputControlTypeEnum.TextBox
       .AutoQuote = True
       .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
       .SyntaxPosition = currentSyntaxBarrierPosition
@@ -363,7 +363,7 @@ Module MSIExec
       .DisplayName = "Uninstall product"
       .Switch = "/x"
       .ExclusiveList = "/i-/a-/j-/update-/uninstall-/f-Set Public Property (Property = Property Value)-"
-      .InputControlType = MyInputControlType.TextBox
+      .InputControlType = InputControlTypeEnum.TextBox
       .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
       .AutoQuote = True
       .FileFilterString = "Windows Installer package files (*.msi)|*.msi"
@@ -381,7 +381,7 @@ Module MSIExec
       .DisplayName = "Quiet mode (no user interaction)"
       .Switch = "/quiet"
       ' A check box with no value, so only the switch itself is emitted and no quoting is set.
-      .InputControlType = MyInputControlType.CheckBox
+      .InputControlType = InputControlTypeEnum.CheckBox
       .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
       .SyntaxPosition = currentSyntaxBarrierPosition
     End With
@@ -395,7 +395,7 @@ Module MSIExec
       .Index = index
       .DisplayName = "Unattended mode (progress bar only)"
       .Switch = "/passive"
-      .InputControlType = MyInputControlType.CheckBox
+      .InputControlType = InputControlTypeEnum.CheckBox
       .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
       .SyntaxPosition = currentSyntaxBarrierPosition
     End With
@@ -409,7 +409,7 @@ Module MSIExec
       .Index = index
       .DisplayName = "user interface level"
       .Switch = "/q"
-      .InputControlType = MyInputControlType.ComboBox
+      .InputControlType = InputControlTypeEnum.ComboBox
       .AutoQuote = True
       IncrementComboIndex(True, True)
       SetComboBoxData(.ComboBoxItems, "No UI", "n", IncrementComboIndex(False, False))
@@ -432,7 +432,7 @@ Module MSIExec
       ' This item has no switch of its own. Each combo value is a complete switch, so the chosen
       ' value is coloured like a switch.
       .ForceTextValueColorToSwitchColor = True
-      .InputControlType = MyInputControlType.ComboBox
+      .InputControlType = InputControlTypeEnum.ComboBox
       .AutoQuote = True
       IncrementComboIndex(True, True)
       SetComboBoxData(.ComboBoxItems, "Do not restart after the installation is complete", "/norestart", IncrementComboIndex(False, False))
@@ -454,7 +454,7 @@ Module MSIExec
       .ForceTextValueColorToSwitchColor = True
       ' Several flag letters can be ticked. They are joined onto "/l" instead of being chosen one
       ' at a time.
-      .InputControlType = MyInputControlType.TextControlAndCheckBoxes
+      .InputControlType = InputControlTypeEnum.ComboBox
       .AutoQuote = True
       IncrementComboIndex(True, True)
       SetComboBoxData(.ComboBoxItems, "Status messages", "i", IncrementComboIndex(False, False))
@@ -487,7 +487,7 @@ Module MSIExec
       .DisplayName = "Log File"
       ' The log file path depends on /l. It uses a save dialog because the file may not exist yet.
       .DependencyPolicies = "/l^1~2"
-      .InputControlType = MyInputControlType.TextBox
+      .InputControlType = InputControlTypeEnum.TextBox
       .BrowseDialogType = BrowseDialogTypeStruct.FileSave
       .IsRequired = True
       .AutoQuote = True
@@ -505,7 +505,7 @@ Module MSIExec
       .DisplayName = "Apply update(s)"
       .Switch = "/update"
       .ExclusiveList = "/i-/a-/j-/x-/uninstall-/f-Set Public Property (Property = Property Value)-"
-      .InputControlType = MyInputControlType.TextBox
+      .InputControlType = InputControlTypeEnum.TextBox
       .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
       .AutoQuote = True
       .FileFilterString = "msp files (*.msp)|*.msp"
@@ -523,7 +523,7 @@ Module MSIExec
       .DisplayName = "Remove update(s)"
       .Switch = "/uninstall"
       .ExclusiveList = "/i-/a-/j-/x-/update-/f-Set Public Property (Property = Property Value)-"
-      .InputControlType = MyInputControlType.TextBox
+      .InputControlType = InputControlTypeEnum.TextBox
       .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
       .AutoQuote = True
       .FileFilterString = "msp files (*.msp)|*.msp"
@@ -542,7 +542,7 @@ Module MSIExec
       .Switch = "/package "
       ' Shown only together with /uninstall. The package path is required there.
       .DependencyPolicies = "/uninstall^1~2"
-      .InputControlType = MyInputControlType.TextBox
+      .InputControlType = InputControlTypeEnum.TextBox
       .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
       .IsRequired = True
       .AutoQuote = True
@@ -563,7 +563,7 @@ Module MSIExec
       .ForceTextValueColorToSwitchColor = True
       ' This list omits "/f" itself and names the other six actions plus the property item.
       .ExclusiveList = "/i-/a-/j-/x-/update-/uninstall-Set Public Property (Property = Property Value)-"
-      .InputControlType = MyInputControlType.TextControlAndCheckBoxes
+      .InputControlType = InputControlTypeEnum.ComboBox
       .AutoQuote = True
       IncrementComboIndex(True, True)
       SetComboBoxData(.ComboBoxItems, "only if file is missing", "p", IncrementComboIndex(False, False))
@@ -592,7 +592,7 @@ Module MSIExec
       ' The argument of /f accepts a package path or a product code, so the file filter only helps
       ' with the first.
       .DependencyPolicies = "/f^1~2"
-      .InputControlType = MyInputControlType.TextBox
+      .InputControlType = InputControlTypeEnum.TextBox
       .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
       .IsRequired = True
       .AutoQuote = True
@@ -612,7 +612,7 @@ Module MSIExec
       ' editing all eight lists.
       .DisplayName = "Set Public Property (Property = Property Value)"
       .ExclusiveList = "/i-/a-/j-/x-/update-/uninstall-/f-"
-      .InputControlType = MyInputControlType.TextBox
+      .InputControlType = InputControlTypeEnum.TextBox
       .AutoQuote = True
       .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
       .SyntaxPosition = currentSyntaxBarrierPosition

@@ -59,7 +59,7 @@ Module DriverQuery
         currentItem.Index = pos
         currentItem.DisplayName = "Password"
         currentItem.Switch = "/p"
-        currentItem.InputControlType = InputControlTypeEnum.PasswordBox
+        currentItem.InputControlType = InputControlTypeEnum.TextBox
         ' The policy names /u, so Password is tied to the user entry, which is itself tied to /s.
         currentItem.DependencyPolicies = "/u^14~24"
         currentItem.IsPassword = True

@@ -26,7 +26,7 @@ Module TaskKill
         ItemIndex += 1 : SyntaxPosition += 1 : HelpMyCommandItem.Index = ItemIndex
         HelpMyCommandItem.DisplayName = "System"
         HelpMyCommandItem.Switch = "/S"
-        HelpMyCommandItem.InputControlType = ControlType_TextBox
+        HelpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         HelpMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         HelpMyCommandItem.SyntaxPosition = SyntaxPosition
         InitializeTaskKillData.Item(ItemIndex) = HelpMyCommandItem
@@ -35,7 +35,7 @@ Module TaskKill
         ItemIndex += 1 : SyntaxPosition += 1 : HelpMyCommandItem.Index = ItemIndex
         HelpMyCommandItem.DisplayName = "User Name"
         HelpMyCommandItem.Switch = "/U"
-        HelpMyCommandItem.InputControlType = ControlType_TextBox
+        HelpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         HelpMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         HelpMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         HelpMyCommandItem.SyntaxPosition = SyntaxPosition
@@ -46,7 +46,7 @@ Module TaskKill
         HelpMyCommandItem.DisplayName = "Password"
         HelpMyCommandItem.IsPassword = True
         HelpMyCommandItem.Switch = "/P"
-        HelpMyCommandItem.InputControlType = ControlType_TextBox
+        HelpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         HelpMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         HelpMyCommandItem.SyntaxPosition = SyntaxPosition
         InitializeTaskKillData.Item(ItemIndex) = HelpMyCommandItem
@@ -55,7 +55,7 @@ Module TaskKill
         ItemIndex += 1 : SyntaxPosition += 1 : HelpMyCommandItem.Index = ItemIndex
         HelpMyCommandItem.DisplayName = "Forcefully Terminate Process(es)"
         HelpMyCommandItem.Switch = "/F"
-        HelpMyCommandItem.InputControlType = ControlType_CheckBox
+        HelpMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         HelpMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         HelpMyCommandItem.SyntaxPosition = SyntaxPosition
         InitializeTaskKillData.Item(ItemIndex) = HelpMyCommandItem
@@ -65,7 +65,7 @@ Module TaskKill
         HelpMyCommandItem.DisplayName = "Filter"
         HelpMyCommandItem.Switch = "/FI"
         HelpMyCommandItem.AlwaysQuote = True
-        HelpMyCommandItem.InputControlType = ControlType_TextBox
+        HelpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         HelpMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         HelpMyCommandItem.SyntaxPosition = SyntaxPosition
         InitializeTaskKillData.Item(ItemIndex) = HelpMyCommandItem
@@ -76,7 +76,7 @@ Module TaskKill
         HelpMyCommandItem.Switch = "/PID"
         ' /PID and /IM each list the other, so choosing either one excludes the other.
         HelpMyCommandItem.ExclusiveList = "-/IM-"
-        HelpMyCommandItem.InputControlType = ControlType_TextBox
+        HelpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         HelpMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         HelpMyCommandItem.SyntaxPosition = SyntaxPosition
         InitializeTaskKillData.Item(ItemIndex) = HelpMyCommandItem
@@ -86,7 +86,7 @@ Module TaskKill
         HelpMyCommandItem.DisplayName = "Image Name"
         HelpMyCommandItem.Switch = "/IM"
         HelpMyCommandItem.ExclusiveList = "-/PID-"
-        HelpMyCommandItem.InputControlType = ControlType_TextBox
+        HelpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         HelpMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         HelpMyCommandItem.SyntaxPosition = SyntaxPosition
         InitializeTaskKillData.Item(ItemIndex) = HelpMyCommandItem
@@ -95,7 +95,7 @@ Module TaskKill
         ItemIndex += 1 : SyntaxPosition += 1 : HelpMyCommandItem.Index = ItemIndex
         HelpMyCommandItem.DisplayName = "Tree Kill"
         HelpMyCommandItem.Switch = "/T"
-        HelpMyCommandItem.InputControlType = ControlType_CheckBox
+        HelpMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         HelpMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         HelpMyCommandItem.SyntaxPosition = SyntaxPosition
         InitializeTaskKillData.Item(ItemIndex) = HelpMyCommandItem
@@ -144,7 +144,7 @@ Module TaskList
         ItemIndex += 1 : SyntaxPosition += 1 : HelpMyCommandItem.Index = ItemIndex
         HelpMyCommandItem.DisplayName = "System"
         HelpMyCommandItem.Switch = "/S"
-        HelpMyCommandItem.InputControlType = ControlType_TextBox
+        HelpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         HelpMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         HelpMyCommandItem.SyntaxPosition = SyntaxPosition
         InitializeTaskListData.Item(ItemIndex) = HelpMyCommandItem
@@ -153,7 +153,7 @@ Module TaskList
         ItemIndex += 1 : SyntaxPosition += 1 : HelpMyCommandItem.Index = ItemIndex
         HelpMyCommandItem.DisplayName = "User Name"
         HelpMyCommandItem.Switch = "/U"
-        HelpMyCommandItem.InputControlType = ControlType_TextBox
+        HelpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         HelpMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         HelpMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         HelpMyCommandItem.SyntaxPosition = SyntaxPosition
@@ -164,7 +164,7 @@ Module TaskList
         HelpMyCommandItem.DisplayName = "Password"
         HelpMyCommandItem.IsPassword = True
         HelpMyCommandItem.Switch = "/P"
-        HelpMyCommandItem.InputControlType = ControlType_TextBox
+        HelpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         HelpMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         HelpMyCommandItem.SyntaxPosition = SyntaxPosition
         InitializeTaskListData.Item(ItemIndex) = HelpMyCommandItem
@@ -176,7 +176,7 @@ Module TaskList
         ' /M, /SVC and /V are mutually exclusive. Each one lists the other two, and all three
         ' lists must be kept in step.
         HelpMyCommandItem.ExclusiveList = "/V-/SVC-"
-        HelpMyCommandItem.InputControlType = ControlType_TextBox
+        HelpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         HelpMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         HelpMyCommandItem.SyntaxPosition = SyntaxPosition
         InitializeTaskListData.Item(ItemIndex) = HelpMyCommandItem
@@ -186,7 +186,7 @@ Module TaskList
         HelpMyCommandItem.DisplayName = "Display Services In Each Process"
         HelpMyCommandItem.Switch = "/SVC"
         HelpMyCommandItem.ExclusiveList = "/M-/V-"
-        HelpMyCommandItem.InputControlType = ControlType_CheckBox
+        HelpMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         HelpMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         HelpMyCommandItem.SyntaxPosition = SyntaxPosition
         InitializeTaskListData.Item(ItemIndex) = HelpMyCommandItem
@@ -196,7 +196,7 @@ Module TaskList
         HelpMyCommandItem.DisplayName = "Display Verbose Information"
         HelpMyCommandItem.Switch = "/V"
         HelpMyCommandItem.ExclusiveList = "/M-/SVC-"
-        HelpMyCommandItem.InputControlType = ControlType_CheckBox
+        HelpMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         HelpMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         HelpMyCommandItem.SyntaxPosition = SyntaxPosition
         InitializeTaskListData.Item(ItemIndex) = HelpMyCommandItem
@@ -206,7 +206,7 @@ Module TaskList
         HelpMyCommandItem.DisplayName = "Filter"
         HelpMyCommandItem.Switch = "/FI"
         HelpMyCommandItem.AlwaysQuote = True
-        HelpMyCommandItem.InputControlType = ControlType_TextBox
+        HelpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         HelpMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         HelpMyCommandItem.SyntaxPosition = SyntaxPosition
         InitializeTaskListData.Item(ItemIndex) = HelpMyCommandItem
@@ -229,7 +229,7 @@ Module TaskList
         HelpMyCommandItem.ComboBoxItems.Item(2).DisplayName = "CSV"
         HelpMyCommandItem.ComboBoxItems.Item(2).Switch = "CSV"
 
-        HelpMyCommandItem.InputControlType = ControlType_ComboBox
+        HelpMyCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         HelpMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         HelpMyCommandItem.SyntaxPosition = SyntaxPosition
         InitializeTaskListData.Item(ItemIndex) = HelpMyCommandItem
@@ -238,7 +238,7 @@ Module TaskList
         ItemIndex += 1 : SyntaxPosition += 1 : HelpMyCommandItem.Index = ItemIndex
         HelpMyCommandItem.DisplayName = "No Column Header"
         HelpMyCommandItem.Switch = "/NH"
-        HelpMyCommandItem.InputControlType = ControlType_CheckBox
+        HelpMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         HelpMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         HelpMyCommandItem.SyntaxPosition = SyntaxPosition
         InitializeTaskListData.Item(ItemIndex) = HelpMyCommandItem
@@ -286,7 +286,7 @@ Module CACLS
             ' The file name has no switch. Position 2 puts it first, the same start the other tool
             ' lists use.
             TMCI.Index = 0 : TMCI.DisplayName = "File Name"
-            TMCI.InputControlType = ControlType_TextBox
+            TMCI.InputControlType = InputControlTypeEnum.TextBox
             TMCI.AutoQuote = True
             TMCI.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             TMCI.IsRequired = True
@@ -297,7 +297,7 @@ Module CACLS
             TMCI = Nothing
             TMCI.Index = 1 : TMCI.DisplayName = "Change Current Directory & All Sub-directories"
             TMCI.Switch = "/T"
-            TMCI.InputControlType = ControlType_CheckBox
+            TMCI.InputControlType = InputControlTypeEnum.CheckBox
             TMCI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             TMCI.SyntaxPosition = 3
             .Item(1) = TMCI
@@ -305,7 +305,7 @@ Module CACLS
             TMCI = Nothing
             TMCI.Index = 2 : TMCI.DisplayName = "Edit Instead Of Replace"
             TMCI.Switch = "/E"
-            TMCI.InputControlType = ControlType_CheckBox
+            TMCI.InputControlType = InputControlTypeEnum.CheckBox
             TMCI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             TMCI.SyntaxPosition = 4
             .Item(2) = TMCI
@@ -313,7 +313,7 @@ Module CACLS
             TMCI = Nothing
             TMCI.Index = 3 : TMCI.DisplayName = "Continue On Access Denied"
             TMCI.Switch = "/C"
-            TMCI.InputControlType = ControlType_CheckBox
+            TMCI.InputControlType = InputControlTypeEnum.CheckBox
             TMCI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             TMCI.SyntaxPosition = 5
             .Item(3) = TMCI
@@ -323,7 +323,7 @@ Module CACLS
             ' combined freely.
             TMCI.Index = 4 : TMCI.DisplayName = "Grant Access Rights To User"
             TMCI.Switch = "/G"
-            TMCI.InputControlType = ControlType_TextBox
+            TMCI.InputControlType = InputControlTypeEnum.TextBox
             TMCI.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             TMCI.SyntaxPosition = 6
             .Item(4) = TMCI
@@ -331,7 +331,7 @@ Module CACLS
             TMCI = Nothing
             TMCI.Index = 5 : TMCI.DisplayName = "Revoke Access Rights Of User(s)"
             TMCI.Switch = "/R"
-            TMCI.InputControlType = ControlType_TextBox
+            TMCI.InputControlType = InputControlTypeEnum.TextBox
             TMCI.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             TMCI.SyntaxPosition = 7
             .Item(5) = TMCI
@@ -339,7 +339,7 @@ Module CACLS
             TMCI = Nothing
             TMCI.Index = 6 : TMCI.DisplayName = "Replace Access Rights Of User(s)"
             TMCI.Switch = "/P"
-            TMCI.InputControlType = ControlType_TextBox
+            TMCI.InputControlType = InputControlTypeEnum.TextBox
             TMCI.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             TMCI.SyntaxPosition = 8
             .Item(6) = TMCI
@@ -347,7 +347,7 @@ Module CACLS
             TMCI = Nothing
             TMCI.Index = 7 : TMCI.DisplayName = "Deny Access Rights To User(s)"
             TMCI.Switch = "/D"
-            TMCI.InputControlType = ControlType_TextBox
+            TMCI.InputControlType = InputControlTypeEnum.TextBox
             TMCI.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             TMCI.SyntaxPosition = 9
             .Item(7) = TMCI

@@ -25,7 +25,7 @@ Module DHCP_DHCP_Add_SecurityGroups
         ItemSnytaxCounter += 1
         Item.Index = ItemCounter
         Item.DisplayName = "Server"
-        Item.InputControlType = ControlTypeEnum.TextBox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         Item.SyntaxPosition = ItemSnytaxCounter
@@ -89,7 +89,7 @@ Module DHCP_DHCP_Add_Server
         ' Server DNS
         Item.Index = 0
         Item.DisplayName = "Server DNS"
-        Item.InputControlType = ControlTypeEnum.TextBox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -102,7 +102,7 @@ Module DHCP_DHCP_Add_Server
         Item = New MyCommandItem
         Item.Index = 1
         Item.DisplayName = "Server IP"
-        Item.InputControlType = ControlTypeEnum.TextBox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = 7
@@ -209,7 +209,7 @@ Module DHCP_DHCP_Delete_Server
         ' Server DNS
         Item.Index = 0
         Item.DisplayName = "Server DNS"
-        Item.InputControlType = ControlTypeEnum.TextBox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -222,7 +222,7 @@ Module DHCP_DHCP_Delete_Server
         Item = New MyCommandItem
         Item.Index = 1
         Item.DisplayName = "Server IP"
-        Item.InputControlType = ControlTypeEnum.TextBox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = 7
@@ -294,7 +294,7 @@ Module DHCP_DHCP_Server
         ' Server
         Item.Index = 0
         Item.DisplayName = "Server"
-        Item.InputControlType = ControlTypeEnum.TextBox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.Flag4 = True
         Item.AutoQuote = True
@@ -372,7 +372,7 @@ Module DHCP_Server_Backup
         ' The same group index 9 is used on the target server entries in Backup, Initiate Auth and
         ' Initiate Reconcile.
         Item.SharedValuesGroupIndex = 9
-        Item.InputControlType = ControlTypeEnum.TextBox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Fixed at 4 while the counter moves on to 5. Path therefore lands at 6 and Help at 7,
@@ -387,7 +387,7 @@ Module DHCP_Server_Backup
         ItemSnytaxCounter += 1
         Item.Index = ItemCounter
         Item.DisplayName = "Path"
-        Item.InputControlType = ControlTypeEnum.TextBox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         ' The browse dialog picks a folder, not a file.
         Item.BrowseDialogType = BrowseDialogTypeStruct.Folder
         Item.IsRequired = True
@@ -445,7 +445,7 @@ Module DHCP_Server_Initiate_Auth
         Item.DisplayName = "target server"
         ' Same shared group 9 as the other target server entries.
         Item.SharedValuesGroupIndex = 9
-        Item.InputControlType = ControlTypeEnum.TextBox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Fixed at 4 while the counter starts at 7 and moves to 8, so Help lands at 9.
@@ -500,7 +500,7 @@ Module DHCP_Server_Initiate_Reconcile
         Item.DisplayName = "target server"
         ' Same shared group 9 as the other target server entries.
         Item.SharedValuesGroupIndex = 9
-        Item.InputControlType = ControlTypeEnum.TextBox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Fixed at 4, so with the counter starting at 6, Fix inconsistencies lands at 8 and Help
@@ -517,7 +517,7 @@ Module DHCP_Server_Initiate_Reconcile
         Item.DisplayName = "Fix inconsistencies"
         Item.Switch = "fix"
         ' A CheckBox carrying the switch fix. Unlike the text entries, it sets no AutoQuote.
-        Item.InputControlType = ControlTypeEnum.CheckBox
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = ItemSnytaxCounter
         ReDim Preserve CurrentCollection.Item(ItemCounter)

@@ -20,7 +20,7 @@ Module DHCP_Server_MScope_add_ExcludeRange
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = InputType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Group 9 is used for the target server in all four range modules. Change them
             ' together, or a server typed in one branch stops carrying over.
             .SharedValuesGroupIndex = 9
@@ -36,7 +36,7 @@ Module DHCP_Server_MScope_add_ExcludeRange
             ' Group 75 links the scope value across the add and delete range branches in the same
             ' way.
             .SharedValuesGroupIndex = 75
-            .InputControlType = InputType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' The target server is optional, but the scope, start and end addresses are all
             ' required.
             .IsRequired = True
@@ -47,7 +47,7 @@ Module DHCP_Server_MScope_add_ExcludeRange
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2)
             .Index = 2
             .DisplayName = "Start IP Address"
-            .InputControlType = InputType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -56,7 +56,7 @@ Module DHCP_Server_MScope_add_ExcludeRange
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3)
             .Index = 3
             .DisplayName = "End IP Address"
-            .InputControlType = InputType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

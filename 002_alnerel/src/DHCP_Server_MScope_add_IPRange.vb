@@ -19,7 +19,7 @@ Module DHCP_Server_MScope_add_IPRange
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = InputType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Group 9 is shared by the target server in every range module. Keep the numbers equal
             ' so an entered server stays linked.
             .SharedValuesGroupIndex = 9
@@ -35,7 +35,7 @@ Module DHCP_Server_MScope_add_IPRange
             ' Group 75 is the scope group, and it is also used in the exclude-range and delete
             ' modules.
             .SharedValuesGroupIndex = 75
-            .InputControlType = InputType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' The scope and both addresses are required, while the target server above is not.
             .IsRequired = True
             .AutoQuote = True
@@ -45,7 +45,7 @@ Module DHCP_Server_MScope_add_IPRange
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2)
             .Index = 2
             .DisplayName = "Start IP Address"
-            .InputControlType = InputType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -54,7 +54,7 @@ Module DHCP_Server_MScope_add_IPRange
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3)
             .Index = 3
             .DisplayName = "End IP Address"
-            .InputControlType = InputType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -20,7 +20,7 @@ Module DHCP_Server_MScope_delete_ExcludeRange
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = InputType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Group 9 matches the target server in the add modules, so the same server value
             ' serves both adding and deleting.
             .SharedValuesGroupIndex = 9
@@ -35,7 +35,7 @@ Module DHCP_Server_MScope_delete_ExcludeRange
             .DisplayName = "Target multicast scope"
             ' Group 75 ties this scope field to the scope fields of the add modules.
             .SharedValuesGroupIndex = 75
-            .InputControlType = InputType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Only the target server is optional. The scope and the two addresses are marked
             ' required.
             .IsRequired = True
@@ -46,7 +46,7 @@ Module DHCP_Server_MScope_delete_ExcludeRange
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2)
             .Index = 2
             .DisplayName = "Start IP Address"
-            .InputControlType = InputType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -55,7 +55,7 @@ Module DHCP_Server_MScope_delete_ExcludeRange
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3)
             .Index = 3
             .DisplayName = "End IP Address"
-            .InputControlType = InputType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -17,7 +17,7 @@ Module DHCP_Server_MScope_delete_IPRange
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = InputType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Group 9 is the same target-server group used by the add and exclude-range modules.
             ' Changing it here alone would unlink this field.
             .SharedValuesGroupIndex = 9
@@ -32,7 +32,7 @@ Module DHCP_Server_MScope_delete_IPRange
             .DisplayName = "Target multicast scope"
             ' Group 75 is shared with every other multicast range module's scope field.
             .SharedValuesGroupIndex = 75
-            .InputControlType = InputType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' The scope, start and end addresses are required, while the target server is
             ' optional.
             .IsRequired = True
@@ -43,7 +43,7 @@ Module DHCP_Server_MScope_delete_IPRange
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2)
             .Index = 2
             .DisplayName = "Start IP Address"
-            .InputControlType = InputType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -52,7 +52,7 @@ Module DHCP_Server_MScope_delete_IPRange
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3)
             .Index = 3
             .DisplayName = "End IP Address"
-            .InputControlType = InputType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

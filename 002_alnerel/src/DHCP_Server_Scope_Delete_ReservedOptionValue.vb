@@ -21,7 +21,7 @@ Module DHCP_Server_Scope_Delete_ReservedOptionValue
             ' On every item, Index is kept equal to the item's array position.
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = InputControlTypeEnum.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Group 9 is also used for the target server in the Dump and Reconcile items, so keep
             ' the number the same in all of them.
             .SharedValuesGroupIndex = 9
@@ -35,7 +35,7 @@ Module DHCP_Server_Scope_Delete_ReservedOptionValue
             .DisplayName = "Target scope"
             ' Group 76 is likewise shared by every target scope item.
             .SharedValuesGroupIndex = 76
-            .InputControlType = InputControlTypeEnum.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
 
             .AutoQuote = True
@@ -46,7 +46,7 @@ Module DHCP_Server_Scope_Delete_ReservedOptionValue
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(1).SubCommandsCollection.Item(5).SubCommandsCollection.Item(2)
             .Index = 2
             .DisplayName = "Reserved IP"
-            .InputControlType = InputControlTypeEnum.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -56,7 +56,7 @@ Module DHCP_Server_Scope_Delete_ReservedOptionValue
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(1).SubCommandsCollection.Item(5).SubCommandsCollection.Item(3)
             .Index = 3
             .DisplayName = "Option Code"
-            .InputControlType = InputControlTypeEnum.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -67,7 +67,7 @@ Module DHCP_Server_Scope_Delete_ReservedOptionValue
             .Index = 4
             .DisplayName = "User Name"
             .Switch = "user="
-            .InputControlType = InputControlTypeEnum.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' The user= switch and its value are joined to the preceding text rather than added as
             ' a separate piece; the vendor= item below does the same.
             .ConcatenateTextValueToPrevText = True
@@ -80,7 +80,7 @@ Module DHCP_Server_Scope_Delete_ReservedOptionValue
             .Index = 5
             .DisplayName = "Vendor Name"
             .Switch = "vendor="
-            .InputControlType = InputControlTypeEnum.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .ConcatenateTextValueToPrevText = True
             .SyntaxPosition = 12

@@ -16,7 +16,7 @@ Module DHCP_Server_Scope_Dump
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(2).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = InputControlTypeEnum.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Server group 9 and scope group 76 match the Delete and Reconcile items, and so do
             ' positions 4 and 6.
             .SharedValuesGroupIndex = 9
@@ -29,7 +29,7 @@ Module DHCP_Server_Scope_Dump
             .Index = 1
             .DisplayName = "Target scope"
             .SharedValuesGroupIndex = 76
-            .InputControlType = InputControlTypeEnum.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -42,7 +42,7 @@ Module DHCP_Server_Scope_Dump
             ' The switch is the shell's output redirection. Its trailing space separates the
             ' operator from the file path, which is chosen through a save dialog.
             .Switch = "> "
-            .InputControlType = InputControlTypeEnum.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.FileSave
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -36,7 +36,7 @@ Module DHCP_Server_Scope_Initiate
                 .Index = 0
                 .DisplayName = "target server"
                 .SharedValuesGroupIndex = 9
-                .InputControlType = InputControlTypeEnum.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
             End With
@@ -44,7 +44,7 @@ Module DHCP_Server_Scope_Initiate
                 .Index = 1
                 .DisplayName = "target scope"
                 .SharedValuesGroupIndex = 76
-                .InputControlType = InputControlTypeEnum.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6
@@ -54,7 +54,7 @@ Module DHCP_Server_Scope_Initiate
                 .DisplayName = "Fix"
                 .Switch = "fix"
                 ' Checkbox input means this parameter is a switch with no typed value.
-                .InputControlType = InputControlTypeEnum.Checkbox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 9
             End With

@@ -20,7 +20,7 @@ Module DHCP_Server_Scope_Set_Comment
         ' inserted or moved.
         cmditm.Index = 0
         cmditm.DisplayName = "Target server"
-        cmditm.InputControlType = INPUT_CONTROL_TYPE._TEXTBOX
+        cmditm.InputControlType = InputControlTypeEnum.TextBox
         ' This is the same shared group used by the server field in the other scope set builders.
         cmditm.SharedValuesGroupIndex = SHARED_VALUES_GROUP_INDEX._TARGET_SERVER_SAVEDVALUE
         cmditm.AutoQuote = True
@@ -30,12 +30,12 @@ Module DHCP_Server_Scope_Set_Comment
         'add it
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0) = cmditm
         ' The scope is required, while the server field above is not.
-        cmditm = New MyCommandItem() With {.Index = 1, .DisplayName = "Target scope", .SharedValuesGroupIndex = SHARED_VALUES_GROUP_INDEX._TARGET_SCOPE_SAVEDVALUE, .InputControlType = INPUT_CONTROL_TYPE._TEXTBOX,
+        cmditm = New MyCommandItem() With {.Index = 1, .DisplayName = "Target scope", .SharedValuesGroupIndex = SHARED_VALUES_GROUP_INDEX._TARGET_SCOPE_SAVEDVALUE, .InputControlType = InputControlTypeEnum.TextBox,
              .IsRequired = True, .AutoQuote = True, .PermanentBgColor = globalItemGroup_1_BackgroundColoR_, .SyntaxPosition = 6}
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1) = cmditm
         ' Unlike the new name in the name builder, the comment is not marked required, so it may
         ' stay empty.
-        cmditm = New MyCommandItem() With {.Index = 2, .DisplayName = "New Comment", .InputControlType = INPUT_CONTROL_TYPE._TEXTBOX,
+        cmditm = New MyCommandItem() With {.Index = 2, .DisplayName = "New Comment", .InputControlType = InputControlTypeEnum.TextBox,
              .AutoQuote = True, .PermanentBgColor = globalItemGroup_1_BackgroundColoR_, .SyntaxPosition = 9}
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2) = cmditm
         'help

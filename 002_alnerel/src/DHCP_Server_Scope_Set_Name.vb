@@ -18,7 +18,7 @@ Module DHCP_Server_Scope_Set_Name
         ' Index matches the slot number used in the assignment below.
         cmditm.Index = 0
         cmditm.DisplayName = "Target server"
-        cmditm.InputControlType = INPUT_CONTROL_TYPE._TEXTBOX
+        cmditm.InputControlType = InputControlTypeEnum.TextBox
         cmditm.SharedValuesGroupIndex = SHARED_VALUES_GROUP_INDEX._TARGET_SERVER_SAVEDVALUE
         cmditm.AutoQuote = True
         cmditm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -26,12 +26,12 @@ Module DHCP_Server_Scope_Set_Name
         'add it
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0) = cmditm
         ' Shares the saved scope group with the other scope set builders.
-        cmditm = New MyCommandItem() With {.Index = 1, .DisplayName = "Target scope", .SharedValuesGroupIndex = SHARED_VALUES_GROUP_INDEX._TARGET_SCOPE_SAVEDVALUE, .InputControlType = INPUT_CONTROL_TYPE._TEXTBOX,
+        cmditm = New MyCommandItem() With {.Index = 1, .DisplayName = "Target scope", .SharedValuesGroupIndex = SHARED_VALUES_GROUP_INDEX._TARGET_SCOPE_SAVEDVALUE, .InputControlType = InputControlTypeEnum.TextBox,
              .IsRequired = True, .AutoQuote = True, .PermanentBgColor = globalItemGroup_1_BackgroundColoR_, .SyntaxPosition = 6}
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1) = cmditm
         ' Both the scope and the new name are required. The server is the only optional input
         ' here.
-        cmditm = New MyCommandItem() With {.Index = 2, .DisplayName = "New Name", .InputControlType = INPUT_CONTROL_TYPE._TEXTBOX,
+        cmditm = New MyCommandItem() With {.Index = 2, .DisplayName = "New Name", .InputControlType = InputControlTypeEnum.TextBox,
              .IsRequired = True, .AutoQuote = True, .PermanentBgColor = globalItemGroup_1_BackgroundColoR_, .SyntaxPosition = 9}
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2) = cmditm
         'help

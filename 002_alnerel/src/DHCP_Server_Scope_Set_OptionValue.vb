@@ -17,7 +17,7 @@ Module DHCP_Server_Scope_Set_OptionValue
         cmditm = New MyCommandItem()
         cmditm.Index = 0
         cmditm.DisplayName = "Target server"
-        cmditm.InputControlType = INPUT_CONTROL_TYPE._TEXTBOX
+        cmditm.InputControlType = InputControlTypeEnum.TextBox
         cmditm.SharedValuesGroupIndex = SHARED_VALUES_GROUP_INDEX._TARGET_SERVER_SAVEDVALUE
         cmditm.AutoQuote = True
         cmditm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -25,15 +25,15 @@ Module DHCP_Server_Scope_Set_OptionValue
         'add it
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(2).SubCommandsCollection.Item(0) = cmditm
         ' Same shared scope group and required flag as in the comment and name builders.
-        cmditm = New MyCommandItem() With {.Index = 1, .DisplayName = "Target scope", .SharedValuesGroupIndex = SHARED_VALUES_GROUP_INDEX._TARGET_SCOPE_SAVEDVALUE, .InputControlType = INPUT_CONTROL_TYPE._TEXTBOX,
+        cmditm = New MyCommandItem() With {.Index = 1, .DisplayName = "Target scope", .SharedValuesGroupIndex = SHARED_VALUES_GROUP_INDEX._TARGET_SCOPE_SAVEDVALUE, .InputControlType = InputControlTypeEnum.TextBox,
              .IsRequired = True, .AutoQuote = True, .PermanentBgColor = globalItemGroup_1_BackgroundColoR_, .SyntaxPosition = 6}
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(2).SubCommandsCollection.Item(1) = cmditm
-        cmditm = New MyCommandItem() With {.Index = 2, .DisplayName = "Option Code", .InputControlType = INPUT_CONTROL_TYPE._TEXTBOX,
+        cmditm = New MyCommandItem() With {.Index = 2, .DisplayName = "Option Code", .InputControlType = InputControlTypeEnum.TextBox,
              .IsRequired = True, .AutoQuote = True, .PermanentBgColor = globalItemGroup_1_BackgroundColoR_, .SyntaxPosition = 9}
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2) = cmditm
         ' The data type is a dropdown and, unlike the text fields, is not auto-quoted. Its colour
         ' and syntax position are set after the list is filled.
-        cmditm = New MyCommandItem() With {.Index = 3, .DisplayName = "Option Data Type", .InputControlType = INPUT_CONTROL_TYPE._DROPDOWN,
+        cmditm = New MyCommandItem() With {.Index = 3, .DisplayName = "Option Data Type", .InputControlType = InputControlTypeEnum.ComboBox,
             .IsRequired = True}
         ' Bound 4 gives five entries, 0 to 4, so the Count below must be 5. A new type needs both
         ' values raised.
@@ -62,16 +62,16 @@ Module DHCP_Server_Scope_Set_OptionValue
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(2).SubCommandsCollection.Item(3) = cmditm
         ' The user and vendor class fields are optional. They are the only ones here with
         ' ConcatenateTextValueToPrevText set, and their switch strings end in "=".
-        cmditm = New MyCommandItem() With {.Index = 4, .DisplayName = "User Class Name", .Switch = "user=", .InputControlType = INPUT_CONTROL_TYPE._TEXTBOX,
+        cmditm = New MyCommandItem() With {.Index = 4, .DisplayName = "User Class Name", .Switch = "user=", .InputControlType = InputControlTypeEnum.TextBox,
              .ConcatenateTextValueToPrevText = True, .AutoQuote = True, .SyntaxPosition = 11, .PermanentBgColor = globalItemGroup_2_BackgroundColoR_}
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4) = cmditm
-        cmditm = New MyCommandItem() With {.Index = 5, .DisplayName = "Vendor Class Name", .Switch = "vendor=", .InputControlType = INPUT_CONTROL_TYPE._TEXTBOX,
+        cmditm = New MyCommandItem() With {.Index = 5, .DisplayName = "Vendor Class Name", .Switch = "vendor=", .InputControlType = InputControlTypeEnum.TextBox,
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_, .ConcatenateTextValueToPrevText = True,
              .AutoQuote = True, .SyntaxPosition = 12}
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(2).SubCommandsCollection.Item(5) = cmditm
         ' The option value is required again. It shares the group 2 colour with the two class
         ' fields, so the last three inputs are coloured alike.
-        cmditm = New MyCommandItem() With {.Index = 6, .DisplayName = "Option Value", .InputControlType = INPUT_CONTROL_TYPE._TEXTBOX,
+        cmditm = New MyCommandItem() With {.Index = 6, .DisplayName = "Option Value", .InputControlType = InputControlTypeEnum.TextBox,
              .AutoQuote = True, .IsRequired = True, .SyntaxPosition = 13,
              .PermanentBgColor = globalItemGroup_2_BackgroundColoR_}
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6) = cmditm

@@ -17,28 +17,28 @@ Module DHCP_Server_Scope_Set_ReservedOptionValue
         cmditm = New MyCommandItem()
         cmditm.Index = 0
         cmditm.DisplayName = "Target server"
-        cmditm.InputControlType = INPUT_CONTROL_TYPE._TEXTBOX
+        cmditm.InputControlType = InputControlTypeEnum.TextBox
         cmditm.SharedValuesGroupIndex = SHARED_VALUES_GROUP_INDEX._TARGET_SERVER_SAVEDVALUE
         cmditm.AutoQuote = True
         cmditm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         cmditm.SyntaxPosition = 4
         'add it
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0) = cmditm
-        cmditm = New MyCommandItem() With {.Index = 1, .DisplayName = "Target scope", .SharedValuesGroupIndex = SHARED_VALUES_GROUP_INDEX._TARGET_SCOPE_SAVEDVALUE, .InputControlType = INPUT_CONTROL_TYPE._TEXTBOX,
+        cmditm = New MyCommandItem() With {.Index = 1, .DisplayName = "Target scope", .SharedValuesGroupIndex = SHARED_VALUES_GROUP_INDEX._TARGET_SCOPE_SAVEDVALUE, .InputControlType = InputControlTypeEnum.TextBox,
              .IsRequired = True, .AutoQuote = True, .PermanentBgColor = globalItemGroup_1_BackgroundColoR_, .SyntaxPosition = 6}
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(3).SubCommandsCollection.Item(1) = cmditm
         ' The reserved IP is inserted at slot 2. Every later field therefore sits one slot and one
         ' syntax position later than in the option value builder: option code at 10, data type at
         ' 11, and so on up to help at 15.
-        cmditm = New MyCommandItem() With {.Index = 2, .DisplayName = "Reserved IP", .InputControlType = INPUT_CONTROL_TYPE._TEXTBOX,
+        cmditm = New MyCommandItem() With {.Index = 2, .DisplayName = "Reserved IP", .InputControlType = InputControlTypeEnum.TextBox,
              .IsRequired = True, .AutoQuote = True, .PermanentBgColor = globalItemGroup_1_BackgroundColoR_, .SyntaxPosition = 9}
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(3).SubCommandsCollection.Item(2) = cmditm
-        cmditm = New MyCommandItem() With {.Index = 3, .DisplayName = "Option Code", .InputControlType = INPUT_CONTROL_TYPE._TEXTBOX,
+        cmditm = New MyCommandItem() With {.Index = 3, .DisplayName = "Option Code", .InputControlType = InputControlTypeEnum.TextBox,
              .IsRequired = True, .AutoQuote = True, .PermanentBgColor = globalItemGroup_1_BackgroundColoR_, .SyntaxPosition = 10}
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(3).SubCommandsCollection.Item(3) = cmditm
         ' This list repeats the option value builder's five data types entry for entry, with
         ' matching display and switch text.
-        cmditm = New MyCommandItem() With {.Index = 4, .DisplayName = "Option Data Type", .InputControlType = INPUT_CONTROL_TYPE._DROPDOWN,
+        cmditm = New MyCommandItem() With {.Index = 4, .DisplayName = "Option Data Type", .InputControlType = InputControlTypeEnum.ComboBox,
             .IsRequired = True}
         ' Bound 4 gives five entries, so the Count below must stay 5.
         ReDim cmditm.ComboBoxItems.Item(4)
@@ -63,16 +63,16 @@ Module DHCP_Server_Scope_Set_ReservedOptionValue
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(3).SubCommandsCollection.Item(4) = cmditm
         ' The user and vendor class fields stay optional and keep ConcatenateTextValueToPrevText.
         ' No other field in this list sets it.
-        cmditm = New MyCommandItem() With {.Index = 5, .DisplayName = "User Class Name", .Switch = "user=", .InputControlType = INPUT_CONTROL_TYPE._TEXTBOX,
+        cmditm = New MyCommandItem() With {.Index = 5, .DisplayName = "User Class Name", .Switch = "user=", .InputControlType = InputControlTypeEnum.TextBox,
              .ConcatenateTextValueToPrevText = True, .AutoQuote = True, .SyntaxPosition = 12, .PermanentBgColor = globalItemGroup_2_BackgroundColoR_}
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(3).SubCommandsCollection.Item(5) = cmditm
-        cmditm = New MyCommandItem() With {.Index = 6, .DisplayName = "Vendor Class Name", .Switch = "vendor=", .InputControlType = INPUT_CONTROL_TYPE._TEXTBOX,
+        cmditm = New MyCommandItem() With {.Index = 6, .DisplayName = "Vendor Class Name", .Switch = "vendor=", .InputControlType = InputControlTypeEnum.TextBox,
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_, .ConcatenateTextValueToPrevText = True,
              .AutoQuote = True, .SyntaxPosition = 13}
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(3).SubCommandsCollection.Item(6) = cmditm
         ' Required, like the scope, reserved IP, option code and data type. Only the server and
         ' the two class fields may be left empty.
-        cmditm = New MyCommandItem() With {.Index = 7, .DisplayName = "Reserved Option Value", .InputControlType = INPUT_CONTROL_TYPE._TEXTBOX,
+        cmditm = New MyCommandItem() With {.Index = 7, .DisplayName = "Reserved Option Value", .InputControlType = InputControlTypeEnum.TextBox,
              .AutoQuote = True, .IsRequired = True, .SyntaxPosition = 14,
              .PermanentBgColor = globalItemGroup_2_BackgroundColoR_}
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(3).SubCommandsCollection.Item(7) = cmditm

@@ -25,7 +25,7 @@ Module DHCP_Server_Scope_Show_Clients
                 With .Item(0)
                     .Index = 0
                     .DisplayName = "Target server"
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.ServeRIP
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -37,7 +37,7 @@ Module DHCP_Server_Scope_Show_Clients
                     .Index = 1
                     .DisplayName = "Target scope"
                     .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.LoadNetSharEDScopE
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .InputControlType = InputControlTypeEnum.TextBox
                     ' Only the scope is required; the server entry may be left empty.
                     .IsRequired = True
                     .AutoQuote = True
@@ -47,7 +47,7 @@ Module DHCP_Server_Scope_Show_Clients
                 With .Item(2)
                     .Index = 2
                     .DisplayName = "Output Detail"
-                    .InputControlType = InputControlTypE.ComboBoxList
+                    .InputControlType = InputControlTypeEnum.ComboBox
                     .AutoQuote = True
                     ' Two slots, 0 and 1, matching Count = 2 below.
                     ReDim .ComboBoxItems.Item(1)

@@ -23,7 +23,7 @@ Module DHCP_Server_Scope_Show_ClientsV5
                 With .Item(0)
                     .Index = 0
                     .DisplayName = "Target server"
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.ServeRIP
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -35,7 +35,7 @@ Module DHCP_Server_Scope_Show_ClientsV5
                     .Index = 1
                     .DisplayName = "Target scope"
                     .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.LoadNetSharEDScopE
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .InputControlType = InputControlTypeEnum.TextBox
                     ' The scope is the only required entry.
                     .IsRequired = True
                     .AutoQuote = True
@@ -45,7 +45,7 @@ Module DHCP_Server_Scope_Show_ClientsV5
                 With .Item(2)
                     .Index = 2
                     .DisplayName = "Output Detail"
-                    .InputControlType = InputControlTypE.ComboBoxList
+                    .InputControlType = InputControlTypeEnum.ComboBox
                     .AutoQuote = True
                     ' Upper bound 1 gives the two slots counted below.
                     ReDim .ComboBoxItems.Item(1)

@@ -24,7 +24,7 @@ Module DHCP_Server_Scope_Show_OptionValue
                 With .Item(0)
                     .Index = 0
                     .DisplayName = "Target server"
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.ServeRIP
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -35,7 +35,7 @@ Module DHCP_Server_Scope_Show_OptionValue
                     .Index = 1
                     .DisplayName = "Target scope"
                     .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.LoadNetSharEDScopE
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .InputControlType = InputControlTypeEnum.TextBox
                     ' Only the scope is required; the user and vendor entries are optional.
                     .IsRequired = True
                     .AutoQuote = True
@@ -48,7 +48,7 @@ Module DHCP_Server_Scope_Show_OptionValue
                     ' The switch ends in "=" and ConcatenateTextValueToPrevText is set, so the
                     ' value is joined straight onto the switch.
                     .Switch = "user="
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .ConcatenateTextValueToPrevText = True
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -58,7 +58,7 @@ Module DHCP_Server_Scope_Show_OptionValue
                     .Index = 3
                     .DisplayName = "Vendor Name"
                     .Switch = "vendor="
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .InputControlType = InputControlTypeEnum.TextBox
                     ' The vendor entry uses the second colour group and, unlike the user entry,
                     ' has no AutoQuote.
                     .PermanentBgColor = globalItemGroup_2_BackgroundColoR_

@@ -24,7 +24,7 @@ Module DHCP_Server_Scope_Show_ReservedOptionValue
                 With .Item(0)
                     .Index = 0
                     .DisplayName = "Target server"
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.ServeRIP
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -34,7 +34,7 @@ Module DHCP_Server_Scope_Show_ReservedOptionValue
                     .Index = 1
                     .DisplayName = "Target scope"
                     .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.LoadNetSharEDScopE
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .InputControlType = InputControlTypeEnum.TextBox
                     ' Two entries are required here: the scope and the reserved address.
                     .IsRequired = True
                     .AutoQuote = True
@@ -44,7 +44,7 @@ Module DHCP_Server_Scope_Show_ReservedOptionValue
                 With .Item(2)
                     .Index = 2
                     .DisplayName = "Reserved IP"
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .IsRequired = True
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -59,7 +59,7 @@ Module DHCP_Server_Scope_Show_ReservedOptionValue
                     ' The switch ends in "=" and ConcatenateTextValueToPrevText is set, so the
                     ' value is joined onto the switch.
                     .Switch = "user="
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .ConcatenateTextValueToPrevText = True
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -69,7 +69,7 @@ Module DHCP_Server_Scope_Show_ReservedOptionValue
                     .Index = 4
                     .DisplayName = "Vendor Name"
                     .Switch = "vendor="
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .InputControlType = InputControlTypeEnum.TextBox
                     ' The vendor entry uses colour group 2 and, unlike the user entry, has no
                     ' AutoQuote.
                     .PermanentBgColor = globalItemGroup_2_BackgroundColoR_

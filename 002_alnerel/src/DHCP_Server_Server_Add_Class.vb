@@ -39,7 +39,7 @@ Module DHCP_Server_Server_Add_Class
             ' uses 5 or 6.
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = InputControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Group 9 is also the group of Target server in the MScope, OptionDef and Scope
             ' commands.
             .SharedValuesGroupIndex = 9
@@ -52,7 +52,7 @@ Module DHCP_Server_Server_Add_Class
             .Item(2).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1)
             .Index = 1
             .DisplayName = "Class Name"
-            .InputControlType = InputControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -63,7 +63,7 @@ Module DHCP_Server_Server_Add_Class
             .Item(2).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2)
             .Index = 2
             .DisplayName = "Class Comment"
-            .InputControlType = InputControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -74,7 +74,7 @@ Module DHCP_Server_Server_Add_Class
             .Item(2).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3)
             .Index = 3
             .DisplayName = "Data"
-            .InputControlType = InputControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -86,7 +86,7 @@ Module DHCP_Server_Server_Add_Class
             .Index = 4
             .DisplayName = "Class Type"
             .Switch = "IsVendor"
-            .InputControlType = InputControlType.ComboDropDown
+            .InputControlType = InputControlTypeEnum.ComboBox
 
             ' Two entries, bounds 0 to 1, matching Count = 2. The chosen entry's Switch, 0 or 1,
             ' is the value for IsVendor.
@@ -108,7 +108,7 @@ Module DHCP_Server_Server_Add_Class
             .Switch = "IsBinary B"
             ' The whole switch text, including the B, is fixed here, so this field takes a click
             ' and no typed value.
-            .InputControlType = InputControlType.ButtonClick
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 11
         End With

@@ -32,7 +32,7 @@ Module DHCP_Server_Server_Add_MScope_vb
             .Item(2).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = InputControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Same group 9 as Target server in the other three add commands.
             .SharedValuesGroupIndex = 9
             .AutoQuote = True
@@ -44,7 +44,7 @@ Module DHCP_Server_Server_Add_MScope_vb
             .Item(2).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1)
             .Index = 1
             .DisplayName = "multicast scope Name"
-            .InputControlType = InputControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -57,7 +57,7 @@ Module DHCP_Server_Server_Add_MScope_vb
             ' auto-quoted.
             .Index = 2
             .DisplayName = "multicast scope Comment"
-            .InputControlType = InputControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 8
@@ -67,7 +67,7 @@ Module DHCP_Server_Server_Add_MScope_vb
             .Item(2).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3)
             .Index = 3
             .DisplayName = "Time To Live"
-            .InputControlType = InputControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 9

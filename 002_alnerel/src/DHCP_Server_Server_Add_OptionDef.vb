@@ -32,7 +32,7 @@ Module DHCP_Server_Server_Add_OptionDef
             .Item(2).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = InputControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Same group 9 as Target server in the other add commands.
             .SharedValuesGroupIndex = 9
             .AutoQuote = True
@@ -44,7 +44,7 @@ Module DHCP_Server_Server_Add_OptionDef
             .Item(2).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2).SubCommandsCollection.Item(1)
             .Index = 1
             .DisplayName = "Option Code"
-            .InputControlType = InputControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -55,7 +55,7 @@ Module DHCP_Server_Server_Add_OptionDef
             .Item(2).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2)
             .Index = 2
             .DisplayName = "Option Name"
-            .InputControlType = InputControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -66,7 +66,7 @@ Module DHCP_Server_Server_Add_OptionDef
             .Item(2).SubCommandsCollection.Item(0).SubCommandsCollection.Item(2).SubCommandsCollection.Item(3)
             .Index = 3
             .DisplayName = "Option Data Type"
-            .InputControlType = InputControlType.ComboDropDown
+            .InputControlType = InputControlTypeEnum.ComboBox
             .IsRequired = True
 
             ' Five entries, bounds 0 to 4, matching Count = 5. Each entry's display text equals
@@ -94,7 +94,7 @@ Module DHCP_Server_Server_Add_OptionDef
             .Index = 4
             .DisplayName = "Is Array"
             .Switch = "IsArray"
-            .InputControlType = InputControlType.ComboDropDown
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Two entries, bounds 0 to 1, matching Count = 2. The entry's Switch, 0 or 1, is the
             ' value for IsArray.
             .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
@@ -112,7 +112,7 @@ Module DHCP_Server_Server_Add_OptionDef
             .Index = 5
             .DisplayName = "Vendor Class"
             .Switch = "vendor="
-            .InputControlType = InputControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             ' ConcatenateTextValueToPrevText is set only on the two fields whose switch ends in =,
             ' here and on Option Comment.
@@ -125,7 +125,7 @@ Module DHCP_Server_Server_Add_OptionDef
             .Index = 6
             .DisplayName = "Option Comment"
             .Switch = "comment="
-            .InputControlType = InputControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Unlike Vendor Class, the comment is auto-quoted.
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -138,7 +138,7 @@ Module DHCP_Server_Server_Add_OptionDef
             .Index = 7
             ' No switch, so this value is placed by its syntax position 13 alone.
             .DisplayName = "Option Type Default Value"
-            .InputControlType = InputControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .SyntaxPosition = 13
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_

@@ -31,7 +31,7 @@ Module DHCP_Server_Server_Add_Scope
             .Item(2).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = InputControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Same group 9 as Target server in the Class, MScope and OptionDef commands.
             .SharedValuesGroupIndex = 9
             .AutoQuote = True
@@ -44,7 +44,7 @@ Module DHCP_Server_Server_Add_Scope
             ' Address, mask and name are required and take positions 7, 8 and 9 in that order.
             .Index = 1
             .DisplayName = "Scope Address"
-            .InputControlType = InputControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -55,7 +55,7 @@ Module DHCP_Server_Server_Add_Scope
             .Item(2).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(2)
             .Index = 2
             .DisplayName = "Subnet Mask"
-            .InputControlType = InputControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -66,7 +66,7 @@ Module DHCP_Server_Server_Add_Scope
             .Item(2).SubCommandsCollection.Item(0).SubCommandsCollection.Item(3).SubCommandsCollection.Item(3)
             .Index = 3
             .DisplayName = "Scope Name"
-            .InputControlType = InputControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -79,7 +79,7 @@ Module DHCP_Server_Server_Add_Scope
             .Index = 4
             .DisplayName = "Scope Comment"
             .AutoQuote = True
-            .InputControlType = InputControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .SyntaxPosition = 10
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         End With

@@ -26,7 +26,7 @@ Module DHCP_Server_Server_Set_Auditlog
                 ' Joins the computer value group through SharedValuesGroupIndex, like the target
                 ' server fields of the other commands.
                 .SharedValuesGroupIndex = ItemGroupIndexViaComputerStruct.ComputerGroupIndex
-                .InputControlType = INPUT_CONTROL_TYPE.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' Target server is pinned to position 4, ahead of every other field, even though
@@ -46,7 +46,7 @@ Module DHCP_Server_Server_Set_Auditlog
             With subCommandItem
                 .Index = subItemIndeX
                 .DisplayName = "New Audit Path"
-                .InputControlType = INPUT_CONTROL_TYPE.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -63,7 +63,7 @@ Module DHCP_Server_Server_Set_Auditlog
             With subCommandItem
                 .Index = subItemIndeX
                 .DisplayName = "maximum log file size (MB)"
-                .InputControlType = INPUT_CONTROL_TYPE.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxPosition = seQuencialIndeX
@@ -79,7 +79,7 @@ Module DHCP_Server_Server_Set_Auditlog
             With subCommandItem
                 .Index = subItemIndeX
                 .DisplayName = "mimimum space on disk (MB)"
-                .InputControlType = INPUT_CONTROL_TYPE.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxPosition = seQuencialIndeX
@@ -95,7 +95,7 @@ Module DHCP_Server_Server_Set_Auditlog
             With subCommandItem
                 .Index = subItemIndeX
                 .DisplayName = "disk check interval (minutes)"
-                .InputControlType = INPUT_CONTROL_TYPE.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxPosition = seQuencialIndeX
@@ -111,7 +111,7 @@ Module DHCP_Server_Server_Set_Auditlog
             With subCommandItem
                 .Index = subItemIndeX
                 .DisplayName = "audit log mode"
-                .InputControlType = INPUT_CONTROL_TYPE.Combobox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ' IncrementComboIndex is called once with True, True before any option is added.
                 ' Each option then takes its index from a call with False, False.

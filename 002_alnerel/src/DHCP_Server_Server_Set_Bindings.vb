@@ -23,7 +23,7 @@ Module DHCP_Server_Server_Set_Bindings
                 .Index = subItemIndeX
                 .DisplayName = "target server"
                 .SharedValuesGroupIndex = ItemGroupIndexViaComputerStruct.ComputerGroupIndex
-                .InputControlType = INPUT_CONTROL_TYPE.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
@@ -40,7 +40,7 @@ Module DHCP_Server_Server_Set_Bindings
             With subCommandItem
                 .Index = subItemIndeX
                 .DisplayName = "Friendly name of interface"
-                .InputControlType = INPUT_CONTROL_TYPE.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxPosition = seQuencialIndeX
@@ -56,7 +56,7 @@ Module DHCP_Server_Server_Set_Bindings
             With subCommandItem
                 .Index = subItemIndeX
                 .DisplayName = "mode"
-                .InputControlType = INPUT_CONTROL_TYPE.Combobox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ' Called with True, True before the options are added. Each option then takes its
                 ' index from a False, False call.

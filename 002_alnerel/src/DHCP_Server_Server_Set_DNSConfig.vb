@@ -28,7 +28,7 @@ Module DHCP_Server_Server_Set_DNSConfig
         With NetCommandsVirtualListviewTrEE_.Item(ParentIndeX_).SubCommandsCollection.Item(EnumNetsh.DHCP).SubCommandsCollection.Item(0).SubCommandsCollection.Item(EnumNetshDHCP.Server).SubCommandsCollection.Item(EnumNetshDHCPServer.Set).SubCommandsCollection.Item(EnumNetshDHCPServerSet.DNSconfig).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = ControlTypeEnum.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Shares the targetServer value group with the target server fields of the other Set
             ' commands.
             .SharedValuesGroupIndex = MyPublicEnum.MultiValueGroupEnum.targetServer
@@ -41,7 +41,7 @@ Module DHCP_Server_Server_Set_DNSConfig
         With NetCommandsVirtualListviewTrEE_.Item(ParentIndeX_).SubCommandsCollection.Item(EnumNetsh.DHCP).SubCommandsCollection.Item(0).SubCommandsCollection.Item(EnumNetshDHCP.Server).SubCommandsCollection.Item(EnumNetshDHCPServer.Set).SubCommandsCollection.Item(EnumNetshDHCPServerSet.DNSconfig).SubCommandsCollection.Item(1)
             .Index = 1
             .DisplayName = "Dynamic Updates"
-            .InputControlType = ControlTypeEnum.Combobox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Only this field is required. The three comboboxes after it may be left empty.
             .IsRequired = True
             .AutoQuote = True
@@ -63,7 +63,7 @@ Module DHCP_Server_Server_Set_DNSConfig
         With NetCommandsVirtualListviewTrEE_.Item(ParentIndeX_).SubCommandsCollection.Item(EnumNetsh.DHCP).SubCommandsCollection.Item(0).SubCommandsCollection.Item(EnumNetshDHCP.Server).SubCommandsCollection.Item(EnumNetshDHCPServer.Set).SubCommandsCollection.Item(EnumNetshDHCPServerSet.DNSconfig).SubCommandsCollection.Item(2)
             .Index = 2
             .DisplayName = "Lookup Update Type"
-            .InputControlType = ControlTypeEnum.Combobox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Optional, with no IsRequired set.
             .AutoQuote = True
             .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
@@ -80,7 +80,7 @@ Module DHCP_Server_Server_Set_DNSConfig
         With NetCommandsVirtualListviewTrEE_.Item(ParentIndeX_).SubCommandsCollection.Item(EnumNetsh.DHCP).SubCommandsCollection.Item(0).SubCommandsCollection.Item(EnumNetshDHCP.Server).SubCommandsCollection.Item(EnumNetshDHCPServer.Set).SubCommandsCollection.Item(EnumNetshDHCPServerSet.DNSconfig).SubCommandsCollection.Item(3)
             .Index = 3
             .DisplayName = "Expired Lease forward lookups"
-            .InputControlType = ControlTypeEnum.Combobox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
             .ComboBoxItems.Count = 2
@@ -98,7 +98,7 @@ Module DHCP_Server_Server_Set_DNSConfig
         With NetCommandsVirtualListviewTrEE_.Item(ParentIndeX_).SubCommandsCollection.Item(EnumNetsh.DHCP).SubCommandsCollection.Item(0).SubCommandsCollection.Item(EnumNetshDHCP.Server).SubCommandsCollection.Item(EnumNetshDHCPServer.Set).SubCommandsCollection.Item(EnumNetshDHCPServerSet.DNSconfig).SubCommandsCollection.Item(4)
             .Index = 4
             .DisplayName = "Non dynamic Client Update"
-            .InputControlType = ControlTypeEnum.Combobox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
             .ComboBoxItems.Count = 2

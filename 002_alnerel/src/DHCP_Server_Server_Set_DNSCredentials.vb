@@ -26,7 +26,7 @@ Module DHCP_Server_Server_Set_DNSCredentials
         With NetCommandsVirtualListviewTrEE_.Item(ParentIndeX_).SubCommandsCollection.Item(EnumNetsh.DHCP).SubCommandsCollection.Item(0).SubCommandsCollection.Item(EnumNetshDHCP.Server).SubCommandsCollection.Item(EnumNetshDHCPServer.Set).SubCommandsCollection.Item(EnumNetshDHCPServerSet.DNSCredentials).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = ControlTypeEnum.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Part of the targetServer value group shared with the other Set commands' target
             ' server fields.
             .SharedValuesGroupIndex = MyPublicEnum.MultiValueGroupEnum.targetServer
@@ -39,7 +39,7 @@ Module DHCP_Server_Server_Set_DNSCredentials
         With NetCommandsVirtualListviewTrEE_.Item(ParentIndeX_).SubCommandsCollection.Item(EnumNetsh.DHCP).SubCommandsCollection.Item(0).SubCommandsCollection.Item(EnumNetshDHCP.Server).SubCommandsCollection.Item(EnumNetshDHCPServer.Set).SubCommandsCollection.Item(EnumNetshDHCPServerSet.DNSCredentials).SubCommandsCollection.Item(1)
             .Index = 1
             .DisplayName = "User Name"
-            .InputControlType = ControlTypeEnum.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' User name, domain and password are all required.
             .IsRequired = True
             .AutoQuote = True
@@ -52,7 +52,7 @@ Module DHCP_Server_Server_Set_DNSCredentials
         With NetCommandsVirtualListviewTrEE_.Item(ParentIndeX_).SubCommandsCollection.Item(EnumNetsh.DHCP).SubCommandsCollection.Item(0).SubCommandsCollection.Item(EnumNetshDHCP.Server).SubCommandsCollection.Item(EnumNetshDHCPServer.Set).SubCommandsCollection.Item(EnumNetshDHCPServerSet.DNSCredentials).SubCommandsCollection.Item(2)
             .Index = 2
             .DisplayName = "Domain"
-            .InputControlType = ControlTypeEnum.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -63,7 +63,7 @@ Module DHCP_Server_Server_Set_DNSCredentials
         With NetCommandsVirtualListviewTrEE_.Item(ParentIndeX_).SubCommandsCollection.Item(EnumNetsh.DHCP).SubCommandsCollection.Item(0).SubCommandsCollection.Item(EnumNetshDHCP.Server).SubCommandsCollection.Item(EnumNetshDHCPServer.Set).SubCommandsCollection.Item(EnumNetshDHCPServerSet.DNSCredentials).SubCommandsCollection.Item(3)
             .Index = 3
             .DisplayName = "Password"
-            .InputControlType = ControlTypeEnum.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             ' The only field here marked IsPassword. It is still required and auto-quoted like the
             ' others.

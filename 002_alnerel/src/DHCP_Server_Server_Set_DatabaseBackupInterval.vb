@@ -18,7 +18,7 @@ Module DHCP_Server_Server_Set_DatabaseBackupInterval
             With subCommandItem_
                 .Index = 0
                 .DisplayName = "Target server"
-                .InputControlType = INPUT_CONTROL_TYPE.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .SharedValuesGroupIndex = ItemGroupIndexViaComputerStruct.ComputerGroupIndex
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -29,7 +29,7 @@ Module DHCP_Server_Server_Set_DatabaseBackupInterval
             With subCommandItem_
                 .Index = 1
                 .DisplayName = "New Interval"
-                .InputControlType = INPUT_CONTROL_TYPE.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -17,7 +17,7 @@ Module DHCP_Server_Server_Set_DatabaseBackupPath
             With subCommandItem_
                 .Index = 0
                 .DisplayName = "Target server"
-                .InputControlType = INPUT_CONTROL_TYPE.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .SharedValuesGroupIndex = ItemGroupIndexViaComputerStruct.ComputerGroupIndex
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -28,7 +28,7 @@ Module DHCP_Server_Server_Set_DatabaseBackupPath
             With subCommandItem_
                 .Index = 1
                 .DisplayName = "New Backup Path"
-                .InputControlType = INPUT_CONTROL_TYPE.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 ' The path is required and can be picked with a folder dialog. It sits at position

@@ -27,7 +27,7 @@ Module DHCP_Server_Server_Set_DatabaseName
         With NetCommandsVirtualListviewTrEE_.Item(ParentIndeX_).SubCommandsCollection.Item(EnumNetsh.DHCP).SubCommandsCollection.Item(0).SubCommandsCollection.Item(EnumNetshDHCP.Server).SubCommandsCollection.Item(EnumNetshDHCPServer.Set).SubCommandsCollection.Item(EnumNetshDHCPServerSet.DatabaseName).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = ControlTypeEnum.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Uses the same targetServer value group as the target server field of the other Set
             ' commands here.
             .SharedValuesGroupIndex = MyPublicEnum.MultiValueGroupEnum.targetServer
@@ -41,7 +41,7 @@ Module DHCP_Server_Server_Set_DatabaseName
         With NetCommandsVirtualListviewTrEE_.Item(ParentIndeX_).SubCommandsCollection.Item(EnumNetsh.DHCP).SubCommandsCollection.Item(0).SubCommandsCollection.Item(EnumNetshDHCP.Server).SubCommandsCollection.Item(EnumNetshDHCPServer.Set).SubCommandsCollection.Item(EnumNetshDHCPServerSet.DatabaseName).SubCommandsCollection.Item(1)
             .Index = 1
             .DisplayName = "New File Name"
-            .InputControlType = ControlTypeEnum.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' The new file name is the only required field.
             .IsRequired = True
             .AutoQuote = True

@@ -26,7 +26,7 @@ Module DHCP_Server_Server_Set_DatabasePath
         With NetCommandsVirtualListviewTrEE_.Item(ParentIndeX_).SubCommandsCollection.Item(EnumNetsh.DHCP).SubCommandsCollection.Item(0).SubCommandsCollection.Item(EnumNetshDHCP.Server).SubCommandsCollection.Item(EnumNetshDHCPServer.Set).SubCommandsCollection.Item(EnumNetshDHCPServerSet.DatabasePath).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = ControlTypeEnum.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Shares the targetServer value group with every other target server field in these
             ' Set commands.
             .SharedValuesGroupIndex = MyPublicEnum.MultiValueGroupEnum.targetServer
@@ -40,7 +40,7 @@ Module DHCP_Server_Server_Set_DatabasePath
         With NetCommandsVirtualListviewTrEE_.Item(ParentIndeX_).SubCommandsCollection.Item(EnumNetsh.DHCP).SubCommandsCollection.Item(0).SubCommandsCollection.Item(EnumNetshDHCP.Server).SubCommandsCollection.Item(EnumNetshDHCPServer.Set).SubCommandsCollection.Item(EnumNetshDHCPServerSet.DatabasePath).SubCommandsCollection.Item(1)
             .Index = 1
             .DisplayName = "New Path"
-            .InputControlType = ControlTypeEnum.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' The path is the one required value.
             .IsRequired = True
             .AutoQuote = True

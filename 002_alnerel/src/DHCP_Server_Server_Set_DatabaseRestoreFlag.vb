@@ -26,7 +26,7 @@ Module DHCP_Server_Server_Set_DatabaseRestoreFlag
         With NetCommandsVirtualListviewTrEE_.Item(ParentIndeX_).SubCommandsCollection.Item(EnumNetsh.DHCP).SubCommandsCollection.Item(0).SubCommandsCollection.Item(EnumNetshDHCP.Server).SubCommandsCollection.Item(EnumNetshDHCPServer.Set).SubCommandsCollection.Item(EnumNetshDHCPServerSet.DatabaseRestoreFlag).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = ControlTypeEnum.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' In the targetServer value group, like the target server field of the sibling Set
             ' commands.
             .SharedValuesGroupIndex = MyPublicEnum.MultiValueGroupEnum.targetServer
@@ -39,7 +39,7 @@ Module DHCP_Server_Server_Set_DatabaseRestoreFlag
         With NetCommandsVirtualListviewTrEE_.Item(ParentIndeX_).SubCommandsCollection.Item(EnumNetsh.DHCP).SubCommandsCollection.Item(0).SubCommandsCollection.Item(EnumNetshDHCP.Server).SubCommandsCollection.Item(EnumNetshDHCPServer.Set).SubCommandsCollection.Item(EnumNetshDHCPServerSet.DatabaseRestoreFlag).SubCommandsCollection.Item(1)
             .Index = 1
             .DisplayName = "Flag Setting"
-            .InputControlType = ControlTypeEnum.Combobox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .IsRequired = True
             .AutoQuote = True
             ' The list must be allocated before its entries are written. Bound 1 gives 2 entries,

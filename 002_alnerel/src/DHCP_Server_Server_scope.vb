@@ -18,7 +18,7 @@ Module DHCP_Server_Server_scope
             With subCommandItem_
                 .Index = 0
                 .DisplayName = "IP Address"
-                .InputControlType = INPUT_CONTROL_TYPE.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

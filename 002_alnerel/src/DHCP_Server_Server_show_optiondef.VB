@@ -37,7 +37,7 @@ Module DHCP_Server_Server_show_optiondef
         Opt.Index = 0
         Opt.DisplayName = "Target server"
 
-        Opt.InputControlType = ControlType.Text
+        Opt.InputControlType = InputControlTypeEnum.TextBox
         Opt.SharedValuesGroupIndex = 9
         Opt.AutoQuote = True
 
@@ -53,7 +53,7 @@ Module DHCP_Server_Server_show_optiondef
         Opt1.Index = 1
         Opt1.DisplayName = "All"
         Opt1.Switch = "all"
-        Opt1.InputControlType = ControlType.CheckBox
+        Opt1.InputControlType = InputControlTypeEnum.CheckBox
         Opt1.AutoQuote = True
         Opt1.ExclusiveList = "vendor=-"
         Opt1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -71,7 +71,7 @@ Module DHCP_Server_Server_show_optiondef
         Opt2.DisplayName = "Vendor Name"
         Opt2.Switch = "vendor="
         Opt2.ExclusiveList = "all-"
-        Opt2.InputControlType = ControlType.Text
+        Opt2.InputControlType = InputControlTypeEnum.TextBox
         Opt2.AutoQuote = True
         Opt2.ConcatenateTextValueToPrevText = True
         Opt2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -37,7 +37,7 @@ Module DHCP_Server_Server_show_optionvalue
         Opt.Index = 0
         Opt.DisplayName = "Target server"
 
-        Opt.InputControlType = ControlType.Text
+        Opt.InputControlType = InputControlTypeEnum.TextBox
         Opt.SharedValuesGroupIndex = 9
         Opt.AutoQuote = True
 
@@ -53,7 +53,7 @@ Module DHCP_Server_Server_show_optionvalue
         Opt1.Index = 1
         Opt1.DisplayName = "All"
         Opt1.Switch = "all"
-        Opt1.InputControlType = ControlType.CheckBox
+        Opt1.InputControlType = InputControlTypeEnum.CheckBox
         Opt1.AutoQuote = True
         Opt1.ExclusiveList = "vendor=-user=-"
         Opt1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -71,7 +71,7 @@ Module DHCP_Server_Server_show_optionvalue
         Opt2.DisplayName = "User Name"
         Opt2.Switch = "user="
         Opt2.ExclusiveList = "all-vendor=-"
-        Opt2.InputControlType = ControlType.Text
+        Opt2.InputControlType = InputControlTypeEnum.TextBox
         Opt2.AutoQuote = True
         Opt2.ConcatenateTextValueToPrevText = True
         Opt2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -88,7 +88,7 @@ Module DHCP_Server_Server_show_optionvalue
         Opt3.DisplayName = "Vendor Name"
         Opt3.Switch = "vendor="
         Opt3.ExclusiveList = "all-user=-"
-        Opt3.InputControlType = ControlType.Text
+        Opt3.InputControlType = InputControlTypeEnum.TextBox
         Opt3.AutoQuote = True
         Opt3.ConcatenateTextValueToPrevText = True
         Opt3.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

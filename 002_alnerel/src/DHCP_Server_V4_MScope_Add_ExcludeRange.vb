@@ -27,7 +27,7 @@ Module DHCP_Server_V4_MScope_Add_ExcludeRange
         myCommandItem_.DisplayName = "target server"
 
         myCommandItem_.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
-        myCommandItem_.InputControlType = cControlTypE.cctCombo
+        myCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem_.AutoQuote = True
         myCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Target server is fixed at position 4 and the scope at 7. The later fields take
@@ -47,7 +47,7 @@ Module DHCP_Server_V4_MScope_Add_ExcludeRange
         myCommandItem_.DisplayName = "target multicast scope"
 
         myCommandItem_.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_MULTICAST_SCOPE
-        myCommandItem_.InputControlType = cControlTypE.cctCombo
+        myCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem_.IsRequired = True
         myCommandItem_.AutoQuote = True
         myCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -63,7 +63,7 @@ Module DHCP_Server_V4_MScope_Add_ExcludeRange
         myCommandItem_.Index = help_
         myCommandItem_.DisplayName = "start IP"
 
-        myCommandItem_.InputControlType = cControlTypE.cctCombo
+        myCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem_.IsRequired = True
         myCommandItem_.AutoQuote = True
         myCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -81,7 +81,7 @@ Module DHCP_Server_V4_MScope_Add_ExcludeRange
         myCommandItem_.Index = help_
         myCommandItem_.DisplayName = "end IP"
 
-        myCommandItem_.InputControlType = cControlTypE.cctCombo
+        myCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem_.IsRequired = True
         myCommandItem_.AutoQuote = True
         myCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

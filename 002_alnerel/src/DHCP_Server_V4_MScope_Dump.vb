@@ -26,7 +26,7 @@ Module DHCP_Server_V4_MScope_Dump
         myCommandItem_.DisplayName = "target server"
 
         myCommandItem_.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
-        myCommandItem_.InputControlType = cControlTypE.cctCombo
+        myCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem_.AutoQuote = True
         myCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCommandItem_.SyntaxPosition = 4
@@ -42,7 +42,7 @@ Module DHCP_Server_V4_MScope_Dump
         myCommandItem_.DisplayName = "target multicast scope"
 
         myCommandItem_.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_MULTICAST_SCOPE
-        myCommandItem_.InputControlType = cControlTypE.cctCombo
+        myCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem_.IsRequired = True
         myCommandItem_.AutoQuote = True
         myCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

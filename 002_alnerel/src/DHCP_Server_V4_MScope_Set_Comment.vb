@@ -27,7 +27,7 @@ Module DHCP_Server_V4_MScope_Set_Comment
         myCommandItem_.DisplayName = "target server"
 
         myCommandItem_.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
-        myCommandItem_.InputControlType = cControlTypE.cctCombo
+        myCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem_.AutoQuote = True
         myCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCommandItem_.SyntaxPosition = 4
@@ -43,7 +43,7 @@ Module DHCP_Server_V4_MScope_Set_Comment
         myCommandItem_.DisplayName = "target multicast scope"
 
         myCommandItem_.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_MULTICAST_SCOPE
-        myCommandItem_.InputControlType = cControlTypE.cctCombo
+        myCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem_.IsRequired = True
         myCommandItem_.AutoQuote = True
         myCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -59,7 +59,7 @@ Module DHCP_Server_V4_MScope_Set_Comment
         myCommandItem_.Index = help_
         myCommandItem_.DisplayName = "new comment"
 
-        myCommandItem_.InputControlType = cControlTypE.cctCombo
+        myCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem_.AutoQuote = True
         myCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' The comment takes position 10 and help takes 11. Both come from itemIndex_, so a field

@@ -27,7 +27,7 @@ Module DHCP_Server_V4_MScope_Set_Name
         myCommandItem_.DisplayName = "target server"
 
         myCommandItem_.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
-        myCommandItem_.InputControlType = cControlTypE.cctCombo
+        myCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem_.AutoQuote = True
         myCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCommandItem_.SyntaxPosition = 4
@@ -45,7 +45,7 @@ Module DHCP_Server_V4_MScope_Set_Name
         ' Scope and target server use shared value group constants that recur across the multicast
         ' scope lists. The new name field joins no group.
         myCommandItem_.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_MULTICAST_SCOPE
-        myCommandItem_.InputControlType = cControlTypE.cctCombo
+        myCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem_.IsRequired = True
         myCommandItem_.AutoQuote = True
         myCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -61,7 +61,7 @@ Module DHCP_Server_V4_MScope_Set_Name
         myCommandItem_.Index = help_
         myCommandItem_.DisplayName = "new name"
 
-        myCommandItem_.InputControlType = cControlTypE.cctCombo
+        myCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem_.IsRequired = True
         myCommandItem_.AutoQuote = True
         myCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

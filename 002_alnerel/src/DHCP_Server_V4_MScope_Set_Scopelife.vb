@@ -30,7 +30,7 @@ Module DHCP_Server_V4_MScope_Set_Scopelife
         thisItem.Index = currentIndex
         thisItem.DisplayName = "target server"
         thisItem.SharedValuesGroupIndex = 9
-        thisItem.InputControlType = ControlType.TextBox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Fixed at 4 rather than taken from the counter, matching the server field of the other
@@ -48,7 +48,7 @@ Module DHCP_Server_V4_MScope_Set_Scopelife
         ' 78 is the multicast scope group, shared with the state form and kept apart from the 77
         ' of the unicast scope form.
         thisItem.SharedValuesGroupIndex = 78
-        thisItem.InputControlType = ControlType.TextBox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -62,7 +62,7 @@ Module DHCP_Server_V4_MScope_Set_Scopelife
         localSyntaxPosition += 1
         thisItem.Index = currentIndex
         thisItem.DisplayName = "time"
-        thisItem.InputControlType = ControlType.TextBox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

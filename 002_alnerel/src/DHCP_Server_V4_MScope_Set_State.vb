@@ -29,7 +29,7 @@ Module DHCP_Server_V4_MScope_Set_State
         thisItem.Index = currentIndex
         thisItem.DisplayName = "target server"
         thisItem.SharedValuesGroupIndex = 9
-        thisItem.InputControlType = ControlType.TextBox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         thisItem.SyntaxPosition = 4
@@ -43,7 +43,7 @@ Module DHCP_Server_V4_MScope_Set_State
         thisItem.Index = currentIndex
         thisItem.DisplayName = "target multicast scope"
         thisItem.SharedValuesGroupIndex = 78
-        thisItem.InputControlType = ControlType.TextBox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -56,7 +56,7 @@ Module DHCP_Server_V4_MScope_Set_State
         localSyntaxPosition += 1
         thisItem.Index = currentIndex
         thisItem.DisplayName = "value"
-        thisItem.InputControlType = ControlType.ComboBox
+        thisItem.InputControlType = InputControlTypeEnum.ComboBox
         thisItem.AutoQuote = True
 
 

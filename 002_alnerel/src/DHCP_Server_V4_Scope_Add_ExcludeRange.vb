@@ -36,7 +36,7 @@ Module DHCP_Server_V4_Scope_Add_ExcludeRange
         ' Group 9 is also used by the target-server field of both multicast forms, so all three
         ' stay in one group. Changing it here alone would split them.
         thisItem.SharedValuesGroupIndex = 9
-        thisItem.InputControlType = ControlType.TextBox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Fixed at 4 rather than taken from the counter, ahead of the scope at 7 and the menu
@@ -54,7 +54,7 @@ Module DHCP_Server_V4_Scope_Add_ExcludeRange
         ' Group 77 differs from the 78 used by the multicast scope fields, so a unicast scope and
         ' a multicast scope never share a group.
         thisItem.SharedValuesGroupIndex = 77
-        thisItem.InputControlType = ControlType.TextBox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         ' Unlike the server, the scope must be filled in.
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
@@ -69,7 +69,7 @@ Module DHCP_Server_V4_Scope_Add_ExcludeRange
         localSyntaxPosition += 1
         thisItem.Index = currentIndex
         thisItem.DisplayName = "start IP"
-        thisItem.InputControlType = ControlType.TextBox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -83,7 +83,7 @@ Module DHCP_Server_V4_Scope_Add_ExcludeRange
         localSyntaxPosition += 1
         thisItem.Index = currentIndex
         thisItem.DisplayName = "end IP"
-        thisItem.InputControlType = ControlType.TextBox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

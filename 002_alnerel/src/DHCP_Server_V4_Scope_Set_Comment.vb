@@ -24,7 +24,7 @@ Module DHCP_Server_V4_Scope_Set_Comment
         ci1.Index = index
         ci1.DisplayName = "target server"
         ci1.SharedValuesGroupIndex = 9
-        ci1.InputControlType = InputControlType.ComboBoxWriteble
+        ci1.InputControlType = InputControlTypeEnum.TextBox
         ci1.AutoQuote = True
         ci1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ci1.SyntaxPosition = 4
@@ -38,7 +38,7 @@ Module DHCP_Server_V4_Scope_Set_Comment
         ci1.Index = index
         ci1.DisplayName = "target scope"
         ci1.SharedValuesGroupIndex = 77
-        ci1.InputControlType = InputControlType.ComboBoxWriteble
+        ci1.InputControlType = InputControlTypeEnum.TextBox
         ci1.IsRequired = True
         ci1.AutoQuote = True
         ci1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -54,7 +54,7 @@ Module DHCP_Server_V4_Scope_Set_Comment
         ci1.DisplayName = "new comment"
         ' No preset entries, so the comment is typed. Only the scope is marked required here, so
         ' server and comment may be left empty.
-        ci1.InputControlType = InputControlType.ComboBoxWriteble
+        ci1.InputControlType = InputControlTypeEnum.TextBox
         ci1.AutoQuote = True
         ci1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ci1.SyntaxPosition = counts

@@ -24,7 +24,7 @@ Module DHCP_Server_V4_Scope_Set_DNSConfig
         ci1.Index = index
         ci1.DisplayName = "target server"
         ci1.SharedValuesGroupIndex = 9
-        ci1.InputControlType = InputControlType.ComboBoxWriteble
+        ci1.InputControlType = InputControlTypeEnum.TextBox
         ci1.AutoQuote = True
         ci1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ci1.SyntaxPosition = 4
@@ -38,7 +38,7 @@ Module DHCP_Server_V4_Scope_Set_DNSConfig
         ci1.Index = index
         ci1.DisplayName = "target scope"
         ci1.SharedValuesGroupIndex = 77
-        ci1.InputControlType = InputControlType.ComboBoxWriteble
+        ci1.InputControlType = InputControlTypeEnum.TextBox
         ci1.IsRequired = True
         ci1.AutoQuote = True
         ci1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -52,7 +52,7 @@ Module DHCP_Server_V4_Scope_Set_DNSConfig
         counts += 1
         ci1.Index = index
         ci1.DisplayName = "Reserved IP address"
-        ci1.InputControlType = InputControlType.ComboBoxWriteble
+        ci1.InputControlType = InputControlTypeEnum.TextBox
         ci1.IsRequired = True
         ci1.AutoQuote = True
         ci1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -68,7 +68,7 @@ Module DHCP_Server_V4_Scope_Set_DNSConfig
         ci1.DisplayName = "Enable"
         ' A read-only combo limits the value to the listed codes. Enable is required, while
         ' update, lookup and non dynamic carry no IsRequired flag and are optional.
-        ci1.InputControlType = InputControlType.ComboBoxReadOnly
+        ci1.InputControlType = InputControlTypeEnum.ComboBox
         ci1.IsRequired = True
         ci1.AutoQuote = True
         ' Called with True, True once before each dropdown list and with False, False for every
@@ -89,7 +89,7 @@ Module DHCP_Server_V4_Scope_Set_DNSConfig
         counts += 1
         ci1.Index = index
         ci1.DisplayName = "update"
-        ci1.InputControlType = InputControlType.ComboBoxReadOnly
+        ci1.InputControlType = InputControlTypeEnum.ComboBox
         ci1.AutoQuote = True
         IncrementComboIndex(True, True)
         SetComboBoxData(ci1.ComboBoxItems, "Update according to client request", "0", IncrementComboIndex(False, False))
@@ -105,7 +105,7 @@ Module DHCP_Server_V4_Scope_Set_DNSConfig
         counts += 1
         ci1.Index = index
         ci1.DisplayName = "lookup"
-        ci1.InputControlType = InputControlType.ComboBoxReadOnly
+        ci1.InputControlType = InputControlTypeEnum.ComboBox
         ci1.AutoQuote = True
         IncrementComboIndex(True, True)
         SetComboBoxData(ci1.ComboBoxItems, "Disable lookups.", "0", IncrementComboIndex(False, False))
@@ -121,7 +121,7 @@ Module DHCP_Server_V4_Scope_Set_DNSConfig
         counts += 1
         ci1.Index = index
         ci1.DisplayName = "non dynamic"
-        ci1.InputControlType = InputControlType.ComboBoxReadOnly
+        ci1.InputControlType = InputControlTypeEnum.ComboBox
         ci1.AutoQuote = True
         IncrementComboIndex(True, True)
         SetComboBoxData(ci1.ComboBoxItems, "Disable updates", "0", IncrementComboIndex(False, False))

@@ -23,7 +23,7 @@ Module DHCP_Server_V4_Scope_Set_DelayOffer
         ci1.Index = index
         ci1.DisplayName = "target server"
         ci1.SharedValuesGroupIndex = 9
-        ci1.InputControlType = InputControlType.ComboBoxWriteble
+        ci1.InputControlType = InputControlTypeEnum.TextBox
         ci1.AutoQuote = True
         ci1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ci1.SyntaxPosition = 4
@@ -37,7 +37,7 @@ Module DHCP_Server_V4_Scope_Set_DelayOffer
         ci1.Index = index
         ci1.DisplayName = "target scope"
         ci1.SharedValuesGroupIndex = 77
-        ci1.InputControlType = InputControlType.ComboBoxWriteble
+        ci1.InputControlType = InputControlTypeEnum.TextBox
         ci1.IsRequired = True
         ci1.AutoQuote = True
         ci1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -53,7 +53,7 @@ Module DHCP_Server_V4_Scope_Set_DelayOffer
         ci1.DisplayName = "Time (milliseconds)"
         ' A writable combo with no preset entries, so the delay is typed. The label gives the unit
         ' as milliseconds, and nothing here checks that the text is numeric.
-        ci1.InputControlType = InputControlType.ComboBoxWriteble
+        ci1.InputControlType = InputControlTypeEnum.TextBox
         ci1.IsRequired = True
         ci1.AutoQuote = True
         ci1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -30,7 +30,7 @@ Module DHCP_Server_V4_Scope_Set_NAPState
         ' The shared group indexes 9 and 77 are the same in every list here. Keep them matching so
         ' server and scope items stay in the same groups.
         itm.SharedValuesGroupIndex = 9
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.AutoQuote = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         itm.SyntaxPosition = 4
@@ -46,7 +46,7 @@ Module DHCP_Server_V4_Scope_Set_NAPState
         itm.Index = intex
         itm.DisplayName = "target scope"
         itm.SharedValuesGroupIndex = 77
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.IsRequired = True
         itm.AutoQuote = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -61,7 +61,7 @@ Module DHCP_Server_V4_Scope_Set_NAPState
         syntax += 1
         itm.Index = intex
         itm.DisplayName = "option"
-        itm.InputControlType = cxComboType.cmbCombo
+        itm.InputControlType = InputControlTypeEnum.ComboBox
         itm.IsRequired = True
         itm.AutoQuote = True
 

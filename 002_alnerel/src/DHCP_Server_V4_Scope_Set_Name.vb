@@ -23,7 +23,7 @@ Module DHCP_Server_V4_Scope_Set_Name
         ci1.Index = index
         ci1.DisplayName = "target server"
         ci1.SharedValuesGroupIndex = 9
-        ci1.InputControlType = InputControlType.ComboBoxWriteble
+        ci1.InputControlType = InputControlTypeEnum.TextBox
         ci1.AutoQuote = True
         ci1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ci1.SyntaxPosition = 4
@@ -37,7 +37,7 @@ Module DHCP_Server_V4_Scope_Set_Name
         ci1.Index = index
         ci1.DisplayName = "target scope"
         ci1.SharedValuesGroupIndex = 77
-        ci1.InputControlType = InputControlType.ComboBoxWriteble
+        ci1.InputControlType = InputControlTypeEnum.TextBox
         ci1.IsRequired = True
         ci1.AutoQuote = True
         ci1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -53,7 +53,7 @@ Module DHCP_Server_V4_Scope_Set_Name
         ci1.DisplayName = "new name"
         ' A writable combo with no preset entries, so the name is typed. It is required, unlike
         ' the comment in the set comment command.
-        ci1.InputControlType = InputControlType.ComboBoxWriteble
+        ci1.InputControlType = InputControlTypeEnum.TextBox
         ci1.IsRequired = True
         ci1.AutoQuote = True
         ci1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -23,7 +23,7 @@ Module DHCP_Server_V4_Scope_Set_NameProtection
         ci1.Index = index
         ci1.DisplayName = "target server"
         ci1.SharedValuesGroupIndex = 9
-        ci1.InputControlType = InputControlType.ComboBoxWriteble
+        ci1.InputControlType = InputControlTypeEnum.TextBox
         ci1.AutoQuote = True
         ci1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ci1.SyntaxPosition = 4
@@ -37,7 +37,7 @@ Module DHCP_Server_V4_Scope_Set_NameProtection
         ci1.Index = index
         ci1.DisplayName = "target scope"
         ci1.SharedValuesGroupIndex = 77
-        ci1.InputControlType = InputControlType.ComboBoxWriteble
+        ci1.InputControlType = InputControlTypeEnum.TextBox
         ci1.IsRequired = True
         ci1.AutoQuote = True
         ci1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -55,7 +55,7 @@ Module DHCP_Server_V4_Scope_Set_NameProtection
         ' DNS config choices carry no switch. This field has no IsRequired flag, so it is
         ' optional.
         ci1.Switch = "enable="
-        ci1.InputControlType = InputControlType.ComboBoxReadOnly
+        ci1.InputControlType = InputControlTypeEnum.ComboBox
         ci1.AutoQuote = True
         IncrementComboIndex(True, True)
         ' Enable is listed before Disable, the reverse of the DNS config lists, so here the first

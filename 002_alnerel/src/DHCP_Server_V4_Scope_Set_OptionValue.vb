@@ -29,7 +29,7 @@ Module DHCP_Server_V4_Scope_Set_OptionValue
         itm.Index = intex
         itm.DisplayName = "target server"
         itm.SharedValuesGroupIndex = 9
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.AutoQuote = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         itm.SyntaxPosition = 4
@@ -44,7 +44,7 @@ Module DHCP_Server_V4_Scope_Set_OptionValue
         itm.Index = intex
         itm.DisplayName = "target scope"
         itm.SharedValuesGroupIndex = 77
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.IsRequired = True
         itm.AutoQuote = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -59,7 +59,7 @@ Module DHCP_Server_V4_Scope_Set_OptionValue
         syntax += 1
         itm.Index = intex
         itm.DisplayName = "option code"
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.IsRequired = True
         itm.AutoQuote = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -76,7 +76,7 @@ Module DHCP_Server_V4_Scope_Set_OptionValue
         syntax += 1
         itm.Index = intex
         itm.DisplayName = "data type"
-        itm.InputControlType = cxComboType.cmbCombo
+        itm.InputControlType = InputControlTypeEnum.ComboBox
         itm.IsRequired = True
         itm.AutoQuote = True
 
@@ -104,7 +104,7 @@ Module DHCP_Server_V4_Scope_Set_OptionValue
         ' sits between data type and option value, so moving it changes the positions after it.
         itm.Switch = "user="
 
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.AutoQuote = True
         itm.ConcatenateTextValueToPrevText = True
 
@@ -124,7 +124,7 @@ Module DHCP_Server_V4_Scope_Set_OptionValue
         ' optional.
         itm.Switch = "vendor="
 
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.AutoQuote = True
         itm.ConcatenateTextValueToPrevText = True
 
@@ -141,7 +141,7 @@ Module DHCP_Server_V4_Scope_Set_OptionValue
         itm.Index = intex
         itm.DisplayName = "force flag"
         ' Force flag is an optional choice list with two entries; it is not marked required.
-        itm.InputControlType = cxComboType.cmbCombo
+        itm.InputControlType = InputControlTypeEnum.ComboBox
         itm.AutoQuote = True
 
         IncrementComboIndex(True, True)
@@ -160,7 +160,7 @@ Module DHCP_Server_V4_Scope_Set_OptionValue
         syntax += 1
         itm.Index = intex
         itm.DisplayName = "option value"
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.IsRequired = True
         itm.AutoQuote = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -29,7 +29,7 @@ Module DHCP_Server_V4_Scope_Set_ReservedOptionValue
         itm.Index = intex
         itm.DisplayName = "target server"
         itm.SharedValuesGroupIndex = 9
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.AutoQuote = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Fixed position 4 does not stop the counter from advancing for this item.
@@ -45,7 +45,7 @@ Module DHCP_Server_V4_Scope_Set_ReservedOptionValue
         itm.Index = intex
         itm.DisplayName = "target scope"
         itm.SharedValuesGroupIndex = 77
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.IsRequired = True
         itm.AutoQuote = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -60,7 +60,7 @@ Module DHCP_Server_V4_Scope_Set_ReservedOptionValue
         syntax += 1
         itm.Index = intex
         itm.DisplayName = "reserved IP"
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.IsRequired = True
         itm.AutoQuote = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -77,7 +77,7 @@ Module DHCP_Server_V4_Scope_Set_ReservedOptionValue
         syntax += 1
         itm.Index = intex
         itm.DisplayName = "option code"
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.IsRequired = True
         itm.AutoQuote = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -92,7 +92,7 @@ Module DHCP_Server_V4_Scope_Set_ReservedOptionValue
         syntax += 1
         itm.Index = intex
         itm.DisplayName = "data type"
-        itm.InputControlType = cxComboType.cmbCombo
+        itm.InputControlType = InputControlTypeEnum.ComboBox
         itm.IsRequired = True
         itm.AutoQuote = True
 
@@ -120,7 +120,7 @@ Module DHCP_Server_V4_Scope_Set_ReservedOptionValue
         ' and option value, so moving it shifts the positions after it.
         itm.Switch = "user="
 
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.AutoQuote = True
         itm.ConcatenateTextValueToPrevText = True
 
@@ -139,7 +139,7 @@ Module DHCP_Server_V4_Scope_Set_ReservedOptionValue
         ' Vendor class is optional too, with switch "vendor="; it takes position 14.
         itm.Switch = "vendor="
 
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.AutoQuote = True
         itm.ConcatenateTextValueToPrevText = True
 
@@ -156,7 +156,7 @@ Module DHCP_Server_V4_Scope_Set_ReservedOptionValue
         itm.Index = intex
         itm.DisplayName = "force flag"
         ' Force flag is an optional choice list; IsRequired is left unset.
-        itm.InputControlType = cxComboType.cmbCombo
+        itm.InputControlType = InputControlTypeEnum.ComboBox
         itm.AutoQuote = True
 
         IncrementComboIndex(True, True)
@@ -175,7 +175,7 @@ Module DHCP_Server_V4_Scope_Set_ReservedOptionValue
         syntax += 1
         itm.Index = intex
         itm.DisplayName = "option value"
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.IsRequired = True
         itm.AutoQuote = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -29,7 +29,7 @@ Module DHCP_Server_V4_Scope_Set_State
         itm.DisplayName = "target server"
         ' Group indexes 9 and 77 match the other scope set lists here. Keep them in step.
         itm.SharedValuesGroupIndex = 9
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.AutoQuote = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         itm.SyntaxPosition = 4
@@ -45,7 +45,7 @@ Module DHCP_Server_V4_Scope_Set_State
         itm.Index = intex
         itm.DisplayName = "target scope"
         itm.SharedValuesGroupIndex = 77
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.IsRequired = True
         itm.AutoQuote = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -60,7 +60,7 @@ Module DHCP_Server_V4_Scope_Set_State
         syntax += 1
         itm.Index = intex
         itm.DisplayName = "value"
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.AutoQuote = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         itm.SyntaxPosition = syntax

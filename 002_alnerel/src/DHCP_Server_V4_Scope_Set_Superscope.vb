@@ -30,7 +30,7 @@ Module DHCP_Server_V4_Scope_Set_Superscope
         itm.Index = intex
         itm.DisplayName = "target server"
         itm.SharedValuesGroupIndex = 9
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.AutoQuote = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Target server and target scope take fixed positions 4 and 7 rather than the counter, so
@@ -49,7 +49,7 @@ Module DHCP_Server_V4_Scope_Set_Superscope
         itm.Index = intex
         itm.DisplayName = "target scope"
         itm.SharedValuesGroupIndex = 77
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.IsRequired = True
         itm.AutoQuote = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -63,7 +63,7 @@ Module DHCP_Server_V4_Scope_Set_Superscope
         syntax += 1
         itm.Index = intex
         itm.DisplayName = "super scope name"
-        itm.InputControlType = cxComboType.cmbText
+        itm.InputControlType = InputControlTypeEnum.TextBox
         itm.IsRequired = True
         itm.AutoQuote = True
         itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -78,7 +78,7 @@ Module DHCP_Server_V4_Scope_Set_Superscope
         syntax += 1
         itm.Index = intex
         itm.DisplayName = "state flag"
-        itm.InputControlType = cxComboType.cmbCombo
+        itm.InputControlType = InputControlTypeEnum.ComboBox
         itm.IsRequired = True
         itm.AutoQuote = True
 

@@ -30,7 +30,7 @@ Module DHCP_Server_V4_Scope_Show_Clients
         command.DisplayName = "target server"
         ' Every list in these files gives target server group 9 and target scope group 77.
         command.SharedValuesGroupIndex = 9
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.AutoQuote = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         command.SyntaxPosition = 4
@@ -44,7 +44,7 @@ Module DHCP_Server_V4_Scope_Show_Clients
         command.Index = itemindex
         command.DisplayName = "target scope"
         command.SharedValuesGroupIndex = 77
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.IsRequired = True
         command.AutoQuote = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -58,7 +58,7 @@ Module DHCP_Server_V4_Scope_Show_Clients
         syntaxpos += 1
         command.Index = itemindex
         command.DisplayName = "level of detail"
-        command.InputControlType = CommandItemInputControlType.ComboBox
+        command.InputControlType = InputControlTypeEnum.ComboBox
         command.AutoQuote = True
         'populate the combobox
         IncrementComboIndex(True, True)

@@ -27,7 +27,7 @@ Module DHCP_Server_V4_Scope_Show_DNSConfig
         command.Index = itemindex
         command.DisplayName = "target server"
         command.SharedValuesGroupIndex = 9
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.AutoQuote = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Fixed position 4 places the server before the scope and before every item that takes its
@@ -44,7 +44,7 @@ Module DHCP_Server_V4_Scope_Show_DNSConfig
         command.Index = itemindex
         command.DisplayName = "target scope"
         command.SharedValuesGroupIndex = 77
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.IsRequired = True
         command.AutoQuote = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -58,7 +58,7 @@ Module DHCP_Server_V4_Scope_Show_DNSConfig
         syntaxpos += 1
         command.Index = itemindex
         command.DisplayName = "reserved IP"
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.IsRequired = True
         command.AutoQuote = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

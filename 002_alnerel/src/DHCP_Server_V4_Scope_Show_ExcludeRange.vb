@@ -26,7 +26,7 @@ Module DHCP_Server_V4_Scope_Show_ExcludeRange
         command.Index = itemindex
         command.DisplayName = "target server"
         command.SharedValuesGroupIndex = 9
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.AutoQuote = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         command.SyntaxPosition = 4
@@ -40,7 +40,7 @@ Module DHCP_Server_V4_Scope_Show_ExcludeRange
         command.Index = itemindex
         command.DisplayName = "target scope"
         command.SharedValuesGroupIndex = 77
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.IsRequired = True
         command.AutoQuote = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -27,7 +27,7 @@ Module DHCP_Server_V4_Scope_Show_OptionValue
         command.Index = itemindex
         command.DisplayName = "target server"
         command.SharedValuesGroupIndex = 9
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.AutoQuote = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         command.SyntaxPosition = 4
@@ -41,7 +41,7 @@ Module DHCP_Server_V4_Scope_Show_OptionValue
         command.Index = itemindex
         command.DisplayName = "target scope"
         command.SharedValuesGroupIndex = 77
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         ' The scope is the only required field in this list.
         command.IsRequired = True
         command.AutoQuote = True
@@ -59,7 +59,7 @@ Module DHCP_Server_V4_Scope_Show_OptionValue
         ' The '=' is part of the switch, matching user=<UserClassName>. Neither class field is
         ' required, so either may be left out.
         command.Switch = "user="
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.AutoQuote = True
         command.ConcatenateTextValueToPrevText = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -76,7 +76,7 @@ Module DHCP_Server_V4_Scope_Show_OptionValue
         ' Comes after the user class, so its position is one higher; reordering these blocks swaps
         ' their order on the command line.
         command.Switch = "vendor="
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.AutoQuote = True
         command.ConcatenateTextValueToPrevText = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -27,7 +27,7 @@ Module DHCP_Server_V4_Scope_Show_ReservedOptionValue
         command.Index = itemindex
         command.DisplayName = "target server"
         command.SharedValuesGroupIndex = 9
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.AutoQuote = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         command.SyntaxPosition = 4
@@ -41,7 +41,7 @@ Module DHCP_Server_V4_Scope_Show_ReservedOptionValue
         command.Index = itemindex
         command.DisplayName = "target scope"
         command.SharedValuesGroupIndex = 77
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.IsRequired = True
         command.AutoQuote = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -58,7 +58,7 @@ Module DHCP_Server_V4_Scope_Show_ReservedOptionValue
         syntaxpos += 1
         command.Index = itemindex
         command.DisplayName = "reserved IP"
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.IsRequired = True
         command.AutoQuote = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -74,7 +74,7 @@ Module DHCP_Server_V4_Scope_Show_ReservedOptionValue
         command.DisplayName = "user class name"
         ' The '=' is part of the switch, matching user=<UserClassName>. The value is optional.
         command.Switch = "user="
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.AutoQuote = True
         command.ConcatenateTextValueToPrevText = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -89,7 +89,7 @@ Module DHCP_Server_V4_Scope_Show_ReservedOptionValue
         command.Index = itemindex
         command.DisplayName = "vendor class name"
         command.Switch = "vendor="
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.AutoQuote = True
         command.ConcatenateTextValueToPrevText = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

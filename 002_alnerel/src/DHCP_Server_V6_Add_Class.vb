@@ -28,7 +28,7 @@ Module DHCP_Server_V6_Add_Class
         command.Index = itemindex
         command.DisplayName = "target server"
         command.SharedValuesGroupIndex = 9
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.AutoQuote = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         command.SyntaxPosition = 4
@@ -43,7 +43,7 @@ Module DHCP_Server_V6_Add_Class
         syntaxpos += 1
         command.Index = itemindex
         command.DisplayName = "name"
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.IsRequired = True
         command.AutoQuote = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -57,7 +57,7 @@ Module DHCP_Server_V6_Add_Class
         syntaxpos += 1
         command.Index = itemindex
         command.DisplayName = "Comment"
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.IsRequired = True
         command.AutoQuote = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -71,7 +71,7 @@ Module DHCP_Server_V6_Add_Class
         syntaxpos += 1
         command.Index = itemindex
         command.DisplayName = "data"
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.IsRequired = True
         command.AutoQuote = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -85,7 +85,7 @@ Module DHCP_Server_V6_Add_Class
         syntaxpos += 1
         command.Index = itemindex
         command.DisplayName = "Is vendor"
-        command.InputControlType = CommandItemInputControlType.ComboBox
+        command.InputControlType = InputControlTypeEnum.ComboBox
         command.AutoQuote = True
         'populate the combobox
         IncrementComboIndex(True, True)
@@ -105,7 +105,7 @@ Module DHCP_Server_V6_Add_Class
         command.DisplayName = "is binary"
         ' The toggle has only the switch "b" and, unlike the text fields, sets no AutoQuote.
         command.Switch = "b"
-        command.InputControlType = CommandItemInputControlType.Toggle
+        command.InputControlType = InputControlTypeEnum.CheckBox
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         command.SyntaxPosition = syntaxpos
         ReDim Preserve AllItems.Item(itemindex)
@@ -117,7 +117,7 @@ Module DHCP_Server_V6_Add_Class
         syntaxpos += 1
         command.Index = itemindex
         command.DisplayName = "vendor enterprise number"
-        command.InputControlType = CommandItemInputControlType.textbox
+        command.InputControlType = InputControlTypeEnum.TextBox
         command.AutoQuote = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         command.SyntaxPosition = syntaxpos

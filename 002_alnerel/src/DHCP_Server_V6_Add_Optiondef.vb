@@ -23,7 +23,7 @@ Module DHCP_Server_V6_Add_Optiondef
             newItem.Index = mItemIndex
             newItem.DisplayName = "target server"
             newItem.SharedValuesGroupIndex = 9
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             newItem.SyntaxPosition = 4
@@ -35,7 +35,7 @@ Module DHCP_Server_V6_Add_Optiondef
             mItemIndex += 1 : xItemIndex += 1
             newItem.Index = mItemIndex
             newItem.DisplayName = "code"
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.IsRequired = True
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -48,7 +48,7 @@ Module DHCP_Server_V6_Add_Optiondef
 
             newItem.Index = mItemIndex
             newItem.DisplayName = "name"
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.IsRequired = True
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -60,7 +60,7 @@ Module DHCP_Server_V6_Add_Optiondef
             mItemIndex += 1 : xItemIndex += 1
             newItem.Index = mItemIndex
             newItem.DisplayName = "data type"
-            newItem.InputControlType = InputControlTypeEnum.Combobox_ReadOnly
+            newItem.InputControlType = InputControlTypeEnum.ComboBox
             newItem.IsRequired = True
             newItem.AutoQuote = True
             ' This is called with both flags before each list. The call inside every
@@ -85,7 +85,7 @@ Module DHCP_Server_V6_Add_Optiondef
             mItemIndex += 1 : xItemIndex += 1
             newItem.Index = mItemIndex
             newItem.DisplayName = "Is array"
-            newItem.InputControlType = InputControlTypeEnum.Combobox_ReadOnly
+            newItem.InputControlType = InputControlTypeEnum.ComboBox
             newItem.IsRequired = True
             newItem.AutoQuote = True
             IncrementComboIndex(True, True)
@@ -106,7 +106,7 @@ Module DHCP_Server_V6_Add_Optiondef
             ' The switch already includes "=". ConcatenateTextValueToPrevText joins the value onto
             ' it, with quoting from AutoQuote.
             newItem.Switch = "vendor="
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.AutoQuote = True
             newItem.ConcatenateTextValueToPrevText = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -119,7 +119,7 @@ Module DHCP_Server_V6_Add_Optiondef
             newItem.Index = mItemIndex
             newItem.DisplayName = "Comment"
             newItem.Switch = "comment="
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.AutoQuote = True
             ' This is joined to its switch in the same way as vendor. Both vendor and comment are
             ' optional.
@@ -135,7 +135,7 @@ Module DHCP_Server_V6_Add_Optiondef
             newItem.Index = mItemIndex
             ' The default value is optional and sits after vendor and comment, at 14.
             newItem.DisplayName = "default value"
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             newItem.SyntaxPosition = xItemIndex

@@ -22,7 +22,7 @@ Module DHCP_Server_V6_Add_Scope
             newItem.Index = mItemIndex
             newItem.DisplayName = "target server"
             newItem.SharedValuesGroupIndex = 9
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             newItem.SyntaxPosition = 4
@@ -33,7 +33,7 @@ Module DHCP_Server_V6_Add_Scope
             mItemIndex += 1 : xItemIndex += 1
             newItem.Index = mItemIndex
             newItem.DisplayName = "address"
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             ' Address and name are the only required entries.
             newItem.IsRequired = True
             newItem.AutoQuote = True
@@ -46,7 +46,7 @@ Module DHCP_Server_V6_Add_Scope
             mItemIndex += 1 : xItemIndex += 1
             newItem.Index = mItemIndex
             newItem.DisplayName = "name"
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.IsRequired = True
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -58,7 +58,7 @@ Module DHCP_Server_V6_Add_Scope
             mItemIndex += 1 : xItemIndex += 1
             newItem.Index = mItemIndex
             newItem.DisplayName = "comment"
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             ' Comment and preference are both optional.
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -70,7 +70,7 @@ Module DHCP_Server_V6_Add_Scope
             mItemIndex += 1 : xItemIndex += 1
             newItem.Index = mItemIndex
             newItem.DisplayName = "preference"
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             ' Preference is entered as free text; nothing here limits it to a number.
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

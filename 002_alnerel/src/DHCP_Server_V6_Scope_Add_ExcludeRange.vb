@@ -21,7 +21,7 @@ Module DHCP_Server_V6_Scope_Add_ExcludeRange
             newItem.Index = mItemIndex
             newItem.DisplayName = "target server"
             newItem.SharedValuesGroupIndex = 9
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' The position is fixed at 4 even though xItemIndex is 8 here. The counter still
@@ -36,7 +36,7 @@ Module DHCP_Server_V6_Scope_Add_ExcludeRange
             newItem.Index = mItemIndex
             newItem.DisplayName = "target scope"
             newItem.SharedValuesGroupIndex = 79
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             ' Unlike the server, the scope is required.
             newItem.IsRequired = True
             newItem.AutoQuote = True
@@ -50,7 +50,7 @@ Module DHCP_Server_V6_Scope_Add_ExcludeRange
 
             newItem.Index = mItemIndex
             newItem.DisplayName = "start IP"
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.IsRequired = True
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -63,7 +63,7 @@ Module DHCP_Server_V6_Scope_Add_ExcludeRange
             mItemIndex += 1 : xItemIndex += 1
             newItem.Index = mItemIndex
             newItem.DisplayName = "end IP"
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.IsRequired = True
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -22,7 +22,7 @@ Module DHCP_Server_V6_Scope_Add_ReservedIP
             newItem.Index = mItemIndex
             newItem.DisplayName = "target server"
             newItem.SharedValuesGroupIndex = 9
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' The position stays fixed at 4 whatever the counter holds.
@@ -36,7 +36,7 @@ Module DHCP_Server_V6_Scope_Add_ReservedIP
             newItem.Index = mItemIndex
             newItem.DisplayName = "target scope"
             newItem.SharedValuesGroupIndex = 79
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.IsRequired = True
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -49,7 +49,7 @@ Module DHCP_Server_V6_Scope_Add_ReservedIP
 
             newItem.Index = mItemIndex
             newItem.DisplayName = "reserved IP"
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.IsRequired = True
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -63,7 +63,7 @@ Module DHCP_Server_V6_Scope_Add_ReservedIP
             mItemIndex += 1 : xItemIndex += 1
             newItem.Index = mItemIndex
             newItem.DisplayName = "DUID"
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.IsRequired = True
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -75,7 +75,7 @@ Module DHCP_Server_V6_Scope_Add_ReservedIP
             mItemIndex += 1 : xItemIndex += 1
             newItem.Index = mItemIndex
             newItem.DisplayName = "IAID"
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.IsRequired = True
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -88,7 +88,7 @@ Module DHCP_Server_V6_Scope_Add_ReservedIP
             mItemIndex += 1 : xItemIndex += 1
             newItem.Index = mItemIndex
             newItem.DisplayName = "client name"
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             newItem.SyntaxPosition = xItemIndex
@@ -99,7 +99,7 @@ Module DHCP_Server_V6_Scope_Add_ReservedIP
             mItemIndex += 1 : xItemIndex += 1
             newItem.Index = mItemIndex
             newItem.DisplayName = "client comment"
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             newItem.SyntaxPosition = xItemIndex

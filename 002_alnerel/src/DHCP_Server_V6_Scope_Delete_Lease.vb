@@ -23,7 +23,7 @@ Module DHCP_Server_V6_Scope_Delete_Lease
             ' Every command in these files uses group 9 for its server entry and group 79 for its
             ' scope entry.
             newItem.SharedValuesGroupIndex = 9
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             newItem.SyntaxPosition = 4
@@ -36,7 +36,7 @@ Module DHCP_Server_V6_Scope_Delete_Lease
             newItem.Index = mItemIndex
             newItem.DisplayName = "target scope"
             newItem.SharedValuesGroupIndex = 79
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             newItem.IsRequired = True
             newItem.AutoQuote = True
             newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -49,7 +49,7 @@ Module DHCP_Server_V6_Scope_Delete_Lease
 
             newItem.Index = mItemIndex
             newItem.DisplayName = "IPv6 address"
-            newItem.InputControlType = InputControlTypeEnum.Quoted_Text_Box
+            newItem.InputControlType = InputControlTypeEnum.TextBox
             ' The lease address is required; only the server may be left blank.
             newItem.IsRequired = True
             newItem.AutoQuote = True

@@ -30,7 +30,7 @@ Module DHCP_Server_V6_Scope_Delete_OptionValue
         Item.Index = ItemIndex
         Item.DisplayName = "target server"
         Item.SharedValuesGroupIndex = CbIn_SERVER_IP_ADDRESS
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Fixed position, set apart from both LastSyntaxIndex and the counter.
@@ -51,7 +51,7 @@ Module DHCP_Server_V6_Scope_Delete_OptionValue
         Item.Index = ItemIndex
         Item.DisplayName = "target scope"
         Item.SharedValuesGroupIndex = CbIn_IP_ADDRESS
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -70,7 +70,7 @@ Module DHCP_Server_V6_Scope_Delete_OptionValue
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "option code"
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -89,7 +89,7 @@ Module DHCP_Server_V6_Scope_Delete_OptionValue
         Item.Index = ItemIndex
         Item.DisplayName = "user class name"
         Item.Switch = "user="
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         ' Set together with a switch ending in "=", which every such switch field in these
         ' commands does.
@@ -110,7 +110,7 @@ Module DHCP_Server_V6_Scope_Delete_OptionValue
         Item.Index = ItemIndex
         Item.DisplayName = "vendor class name"
         Item.Switch = "vendor="
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

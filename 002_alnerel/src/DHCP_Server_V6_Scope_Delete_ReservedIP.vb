@@ -26,7 +26,7 @@ Module DHCP_Server_V6_Scope_Delete_ReservedIP
         Item.Index = ItemIndex
         Item.DisplayName = "target server"
         Item.SharedValuesGroupIndex = CbIn_SERVER_IP_ADDRESS
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Same fixed position 4 as in every command here, whatever LastSyntaxIndex holds.
@@ -45,7 +45,7 @@ Module DHCP_Server_V6_Scope_Delete_ReservedIP
         Item.Index = ItemIndex
         Item.DisplayName = "target scope"
         Item.SharedValuesGroupIndex = CbIn_IP_ADDRESS
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -64,7 +64,7 @@ Module DHCP_Server_V6_Scope_Delete_ReservedIP
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "reserved IP"
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

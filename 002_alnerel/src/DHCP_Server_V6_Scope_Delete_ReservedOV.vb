@@ -26,7 +26,7 @@ Module DHCP_Server_V6_Scope_Delete_ReservedOV
         Item.Index = ItemIndex
         Item.DisplayName = "target server"
         Item.SharedValuesGroupIndex = CbIn_SERVER_IP_ADDRESS
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Fixed position, not derived from the counter.
@@ -45,7 +45,7 @@ Module DHCP_Server_V6_Scope_Delete_ReservedOV
         Item.Index = ItemIndex
         Item.DisplayName = "target scope"
         Item.SharedValuesGroupIndex = CbIn_IP_ADDRESS
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -62,7 +62,7 @@ Module DHCP_Server_V6_Scope_Delete_ReservedOV
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "reserved IP"
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -82,7 +82,7 @@ Module DHCP_Server_V6_Scope_Delete_ReservedOV
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "option code"
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -103,7 +103,7 @@ Module DHCP_Server_V6_Scope_Delete_ReservedOV
         ' The vendor and user fields are in the reverse order from the option-value deletion, so
         ' vendor= takes the lower position here.
         Item.Switch = "vendor="
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -122,7 +122,7 @@ Module DHCP_Server_V6_Scope_Delete_ReservedOV
         Item.Index = ItemIndex
         Item.DisplayName = "user class name"
         Item.Switch = "user="
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         ' Paired with the "=" switch, like the vendor field above.
         Item.ConcatenateTextValueToPrevText = True

@@ -26,7 +26,7 @@ Module DHCP_Server_V6_Scope_Dump
         Item.Index = ItemIndex
         Item.DisplayName = "target server"
         Item.SharedValuesGroupIndex = CbIn_SERVER_IP_ADDRESS
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Fixed position, the same as in the other scope commands.
@@ -45,7 +45,7 @@ Module DHCP_Server_V6_Scope_Dump
         Item.Index = ItemIndex
         Item.DisplayName = "target scope"
         Item.SharedValuesGroupIndex = CbIn_IP_ADDRESS
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

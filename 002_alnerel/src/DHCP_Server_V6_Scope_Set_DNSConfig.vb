@@ -27,7 +27,7 @@ Module DHCP_Server_V6_Scope_Set_DNSConfig
         Item.Index = ItemIndex
         Item.DisplayName = "target server"
         Item.SharedValuesGroupIndex = CbIn_SERVER_IP_ADDRESS
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = 4
@@ -45,7 +45,7 @@ Module DHCP_Server_V6_Scope_Set_DNSConfig
         Item.Index = ItemIndex
         Item.DisplayName = "target scope"
         Item.SharedValuesGroupIndex = CbIn_IP_ADDRESS
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -63,7 +63,7 @@ Module DHCP_Server_V6_Scope_Set_DNSConfig
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "Reserved IP address"
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -81,7 +81,7 @@ Module DHCP_Server_V6_Scope_Set_DNSConfig
         Item.Index = ItemIndex
         Item.DisplayName = "Enable"
         Item.Switch = "enable="
-        Item.InputControlType = CC.COMBOBOX
+        Item.InputControlType = InputControlTypeEnum.ComboBox
         ' Enable is the only required one of the three combo fields. Update and lookup may be left
         ' empty.
         Item.IsRequired = True
@@ -111,7 +111,7 @@ Module DHCP_Server_V6_Scope_Set_DNSConfig
         Item.Index = ItemIndex
         Item.DisplayName = "update"
         Item.Switch = "update="
-        Item.InputControlType = CC.COMBOBOX
+        Item.InputControlType = InputControlTypeEnum.ComboBox
         Item.AutoQuote = True
         'FILL COMBOBOX DATA
         IncrementComboIndex(True, True)
@@ -134,7 +134,7 @@ Module DHCP_Server_V6_Scope_Set_DNSConfig
         Item.Index = ItemIndex
         Item.DisplayName = "lookup"
         Item.Switch = "lookup="
-        Item.InputControlType = CC.COMBOBOX
+        Item.InputControlType = InputControlTypeEnum.ComboBox
         Item.AutoQuote = True
         'FILL COMBOBOX DATA
         IncrementComboIndex(True, True)

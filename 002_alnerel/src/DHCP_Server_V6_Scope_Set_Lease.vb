@@ -26,7 +26,7 @@ Module DHCP_Server_V6_Scope_Set_Lease
         Item.Index = ItemIndex
         Item.DisplayName = "target server"
         Item.SharedValuesGroupIndex = CbIn_SERVER_IP_ADDRESS
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Fixed position, independent of the counter.
@@ -45,7 +45,7 @@ Module DHCP_Server_V6_Scope_Set_Lease
         Item.Index = ItemIndex
         Item.DisplayName = "target scope"
         Item.SharedValuesGroupIndex = CbIn_IP_ADDRESS
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -65,7 +65,7 @@ Module DHCP_Server_V6_Scope_Set_Lease
         ' The switch already carries its value "isiana=1". This checkbox therefore sets neither
         ' AutoQuote nor ConcatenateTextValueToPrevText, unlike the text fields after it.
         Item.Switch = "isiana=1"
-        Item.InputControlType = CC.CHECKBOX
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = ItemSyntaxPos
 
@@ -83,7 +83,7 @@ Module DHCP_Server_V6_Scope_Set_Lease
         Item.DisplayName = "IANA address prefered life time"
         ' None of the four lifetime and timer fields sets IsRequired, so each can be left out.
         Item.Switch = "preferred="
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         ' Paired with the switch ending in "=", as on valid, t1 and t2.
         Item.ConcatenateTextValueToPrevText = True
@@ -102,7 +102,7 @@ Module DHCP_Server_V6_Scope_Set_Lease
         Item.Index = ItemIndex
         Item.DisplayName = "IANA address valid life time"
         Item.Switch = "valid="
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -120,7 +120,7 @@ Module DHCP_Server_V6_Scope_Set_Lease
         Item.Index = ItemIndex
         Item.DisplayName = "t1"
         Item.Switch = "t1="
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -138,7 +138,7 @@ Module DHCP_Server_V6_Scope_Set_Lease
         Item.Index = ItemIndex
         Item.DisplayName = "t2"
         Item.Switch = "t2="
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -40,7 +40,7 @@ Module DHCP_Server_V6_Scope_Show_OptionValue
         item.Index = aryIndex
         item.DisplayName = "target server"
         item.SharedValuesGroupIndex = 9 'Voir db
-        item.InputControlType = MyInputControlType.ComboxWithHistory
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         'Index du paramtre utiliser dans la commande principale
@@ -57,7 +57,7 @@ Module DHCP_Server_V6_Scope_Show_OptionValue
         ' Uses the same shared group numbers, 9 and 79, as the reserved option value list. Keep
         ' them in step.
         item.SharedValuesGroupIndex = 79 'Voir db
-        item.InputControlType = MyInputControlType.ComboxWithHistory
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -73,7 +73,7 @@ Module DHCP_Server_V6_Scope_Show_OptionValue
         item.Index = aryIndex
         item.DisplayName = "user class name"
         item.Switch = "user="
-        item.InputControlType = MyInputControlType.ComboxWithHistory
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         ' The "user=" switch and its quoted value are joined with no space between them, as netsh
         ' expects for name=value arguments.
@@ -91,7 +91,7 @@ Module DHCP_Server_V6_Scope_Show_OptionValue
         item.Index = aryIndex
         item.DisplayName = "vendor class name"
         item.Switch = "vendor="
-        item.InputControlType = MyInputControlType.ComboxWithHistory
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

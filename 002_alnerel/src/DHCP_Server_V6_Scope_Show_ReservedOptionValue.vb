@@ -39,7 +39,7 @@ Module DHCP_Server_V6_Scope_Show_ReservedOptionValue
         item.Index = aryIndex
         item.DisplayName = "target server"
         item.SharedValuesGroupIndex = 9 'Voir db
-        item.InputControlType = MyInputControlType.ComboxWithHistory
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         'Index du paramtre utiliser dans la commande principale
@@ -54,7 +54,7 @@ Module DHCP_Server_V6_Scope_Show_ReservedOptionValue
         item.Index = aryIndex
         item.DisplayName = "target scope"
         item.SharedValuesGroupIndex = 79 'Voir db
-        item.InputControlType = MyInputControlType.ComboxWithHistory
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -69,7 +69,7 @@ Module DHCP_Server_V6_Scope_Show_ReservedOptionValue
         item = InitializeMyCommandItem()
         item.Index = aryIndex
         item.DisplayName = "reserved IP"
-        item.InputControlType = MyInputControlType.ComboxWithHistory
+        item.InputControlType = InputControlTypeEnum.TextBox
         ' Required and without a switch, so the address is written as a bare value in slot 10,
         ' after the command switch in slot 8.
         item.IsRequired = True
@@ -89,7 +89,7 @@ Module DHCP_Server_V6_Scope_Show_ReservedOptionValue
         ' Swapping these blocks also swaps their slots 11 and 12.
         item.DisplayName = "vendor class name"
         item.Switch = "vendor="
-        item.InputControlType = MyInputControlType.ComboxWithHistory
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         ' The switch and the quoted value are joined with no space, giving a single vendor=
         ' argument.
@@ -107,7 +107,7 @@ Module DHCP_Server_V6_Scope_Show_ReservedOptionValue
         item.Index = aryIndex
         item.DisplayName = "user class name"
         item.Switch = "user="
-        item.InputControlType = MyInputControlType.ComboxWithHistory
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -23,7 +23,7 @@ Module DHCP_Server_V6_Set_DNSConfig
         MyItem.DisplayName = "target server"
         ' The same group number is used by the target server item in the option value list.
         MyItem.SharedValuesGroupIndex = 9
-        MyItem.InputControlType = MyCommandItemControlType.TextBox
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.AutoQuote = True
         MyItem.PermanentBgColor = alnerel.globalItemGroup_1_BackgroundColoR_
         ' Fixed at 4 instead of taking the counter, which keeps it below the positions 6 and 7
@@ -38,7 +38,7 @@ Module DHCP_Server_V6_Set_DNSConfig
         SyntaxPosition += 1
         MyItem.Index = Index
         MyItem.DisplayName = "Enable"
-        MyItem.InputControlType = MyCommandItemControlType.ComboBox
+        MyItem.InputControlType = InputControlTypeEnum.ComboBox
         MyItem.IsRequired = True
         MyItem.AutoQuote = True
         ' Every combo list starts with a (True, True) call, and each entry takes its index from a
@@ -57,7 +57,7 @@ Module DHCP_Server_V6_Set_DNSConfig
         SyntaxPosition += 1
         MyItem.Index = Index
         MyItem.DisplayName = "Update"
-        MyItem.InputControlType = MyCommandItemControlType.ComboBox
+        MyItem.InputControlType = InputControlTypeEnum.ComboBox
         MyItem.AutoQuote = True
         Call alnerel.IncrementComboIndex(True, True)
         Call alnerel.SetComboBoxData(MyItem.ComboBoxItems, "Update according to client request", "0", alnerel.IncrementComboIndex(False, False))
@@ -72,7 +72,7 @@ Module DHCP_Server_V6_Set_DNSConfig
         SyntaxPosition += 1
         MyItem.Index = Index
         MyItem.DisplayName = "Lookup"
-        MyItem.InputControlType = MyCommandItemControlType.ComboBox
+        MyItem.InputControlType = InputControlTypeEnum.ComboBox
         MyItem.AutoQuote = True
         Call alnerel.IncrementComboIndex(True, True)
         Call alnerel.SetComboBoxData(MyItem.ComboBoxItems, "Disable lookups for clients when lease expires", "0", alnerel.IncrementComboIndex(False, False))

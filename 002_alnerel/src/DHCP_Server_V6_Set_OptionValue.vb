@@ -21,7 +21,7 @@ Module DHCP_Server_V6_Set_OptionValue
         MyItem.DisplayName = "target server"
         ' This is the same group number as the target server item in the DNS config list.
         MyItem.SharedValuesGroupIndex = 9
-        MyItem.InputControlType = MyCommandItemControlType.TextBox
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.AutoQuote = True
         MyItem.PermanentBgColor = alnerel.globalItemGroup_1_BackgroundColoR_
         ' Set to 4 instead of the counter, which has already moved to 8, so the next item starts
@@ -35,7 +35,7 @@ Module DHCP_Server_V6_Set_OptionValue
         SyntaxPosition += 1
         MyItem.Index = Index
         MyItem.DisplayName = "code"
-        MyItem.InputControlType = MyCommandItemControlType.TextBox
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         ' Code, data type and option value are the only items marked required; the class names and
         ' the force flag are optional.
         MyItem.IsRequired = True
@@ -50,7 +50,7 @@ Module DHCP_Server_V6_Set_OptionValue
         SyntaxPosition += 1
         MyItem.Index = Index
         MyItem.DisplayName = "data type"
-        MyItem.InputControlType = MyCommandItemControlType.ComboBox
+        MyItem.InputControlType = InputControlTypeEnum.ComboBox
         MyItem.IsRequired = True
         MyItem.AutoQuote = True
         ' The list order follows the call order. Each second argument is a lowercase word, e.g.
@@ -74,7 +74,7 @@ Module DHCP_Server_V6_Set_OptionValue
         ' The switch carries its own equals sign. ConcatenateTextValueToPrevText is set here, as
         ' it is on the vendor item below.
         MyItem.Switch = "user="
-        MyItem.InputControlType = MyCommandItemControlType.TextBox
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.AutoQuote = True
         MyItem.ConcatenateTextValueToPrevText = True
         MyItem.PermanentBgColor = alnerel.globalItemGroup_1_BackgroundColoR_
@@ -88,7 +88,7 @@ Module DHCP_Server_V6_Set_OptionValue
         MyItem.Index = Index
         MyItem.DisplayName = "vendor class name"
         MyItem.Switch = "vendor="
-        MyItem.InputControlType = MyCommandItemControlType.TextBox
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.AutoQuote = True
         MyItem.ConcatenateTextValueToPrevText = True
         MyItem.PermanentBgColor = alnerel.globalItemGroup_1_BackgroundColoR_
@@ -101,7 +101,7 @@ Module DHCP_Server_V6_Set_OptionValue
         SyntaxPosition += 1
         MyItem.Index = Index
         MyItem.DisplayName = "force flag"
-        MyItem.InputControlType = MyCommandItemControlType.ComboBox
+        MyItem.InputControlType = InputControlTypeEnum.ComboBox
         MyItem.AutoQuote = True
         Call alnerel.IncrementComboIndex(True, True)
         Call alnerel.SetComboBoxData(MyItem.ComboBoxItems, "DHCP full force", "dhcpfullforce", alnerel.IncrementComboIndex(False, False))
@@ -118,7 +118,7 @@ Module DHCP_Server_V6_Set_OptionValue
         SyntaxPosition += 1
         MyItem.Index = Index
         MyItem.DisplayName = "option value"
-        MyItem.InputControlType = MyCommandItemControlType.TextBox
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.IsRequired = True
         MyItem.AutoQuote = True
         MyItem.PermanentBgColor = alnerel.globalItemGroup_1_BackgroundColoR_

@@ -236,7 +236,7 @@ Module DNSCMDConfigServer
         oItem.Switch = "/addressanswerlimit"
         ' Free text input. The note above gives 5 to 28 as the range the server enforces, but no
         ' range is checked here.
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeTextbox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         ' ExclusiveToAll is set on every server option and never on Help.
         oItem.ExclusiveToAll = True
         ' All server options share the group 1 colour. Only Help uses
@@ -260,7 +260,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Bind Secondaries"
         oItem.Switch = "/bindsecondaries"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         ' Count must equal the number of entries, and the ReDim bound is Count - 1. Here there are
         ' 2 entries, so the bound is 1.
@@ -291,7 +291,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Boot Method"
         oItem.Switch = "/bootmethod"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         ' 4 entries, so the upper bound is 3.
         oItem.ComboBoxItems.Count = 4
@@ -322,7 +322,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Default Aging State"
         oItem.Switch = "/defaultagingstate"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         oItem.ComboBoxItems.Count = 2
         ReDim oItem.ComboBoxItems.Item(1)
@@ -348,7 +348,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Default No Refresh Interval"
         oItem.Switch = "/defaultnorefreshinterval"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeTextbox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         oItem.ExclusiveToAll = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = oSyntaxPosition
@@ -366,7 +366,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Default Refresh Interval"
         oItem.Switch = "/defaultrefreshinterval"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeTextbox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         oItem.ExclusiveToAll = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = oSyntaxPosition
@@ -384,7 +384,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Disable Auto-Reverse Zones"
         oItem.Switch = "/disableautoreversezones"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         ' 2 entries, so the upper bound is 1.
         oItem.ComboBoxItems.Count = 2
@@ -410,7 +410,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Disable NS Records Auto-Creation"
         oItem.Switch = "/disablensrecordsautocreation"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         oItem.ComboBoxItems.Count = 2
         ReDim oItem.ComboBoxItems.Item(1)
@@ -435,7 +435,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "DS Polling Interval"
         oItem.Switch = "/dspollinginterval"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeTextbox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         oItem.ExclusiveToAll = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = oSyntaxPosition
@@ -453,7 +453,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "DS Tombstone Interval"
         oItem.Switch = "/dstombstoneinterval"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeTextbox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         oItem.ExclusiveToAll = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = oSyntaxPosition
@@ -471,7 +471,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "EDNS Cache Timeout"
         oItem.Switch = "/ednscachetimeout"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeTextbox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         oItem.ExclusiveToAll = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = oSyntaxPosition
@@ -489,7 +489,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Enable EDNS Probes"
         oItem.Switch = "/enableednsprobes"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         oItem.ComboBoxItems.Count = 2
         ReDim oItem.ComboBoxItems.Item(1)
@@ -514,7 +514,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Enable DNSSEC"
         oItem.Switch = "/enablednssec"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         oItem.ComboBoxItems.Count = 2
         ReDim oItem.ComboBoxItems.Item(1)
@@ -540,7 +540,7 @@ Module DNSCMDConfigServer
         oItem.DisplayName = "Enable global names support"
         oItem.Switch = "/enableglobalnamessupport"
         oItem.ExclusiveToAll = True
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         ' AutoQuote is set only on the three options whose lists are built with SetComboBoxData.
         oItem.AutoQuote = True
 
@@ -575,7 +575,7 @@ Module DNSCMDConfigServer
         oItem.DisplayName = "Enable global query blocklist"
         oItem.Switch = "/enableglobalqueryblocklist"
         oItem.ExclusiveToAll = True
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         oItem.AutoQuote = True
 
         ' Same pattern as the list above: one (True, True) call first, then one (False, False)
@@ -601,7 +601,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Event Log Level"
         oItem.Switch = "/eventloglevel"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         ' 4 entries, so the upper bound is 3.
         oItem.ComboBoxItems.Count = 4
@@ -631,7 +631,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Forward Delegations"
         oItem.Switch = "/forwarddelegations"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         oItem.ComboBoxItems.Count = 2
         ReDim oItem.ComboBoxItems.Item(1)
@@ -656,7 +656,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Forwarding Timeout"
         oItem.Switch = "/forwardingtimeout"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeTextbox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         oItem.ExclusiveToAll = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = oSyntaxPosition
@@ -674,8 +674,8 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Global query blocklist"
         oItem.Switch = "/globalqueryblocklist"
-        ' No input control: this entry offers neither a text box nor a pick list.
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeNONE
+        ' The block list takes the names typed into a text box; an empty box clears the list.
+        oItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         oItem.ExclusiveToAll = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = oSyntaxPosition
@@ -694,7 +694,7 @@ Module DNSCMDConfigServer
         oItem.DisplayName = "Global names query order"
         oItem.Switch = "/globalnamesqueryorder"
         oItem.ExclusiveToAll = True
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         oItem.AutoQuote = True
 
         ' Same pattern: one (True, True) call first, then one (False, False) call per entry.
@@ -719,7 +719,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Is Slave"
         oItem.Switch = "/isslave"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         oItem.ComboBoxItems.Count = 2
         ReDim oItem.ComboBoxItems.Item(1)
@@ -744,7 +744,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Local Net Priority"
         oItem.Switch = "/localnetpriority"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         oItem.ComboBoxItems.Count = 2
         ReDim oItem.ComboBoxItems.Item(1)
@@ -769,7 +769,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Log File Maximum Size"
         oItem.Switch = "/logfilemaxsize"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeTextbox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         oItem.ExclusiveToAll = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = oSyntaxPosition
@@ -787,7 +787,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Log File Path"
         oItem.Switch = "/logfilepath"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeTextbox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         ' The only text box option here that is paired with a browse dialog.
         oItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         oItem.ExclusiveToAll = True
@@ -807,7 +807,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Log IP Filter List"
         oItem.Switch = "/logipfilterlist"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeTextbox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         oItem.ExclusiveToAll = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = oSyntaxPosition
@@ -825,7 +825,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Logging level"
         oItem.Switch = "/loglevel"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         ' 16 entries, so the upper bound is 15. Each entry passes one hex string as written. This
         ' code never ORs flags together, so a pick gives exactly one listed value.
@@ -881,7 +881,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Maximum Cache Size"
         oItem.Switch = "/maxcachesize"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeTextbox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         oItem.ExclusiveToAll = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = oSyntaxPosition
@@ -899,7 +899,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Maximum Cache TTL"
         oItem.Switch = "/maxcachettl"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeTextbox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         oItem.ExclusiveToAll = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = oSyntaxPosition
@@ -917,7 +917,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Maximum Negative Cache TTL"
         oItem.Switch = "/maxnegativecachettl"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeTextbox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         oItem.ExclusiveToAll = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = oSyntaxPosition
@@ -935,7 +935,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Name Check Flag"
         oItem.Switch = "/namecheckflag"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         ' 4 entries, so the upper bound is 3.
         oItem.ComboBoxItems.Count = 4
@@ -965,7 +965,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "No Recursion"
         oItem.Switch = "/norecursion"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         oItem.ComboBoxItems.Count = 2
         ReDim oItem.ComboBoxItems.Item(1)
@@ -990,7 +990,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Recursion Retry"
         oItem.Switch = "/recursionretry"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeTextbox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         oItem.ExclusiveToAll = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = oSyntaxPosition
@@ -1008,7 +1008,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Recursion Timeout"
         oItem.Switch = "/recursiontimeout"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeTextbox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         oItem.ExclusiveToAll = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = oSyntaxPosition
@@ -1026,7 +1026,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Round Robin"
         oItem.Switch = "/roundrobin"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         oItem.ComboBoxItems.Count = 2
         ReDim oItem.ComboBoxItems.Item(1)
@@ -1051,7 +1051,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "RPC Protocol"
         oItem.Switch = "/rpcprotocol"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         ' 5 entries, so the upper bound is 4.
         oItem.ComboBoxItems.Count = 5
@@ -1083,7 +1083,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Scavenging Interval"
         oItem.Switch = "/scavenginginterval"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeTextbox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         oItem.ExclusiveToAll = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = oSyntaxPosition
@@ -1101,7 +1101,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Secure Responses"
         oItem.Switch = "/secureresponses"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         oItem.ComboBoxItems.Count = 2
         ReDim oItem.ComboBoxItems.Item(1)
@@ -1126,7 +1126,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Send Port"
         oItem.Switch = "/sendport"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeTextbox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         oItem.ExclusiveToAll = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = oSyntaxPosition
@@ -1144,7 +1144,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Strict File Parsing"
         oItem.Switch = "/strictfileparsing"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         oItem.ComboBoxItems.Count = 2
         ReDim oItem.ComboBoxItems.Item(1)
@@ -1170,7 +1170,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Transfer Connection Timeout"
         oItem.Switch = "/xfrconnecttimeout"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeTextbox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         oItem.ExclusiveToAll = True
         oItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oItem.SyntaxPosition = oSyntaxPosition
@@ -1188,7 +1188,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Update Options"
         oItem.Switch = "/updateoptions"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         ' 12 entries, so the upper bound is 11.
         oItem.ComboBoxItems.Count = 12
@@ -1236,7 +1236,7 @@ Module DNSCMDConfigServer
         oItem.Index = oIndex
         oItem.DisplayName = "Write Authority Name Server"
         oItem.Switch = "/writeauthorityns"
-        oItem.InputControlType = MyCommandItem.InputControlTypeStruct.InputControlTypeComboBox
+        oItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
 
         oItem.ComboBoxItems.Count = 2
         ReDim oItem.ComboBoxItems.Item(1)

@@ -34,7 +34,7 @@ Module DNSCMDEnumZones
             _4thCascadingMenuItem.DisplayName = "List Primary Zones"
             _4thCascadingMenuItem.Switch = "/primary"
             ' Check box entries set only a Switch. No list entries or typed value go with them.
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._CheckBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.CheckBox
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 5
             .Item(1) = _4thCascadingMenuItem
@@ -44,7 +44,7 @@ Module DNSCMDEnumZones
             _4thCascadingMenuItem.Index = 2
             _4thCascadingMenuItem.DisplayName = "List Secondary Zones"
             _4thCascadingMenuItem.Switch = "/secondary"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._CheckBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.CheckBox
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 6
             .Item(2) = _4thCascadingMenuItem
@@ -54,7 +54,7 @@ Module DNSCMDEnumZones
             _4thCascadingMenuItem.Index = 3
             _4thCascadingMenuItem.DisplayName = "List Conditional Forwarding Zones"
             _4thCascadingMenuItem.Switch = "/forwarder"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._CheckBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.CheckBox
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 7
             .Item(3) = _4thCascadingMenuItem
@@ -64,7 +64,7 @@ Module DNSCMDEnumZones
             _4thCascadingMenuItem.Index = 4
             _4thCascadingMenuItem.DisplayName = "List Stub Zones"
             _4thCascadingMenuItem.Switch = "/stub"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._CheckBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.CheckBox
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 8
             .Item(4) = _4thCascadingMenuItem
@@ -74,7 +74,7 @@ Module DNSCMDEnumZones
             _4thCascadingMenuItem.Index = 5
             _4thCascadingMenuItem.DisplayName = "List Cache Zone"
             _4thCascadingMenuItem.Switch = "/cache"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._CheckBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.CheckBox
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 9
             .Item(5) = _4thCascadingMenuItem
@@ -85,7 +85,7 @@ Module DNSCMDEnumZones
             _4thCascadingMenuItem.Index = 6
             _4thCascadingMenuItem.DisplayName = "List Auto Created Zones"
             _4thCascadingMenuItem.Switch = "/auto-created"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._CheckBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.CheckBox
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 10
             .Item(6) = _4thCascadingMenuItem
@@ -95,7 +95,7 @@ Module DNSCMDEnumZones
             _4thCascadingMenuItem.Index = 7
             _4thCascadingMenuItem.DisplayName = "List Forward Lookup Zones"
             _4thCascadingMenuItem.Switch = "/forward"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._CheckBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.CheckBox
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 11
             .Item(7) = _4thCascadingMenuItem
@@ -105,7 +105,7 @@ Module DNSCMDEnumZones
             _4thCascadingMenuItem.Index = 8
             _4thCascadingMenuItem.DisplayName = "List Reverse LookupZones"
             _4thCascadingMenuItem.Switch = "/reverse"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._CheckBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.CheckBox
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 12
             .Item(8) = _4thCascadingMenuItem
@@ -115,7 +115,7 @@ Module DNSCMDEnumZones
             _4thCascadingMenuItem.Index = 9
             _4thCascadingMenuItem.DisplayName = "List DS-Integrated Zones"
             _4thCascadingMenuItem.Switch = "/ds"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._CheckBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.CheckBox
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 13
             .Item(9) = _4thCascadingMenuItem
@@ -125,7 +125,7 @@ Module DNSCMDEnumZones
             _4thCascadingMenuItem.Index = 10
             _4thCascadingMenuItem.DisplayName = "List File-Backed Zones"
             _4thCascadingMenuItem.Switch = "/file"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._CheckBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.CheckBox
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 14
             .Item(10) = _4thCascadingMenuItem
@@ -136,7 +136,7 @@ Module DNSCMDEnumZones
             _4thCascadingMenuItem.Index = 11
             _4thCascadingMenuItem.DisplayName = "List Zones In Domain Directory Partition"
             _4thCascadingMenuItem.Switch = "/domaindirectorypartition"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._CheckBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.CheckBox
             ' Entries 11 to 15 filter by directory partition and use the group 2 colour. Entries 1
             ' to 10 use group 1, which keeps the two kinds of filter visibly apart.
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -149,7 +149,7 @@ Module DNSCMDEnumZones
             _4thCascadingMenuItem.Index = 12
             _4thCascadingMenuItem.DisplayName = "List Zones In Forest Directory Partition"
             _4thCascadingMenuItem.Switch = "/forestdirectorypartition"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._CheckBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.CheckBox
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 16
             .Item(12) = _4thCascadingMenuItem
@@ -160,7 +160,7 @@ Module DNSCMDEnumZones
             _4thCascadingMenuItem.Index = 13
             _4thCascadingMenuItem.DisplayName = "List Zones In User-Defined Directory Partitions"
             _4thCascadingMenuItem.Switch = "/customdirectorypartition"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._CheckBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.CheckBox
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 17
             .Item(13) = _4thCascadingMenuItem
@@ -170,7 +170,7 @@ Module DNSCMDEnumZones
             _4thCascadingMenuItem.Index = 14
             _4thCascadingMenuItem.DisplayName = "List Zones In Legacy Directory Partition"
             _4thCascadingMenuItem.Switch = "/legacydirectorypartition"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._CheckBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.CheckBox
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 18
             .Item(14) = _4thCascadingMenuItem
@@ -183,7 +183,7 @@ Module DNSCMDEnumZones
             _4thCascadingMenuItem.Switch = "/directorypartition"
             ' This is the only typed value in this collection. The partition name is entered by
             ' hand, so AutoQuote is set for names that contain spaces.
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._TextBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.TextBox
             _4thCascadingMenuItem.AutoQuote = True
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 19

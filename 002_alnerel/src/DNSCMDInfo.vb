@@ -35,7 +35,7 @@ Module DNSCMDInfo
             _4thCascadingMenuItem.DisplayName = "Setting"
             ' This entry sets no Switch of its own. The switch values are held by the list entries
             ' below, one per setting.
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._DropDownList
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.ComboBox
 
 
             'Insert combo box items

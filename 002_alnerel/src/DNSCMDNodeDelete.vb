@@ -26,7 +26,7 @@ Module DNSCMDNodeDelete
             _4thCascadingMenuItem.Index = 1
             _4thCascadingMenuItem.DisplayName = "Zone"
             ' Zone is the only entry in any of these collections that uses the group 3 colour.
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._DropDownList
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.ComboBox
 
             ' Two list entries, indexes 0 and 1. Count has to be set before the ReDim that reads
             ' it.
@@ -52,7 +52,7 @@ Module DNSCMDNodeDelete
             ' Node Name offers a single entry, "Zone Root", mapped to "@". AutoQuote is not set
             ' here, so after the reset it stays False.
             _4thCascadingMenuItem.DisplayName = "Node Name"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._DropDownList
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.ComboBox
 
 
             _4thCascadingMenuItem.ComboBoxItems.Count = 1
@@ -72,7 +72,7 @@ Module DNSCMDNodeDelete
             _4thCascadingMenuItem.Index = 3
             _4thCascadingMenuItem.DisplayName = "Tree"
             _4thCascadingMenuItem.Switch = "/tree"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._CheckBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.CheckBox
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 7
             .Item(3) = _4thCascadingMenuItem
@@ -82,7 +82,7 @@ Module DNSCMDNodeDelete
             _4thCascadingMenuItem.Index = 4
             _4thCascadingMenuItem.DisplayName = "Do Not Ask For Confirmation"
             _4thCascadingMenuItem.Switch = "/f"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._CheckBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.CheckBox
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 8
             .Item(4) = _4thCascadingMenuItem

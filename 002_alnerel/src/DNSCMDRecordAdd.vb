@@ -26,7 +26,7 @@ Module DNSCMDRecordAdd
             _4thCascadingMenuItem = Nothing
             _4thCascadingMenuItem.Index = 1
             _4thCascadingMenuItem.DisplayName = "Zone"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._DropDownList
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.ComboBox
 
             ' Only "Root Hints" is offered here, while NodeDelete also offers "Cache". Count 1
             ' gives a single slot, index 0.
@@ -47,7 +47,7 @@ Module DNSCMDRecordAdd
             _4thCascadingMenuItem = Nothing
             _4thCascadingMenuItem.Index = 2
             _4thCascadingMenuItem.DisplayName = "Node Name"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._DropDownList
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.ComboBox
 
 
             ' "Zone Root" maps to "@" as in NodeDelete. AutoQuote is left False by the reset.
@@ -68,7 +68,7 @@ Module DNSCMDRecordAdd
             _4thCascadingMenuItem.Index = 3
             _4thCascadingMenuItem.DisplayName = "Aging"
             _4thCascadingMenuItem.Switch = "/aging"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._CheckBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.CheckBox
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 7
             .Item(3) = _4thCascadingMenuItem
@@ -78,7 +78,7 @@ Module DNSCMDRecordAdd
             _4thCascadingMenuItem.Index = 4
             _4thCascadingMenuItem.DisplayName = "Open ACL"
             _4thCascadingMenuItem.Switch = "/openacl"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._CheckBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.CheckBox
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 8
             .Item(4) = _4thCascadingMenuItem
@@ -89,7 +89,7 @@ Module DNSCMDRecordAdd
             _4thCascadingMenuItem.Index = 5
             _4thCascadingMenuItem.DisplayName = "TTL"
             _4thCascadingMenuItem.Switch = "/ttl"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._TextBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.TextBox
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 9
             .Item(5) = _4thCascadingMenuItem
@@ -98,7 +98,7 @@ Module DNSCMDRecordAdd
             _4thCascadingMenuItem = Nothing
             _4thCascadingMenuItem.Index = 6
             _4thCascadingMenuItem.DisplayName = "Resource Record Type"
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._DropDownList
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.ComboBox
 
             ' 27 record types fill indexes 0 to 26, so adding a type means raising this Count too.
             ' Each display name is the same as its switch.
@@ -201,7 +201,7 @@ Module DNSCMDRecordAdd
             _4thCascadingMenuItem.DisplayName = "Resource Record Data"
             ' The data entry has no Switch and no AutoQuote. Only its position, 11, places it
             ' after the record type.
-            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum._TextBox
+            _4thCascadingMenuItem.InputControlType = InputControlTypeEnum.TextBox
             _4thCascadingMenuItem.IsRequired = True
             _4thCascadingMenuItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             _4thCascadingMenuItem.SyntaxPosition = 11

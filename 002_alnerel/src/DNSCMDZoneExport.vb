@@ -34,7 +34,7 @@ Module DNSCMDZoneExport
             With myCommandItem_0
                 .Index = 1
                 .DisplayName = "Zone Name"
-                .InputControlType = InputControlTypeEnum.cbo
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' One preset only; choosing it gives /cache.
                 .ComboBoxItems.Count = 1
                 ReDim .ComboBoxItems.Item(.ComboBoxItems.Count - 1)
@@ -53,7 +53,7 @@ Module DNSCMDZoneExport
             With myCommandItem_0
                 .Index = 2
                 .DisplayName = "File Name"
-                .InputControlType = InputControlTypeEnum.txt
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -32,7 +32,7 @@ Module DNSCMDZoneInfo
             With myCommandItem_0
                 .Index = 1
                 .DisplayName = "Zone Name"
-                .InputControlType = InputControlTypeEnum.txt
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -49,7 +49,7 @@ Module DNSCMDZoneInfo
             With myCommandItem_0
                 .Index = 2
                 .DisplayName = "Property"
-                .InputControlType = InputControlTypeEnum.cbo
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Nine choices, indices 0 to 8. Raise this count before adding one, because ReDim
                 ' sizes the list from it.
                 .ComboBoxItems.Count = 9

@@ -31,7 +31,7 @@ Module DNSCMDZonePrint
             With myCommandItem_0
                 .Index = 1
                 .DisplayName = "Zone Name"
-                .InputControlType = InputControlTypeEnum.txt
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -47,7 +47,7 @@ Module DNSCMDZonePrint
                 .Index = 2
                 .DisplayName = "Detail"
                 ' A check box that carries the /detail switch.
-                .InputControlType = InputControlTypeEnum.chk
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .Switch = "/detail"
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -64,7 +64,7 @@ Module DNSCMDZonePrint
                 ' ">" is the command shell's redirection operator, not a dnscmd option. The file
                 ' named after it receives the printed zone.
                 .Switch = ">"
-                .InputControlType = InputControlTypeEnum.txt
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' Save dialog, because the file is written, not read.
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave

@@ -31,7 +31,7 @@ Module DNSCMDZoneReload
             With myCommandItem_0
                 .Index = 1
                 .DisplayName = "Zone Name"
-                .InputControlType = InputControlTypeEnum.txt
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

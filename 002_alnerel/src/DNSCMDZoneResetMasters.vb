@@ -30,7 +30,7 @@ Module DNSCMDZoneResetMasters
             With myCommandItem_0
                 .Index = 1
                 .DisplayName = "Zone Name"
-                .InputControlType = InputControlTypeEnum.txt
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
 
                 .IsRequired = True
@@ -48,7 +48,7 @@ Module DNSCMDZoneResetMasters
             With myCommandItem_0
                 .Index = 2
                 .DisplayName = "Local"
-                .InputControlType = InputControlTypeEnum.chk
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .Switch = "/local"
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' /local sits between the zone name and the address list, so the addresses at 8
@@ -63,7 +63,7 @@ Module DNSCMDZoneResetMasters
             With myCommandItem_0
                 .Index = 3
                 .DisplayName = "Server IP(s)"
-                .InputControlType = InputControlTypeEnum.txt
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Unlike the zone name, the address list has AutoQuote left unset.
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 8

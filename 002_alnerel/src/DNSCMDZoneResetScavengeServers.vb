@@ -31,7 +31,7 @@ Module DNSCMDZoneResetScavengeServers
             With myCommandItem_0
                 .Index = 1
                 .DisplayName = "Zone Name"
-                .InputControlType = InputControlTypeEnum.txt
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -47,7 +47,7 @@ Module DNSCMDZoneResetScavengeServers
             With myCommandItem_0
                 .Index = 2
                 .DisplayName = "Server IP(s)"
-                .InputControlType = InputControlTypeEnum.txt
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Has no switch and no AutoQuote, and is not marked required.
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 7

@@ -31,7 +31,7 @@ Module DNSCMDZoneResetSecondaries
             With myCommandItem_0
                 .Index = 1
                 .DisplayName = "Zone Name"
-                .InputControlType = InputControlTypeEnum.txt
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -46,7 +46,7 @@ Module DNSCMDZoneResetSecondaries
             With myCommandItem_0
                 .Index = 2
                 .DisplayName = "Security"
-                .InputControlType = InputControlTypeEnum.cbo
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Four choices, indices 0 to 3. Raise the count before adding an entry, or the new
                 ' index falls outside the array.
                 .ComboBoxItems.Count = 4
@@ -78,7 +78,7 @@ Module DNSCMDZoneResetSecondaries
             With myCommandItem_0
                 .Index = 3
                 .DisplayName = "Secondary IP Address(es)"
-                .InputControlType = InputControlTypeEnum.txt
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
                 ' Not marked required, so this list may stay empty.
@@ -92,7 +92,7 @@ Module DNSCMDZoneResetSecondaries
             With myCommandItem_0
                 .Index = 4
                 .DisplayName = "Notify"
-                .InputControlType = InputControlTypeEnum.cbo
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Three choices, indices 0 to 2.
                 .ComboBoxItems.Count = 3
                 ReDim .ComboBoxItems.Item(.ComboBoxItems.Count - 1)
@@ -119,7 +119,7 @@ Module DNSCMDZoneResetSecondaries
             With myCommandItem_0
                 .Index = 5
                 .DisplayName = "Notify IP Address(es)"
-                .InputControlType = InputControlTypeEnum.txt
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
                 .SyntaxPosition = 10

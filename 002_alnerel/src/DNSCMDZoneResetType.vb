@@ -31,7 +31,7 @@ Module DNSCMDZoneResetType
             With myCommandItem_0
                 .Index = 1
                 .DisplayName = "Zone Name"
-                .InputControlType = InputControlTypeEnum.txt
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -47,7 +47,7 @@ Module DNSCMDZoneResetType
             With myCommandItem_0
                 .Index = 2
                 .DisplayName = "Zone Type"
-                .InputControlType = InputControlTypeEnum.cbo
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Seven types, indices 0 to 6. Raise the count before adding a type, or the new
                 ' index falls outside the array.
                 .ComboBoxItems.Count = 7
@@ -91,7 +91,7 @@ Module DNSCMDZoneResetType
             With myCommandItem_0
                 .Index = 3
                 .DisplayName = "Master IP Address(es)"
-                .InputControlType = InputControlTypeEnum.txt
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
                 ' Master addresses sit at 8, straight after the type at 7.
@@ -108,7 +108,7 @@ Module DNSCMDZoneResetType
                 ' This file field has its own /file switch, while the export form's file field has
                 ' none.
                 .Switch = "/file"
-                .InputControlType = InputControlTypeEnum.txt
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -123,7 +123,7 @@ Module DNSCMDZoneResetType
             With myCommandItem_0
                 .Index = 5
                 .DisplayName = "Overwrite Options"
-                .InputControlType = InputControlTypeEnum.cbo
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Two choices, indices 0 and 1.
                 .ComboBoxItems.Count = 2
                 ReDim .ComboBoxItems.Item(.ComboBoxItems.Count - 1)
@@ -149,7 +149,7 @@ Module DNSCMDZoneResetType
                 ' This item has its own switch as well as one per choice, unlike the other lists
                 ' in these forms.
                 .Switch = "/directorypartition"
-                .InputControlType = InputControlTypeEnum.cbo
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Three choices, indices 0 to 2.
                 .ComboBoxItems.Count = 3
                 ReDim .ComboBoxItems.Item(.ComboBoxItems.Count - 1)

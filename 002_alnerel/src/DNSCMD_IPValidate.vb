@@ -23,7 +23,7 @@ Module DNSCMD_IPValidate
         myItem.Index = IndexCounter
         myItem.DisplayName = "context"
         myItem.IsRequired = True
-        myItem.InputControlType = InputControlTypeList.ComboBoxList
+        myItem.InputControlType = InputControlTypeEnum.ComboBox
 
         ' Count must equal the number of choices. ReDim with upper bound 3 makes four slots, 0 to
         ' 3, so raise both together when adding a choice.
@@ -49,7 +49,7 @@ Module DNSCMD_IPValidate
         IndexCounter += 1 : SyntaxCounter += 2
         myItem.Index = IndexCounter
         myItem.DisplayName = "Zone name"
-        myItem.InputControlType = InputControlTypeList.InputBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = SyntaxCounter
@@ -60,7 +60,7 @@ Module DNSCMD_IPValidate
         IndexCounter += 1 : SyntaxCounter += 2
         myItem.Index = IndexCounter
         myItem.DisplayName = "IP address(es)"
-        myItem.InputControlType = InputControlTypeList.InputBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = SyntaxCounter

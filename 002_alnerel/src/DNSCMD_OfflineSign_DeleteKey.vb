@@ -22,7 +22,7 @@ Module DNSCMD_OfflineSign_DeleteKey
         myItem.Index = IndexCounter
         myItem.DisplayName = "certificate"
         myItem.Switch = "/cert"
-        myItem.InputControlType = InputControlTypeList.ComboBoxList
+        myItem.InputControlType = InputControlTypeEnum.ComboBox
         myItem.IsRequired = True
         myItem.AutoQuote = True
         ' Every list in these modules makes the (True, True) call before its first
@@ -45,7 +45,7 @@ Module DNSCMD_OfflineSign_DeleteKey
         ' This string names the /cert switch and the /friendlyname choice set above. If either
         ' literal changes there, change it here as well.
         myItem.DependencyPolicies() = "/cert /friendlyname^14~24"
-        myItem.InputControlType = InputControlTypeList.InputBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
 
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -58,7 +58,7 @@ Module DNSCMD_OfflineSign_DeleteKey
         myItem.Index = IndexCounter
         myItem.DisplayName = "subject"
         myItem.Switch = "/subject"
-        myItem.InputControlType = InputControlTypeList.InputBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = SyntaxCounter
@@ -70,7 +70,7 @@ Module DNSCMD_OfflineSign_DeleteKey
         myItem.Index = IndexCounter
         myItem.DisplayName = "issuer"
         myItem.Switch = "/issuer"
-        myItem.InputControlType = InputControlTypeList.InputBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
 
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -83,7 +83,7 @@ Module DNSCMD_OfflineSign_DeleteKey
         myItem.Index = IndexCounter
         myItem.DisplayName = "serial number"
         myItem.Switch = "/serial"
-        myItem.InputControlType = InputControlTypeList.InputBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
 
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

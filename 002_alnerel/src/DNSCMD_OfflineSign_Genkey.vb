@@ -23,7 +23,7 @@ Module DNSCMD_OfflineSign_Genkey
         myItem.Index = IndexCounter
         myItem.DisplayName = "key algorithm mnemonic string"
         myItem.Switch = "/alg"
-        myItem.InputControlType = InputControlTypeList.ComboBoxList
+        myItem.InputControlType = InputControlTypeEnum.ComboBox
         myItem.AutoQuote = True
 
         'Algorithm types for signing the zone.
@@ -55,7 +55,7 @@ Module DNSCMD_OfflineSign_Genkey
         myItem.Index = IndexCounter
         myItem.DisplayName = "Key flags"
         myItem.Switch = "/flags"
-        myItem.InputControlType = InputControlTypeList.InputBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = SyntaxCounter
@@ -67,7 +67,7 @@ Module DNSCMD_OfflineSign_Genkey
         myItem.Index = IndexCounter
         myItem.DisplayName = "Key length"
         myItem.Switch = "/length"
-        myItem.InputControlType = InputControlTypeList.InputBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = SyntaxCounter
@@ -79,7 +79,7 @@ Module DNSCMD_OfflineSign_Genkey
         myItem.Index = IndexCounter
         myItem.DisplayName = "Zone name"
         myItem.Switch = "/zone"
-        myItem.InputControlType = InputControlTypeList.InputBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = SyntaxCounter
@@ -91,7 +91,7 @@ Module DNSCMD_OfflineSign_Genkey
         myItem.Index = IndexCounter
         myItem.DisplayName = "SS certificate"
         myItem.Switch = "/sscert"
-        myItem.InputControlType = InputControlTypeList.ComboBoxList
+        myItem.InputControlType = InputControlTypeEnum.ComboBox
         ' /sscert is the only entry marked required in this command.
         myItem.IsRequired = True
         myItem.AutoQuote = True
@@ -111,7 +111,7 @@ Module DNSCMD_OfflineSign_Genkey
         ' This string names the /sscert switch and the /friendlyname choice set above. If either
         ' literal changes there, change it here as well.
         myItem.DependencyPolicies() = "/sscert /friendlyname^14~24"
-        myItem.InputControlType = InputControlTypeList.InputBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
 
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -125,7 +125,7 @@ Module DNSCMD_OfflineSign_Genkey
         myItem.Index = IndexCounter
         myItem.DisplayName = "Valid from"
         myItem.Switch = "/validfrom"
-        myItem.InputControlType = InputControlTypeList.InputBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = SyntaxCounter
@@ -137,7 +137,7 @@ Module DNSCMD_OfflineSign_Genkey
         myItem.Index = IndexCounter
         myItem.DisplayName = "Valid to"
         myItem.Switch = "/validto"
-        myItem.InputControlType = InputControlTypeList.InputBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
 
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

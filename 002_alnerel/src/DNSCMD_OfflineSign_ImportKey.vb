@@ -25,7 +25,7 @@ Module DNSCMD_OfflineSign_ImportKey
         myItem.Index = IndexCounter
         myItem.DisplayName = "Bind key file"
         myItem.Switch = "/bindkey"
-        myItem.InputControlType = InputControlTypeList.InputBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         ' /bindkey takes a file name, so this entry offers a file-open browse dialog.
         myItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         myItem.IsRequired = True
@@ -43,7 +43,7 @@ Module DNSCMD_OfflineSign_ImportKey
         myItem.Index = IndexCounter
         myItem.DisplayName = "Key flags"
         myItem.Switch = "/flags"
-        myItem.InputControlType = InputControlTypeList.InputBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = SyntaxCounter
@@ -55,7 +55,7 @@ Module DNSCMD_OfflineSign_ImportKey
         myItem.Index = IndexCounter
         myItem.DisplayName = "Zone name"
         myItem.Switch = "/zone"
-        myItem.InputControlType = InputControlTypeList.InputBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         ' Here the zone is marked required, unlike the zone entry for GenKey.
         myItem.IsRequired = True
         myItem.AutoQuote = True
@@ -69,7 +69,7 @@ Module DNSCMD_OfflineSign_ImportKey
         myItem.Index = IndexCounter
         myItem.DisplayName = "SS certificate"
         myItem.Switch = "/sscert"
-        myItem.InputControlType = InputControlTypeList.ComboBoxList
+        myItem.InputControlType = InputControlTypeEnum.ComboBox
         myItem.IsRequired = True
         myItem.AutoQuote = True
         ' This (True, True) call must come before the first SetComboBoxData of this list, as it
@@ -90,7 +90,7 @@ Module DNSCMD_OfflineSign_ImportKey
         ' This string names the /sscert switch and the /friendlyname choice set above. If either
         ' literal changes there, change it here as well.
         myItem.DependencyPolicies() = "/sscert /friendlyname^14~24"
-        myItem.InputControlType = InputControlTypeList.InputBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
 
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -103,7 +103,7 @@ Module DNSCMD_OfflineSign_ImportKey
         myItem.Index = IndexCounter
         myItem.DisplayName = "Valid from"
         myItem.Switch = "/validfrom"
-        myItem.InputControlType = InputControlTypeList.InputBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = SyntaxCounter
@@ -115,7 +115,7 @@ Module DNSCMD_OfflineSign_ImportKey
         myItem.Index = IndexCounter
         myItem.DisplayName = "Valid to"
         myItem.Switch = "/validto"
-        myItem.InputControlType = InputControlTypeList.InputBox
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = SyntaxCounter

@@ -125,7 +125,7 @@ Module DNSCMD_Zone_ModifySKD
         item.Index = i
         item.DisplayName = "Next rollover action"
         item.Switch = "/nextrolloveraction"
-        item.InputControlType = InputControlTypeConstants.CBoF
+        item.InputControlType = InputControlTypeEnum.ComboBox
         item.AutoQuote = True
         'Populate combobox
         IncrementComboIndex(True, True)

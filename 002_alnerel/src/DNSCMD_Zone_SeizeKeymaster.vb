@@ -49,7 +49,7 @@ Module DNSCMD_Zone_SeizeKeymaster
         item.DisplayName = "Disable key checks"
         item.Switch = "/disablekeychecks"
         ' No AutoQuote is set here, unlike the text field above.
-        item.InputControlType = InputControlTypeConstants.CheckBox
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
 

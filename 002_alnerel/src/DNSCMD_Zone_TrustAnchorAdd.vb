@@ -50,7 +50,7 @@ Module DNSCMD_Zone_TrustAnchorAdd
         item.DisplayName = "RR type"
         ' The two values of this list, dnskey and ds, are the words that open the
         ' DependencyPolicies strings of the later fields.
-        item.InputControlType = InputControlTypeConstants.CBoF
+        item.InputControlType = InputControlTypeEnum.ComboBox
         ' Only the node name and RR type are marked required. Every later field keeps the required
         ' setting InitializeMyCommandItem gives it.
         item.IsRequired = True
@@ -76,7 +76,7 @@ Module DNSCMD_Zone_TrustAnchorAdd
         ' type and digest name ds. The crypto algorithm field has no policy and is shared by both
         ' record types.
         item.DependencyPolicies = "dnskey^1~2"
-        item.InputControlType = InputControlTypeConstants.CBoF
+        item.InputControlType = InputControlTypeEnum.ComboBox
         item.AutoQuote = True
         'Populate combobox
         IncrementComboIndex(True, True)
@@ -129,7 +129,7 @@ Module DNSCMD_Zone_TrustAnchorAdd
         syntaxPosition = syntaxPosition + 1
         item.Index = i
         item.DisplayName = "Crypto algorithm"
-        item.InputControlType = InputControlTypeConstants.CBoF
+        item.InputControlType = InputControlTypeEnum.ComboBox
         item.AutoQuote = True
         'Populate combobox
         IncrementComboIndex(True, True)
@@ -167,7 +167,7 @@ Module DNSCMD_Zone_TrustAnchorAdd
         item.Index = i
         item.DisplayName = "Digest type"
         item.DependencyPolicies = "ds^1~2"
-        item.InputControlType = InputControlTypeConstants.CBoF
+        item.InputControlType = InputControlTypeEnum.ComboBox
         item.AutoQuote = True
         'Populate combobox
         IncrementComboIndex(True, True)

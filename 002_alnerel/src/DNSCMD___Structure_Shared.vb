@@ -24,7 +24,7 @@ Module DNSCMDRecordDeleteData
                 ' shared server-name definition, so numbering here starts at 1.
                 .Index = 1
                 .DisplayName = "Zone"
-                .InputControlType = InputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' The ComboBoxItems array and its Count are set separately. Adding a choice means
                 ' raising both the ReDim upper bound and Count, with Count always one more than
                 ' the bound.
@@ -46,7 +46,7 @@ Module DNSCMDRecordDeleteData
             With .Item(2)
                 .Index = 2
                 .DisplayName = "Node Name"
-                .InputControlType = InputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ReDim .ComboBoxItems.Item(0)
                 .ComboBoxItems.Count = 1
                 .ComboBoxItems.Item(0).DisplayName = "Zone Root"
@@ -62,7 +62,7 @@ Module DNSCMDRecordDeleteData
             With .Item(3)
                 .Index = 3
                 .DisplayName = "Resource Record Type"
-                .InputControlType = InputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' The upper bound is 26, so 27 record types fit. Keep this bound, Count and the
                 ' highest item number in step when editing the list.
                 ReDim .ComboBoxItems.Item(26)
@@ -131,7 +131,7 @@ Module DNSCMDRecordDeleteData
             With .Item(4)
                 .Index = 4
                 .DisplayName = "Resource Record Data"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 8
             End With
@@ -141,7 +141,7 @@ Module DNSCMDRecordDeleteData
                 .Index = 5
                 .DisplayName = "Do Not Ask For Confirmation"
                 .Switch = "/f"
-                .InputControlType = InputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 9
             End With
@@ -224,7 +224,7 @@ Module DNSCMDResetForwarders
             With .Item(1)
                 .Index = 1
                 .DisplayName = "IP Address(es)"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 5
             End With
@@ -233,7 +233,7 @@ Module DNSCMDResetForwarders
             With .Item(2)
                 .Index = 2
                 .DisplayName = "Slave"
-                .InputControlType = InputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Two choices, so upper bound 1 and Count 2.
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Count = 2
@@ -253,7 +253,7 @@ Module DNSCMDResetForwarders
                 .Index = 3
                 .DisplayName = "Timeout"
                 .Switch = "/timeout"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 7
             End With
@@ -293,7 +293,7 @@ Module DNSCMDResetListenAddresses
             With .Item(1)
                 .Index = 1
                 .DisplayName = "Listen Address(es)"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 5
             End With
@@ -364,7 +364,7 @@ Module DNSCMDStatistics
             With .Item(1)
                 .Index = 1
                 .DisplayName = "Statistic ID(s)"
-                .InputControlType = InputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ReDim .ComboBoxItems.Item(14)
                 .ComboBoxItems.Count = 15
                 .ComboBoxItems.Item(0).DisplayName = "Database"
@@ -413,7 +413,7 @@ Module DNSCMDStatistics
                 .Index = 2
                 .DisplayName = "Clear"
                 .Switch = "/clear"
-                .InputControlType = InputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 ' Refers back to the Statistic ID(s) item by its DisplayName, so that name must
                 ' stay exactly as written there.
                 .ExclusiveList = "-Statistic ID(s)-"
@@ -430,7 +430,7 @@ Module DNSCMDStatistics
                 ' appended straight after it, and AutoQuote wraps the path so spaces do not split
                 ' it.
                 .Switch = "> "
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .AutoQuote = True
                 ' The redirection and path attach to the text already built, so this item must
@@ -476,7 +476,7 @@ Module DNSCMDUnEnlistDirectoryPartition
             With .Item(1)
                 .Index = 1
                 .DisplayName = "Partition FQDN"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Required and auto-quoted, so the partition name is always emitted as one quoted
                 ' argument.
                 .AutoQuote = True
@@ -522,7 +522,7 @@ Module DNSCMDWriteBackFiles
             With .Item(1)
                 .Index = 1
                 .DisplayName = "Zone Name"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Not marked IsRequired, so the command can be built with no zone name at all.
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -24,7 +24,7 @@ Module DNSLint
             ' entries refer back to those switches.
             AnItem.Index = lvarItemIndex
             AnItem.DisplayName = "Test"
-            AnItem.InputControlType = alnerel.ControlTypeEnum.ComboBoxControl
+            AnItem.InputControlType = alnerel.InputControlTypeEnum.ComboBox
             AnItem.IsRequired = True
 
             ' ReDim takes the upper bound, so bound 2 gives three choices. Count 3 must match.
@@ -61,7 +61,7 @@ Module DNSLint
             ' The part before ^ names a Test combo switch, /d here. Other entries in this list use
             ' the same switch^value form.
             AnItem.DependencyPolicies = "/d^13~24"
-            AnItem.InputControlType = alnerel.ControlTypeEnum.TextBoxControl
+            AnItem.InputControlType = alnerel.InputControlTypeEnum.TextBox
             AnItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             AnItem.SyntaxPosition = lvarItemSyntaxPosition
             ReDim Preserve .Item(lvarItemIndex)
@@ -77,7 +77,7 @@ Module DNSLint
             AnItem.DisplayName = "LDAP IP Address"
             ' Tied to the /ad choice of Test, in the same form as the /d policy above.
             AnItem.DependencyPolicies = "/ad^14~24"
-            AnItem.InputControlType = alnerel.ControlTypeEnum.TextBoxControl
+            AnItem.InputControlType = alnerel.InputControlTypeEnum.TextBox
             AnItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             AnItem.SyntaxPosition = lvarItemSyntaxPosition
             ReDim Preserve .Item(lvarItemIndex)
@@ -95,7 +95,7 @@ Module DNSLint
             ' Tied to the /ql choice. The option offers one autocreate combo choice alongside a
             ' file-open browse dialog.
             AnItem.DependencyPolicies = "/ql^13~24"
-            AnItem.InputControlType = alnerel.ControlTypeEnum.ComboBoxControl
+            AnItem.InputControlType = alnerel.InputControlTypeEnum.ComboBox
 
             AnItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileOpen
 
@@ -123,7 +123,7 @@ Module DNSLint
             AnItem.Switch = "/c"
             ' Same /d prefix as Domain Name, with a different value after ^.
             AnItem.DependencyPolicies = "/d^14~24"
-            AnItem.InputControlType = alnerel.ControlTypeEnum.ComboBoxControl
+            AnItem.InputControlType = alnerel.InputControlTypeEnum.ComboBox
 
             ' Creating the array with bound 2 has the same effect as ReDim with bound 2: three
             ' slots, matching Count 3.
@@ -156,7 +156,7 @@ Module DNSLint
             AnItem.Index = lvarItemIndex
             AnItem.DisplayName = "Prevent Report From Automatically Opening"
             AnItem.Switch = "/no_open"
-            AnItem.InputControlType = alnerel.ControlTypeEnum.CheckBoxControl
+            AnItem.InputControlType = alnerel.InputControlTypeEnum.CheckBox
 
             AnItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             AnItem.SyntaxPosition = lvarItemSyntaxPosition
@@ -173,7 +173,7 @@ Module DNSLint
             AnItem.Index = lvarItemIndex
             AnItem.DisplayName = "Report File"
             AnItem.Switch = "/r"
-            AnItem.InputControlType = alnerel.ControlTypeEnum.TextBoxControl
+            AnItem.InputControlType = alnerel.InputControlTypeEnum.TextBox
 
             AnItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileSave
             AnItem.AutoQuote = True
@@ -193,7 +193,7 @@ Module DNSLint
             AnItem.Index = lvarItemIndex
             AnItem.DisplayName = "Output To Text File"
             AnItem.Switch = "/t"
-            AnItem.InputControlType = alnerel.ControlTypeEnum.CheckBoxControl
+            AnItem.InputControlType = alnerel.InputControlTypeEnum.CheckBox
 
             AnItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             AnItem.SyntaxPosition = lvarItemSyntaxPosition
@@ -213,7 +213,7 @@ Module DNSLint
             ' DependencyPolicies, here naming both /d and /ad.
             AnItem.ExclusiveList = "/d^14~24,/ad^14~24"
 
-            AnItem.InputControlType = alnerel.ControlTypeEnum.CheckBoxControl
+            AnItem.InputControlType = alnerel.InputControlTypeEnum.CheckBox
             AnItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             AnItem.SyntaxPosition = lvarItemSyntaxPosition
             ReDim Preserve .Item(lvarItemIndex)
@@ -230,7 +230,7 @@ Module DNSLint
             AnItem.Switch = "/s"
             ' Tied to the /ad choice, with the same value after ^ as Input File's /ql policy.
             AnItem.DependencyPolicies = "/ad^13~24"
-            AnItem.InputControlType = alnerel.ControlTypeEnum.TextBoxControl
+            AnItem.InputControlType = alnerel.InputControlTypeEnum.TextBox
 
             AnItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             AnItem.SyntaxPosition = lvarItemSyntaxPosition
@@ -247,7 +247,7 @@ Module DNSLint
             AnItem.DisplayName = "Verbose Output"
             AnItem.Switch = "/v"
 
-            AnItem.InputControlType = alnerel.ControlTypeEnum.CheckBoxControl
+            AnItem.InputControlType = alnerel.InputControlTypeEnum.CheckBox
 
             AnItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             AnItem.SyntaxPosition = lvarItemSyntaxPosition
@@ -264,7 +264,7 @@ Module DNSLint
             AnItem.DisplayName = "Overwrite Existing Report File Without Prompting"
             AnItem.Switch = "/y"
 
-            AnItem.InputControlType = alnerel.ControlTypeEnum.CheckBoxControl
+            AnItem.InputControlType = alnerel.InputControlTypeEnum.CheckBox
             AnItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             AnItem.SyntaxPosition = lvarItemSyntaxPosition
             ReDim Preserve .Item(lvarItemIndex)

@@ -27,7 +27,7 @@ Module Diagnostics_Ping_DHCP
         ' Index matches the slot this item is stored into below.
         ping_d_cmd.Index = 0
         ping_d_cmd.DisplayName = "Adapter"
-        ping_d_cmd.InputControlType = InputControlType.ComboBox
+        ping_d_cmd.InputControlType = InputControlTypeEnum.TextBox
         ping_d_cmd.BrowseDialogType = BrowseDialogTypeStruct.NicName
         ping_d_cmd.AutoQuote = True
         ping_d_cmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -19,7 +19,7 @@ Module NSLookup_Finger
         Item.Index = 0
         Item.DisplayName = "User"
         Item.BrowseDialogType = BrowseDialogTypeStruct.Users
-        Item.InputControlType = InputControlTypeSTRUCT.Textbox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = 3
         ReturnCommandItemCollection.Item(0) = Item

@@ -18,7 +18,7 @@ Module NSLookup_LServer
 
         Item.Index = 0
         Item.DisplayName = "Name"
-        Item.InputControlType = InputControlTypeSTRUCT.Textbox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = 3

@@ -17,7 +17,7 @@ Module NSLookup_ListAddresses
         Item = New MyCommandItem
         Item.Index = 0
         Item.DisplayName = "Option"
-        Item.InputControlType = InputControlTypeSTRUCT.ComboBox
+        Item.InputControlType = InputControlTypeEnum.ComboBox
         ' Combo entries are sized by hand here rather than through SetComboBoxData. Count 3 and
         ' bound 2 must change together when an entry is added.
         Item.ComboBoxItems.Count = 3
@@ -41,7 +41,7 @@ Module NSLookup_ListAddresses
         Item = New MyCommandItem
         Item.Index = 1
         Item.DisplayName = "Type"
-        Item.InputControlType = InputControlTypeSTRUCT.ComboBox
+        Item.InputControlType = InputControlTypeEnum.ComboBox
         ' The 27 record types occupy indexes 0 to 26. Adding one means raising both Count and the
         ' bound, and writing the new index in its pair of lines.
         Item.ComboBoxItems.Count = 27
@@ -135,7 +135,7 @@ Module NSLookup_ListAddresses
         Item = New MyCommandItem
         Item.Index = 2
         Item.DisplayName = "Domain"
-        Item.InputControlType = InputControlTypeSTRUCT.Textbox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         ' Only Option and Domain are required; Type and the output file may be left empty.
         Item.IsRequired = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -147,7 +147,7 @@ Module NSLookup_ListAddresses
         Item.DisplayName = "Output To File"
         ' Uses the redirection character as its switch.
         Item.Switch = ">"
-        Item.InputControlType = InputControlTypeSTRUCT.Textbox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = 6

@@ -17,7 +17,7 @@ Module NSLookup_QuickLookUp
         Item = New MyCommandItem
         Item.Index = 0
         Item.DisplayName = "Host/Domain Name"
-        Item.InputControlType = InputControlTypeSTRUCT.Textbox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = 2
@@ -26,7 +26,7 @@ Module NSLookup_QuickLookUp
         Item = New MyCommandItem
         Item.Index = 1
         Item.DisplayName = "Server"
-        Item.InputControlType = InputControlTypeSTRUCT.Textbox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = 3
         ReturnCommandItemCollection.Item(1) = Item

@@ -17,7 +17,7 @@ Module NSLookup_Server
         Item = New MyCommandItem
         Item.Index = 0
         Item.DisplayName = "Name"
-        Item.InputControlType = InputControlTypeSTRUCT.Textbox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = 3

@@ -18,7 +18,7 @@ Module NSLookup_Set_Class
 
         Item.Index = 0
         Item.DisplayName = "Setting"
-        Item.InputControlType = InputControlTypeSTRUCT.Textbox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

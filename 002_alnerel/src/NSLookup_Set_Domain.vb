@@ -24,7 +24,7 @@ Module NSLookup_Set_Domain
         MyCommandItem.Index = 0
         MyCommandItem.DisplayName = "Name"
 
-        MyCommandItem.InputControlType = Declarations.InputControlTypeConst.tTextBox
+        MyCommandItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         MyCommandItem.IsRequired = True
         MyCommandItem.ConcatenateTextValueToPrevText = True
         MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -24,7 +24,7 @@ Module NSLookup_Set_IXfrVersion
         MyCommandItem.Index = 0
         MyCommandItem.DisplayName = "Version"
 
-        MyCommandItem.InputControlType = Declarations.InputControlTypeConst.tTextBox
+        MyCommandItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         MyCommandItem.IsRequired = True
         MyCommandItem.ConcatenateTextValueToPrevText = True
         MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

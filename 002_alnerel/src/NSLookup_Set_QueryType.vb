@@ -22,7 +22,7 @@ Module NSLookup_Set_QueryType
         MyCommandItem.Index = 0
         MyCommandItem.DisplayName = "Type"
 
-        MyCommandItem.InputControlType = Declarations.InputControlTypeConst.tComboBox
+        MyCommandItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         With MyCommandItem.ComboBoxItems
             ' Count must equal the number of entries below. 27 covers indexes 0 to 26, and the
             ' ReDim sizes the array from it. Adding a type means raising Count and filling the new

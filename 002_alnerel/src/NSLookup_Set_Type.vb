@@ -22,7 +22,7 @@ Module NSLookup_Set_Type
         MyCommandItem.Index = 0
         MyCommandItem.DisplayName = "Type"
 
-        MyCommandItem.InputControlType = Declarations.InputControlTypeConst.tComboBox
+        MyCommandItem.InputControlType = Declarations.InputControlTypeEnum.ComboBox
         With MyCommandItem.ComboBoxItems
             ' Count must equal the number of entries filled below. 27 covers indexes 0 to 26, and
             ' the ReDim takes its bound from Count.

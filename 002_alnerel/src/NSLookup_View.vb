@@ -24,7 +24,7 @@ Module NSLookup_View
         MyCommandItem.Index = 0
         MyCommandItem.DisplayName = "File"
 
-        MyCommandItem.InputControlType = Declarations.InputControlTypeConst.tTextBox
+        MyCommandItem.InputControlType = Declarations.InputControlTypeEnum.TextBox
         MyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
 
         MyCommandItem.IsRequired = True

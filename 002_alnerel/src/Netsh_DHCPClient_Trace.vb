@@ -21,7 +21,7 @@ Module Netsh_DHCPClient_Trace
             DefSyntaxPos += 1
             localItem.Index = i
             localItem.DisplayName = "Enable/Disable"
-            localItem.InputControlType = enuCommandItemViewTypes.VTcombobox
+            localItem.InputControlType = InputControlTypeEnum.ComboBox
 
             localItem.IsRequired = True
 

@@ -81,7 +81,7 @@ Module NETSH_DHCP_Server_Server_Delete_Scope
             ' this is gonna be our first Switch,since it does not have a distiguishing DisplayName to identify the switch,in our module
             .Item(0).Index = 0
             .Item(0).DisplayName = "Target server"
-            .Item(0).InputControlType = alnerel.Declarations.InputControlTypeEnum.cxControlTypeTextBoX_
+            .Item(0).InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
             ' This uses the same shared group of server names as the other delete branches, so one
             ' list of servers feeds every target server box.
             .Item(0).SharedValuesGroupIndex = alnerel.Declarations.SharedValuesEnum.cxDHCPServerNames_ ' Server Names Values Shared
@@ -93,7 +93,7 @@ Module NETSH_DHCP_Server_Server_Delete_Scope
             '///////////////////////////////////////////////////////////////////////////////////////////////////////////////////
             .Item(1).Index = 1
             .Item(1).DisplayName = "Scope Address"
-            .Item(1).InputControlType = alnerel.Declarations.InputControlTypeEnum.cxControlTypeTextBoX_
+            .Item(1).InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
             ' The scope address is required, and the target server is not.
             .Item(1).IsRequired = True
             .Item(1).AutoQuote = True
@@ -104,7 +104,7 @@ Module NETSH_DHCP_Server_Server_Delete_Scope
             .Item(2).Index = 2
             .Item(2).DisplayName = "Force Flag"
             .Item(2).IsRequired = True
-            .Item(2).InputControlType = alnerel.Declarations.InputControlTypeEnum.CxControlTypeComboBoX_
+            .Item(2).InputControlType = alnerel.Declarations.InputControlTypeEnum.ComboBox
             .Item(2).SyntaxPosition = 8
             ' these are the combo items we want to populate the combobox with
             ReDim .Item(2).ComboBoxItems.Item(1)
@@ -147,7 +147,7 @@ Module NETSH_DHCP_Server_Server_Delete_Superscope
             ' this is gonna be our first Switch,since it does not have a distiguishing DisplayName to identify the switch,in our module
             .Item(0).Index = 0
             .Item(0).DisplayName = "Target server"
-            .Item(0).InputControlType = alnerel.Declarations.InputControlTypeEnum.cxControlTypeTextBoX_
+            .Item(0).InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
             .Item(0).SharedValuesGroupIndex = alnerel.Declarations.SharedValuesEnum.cxDHCPServerNames_ ' Server Names Values Shared
             .Item(0).AutoQuote = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -156,7 +156,7 @@ Module NETSH_DHCP_Server_Server_Delete_Superscope
 
             .Item(1).Index = 1
             .Item(1).DisplayName = "Name"
-            .Item(1).InputControlType = alnerel.Declarations.InputControlTypeEnum.cxControlTypeTextBoX_
+            .Item(1).InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
             .Item(1).IsRequired = True
             .Item(1).AutoQuote = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -194,7 +194,7 @@ Module NETSH_DHCP_Server_Server_Delete_OptionValue
             ' this is gonna be our first Switch,since it does not have a distiguishing DisplayName to identify the switch,in our module
             .Item(0).Index = 0
             .Item(0).DisplayName = "Target server"
-            .Item(0).InputControlType = alnerel.Declarations.InputControlTypeEnum.cxControlTypeTextBoX_
+            .Item(0).InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
             .Item(0).SharedValuesGroupIndex = alnerel.Declarations.SharedValuesEnum.cxDHCPServerNames_ ' Server Names Values Shared
             .Item(0).AutoQuote = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -202,7 +202,7 @@ Module NETSH_DHCP_Server_Server_Delete_OptionValue
             '///////////////////////////////////////////////////////////////////////////////////////////////////////////////////
             .Item(1).Index = 1
             .Item(1).DisplayName = "Option Code"
-            .Item(1).InputControlType = alnerel.Declarations.InputControlTypeEnum.cxControlTypeTextBoX_
+            .Item(1).InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
             .Item(1).IsRequired = True
             .Item(1).AutoQuote = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -210,7 +210,7 @@ Module NETSH_DHCP_Server_Server_Delete_OptionValue
             .Item(2).Index = 2
             .Item(2).DisplayName = "Vendor Class Name"
             .Item(2).Switch = "vendor="
-            .Item(2).InputControlType = alnerel.Declarations.InputControlTypeEnum.cxControlTypeTextBoX_
+            .Item(2).InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
             .Item(2).AutoQuote = True
             ' The vendor and user class items use group 2 colour, which sets them apart from the
             ' group 1 items.
@@ -222,7 +222,7 @@ Module NETSH_DHCP_Server_Server_Delete_OptionValue
             .Item(3).DisplayName = "User Class Name"
             .Item(3).Switch = "user="
             .Item(3).AutoQuote = True
-            .Item(3).InputControlType = alnerel.Declarations.InputControlTypeEnum.cxControlTypeTextBoX_
+            .Item(3).InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
             .Item(3).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .Item(3).ConcatenateTextValueToPrevText = True
             ' The user class takes position 9, right after the vendor class at 8, so help moves up
@@ -259,7 +259,7 @@ Module NETSH_DHCP_Server_Server_Delete_OptionDef
             ' this is gonna be our first Switch,since it does not have a distiguishing DisplayName to identify the switch,in our module
             .Item(0).Index = 0
             .Item(0).DisplayName = "Target server"
-            .Item(0).InputControlType = alnerel.Declarations.InputControlTypeEnum.cxControlTypeTextBoX_
+            .Item(0).InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
             .Item(0).SharedValuesGroupIndex = alnerel.Declarations.SharedValuesEnum.cxDHCPServerNames_ ' Server Names Values Shared
             .Item(0).AutoQuote = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -267,7 +267,7 @@ Module NETSH_DHCP_Server_Server_Delete_OptionDef
             '///////////////////////////////////////////////////////////////////////////////////////////////////////////////////
             .Item(1).Index = 1
             .Item(1).DisplayName = "Option Code"
-            .Item(1).InputControlType = alnerel.Declarations.InputControlTypeEnum.cxControlTypeTextBoX_
+            .Item(1).InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
             .Item(1).IsRequired = True
             .Item(1).AutoQuote = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -275,7 +275,7 @@ Module NETSH_DHCP_Server_Server_Delete_OptionDef
             .Item(2).Index = 2
             .Item(2).DisplayName = "Vendor Class Name"
             .Item(2).Switch = "vendor="
-            .Item(2).InputControlType = alnerel.Declarations.InputControlTypeEnum.cxControlTypeTextBoX_
+            .Item(2).InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
             .Item(2).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             ' The vendor value is joined onto the text before it, the same as in the option value
             ' branch.

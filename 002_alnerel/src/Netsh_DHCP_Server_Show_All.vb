@@ -28,7 +28,7 @@ Module Netsh_DHCP_Server_Show_All
         myCommandItem_.DisplayName = "target server"
 
         myCommandItem_.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
-        myCommandItem_.InputControlType = cControlTypE.cctCombo
+        myCommandItem_.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem_.AutoQuote = True
         myCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCommandItem_.SyntaxPosition = 4

@@ -147,7 +147,7 @@ Module Netsh_DHCP_V4_Dump
             .Index = myIndex
             .DisplayName = "target server"
             .SharedValuesGroupIndex = 9
-            .InputControlType = MyCommandItemInputCtrlType.CTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
@@ -467,7 +467,7 @@ Module Diagnostics_Connect_IPHost
             .Index = myIndex
             .DisplayName = "Host"
             .IsRequired = True
-            .InputControlType = MyCommandItemInputCtrlType.CTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Syntax positions 5, 6 and 7 order Host before Port, with Help last.
@@ -482,7 +482,7 @@ Module Diagnostics_Connect_IPHost
             .Index = myIndex
             .DisplayName = "Port"
             .IsRequired = True
-            .InputControlType = MyCommandItemInputCtrlType.CTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 6

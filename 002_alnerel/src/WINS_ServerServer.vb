@@ -17,7 +17,7 @@ Module WINS_ServerServer
                 .Index = 0
                 .DisplayName = "Server Name/IP Address"
                 ' No Switch is set, so this entry supplies only the typed value.
-                .InputControlType = ControlTypes.TB
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
             End With

@@ -29,7 +29,7 @@ Module WINS_Server_Check_Name
                 ' Holds the partner item's exact Switch text. If either switch is renamed, this
                 ' text must change with it.
                 .ExclusiveList = "namelist=-"
-                .InputControlType = ControlType.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' FileOpen browse, unlike the FileSave used on pages that name an output file.
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -48,7 +48,7 @@ Module WINS_Server_Check_Name
                 .Switch = "namelist="
                 ' Mirrors the name file item's list. Each item of the pair names the other.
                 .ExclusiveList = "namefile=-"
-                .InputControlType = ControlType.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True
@@ -63,7 +63,7 @@ Module WINS_Server_Check_Name
                 .DisplayName = "Server File"
                 .Switch = "serverfile="
                 .ExclusiveList = "serverlist=-"
-                .InputControlType = ControlType.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
@@ -80,7 +80,7 @@ Module WINS_Server_Check_Name
                 .Switch = "serverlist="
                 ' Mirrors the server file item's list, just as the name pair does.
                 .ExclusiveList = "serverfile=-"
-                .InputControlType = ControlType.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True
@@ -96,7 +96,7 @@ Module WINS_Server_Check_Name
                 ' A checkbox has no text of its own, so its whole switch, including the value "y",
                 ' is what it contributes.
                 .Switch = "Inclpartner=y"
-                .InputControlType = ControlType.Checkbox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 10
             End With

@@ -27,7 +27,7 @@ Module WINS_Server_Check_Version
                 ' server and PNG server pages. Keep the numbers equal to keep these fields in one
                 ' group.
                 .SharedValuesGroupIndex = 50
-                .InputControlType = ControlType.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True
@@ -41,7 +41,7 @@ Module WINS_Server_Check_Version
                 .Index = 1
                 .DisplayName = "File Name"
                 .Switch = "file="
-                .InputControlType = ControlType.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' FileSave browse: the named file is an output target, so it need not exist yet.
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .AutoQuote = True

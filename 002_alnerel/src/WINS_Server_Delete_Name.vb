@@ -23,7 +23,7 @@ Module WINS_Server_Delete_Name
                 .Index = 0
                 .DisplayName = "Registered Name"
                 .Switch = "name="
-                .InputControlType = ControlType.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True
@@ -38,7 +38,7 @@ Module WINS_Server_Delete_Name
                 .Index = 1
                 .DisplayName = "End Char"
                 .Switch = "endchar="
-                .InputControlType = ControlType.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' Required together with the name. Leaving it out of IsRequired would let the
                 ' command be built without it.
@@ -54,7 +54,7 @@ Module WINS_Server_Delete_Name
                 .Index = 2
                 .DisplayName = "Scope Name"
                 .Switch = "scope="
-                .InputControlType = ControlType.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True

@@ -24,7 +24,7 @@ Module WINS_Server_Delete_Owners
                 .Switch = "servers="
                 ' Same group 50 as the other server fields.
                 .SharedValuesGroupIndex = 50
-                .InputControlType = ControlType.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 ' Sets no AutoQuote, unlike the same field on the PG and PNG server pages.
@@ -38,7 +38,7 @@ Module WINS_Server_Delete_Owners
                 .Index = 1
                 .DisplayName = "Option"
                 .Switch = "op="
-                .InputControlType = ControlType.Combobox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ' Count = 2 must match upper bound 1 of the combo array, which gives slots 0 and
                 ' 1.

@@ -24,7 +24,7 @@ Module WINS_Server_Delete_PGServer
                 .Switch = "servers="
                 ' Same group 50 as the other server fields, so their values are grouped together.
                 .SharedValuesGroupIndex = 50
-                .InputControlType = ControlType.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True

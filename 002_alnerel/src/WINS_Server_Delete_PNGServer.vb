@@ -25,7 +25,7 @@ Module WINS_Server_Delete_PNGServer
                 .Switch = "servers="
                 ' Group 50, shared with the PG server page and the other server fields.
                 .SharedValuesGroupIndex = 50
-                .InputControlType = ControlType.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True

@@ -25,7 +25,7 @@ Module WINS_Server_Delete_Partner
                 .Switch = "server="
                 ' Same group 50 as the other server fields.
                 .SharedValuesGroupIndex = 50
-                .InputControlType = ControlType.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True
@@ -40,7 +40,7 @@ Module WINS_Server_Delete_Partner
                 .Index = 1
                 .DisplayName = "Partner Type"
                 .Switch = "type="
-                .InputControlType = ControlType.Combobox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ' Count = 3 must match upper bound 2 of the combo array, which gives slots 0 to 2.
                 .ComboBoxItems.Count = 3
@@ -65,7 +65,7 @@ Module WINS_Server_Delete_Partner
                 ' Its whole switch, "y" included, is what this checkbox contributes. Because
                 ' IsRequired is set, the page needs it.
                 .Switch = "confirm=y"
-                .InputControlType = ControlType.Checkbox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 8

@@ -23,7 +23,7 @@ Module WINS_Server_Delete_Records
                 .Index = 0
                 .DisplayName = "Min Versions"
                 .Switch = "minver="
-                .InputControlType = ControlType.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True
@@ -39,7 +39,7 @@ Module WINS_Server_Delete_Records
                 .Index = 1
                 .DisplayName = "Max Versions"
                 .Switch = "maxver="
-                .InputControlType = ControlType.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True
@@ -54,7 +54,7 @@ Module WINS_Server_Delete_Records
                 .Index = 2
                 .DisplayName = "Option"
                 .Switch = "op="
-                .InputControlType = ControlType.Combobox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ComboBoxItems.Count = 2
                 ' Count = 2 must match upper bound 1 of the combo array, which gives slots 0 and

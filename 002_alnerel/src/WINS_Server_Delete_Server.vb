@@ -24,7 +24,7 @@ Module WINS_Server_Delete_Server
                 ' field carries no SharedValuesGroupIndex.
                 .DisplayName = "Server Name/IP"
                 .Switch = "server="
-                .InputControlType = ControlType.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True

@@ -24,7 +24,7 @@ Module WINS_Server_Dump
                 ' The switch is a redirection sign followed by a space, so the quoted path after
                 ' it names the output file.
                 .Switch = "> "
-                .InputControlType = ControlType.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' FileSave browse: the target file need not exist yet.
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .AutoQuote = True

@@ -22,7 +22,7 @@ Module WINS_Server_Initiate_Backup
                 .Index = 0
                 .DisplayName = "Directory"
                 .Switch = "dir="
-                .InputControlType = ControlType.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Folder browse, since "dir=" takes a directory rather than a file.
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -38,7 +38,7 @@ Module WINS_Server_Initiate_Backup
                 .Index = 1
                 .DisplayName = "Type"
                 .Switch = "type="
-                .InputControlType = ControlType.Combobox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ComboBoxItems.Count = 2
                 ' Count = 2 must match upper bound 1 of the combo array, which gives slots 0 and

@@ -19,7 +19,7 @@ Module WINS_Server_Initiate_Export
                 .index = 0
                 .DisplayName = "File"
                 .Switch = "file="
-                .InputControlType = InputControlTypeListStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' A save dialog, since the export file is written rather than read.
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

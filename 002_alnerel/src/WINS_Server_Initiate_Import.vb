@@ -18,7 +18,7 @@ Module WINS_Server_Initiate_Import
                 .index = 0
                 .DisplayName = "File"
                 .Switch = "file="
-                .InputControlType = InputControlTypeListStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' An open dialog, because import reads an existing file instead of creating one.
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -21,7 +21,7 @@ Module WINS_Server_Initiate_Pull
                 ' Group 50 is also set on the Push server field. Keep the two the same if either
                 ' changes.
                 .SharedValuesGroupIndex = 50
-                .InputControlType = InputControlTypeListStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .isRequired = True
                 .ConcatenateTextValueToPrevText = True

@@ -20,7 +20,7 @@ Module WINS_Server_Initiate_PullRange
                 ' Each switch here ends in "=", which is why its value is set to concatenate
                 ' directly onto the switch text.
                 .Switch = "owner="
-                .InputControlType = InputControlTypeListStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True
@@ -33,7 +33,7 @@ Module WINS_Server_Initiate_PullRange
                 .index = 1
                 .DisplayName = "Server"
                 .Switch = "server="
-                .InputControlType = InputControlTypeListStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .isRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -48,7 +48,7 @@ Module WINS_Server_Initiate_PullRange
                 ' swapping their positions too.
                 .DisplayName = "Max Versions"
                 .Switch = "maxver="
-                .InputControlType = InputControlTypeListStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True
@@ -61,7 +61,7 @@ Module WINS_Server_Initiate_PullRange
                 .index = 3
                 .DisplayName = "Min Versions"
                 .Switch = "minver="
-                .InputControlType = InputControlTypeListStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True

@@ -20,7 +20,7 @@ Module WINS_Server_Initiate_Push
                 .Switch = "server="
                 ' Same shared group index, 50, as the Pull server field.
                 .SharedValuesGroupIndex = 50
-                .InputControlType = InputControlTypeListStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .isRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -32,7 +32,7 @@ Module WINS_Server_Initiate_Push
                 .index = 1
                 .DisplayName = "Prop Request"
                 .Switch = "propreq="
-                .InputControlType = InputControlTypeListStruct.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ' The two combo entries need Count 2 with upper bound 1. The Switch of the chosen
                 ' entry, "0" or "1", is the value that follows "propreq=".

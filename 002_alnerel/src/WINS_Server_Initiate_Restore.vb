@@ -17,7 +17,7 @@ Module WINS_Server_Initiate_Restore
                 .index = 0
                 .DisplayName = "Directory"
                 .Switch = "dir="
-                .InputControlType = InputControlTypeListStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' A folder picker, since "dir=" takes a directory, not a file.
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

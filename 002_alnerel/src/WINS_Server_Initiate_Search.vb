@@ -18,7 +18,7 @@ Module WINS_Server_Initiate_Search
                 .index = 0
                 .DisplayName = "Record Name"
                 .Switch = "name="
-                .InputControlType = InputControlTypeListStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .isRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -32,7 +32,7 @@ Module WINS_Server_Initiate_Search
                 .index = 1
                 .DisplayName = "End Char"
                 .Switch = "endchar="
-                .InputControlType = InputControlTypeListStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -43,7 +43,7 @@ Module WINS_Server_Initiate_Search
                 .index = 2
                 .DisplayName = "Case"
                 .Switch = "case="
-                .InputControlType = InputControlTypeListStruct.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ComboBoxItems.Count = 2
                 ' Two entries with upper bound 1. Entry 0 is the default and sends "0", entry 1
@@ -63,7 +63,7 @@ Module WINS_Server_Initiate_Search
                 .index = 3
                 .DisplayName = "File Name"
                 .Switch = "file="
-                .InputControlType = InputControlTypeListStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' A save dialog because the results file is written.
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -18,7 +18,7 @@ Module WINS_Server_Set_AutoPartnerConfig
                 .index = 0
                 .DisplayName = "State"
                 .Switch = "state="
-                .InputControlType = InputControlTypeListStruct.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ' The entry's Switch, not its place in the list, is what follows "state=". Entry 0
                 ' is labelled the default and sends "0".
@@ -38,7 +38,7 @@ Module WINS_Server_Set_AutoPartnerConfig
                 .DisplayName = "Interval"
                 .Switch = "interval="
                 ' Not required, so interval may be left out. The same holds for TTL below.
-                .InputControlType = InputControlTypeListStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -50,7 +50,7 @@ Module WINS_Server_Set_AutoPartnerConfig
                 .index = 2
                 .DisplayName = "Time To Live"
                 .Switch = "ttl="
-                .InputControlType = InputControlTypeListStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

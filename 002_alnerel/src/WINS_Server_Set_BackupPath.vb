@@ -18,7 +18,7 @@ Module WINS_Server_Set_BackupPath
                 .index = 0
                 .DisplayName = "Directory"
                 .Switch = "dir="
-                .InputControlType = InputControlTypeListStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' A folder picker because "dir=" names a directory.
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -32,7 +32,7 @@ Module WINS_Server_Set_BackupPath
                 .index = 1
                 .DisplayName = "Shutdown"
                 .Switch = "shutdown="
-                .InputControlType = InputControlTypeListStruct.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ComboBoxItems.Count = 2
                 ' Two combo entries. "0" is listed first as the default, and "1" enables backup at

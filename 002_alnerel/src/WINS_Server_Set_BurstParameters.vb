@@ -17,7 +17,7 @@ Module WINS_Server_Set_BurstParameters
                 .index = 0
                 .DisplayName = "State"
                 .Switch = "state="
-                .InputControlType = InputControlTypeListStruct.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ' Unlike the state combo in the auto partner config leaf, this one is required.
                 .isRequired = True
@@ -37,7 +37,7 @@ Module WINS_Server_Set_BurstParameters
                 .index = 1
                 .DisplayName = "Value"
                 .Switch = "value="
-                .InputControlType = InputControlTypeListStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

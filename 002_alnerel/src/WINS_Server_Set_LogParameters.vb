@@ -17,7 +17,7 @@ Module WINS_Server_Set_LogParameters
                 .index = 0
                 .DisplayName = "DB Change"
                 .Switch = "dbchange="
-                .InputControlType = InputControlTypeListStruct.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ComboBoxItems.Count = 2
                 ReDim .ComboBoxItems.Item(1)
@@ -36,7 +36,7 @@ Module WINS_Server_Set_LogParameters
                 .index = 1
                 .DisplayName = "Event"
                 .Switch = "event="
-                .InputControlType = InputControlTypeListStruct.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ComboBoxItems.Count = 2
                 ReDim .ComboBoxItems.Item(1)

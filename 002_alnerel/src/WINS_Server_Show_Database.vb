@@ -26,7 +26,7 @@ Module WINS_Server_Show_Database
         ' Group 50 is shared with the server fields of the PullPartnerConfig, PushPartnerConfig,
         ' RecByVersion and RecordCount lists.
         MyCommandItem1.SharedValuesGroupIndex = 50
-        MyCommandItem1.InputControlType = InputControlType.TextBox
+        MyCommandItem1.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommandItem1.ConcatenateTextValueToPrevText = True
         MyCommandItem1.AutoQuote = True
@@ -40,7 +40,7 @@ Module WINS_Server_Show_Database
         MyCommandItem2.Index = 1
         MyCommandItem2.DisplayName = "Record Type"
         MyCommandItem2.Switch = "rectype="
-        MyCommandItem2.InputControlType = InputControlType.ComboBox
+        MyCommandItem2.InputControlType = InputControlTypeEnum.ComboBox
         MyCommandItem2.AutoQuote = True
         ' Three choices, so the ReDim upper bound is 2.
         MyCommandItem2.ComboBoxItems.Count = 3
@@ -60,7 +60,7 @@ Module WINS_Server_Show_Database
         MyCommandItem3.Index = 2
         MyCommandItem3.DisplayName = "Record Count"
         MyCommandItem3.Switch = "count="
-        MyCommandItem3.InputControlType = InputControlType.TextBox
+        MyCommandItem3.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem3.AutoQuote = True
         MyCommandItem3.ConcatenateTextValueToPrevText = True
         MyCommandItem3.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -70,7 +70,7 @@ Module WINS_Server_Show_Database
         MyCommandItem4.Index = 3
         MyCommandItem4.DisplayName = "Start"
         MyCommandItem4.Switch = "start="
-        MyCommandItem4.InputControlType = InputControlType.ComboBox
+        MyCommandItem4.InputControlType = InputControlTypeEnum.ComboBox
         MyCommandItem4.AutoQuote = True
         MyCommandItem4.ComboBoxItems.Count = 2
         ReDim MyCommandItem4.ComboBoxItems.Item(1)
@@ -86,7 +86,7 @@ Module WINS_Server_Show_Database
         MyCommandItem5.Index = 4
         MyCommandItem5.DisplayName = "End Char"
         MyCommandItem5.Switch = "endchar="
-        MyCommandItem5.InputControlType = InputControlType.TextBox
+        MyCommandItem5.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem5.AutoQuote = True
         MyCommandItem5.ConcatenateTextValueToPrevText = True
         MyCommandItem5.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -96,7 +96,7 @@ Module WINS_Server_Show_Database
         MyCommandItem6.Index = 5
         MyCommandItem6.DisplayName = "File"
         MyCommandItem6.Switch = "file="
-        MyCommandItem6.InputControlType = InputControlType.TextBox
+        MyCommandItem6.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem6.AutoQuote = True
         ' Uses a save dialog, since the output file may not exist yet.
         MyCommandItem6.BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileSave

@@ -19,7 +19,7 @@ Module WINS_Server_Show_Name
         MyCommandItem1.Index = 0
         MyCommandItem1.DisplayName = "Record Name"
         MyCommandItem1.Switch = "name="
-        MyCommandItem1.InputControlType = InputControlType.TextBox
+        MyCommandItem1.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommandItem1.ConcatenateTextValueToPrevText = True
         MyCommandItem1.AutoQuote = True
@@ -32,7 +32,7 @@ Module WINS_Server_Show_Name
         MyCommandItem2.Index = 1
         MyCommandItem2.DisplayName = "End Char"
         MyCommandItem2.Switch = "endchar="
-        MyCommandItem2.InputControlType = InputControlType.TextBox
+        MyCommandItem2.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem2.AutoQuote = True
         MyCommandItem2.ConcatenateTextValueToPrevText = True
         MyCommandItem2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -43,7 +43,7 @@ Module WINS_Server_Show_Name
         MyCommandItem3.DisplayName = "Scope Name"
         ' Scope has no SharedValuesGroupIndex, so it is not in group 50 with the server fields.
         MyCommandItem3.Switch = "scope="
-        MyCommandItem3.InputControlType = InputControlType.TextBox
+        MyCommandItem3.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem3.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommandItem3.ConcatenateTextValueToPrevText = True
         MyCommandItem3.AutoQuote = True

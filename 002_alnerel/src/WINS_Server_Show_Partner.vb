@@ -16,7 +16,7 @@ Module WINS_Server_Show_Partner
         MyCommandItem1.Index = 0
         MyCommandItem1.DisplayName = "Partner Type"
         MyCommandItem1.Switch = "type="
-        MyCommandItem1.InputControlType = InputControlType.ComboBox
+        MyCommandItem1.InputControlType = InputControlTypeEnum.ComboBox
         MyCommandItem1.AutoQuote = True
         ' Four choices, so the ReDim upper bound is 3. Each code from 0 to 3 equals its entry's
         ' slot.

@@ -18,7 +18,7 @@ Module WINS_Server_Show_PullPartnerConfig
         MyCommandItem1.Switch = "server="
         ' Group 50 is shared with the server fields of the other Show lists.
         MyCommandItem1.SharedValuesGroupIndex = 50
-        MyCommandItem1.InputControlType = InputControlType.TextBox
+        MyCommandItem1.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem1.AutoQuote = True
         MyCommandItem1.IsRequired = True
         MyCommandItem1.ConcatenateTextValueToPrevText = True

@@ -18,7 +18,7 @@ Module WINS_Server_Show_PushPartnerConfig
         MyCommandItem1.Switch = "server="
         ' Same shared group 50 as the other server fields.
         MyCommandItem1.SharedValuesGroupIndex = 50
-        MyCommandItem1.InputControlType = InputControlType.TextBox
+        MyCommandItem1.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem1.AutoQuote = True
         MyCommandItem1.IsRequired = True
         MyCommandItem1.ConcatenateTextValueToPrevText = True

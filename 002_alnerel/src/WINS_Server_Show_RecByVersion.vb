@@ -25,7 +25,7 @@ Module WINS_Server_Show_RecByVersion
         MyCommandItem1.Switch = "server="
         ' Group 50 is shared with the server fields of the other Show lists.
         MyCommandItem1.SharedValuesGroupIndex = 50
-        MyCommandItem1.InputControlType = InputControlType.TextBox
+        MyCommandItem1.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem1.AutoQuote = True
         MyCommandItem1.IsRequired = True
         MyCommandItem1.ConcatenateTextValueToPrevText = True
@@ -38,7 +38,7 @@ Module WINS_Server_Show_RecByVersion
         MyCommandItem3.Index = 1
         MyCommandItem3.DisplayName = "Max Versions"
         MyCommandItem3.Switch = "maxver="
-        MyCommandItem3.InputControlType = InputControlType.TextBox
+        MyCommandItem3.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem3.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommandItem3.ConcatenateTextValueToPrevText = True
         MyCommandItem3.AutoQuote = True
@@ -50,7 +50,7 @@ Module WINS_Server_Show_RecByVersion
         MyCommandItem4.Index = 2
         MyCommandItem4.DisplayName = "Min Versions"
         MyCommandItem4.Switch = "minver="
-        MyCommandItem4.InputControlType = InputControlType.TextBox
+        MyCommandItem4.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem4.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommandItem4.ConcatenateTextValueToPrevText = True
         MyCommandItem4.AutoQuote = True
@@ -60,7 +60,7 @@ Module WINS_Server_Show_RecByVersion
         MyCommandItem5.Index = 3
         MyCommandItem5.DisplayName = "Record Name"
         MyCommandItem5.Switch = "name="
-        MyCommandItem5.InputControlType = InputControlType.TextBox
+        MyCommandItem5.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem5.AutoQuote = True
         MyCommandItem5.ConcatenateTextValueToPrevText = True
         MyCommandItem5.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -70,7 +70,7 @@ Module WINS_Server_Show_RecByVersion
         MyCommandItem2.Index = 4
         MyCommandItem2.DisplayName = "End Char"
         MyCommandItem2.Switch = "endchar="
-        MyCommandItem2.InputControlType = InputControlType.TextBox
+        MyCommandItem2.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem2.AutoQuote = True
         MyCommandItem2.ConcatenateTextValueToPrevText = True
         MyCommandItem2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -80,7 +80,7 @@ Module WINS_Server_Show_RecByVersion
         MyCommandItem6.Index = 5
         MyCommandItem6.DisplayName = "Case"
         MyCommandItem6.Switch = "case="
-        MyCommandItem6.InputControlType = InputControlType.ComboBox
+        MyCommandItem6.InputControlType = InputControlTypeEnum.ComboBox
         MyCommandItem6.AutoQuote = True
         ' Two choices, so the ReDim upper bound is 1. Code 0 is the one labelled default.
         MyCommandItem6.ComboBoxItems.Count = 2

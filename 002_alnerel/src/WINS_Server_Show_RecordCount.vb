@@ -22,7 +22,7 @@ Module WINS_Server_Show_RecordCount
         MyCommandItem4.Switch = "server="
         ' Group 50 is shared with the server fields of the other Show lists.
         MyCommandItem4.SharedValuesGroupIndex = 50
-        MyCommandItem4.InputControlType = InputControlType.TextBox
+        MyCommandItem4.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem4.AutoQuote = True
         MyCommandItem4.IsRequired = True
         MyCommandItem4.ConcatenateTextValueToPrevText = True
@@ -33,7 +33,7 @@ Module WINS_Server_Show_RecordCount
         MyCommandItem1.Index = 1
         MyCommandItem1.DisplayName = "Max Versions"
         MyCommandItem1.Switch = "maxver="
-        MyCommandItem1.InputControlType = InputControlType.TextBox
+        MyCommandItem1.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommandItem1.ConcatenateTextValueToPrevText = True
         MyCommandItem1.AutoQuote = True
@@ -44,7 +44,7 @@ Module WINS_Server_Show_RecordCount
         MyCommandItem2.Index = 2
         MyCommandItem2.DisplayName = "Min Versions"
         MyCommandItem2.Switch = "minver="
-        MyCommandItem2.InputControlType = InputControlType.TextBox
+        MyCommandItem2.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommandItem2.ConcatenateTextValueToPrevText = True
         MyCommandItem2.AutoQuote = True

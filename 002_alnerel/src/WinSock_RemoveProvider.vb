@@ -24,7 +24,7 @@ Module WinSock_RemoveProvider
                 CurrentItemSyntaxPosition += 1
                 .Index = CurrentItemIndex
                 .DisplayName = "catalog ID"
-                .InputControlType = ControlTypes.TB
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -13,7 +13,7 @@ Module _DHCP_Server_shared_switch
                 .DisplayName = "Server"
                 .Switch = "/s"
                 .SharedValuesGroupIndex = 1
-                .InputControlType = enuCommandItemViewTypes.VTtextbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 ' Position 2 places this switch ahead of menus that start at 3.

@@ -22,7 +22,7 @@ Module DHCP_Server_Scope_Set_Comment
         cmditm.DisplayName = "Target server"
         cmditm.InputControlType = InputControlTypeEnum.TextBox
         ' This is the same shared group used by the server field in the other scope set builders.
-        cmditm.SharedValuesGroupIndex = SHARED_VALUES_GROUP_INDEX._TARGET_SERVER_SAVEDVALUE
+        cmditm.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
         cmditm.AutoQuote = True
         cmditm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Syntax positions rise with the slot order, 4, 6, 9 and 10 here.
@@ -30,7 +30,7 @@ Module DHCP_Server_Scope_Set_Comment
         'add it
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0) = cmditm
         ' The scope is required, while the server field above is not.
-        cmditm = New MyCommandItem() With {.Index = 1, .DisplayName = "Target scope", .SharedValuesGroupIndex = SHARED_VALUES_GROUP_INDEX._TARGET_SCOPE_SAVEDVALUE, .InputControlType = InputControlTypeEnum.TextBox,
+        cmditm = New MyCommandItem() With {.Index = 1, .DisplayName = "Target scope", .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SCOPE, .InputControlType = InputControlTypeEnum.TextBox,
              .IsRequired = True, .AutoQuote = True, .PermanentBgColor = globalItemGroup_1_BackgroundColoR_, .SyntaxPosition = 6}
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1) = cmditm
         ' Unlike the new name in the name builder, the comment is not marked required, so it may

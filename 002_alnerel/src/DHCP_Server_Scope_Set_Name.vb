@@ -19,14 +19,14 @@ Module DHCP_Server_Scope_Set_Name
         cmditm.Index = 0
         cmditm.DisplayName = "Target server"
         cmditm.InputControlType = InputControlTypeEnum.TextBox
-        cmditm.SharedValuesGroupIndex = SHARED_VALUES_GROUP_INDEX._TARGET_SERVER_SAVEDVALUE
+        cmditm.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
         cmditm.AutoQuote = True
         cmditm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         cmditm.SyntaxPosition = 4
         'add it
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0) = cmditm
         ' Shares the saved scope group with the other scope set builders.
-        cmditm = New MyCommandItem() With {.Index = 1, .DisplayName = "Target scope", .SharedValuesGroupIndex = SHARED_VALUES_GROUP_INDEX._TARGET_SCOPE_SAVEDVALUE, .InputControlType = InputControlTypeEnum.TextBox,
+        cmditm = New MyCommandItem() With {.Index = 1, .DisplayName = "Target scope", .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SCOPE, .InputControlType = InputControlTypeEnum.TextBox,
              .IsRequired = True, .AutoQuote = True, .PermanentBgColor = globalItemGroup_1_BackgroundColoR_, .SyntaxPosition = 6}
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1) = cmditm
         ' Both the scope and the new name are required. The server is the only optional input

@@ -26,7 +26,7 @@ Module DHCP_Server_Scope_Show_Clients
                     .Index = 0
                     .DisplayName = "Target server"
                     .InputControlType = InputControlTypeEnum.TextBox
-                    .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.ServeRIP
+                    .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     ' Line order follows SyntaxPosition, not Index; keep the values rising in the
@@ -36,7 +36,7 @@ Module DHCP_Server_Scope_Show_Clients
                 With .Item(1)
                     .Index = 1
                     .DisplayName = "Target scope"
-                    .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.LoadNetSharEDScopE
+                    .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SCOPE
                     .InputControlType = InputControlTypeEnum.TextBox
                     ' Only the scope is required; the server entry may be left empty.
                     .IsRequired = True

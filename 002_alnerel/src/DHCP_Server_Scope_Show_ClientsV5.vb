@@ -24,7 +24,7 @@ Module DHCP_Server_Scope_Show_ClientsV5
                     .Index = 0
                     .DisplayName = "Target server"
                     .InputControlType = InputControlTypeEnum.TextBox
-                    .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.ServeRIP
+                    .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     ' SyntaxPosition decides where each value sits in the command line; Index only
@@ -34,7 +34,7 @@ Module DHCP_Server_Scope_Show_ClientsV5
                 With .Item(1)
                     .Index = 1
                     .DisplayName = "Target scope"
-                    .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.LoadNetSharEDScopE
+                    .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SCOPE
                     .InputControlType = InputControlTypeEnum.TextBox
                     ' The scope is the only required entry.
                     .IsRequired = True

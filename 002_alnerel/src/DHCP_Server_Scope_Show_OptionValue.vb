@@ -25,7 +25,7 @@ Module DHCP_Server_Scope_Show_OptionValue
                     .Index = 0
                     .DisplayName = "Target server"
                     .InputControlType = InputControlTypeEnum.TextBox
-                    .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.ServeRIP
+                    .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     ' Entries are placed by SyntaxPosition (4, 6, 9, 10, 11), not by Index.
@@ -34,7 +34,7 @@ Module DHCP_Server_Scope_Show_OptionValue
                 With .Item(1)
                     .Index = 1
                     .DisplayName = "Target scope"
-                    .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.LoadNetSharEDScopE
+                    .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SCOPE
                     .InputControlType = InputControlTypeEnum.TextBox
                     ' Only the scope is required; the user and vendor entries are optional.
                     .IsRequired = True

@@ -25,7 +25,7 @@ Module DHCP_Server_Scope_Show_ReservedOptionValue
                     .Index = 0
                     .DisplayName = "Target server"
                     .InputControlType = InputControlTypeEnum.TextBox
-                    .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.ServeRIP
+                    .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     .SyntaxPosition = 4
@@ -33,7 +33,7 @@ Module DHCP_Server_Scope_Show_ReservedOptionValue
                 With .Item(1)
                     .Index = 1
                     .DisplayName = "Target scope"
-                    .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.LoadNetSharEDScopE
+                    .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SCOPE
                     .InputControlType = InputControlTypeEnum.TextBox
                     ' Two entries are required here: the scope and the reserved address.
                     .IsRequired = True

@@ -1,6 +1,31 @@
 Module DHCP_Server_Server_Set
 
     ''' <summary>
+    ''' Slot numbers of the nodes on the path to the "set" entries (netsh, dhcp, server, set), as
+    ''' this module and DHCP_Declarations fill them.
+    ''' </summary>
+    Public Enum EnumNetsh
+        DHCP = 2
+    End Enum
+
+    Public Enum EnumNetshDHCP
+        Server = 2
+    End Enum
+
+    Public Enum EnumNetshDHCPServer
+        [Set] = 8
+    End Enum
+
+    Public Enum EnumNetshDHCPServerSet
+        DatabaseName = 5
+        DatabasePath = 6
+        DatabaseRestoreFlag = 7
+        DetectConflictRetry = 8
+        DNSConfig = 9
+        DNSCredentials = 10
+    End Enum
+
+    ''' <summary>
     ''' Fills the list of "set" commands found at child 8 of child 2 of child 2 of the top-level
     ''' entry at parentIndeX_. The caller must have created that path first, so those three levels
     ''' need at least 3, 3 and 9 entries. Every entry here is addressed through this full path.

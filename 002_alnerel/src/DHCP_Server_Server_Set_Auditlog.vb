@@ -25,7 +25,7 @@ Module DHCP_Server_Server_Set_Auditlog
                 .DisplayName = "target server"
                 ' Joins the computer value group through SharedValuesGroupIndex, like the target
                 ' server fields of the other commands.
-                .SharedValuesGroupIndex = ItemGroupIndexViaComputerStruct.ComputerGroupIndex
+                .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
                 .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -22,7 +22,7 @@ Module DHCP_Server_Server_Set_Bindings
             With subCommandItem
                 .Index = subItemIndeX
                 .DisplayName = "target server"
-                .SharedValuesGroupIndex = ItemGroupIndexViaComputerStruct.ComputerGroupIndex
+                .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
                 .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

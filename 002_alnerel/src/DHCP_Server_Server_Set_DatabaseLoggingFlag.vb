@@ -18,7 +18,7 @@ Module DHCP_Server_Server_Set_DatabaseLoggingFlag
                 .Index = 0
                 .DisplayName = "Target server"
                 .InputControlType = InputControlTypeEnum.TextBox
-                .SharedValuesGroupIndex = ItemGroupIndexViaComputerStruct.ComputerGroupIndex
+                .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4

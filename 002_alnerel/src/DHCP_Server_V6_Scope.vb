@@ -2,6 +2,12 @@ Imports System
 
 
 Module DHCP_Server_V6_Scope
+    ''' <summary>
+    ''' Syntax position of the target scope in the v6 scope commands (server 4, scope 7, command
+    ''' 8); the values of a command follow from 10 on.
+    ''' </summary>
+    Public Const LastSyntaxIndex As Integer = 7
+
     '--------------------------------
     ' Command
     '--------------------------------

@@ -18,8 +18,8 @@ Module DHCP_Server_V6_Scope_Delete_OptionValue
         ' 6.
         Dim ItemIndex As Integer = -1
         ' Bumped once per field, even for fields that ignore it, so the first field that uses it
-        ' gets LastSyntaxIndex + 3. With LastSyntaxIndex = 10, option code gets 13, user 14,
-        ' vendor 15 and help 16.
+        ' gets LastSyntaxIndex + 3. With LastSyntaxIndex = 7, option code gets 10, user 11,
+        ' vendor 12 and help 13.
         Dim ItemSyntaxPos As Integer = LastSyntaxIndex
 
         '//---FIRST ITEM
@@ -29,7 +29,7 @@ Module DHCP_Server_V6_Scope_Delete_OptionValue
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "target server"
-        Item.SharedValuesGroupIndex = CbIn_SERVER_IP_ADDRESS
+        Item.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
         Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -50,7 +50,7 @@ Module DHCP_Server_V6_Scope_Delete_OptionValue
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "target scope"
-        Item.SharedValuesGroupIndex = CbIn_IP_ADDRESS
+        Item.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_V6_SCOPE
         Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True

@@ -14,8 +14,8 @@ Module DHCP_Server_V6_Scope_Delete_ReservedIP
 
         ' Four fields use indices 0 to 3, so Count ends at 4.
         Dim ItemIndex As Integer = -1
-        ' The server and scope steps also bump the counter, so with LastSyntaxIndex = 10 the
-        ' reserved IP gets 13 and help gets 14.
+        ' The server and scope steps also bump the counter, so with LastSyntaxIndex = 7 the
+        ' reserved IP gets 10 and help gets 11.
         Dim ItemSyntaxPos As Integer = LastSyntaxIndex
 
         '//---FIRST ITEM
@@ -25,7 +25,7 @@ Module DHCP_Server_V6_Scope_Delete_ReservedIP
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "target server"
-        Item.SharedValuesGroupIndex = CbIn_SERVER_IP_ADDRESS
+        Item.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
         Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -44,7 +44,7 @@ Module DHCP_Server_V6_Scope_Delete_ReservedIP
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "target scope"
-        Item.SharedValuesGroupIndex = CbIn_IP_ADDRESS
+        Item.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_V6_SCOPE
         Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True

@@ -25,7 +25,7 @@ Module DHCP_Server_V6_Scope_Dump
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "target server"
-        Item.SharedValuesGroupIndex = CbIn_SERVER_IP_ADDRESS
+        Item.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
         Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -44,7 +44,7 @@ Module DHCP_Server_V6_Scope_Dump
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "target scope"
-        Item.SharedValuesGroupIndex = CbIn_IP_ADDRESS
+        Item.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_V6_SCOPE
         Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True

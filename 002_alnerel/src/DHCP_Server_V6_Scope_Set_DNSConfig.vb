@@ -15,8 +15,8 @@ Module DHCP_Server_V6_Scope_Set_DNSConfig
 
         ' Seven fields use indices 0 to 6, so Count ends at 7.
         Dim ItemIndex As Integer = -1
-        ' With LastSyntaxIndex = 10 the reserved IP gets 13, enable 14, update 15, lookup 16 and
-        ' help 17.
+        ' With LastSyntaxIndex = 7 the reserved IP gets 10, enable 11, update 12, lookup 13 and
+        ' help 14.
         Dim ItemSyntaxPos As Integer = LastSyntaxIndex
 
         '//---FIRST ITEM
@@ -26,7 +26,7 @@ Module DHCP_Server_V6_Scope_Set_DNSConfig
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "target server"
-        Item.SharedValuesGroupIndex = CbIn_SERVER_IP_ADDRESS
+        Item.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
         Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -44,7 +44,7 @@ Module DHCP_Server_V6_Scope_Set_DNSConfig
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "target scope"
-        Item.SharedValuesGroupIndex = CbIn_IP_ADDRESS
+        Item.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_V6_SCOPE
         Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True

@@ -14,8 +14,8 @@ Module DHCP_Server_V6_Scope_Set_Lease
 
         ' Eight fields use indices 0 to 7, so Count ends at 8.
         Dim ItemIndex As Integer = -1
-        ' With LastSyntaxIndex = 10 the checkbox gets 13, preferred 14, valid 15, t1 16, t2 17 and
-        ' help 18.
+        ' With LastSyntaxIndex = 7 the checkbox gets 10, preferred 11, valid 12, t1 13, t2 14 and
+        ' help 15.
         Dim ItemSyntaxPos As Integer = LastSyntaxIndex
 
         '//---FIRST ITEM
@@ -25,7 +25,7 @@ Module DHCP_Server_V6_Scope_Set_Lease
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "target server"
-        Item.SharedValuesGroupIndex = CbIn_SERVER_IP_ADDRESS
+        Item.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
         Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -44,7 +44,7 @@ Module DHCP_Server_V6_Scope_Set_Lease
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "target scope"
-        Item.SharedValuesGroupIndex = CbIn_IP_ADDRESS
+        Item.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_V6_SCOPE
         Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True

@@ -1,5 +1,17 @@
 Module DNSCMD
     ''' <summary>
+    ''' Syntax positions of the dnscmd arguments: the server name is first, the command second.
+    ''' </summary>
+    Public Enum CmdArgsSyntaxPosition
+        CmdArgsSecond_nd = 2
+        CmdArgsThird_rd = 3
+        CmdArgsForth_th = 4
+        CmdArgsFifth_th = 5
+        CmdArgsSixth_th = 6
+        CmdArgsSeventh_th = 7
+    End Enum
+
+    ''' <summary>
     ''' Builds the top-level DNSCMD menu. The function's own name serves as the collection being
     ''' filled and is what the caller receives. Entries are appended one at a time, so each slot,
     ''' its Index and the final Count all follow from the single running index.

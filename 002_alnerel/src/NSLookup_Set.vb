@@ -1,4 +1,13 @@
 Module NSLookup_Set
+    ''' <summary>
+    ''' Syntax positions under "set": the option switch follows "set" (2), its value follows the
+    ''' switch.
+    ''' </summary>
+    Public Enum SyntaxPositionConst
+        SwitchPosition = 3
+        ParameterPosition = 4
+    End Enum
+
 
 
     ''' <summary>

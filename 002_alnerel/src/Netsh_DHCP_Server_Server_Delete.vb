@@ -84,7 +84,7 @@ Module NETSH_DHCP_Server_Server_Delete_Scope
             .Item(0).InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
             ' This uses the same shared group of server names as the other delete branches, so one
             ' list of servers feeds every target server box.
-            .Item(0).SharedValuesGroupIndex = alnerel.Declarations.SharedValuesEnum.cxDHCPServerNames_ ' Server Names Values Shared
+            .Item(0).SharedValuesGroupIndex = alnerel.NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER ' Server Names Values Shared
             .Item(0).AutoQuote = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Position 4 comes before the subcommand switch at position 6 from the parent menu.
@@ -148,7 +148,7 @@ Module NETSH_DHCP_Server_Server_Delete_Superscope
             .Item(0).Index = 0
             .Item(0).DisplayName = "Target server"
             .Item(0).InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
-            .Item(0).SharedValuesGroupIndex = alnerel.Declarations.SharedValuesEnum.cxDHCPServerNames_ ' Server Names Values Shared
+            .Item(0).SharedValuesGroupIndex = alnerel.NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER ' Server Names Values Shared
             .Item(0).AutoQuote = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(0).SyntaxPosition = 4
@@ -195,7 +195,7 @@ Module NETSH_DHCP_Server_Server_Delete_OptionValue
             .Item(0).Index = 0
             .Item(0).DisplayName = "Target server"
             .Item(0).InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
-            .Item(0).SharedValuesGroupIndex = alnerel.Declarations.SharedValuesEnum.cxDHCPServerNames_ ' Server Names Values Shared
+            .Item(0).SharedValuesGroupIndex = alnerel.NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER ' Server Names Values Shared
             .Item(0).AutoQuote = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(0).SyntaxPosition = 4
@@ -260,7 +260,7 @@ Module NETSH_DHCP_Server_Server_Delete_OptionDef
             .Item(0).Index = 0
             .Item(0).DisplayName = "Target server"
             .Item(0).InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
-            .Item(0).SharedValuesGroupIndex = alnerel.Declarations.SharedValuesEnum.cxDHCPServerNames_ ' Server Names Values Shared
+            .Item(0).SharedValuesGroupIndex = alnerel.NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER ' Server Names Values Shared
             .Item(0).AutoQuote = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(0).SyntaxPosition = 4

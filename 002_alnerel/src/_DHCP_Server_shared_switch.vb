@@ -1,4 +1,16 @@
 Module _DHCP_Server_shared_switch
+    ''' <summary>
+    ''' Shared-values group ids (MyCommandItem.SharedValuesGroupIndex) of the DHCP lists, with the
+    ''' values that the sibling lists of each family set literally.
+    ''' </summary>
+    Public Enum NetcommandsShareValuesGroupNo
+        SVG_TARGET_SERVER = 9
+        SVG_TARGET_MSCOPE = 75
+        SVG_TARGET_SCOPE = 76
+        SVG_TARGET_MULTICAST_SCOPE = 78
+        SVG_TARGET_V6_SCOPE = 79
+    End Enum
+
     Function InitializeDHCPServerSharedSwitchData() As MyCommandItem
 
         ' Static keeps the flag across calls, so SharedItems.Item(1) is filled only on the first

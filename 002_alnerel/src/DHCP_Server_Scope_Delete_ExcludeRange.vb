@@ -7,7 +7,7 @@ Module DHCP_Server_Scope_Delete_ExcludeRange
 
         ' The final index picks this command. The sibling delete modules use 1 to 4, so sharing an
         ' index would overwrite another command's fields.
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection(2).SubCommandsCollection(2).SubCommandsCollection(7).SubCommandsCollection(1).SubCommandsCollection(0)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0)
 
             ' Count must be the ReDim bound plus one: ReDim Item(4) gives slots 0 to 4, which is
             ' five fields.

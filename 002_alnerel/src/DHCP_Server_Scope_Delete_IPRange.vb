@@ -6,7 +6,7 @@ Module DHCP_Server_Scope_Delete_IPRange
 
         ' Only the last index differs from the other delete modules. Using another module's index
         ' would overwrite that command.
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection(2).SubCommandsCollection(2).SubCommandsCollection(7).SubCommandsCollection(1).SubCommandsCollection(1)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1)
 
             ' Five fields need ReDim Item(4), because the bound is the last index and not the
             ' count.

@@ -5,7 +5,7 @@ Module DHCP_Server_Scope_Delete_Lease
     Public Function InitializeNetshDHCPServerScopeDeleteLeaseData(ByVal parentIndeX_ As Integer) As MyCommandItemCollection
 
         ' The last index 2 is this command's slot among the delete commands 0 to 4.
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection(2).SubCommandsCollection(2).SubCommandsCollection(7).SubCommandsCollection(1).SubCommandsCollection(2)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2)
 
             ' Four fields: ReDim Item(3) gives slots 0 to 3, so Count and the bound must change
             ' together.

@@ -6,7 +6,7 @@ Module DHCP_Server_Scope_Delete_OptionValue
     Public Function InitializeNetshDHCPServerScopeDeleteOptionValueData(ByVal parentIndeX_ As Integer) As MyCommandItemCollection
 
         ' The last index 3 must stay unique among the delete modules, which use 0 to 4.
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection(2).SubCommandsCollection(2).SubCommandsCollection(7).SubCommandsCollection(1).SubCommandsCollection(3)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(1).SubCommandsCollection.Item(3)
 
             ' Six fields match ReDim Item(5) below, which gives slots 0 to 5.
             .SubCommandsCollection.Count = 6

@@ -7,7 +7,7 @@ Module DHCP_Server_Scope_Delete_ReservedIP
 
         ' The last index 4 is the final delete command slot. Indices 0 to 3 belong to the other
         ' modules.
-        With NetCommandsVirtualListviewTrEE_(parentIndeX_).SubCommandsCollection(2).SubCommandsCollection(2).SubCommandsCollection(7).SubCommandsCollection(1).SubCommandsCollection(4)
+        With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4)
 
             ' Count 5 goes with ReDim Item(4), because the bound is one less than the count.
             .SubCommandsCollection.Count = 5

@@ -41,10 +41,10 @@ Module DNSCMD_OfflineSign_DeleteKey
         myItem = InitializeMyCommandItem()
         IndexCounter += 1 : SyntaxCounter += 1
         myItem.Index = IndexCounter
-        myItem.DisplayName() = "certificate friendly name"
+        myItem.DisplayName = "certificate friendly name"
         ' This string names the /cert switch and the /friendlyname choice set above. If either
         ' literal changes there, change it here as well.
-        myItem.DependencyPolicies() = "/cert /friendlyname^14~24"
+        myItem.DependencyPolicies = "/cert /friendlyname^14~24"
         myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
 

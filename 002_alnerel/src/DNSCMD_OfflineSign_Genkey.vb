@@ -107,10 +107,10 @@ Module DNSCMD_OfflineSign_Genkey
         myItem = InitializeMyCommandItem()
         IndexCounter += 1 : SyntaxCounter += 2
         myItem.Index = IndexCounter
-        myItem.DisplayName() = "SS certificate friendly name"
+        myItem.DisplayName = "SS certificate friendly name"
         ' This string names the /sscert switch and the /friendlyname choice set above. If either
         ' literal changes there, change it here as well.
-        myItem.DependencyPolicies() = "/sscert /friendlyname^14~24"
+        myItem.DependencyPolicies = "/sscert /friendlyname^14~24"
         myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
 

@@ -25,8 +25,8 @@ Module DHCP_Server_Scope_Show_Clients
                 With .Item(0)
                     .Index = 0
                     .DisplayName = "Target server"
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
-                    .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.ServeRIP
+                    .InputControlType = InputControlTypeEnum.TextBox
+                    .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     ' Line order follows SyntaxPosition, not Index; keep the values rising in the
@@ -36,8 +36,8 @@ Module DHCP_Server_Scope_Show_Clients
                 With .Item(1)
                     .Index = 1
                     .DisplayName = "Target scope"
-                    .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.LoadNetSharEDScopE
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SCOPE
+                    .InputControlType = InputControlTypeEnum.TextBox
                     ' Only the scope is required; the server entry may be left empty.
                     .IsRequired = True
                     .AutoQuote = True
@@ -47,7 +47,7 @@ Module DHCP_Server_Scope_Show_Clients
                 With .Item(2)
                     .Index = 2
                     .DisplayName = "Output Detail"
-                    .InputControlType = InputControlTypE.ComboBoxList
+                    .InputControlType = InputControlTypeEnum.ComboBox
                     .AutoQuote = True
                     ' Two slots, 0 and 1, matching Count = 2 below.
                     ReDim .ComboBoxItems.Item(1)

@@ -23,8 +23,8 @@ Module DHCP_Server_Scope_Show_ClientsV5
                 With .Item(0)
                     .Index = 0
                     .DisplayName = "Target server"
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
-                    .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.ServeRIP
+                    .InputControlType = InputControlTypeEnum.TextBox
+                    .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     ' SyntaxPosition decides where each value sits in the command line; Index only
@@ -34,8 +34,8 @@ Module DHCP_Server_Scope_Show_ClientsV5
                 With .Item(1)
                     .Index = 1
                     .DisplayName = "Target scope"
-                    .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.LoadNetSharEDScopE
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SCOPE
+                    .InputControlType = InputControlTypeEnum.TextBox
                     ' The scope is the only required entry.
                     .IsRequired = True
                     .AutoQuote = True
@@ -45,7 +45,7 @@ Module DHCP_Server_Scope_Show_ClientsV5
                 With .Item(2)
                     .Index = 2
                     .DisplayName = "Output Detail"
-                    .InputControlType = InputControlTypE.ComboBoxList
+                    .InputControlType = InputControlTypeEnum.ComboBox
                     .AutoQuote = True
                     ' Upper bound 1 gives the two slots counted below.
                     ReDim .ComboBoxItems.Item(1)

@@ -24,8 +24,8 @@ Module DHCP_Server_Scope_Show_OptionValue
                 With .Item(0)
                     .Index = 0
                     .DisplayName = "Target server"
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
-                    .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.ServeRIP
+                    .InputControlType = InputControlTypeEnum.TextBox
+                    .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     ' Entries are placed by SyntaxPosition (4, 6, 9, 10, 11), not by Index.
@@ -34,8 +34,8 @@ Module DHCP_Server_Scope_Show_OptionValue
                 With .Item(1)
                     .Index = 1
                     .DisplayName = "Target scope"
-                    .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.LoadNetSharEDScopE
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SCOPE
+                    .InputControlType = InputControlTypeEnum.TextBox
                     ' Only the scope is required; the user and vendor entries are optional.
                     .IsRequired = True
                     .AutoQuote = True
@@ -48,7 +48,7 @@ Module DHCP_Server_Scope_Show_OptionValue
                     ' The switch ends in "=" and ConcatenateTextValueToPrevText is set, so the
                     ' value is joined straight onto the switch.
                     .Switch = "user="
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .ConcatenateTextValueToPrevText = True
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -58,7 +58,7 @@ Module DHCP_Server_Scope_Show_OptionValue
                     .Index = 3
                     .DisplayName = "Vendor Name"
                     .Switch = "vendor="
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .InputControlType = InputControlTypeEnum.TextBox
                     ' The vendor entry uses the second colour group and, unlike the user entry,
                     ' has no AutoQuote.
                     .PermanentBgColor = globalItemGroup_2_BackgroundColoR_

@@ -24,8 +24,8 @@ Module DHCP_Server_Scope_Show_ReservedOptionValue
                 With .Item(0)
                     .Index = 0
                     .DisplayName = "Target server"
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
-                    .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.ServeRIP
+                    .InputControlType = InputControlTypeEnum.TextBox
+                    .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     .SyntaxPosition = 4
@@ -33,8 +33,8 @@ Module DHCP_Server_Scope_Show_ReservedOptionValue
                 With .Item(1)
                     .Index = 1
                     .DisplayName = "Target scope"
-                    .SharedValuesGroupIndex = SharedValuesGroUpNumbeR.LoadNetSharEDScopE
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SCOPE
+                    .InputControlType = InputControlTypeEnum.TextBox
                     ' Two entries are required here: the scope and the reserved address.
                     .IsRequired = True
                     .AutoQuote = True
@@ -44,7 +44,7 @@ Module DHCP_Server_Scope_Show_ReservedOptionValue
                 With .Item(2)
                     .Index = 2
                     .DisplayName = "Reserved IP"
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .IsRequired = True
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -59,7 +59,7 @@ Module DHCP_Server_Scope_Show_ReservedOptionValue
                     ' The switch ends in "=" and ConcatenateTextValueToPrevText is set, so the
                     ' value is joined onto the switch.
                     .Switch = "user="
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .ConcatenateTextValueToPrevText = True
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -69,7 +69,7 @@ Module DHCP_Server_Scope_Show_ReservedOptionValue
                     .Index = 4
                     .DisplayName = "Vendor Name"
                     .Switch = "vendor="
-                    .InputControlType = InputControlTypE.TextBoxPlusBrowse
+                    .InputControlType = InputControlTypeEnum.TextBox
                     ' The vendor entry uses colour group 2 and, unlike the user entry, has no
                     ' AutoQuote.
                     .PermanentBgColor = globalItemGroup_2_BackgroundColoR_

@@ -18,8 +18,8 @@ Module DHCP_Server_V6_Scope_Delete_OptionValue
         ' 6.
         Dim ItemIndex As Integer = -1
         ' Bumped once per field, even for fields that ignore it, so the first field that uses it
-        ' gets LastSyntaxIndex + 3. With LastSyntaxIndex = 10, option code gets 13, user 14,
-        ' vendor 15 and help 16.
+        ' gets LastSyntaxIndex + 3. With LastSyntaxIndex = 7, option code gets 10, user 11,
+        ' vendor 12 and help 13.
         Dim ItemSyntaxPos As Integer = LastSyntaxIndex
 
         '//---FIRST ITEM
@@ -29,8 +29,8 @@ Module DHCP_Server_V6_Scope_Delete_OptionValue
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "target server"
-        Item.SharedValuesGroupIndex = CbIn_SERVER_IP_ADDRESS
-        Item.InputControlType = CC.TEXT
+        Item.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Fixed position, set apart from both LastSyntaxIndex and the counter.
@@ -50,8 +50,8 @@ Module DHCP_Server_V6_Scope_Delete_OptionValue
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "target scope"
-        Item.SharedValuesGroupIndex = CbIn_IP_ADDRESS
-        Item.InputControlType = CC.TEXT
+        Item.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_V6_SCOPE
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -70,7 +70,7 @@ Module DHCP_Server_V6_Scope_Delete_OptionValue
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "option code"
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -89,7 +89,7 @@ Module DHCP_Server_V6_Scope_Delete_OptionValue
         Item.Index = ItemIndex
         Item.DisplayName = "user class name"
         Item.Switch = "user="
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         ' Set together with a switch ending in "=", which every such switch field in these
         ' commands does.
@@ -110,7 +110,7 @@ Module DHCP_Server_V6_Scope_Delete_OptionValue
         Item.Index = ItemIndex
         Item.DisplayName = "vendor class name"
         Item.Switch = "vendor="
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

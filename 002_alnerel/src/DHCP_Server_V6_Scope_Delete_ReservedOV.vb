@@ -14,8 +14,8 @@ Module DHCP_Server_V6_Scope_Delete_ReservedOV
 
         ' Seven fields use indices 0 to 6, so Count ends at 7.
         Dim ItemIndex As Integer = -1
-        ' With LastSyntaxIndex = 10 the reserved IP gets 13, option code 14, vendor 15, user 16
-        ' and help 17.
+        ' With LastSyntaxIndex = 7 the reserved IP gets 10, option code 11, vendor 12, user 13
+        ' and help 14.
         Dim ItemSyntaxPos As Integer = LastSyntaxIndex
 
         '//---FIRST ITEM
@@ -25,8 +25,8 @@ Module DHCP_Server_V6_Scope_Delete_ReservedOV
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "target server"
-        Item.SharedValuesGroupIndex = CbIn_SERVER_IP_ADDRESS
-        Item.InputControlType = CC.TEXT
+        Item.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Fixed position, not derived from the counter.
@@ -44,8 +44,8 @@ Module DHCP_Server_V6_Scope_Delete_ReservedOV
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "target scope"
-        Item.SharedValuesGroupIndex = CbIn_IP_ADDRESS
-        Item.InputControlType = CC.TEXT
+        Item.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_V6_SCOPE
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -62,7 +62,7 @@ Module DHCP_Server_V6_Scope_Delete_ReservedOV
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "reserved IP"
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -82,7 +82,7 @@ Module DHCP_Server_V6_Scope_Delete_ReservedOV
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "option code"
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -103,7 +103,7 @@ Module DHCP_Server_V6_Scope_Delete_ReservedOV
         ' The vendor and user fields are in the reverse order from the option-value deletion, so
         ' vendor= takes the lower position here.
         Item.Switch = "vendor="
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -122,7 +122,7 @@ Module DHCP_Server_V6_Scope_Delete_ReservedOV
         Item.Index = ItemIndex
         Item.DisplayName = "user class name"
         Item.Switch = "user="
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         ' Paired with the "=" switch, like the vendor field above.
         Item.ConcatenateTextValueToPrevText = True

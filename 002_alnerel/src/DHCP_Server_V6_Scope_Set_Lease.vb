@@ -14,8 +14,8 @@ Module DHCP_Server_V6_Scope_Set_Lease
 
         ' Eight fields use indices 0 to 7, so Count ends at 8.
         Dim ItemIndex As Integer = -1
-        ' With LastSyntaxIndex = 10 the checkbox gets 13, preferred 14, valid 15, t1 16, t2 17 and
-        ' help 18.
+        ' With LastSyntaxIndex = 7 the checkbox gets 10, preferred 11, valid 12, t1 13, t2 14 and
+        ' help 15.
         Dim ItemSyntaxPos As Integer = LastSyntaxIndex
 
         '//---FIRST ITEM
@@ -25,8 +25,8 @@ Module DHCP_Server_V6_Scope_Set_Lease
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "target server"
-        Item.SharedValuesGroupIndex = CbIn_SERVER_IP_ADDRESS
-        Item.InputControlType = CC.TEXT
+        Item.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_SERVER
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Fixed position, independent of the counter.
@@ -44,8 +44,8 @@ Module DHCP_Server_V6_Scope_Set_Lease
         ItemSyntaxPos = ItemSyntaxPos + 1
         Item.Index = ItemIndex
         Item.DisplayName = "target scope"
-        Item.SharedValuesGroupIndex = CbIn_IP_ADDRESS
-        Item.InputControlType = CC.TEXT
+        Item.SharedValuesGroupIndex = NetcommandsShareValuesGroupNo.SVG_TARGET_V6_SCOPE
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -65,7 +65,7 @@ Module DHCP_Server_V6_Scope_Set_Lease
         ' The switch already carries its value "isiana=1". This checkbox therefore sets neither
         ' AutoQuote nor ConcatenateTextValueToPrevText, unlike the text fields after it.
         Item.Switch = "isiana=1"
-        Item.InputControlType = CC.CHECKBOX
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = ItemSyntaxPos
 
@@ -83,7 +83,7 @@ Module DHCP_Server_V6_Scope_Set_Lease
         Item.DisplayName = "IANA address prefered life time"
         ' None of the four lifetime and timer fields sets IsRequired, so each can be left out.
         Item.Switch = "preferred="
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         ' Paired with the switch ending in "=", as on valid, t1 and t2.
         Item.ConcatenateTextValueToPrevText = True
@@ -102,7 +102,7 @@ Module DHCP_Server_V6_Scope_Set_Lease
         Item.Index = ItemIndex
         Item.DisplayName = "IANA address valid life time"
         Item.Switch = "valid="
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -120,7 +120,7 @@ Module DHCP_Server_V6_Scope_Set_Lease
         Item.Index = ItemIndex
         Item.DisplayName = "t1"
         Item.Switch = "t1="
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -138,7 +138,7 @@ Module DHCP_Server_V6_Scope_Set_Lease
         Item.Index = ItemIndex
         Item.DisplayName = "t2"
         Item.Switch = "t2="
-        Item.InputControlType = CC.TEXT
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

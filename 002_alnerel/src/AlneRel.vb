@@ -160,6 +160,16 @@ End Module
 ''' </summary>
 Module NFSAdmin_Client_Configuration
     ''' <summary>
+    ''' Shared-values group ids of the credential items, the ids that the NFS admin and map admin
+    ''' lists set literally: computer name 54, user name 52, password 53.
+    ''' </summary>
+    Private Enum SharedValuesGroup
+        UserNames = 52
+        Passwords = 53
+        ComputerNames = 54
+    End Enum
+
+    ''' <summary>
     ''' Builds the client configuration options as one end-of-branch list. Credentials come first,
     ''' then the key=value settings, then the perf=default check box.
     ''' </summary>
@@ -188,7 +198,7 @@ Module NFSAdmin_Client_Configuration
             .Index = i
             .DisplayName = "Computer Name"
             .SharedValuesGroupIndex = SharedValuesGroup.ComputerNames
-            .InputControlType = InputControl.OneLineTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Computer, user and password use the group 3 colour. The options after them use group
             ' 1, so the two kinds look different in the list.
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -207,7 +217,7 @@ Module NFSAdmin_Client_Configuration
             .DisplayName = "user name"
             .Switch = "-u"
             .SharedValuesGroupIndex = SharedValuesGroup.UserNames
-            .InputControlType = InputControl.OneLineTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = SuperParentItemSyntaxPosition
         End With
@@ -228,7 +238,7 @@ Module NFSAdmin_Client_Configuration
             .DependencyPolicies = "-u^14~24"
             .IsPassword = True
             .SharedValuesGroupIndex = SharedValuesGroup.Passwords
-            .InputControlType = InputControl.OneLineTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = SuperParentItemSyntaxPosition
         End With
@@ -246,7 +256,7 @@ Module NFSAdmin_Client_Configuration
             .Index = i
             .DisplayName = "default permission mode for files created on  NFS servers"
             .Switch = "fileaccess="
-            .InputControlType = InputControl.OneLineTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' The switch ends in "=" and its value follows it directly. For example, fileaccess=
             ' with 644 gives fileaccess=644.
             .ConcatenateTextValueToPrevText = True
@@ -263,7 +273,7 @@ Module NFSAdmin_Client_Configuration
             .Index = i
             .DisplayName = "User Name Mapping server"
             .Switch = "mapsvr="
-            .InputControlType = InputControl.OneLineTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = SuperParentItemSyntaxPosition
@@ -278,7 +288,7 @@ Module NFSAdmin_Client_Configuration
             .Index = i
             .DisplayName = "mount type"
             .Switch = "mtype="
-            .InputControlType = InputControl.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Each combo list starts with this call ahead of its first SetComboBoxData. Keep it
             ' before the entries, and keep the entries in the order they should be numbered.
             Call IncrementComboIndex(True, True)
@@ -298,7 +308,7 @@ Module NFSAdmin_Client_Configuration
             .Index = i
             .DisplayName = "number of retries for a soft mount"
             .Switch = "retry="
-            .InputControlType = InputControl.OneLineTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = SuperParentItemSyntaxPosition
@@ -313,7 +323,7 @@ Module NFSAdmin_Client_Configuration
             .Index = i
             .DisplayName = "time-out value for a connection(seconds). "
             .Switch = "timeout="
-            .InputControlType = InputControl.OneLineTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = SuperParentItemSyntaxPosition
@@ -328,7 +338,7 @@ Module NFSAdmin_Client_Configuration
             .Index = i
             .DisplayName = "client supported transport protocol"
             .Switch = "protocol="
-            .InputControlType = InputControl.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             Call IncrementComboIndex(True, True)
             Call SetComboBoxData(.ComboBoxItems, "TCP", "tcp", IncrementComboIndex(False, False))
             Call SetComboBoxData(.ComboBoxItems, "UDP", "udp", IncrementComboIndex(False, False))
@@ -348,7 +358,7 @@ Module NFSAdmin_Client_Configuration
             .Index = i
             .DisplayName = "read buffer size( kilobytes) "
             .Switch = "rsize="
-            .InputControlType = InputControl.OneLineTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = SuperParentItemSyntaxPosition
@@ -363,7 +373,7 @@ Module NFSAdmin_Client_Configuration
             .Index = i
             .DisplayName = "write buffer size( kilobytes) "
             .Switch = "wsize="
-            .InputControlType = InputControl.OneLineTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = SuperParentItemSyntaxPosition
@@ -380,7 +390,7 @@ Module NFSAdmin_Client_Configuration
             ' For a check box, the whole option, value included, is the switch text. Nothing is
             ' typed, so no value is concatenated.
             .Switch = "perf=default"
-            .InputControlType = InputControl.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = SuperParentItemSyntaxPosition
         End With
@@ -424,7 +434,7 @@ Module Mount
             ' Each -o option carries its own "-o " prefix, so an entry of 32 gives "-o rsize=32".
             ' Options left empty add nothing.
             .Switch = "-o rsize="
-            .InputControlType = InputControl.OneLineTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = SuperParentItemSyntaxPosition
@@ -440,7 +450,7 @@ Module Mount
             .Index = i
             .DisplayName = "write buffer size( kilobytes) "
             .Switch = "-o wsize="
-            .InputControlType = InputControl.OneLineTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = SuperParentItemSyntaxPosition
@@ -455,7 +465,7 @@ Module Mount
             .Index = i
             .DisplayName = "time-out value for a remote procedure call (seconds). "
             .Switch = "-o timeout="
-            .InputControlType = InputControl.OneLineTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = SuperParentItemSyntaxPosition
@@ -470,7 +480,7 @@ Module Mount
             .Index = i
             .DisplayName = "number of retries for a soft mount"
             .Switch = "-o retry="
-            .InputControlType = InputControl.OneLineTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = SuperParentItemSyntaxPosition
@@ -485,7 +495,7 @@ Module Mount
             .Index = i
             .DisplayName = "mount type"
             .Switch = "-o mtype="
-            .InputControlType = InputControl.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             Call IncrementComboIndex(True, True)
             Call SetComboBoxData(.ComboBoxItems, "soft (default )", "soft", IncrementComboIndex(False, False))
             Call SetComboBoxData(.ComboBoxItems, "hard", "hard", IncrementComboIndex(False, False))
@@ -503,7 +513,7 @@ Module Mount
             .Index = i
             .DisplayName = "Mount as an anonymous user"
             .Switch = "-o anon"
-            .InputControlType = InputControl.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = SuperParentItemSyntaxPosition
         End With
@@ -518,7 +528,7 @@ Module Mount
             .Index = i
             .DisplayName = "Disable locking"
             .Switch = "-o nolock"
-            .InputControlType = InputControl.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = SuperParentItemSyntaxPosition
         End With
@@ -532,7 +542,7 @@ Module Mount
             .Index = i
             .DisplayName = "Force file lookups on server to be case sensitive"
             .Switch = "-o casesensitive"
-            .InputControlType = InputControl.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = SuperParentItemSyntaxPosition
         End With
@@ -546,7 +556,7 @@ Module Mount
             .Index = i
             .DisplayName = "default permission mode of new files created on the NFS share"
             .Switch = "-o fileaccess="
-            .InputControlType = InputControl.OneLineTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = SuperParentItemSyntaxPosition
@@ -562,7 +572,7 @@ Module Mount
             .Index = i
             .DisplayName = "default language encoding for file and directory names"
             .Switch = "-o lang="
-            .InputControlType = InputControl.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             Call IncrementComboIndex(True, True)
             Call SetComboBoxData(.ComboBoxItems, "ANSI", "ansi", IncrementComboIndex(False, False))
             Call SetComboBoxData(.ComboBoxItems, "BIG5 (Chinese)", "big5", IncrementComboIndex(False, False))
@@ -590,7 +600,7 @@ Module Mount
             .Index = i
             .DisplayName = "user name"
             .Switch = "-u:"
-            .InputControlType = InputControl.OneLineTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.Users
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -610,7 +620,7 @@ Module Mount
             ' list ("-u:"). The two must stay the same text.
             .DependencyPolicies = "-u:^14~24"
             .IsPassword = True
-            .InputControlType = InputControl.OneLineTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = SuperParentItemSyntaxPosition
@@ -626,7 +636,7 @@ Module Mount
             ' This item has no switch; the typed path is placed in the command as it is, after the
             ' options.
             .DisplayName = "\ComputerName\ShareName or ComputerName:/ShareName"
-            .InputControlType = InputControl.OneLineTextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = SuperParentItemSyntaxPosition
         End With
@@ -641,7 +651,7 @@ Module Mount
             .DisplayName = "drive letter"
             ' This item has no switch either, so the drive letter goes in last before Help. "*" is
             ' the standard mount value for the first free letter.
-            .InputControlType = InputControl.ComboBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             Call IncrementComboIndex(True, True)
             Call SetComboBoxData(.ComboBoxItems, "use the first available driver letter", "*", IncrementComboIndex(False, False))
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -66,7 +66,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
                                      "-ca.chain^14~24,-ca.cert^14~24,-cainfo^14~24,-encode^14~24,-addstore^14~24," & _
                                      "-dump^14~24,-decodehex^14~24,-decode^14~24"
 
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.AutoQuote = True
     ' All 118 option items share this group color.
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -95,7 +95,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "Use hash of data as signature"
     CommandItem.Switch = "-nullsign"
     CommandItem.DependencyPolicies = "-sign^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -125,7 +125,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DependencyPolicies = "-verify^1~2,-tcainfo^1~2,-viewdelstore^14~24,-viewstore^14~24," & _
                                      "-repairstore^14~24,-verifystore^14~24,-delstore^14~24," & _
                                      "-store^14~24,-addstore^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -162,7 +162,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
                                      "-repairstore^14~24,-verifystore^14~24,-delstore^14~24," & _
                                      "-store^14~24,-addstore^14~24"
 
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -190,7 +190,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "display user templates"
     CommandItem.Switch = "-ut"
     CommandItem.DependencyPolicies = "-catemplates^1~2,-template^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -218,7 +218,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "display machine templates"
     CommandItem.Switch = "-mt"
     CommandItem.DependencyPolicies = "-catemplates^1~2,-template^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -252,7 +252,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
                                      "-store^14~24,-addstore^14~24"
 
     ' Unlike the neighbouring switches, -dc is a TextBox, so it takes typed input.
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -285,7 +285,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
                                      "-crl^14~24,-getcrl^14~24,-ca.chain^14~24,-ca.cert^14~24," & _
                                      "-dump^14~24,-cainfo^14~24"
 
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -314,7 +314,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.Switch = "-p"
     CommandItem.DependencyPolicies = "-convertepf^1~2,-mergepfx^1~2,-recoverkey^1~2,-importkms^1~2,-scroots^1~2," & _
                                      "-restorekey^14~24,-restore^14~24,-backupkey^14~24,-backup^14~24,-dump^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     ' IsPassword is set on this item only.
     CommandItem.IsPassword = True
     CommandItem.AutoQuote = True
@@ -344,7 +344,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "Retrieve and verify AIA Certs and CDP CRLs"
     CommandItem.Switch = "-urlfetch"
     CommandItem.DependencyPolicies = "-verify^1~2,-scinfo^1~2,-tcainfo^1~2,-dcinfo^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -372,7 +372,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "URL fetch timeout (milliseconds)"
     CommandItem.Switch = "-t"
     CommandItem.DependencyPolicies = "-recoverkey^1~2,-verify^1~2,-scinfo^1~2,-tcainfo^1~2,-dcinfo^1~2,-verifystore^14~24,-backupkey^14~24,-dump^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -401,7 +401,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.Switch = "-gmt"
     ' Sets no DependencyPolicies. -seconds, -v and -privatekey are the other switches in this list
     ' without one.
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -432,7 +432,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
                                      "-verifykeys^1~2,-scinfo^1~2,-repairstore^14~24," & _
                                      "-verifystore^14~24,-store^14~24,-view^14~24,-renewcert^14~24," & _
                                      "-installcert^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -459,7 +459,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' item attributes
     CommandItem.DisplayName = "Display times with seconds and milliseconds"
     CommandItem.Switch = "-seconds"
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -486,7 +486,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' item attributes
     CommandItem.DisplayName = "Verbose operation"
     CommandItem.Switch = "-v"
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.AutoQuote = True
     ' One of the two items with IncludeInHelpSyntax; the other is operation/verb.
     CommandItem.IncludeInHelpSyntax = True
@@ -515,7 +515,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' item attributes
     CommandItem.DisplayName = "Display private key data"
     CommandItem.Switch = "-privatekey"
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -553,7 +553,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
                                      "-deny^14~24,-resubmit^14~24"
 
     ' The -config value is typed text; no browse dialog is attached.
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -583,7 +583,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' -importkms is the only operation for -symkeyalg, and the key length item that follows
     ' depends on -symkeyalg.
     CommandItem.DependencyPolicies = "-importkms^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -617,7 +617,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' Symmetric Key Algorithm. References in this list use either field, so check both when
     ' renaming.
     CommandItem.DependencyPolicies = "-symkeyalg^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.ConcatenateTextValueToPrevText = True
     ' Both concatenate flags are set, here and on the salt string item. The +, - and @ list items
@@ -650,7 +650,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.Switch = "-csp"
     ' Three ^1~2 operations and -repairstore with ^14~24.
     CommandItem.DependencyPolicies = "-convertepf^1~2,-mergepfx^1~2,-recoverkey^1~2,-repairstore^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -679,7 +679,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.Switch = "-restrict"
     ' -restrict and -out both depend on exactly -db and -view with the same pair.
     CommandItem.DependencyPolicies = "-db^14~24,-view^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -708,7 +708,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.Switch = "-out"
     ' Same two operations as -restrict.
     CommandItem.DependencyPolicies = "-db^14~24,-view^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -741,7 +741,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' IncludeInHelpSyntax is set only here and on -v.
     CommandItem.IncludeInHelpSyntax = True
     ' ForceTextValueColorToSwitchColor is set on this dropdown and on CAST 64 encryption only.
-    CommandItem.InputControlType = ControlTypeStruct.ComboBox
+    CommandItem.InputControlType = InputControlTypeEnum.ComboBox
     ' IncrementComboIndex(True, True) runs before the first entry of every dropdown here, and its
     ' result is discarded. Each entry then takes its index from a further call made as its line
     ' runs, so the order of these lines decides each entry's index.
@@ -854,7 +854,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' incremental, keeplog, republish, reusekeys, +, -, @, and the comma) rather than hyphen
     ' switches.
     CommandItem.DependencyPolicies = "-error^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     ' IsRequired is set; -error is its only operation.
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
@@ -885,7 +885,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' Shared by -convertepf and -mergepfx. The EPF and PFX output items each belong to only one of
     ' these.
     CommandItem.DependencyPolicies = "-convertepf^1~2,-mergepfx^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
@@ -915,7 +915,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' item attributes
     CommandItem.DisplayName = "EPF Output File"
     CommandItem.DependencyPolicies = "-convertepf^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     ' FileSave, since it names a file to be written; the input list above uses FileOpen.
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
     CommandItem.IsRequired = True
@@ -948,7 +948,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DependencyPolicies = "-convertepf^1~2"
     ' One of only two items with ForceTextValueColorToSwitchColor.
     CommandItem.ForceTextValueColorToSwitchColor = True
-    CommandItem.InputControlType = ControlTypeStruct.ComboBox
+    CommandItem.InputControlType = InputControlTypeEnum.ComboBox
     IncrementComboIndex(True, True)
     SetComboBoxData(CommandItem.ComboBoxItems, "Use CAST 64 encryption", "cast", IncrementComboIndex(False, False))
     ' The two values differ only by a trailing hyphen, cast against cast-.
@@ -981,7 +981,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' Both V3 CA Certificate ID and the salt string that follows depend on -convertepf, the latter
     ' through this item's DisplayName.
     CommandItem.DependencyPolicies = "-convertepf^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -1014,7 +1014,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' ID. This text repeats that DisplayName exactly, so renaming that item means changing this
     ' string as well.
     CommandItem.DependencyPolicies = "V3 CA Certificate ID^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.ConcatenateTextValueToPrevText = True
     CommandItem.ConcatenateSwitchToPrevText = True
@@ -1044,7 +1044,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "Recovery Blob Input File"
     ' -recoverkey only; IsRequired is set.
     CommandItem.DependencyPolicies = "-recoverkey^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
@@ -1074,7 +1074,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "PFX output File"
     ' The two operations carry different pairs within one item, ^1~2 and ^14~0.
     CommandItem.DependencyPolicies = "-mergepfx^1~2,-recoverkey^14~0"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
@@ -1105,7 +1105,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "Recipient Index"
     ' -recoverkey only, with no IsRequired.
     CommandItem.DependencyPolicies = "-recoverkey^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -1134,7 +1134,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' Search Token and Recovery Blob Output File both depend on -getkey; only the token is
     ' IsRequired.
     CommandItem.DependencyPolicies = "-getkey^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -1162,7 +1162,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' item attributes
     CommandItem.DisplayName = "Recovery Blob Output File"
     CommandItem.DependencyPolicies = "-getkey^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     ' A FileSave dialog for the blob to be written.
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
     CommandItem.AutoQuote = True
@@ -1193,7 +1193,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "registry key"
     ' Same three registry operations as prog ID.
     CommandItem.DependencyPolicies = "-delreg^1~2,-setreg^1~2,-getreg^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.ComboBox
+    CommandItem.InputControlType = InputControlTypeEnum.ComboBox
     ' AppendToNextText is set only here and on prog ID, the two items that come before Registry
     ' Value Name.
     CommandItem.AppendToNextText = True
@@ -1236,7 +1236,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' Same backslash appendage as registry key. With key ca, prog ID X and value name Y, the
     ' pieces are arranged to read ca\X\Y; the value name item sets no appendage.
     CommandItem.TextValueAppendage = "\"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.AppendToNextText = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -1267,7 +1267,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' -setreg carries ^13~2 here while -delreg and -getreg carry ^14~2. The pair after ^ is chosen
     ' per item and operation, not fixed per operation.
     CommandItem.DependencyPolicies = "-delreg^14~2,-setreg^13~2,-getreg^14~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -1295,7 +1295,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "User Key And Certificate File"
     ' User Key And Certificate File and certificate ID both depend on -importkms only.
     CommandItem.DependencyPolicies = "-importkms^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
@@ -1324,7 +1324,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' item attributes
     CommandItem.DisplayName = "certificate ID"
     CommandItem.DependencyPolicies = "-importkms^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -1352,7 +1352,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "Value"
     ' -setreg only; IsRequired.
     CommandItem.DependencyPolicies = "-setreg^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
@@ -1388,7 +1388,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' hyphens. Every name in these lists is a DisplayName or a switch with no leading hyphen (crl,
     ' republish, @). A name such as -sign would run into the separators.
     CommandItem.ExclusiveList = "-Algorithm ID / Algorithm name-group ID-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -1419,7 +1419,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' Lists only object ID. Algorithm ID / Algorithm name and group ID do not exclude each other;
     ' object ID is the one that excludes both.
     CommandItem.ExclusiveList = "-object ID-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -1450,7 +1450,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' Same single exclusion as the algorithm item. IsRequired is set on all three members of this
     ' group even though they exclude one another.
     CommandItem.ExclusiveList = "-object ID-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -1480,7 +1480,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' Display Name, delete Display Name, Language ID and object type all depend on object ID by
     ' DisplayName.
     CommandItem.DependencyPolicies = "object ID^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -1509,7 +1509,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' The bare word delete, the same Switch text the later delete checkbox uses.
     CommandItem.Switch = "delete"
     CommandItem.DependencyPolicies = "object ID^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -1536,7 +1536,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' item attributes
     CommandItem.DisplayName = "Language ID"
     CommandItem.DependencyPolicies = "object ID^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -1564,7 +1564,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "object type"
     ' Depends on object ID; the dropdown values are numbers.
     CommandItem.DependencyPolicies = "object ID^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.ComboBox
+    CommandItem.InputControlType = InputControlTypeEnum.ComboBox
     IncrementComboIndex(True, True)
     ' The values are the numbers 1 to 3 as text; 1 is labelled as the default.
     SetComboBoxData(CommandItem.ComboBoxItems, "Template (default)", "1", IncrementComboIndex(False, False))
@@ -1598,7 +1598,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' list, the serial number and crl exclude one another, and all three are IsRequired.
     CommandItem.DependencyPolicies = "-sign^1~2,crl^4~0,Serial number of certificate to create^4~0"
     CommandItem.ExclusiveList = "crl-Serial number of certificate to create-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
@@ -1630,7 +1630,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' line covers the same two.
     CommandItem.DependencyPolicies = "-sign^1~2,crl^4~0,Certificate / CRL input file list^4~0"
     CommandItem.ExclusiveList = "-Certificate / CRL input file list-crl-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
@@ -1665,7 +1665,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' DependencyPolicies with ^4~0 and in its ExclusiveList.
     CommandItem.DependencyPolicies = "-sign^1~2,Serial number of certificate to create^4~0,Certificate / CRL input file list^4~0"
     CommandItem.ExclusiveList = "-Certificate / CRL input file list-Serial number of certificate to create-"
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -1694,7 +1694,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "Certificate / CRL output file list"
     ' Depends on -sign only; IsRequired with a FileOpen dialog.
     CommandItem.DependencyPolicies = "-sign^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
@@ -1725,7 +1725,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' The label gives the format: a start date, then + and days:hours. For example 30 days and 12
     ' hours after the start is written +30:12.
     CommandItem.DependencyPolicies = "-sign^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -1758,7 +1758,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' @ here is the Switch of the Extension File item. The same @ is also the Switch of output
     ' Root File further down, so this text matches two items by switch.
     CommandItem.ExclusiveList = "-List of Serial Numbers to remove-list of extension Object IDs to remove-@-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.ConcatenateTextValueToPrevText = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -1791,7 +1791,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.Switch = "-"
     CommandItem.DependencyPolicies = "-sign^1~2"
     CommandItem.ExclusiveList = "-List of Serial Numbers to add-list of extension Object IDs to remove-@-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.ConcatenateTextValueToPrevText = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -1822,7 +1822,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' which starts with a lowercase "list"; that spelling has to match in their strings.
     CommandItem.DependencyPolicies = "-sign^1~2"
     CommandItem.ExclusiveList = "-List of Serial Numbers to add-List of Serial Numbers to remove-@-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -1853,7 +1853,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.Switch = "@"
     CommandItem.DependencyPolicies = "-sign^1~2"
     CommandItem.ExclusiveList = "-List of Serial Numbers to add-List of Serial Numbers to remove-list of extension Object IDs to remove-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.AutoQuote = True
     ' The filter uses the Windows Forms file dialog format, description|pattern. A second pair
@@ -1889,7 +1889,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' ^4~0. Both are IsRequired. Other items depend on them by these DisplayNames.
     CommandItem.DependencyPolicies = "-verify^1~2,CRL to verify^4~0"
     CommandItem.ExclusiveList = "-CRL to verify-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
@@ -1921,7 +1921,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' File depend on this DisplayName.
     CommandItem.DependencyPolicies = "-verify^1~2,Certificate to verify^4~0"
     CommandItem.ExclusiveList = "-Certificate to verify-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
@@ -1953,7 +1953,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' Excludes the two CA certificate file items, and both of those list the Application Policy
     ' List and Issuance Policy List in return.
     CommandItem.ExclusiveList = "-Crossed CA Certificate file-CA Certificate file-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -1982,7 +1982,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' Same dependency and exclusions as Application Policy List.
     CommandItem.DependencyPolicies = "Certificate to verify^1~2"
     CommandItem.ExclusiveList = "-Crossed CA Certificate file-CA Certificate file-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -2012,7 +2012,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' Key Container Name and the signing / encryption certificate file both depend on -verifykeys
     ' only.
     CommandItem.DependencyPolicies = "-verifykeys^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -2039,7 +2039,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' item attributes
     CommandItem.DisplayName = "signing / encryption certificate file"
     CommandItem.DependencyPolicies = "-verifykeys^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -2070,7 +2070,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' Values equal labels. view, save, update and delete are used as names by the three items that
     ' follow.
     CommandItem.DependencyPolicies = "-scroots^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.ComboBox
+    CommandItem.InputControlType = InputControlTypeEnum.ComboBox
     IncrementComboIndex(True, True)
     SetComboBoxData(CommandItem.ComboBoxItems, "update", "update", IncrementComboIndex(False, False))
     SetComboBoxData(CommandItem.ComboBoxItems, "save", "save", IncrementComboIndex(False, False))
@@ -2104,7 +2104,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' view and update are values of the -scroots action dropdown. view without a hyphen is
     ' different text from the -view operation.
     CommandItem.DependencyPolicies = "view^1~2,update^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -2135,7 +2135,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' save is a value of the -scroots action dropdown. This item is the only one in that group
     ' tied to save.
     CommandItem.DependencyPolicies = "save^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
@@ -2169,7 +2169,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' delete dropdown and also the Switch of both the delete and delete Display Name checkboxes.
     ' view, save and update are values of that dropdown, not operation switches.
     CommandItem.DependencyPolicies = "-scroots+delete^1~2,view^1~2,save^1~2,update^1~2,-scinfo^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -2197,7 +2197,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "Domain Distinguished Name"
     ' -tcainfo only.
     CommandItem.DependencyPolicies = "-tcainfo^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -2226,7 +2226,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' -dcinfo only. The values verify, deletebad and deleteall are text for the operation, not
     ' separate switches.
     CommandItem.DependencyPolicies = "-dcinfo^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.ComboBox
+    CommandItem.InputControlType = InputControlTypeEnum.ComboBox
     IncrementComboIndex(True, True)
     SetComboBoxData(CommandItem.ComboBoxItems, "Verify", "verify", IncrementComboIndex(False, False))
     SetComboBoxData(CommandItem.ComboBoxItems, "Delete Bad", "deletebad", IncrementComboIndex(False, False))
@@ -2257,7 +2257,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "Domain Name \ Machine Name $"
     ' IsRequired; shared by -entinfo and -machineinfo.
     CommandItem.DependencyPolicies = "-entinfo^1~2,-machineinfo^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -2286,7 +2286,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "URL / CRL / All"
     ' -urlcache only. The delete checkbox further down depends on this DisplayName.
     CommandItem.DependencyPolicies = "-urlcache^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.ComboBox
+    CommandItem.InputControlType = InputControlTypeEnum.ComboBox
     IncrementComboIndex(True, True)
     SetComboBoxData(CommandItem.ComboBoxItems, "cached URL", "url", IncrementComboIndex(False, False))
     SetComboBoxData(CommandItem.ComboBoxItems, "operate on all cached CRL URLs only", "crl", IncrementComboIndex(False, False))
@@ -2320,7 +2320,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' URL / CRL / All is named by DisplayName. So this checkbox follows that dropdown as well as
     ' the -vroot and -vocsproot operations.
     CommandItem.DependencyPolicies = "-vocsproot^1~2,-vroot^1~2,URL / CRL / All^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -2348,7 +2348,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "Template"
     ' Three operations with three different pairs, ^14~24, ^13~2 and ^14~2.
     CommandItem.DependencyPolicies = "-catemplates^14~24,-templatecas^13~2,-template^14~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -2379,7 +2379,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' other. A change on one side belongs on the other too.
     CommandItem.DependencyPolicies = "-dsPublish^1~2,CRL file^4~3,-importcert^1~2"
     CommandItem.ExclusiveList = "-CRL file-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
@@ -2411,7 +2411,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' Joins the -dsPublish operation and the certificate file DisplayName with a plus, the same
     ' form Reader Name uses with -scroots.
     CommandItem.DependencyPolicies = "-dsPublish+certificate file^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.ComboBox
+    CommandItem.InputControlType = InputControlTypeEnum.ComboBox
     IncrementComboIndex(True, True)
     SetComboBoxData(CommandItem.ComboBoxItems, "Publish certificate to DS Enterprise store", "ntauthca", IncrementComboIndex(False, False))
     SetComboBoxData(CommandItem.ComboBoxItems, "Publish certificate to DS Trusted Root store", "rootca", IncrementComboIndex(False, False))
@@ -2448,7 +2448,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' Mirror of the certificate file entry; both are IsRequired and both depend on -dsPublish.
     CommandItem.DependencyPolicies = "-dsPublish^1~2,certificate file^4~3"
     CommandItem.ExclusiveList = "-certificate file-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
@@ -2478,7 +2478,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "DS CDP container CN"
     ' Depends on CRL file by DisplayName, as DS CDP object CN does.
     CommandItem.DependencyPolicies = "CRL file^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -2507,7 +2507,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "DS CDP object CN"
     ' Same single dependency as DS CDP container CN.
     CommandItem.DependencyPolicies = "CRL file^1~2"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -2536,7 +2536,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' -restorekey appears as ^13~24 here but as ^14~24 in the -f entry, so pairs cannot be copied
     ' from one item to another unchecked.
     CommandItem.DependencyPolicies = "-restorekey^13~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen_Folder
     CommandItem.AutoQuote = True
     ' Same description|pattern filter format. It pairs with FileOpen_Folder because the label
@@ -2568,7 +2568,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "Backup Directory"
     ' Five operations, all with ^13~24.
     CommandItem.DependencyPolicies = "-restoredb^13~24,-restore^13~24,-backupkey^13~24,-backupdb^13~24,-backup^13~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     ' A Folder browser, unlike the previous item's FileOpen_Folder. The five operations here all
     ' take a directory.
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
@@ -2602,7 +2602,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' Unlike most items, AutoQuote is not set here; keeplog and reusekeys are the other checkboxes
     ' left without it.
     CommandItem.DependencyPolicies = "-backupdb^14~24,-backup^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
     ' Declare the index in the whole command item collection
@@ -2630,7 +2630,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.Switch = "keeplog"
     ' Same two backup operations as incremental.
     CommandItem.DependencyPolicies = "-backupdb^14~24,-backup^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
     ' Declare the index in the whole command item collection
@@ -2658,7 +2658,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "RowId / Date"
     ' -deleterow with ^13~24; the object dropdown below carries ^14~24 for the same operation.
     CommandItem.DependencyPolicies = "-deleterow^13~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -2687,7 +2687,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' item attributes
     CommandItem.DisplayName = "object"
     CommandItem.DependencyPolicies = "-deleterow^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.ComboBox
+    CommandItem.InputControlType = InputControlTypeEnum.ComboBox
     IncrementComboIndex(True, True)
     ' Values are single words. ext, attrib and crl recur in the display and table dropdowns.
     SetComboBoxData(CommandItem.ComboBoxItems, "Failed and pending requests", "request", IncrementComboIndex(False, False))
@@ -2721,7 +2721,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' item attributes
     CommandItem.DisplayName = "display"
     CommandItem.DependencyPolicies = "-view^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.ComboBox
+    CommandItem.InputControlType = InputControlTypeEnum.ComboBox
     IncrementComboIndex(True, True)
     ' Seven values, the last three shared with object and table.
     SetComboBoxData(CommandItem.ComboBoxItems, "Request queue", "queue", IncrementComboIndex(False, False))
@@ -2757,7 +2757,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' item attributes
     CommandItem.DisplayName = "table"
     CommandItem.DependencyPolicies = "-schema^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.ComboBox
+    CommandItem.InputControlType = InputControlTypeEnum.ComboBox
     IncrementComboIndex(True, True)
     ' Three values, all shared with object and display.
     SetComboBoxData(CommandItem.ComboBoxItems, "Extension table", "ext", IncrementComboIndex(False, False))
@@ -2790,7 +2790,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.Switch = "reusekeys"
     ' Reuse Keys and Machine\Parent CA Name both depend on -renewcert with ^14~24.
     CommandItem.DependencyPolicies = "-renewcert^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
     ' Declare the index in the whole command item collection
@@ -2817,7 +2817,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' item attributes
     CommandItem.DisplayName = "Machine\Parent CA Name"
     CommandItem.DependencyPolicies = "-renewcert^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -2849,7 +2849,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' republish is the Switch of the republish checkbox, which depends on -crl. The other two
     ' names are the DisplayNames of the verify policy lists, which exclude this item in return.
     CommandItem.ExclusiveList = "republish-Application Policy List-Issuance Policy List-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -2880,7 +2880,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' Issued Certificate File and Delta CRL File exclude each other, and both depend on CRL to
     ' verify.
     CommandItem.ExclusiveList = "-Delta CRL File-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -2910,7 +2910,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DependencyPolicies = "CRL to verify^1~2"
     ' Mirror of Issued Certificate File's exclusion.
     CommandItem.ExclusiveList = "-Issued Certificate File-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -2940,7 +2940,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DependencyPolicies = "Certificate to verify^1~2"
     ' Excludes the two policy lists, which exclude this item in return.
     CommandItem.ExclusiveList = "-Application Policy List-Issuance Policy List-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -2974,7 +2974,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' DisplayName, which has no space before the opening parenthesis, unlike the -sign validity
     ' label.
     CommandItem.ExclusiveList = "republish-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -3006,7 +3006,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' The text matches the DisplayName of the item above, new CRL validity period(dd:hh),
     ' including the absence of a space before the parenthesis.
     CommandItem.ExclusiveList = "-new CRL validity period(dd:hh)-"
-    CommandItem.InputControlType = ControlTypeStruct.CheckBox
+    CommandItem.InputControlType = InputControlTypeEnum.CheckBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -3034,7 +3034,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "Output CA Certificate chain File"
     ' -ca.chain with ^13~24; the renewal index item names it with ^14~24.
     CommandItem.DependencyPolicies = "-ca.chain^13~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -3063,7 +3063,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "Output CA Certificate File"
     ' -ca.cert with ^13~24, paired with the chain output above.
     CommandItem.DependencyPolicies = "-ca.cert^13~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -3092,7 +3092,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "renewal index"
     ' Shared by -ca.cert and -ca.chain.
     CommandItem.DependencyPolicies = "-ca.cert^14~24,-ca.chain^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -3121,7 +3121,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "property to display"
     ' -cainfo only; index / error code follows this item's DisplayName.
     CommandItem.DependencyPolicies = "-cainfo^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.ComboBox
+    CommandItem.InputControlType = InputControlTypeEnum.ComboBox
     IncrementComboIndex(True, True)
     ' * stands for all properties, the same symbol the URL / CRL / All dropdown uses for all
     ' cached URLs.
@@ -3195,7 +3195,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "index / error code"
     ' Depends on property to display by DisplayName, not on -cainfo directly.
     CommandItem.DependencyPolicies = "property to display^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -3226,7 +3226,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' Depends on -revoke and -isvalid with different pairs; certificate hash depends on -isvalid
     ' only. The two items name each other with ^4~0 and exclude each other.
     CommandItem.DependencyPolicies = "-revoke^13~24,-isvalid^14~24,certificate hash^4~0"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -3256,7 +3256,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' -isvalid only; IsRequired, like Serial Number(s).
     CommandItem.DependencyPolicies = "-isvalid^14~24,Serial Number(s)^4~0"
     CommandItem.ExclusiveList = "-Serial Number(s)-"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.IsRequired = True
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -3285,7 +3285,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "reason"
     ' -revoke only, with ^14~24, while Serial Number(s) carries ^13~24 for -revoke.
     CommandItem.DependencyPolicies = "-revoke^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.ComboBox
+    CommandItem.InputControlType = InputControlTypeEnum.ComboBox
     IncrementComboIndex(True, True)
     ' The value strings are independent of the running combo index. The codes run 0 to 6, then 8,
     ' then -1 for Unrevoke, with no entry for 7.
@@ -3324,7 +3324,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "Request ID"
     ' Four pending-request operations, all with ^13~24.
     CommandItem.DependencyPolicies = "-resubmit^13~24,-setextension^13~24,-deny^13~24,-setattributes^13~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -3352,7 +3352,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "extension name"
     ' extension name, flags and the value item below all depend on -setextension only.
     CommandItem.DependencyPolicies = "-setextension^13~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -3379,7 +3379,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' item attributes
     CommandItem.DisplayName = "flags"
     CommandItem.DependencyPolicies = "-setextension^13~24"
-    CommandItem.InputControlType = ControlTypeStruct.ComboBox
+    CommandItem.InputControlType = InputControlTypeEnum.ComboBox
     IncrementComboIndex(True, True)
     SetComboBoxData(CommandItem.ComboBoxItems, "recommended", "0", IncrementComboIndex(False, False))
     SetComboBoxData(CommandItem.ComboBoxItems, "critical", "1", IncrementComboIndex(False, False))
@@ -3412,7 +3412,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' item attributes
     CommandItem.DisplayName = "long / date / string / @ in file"
     CommandItem.DependencyPolicies = "-setextension^13~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     ' FileOpen lets the value be picked as a file for the @ form in the label.
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.AutoQuote = True
@@ -3442,7 +3442,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "attribute string"
     ' -setattributes only.
     CommandItem.DependencyPolicies = "-setattributes^13~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -3470,7 +3470,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "file Name"
     ' -asn with ^13~24 and -dump with ^14~24.
     CommandItem.DependencyPolicies = "-asn^13~24,-dump^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -3500,7 +3500,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' input file Name and output file Name share -decodehex, -decode and -encode. -hashfile is
     ' only here and -getcrl only on the output item.
     CommandItem.DependencyPolicies = "-hashfile^13~24,-decodehex^13~24,-decode^13~24,-encode^13~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -3529,7 +3529,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "output file Name"
     ' FileSave, unlike the input item's FileOpen.
     CommandItem.DependencyPolicies = "-getcrl^13~24,-decodehex^13~24,-decode^13~24,-encode^13~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -3558,7 +3558,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "index"
     ' -getcrl only. delta below also names -crl.
     CommandItem.DependencyPolicies = "-getcrl^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -3585,7 +3585,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' item attributes
     CommandItem.DisplayName = "delta"
     CommandItem.DependencyPolicies = "-getcrl^14~24,-crl^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -3614,7 +3614,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "type"
     ' -decodehex only.
     CommandItem.DependencyPolicies = "-decodehex^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -3647,7 +3647,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
                                      "-delstore^13~24,-store^14~24," & _
                                      "-addstore^13~24"
 
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
 
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -3679,7 +3679,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DependencyPolicies = "-viewdelstore^14~24,-viewstore^14~24," & _
                                      "-verifystore^14~24,-delstore^13~24," & _
                                      "-store^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
 
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -3709,7 +3709,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "Certificate IDs / CRL match tokens"
     ' -repairstore only. The Property INF item that follows carries ^14~24 for the same operation.
     CommandItem.DependencyPolicies = "-repairstore^13~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -3736,7 +3736,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     ' item attributes
     CommandItem.DisplayName = "Property INF File / SDDL Security Descriptor"
     CommandItem.DependencyPolicies = "-repairstore^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -3765,7 +3765,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "output file"
     ' Three dump operations; FileSave for the written file.
     CommandItem.DependencyPolicies = "-viewdelstore^14~24,-viewstore^14~24,-store^14~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -3795,7 +3795,7 @@ Function InitializeCertUtilData() As MyCommandItemCollection
     CommandItem.DisplayName = "Certificate/CRL file to add to store"
     ' -addstore only, with ^13~24 as in Certificate Store Name.
     CommandItem.DependencyPolicies = "-addstore^13~24"
-    CommandItem.InputControlType = ControlTypeStruct.TextBox
+    CommandItem.InputControlType = InputControlTypeEnum.TextBox
     CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
     CommandItem.AutoQuote = True
     CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

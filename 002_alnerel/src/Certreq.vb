@@ -32,7 +32,7 @@ Module Certreq
                 ' The chosen value is itself a switch such as "-new", so its text takes the switch
                 ' colour rather than the value colour.
                 .ForceTextValueColorToSwitchColor = True
-                .InputControlType = ControlTypeStruct.stringWithcombo
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .IncludeInHelpSyntax = True
                 .AutoQuote = True
                 ' This call is made once with (True, True) before any entry is added. Each entry
@@ -69,7 +69,7 @@ Module Certreq
                 ' by the same "^14~24" suffix. This item is tied to the submit, new and policy
                 ' operations.
                 .DependencyPolicies = "-submit^14~24,-new^14~24,-policy^14~24"
-                .InputControlType = ControlTypeStruct.stringctl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
@@ -86,7 +86,7 @@ Module Certreq
                 .DisplayName = "Output files in binary"
                 .Switch = "-binary"
                 .DependencyPolicies = "-submit^14~24,-new^14~24,-retrieve^14~24,-policy^14~24,-sign^14~24"
-                .InputControlType = ControlTypeStruct.boolctl
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
             End With
@@ -102,7 +102,7 @@ Module Certreq
                 .DisplayName = "signing certificate ID"
                 .Switch = "-cert"
                 .DependencyPolicies = "-new^14~24,-policy^14~24,-sign^14~24"
-                .InputControlType = ControlTypeStruct.stringctl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
@@ -119,7 +119,7 @@ Module Certreq
                 .DisplayName = "Configuration String (Server\Certification Authority)"
                 .Switch = "-config"
                 .DependencyPolicies = "-submit^14~24,-new^14~24,-retrieve^14~24"
-                .InputControlType = ControlTypeStruct.stringctl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
@@ -136,7 +136,7 @@ Module Certreq
                 .DisplayName = "Include CRLs in CertChainFileOut/RequestFileOut"
                 .Switch = "-crl"
                 .DependencyPolicies = "-submit^14~24,-sign^14~24,-retrieve^14~24"
-                .InputControlType = ControlTypeStruct.boolctl
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
             End With
@@ -152,7 +152,7 @@ Module Certreq
                 .DisplayName = "Use RPC instead of DCOM server connection"
                 .Switch = "-rpc"
                 .DependencyPolicies = "-submit^14~24,-retrieve^14~24"
-                .InputControlType = ControlTypeStruct.boolctl
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
             End With
@@ -168,7 +168,7 @@ Module Certreq
                 .DisplayName = "Use Key Service to submit request from Local System context"
                 .Switch = "-adminforcemachine"
                 .DependencyPolicies = "-submit^14~24,-retrieve^14~24"
-                .InputControlType = ControlTypeStruct.boolctl
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
             End With
@@ -188,7 +188,7 @@ Module Certreq
                 ' be set together with the other. Changing either switch needs the matching change
                 ' in the partner's list.
                 .ExclusiveList = "-machine-"
-                .InputControlType = ControlTypeStruct.boolctl
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
             End With
@@ -205,7 +205,7 @@ Module Certreq
                 .Switch = "-machine"
                 .DependencyPolicies = "-new^14~24,-accept^14~24"
                 .ExclusiveList = "-user-"
-                .InputControlType = ControlTypeStruct.boolctl
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
             End With
@@ -222,7 +222,7 @@ Module Certreq
                 .Switch = "-xchg"
                 ' The Exchange Certificate File depends on the new operation alone.
                 .DependencyPolicies = "-new^14~24"
-                .InputControlType = ControlTypeStruct.stringctl
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Opens a file-open dialog for browsing, since this file is read, not written.
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 .AutoQuote = True
@@ -241,7 +241,7 @@ Module Certreq
                 .DisplayName = "Do not filter signing certificate selection by Enhanced Key Usage"
                 .Switch = "-noeku"
                 .DependencyPolicies = "-policy^14~24,-sign^14~24"
-                .InputControlType = ControlTypeStruct.boolctl
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
             End With
@@ -257,7 +257,7 @@ Module Certreq
                 .DisplayName = "Use alternate signature algorithm"
                 .Switch = "-alt"
                 .DependencyPolicies = "-policy^14~24"
-                .InputControlType = ControlTypeStruct.boolctl
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
             End With
@@ -273,7 +273,7 @@ Module Certreq
                 .DisplayName = "Hash Algorithm"
                 .Switch = "-hash"
                 .DependencyPolicies = "-policy^14~24,-sign^14~24"
-                .InputControlType = ControlTypeStruct.stringctl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
@@ -296,7 +296,7 @@ Module Certreq
                 ' value takes part in the command. Where they sit in the syntax comes from their
                 ' SyntaxPosition, which means the order of these blocks matters.
                 .DependencyPolicies = "-request^14~24,-policy^14~24,-sign^14~24,-submit^14~24"
-                .InputControlType = ControlTypeStruct.stringctl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
@@ -315,7 +315,7 @@ Module Certreq
                 ' This is the only item whose suffix begins "^13" instead of "^14". Keep it as
                 ' written unless the dependency format is changed everywhere.
                 .DependencyPolicies = "-retrieve^13~24"
-                .InputControlType = ControlTypeStruct.stringctl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
@@ -337,7 +337,7 @@ Module Certreq
                 .DisplayName = "Certificate File Out (Base64-encoded X-509 file)"
                 ' The three file outputs share the same pair of operations, submit and retrieve.
                 .DependencyPolicies = "-submit^14~24,-retrieve^14~24"
-                .InputControlType = ControlTypeStruct.stringctl
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Opens a save dialog for browsing, since this file is written by the tool.
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .AutoQuote = True
@@ -355,7 +355,7 @@ Module Certreq
                 .Index = SyntaxItemIndex
                 .DisplayName = "Certificate Chain File Out (Base64-encoded PKCS7 file)"
                 .DependencyPolicies = "-submit^14~24,-retrieve^14~24"
-                .InputControlType = ControlTypeStruct.stringctl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
@@ -372,7 +372,7 @@ Module Certreq
                 .Index = SyntaxItemIndex
                 .DisplayName = "Full Response File Out (Base64-encoded Full Response file)"
                 .DependencyPolicies = "-submit^14~24,-retrieve^14~24"
-                .InputControlType = ControlTypeStruct.stringctl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
@@ -389,7 +389,7 @@ Module Certreq
                 .Index = SyntaxItemIndex
                 .DisplayName = "Policy File In"
                 .DependencyPolicies = "-new^14~24,-policy^14~24"
-                .InputControlType = ControlTypeStruct.stringctl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 .AutoQuote = True
                 ' FileFilterString follows the .NET file dialog filter form,
@@ -410,7 +410,7 @@ Module Certreq
                 .Index = SyntaxItemIndex
                 .DisplayName = "Request File Out (Base64-encoded output file)"
                 .DependencyPolicies = "-new^14~24,-policy^14~24,-sign^14~24"
-                .InputControlType = ControlTypeStruct.stringctl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
@@ -428,7 +428,7 @@ Module Certreq
                 .DisplayName = "PKCS10 File Out (Base64-encoded PKCS10 output file)"
                 ' PKCS10 File Out depends on the policy operation alone.
                 .DependencyPolicies = "-policy^14~24"
-                .InputControlType = ControlTypeStruct.stringctl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
@@ -450,7 +450,7 @@ Module Certreq
                 ' lists as well. Each list starts and ends with a dash, and each entry is closed
                 ' by a dash.
                 .ExclusiveList = "-Certificate File in (Base64-encoded PKCS7 file)-Full Response File in (Base64-encoded Full Response file)-"
-                .InputControlType = ControlTypeStruct.stringctl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 .AutoQuote = True
                 .FileFilterString = "INF files(*.inf)|*.inf"
@@ -472,7 +472,7 @@ Module Certreq
                 ' capitals as their DisplayName, for example "Certificate File in" with a
                 ' lower-case "in".
                 .ExclusiveList = "-Certificate File in (Base64-encoded PKCS7 file)-Certificate Chain File In (Base64-encoded/binary certificate chain input file)-"
-                .InputControlType = ControlTypeStruct.stringctl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
@@ -492,7 +492,7 @@ Module Certreq
                 ' This list mirrors the two lists above. Each of the three items names the other
                 ' two, so the exclusion holds whichever one is filled in first.
                 .ExclusiveList = "-Full Response File in (Base64-encoded Full Response file)-Certificate Chain File In (Base64-encoded/binary certificate chain input file)-"
-                .InputControlType = ControlTypeStruct.stringctl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
@@ -511,7 +511,7 @@ Module Certreq
                 .Switch = "-v"
                 ' This item has no DependencyPolicies, so it is not tied to any operation, like
                 ' "-f" and "-q" below.
-                .InputControlType = ControlTypeStruct.boolctl
+                .InputControlType = InputControlTypeEnum.CheckBox
                 ' Besides the operation combo, this is the only item included in the help syntax.
                 .IncludeInHelpSyntax = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -529,7 +529,7 @@ Module Certreq
                 .Index = SyntaxItemIndex
                 .DisplayName = "overwrite existing files"
                 .Switch = "-f"
-                .InputControlType = ControlTypeStruct.boolctl
+                .InputControlType = InputControlTypeEnum.CheckBox
                 ' Group 1 colours the operation combo and the general switches that have no
                 ' dependencies. Group 3 colours the option switches, and group 5 colours the file
                 ' and ID arguments.
@@ -548,7 +548,7 @@ Module Certreq
                 .Index = SyntaxItemIndex
                 .DisplayName = "Suppress all interactive dialogs"
                 .Switch = "-q"
-                .InputControlType = ControlTypeStruct.boolctl
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
             End With

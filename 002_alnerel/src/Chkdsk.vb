@@ -23,7 +23,7 @@ Module Chkdsk
             Dim i As Integer = -1
             Dim j As Integer
 
-            j = globalSyntaxPositioN_
+            j = globalNextSyntaxPosition_
 
             '---------------------------------------------------------------
 
@@ -38,7 +38,7 @@ Module Chkdsk
             ' or path.
             tmpItem.DisplayName = "Volume/volume path and file name"
             tmpItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-            tmpItem.InputControlType = enuInputControlType.CommandTextbox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             ' The group 5 colour sets the volume entry apart from the group 1 switches that
             ' follow.
             tmpItem.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
@@ -59,7 +59,7 @@ Module Chkdsk
 
             tmpItem.DisplayName = "Fix errors"
             tmpItem.Switch = "/F"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = j
 
@@ -76,7 +76,7 @@ Module Chkdsk
 
             tmpItem.DisplayName = "Verbose (FAT/FAT32)"
             tmpItem.Switch = "/V"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = j
 
@@ -96,7 +96,7 @@ Module Chkdsk
 
             tmpItem.DisplayName = "Recover bad sectors"
             tmpItem.Switch = "/R"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = j
 
@@ -116,7 +116,7 @@ Module Chkdsk
             tmpItem.DisplayName = "Log file size (NTFS)"
             tmpItem.Switch = "/L"
             tmpItem.TextboxOnlySwitch = ":"
-            tmpItem.InputControlType = enuInputControlType.CommandTextboxWithLabel
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.ConcatenateTextValueToPrevText = True
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = j
@@ -134,7 +134,7 @@ Module Chkdsk
 
             tmpItem.DisplayName = "Dismount"
             tmpItem.Switch = "/X"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = j
 
@@ -151,7 +151,7 @@ Module Chkdsk
 
             tmpItem.DisplayName = "Less vigorous index check (NTFS)"
             tmpItem.Switch = "/I"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = j
 
@@ -168,7 +168,7 @@ Module Chkdsk
 
             tmpItem.DisplayName = "Skip folder structure cycle check (NTFS)"
             tmpItem.Switch = "/C"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = j
 
@@ -185,7 +185,7 @@ Module Chkdsk
 
             tmpItem.DisplayName = "Re-evaluate bad clusters (NTFS)"
             tmpItem.Switch = "/B"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = j
 
@@ -202,7 +202,7 @@ Module Chkdsk
 
             tmpItem.DisplayName = "Run an online scan (NTFS)"
             tmpItem.Switch = "/scan"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = j
 
@@ -222,7 +222,7 @@ Module Chkdsk
             ' The policy names /scan (index 9). /perf carries the identical string, so a change to
             ' this rule belongs in both entries.
             tmpItem.DependencyPolicies = "/scan^1~2"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = j
 
@@ -240,7 +240,7 @@ Module Chkdsk
             tmpItem.DisplayName = "Expedited scan"
             tmpItem.Switch = "/perf"
             tmpItem.DependencyPolicies = "/scan^1~2"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = j
 
@@ -257,7 +257,7 @@ Module Chkdsk
 
             tmpItem.DisplayName = "Run spot fixing (NTFS)"
             tmpItem.Switch = "/spotfix"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = j
 
@@ -274,7 +274,7 @@ Module Chkdsk
 
             tmpItem.DisplayName = "Garbage collect un-needed security descriptor data (NTFS)"
             tmpItem.Switch = "/sdcleanup"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = j
 
@@ -291,7 +291,7 @@ Module Chkdsk
 
             tmpItem.DisplayName = "Run an offline scan and fix"
             tmpItem.Switch = "/offlinescanandfix"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = j
 

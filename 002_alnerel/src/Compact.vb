@@ -15,7 +15,7 @@ Module Compact
         iTmpIndex += 1 : iTmpSyntaxPos += 1
         iTmpItem.Index = iTmpIndex
         iTmpItem.DisplayName = "Compress/Un-compress"
-        iTmpItem.InputControlType = enumControlType.ComboBox
+        iTmpItem.InputControlType = InputControlTypeEnum.ComboBox
         ' ReDim to upper bound 1 makes two slots, and Count must stay 2 to match.
         ReDim iTmpItem.ComboBoxItems.Item(1)
         iTmpItem.ComboBoxItems.Count = 2
@@ -39,7 +39,7 @@ Module Compact
         ' folder path, which is joined to the previous text rather than set apart by a space.
         iTmpItem.TextboxOnlySwitch = ":"
         iTmpItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
-        iTmpItem.InputControlType = enumControlType.CheckBoxAndTextBox
+        iTmpItem.InputControlType = InputControlTypeEnum.TextAndCheckBox
         iTmpItem.AutoQuote = True
         iTmpItem.ConcatenateTextValueToPrevText = True
         iTmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -52,7 +52,7 @@ Module Compact
         iTmpItem.Index = iTmpIndex
         iTmpItem.DisplayName = "Display Hidden And System Files"
         iTmpItem.Switch = "/a"
-        iTmpItem.InputControlType = enumControlType.CheckBox
+        iTmpItem.InputControlType = InputControlTypeEnum.CheckBox
         iTmpItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos
         ReDim Preserve oRet.Item(iTmpIndex)
@@ -63,7 +63,7 @@ Module Compact
         iTmpItem.Index = iTmpIndex
         iTmpItem.DisplayName = "Ignore Errors"
         iTmpItem.Switch = "/i"
-        iTmpItem.InputControlType = enumControlType.CheckBox
+        iTmpItem.InputControlType = InputControlTypeEnum.CheckBox
         iTmpItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos
         ReDim Preserve oRet.Item(iTmpIndex)
@@ -77,7 +77,7 @@ Module Compact
         ' The policy names "/c", which is the Compress entry of the first item's combo box rather
         ' than a switch of this item. /f only applies when compressing.
         iTmpItem.DependencyPolicies = "/c^14~24"
-        iTmpItem.InputControlType = enumControlType.CheckBox
+        iTmpItem.InputControlType = InputControlTypeEnum.CheckBox
         iTmpItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos
         ReDim Preserve oRet.Item(iTmpIndex)
@@ -88,7 +88,7 @@ Module Compact
         iTmpItem.Index = iTmpIndex
         iTmpItem.DisplayName = "Quiet Mode (Report Essential Info Only)"
         iTmpItem.Switch = "/q"
-        iTmpItem.InputControlType = enumControlType.CheckBox
+        iTmpItem.InputControlType = InputControlTypeEnum.CheckBox
         iTmpItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos
         ReDim Preserve oRet.Item(iTmpIndex)
@@ -100,7 +100,7 @@ Module Compact
         ' The target comes after every switch, at the last position before Help.
         iTmpItem.DisplayName = "Pattern/File(s)/Directory"
         iTmpItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen_Folder
-        iTmpItem.InputControlType = enumControlType.TextBox
+        iTmpItem.InputControlType = InputControlTypeEnum.TextBox
         iTmpItem.AutoQuote = True
         iTmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         iTmpItem.SyntaxPosition = iTmpSyntaxPos

@@ -24,7 +24,7 @@ Module Convert
             tmpItem.Index = 0
 
             tmpItem.DisplayName = "Volume"
-            tmpItem.InputControlType = enuInputControlType.CommandTextbox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.AutoQuote = True
             tmpItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
             ' The volume and /FS:NTFS are the only two entries marked required.
@@ -44,7 +44,7 @@ Module Convert
             ' NTFS is the only target offered. The switch is therefore created ticked, read-only
             ' and required rather than left for the user to choose.
             tmpItem.Switch = "/FS:NTFS"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.IsCheckedInListview = True
             tmpItem.IsChecked = True
             tmpItem.IsReadOnly = True
@@ -62,7 +62,7 @@ Module Convert
 
             tmpItem.DisplayName = "Verbose"
             tmpItem.Switch = "/V"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = 4
 
@@ -79,7 +79,7 @@ Module Convert
             ' The colon is part of the Switch here. In contrast, the /L and /t entries keep their
             ' colon in TextboxOnlySwitch.
             tmpItem.Switch = "/cvtarea:"
-            tmpItem.InputControlType = enuInputControlType.CommandTextbox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
             tmpItem.AutoQuote = True
             tmpItem.ConcatenateTextValueToPrevText = True
@@ -96,7 +96,7 @@ Module Convert
 
             tmpItem.DisplayName = "No security"
             tmpItem.Switch = "/nosecurity"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = 6
 
@@ -110,7 +110,7 @@ Module Convert
 
             tmpItem.DisplayName = "Forceful volume dismount"
             tmpItem.Switch = "/X"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = 7
 

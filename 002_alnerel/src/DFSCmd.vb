@@ -15,7 +15,7 @@ Module DFSCmd
             Dim mvIndex As Integer = -1
 
             ''// Dfsutil Commands ///
-            globalSyntaxPositioN_ += 1
+            globalNextSyntaxPosition_ += 1
 
             '/' add
             mvIndex += 1
@@ -24,7 +24,7 @@ Module DFSCmd
             ReDim Preserve .Item(mvIndex)
             .Item(mvIndex).DisplayName = "Add"
             .Item(mvIndex).Description = "Add a replica to a Distributed File System (DFS) volume"
-            .Item(mvIndex).SyntaxPosition = globalSyntaxPositioN_
+            .Item(mvIndex).SyntaxPosition = globalNextSyntaxPosition_
             .Item(mvIndex).Switch = "/add"
             .Item(mvIndex).Index = mvIndex
             .Item(mvIndex).SubCommandsCollection = InitializeDFSCmdAddData()
@@ -33,7 +33,7 @@ Module DFSCmd
             mvIndex += 1
             ReDim Preserve .Item(mvIndex)
             .Item(mvIndex).DisplayName = "Help"
-            .Item(mvIndex).SyntaxPosition = globalSyntaxPositioN_
+            .Item(mvIndex).SyntaxPosition = globalNextSyntaxPosition_
             .Item(mvIndex).Switch = "/help"
             .Item(mvIndex).Index = mvIndex
             ' Help has no Description and no SubCommandsCollection, and it is the only subcommand
@@ -45,7 +45,7 @@ Module DFSCmd
             ReDim Preserve .Item(mvIndex)
             .Item(mvIndex).DisplayName = "Map"
             .Item(mvIndex).Description = "Create a Distributed File System (DFS) volume; map a DFS path to a server path"
-            .Item(mvIndex).SyntaxPosition = globalSyntaxPositioN_
+            .Item(mvIndex).SyntaxPosition = globalNextSyntaxPosition_
             .Item(mvIndex).Switch = "/map"
             .Item(mvIndex).Index = mvIndex
             .Item(mvIndex).SubCommandsCollection = InitializeDFSCmdMapData()
@@ -55,7 +55,7 @@ Module DFSCmd
             ReDim Preserve .Item(mvIndex)
             .Item(mvIndex).DisplayName = "Move"
             .Item(mvIndex).Description = "Move a folder that is in the Distributed File System (DFS) to a different logical path"
-            .Item(mvIndex).SyntaxPosition = globalSyntaxPositioN_
+            .Item(mvIndex).SyntaxPosition = globalNextSyntaxPosition_
             .Item(mvIndex).Switch = "/move"
             .Item(mvIndex).Index = mvIndex
             .Item(mvIndex).SubCommandsCollection = InitializeDFSCmdMoveData()
@@ -65,7 +65,7 @@ Module DFSCmd
             ReDim Preserve .Item(mvIndex)
             .Item(mvIndex).DisplayName = "Remove"
             .Item(mvIndex).Description = "Remove a replica from a Distributed File System (DFS) volume"
-            .Item(mvIndex).SyntaxPosition = globalSyntaxPositioN_
+            .Item(mvIndex).SyntaxPosition = globalNextSyntaxPosition_
             .Item(mvIndex).Switch = "/remove"
             .Item(mvIndex).Index = mvIndex
             .Item(mvIndex).SubCommandsCollection = InitializeDFSCmdRemoveData()
@@ -75,7 +75,7 @@ Module DFSCmd
             ReDim Preserve .Item(mvIndex)
             .Item(mvIndex).DisplayName = "Un-map"
             .Item(mvIndex).Description = "Delete a Distributed File System (DFS) volume; remove all its replicas"
-            .Item(mvIndex).SyntaxPosition = globalSyntaxPositioN_
+            .Item(mvIndex).SyntaxPosition = globalNextSyntaxPosition_
             .Item(mvIndex).Switch = "/unmap"
             .Item(mvIndex).Index = mvIndex
             .Item(mvIndex).SubCommandsCollection = InitializeDFSCmdUnmapData()
@@ -85,7 +85,7 @@ Module DFSCmd
             ReDim Preserve .Item(mvIndex)
             .Item(mvIndex).DisplayName = "View"
             .Item(mvIndex).Description = "View all the volumes in the Distributed File System (DFS)"
-            .Item(mvIndex).SyntaxPosition = globalSyntaxPositioN_
+            .Item(mvIndex).SyntaxPosition = globalNextSyntaxPosition_
             .Item(mvIndex).Switch = "/view"
             .Item(mvIndex).Index = mvIndex
             .Item(mvIndex).SubCommandsCollection = InitializeDFSCmdViewData()
@@ -94,7 +94,7 @@ Module DFSCmd
             .Count = mvIndex + 1
             ' Undoes the increment made at the top, so the shared position is the same as on
             ' entry. The lists already built keep the integer positions they were assigned.
-            globalSyntaxPositioN_ -= 1
+            globalNextSyntaxPosition_ -= 1
 
             Return DFSCmdData
         End With

@@ -14,7 +14,7 @@ Module DFSCmd_Add
             Dim mvIndex As Integer = -1
             ' Starts from the shared position that InitializeDFSCmdData has already raised by one.
             ' With a base of 2, these items get positions 3, 4 and 5.
-            Dim syntaxPosition As Integer = globalSyntaxPositioN_
+            Dim syntaxPosition As Integer = globalNextSyntaxPosition_
 
             ''// DFS Name ///
             DFSCmdAddItem = InitializeMyCommandItem()
@@ -24,7 +24,7 @@ Module DFSCmd_Add
                 .DisplayName = "\\DFS Name\DFS Share Name\Path"
                 .IsRequired = True
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = MANDATORY_VALUEONLY
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition
@@ -39,7 +39,7 @@ Module DFSCmd_Add
                 .Index = mvIndex
                 .DisplayName = "\\Server Name\Share Name\Path"
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = MANDATORY_VALUEONLY
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Both paths are required. Only /restore may be left out.
                 .IsRequired = True
                 .AutoQuote = True
@@ -56,7 +56,7 @@ Module DFSCmd_Add
                 .Index = mvIndex
                 .DisplayName = "Do not Check Destination Server"
                 .Switch = "/restore"
-                .InputControlType = SWITCH_TYPE
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition
             End With

@@ -14,7 +14,7 @@ Module DFSCmd_Map
             Dim mvIndex As Integer = -1
             ' Uses the same shared base as the other subcommands. With a base of 2, these four
             ' items get positions 3 to 6.
-            Dim syntaxPosition As Integer = globalSyntaxPositioN_
+            Dim syntaxPosition As Integer = globalNextSyntaxPosition_
 
             ''// DFS Name ///
             DFSCmdMapItem = InitializeMyCommandItem()
@@ -24,7 +24,7 @@ Module DFSCmd_Map
                 .DisplayName = "\\DFS Name\DFS Share Name\Path"
                 .IsRequired = True
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = MANDATORY_VALUEONLY
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition
@@ -39,7 +39,7 @@ Module DFSCmd_Map
                 .Index = mvIndex
                 .DisplayName = "\\Server Name\Share Name\Path"
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = MANDATORY_VALUEONLY
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -56,7 +56,7 @@ Module DFSCmd_Map
                 ' Unlike the two paths, the comment is not required and has no browse dialog, but
                 ' it is flagged AutoQuote like them.
                 .DisplayName = "Comment"
-                .InputControlType = MANDATORY_VALUEONLY
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition
@@ -72,7 +72,7 @@ Module DFSCmd_Map
                 .Index = mvIndex
                 .DisplayName = "Do not Check Destination Server"
                 .Switch = "/restore"
-                .InputControlType = SWITCH_TYPE
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition
             End With

@@ -13,7 +13,7 @@ Module DFSCmd_Move
 
             Dim mvIndex As Integer = -1
             ' With a base of 2, Path1, Path2 and /force get positions 3, 4 and 5.
-            Dim syntaxPosition As Integer = globalSyntaxPositioN_
+            Dim syntaxPosition As Integer = globalNextSyntaxPosition_
 
             ''// path1 ///
             DFSCmdMoveItem = InitializeMyCommandItem()
@@ -25,7 +25,7 @@ Module DFSCmd_Move
                 .DisplayName = "\\DFS Name\DFS Share Name\Path1"
                 .IsRequired = True
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = MANDATORY_VALUEONLY
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition
@@ -41,7 +41,7 @@ Module DFSCmd_Move
                 .DisplayName = "\\DFS Name\DFS Share Name\Path2"
                 .IsRequired = True
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = MANDATORY_VALUEONLY
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition
@@ -57,7 +57,7 @@ Module DFSCmd_Move
                 .DisplayName = "Replace Existing Links If Necessary"
                 ' /force carries no value of its own and is a plain switch.
                 .Switch = "/force"
-                .InputControlType = SWITCH_TYPE
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition
             End With

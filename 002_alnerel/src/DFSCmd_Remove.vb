@@ -13,7 +13,7 @@ Module DFSCmd_Remove
 
             Dim mvIndex As Integer = -1
             ' With a base of 2, the two paths get positions 3 and 4.
-            Dim syntaxPosition As Integer = globalSyntaxPositioN_
+            Dim syntaxPosition As Integer = globalNextSyntaxPosition_
 
             ''// DFS Name ///
             DFSCmdRemoveItem = InitializeMyCommandItem()
@@ -23,7 +23,7 @@ Module DFSCmd_Remove
                 .DisplayName = "\\DFS Name\DFS Share Name\Path"
                 .IsRequired = True
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = MANDATORY_VALUEONLY
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition
@@ -40,7 +40,7 @@ Module DFSCmd_Remove
                 ' the second value.
                 .DisplayName = "\\Server Name\Share Name\Path"
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = MANDATORY_VALUEONLY
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -12,7 +12,7 @@ Module DFSCmd_Unmap
 
             Dim mvIndex As Integer = -1
             ' With a base of 2, the lone item gets position 3.
-            Dim syntaxPosition As Integer = globalSyntaxPositioN_
+            Dim syntaxPosition As Integer = globalNextSyntaxPosition_
 
             ''// DFS Name ///
             DFSCmdUnmapItem = InitializeMyCommandItem()
@@ -22,7 +22,7 @@ Module DFSCmd_Unmap
                 .DisplayName = "\\DFS Name\DFS Share Name\Path"
                 .IsRequired = True
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = MANDATORY_VALUEONLY
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition

@@ -12,7 +12,7 @@ Module DFSCmd_View
             .CurrentlySelectedItemIndex = -1
 
             Dim mvIndex As Integer = -1
-            Dim syntaxPosition As Integer = globalSyntaxPositioN_
+            Dim syntaxPosition As Integer = globalNextSyntaxPosition_
 
             ''// DFS Name ///
             DFSCmdViewItem = InitializeMyCommandItem()
@@ -24,7 +24,7 @@ Module DFSCmd_View
                 .DisplayName = "\\DFS Name\DFS Share Name"
                 .IsRequired = True
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = MANDATORY_VALUEONLY
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' Only this item is exempt from ExclusiveToAll. The flag itself is set on the four
                 ' switches below.
@@ -42,7 +42,7 @@ Module DFSCmd_View
                 .Index = mvIndex
                 .DisplayName = "Display Comments (partial)"
                 .Switch = "/partial"
-                .InputControlType = SWITCH_TYPE
+                .InputControlType = InputControlTypeEnum.CheckBox
                 ' /partial, /full, /batch and /batchrestore all carry this flag. They take
                 ' consecutive positions, 4 to 7 with a base of 2.
                 .ExclusiveToAll = True
@@ -59,7 +59,7 @@ Module DFSCmd_View
                 .Index = mvIndex
                 .DisplayName = "Display All Servers (full)"
                 .Switch = "/full"
-                .InputControlType = SWITCH_TYPE
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .ExclusiveToAll = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition
@@ -74,7 +74,7 @@ Module DFSCmd_View
                 .Index = mvIndex
                 .DisplayName = "Batch File Output"
                 .Switch = "/batch"
-                .InputControlType = SWITCH_TYPE
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .ExclusiveToAll = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition
@@ -89,7 +89,7 @@ Module DFSCmd_View
                 .Index = mvIndex
                 .DisplayName = "Batch Restore File Output"
                 .Switch = "/batchrestore"
-                .InputControlType = SWITCH_TYPE
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .ExclusiveToAll = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPosition

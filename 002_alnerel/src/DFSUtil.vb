@@ -16,7 +16,7 @@ Module DFSUtil
         ' The shared depth counter is raised before any nested builder runs, so each child
         ' collection places its entries one position further on. It is lowered again just before
         ' returning.
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
 
         index += 1
         ' ReDim Preserve grows the array by one slot and keeps the entries already filled.
@@ -24,7 +24,7 @@ Module DFSUtil
         ' Old Client sets no Switch, unlike its siblings.
         result.Item(index).DisplayName = "Old Client"
         result.Item(index).Description = "Original Dfsutil syntax"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         ' Index mirrors the array slot. Keep the two equal if entries are inserted or reordered.
         result.Item(index).Index = index
         result.Item(index).SubCommandsCollection = _
@@ -34,7 +34,7 @@ Module DFSUtil
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Root"
         result.Item(index).Description = "Display, create, remove, import, or export namespace roots."
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "root"
         result.Item(index).Index = index
         ' Root is the only entry on this level that sets IncludeInHelpSyntax.
@@ -46,7 +46,7 @@ Module DFSUtil
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Link"
         result.Item(index).Description = "Display, create, remove, or move folders (links)"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "link"
         result.Item(index).Index = index
         result.Item(index).SubCommandsCollection = _
@@ -56,7 +56,7 @@ Module DFSUtil
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Target"
         result.Item(index).Description = "Display, create, or remove folder target or namespace server"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "target"
         result.Item(index).Index = index
         result.Item(index).SubCommandsCollection = _
@@ -66,7 +66,7 @@ Module DFSUtil
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Property "
         result.Item(index).Description = "Display or modify the properties of a folder target (link target) or namespace server (root target)"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "property"
         result.Item(index).Index = index
         result.Item(index).SubCommandsCollection = _
@@ -76,7 +76,7 @@ Module DFSUtil
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Client"
         result.Item(index).Description = "Display or modify client information or registry keys"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "client"
         result.Item(index).Index = index
         result.Item(index).SubCommandsCollection = _
@@ -86,7 +86,7 @@ Module DFSUtil
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Server"
         result.Item(index).Description = "Display or modify namespace configuration"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "server"
         result.Item(index).Index = index
         result.Item(index).SubCommandsCollection = _
@@ -96,7 +96,7 @@ Module DFSUtil
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Diagnostics"
         result.Item(index).Description = "Perform diagnostics or view DFSDirs/DFSPath"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "diag"
         result.Item(index).Index = index
         result.Item(index).SubCommandsCollection = _
@@ -106,7 +106,7 @@ Module DFSUtil
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Domain"
         result.Item(index).Description = "Display all domain-based namespaces in a domain"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "domain"
         result.Item(index).Index = index
         result.Item(index).SubCommandsCollection = _
@@ -116,7 +116,7 @@ Module DFSUtil
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Cache"
         result.Item(index).Description = "Display or flush the client cache"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "cache"
         result.Item(index).Index = index
         result.Item(index).SubCommandsCollection = _
@@ -125,7 +125,7 @@ Module DFSUtil
         index += 1
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Help"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "/?"
         ' Help has no sub-collection, so it is a leaf that runs directly on double-click.
         result.Item(index).ExecuteOnDBLClick = True
@@ -136,7 +136,7 @@ Module DFSUtil
 
         ' This must stay after every nested builder call, so the counter goes back to the depth
         ' the caller saw.
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
         Return result
     End Function
 

@@ -13,13 +13,13 @@ Module DFSUtilOldCli
 
             ' Must stay paired with the decrement below, because the three sub-collection calls
             ' read the raised value.
-            globalSyntaxPositioN_ += 1
+            globalNextSyntaxPosition_ += 1
 
             i += 1
             ReDim Preserve .Item(i)
 
             .Item(i).DisplayName = "Basic"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = InitializeDFSUtilBasicData()
 
@@ -29,7 +29,7 @@ Module DFSUtilOldCli
             ReDim Preserve .Item(i)
 
             .Item(i).DisplayName = "Advanced"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = InietializeDFSUtilAdvancedData()
 
@@ -39,7 +39,7 @@ Module DFSUtilOldCli
             ReDim Preserve .Item(i)
 
             .Item(i).DisplayName = "Client Side"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = InitializeDFSUtilOldCliClientSideData()
 
@@ -47,12 +47,12 @@ Module DFSUtilOldCli
             i += 1
             ReDim Preserve .Item(i)
             .Item(i).DisplayName = "Help"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Switch = "/oldcli /?"
             .Item(i).ExecuteOnDBLClick = True
             .Item(i).Index = i
 
-            globalSyntaxPositioN_ -= 1
+            globalNextSyntaxPosition_ -= 1
 
             ' Four entries, so i ends at 3 and Count is 4.
             .Count = i + 1

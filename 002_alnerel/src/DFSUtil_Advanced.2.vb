@@ -46,14 +46,14 @@ Module DFSUtil_Advanced
         ' Raised one level before any sub-collection is built. Every builder called below reads
         ' the raised value as its base, and the positions of this level's switches are computed
         ' from it. The decrement near the end restores it, so the two must stay paired.
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
 
         nIndex += 1
         ReDim Preserve myDfsUtilAdvItmsColStr.Item(nIndex)
         With myDfsUtilAdvItmsColStr.Item(nIndex)
             .DisplayName = "Check blob"
             .Description = "get the raw blob of a root and perform a set of basic consistency checks on it"
-            .SyntaxPosition = globalSyntaxPositioN_ + 1
+            .SyntaxPosition = globalNextSyntaxPosition_ + 1
             .Switch = "/checkblob"
             .Index = nIndex
             .SubCommandsCollection = InitializeDFSUtilAdvancedCheckBlobData()
@@ -65,7 +65,7 @@ Module DFSUtil_Advanced
         With myDfsUtilAdvItmsColStr.Item(nIndex)
             .DisplayName = "Clean"
             .Description = "remove a reference to an obsolete root from a host machine"
-            .SyntaxPosition = globalSyntaxPositioN_
+            .SyntaxPosition = globalNextSyntaxPosition_
             .Switch = "/clean"
             .Index = nIndex
             .SubCommandsCollection = InitializeDFSUtilAdvancedCleanData()
@@ -76,7 +76,7 @@ Module DFSUtil_Advanced
         With myDfsUtilAdvItmsColStr.Item(nIndex)
             .DisplayName = "Display blob"
             .Description = "display the blob contents from a file"
-            .SyntaxPosition = globalSyntaxPositioN_
+            .SyntaxPosition = globalNextSyntaxPosition_
             .Switch = "/displayblob"
             .Index = nIndex
             .SubCommandsCollection = InitializeDFSUtilAdvancedDisplayBlobData()
@@ -87,7 +87,7 @@ Module DFSUtil_Advanced
         With myDfsUtilAdvItmsColStr.Item(nIndex)
             .DisplayName = "Export blob"
             .Description = "get the raw blob and write it to a file or display blob contents"
-            .SyntaxPosition = globalSyntaxPositioN_ + 1
+            .SyntaxPosition = globalNextSyntaxPosition_ + 1
             .Switch = "/exportblob"
             .Index = nIndex
             .SubCommandsCollection = InitializeDFSUtilAdvancedExportBlobData()
@@ -98,7 +98,7 @@ Module DFSUtil_Advanced
         With myDfsUtilAdvItmsColStr.Item(nIndex)
             .DisplayName = "In site"
             .Description = "manage client access to replicas"
-            .SyntaxPosition = globalSyntaxPositioN_ + 1
+            .SyntaxPosition = globalNextSyntaxPosition_ + 1
             .Switch = "/insite"
             .Index = nIndex
             .SubCommandsCollection = InitializeDFSUtilAdvancedInSiteData()
@@ -110,7 +110,7 @@ Module DFSUtil_Advanced
             .DisplayName = "Rename FT root"
             .FullName = "Rename fault tolerant Root"
             .Description = "rename DFS references to a renamed domain"
-            .SyntaxPosition = globalSyntaxPositioN_ + 1
+            .SyntaxPosition = globalNextSyntaxPosition_ + 1
             .Switch = "/renameftroot"
             .Index = nIndex
             .SubCommandsCollection = InitializeDFSUtilAdvancedRenameFtRootData()
@@ -124,7 +124,7 @@ Module DFSUtil_Advanced
             ' Uses + 1 because this builder puts its first item at the base and leaves the next
             ' slot empty. If both used the same value, this switch and the namespace name would
             ' share one position.
-            .SyntaxPosition = globalSyntaxPositioN_ + 1
+            .SyntaxPosition = globalNextSyntaxPosition_ + 1
             .Switch = "/rootscalability"
             .Index = nIndex
             .SubCommandsCollection = InitializeDFSUtilAdvancedRootScalabilityData()
@@ -137,7 +137,7 @@ Module DFSUtil_Advanced
             .Description = "ensure that inter-site costs are taken in to account when a client accesses replicas that are on sites different from that of the client"
             ' Same layout as root scalability: the child's name is at the base, this switch at
             ' base + 1, and the action at base + 2.
-            .SyntaxPosition = globalSyntaxPositioN_ + 1
+            .SyntaxPosition = globalNextSyntaxPosition_ + 1
             .Switch = "/sitecosting"
             .Index = nIndex
             .SubCommandsCollection = InitializeDFSUtilAdvancedSiteCostingData()
@@ -151,7 +151,7 @@ Module DFSUtil_Advanced
             .Description = "delete DFS references to an obsolete fault-tolerant root replica"
             ' Uses the base itself because this builder raises its own position before its first
             ' item. With a base of 3, the switch is at 3 and the namespace name at 4.
-            .SyntaxPosition = globalSyntaxPositioN_
+            .SyntaxPosition = globalNextSyntaxPosition_
             .Switch = "/unmapftroot"
             .Index = nIndex
             .SubCommandsCollection = InitializeDFSUtilAdvancedUnmapFtRootData()
@@ -165,7 +165,7 @@ Module DFSUtil_Advanced
             .Description = "list all existing DFS reparse directories in a volume"
             ' Uses the base itself. This builder's items use fixed positions starting at 2 and do
             ' not read globalSyntaxPositioN_.
-            .SyntaxPosition = globalSyntaxPositioN_
+            .SyntaxPosition = globalNextSyntaxPosition_
             .Switch = "/viewdfsdirs"
             .Index = nIndex
             .SubCommandsCollection = InitializeDFSUtilAdvancedViewDfsDirsData()
@@ -178,14 +178,14 @@ Module DFSUtil_Advanced
             .Description = "Win2000 static site table"
             ' No switch is set here. Its children carry their own /…Win2kStaticSiteTable switches,
             ' and W2kSiteTable raises the base once more before building them.
-            .SyntaxPosition = globalSyntaxPositioN_
+            .SyntaxPosition = globalNextSyntaxPosition_
             .Index = nIndex
             .SubCommandsCollection = InitializeDFSUtilAdvancedW2kSiteTableData()
         End With
 
         ' Lowered back to its value on entry, so later sibling lists are positioned from the
         ' original base.
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
 
         ' Eleven entries leave nIndex at 10, so Count is 11.
         myDfsUtilAdvItmsColStr.Count = (nIndex + 1)

@@ -17,7 +17,7 @@ Module DFSUtil_Advanced_CheckBlob
         ' Starts at -1 so the first increment gives slot 0. Each later increment followed by ReDim
         ' Preserve grows the array by one and keeps the earlier entries.
         Dim indeX As Integer = -1
-        Dim currentsyntaxposition As Integer = globalSyntaxPositioN_
+        Dim currentsyntaxposition As Integer = globalNextSyntaxPosition_
 
         '/root: 
         indeX = indeX + 1
@@ -71,7 +71,7 @@ Module DFSUtil_Advanced_Clean
         commandItems.CurrentlySelectedItemIndex = -1
 
         Dim indeX As Integer = -1
-        Dim currentsyntaxposition As Integer = globalSyntaxPositioN_
+        Dim currentsyntaxposition As Integer = globalNextSyntaxPosition_
 
         '/server: 
         indeX = indeX + 1
@@ -101,7 +101,7 @@ Module DFSUtil_Advanced_Clean
             .Index = indeX
             .DisplayName = "Verbose"
             .Switch = "/verbose"
-            .InputControlType = globalInputControlTypeCheckBox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = currentsyntaxposition
         End With
@@ -149,7 +149,7 @@ Module DFSUtil_Advanced_DisplayBlob
         commandItems.CurrentlySelectedItemIndex = -1
 
         Dim indeX As Integer = -1
-        Dim currentsyntaxposition As Integer = globalSyntaxPositioN_
+        Dim currentsyntaxposition As Integer = globalNextSyntaxPosition_
 
         item = Functions.InitializeMyCommandItem
         indeX = indeX + 1
@@ -163,7 +163,7 @@ Module DFSUtil_Advanced_DisplayBlob
             .Switch = ":"
             .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             .IsRequired = True
-            .InputControlType = globalInputControlTypeTextBox_
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .ConcatenateSwitchToPrevText = True
@@ -215,7 +215,7 @@ Module DFSUtil_Advanced_ExportBlob
         commandItems.CurrentlySelectedItemIndex = -1
 
         Dim indeX As Integer = -1
-        Dim currentsyntaxposition As Integer = globalSyntaxPositioN_
+        Dim currentsyntaxposition As Integer = globalNextSyntaxPosition_
 
         '/root: 
         indeX = indeX + 1
@@ -235,7 +235,7 @@ Module DFSUtil_Advanced_ExportBlob
             .DisplayName = "File Name"
             .Switch = ":"
             .BrowseDialogType = BrowseDialogTypeStruct.FileSave
-            .InputControlType = globalInputControlTypeTextBox_
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .ConcatenateSwitchToPrevText = True
@@ -286,7 +286,7 @@ Module DFSUtil_Advanced_InSite
         commandItems.CurrentlySelectedItemIndex = -1
 
         Dim indeX As Integer = -1
-        Dim currentsyntaxposition As Integer = globalSyntaxPositioN_
+        Dim currentsyntaxposition As Integer = globalNextSyntaxPosition_
 
         '/path:
         item = Functions.InitializeMyCommandItem
@@ -297,7 +297,7 @@ Module DFSUtil_Advanced_InSite
             .DisplayName = "DFS Path"
             .Switch = "/path:"
             .IsRequired = True
-            .InputControlType = globalInputControlTypeTextBox_
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -318,7 +318,7 @@ Module DFSUtil_Advanced_InSite
             .DisplayName = "INSITE_REFERRALS"
             .IsRequired = True
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = globalInputControlTypeComboBox_
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Count is set first and the bound is derived from it, so the three choices occupy
             ' slots 0 to 2.
             .ComboBoxItems.Count = 3
@@ -345,7 +345,7 @@ Module DFSUtil_Advanced_InSite
             .Index = indeX
             .DisplayName = "Verbose"
             .Switch = "/verbose"
-            .InputControlType = globalInputControlTypeCheckBox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = currentsyntaxposition
         End With
@@ -392,7 +392,7 @@ Module DFSUtil_Advanced_RenameFtRoot
         commandItems.CurrentlySelectedItemIndex = -1
 
         Dim indeX As Integer = -1
-        Dim currentsyntaxposition As Integer = globalSyntaxPositioN_
+        Dim currentsyntaxposition As Integer = globalNextSyntaxPosition_
 
         '/root:
         indeX = indeX + 1
@@ -412,7 +412,7 @@ Module DFSUtil_Advanced_RenameFtRoot
             .DisplayName = "Old Domain"
             .Switch = "/olddomain:"
             .IsRequired = True
-            .InputControlType = globalInputControlTypeTextBox_
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             ' Group 2 colour, the same as the shared /root: entry, sets the domain fields apart
@@ -434,7 +434,7 @@ Module DFSUtil_Advanced_RenameFtRoot
             .DisplayName = "New Domain"
             .Switch = "/newdomain:"
             .IsRequired = True
-            .InputControlType = globalInputControlTypeTextBox_
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -453,7 +453,7 @@ Module DFSUtil_Advanced_RenameFtRoot
             .Index = indeX
             .DisplayName = "Verbose"
             .Switch = "/verbose"
-            .InputControlType = globalInputControlTypeCheckBox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = currentsyntaxposition
         End With

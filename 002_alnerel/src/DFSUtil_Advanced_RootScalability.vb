@@ -18,7 +18,7 @@ Module DFSUtil_Advanced_RootScalability
 
         ' DFSUtil_Advanced raises globalSyntaxPositioN_ before calling this builder, so this base
         ' is already one level deeper than the parent list.
-        Dim localSyntaxPos As Integer = globalSyntaxPositioN_
+        Dim localSyntaxPos As Integer = globalNextSyntaxPosition_
 
         ' the dfs namespace server shared switch
         nIndex += 1

@@ -17,7 +17,7 @@ Module DFSUtil_Advanced_SiteCosting
 
         ' The base already includes the level that DFSUtil_Advanced adds before calling this
         ' builder.
-        Dim localSyntaxPos As Integer = globalSyntaxPositioN_
+        Dim localSyntaxPos As Integer = globalNextSyntaxPosition_
 
         ' the dfs name server shared switch
         nIndex += 1

@@ -14,7 +14,7 @@ Module DFSUtil_Advanced_UnmapFtRoot
         Dim myCommandItemStr As New MyCommandItem
         Dim nIndex As Integer = -1
 
-        Dim localSyntaxPos As Integer = globalSyntaxPositioN_
+        Dim localSyntaxPos As Integer = globalNextSyntaxPosition_
 
         ' the dfs namespace server shared switch
         nIndex += 1

@@ -45,7 +45,7 @@ Module DFSUtil_Advanced_W2kSiteTable
         ' This is raised before the child builders run because they read it as their base. It is
         ' lowered again at the end so that entries built after this one see the original value, so
         ' the increase and decrease must stay paired.
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
 
         nIndex += 1
         ReDim Preserve myDfsUtilAdvW2kSiteTblItmsColStr.Item(nIndex)
@@ -54,7 +54,7 @@ Module DFSUtil_Advanced_W2kSiteTable
             .Description = "remove the static site table used by win2k"
             ' With the raised base B, this switch sits at B + 1, the child's namespace name at B,
             ' and its help at B + 2.
-            .SyntaxPosition = globalSyntaxPositioN_ + 1
+            .SyntaxPosition = globalNextSyntaxPosition_ + 1
             .Switch = "/PurgeWin2kStaticSiteTable"
             .Index = nIndex
             ' Each entry calls the builder again, so Purge, Show and Update each get the result of
@@ -67,7 +67,7 @@ Module DFSUtil_Advanced_W2kSiteTable
         With myDfsUtilAdvW2kSiteTblItmsColStr.Item(nIndex)
             .DisplayName = "Show"
             .Description = "Show the static site table used by win2k"
-            .SyntaxPosition = globalSyntaxPositioN_ + 1
+            .SyntaxPosition = globalNextSyntaxPosition_ + 1
             .Switch = "/ShowWin2kStaticSiteTable"
             .Index = nIndex
             .SubCommandsCollection = InitializeDFSUtilAdvancedW2kSiteTablePurgeData()
@@ -78,14 +78,14 @@ Module DFSUtil_Advanced_W2kSiteTable
         With myDfsUtilAdvW2kSiteTblItmsColStr.Item(nIndex)
             .DisplayName = "Update"
             .Description = "update the static site table used by win2k"
-            .SyntaxPosition = globalSyntaxPositioN_ + 1
+            .SyntaxPosition = globalNextSyntaxPosition_ + 1
             .Switch = "/UpdateWin2kStaticSiteTable"
             .Index = nIndex
             .SubCommandsCollection = InitializeDFSUtilAdvancedW2kSiteTablePurgeData()
         End With
 
         ' Restores the value raised above before returning to DFSUtil_Advanced.
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
 
         ' Three entries, so the count is 3.
         myDfsUtilAdvW2kSiteTblItmsColStr.Count = (nIndex + 1)

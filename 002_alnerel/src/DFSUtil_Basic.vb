@@ -14,7 +14,7 @@ Friend Module DFSUtil_Basic_View
 
             Dim im As MyCommandItem
             Dim i As Integer = -1
-            Dim dy As Integer = globalSyntaxPositioN_
+            Dim dy As Integer = globalNextSyntaxPosition_
 
             i += 1
             ReDim Preserve .Item(i)
@@ -24,7 +24,7 @@ Friend Module DFSUtil_Basic_View
             .Item(i).Index = i
             ' The three target switches (this one and the next two) share one position, one below
             ' the current depth.
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_ - 1
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_ - 1
             ' Each of the three target items lists the switches it excludes. Update all three
             ' lists when the group changes.
             .Item(i).ExclusiveList = "/domain:-/server:-"
@@ -34,7 +34,7 @@ Friend Module DFSUtil_Basic_View
             ReDim Preserve .Item(i)
             .Item(i) = _DFSUtil_server_Shared_Switch.InitializeDFSUtilServerSharedSwitchData()
             .Item(i).Index = i
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_ - 1
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_ - 1
             .Item(i).ExclusiveList = "/root:-/domain:-"
 
             ' Start from a fresh item each time so that no setting from the previous entry carries
@@ -48,11 +48,11 @@ Friend Module DFSUtil_Basic_View
             im.ExclusiveList = "/root:-/server:-"
             ' The only required option in this list.
             im.IsRequired = True
-            im.InputControlType = enmInputControlType.Text
+            im.InputControlType = InputControlTypeEnum.TextBox
             im.AutoQuote = True
             im.ConcatenateTextValueToPrevText = True
             im.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
-            im.SyntaxPosition = globalSyntaxPositioN_ - 1
+            im.SyntaxPosition = globalNextSyntaxPosition_ - 1
             ReDim Preserve .Item(i)
             .Item(i) = im
 
@@ -69,7 +69,7 @@ Friend Module DFSUtil_Basic_View
             im.Switch = "/api"
             '"If /root is used, the command must also require that /api is not used and /domain and /dfs cannot be used; %2%, %3%, %4%, and %SN% do not apply"
             im.DependencyPolicies = "/root:^14~24"
-            im.InputControlType = enmInputControlType.CheckBox
+            im.InputControlType = InputControlTypeEnum.CheckBox
             im.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             im.SyntaxPosition = dy
             ReDim Preserve .Item(i)
@@ -85,7 +85,7 @@ Friend Module DFSUtil_Basic_View
             im.Switch = "/verbose"
             '"If /root is used, the command must also require that /api is not used and /domain and /dfs cannot be used; %2%, %3%, %4%, and %SN% do not apply"
             im.DependencyPolicies = "/root:^14~24"
-            im.InputControlType = enmInputControlType.CheckBox
+            im.InputControlType = InputControlTypeEnum.CheckBox
             im.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             im.SyntaxPosition = dy
             ReDim Preserve .Item(i)
@@ -127,7 +127,7 @@ Friend Module DFSUtil_Basic
 
 
             Dim i As Integer = -1
-            globalSyntaxPositioN_ += 1
+            globalNextSyntaxPosition_ += 1
 
             'Module: DFSUtil_Basic_AddFtRoot
             i += 1
@@ -135,7 +135,7 @@ Friend Module DFSUtil_Basic
             .Item(i).DisplayName = "Add FT root"
             .Item(i).FullName = "Add Fault Tolerant Root"
             .Item(i).Description = "add new fault tolerant root to a namespace."
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Switch = "/addftroot"
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = DFSUtil_Basic_AddFtRoot.InitializeDFSUtilBasicAddFtRootData()
@@ -147,7 +147,7 @@ Friend Module DFSUtil_Basic
             .Item(i).DisplayName = "Add std root"
             .Item(i).FullName = "Add Stand Alone Root"
             .Item(i).Description = "add new standalone root to a namespace."
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Switch = "/addstdroot"
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = DFSUtil_Basic_AddStdRoot.InitializeDFSUtilBasicAddStdRootData()
@@ -160,7 +160,7 @@ Friend Module DFSUtil_Basic
             .Item(i).DisplayName = "Export"
             .Item(i).Description = "export a namespace to a file"
             ' Placed one position past its siblings, the same +1 used for View below.
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_ + 1
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_ + 1
             .Item(i).Switch = "/export"
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = DFSUtil_Basic_Export.InitializeDFSUtilBasicExportData()
@@ -171,7 +171,7 @@ Friend Module DFSUtil_Basic
 
             .Item(i).DisplayName = "Import"
             .Item(i).Description = "import a namespace from one root to another"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = DFSUtil_Basic_Import.InietializeDFSUtilBasicImportData()
 
@@ -182,7 +182,7 @@ Friend Module DFSUtil_Basic
 
             .Item(i).DisplayName = "Import root"
             .Item(i).Description = "replicate one Distributed File System (DFS) namespace to another"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = DFSUtil_Basic_ImportRoot.InitializeDFSUtilBasicImportRootData()
 
@@ -192,7 +192,7 @@ Friend Module DFSUtil_Basic
 
             .Item(i).DisplayName = "Rem FT root"
             .Item(i).Description = "remove Distributed File System (DFS) fault tolerant roots from a namespace"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Switch = "/remftroot"
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = DFSUtil_Basic_RemFtRoot.InitializeDFSUtilBasicRemFtRootData()
@@ -203,7 +203,7 @@ Friend Module DFSUtil_Basic
 
             .Item(i).DisplayName = "Rem std root"
             .Item(i).Description = "remove standalone roots from a namespace"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Switch = "/remstdroot"
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = DFSUtil_Basic_RemStdRoot.InitializeDFSUtilBasicRemStdRootData()
@@ -215,7 +215,7 @@ Friend Module DFSUtil_Basic
 
             .Item(i).DisplayName = "Site name"
             .Item(i).Description = "view the site information for the specified machine"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = DFSUtil_Basic_SiteName.InitializeDFSUtilBasicSiteNameData()
 
@@ -225,13 +225,13 @@ Friend Module DFSUtil_Basic
 
             .Item(i).DisplayName = "View"
             .Item(i).Description = "view Distributed File System (DFS) information"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_ + 1
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_ + 1
             .Item(i).Switch = "/view"
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = DFSUtil_Basic_View.InitializeDFSUtilBasicViewData()
 
             ' Must pair with the increment above; later sibling menus read this value.
-            globalSyntaxPositioN_ -= 1
+            globalNextSyntaxPosition_ -= 1
 
             ' Nine entries, so i ends at 8 and Count is 9.
             .Count = i + 1
@@ -255,14 +255,14 @@ Friend Module DFSUtil_ClientSide_PktInfo
 
             Dim i As Integer = -1
             Dim c As MyCommandItem
-            Dim b As Integer = globalSyntaxPositioN_
+            Dim b As Integer = globalNextSyntaxPosition_
             c = InitializeMyCommandItem()
             i += 1
             b += 1
             c.Index = i
             c.DisplayName = "Level"
             c.Switch = "/level:"
-            c.InputControlType = enmInputControlType.Text
+            c.InputControlType = InputControlTypeEnum.TextBox
             c.ConcatenateTextValueToPrevText = True
             c.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             c.SyntaxPosition = b
@@ -305,14 +305,14 @@ Friend Module DFSUtil_Client_Side
             Dim i As Integer = -1
             ' Must pair with the decrement at the end, since the Pkt info option list reads the
             ' raised value.
-            globalSyntaxPositioN_ += 1
+            globalNextSyntaxPosition_ += 1
 
             'DFSUtil_ClientSide_PktInfo.vb , Module: DFSUtil_ClientSide_PktInfo  
             i += 1
             ReDim Preserve .Item(i)
             .Item(i).DisplayName = "Pkt info"
             .Item(i).Description = "show DFS internal information"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Switch = "/pktinfo"
             .Item(i).Index = i
             .Item(i).ExecuteOnDBLClick = True
@@ -323,7 +323,7 @@ Friend Module DFSUtil_Client_Side
             ReDim Preserve .Item(i)
             .Item(i).DisplayName = "Pkt flush"
             .Item(i).Description = "Flush the local DFS cached information"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Switch = "/pktflush"
             .Item(i).Index = i
             .Item(i).ExecuteOnDBLClick = True
@@ -332,7 +332,7 @@ Friend Module DFSUtil_Client_Side
             ReDim Preserve .Item(i)
             .Item(i).DisplayName = "Prge MUP cache"
             .Item(i).Description = "Flush the local DFS/MUP cached information"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Switch = "/purgemupcache"
             .Item(i).Index = i
             .Item(i).ExecuteOnDBLClick = True
@@ -341,7 +341,7 @@ Friend Module DFSUtil_Client_Side
             ReDim Preserve .Item(i)
             .Item(i).DisplayName = "Spc flush"
             .Item(i).Description = "Flush the local DFS cached information"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Switch = "/spcflush"
             .Item(i).Index = i
             .Item(i).ExecuteOnDBLClick = True
@@ -350,12 +350,12 @@ Friend Module DFSUtil_Client_Side
             ReDim Preserve .Item(i)
             .Item(i).DisplayName = "Spc info"
             .Item(i).Description = "show DFS internal information"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Switch = "/spcinfo"
             .Item(i).Index = i
             .Item(i).ExecuteOnDBLClick = True
 
-            globalSyntaxPositioN_ -= 1
+            globalNextSyntaxPosition_ -= 1
             ' Five entries, so i ends at 4 and Count is 5.
             .Count = i + 1
 

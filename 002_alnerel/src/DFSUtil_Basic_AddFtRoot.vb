@@ -22,7 +22,7 @@ Module DFSUtil_Basic_AddFtRoot
 
             Dim nIndex As Integer = -1
 
-            Dim localSyntaxPos As Integer = globalSyntaxPositioN_
+            Dim localSyntaxPos As Integer = globalNextSyntaxPosition_
 
             ' the replica server name (shared among many sync comds)
             nIndex += 1

@@ -23,7 +23,7 @@ Module DFSUtil_Basic_AddStdRoot
 		Dim i, CurSyntaxPosition As Integer
 		
 		i = -1
-		CurSyntaxPosition = globalSyntaxPositioN_
+		CurSyntaxPosition = globalNextSyntaxPosition_
 		
 		'sub commands
 		'1=switch
@@ -55,7 +55,7 @@ Module DFSUtil_Basic_AddStdRoot
 		Item.DisplayName = "Comment"
 		Item.Switch = "/comment:"
 		Item.IsRequired = True
-		Item.InputControlType = CXMControlTypeEnum.TextBox
+		Item.InputControlType = InputControlTypeEnum.TextBox
 		Item.AutoQuote = True
 		Item.ConcatenateTextValueToPrevText = True
 		Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

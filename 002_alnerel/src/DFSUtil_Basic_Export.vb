@@ -23,7 +23,7 @@ Module DFSUtil_Basic_Export
 		Dim i, CurSyntaxPosition As Integer
 		
 		i = -1
-		CurSyntaxPosition = globalSyntaxPositioN_
+		CurSyntaxPosition = globalNextSyntaxPosition_
 		
 		'sub commands
 		'1=switch
@@ -43,7 +43,7 @@ Module DFSUtil_Basic_Export
 		Item.Switch = "/export:"
 		Item.BrowseDialogType = BrowseDialogTypeStruct.FileSave
 		Item.IsRequired = True
-		Item.InputControlType = CXMControlTypeEnum.TextBox
+		Item.InputControlType = InputControlTypeEnum.TextBox
 		Item.AutoQuote = True
 		Item.ConcatenateTextValueToPrevText = True
 		Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -59,7 +59,7 @@ Module DFSUtil_Basic_Export
 		Item.Index = i
 		Item.DisplayName = "Verbose"
 		Item.Switch = "/verbose"
-		Item.InputControlType = CXMControlTypeEnum.CheckBox
+		Item.InputControlType = InputControlTypeEnum.CheckBox
 		Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		Item.SyntaxPosition = CurSyntaxPosition
 		ReDim Preserve ItemColl.Item(i)

@@ -18,11 +18,11 @@ Module DFSUtil_Basic_Import
 		
 		' Raised before the child builders run, since each reads globalSyntaxPositioN_ as its
 		' start. Both branches share one position.
-		globalSyntaxPositioN_ = globalSyntaxPositioN_ + 1
+		globalNextSyntaxPosition_ = globalNextSyntaxPosition_ + 1
 		i = i + 1
 		ReDim Preserve ItemColl.Item(i)
 		ItemColl.Item(i).DisplayName = "Name space"
-		ItemColl.Item(i).SyntaxPosition = globalSyntaxPositioN_
+		ItemColl.Item(i).SyntaxPosition = globalNextSyntaxPosition_
 		ItemColl.Item(i).Index = i
 		ItemColl.Item(i).SubCommandsCollection = InietializeDFSUtilBasicImportNameSpaceData
 		
@@ -30,13 +30,13 @@ Module DFSUtil_Basic_Import
 		ReDim Preserve ItemColl.Item(i)
 		ItemColl.Item(i).DisplayName = "Blob size"
 		ItemColl.Item(i).Description = "Show approximate size of AD Blob for an import file"
-		ItemColl.Item(i).SyntaxPosition = globalSyntaxPositioN_
+		ItemColl.Item(i).SyntaxPosition = globalNextSyntaxPosition_
 		ItemColl.Item(i).Index = i
 		ItemColl.Item(i).SubCommandsCollection = InietializeDFSUtilBasicImportBlobSizeData
 		
 		' Lowered only after both child builders have run, so callers see the value they
 		' passed in.
-		globalSyntaxPositioN_ = globalSyntaxPositioN_ - 1
+		globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 1
 		
 		ItemColl.Count = i + 1
 		

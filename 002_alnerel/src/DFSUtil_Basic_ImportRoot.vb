@@ -21,7 +21,7 @@ Module DFSUtil_Basic_ImportRoot
 		Dim i, CurSyntaxPosition As Integer
 		
 		i = -1
-		CurSyntaxPosition = globalSyntaxPositioN_
+		CurSyntaxPosition = globalNextSyntaxPosition_
 		
 		'1=switch
 		i = i + 1
@@ -41,7 +41,7 @@ Module DFSUtil_Basic_ImportRoot
 		Item.DisplayName = "Master DFS path"
 		Item.Switch = "/importroot:"
 		Item.IsRequired = True
-		Item.InputControlType = CXMControlTypeEnum.TextBox
+		Item.InputControlType = InputControlTypeEnum.TextBox
 		Item.AutoQuote = True
 		Item.ConcatenateTextValueToPrevText = True
 		Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -60,7 +60,7 @@ Module DFSUtil_Basic_ImportRoot
 		Item.DisplayName = "Compare / Mirror"
 		Item.IsRequired = True
 		Item.ForceTextValueColorToSwitchColor = True
-		Item.InputControlType = CXMControlTypeEnum.ComboBox
+		Item.InputControlType = InputControlTypeEnum.ComboBox
 		
 		' A Count of 2 matches an upper bound of 1, so the two must change together.
 		Item.ComboBoxItems.Count = 2
@@ -84,7 +84,7 @@ Module DFSUtil_Basic_ImportRoot
 		Item.Index = i
 		Item.DisplayName = "Verbose"
 		Item.Switch = "/verbose"
-		Item.InputControlType = CXMControlTypeEnum.CheckBox
+		Item.InputControlType = InputControlTypeEnum.CheckBox
 		Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		Item.SyntaxPosition = CurSyntaxPosition
 		ReDim Preserve ItemColl.Item(i)

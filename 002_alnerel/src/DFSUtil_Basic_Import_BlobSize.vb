@@ -22,7 +22,7 @@ Module DFSUtil_Basic_Import_BlobSize
 		Dim i, CurSyntaxPosition As Integer
 		
 		i = -1
-		CurSyntaxPosition = globalSyntaxPositioN_
+		CurSyntaxPosition = globalNextSyntaxPosition_
 		
 		'1=import file item
 		Item = InitializeMyCommandItem
@@ -33,7 +33,7 @@ Module DFSUtil_Basic_Import_BlobSize
 		Item.Switch = "/import:"
 		Item.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
 		Item.IsRequired = True
-		Item.InputControlType = CXMControlTypeEnum.TextBox
+		Item.InputControlType = InputControlTypeEnum.TextBox
 		Item.AutoQuote = True
 		Item.ConcatenateTextValueToPrevText = True
 		Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -51,7 +51,7 @@ Module DFSUtil_Basic_Import_BlobSize
 		Item.DisplayName = "Blob Size"
 		Item.Switch = "/blobsize"
 		Item.IsRequired = True
-		Item.InputControlType = CXMControlTypeEnum.CheckBox
+		Item.InputControlType = InputControlTypeEnum.CheckBox
 		' This item starts checked both in the list view and on the control, and it is also
 		' marked required.
 		Item.IsCheckedInListview = True

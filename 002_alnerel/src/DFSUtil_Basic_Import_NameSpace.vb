@@ -22,7 +22,7 @@ Module DFSUtil_Basic_Import_NameSpace
 		Dim i, CurSyntaxPosition As Integer
 		
 		i = -1
-		CurSyntaxPosition = globalSyntaxPositioN_
+		CurSyntaxPosition = globalNextSyntaxPosition_
 		
 		'1=switch
 		i = i + 1
@@ -43,7 +43,7 @@ Module DFSUtil_Basic_Import_NameSpace
 		Item.Switch = "/import:"
 		Item.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
 		Item.IsRequired = True
-		Item.InputControlType = CXMControlTypeEnum.TextBox
+		Item.InputControlType = InputControlTypeEnum.TextBox
 		Item.AutoQuote = True
 		Item.ConcatenateTextValueToPrevText = True
 		Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -61,7 +61,7 @@ Module DFSUtil_Basic_Import_NameSpace
 		' or /set, and its text is drawn in the switch colour.
 		Item.IsRequired = True
 		Item.ForceTextValueColorToSwitchColor = True
-		Item.InputControlType = CXMControlTypeEnum.ComboBox
+		Item.InputControlType = InputControlTypeEnum.ComboBox
 		
 		' Count and the ReDim upper bound must agree: an upper bound of 2 holds three entries,
 		' 0 to 2. Adding an entry means raising both.
@@ -89,7 +89,7 @@ Module DFSUtil_Basic_Import_NameSpace
 		Item.Index = i
 		Item.DisplayName = "Verbose"
 		Item.Switch = "/verbose"
-		Item.InputControlType = CXMControlTypeEnum.CheckBox
+		Item.InputControlType = InputControlTypeEnum.CheckBox
 		Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		Item.SyntaxPosition = CurSyntaxPosition
 		ReDim Preserve ItemColl.Item(i)

@@ -21,7 +21,7 @@ Module DFSUtil_Basic_RemFtRoot
 		Dim i, CurSyntaxPosition As Integer
 		
 		i = -1
-		CurSyntaxPosition = globalSyntaxPositioN_
+		CurSyntaxPosition = globalNextSyntaxPosition_
 		
 		'1=Root name
 		Item = InitializeMyCommandItem
@@ -32,7 +32,7 @@ Module DFSUtil_Basic_RemFtRoot
 		Item.Index = i
 		Item.DisplayName = "Root Name"
 		Item.Switch = "/remftroot:"
-		Item.InputControlType = CXMControlTypeEnum.TextBox
+		Item.InputControlType = InputControlTypeEnum.TextBox
 		Item.AutoQuote = True
 		Item.ConcatenateTextValueToPrevText = True
 		Item.PermanentBgColor = globalItemGroup_2_BackgroundColoR_

@@ -21,7 +21,7 @@ Module DFSUtil_Basic_RemStdRoot
 		Dim i, CurSyntaxPosition As Integer
 		
 		i = -1
-		CurSyntaxPosition = globalSyntaxPositioN_
+		CurSyntaxPosition = globalNextSyntaxPosition_
 		
 		'1
 		i = i + 1

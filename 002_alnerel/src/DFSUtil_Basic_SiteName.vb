@@ -24,7 +24,7 @@ Module DFSUtil_Basic_SiteName
 		Dim i, CurSyntaxPosition As Integer
 		
 		i = -1
-		CurSyntaxPosition = globalSyntaxPositioN_
+		CurSyntaxPosition = globalNextSyntaxPosition_
 		
 		'add the machine
 		Item = InitializeMyCommandItem
@@ -36,7 +36,7 @@ Module DFSUtil_Basic_SiteName
 		Item.Switch = "/sitename:"
 		' The machine value is the only required input in this list.
 		Item.IsRequired = True
-		Item.InputControlType = CXMControlTypeEnum.TextBox
+		Item.InputControlType = InputControlTypeEnum.TextBox
 		Item.AutoQuote = True
 		Item.ConcatenateTextValueToPrevText = True
 		Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -22,7 +22,7 @@ Module DFSUtil_OldCli_Advanced_W2kSiteTable_Purge
 
             Dim nIndex As Integer = -1
 
-            Dim localSyntaxPos As Integer = globalSyntaxPositioN_
+            Dim localSyntaxPos As Integer = globalNextSyntaxPosition_
 
             ' the dfsname server name (this is shared among many syntax commands)
             nIndex += 1

@@ -24,7 +24,7 @@ Module Defrag
             tmpItem.Index = 0
 
             tmpItem.DisplayName = "Operational Scope"
-            tmpItem.InputControlType = enuInputControlType.Combobox
+            tmpItem.InputControlType = InputControlTypeEnum.ComboBox
             tmpItem.AutoQuote = True
 
             ' This call comes before any entry is added, and its result is discarded. The two
@@ -51,7 +51,7 @@ Module Defrag
             ' item.
             tmpItem.DependencyPolicies = "/C^2~1"
             tmpItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
-            tmpItem.InputControlType = enuInputControlType.CommandTextbox
+            tmpItem.InputControlType = InputControlTypeEnum.TextBox
             tmpItem.AutoQuote = True
             tmpItem.IsRequired = True
             tmpItem.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
@@ -67,7 +67,7 @@ Module Defrag
 
             tmpItem.DisplayName = "Perform analysis on the specified volumes"
             tmpItem.Switch = "/A"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             ' Group 3 holds the operation switches. /A, /O and /X each exclude every other group 3
             ' switch. /D, /K and /L exclude only /A, /O and /X, so those three may be ticked
             ' together. Every excluded pair is listed on both sides.
@@ -85,7 +85,7 @@ Module Defrag
 
             tmpItem.DisplayName = "Perform traditional defrag (default)"
             tmpItem.Switch = "/D"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.ExclusiveList = "/A-/X-/O-"
             tmpItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             tmpItem.SyntaxPosition = 6
@@ -100,7 +100,7 @@ Module Defrag
 
             tmpItem.DisplayName = "Perform slab consolidation"
             tmpItem.Switch = "/K"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.ExclusiveList = "/A-/X-/O-"
             tmpItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             tmpItem.SyntaxPosition = 7
@@ -115,7 +115,7 @@ Module Defrag
 
             tmpItem.DisplayName = "Perform retrim"
             tmpItem.Switch = "/L"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.ExclusiveList = "/A-/X-/O-"
             tmpItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             tmpItem.SyntaxPosition = 8
@@ -130,7 +130,7 @@ Module Defrag
 
             tmpItem.DisplayName = "Perform the proper optimization for each media type"
             tmpItem.Switch = "/O"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.ExclusiveList = "/A-/X-/D-/K-/L-"
             tmpItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             tmpItem.SyntaxPosition = 9
@@ -145,7 +145,7 @@ Module Defrag
 
             tmpItem.DisplayName = "Perform free space consolidation on the specified volumes"
             tmpItem.Switch = "/X"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.ExclusiveList = "/O-/A-/D-/K-/L-"
             tmpItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             tmpItem.SyntaxPosition = 10
@@ -160,7 +160,7 @@ Module Defrag
 
             tmpItem.DisplayName = "Run at normal priority"
             tmpItem.Switch = "/H"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = 11
 
@@ -174,7 +174,7 @@ Module Defrag
 
             tmpItem.DisplayName = "Run on each volume in parallel in the background"
             tmpItem.Switch = "/M"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             ' /M excludes /U and /V, and each of those excludes only /M, so /U and /V can be
             ' combined. /H and /T exclude nothing.
             tmpItem.ExclusiveList = "/U-/V-"
@@ -191,7 +191,7 @@ Module Defrag
 
             tmpItem.DisplayName = "Print progress on screen"
             tmpItem.Switch = "/U"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.ExclusiveList = "/M-"
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = 13
@@ -206,7 +206,7 @@ Module Defrag
 
             tmpItem.DisplayName = "Print verbose output"
             tmpItem.Switch = "/V"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.ExclusiveList = "/M-"
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = 14
@@ -221,7 +221,7 @@ Module Defrag
 
             tmpItem.DisplayName = "track an operation already in progress"
             tmpItem.Switch = "/T"
-            tmpItem.InputControlType = enuInputControlType.Checkbox
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = 15
 

@@ -16,14 +16,14 @@ Module Initialize_DFSUtil_Diagnostics_View_DFS_Dirs_Data
             ' The position is copied into a local so this list can number its inputs without
             ' changing the shared value, which the parent's other choices still rely on. From a
             ' base of G, Drive gets G + 1, the two checkboxes G + 2 and G + 3, and Help G + 4.
-            Dim tempSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim tempSyntaxPosition As Integer = globalNextSyntaxPosition_
             'Item 0
             tempMyCommandItem = InitializeMyCommandItem()
             tempIndex += 1
             tempSyntaxPosition += 1
             tempMyCommandItem.Index = tempIndex
             tempMyCommandItem.DisplayName = "Drive"
-            tempMyCommandItem.InputControlType = enumMyInputControlTypes.TextBox
+            tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             tempMyCommandItem.IsRequired = True
             tempMyCommandItem.AutoQuote = True
             tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -39,7 +39,7 @@ Module Initialize_DFSUtil_Diagnostics_View_DFS_Dirs_Data
             tempMyCommandItem.Index = tempIndex
             tempMyCommandItem.DisplayName = "Remove all reparse directories"
             tempMyCommandItem.Switch = "removereparse"
-            tempMyCommandItem.InputControlType = enumMyInputControlTypes.Checkbox
+            tempMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
             tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tempMyCommandItem.SyntaxPosition = tempSyntaxPosition
             ReDim Preserve .Item(tempIndex)
@@ -51,7 +51,7 @@ Module Initialize_DFSUtil_Diagnostics_View_DFS_Dirs_Data
             tempMyCommandItem.Index = tempIndex
             tempMyCommandItem.DisplayName = "Verbose"
             tempMyCommandItem.Switch = "verbose"
-            tempMyCommandItem.InputControlType = enumMyInputControlTypes.Checkbox
+            tempMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
             tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tempMyCommandItem.SyntaxPosition = tempSyntaxPosition
             ReDim Preserve .Item(tempIndex)
@@ -89,14 +89,14 @@ Module Initialize_DFSUtil_Diagnostics_View_DFS_Path_Data
         Dim tempMyCommandItem As New MyCommandItem
         Dim tempIndex As Integer = -1
         With tempMyCommandItemCollection
-            Dim tempSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim tempSyntaxPosition As Integer = globalNextSyntaxPosition_
             'Item 0
             tempMyCommandItem = InitializeMyCommandItem()
             tempIndex += 1
             tempSyntaxPosition += 1
             tempMyCommandItem.Index = tempIndex
             tempMyCommandItem.DisplayName = "DFS Path"
-            tempMyCommandItem.InputControlType = enumMyInputControlTypes.TextBox
+            tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             tempMyCommandItem.IsRequired = True
             tempMyCommandItem.AutoQuote = True
             tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -134,14 +134,14 @@ Module Initialize_DFSUtil_Domain_Data
         Dim tempMyCommandItem As New MyCommandItem
         Dim tempIndex As Integer = -1
         With tempMyCommandItemCollection
-            Dim tempSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim tempSyntaxPosition As Integer = globalNextSyntaxPosition_
             'Item 0
             tempMyCommandItem = InitializeMyCommandItem()
             tempIndex += 1
             tempSyntaxPosition += 1
             tempMyCommandItem.Index = tempIndex
             tempMyCommandItem.DisplayName = "Domain"
-            tempMyCommandItem.InputControlType = enumMyInputControlTypes.TextBox
+            tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             tempMyCommandItem.IsRequired = True
             tempMyCommandItem.AutoQuote = True
             tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -182,14 +182,14 @@ Module Initialize_DFSUtil_Link_Add_Data
         With tempMyCommandItemCollection
             ' The local copy keeps the shared position unchanged. From a base of G, the link path
             ' gets G + 1, the target share G + 2, Restore G + 3, Comment G + 4 and Help G + 5.
-            Dim tempSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim tempSyntaxPosition As Integer = globalNextSyntaxPosition_
             'Item 0
             tempMyCommandItem = InitializeMyCommandItem()
             tempIndex += 1
             tempSyntaxPosition += 1
             tempMyCommandItem.Index = tempIndex
             tempMyCommandItem.DisplayName = "UNC path of the link to be created (DFS Path)"
-            tempMyCommandItem.InputControlType = enumMyInputControlTypes.TextBox
+            tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             tempMyCommandItem.IsRequired = True
             tempMyCommandItem.AutoQuote = True
             tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -202,7 +202,7 @@ Module Initialize_DFSUtil_Link_Add_Data
             tempSyntaxPosition += 1
             tempMyCommandItem.Index = tempIndex
             tempMyCommandItem.DisplayName = "UNC path to the share on the target server (\\server\sharepath)"
-            tempMyCommandItem.InputControlType = enumMyInputControlTypes.TextBox
+            tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             tempMyCommandItem.IsRequired = True
             tempMyCommandItem.AutoQuote = True
             tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -217,7 +217,7 @@ Module Initialize_DFSUtil_Link_Add_Data
             ' Restore has its own switch and no required flag.
             tempMyCommandItem.DisplayName = "Restore"
             tempMyCommandItem.Switch = "restore"
-            tempMyCommandItem.InputControlType = enumMyInputControlTypes.Checkbox
+            tempMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
             tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tempMyCommandItem.SyntaxPosition = tempSyntaxPosition
             ReDim Preserve .Item(tempIndex)
@@ -229,7 +229,7 @@ Module Initialize_DFSUtil_Link_Add_Data
             tempMyCommandItem.Index = tempIndex
             ' Unlike the two paths above, Comment is not marked required.
             tempMyCommandItem.DisplayName = "Comment"
-            tempMyCommandItem.InputControlType = enumMyInputControlTypes.TextBox
+            tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             tempMyCommandItem.AutoQuote = True
             tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tempMyCommandItem.SyntaxPosition = tempSyntaxPosition
@@ -271,12 +271,12 @@ Module Initialize_DFSUtil_Link_Data
         ' inputs after this menu's choices, because each builder called below reads the raised
         ' value as its base. With a starting position G, all five choices sit at G + 1 and the Add
         ' inputs take G + 2 to G + 6.
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
         tempIndex += 1
         ReDim Preserve tempMyCommandItemCollection.Item(tempIndex)
         tempMyCommandItemCollection.Item(tempIndex).DisplayName = "View Info"
         tempMyCommandItemCollection.Item(tempIndex).Description = "Display information about a link (folder) and link (folder) targets"
-        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalSyntaxPositioN_
+        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalNextSyntaxPosition_
         tempMyCommandItemCollection.Item(tempIndex).Switch = ""
         tempMyCommandItemCollection.Item(tempIndex).Index = tempIndex
         ' The subcommand list is built here, while the item is set up, so it uses the position as
@@ -287,7 +287,7 @@ Module Initialize_DFSUtil_Link_Data
         ReDim Preserve tempMyCommandItemCollection.Item(tempIndex)
         tempMyCommandItemCollection.Item(tempIndex).DisplayName = "Add"
         tempMyCommandItemCollection.Item(tempIndex).Description = "Add a folder (link) to a namespace"
-        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalSyntaxPositioN_
+        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalNextSyntaxPosition_
         tempMyCommandItemCollection.Item(tempIndex).Switch = "add"
         tempMyCommandItemCollection.Item(tempIndex).Index = tempIndex
         tempMyCommandItemCollection.Item(tempIndex).SubCommandsCollection = InitializeDFSUtilLinkAddData()
@@ -295,7 +295,7 @@ Module Initialize_DFSUtil_Link_Data
         ReDim Preserve tempMyCommandItemCollection.Item(tempIndex)
         tempMyCommandItemCollection.Item(tempIndex).DisplayName = "Remove"
         tempMyCommandItemCollection.Item(tempIndex).Description = "Delete a folder (link) and any associated folder targets (link targets)"
-        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalSyntaxPositioN_
+        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalNextSyntaxPosition_
         tempMyCommandItemCollection.Item(tempIndex).Switch = "remove"
         tempMyCommandItemCollection.Item(tempIndex).Index = tempIndex
         tempMyCommandItemCollection.Item(tempIndex).SubCommandsCollection = InitializeDFSUtilLinkRemoveData()
@@ -303,7 +303,7 @@ Module Initialize_DFSUtil_Link_Data
         ReDim Preserve tempMyCommandItemCollection.Item(tempIndex)
         tempMyCommandItemCollection.Item(tempIndex).DisplayName = "Move"
         tempMyCommandItemCollection.Item(tempIndex).Description = "Move a folder to another location in a namespace"
-        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalSyntaxPositioN_
+        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalNextSyntaxPosition_
         tempMyCommandItemCollection.Item(tempIndex).Switch = "move"
         tempMyCommandItemCollection.Item(tempIndex).Index = tempIndex
         tempMyCommandItemCollection.Item(tempIndex).SubCommandsCollection = InitializeDFSUtilLinkMoveData()
@@ -311,11 +311,11 @@ Module Initialize_DFSUtil_Link_Data
         tempIndex += 1
         ReDim Preserve tempMyCommandItemCollection.Item(tempIndex)
         tempMyCommandItemCollection.Item(tempIndex).DisplayName = "Help"
-        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalSyntaxPositioN_
+        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalNextSyntaxPosition_
         tempMyCommandItemCollection.Item(tempIndex).Switch = "/?"
         tempMyCommandItemCollection.Item(tempIndex).ExecuteOnDBLClick = True
         tempMyCommandItemCollection.Item(tempIndex).Index = tempIndex
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
         tempMyCommandItemCollection.Count = tempIndex + 1
         Return tempMyCommandItemCollection
     End Function
@@ -334,7 +334,7 @@ Module Initialize_DFSUtil_Link_Move_Data
         Dim tempMyCommandItem As New MyCommandItem
         Dim tempIndex As Integer = -1
         With tempMyCommandItemCollection
-            Dim tempSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim tempSyntaxPosition As Integer = globalNextSyntaxPosition_
             'Item 0
             tempMyCommandItem = InitializeMyCommandItem()
             tempIndex += 1
@@ -343,7 +343,7 @@ Module Initialize_DFSUtil_Link_Move_Data
             ' The old path must stay ahead of the new path, because each input's position comes
             ' from where its block sits in this list.
             tempMyCommandItem.DisplayName = "Old DFS Path"
-            tempMyCommandItem.InputControlType = enumMyInputControlTypes.TextBox
+            tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             tempMyCommandItem.IsRequired = True
             tempMyCommandItem.AutoQuote = True
             tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -356,7 +356,7 @@ Module Initialize_DFSUtil_Link_Move_Data
             tempSyntaxPosition += 1
             tempMyCommandItem.Index = tempIndex
             tempMyCommandItem.DisplayName = "New DFS Path"
-            tempMyCommandItem.InputControlType = enumMyInputControlTypes.TextBox
+            tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             tempMyCommandItem.IsRequired = True
             tempMyCommandItem.AutoQuote = True
             tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -372,7 +372,7 @@ Module Initialize_DFSUtil_Link_Move_Data
             ' required inputs.
             tempMyCommandItem.DisplayName = "Replace an existing folder with the new folder"
             tempMyCommandItem.Switch = "replace"
-            tempMyCommandItem.InputControlType = enumMyInputControlTypes.Checkbox
+            tempMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
             tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tempMyCommandItem.SyntaxPosition = tempSyntaxPosition
             ReDim Preserve .Item(tempIndex)
@@ -408,14 +408,14 @@ Module Initialize_DFSUtil_Link_Remove_Data
         Dim tempMyCommandItem As New MyCommandItem
         Dim tempIndex As Integer = -1
         With tempMyCommandItemCollection
-            Dim tempSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim tempSyntaxPosition As Integer = globalNextSyntaxPosition_
             'Item 0
             tempMyCommandItem = InitializeMyCommandItem()
             tempIndex += 1
             tempSyntaxPosition += 1
             tempMyCommandItem.Index = tempIndex
             tempMyCommandItem.DisplayName = "UNC path of the link to be Removed (DFS Path)"
-            tempMyCommandItem.InputControlType = enumMyInputControlTypes.TextBox
+            tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             tempMyCommandItem.IsRequired = True
             tempMyCommandItem.AutoQuote = True
             tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -453,12 +453,12 @@ Module Initialize_DFSUtil_Property_ABE_Data
         Dim tempIndex As Integer = -1
         ' Only one of these choices is picked at a time, so they all share the single raised
         ' position.
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
         tempIndex += 1
         ReDim Preserve tempMyCommandItemCollection.Item(tempIndex)
         tempMyCommandItemCollection.Item(tempIndex).DisplayName = "View State"
         tempMyCommandItemCollection.Item(tempIndex).Description = "Display whether Access Based Enumeration is enabled"
-        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalSyntaxPositioN_
+        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalNextSyntaxPosition_
         tempMyCommandItemCollection.Item(tempIndex).Switch = ""
         tempMyCommandItemCollection.Item(tempIndex).Index = tempIndex
         ' View State takes its inputs from the site costing view builder. Enable and Disable below
@@ -468,7 +468,7 @@ Module Initialize_DFSUtil_Property_ABE_Data
         ReDim Preserve tempMyCommandItemCollection.Item(tempIndex)
         tempMyCommandItemCollection.Item(tempIndex).DisplayName = "Enable"
         tempMyCommandItemCollection.Item(tempIndex).Description = "Enable Access Based Enumeration on a namespace"
-        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalSyntaxPositioN_
+        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalNextSyntaxPosition_
         tempMyCommandItemCollection.Item(tempIndex).Switch = "enable"
         tempMyCommandItemCollection.Item(tempIndex).Index = tempIndex
         tempMyCommandItemCollection.Item(tempIndex).SubCommandsCollection = InitializeDFSUtilPropertySiteCostingEnableData()
@@ -476,7 +476,7 @@ Module Initialize_DFSUtil_Property_ABE_Data
         ReDim Preserve tempMyCommandItemCollection.Item(tempIndex)
         tempMyCommandItemCollection.Item(tempIndex).DisplayName = "Disable"
         tempMyCommandItemCollection.Item(tempIndex).Description = "Disable Access Based Enumeration on a namespace"
-        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalSyntaxPositioN_
+        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalNextSyntaxPosition_
         tempMyCommandItemCollection.Item(tempIndex).Switch = "disable"
         tempMyCommandItemCollection.Item(tempIndex).Index = tempIndex
         tempMyCommandItemCollection.Item(tempIndex).SubCommandsCollection = InitializeDFSUtilPropertySiteCostingEnableData()
@@ -484,13 +484,13 @@ Module Initialize_DFSUtil_Property_ABE_Data
         tempIndex += 1
         ReDim Preserve tempMyCommandItemCollection.Item(tempIndex)
         tempMyCommandItemCollection.Item(tempIndex).DisplayName = "Help"
-        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalSyntaxPositioN_
+        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalNextSyntaxPosition_
         tempMyCommandItemCollection.Item(tempIndex).Switch = "/?"
         tempMyCommandItemCollection.Item(tempIndex).ExecuteOnDBLClick = True
         tempMyCommandItemCollection.Item(tempIndex).Index = tempIndex
         ' Lowering the shared position restores the value it had on entry, so a builder called
         ' after this one starts from the same base.
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
         tempMyCommandItemCollection.Count = tempIndex + 1
         Return tempMyCommandItemCollection
     End Function
@@ -505,12 +505,12 @@ Module Initialize_DFSUtil_Property_Comment_Data
         tempMyCommandItemCollection.ExtractDataOfSelectedItemOnly = True
         tempMyCommandItemCollection.CurrentlySelectedItemIndex = -1
         Dim tempIndex As Integer = -1
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
         tempIndex += 1
         ReDim Preserve tempMyCommandItemCollection.Item(tempIndex)
         tempMyCommandItemCollection.Item(tempIndex).DisplayName = "Display"
         tempMyCommandItemCollection.Item(tempIndex).Description = ""
-        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalSyntaxPositioN_
+        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalNextSyntaxPosition_
         tempMyCommandItemCollection.Item(tempIndex).Switch = ""
         tempMyCommandItemCollection.Item(tempIndex).Index = tempIndex
         ' Display takes its inputs from the TTL display builder, the same one the link View Info
@@ -520,7 +520,7 @@ Module Initialize_DFSUtil_Property_Comment_Data
         ReDim Preserve tempMyCommandItemCollection.Item(tempIndex)
         tempMyCommandItemCollection.Item(tempIndex).DisplayName = "Set"
         tempMyCommandItemCollection.Item(tempIndex).Description = ""
-        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalSyntaxPositioN_
+        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalNextSyntaxPosition_
         tempMyCommandItemCollection.Item(tempIndex).Switch = "set"
         tempMyCommandItemCollection.Item(tempIndex).Index = tempIndex
         tempMyCommandItemCollection.Item(tempIndex).SubCommandsCollection = InitializeDFSUtilPropertyCommentSetData()
@@ -528,13 +528,13 @@ Module Initialize_DFSUtil_Property_Comment_Data
         tempIndex += 1
         ReDim Preserve tempMyCommandItemCollection.Item(tempIndex)
         tempMyCommandItemCollection.Item(tempIndex).DisplayName = "Help"
-        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalSyntaxPositioN_
+        tempMyCommandItemCollection.Item(tempIndex).SyntaxPosition = globalNextSyntaxPosition_
         tempMyCommandItemCollection.Item(tempIndex).Switch = "/?"
         tempMyCommandItemCollection.Item(tempIndex).ExecuteOnDBLClick = True
         tempMyCommandItemCollection.Item(tempIndex).Index = tempIndex
         ' Lowering the shared position restores the value it had on entry, so a builder called
         ' after this one starts from the same base.
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
         tempMyCommandItemCollection.Count = tempIndex + 1
         Return tempMyCommandItemCollection
     End Function
@@ -553,14 +553,14 @@ Module Initialize_DFSUtil_Property_Comment_Set_Data
         Dim tempMyCommandItem As New MyCommandItem
         Dim tempIndex As Integer = -1
         With tempMyCommandItemCollection
-            Dim tempSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim tempSyntaxPosition As Integer = globalNextSyntaxPosition_
             'Item 0
             tempMyCommandItem = InitializeMyCommandItem()
             tempIndex += 1
             tempSyntaxPosition += 1
             tempMyCommandItem.Index = tempIndex
             tempMyCommandItem.DisplayName = "Root UNC Path"
-            tempMyCommandItem.InputControlType = enumMyInputControlTypes.TextBox
+            tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             tempMyCommandItem.IsRequired = True
             tempMyCommandItem.AutoQuote = True
             tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -573,7 +573,7 @@ Module Initialize_DFSUtil_Property_Comment_Set_Data
             tempSyntaxPosition += 1
             tempMyCommandItem.Index = tempIndex
             tempMyCommandItem.DisplayName = "Comment"
-            tempMyCommandItem.InputControlType = enumMyInputControlTypes.TextBox
+            tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             tempMyCommandItem.IsRequired = True
             tempMyCommandItem.AutoQuote = True
             tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -23,7 +23,7 @@ Module DiskRAID_Add_Plex
         MyCmdItem.Index = i
         MyCmdItem.DisplayName = "logical unit number"
         MyCmdItem.Switch = "lun="
-        MyCmdItem.InputControlType = InputControlTypeEnumerator.Text
+        MyCmdItem.InputControlType = InputControlTypeEnum.TextBox
         MyCmdItem.IsRequired = True
         MyCmdItem.AutoQuote = True
         MyCmdItem.ConcatenateTextValueToPrevText = True
@@ -40,7 +40,7 @@ Module DiskRAID_Add_Plex
         MyCmdItem.Index = i
         MyCmdItem.DisplayName = "ignore errors"
         MyCmdItem.Switch = "noerr"
-        MyCmdItem.InputControlType = InputControlTypeEnumerator.NoInput
+        MyCmdItem.InputControlType = InputControlTypeEnum.CheckBox
         MyCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCmdItem.SyntaxPosition = Spos
         ReDim Preserve temp.Item(i)

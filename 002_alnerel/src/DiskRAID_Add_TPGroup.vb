@@ -21,7 +21,7 @@ Module DiskRAID_Add_TPGroup
         MyCmdItem.Index = i
         MyCmdItem.DisplayName = "target portal number"
         MyCmdItem.Switch = "tportal="
-        MyCmdItem.InputControlType = InputControlTypeEnumerator.Text
+        MyCmdItem.InputControlType = InputControlTypeEnum.TextBox
         MyCmdItem.IsRequired = True
         MyCmdItem.AutoQuote = True
         MyCmdItem.ConcatenateTextValueToPrevText = True
@@ -36,7 +36,7 @@ Module DiskRAID_Add_TPGroup
         MyCmdItem.Index = i
         MyCmdItem.DisplayName = "ignore errors"
         MyCmdItem.Switch = "noerr"
-        MyCmdItem.InputControlType = InputControlTypeEnumerator.NoInput
+        MyCmdItem.InputControlType = InputControlTypeEnum.CheckBox
         MyCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCmdItem.SyntaxPosition = Spos
         ReDim Preserve temp.Item(i)

@@ -21,7 +21,7 @@ Module DiskRAID_Automagic
             ' No switch is set, so the chosen combo value (set, clear or apply) is itself the
             ' operation word.
             myCmdItem.forceTextValueColorToSwitchColor = True
-            myCmdItem.inputControlType = myCmdItem.INPUT_CONTROL_TYPE_LISTBOX
+            myCmdItem.inputControlType = Declarations.InputControlTypeEnum.ComboBox
 
             ' Called with (True, True) before a list is filled. Every entry below then takes its
             ' index from IncrementComboIndex(False, False), and the second list repeats this call.
@@ -43,7 +43,7 @@ Module DiskRAID_Automagic
             ' Optional checkbox emitting all. It sits between the operation and the flag list.
             myCmdItem.displayName = "clear all automagic flags"
             myCmdItem.switch = "all"
-            myCmdItem.inputControlType = myCmdItem.INPUT_CONTROL_TYPE_CHECKBOX
+            myCmdItem.inputControlType = Declarations.InputControlTypeEnum.CheckBox
             myCmdItem.permanentBgColor = globalItemGroup_1_BackgroundColoR_
             myCmdItem.syntaxPosition = itemSyntaxPosition
             ReDim Preserve .item(count) 'check for uninitialized values
@@ -56,7 +56,7 @@ Module DiskRAID_Automagic
             ' This switch ends in =, and like every such switch in these files it is paired with
             ' concatenateTextValueToPrevText below.
             myCmdItem.switch = "flag="
-            myCmdItem.inputControlType = myCmdItem.INPUT_CONTROL_TYPE_LISTBOX
+            myCmdItem.inputControlType = Declarations.InputControlTypeEnum.ComboBox
 
             IncrementComboIndex(True, True)
 

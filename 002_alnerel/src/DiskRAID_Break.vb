@@ -20,7 +20,7 @@ Module DiskRAID_Break
             ' Paired with concatenateTextValueToPrevText because the switch ends in =. autoQuote
             ' applies to the entered number.
             myCmdItem.switch = "plex="
-            myCmdItem.inputControlType = myCmdItem.INPUT_CONTROL_TYPE_TEXTBOX
+            myCmdItem.inputControlType = Declarations.InputControlTypeEnum.TextBox
             myCmdItem.isRequired = True
             myCmdItem.autoQuote = True
             myCmdItem.concatenateTextValueToPrevText = True
@@ -35,7 +35,7 @@ Module DiskRAID_Break
             ' Optional checkbox that emits only noerr after the plex.
             myCmdItem.displayName = "ignore errors"
             myCmdItem.switch = "noerr"
-            myCmdItem.inputControlType = myCmdItem.INPUT_CONTROL_TYPE_CHECKBOX
+            myCmdItem.inputControlType = Declarations.InputControlTypeEnum.CheckBox
             myCmdItem.permanentBgColor = globalItemGroup_1_BackgroundColoR_
             myCmdItem.syntaxPosition = itemSyntaxPosition
             ReDim Preserve .item(count) 'check for uninitialized values

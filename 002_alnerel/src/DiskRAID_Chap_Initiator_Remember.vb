@@ -20,7 +20,7 @@ Module DiskRAID_Chap_Initiator_Remember
             myCmdItem.displayName = "secret"
             myCmdItem.switch = "secret="
             ' Secret textbox for the CHAP secret. It is required and auto-quoted.
-            myCmdItem.inputControlType = myCmdItem.INPUT_CONTROL_TYPE_SECRET_TEXTBOX
+            myCmdItem.inputControlType = Declarations.InputControlTypeEnum.TextBox
             myCmdItem.isRequired = True
             myCmdItem.autoQuote = True
             myCmdItem.concatenateTextValueToPrevText = True
@@ -35,7 +35,7 @@ Module DiskRAID_Chap_Initiator_Remember
             ' Required. The secret is remembered for this specific target.
             myCmdItem.displayName = "target"
             myCmdItem.switch = "target="
-            myCmdItem.inputControlType = myCmdItem.INPUT_CONTROL_TYPE_TEXTBOX
+            myCmdItem.inputControlType = Declarations.InputControlTypeEnum.TextBox
             myCmdItem.isRequired = True
             myCmdItem.autoQuote = True
             myCmdItem.concatenateTextValueToPrevText = True

@@ -18,7 +18,7 @@ Module DiskRAID_Chap_Initiator_Set
             myCmdItem.index = count
             myCmdItem.displayName = "secret"
             myCmdItem.switch = "secret="
-            myCmdItem.inputControlType = myCmdItem.INPUT_CONTROL_TYPE_SECRET_TEXTBOX
+            myCmdItem.inputControlType = Declarations.InputControlTypeEnum.TextBox
             myCmdItem.isRequired = True
             myCmdItem.autoQuote = True
             myCmdItem.concatenateTextValueToPrevText = True
@@ -34,7 +34,7 @@ Module DiskRAID_Chap_Initiator_Set
             ' contrast, the target is required.
             myCmdItem.displayName = "target"
             myCmdItem.switch = "target="
-            myCmdItem.inputControlType = myCmdItem.INPUT_CONTROL_TYPE_TEXTBOX
+            myCmdItem.inputControlType = Declarations.InputControlTypeEnum.TextBox
             myCmdItem.autoQuote = True
             myCmdItem.concatenateTextValueToPrevText = True
             myCmdItem.permanentBgColor = globalItemGroup_1_BackgroundColoR_

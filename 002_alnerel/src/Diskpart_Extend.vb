@@ -19,7 +19,7 @@ Friend Module Diskpart_Extend
         ' right after it, as in size=1000.
         temp.Item(i).Switch = "size="
         temp.Item(i).ConcatenateTextValueToPrevText = True
-        temp.Item(i).InputControlType = InputControlTypeEnumerator.Text
+        temp.Item(i).InputControlType = InputControlTypeEnum.TextBox
         temp.Item(i).AutoQuote = True
         temp.Item(i).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         temp.Item(i).SyntaxPosition = 6
@@ -29,7 +29,7 @@ Friend Module Diskpart_Extend
         temp.Item(i).DisplayName = "Disk"
         temp.Item(i).Switch = "disk="
         temp.Item(i).ConcatenateTextValueToPrevText = True
-        temp.Item(i).InputControlType = InputControlTypeEnumerator.Text
+        temp.Item(i).InputControlType = InputControlTypeEnum.TextBox
         temp.Item(i).AutoQuote = True
         temp.Item(i).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Positions 6 and 7 keep size ahead of disk in the built line.

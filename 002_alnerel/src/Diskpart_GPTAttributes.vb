@@ -14,7 +14,7 @@ Friend Module Diskpart_GPTAttributes
         temp.Item(i).DisplayName = "Attributes"
         temp.Item(i).Switch = "attributes="
         temp.Item(i).ConcatenateTextValueToPrevText = True
-        temp.Item(i).InputControlType = InputControlTypeEnumerator.Text
+        temp.Item(i).InputControlType = InputControlTypeEnum.TextBox
         ' Required, unlike the extend fields. This value has no AutoQuote, while the other single
         ' fields here set it.
         temp.Item(i).IsRequired = True

@@ -18,7 +18,7 @@ Friend Module Diskpart_Remove
         ' ExclusiveList names the switches this one cannot be combined with, each ended by '-'.
         ' Letter excludes mount= and all, mount excludes letter= and all, and all excludes both.
         temp.Item(i).ExclusiveList = "mount=-all-"
-        temp.Item(i).InputControlType = InputControlTypeEnumerator.Text
+        temp.Item(i).InputControlType = InputControlTypeEnum.TextBox
         temp.Item(i).AutoQuote = True
         temp.Item(i).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         temp.Item(i).SyntaxPosition = 4
@@ -30,7 +30,7 @@ Friend Module Diskpart_Remove
         temp.Item(i).ExclusiveList = "letter=-all-"
         temp.Item(i).ConcatenateTextValueToPrevText = True
         temp.Item(i).BrowseDialogType = BrowseDialogTypeStruct.Folder
-        temp.Item(i).InputControlType = InputControlTypeEnumerator.Text
+        temp.Item(i).InputControlType = InputControlTypeEnum.TextBox
         temp.Item(i).AutoQuote = True
         temp.Item(i).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         temp.Item(i).SyntaxPosition = 5
@@ -41,7 +41,7 @@ Friend Module Diskpart_Remove
         temp.Item(i).Switch = "all"
         temp.Item(i).ExclusiveList = "letter=-mount=-"
         ' NoInput: the switch word alone is the value, so no '=' or quoting is set.
-        temp.Item(i).InputControlType = InputControlTypeEnumerator.NoInput
+        temp.Item(i).InputControlType = InputControlTypeEnum.CheckBox
         temp.Item(i).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         temp.Item(i).SyntaxPosition = 6
 
@@ -50,7 +50,7 @@ Friend Module Diskpart_Remove
         temp.Item(i).DisplayName = "Dismount"
         ' No ExclusiveList, so dismount can accompany any of the other three.
         temp.Item(i).Switch = "dismount"
-        temp.Item(i).InputControlType = InputControlTypeEnumerator.NoInput
+        temp.Item(i).InputControlType = InputControlTypeEnum.CheckBox
         temp.Item(i).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         temp.Item(i).SyntaxPosition = 7
 

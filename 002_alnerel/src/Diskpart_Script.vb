@@ -15,7 +15,7 @@ Friend Module Diskpart_Script
         ' is written apart from the value, since concatenation is not set.
         temp.Item(i).Switch = "/s"
         temp.Item(i).BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        temp.Item(i).InputControlType = InputControlTypeEnumerator.Text
+        temp.Item(i).InputControlType = InputControlTypeEnum.TextBox
         temp.Item(i).AutoQuote = True
         temp.Item(i).IsRequired = True
         temp.Item(i).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -27,7 +27,7 @@ Friend Module Diskpart_Script
         ' Optional redirection of output to a file chosen with a save dialog. It sits at position
         ' 5, after the script path.
         temp.Item(i).Switch = ">"
-        temp.Item(i).InputControlType = InputControlTypeEnumerator.Text
+        temp.Item(i).InputControlType = InputControlTypeEnum.TextBox
         temp.Item(i).BrowseDialogType = BrowseDialogTypeStruct.FileSave
         temp.Item(i).AutoQuote = True
         temp.Item(i).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

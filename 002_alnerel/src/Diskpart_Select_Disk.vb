@@ -17,7 +17,7 @@ Module Diskpart_Select_Disk
         temp.Item(i).DisplayName = "Disk"
         temp.Item(i).Switch = "disk="
         temp.Item(i).ConcatenateTextValueToPrevText = True
-        temp.Item(i).InputControlType = InputControlTypeEnumerator.Text
+        temp.Item(i).InputControlType = InputControlTypeEnum.TextBox
         temp.Item(i).AutoQuote = True
         temp.Item(i).IsRequired = True
         temp.Item(i).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

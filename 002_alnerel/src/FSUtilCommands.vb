@@ -105,7 +105,7 @@ Module FSUtil_FileSystemInfo_VolumeInfo
             ' The Folder dialog fills this box with a folder path, which the command takes as its
             ' volume.
             .Item(0).BrowseDialogType = BrowseDialogTypeStruct.Folder
-            .Item(0).InputControlType = InputControlTypes.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             ' AutoQuote wraps the path so that one containing spaces stays a single argument.
             .Item(0).AutoQuote = True
             ' The path is required. This list has no optional field.
@@ -147,7 +147,7 @@ Module FSUtil_FileSystemInfo_NTFSInfo
             .Item(0).Index = 0
             .Item(0).DisplayName = "Volume/Path Name"
             .Item(0).BrowseDialogType = BrowseDialogTypeStruct.Folder
-            .Item(0).InputControlType = InputControlTypes.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -184,7 +184,7 @@ Module FSUtil_FileSystemInfo_DriveType
             .Item(0).Index = 0
             .Item(0).DisplayName = "Volume/Path Name"
             .Item(0).BrowseDialogType = BrowseDialogTypeStruct.Folder
-            .Item(0).InputControlType = InputControlTypes.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -221,7 +221,7 @@ Module FSUtil_FileSystemInfo_Statistics
             .Item(0).Index = 0
             .Item(0).DisplayName = "Volume/Path Name"
             .Item(0).BrowseDialogType = BrowseDialogTypeStruct.Folder
-            .Item(0).InputControlType = InputControlTypes.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -263,7 +263,7 @@ Module FSUtil_HardLinkCreate
             .Item(0).DisplayName = "New File Name"
             ' FileSave here, because the new name need not exist yet.
             .Item(0).BrowseDialogType = BrowseDialogTypeStruct.FileSave
-            .Item(0).InputControlType = InputControlTypes.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -276,7 +276,7 @@ Module FSUtil_HardLinkCreate
             .Item(1).DisplayName = "Existing File Name"
             ' FileOpen here, because this name points at a file that is already there.
             .Item(1).BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-            .Item(1).InputControlType = InputControlTypes.TextBox
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).AutoQuote = True
             .Item(1).IsRequired = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -314,7 +314,7 @@ Module FSUtil_ObjectID_Create
             .Item(0).DisplayName = "File Name"
             ' FileOpen, because the file must already exist to take an object id.
             .Item(0).BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-            .Item(0).InputControlType = InputControlTypes.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -351,7 +351,7 @@ Module FSUtil_ObjectID_Delete
             .Item(0).Index = 0
             .Item(0).DisplayName = "File Name"
             .Item(0).BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-            .Item(0).InputControlType = InputControlTypes.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -388,7 +388,7 @@ Module FSUtil_ObjectID_Query
             .Item(0).Index = 0
             .Item(0).DisplayName = "File Name"
             .Item(0).BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-            .Item(0).InputControlType = InputControlTypes.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -427,7 +427,7 @@ Module FSUtil_File_CreateNew
             ' FileSave rather than FileOpen, because createnew names a file that does not exist
             ' yet.
             .Item(0).BrowseDialogType = BrowseDialogTypeStruct.FileSave
-            .Item(0).InputControlType = InputControlTypes.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -440,7 +440,7 @@ Module FSUtil_File_CreateNew
             ' Length has no browse dialog and no AutoQuote. It is passed as typed, after the file
             ' name.
             .Item(1).DisplayName = "Length"
-            .Item(1).InputControlType = InputControlTypes.TextBox
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).IsRequired = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(1).SyntaxPosition = 5
@@ -480,7 +480,7 @@ Module FSUtil_File_FindBySID
             ' The Users dialog fills this box with a user name. It must stay ahead of the
             ' directory in SyntaxPosition.
             .Item(0).BrowseDialogType = BrowseDialogTypeStruct.Users
-            .Item(0).InputControlType = InputControlTypes.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -493,7 +493,7 @@ Module FSUtil_File_FindBySID
             .Item(1).DisplayName = "Directory"
             ' A Folder dialog, because the search runs over a directory rather than a single file.
             .Item(1).BrowseDialogType = BrowseDialogTypeStruct.Folder
-            .Item(1).InputControlType = InputControlTypes.TextBox
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).AutoQuote = True
             .Item(1).IsRequired = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -535,7 +535,7 @@ Module FSUtil_File_QueryAllocRanges
             ' Offset, Length and File Name must keep positions 4, 5 and 6 in that order, because
             ' the arguments are placed on the command line by SyntaxPosition.
             .Item(0).Switch = "offset="
-            .Item(0).InputControlType = InputControlTypes.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             ' ConcatenateTextValueToPrevText joins the typed value onto the switch text, so an
             ' entry of 1024 goes out as offset=1024 with no space. AutoQuote is not set on this
             ' field.
@@ -550,7 +550,7 @@ Module FSUtil_File_QueryAllocRanges
             .Item(1).Index = 1
             .Item(1).DisplayName = "Length"
             .Item(1).Switch = "length="
-            .Item(1).InputControlType = InputControlTypes.TextBox
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).IsRequired = True
             ' Joined the same way as Offset, so 4096 goes out as length=4096.
             .Item(1).ConcatenateTextValueToPrevText = True
@@ -565,7 +565,7 @@ Module FSUtil_File_QueryAllocRanges
             ' The file name comes last among the fields, after the joined offset and length
             ' tokens.
             .Item(2).BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-            .Item(2).InputControlType = InputControlTypes.TextBox
+            .Item(2).InputControlType = InputControlTypeEnum.TextBox
             .Item(2).IsRequired = True
             .Item(2).AutoQuote = True
             .Item(2).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -604,7 +604,7 @@ Module FSUtil_File_SetShortName
             .Item(0).Index = 0
             .Item(0).DisplayName = "File Name"
             .Item(0).BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-            .Item(0).InputControlType = InputControlTypes.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -616,7 +616,7 @@ Module FSUtil_File_SetShortName
             .Item(1).Index = 1
             ' The short name has no browse dialog and no AutoQuote, so it is passed as typed.
             .Item(1).DisplayName = "Short Name"
-            .Item(1).InputControlType = InputControlTypes.TextBox
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).IsRequired = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(1).SyntaxPosition = 5
@@ -653,7 +653,7 @@ Module FSUtil_File_SetValidData
             .Item(0).Index = 0
             .Item(0).DisplayName = "File Name"
             .Item(0).BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-            .Item(0).InputControlType = InputControlTypes.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -665,7 +665,7 @@ Module FSUtil_File_SetValidData
             .Item(1).Index = 1
             ' The data length is passed as typed, with no quoting, after the file name.
             .Item(1).DisplayName = "Data Length"
-            .Item(1).InputControlType = InputControlTypes.TextBox
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).IsRequired = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(1).SyntaxPosition = 5
@@ -704,7 +704,7 @@ Module FSUtil_File_SetZeroData
             ' As in query alloc ranges, the offset and length pair comes at 4 and 5, before the
             ' file name at 6.
             .Item(0).Switch = "offset="
-            .Item(0).InputControlType = InputControlTypes.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             ' The typed value is joined to the switch text, so an entry of 0 goes out as offset=0.
             .Item(0).ConcatenateTextValueToPrevText = True
             .Item(0).IsRequired = True
@@ -717,7 +717,7 @@ Module FSUtil_File_SetZeroData
             .Item(1).Index = 1
             .Item(1).DisplayName = "Length"
             .Item(1).Switch = "length="
-            .Item(1).InputControlType = InputControlTypes.TextBox
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).IsRequired = True
             ' Joined the same way, so 65536 goes out as length=65536.
             .Item(1).ConcatenateTextValueToPrevText = True
@@ -731,7 +731,7 @@ Module FSUtil_File_SetZeroData
             .Item(2).DisplayName = "File Name"
             ' FileOpen, because the range is zeroed inside a file that already exists.
             .Item(2).BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-            .Item(2).InputControlType = InputControlTypes.TextBox
+            .Item(2).InputControlType = InputControlTypeEnum.TextBox
             .Item(2).IsRequired = True
             .Item(2).AutoQuote = True
             .Item(2).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

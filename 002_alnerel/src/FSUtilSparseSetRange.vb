@@ -37,7 +37,7 @@ Module FSUtilSparseSetRange
         SparseSetRangeUSN.Index = 0 'index
         SparseSetRangeUSN.DisplayName = "File Name"
         SparseSetRangeUSN.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        SparseSetRangeUSN.InputControlType = InputControlTypeStruct.TextBox
+        SparseSetRangeUSN.InputControlType = InputControlTypeEnum.TextBox
         SparseSetRangeUSN.IsRequired = True
         SparseSetRangeUSN.AutoQuote = True
         SparseSetRangeUSN.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -53,7 +53,7 @@ Module FSUtilSparseSetRange
         SparseSetRangeClientName.Index = 1
         SparseSetRangeClientName.DisplayName = "Beginnig Offset"
         ' There is no browse dialog here, and AutoQuote is left unset; the offset is typed in.
-        SparseSetRangeClientName.InputControlType = InputControlTypeStruct.TextBox
+        SparseSetRangeClientName.InputControlType = InputControlTypeEnum.TextBox
 
         SparseSetRangeClientName.IsRequired = True
         SparseSetRangeClientName.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -66,7 +66,7 @@ Module FSUtilSparseSetRange
         SparseSetRangeStatus.DisplayName = "Length"
         ' Length is set up the same way as the offset: a required text input with no browse dialog
         ' and no AutoQuote.
-        SparseSetRangeStatus.InputControlType = InputControlTypeStruct.TextBox
+        SparseSetRangeStatus.InputControlType = InputControlTypeEnum.TextBox
 
         SparseSetRangeStatus.IsRequired = True
         SparseSetRangeStatus.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

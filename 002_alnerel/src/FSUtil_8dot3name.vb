@@ -50,7 +50,7 @@ Module FSUtil_8dot3name
 
       ' Raised before the child builders run, because they read the counter to number their items.
       ' All five entries here share the raised value.
-      globalSyntaxPositioN_ = globalSyntaxPositioN_ + 1
+      globalNextSyntaxPosition_ = globalNextSyntaxPosition_ + 1
       tiITEM = tiITEM + 1
       ' Items are filled field by field in the new slot rather than through
       ' InitializeMyCommandItem.
@@ -58,7 +58,7 @@ Module FSUtil_8dot3name
       tcVAR.Item(tiITEM).DisplayName = "Query"
       tcVAR.Item(tiITEM).Description = "Query the current setting for the shortname behaviour on the system"
       tcVAR.Item(tiITEM).Switch = "query"
-      tcVAR.Item(tiITEM).SyntaxPosition = globalSyntaxPositioN_
+      tcVAR.Item(tiITEM).SyntaxPosition = globalNextSyntaxPosition_
       ' Query and Help run on double-click; Scan, Set and Strip do not.
       tcVAR.Item(tiITEM).ExecuteOnDBLClick = True
       tcVAR.Item(tiITEM).Index = tiITEM
@@ -69,7 +69,7 @@ Module FSUtil_8dot3name
       tcVAR.Item(tiITEM).DisplayName = "Scan"
       tcVAR.Item(tiITEM).Description = "Scan for impacted registry entries"
       tcVAR.Item(tiITEM).Switch = "scan"
-      tcVAR.Item(tiITEM).SyntaxPosition = globalSyntaxPositioN_
+      tcVAR.Item(tiITEM).SyntaxPosition = globalNextSyntaxPosition_
       tcVAR.Item(tiITEM).Index = tiITEM
       tcVAR.Item(tiITEM).SubCommandsCollection = InitializeFSUtil8dot3nameScanData()
 
@@ -78,7 +78,7 @@ Module FSUtil_8dot3name
       tcVAR.Item(tiITEM).DisplayName = "Set"
       tcVAR.Item(tiITEM).Description = "Change the setting that controls the shortname behavior on the system"
       tcVAR.Item(tiITEM).Switch = "set"
-      tcVAR.Item(tiITEM).SyntaxPosition = globalSyntaxPositioN_
+      tcVAR.Item(tiITEM).SyntaxPosition = globalNextSyntaxPosition_
       tcVAR.Item(tiITEM).Index = tiITEM
       tcVAR.Item(tiITEM).SubCommandsCollection = InitializeFSUtil8dot3nameSetData()
 
@@ -87,7 +87,7 @@ Module FSUtil_8dot3name
       tcVAR.Item(tiITEM).DisplayName = "Strip"
       tcVAR.Item(tiITEM).Description = "Remove the shortnames for all files within a directory"
       tcVAR.Item(tiITEM).Switch = "strip"
-      tcVAR.Item(tiITEM).SyntaxPosition = globalSyntaxPositioN_
+      tcVAR.Item(tiITEM).SyntaxPosition = globalNextSyntaxPosition_
       tcVAR.Item(tiITEM).Index = tiITEM
       tcVAR.Item(tiITEM).SubCommandsCollection = InitializeFSUtil8dot3nameStripData()
 
@@ -95,7 +95,7 @@ Module FSUtil_8dot3name
       tiITEM = tiITEM + 1
       ReDim Preserve tcVAR.Item(tiITEM)
       tcVAR.Item(tiITEM).DisplayName = "Help"
-      tcVAR.Item(tiITEM).SyntaxPosition = globalSyntaxPositioN_
+      tcVAR.Item(tiITEM).SyntaxPosition = globalNextSyntaxPosition_
       tcVAR.Item(tiITEM).Switch = ""
       tcVAR.Item(tiITEM).ExecuteOnDBLClick = True
       tcVAR.Item(tiITEM).Index = tiITEM
@@ -105,7 +105,7 @@ Module FSUtil_8dot3name
 
       ' Restores the counter so the next builder sees its original value. The raise and this
       ' restore must stay paired; for example, 2 on entry, 3 while building, 2 on return.
-      globalSyntaxPositioN_ = globalSyntaxPositioN_ - 1
+      globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 1
       Return tcVAR
    End Function
 

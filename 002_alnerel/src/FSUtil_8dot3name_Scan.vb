@@ -23,7 +23,7 @@ Module FSUtil_8dot3name_Scan
             ' Numbering continues from the shared counter, which the 8dot3name builder raises
             ' before calling here. For example, a counter of 3 gives these items positions 4 to 7
             ' and Help 8.
-            tiSYNTAXITEM = globalSyntaxPositioN_
+            tiSYNTAXITEM = globalNextSyntaxPosition_
 
             tcVAR = InitializeMyCommandItem()
             tiITEM = tiITEM + 1
@@ -33,7 +33,7 @@ Module FSUtil_8dot3name_Scan
                 .Index = tiITEM
                 .DisplayName = "Scan subdirectories"
                 .Switch = "/s"
-                .InputControlType = ICT.Checkbox
+                .InputControlType = InputControlTypeEnum.CheckBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = tiSYNTAXITEM
@@ -50,7 +50,7 @@ Module FSUtil_8dot3name_Scan
                 .Index = tiITEM
                 .DisplayName = "Log file"
                 .Switch = "/l"
-                .InputControlType = ICT.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .AutoQuote = True
 
@@ -68,7 +68,7 @@ Module FSUtil_8dot3name_Scan
                 .Index = tiITEM
                 .DisplayName = "Verbose mode"
                 .Switch = "/v"
-                .InputControlType = ICT.Checkbox
+                .InputControlType = InputControlTypeEnum.CheckBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = tiSYNTAXITEM
@@ -86,7 +86,7 @@ Module FSUtil_8dot3name_Scan
                 ' With no switch, only the path itself is emitted. Keeping it last puts it after
                 ' all the switches.
                 .Switch = ""
-                .InputControlType = ICT.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
                 .IsRequired = True
                 .AutoQuote = True

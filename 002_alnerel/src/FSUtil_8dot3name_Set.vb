@@ -29,7 +29,7 @@ Module FSUtil_8dot3name_Set
             Dim tcVAR As New MyCommandItem
             Dim tiITEM As Integer = -1
             Dim tiSYNTAXITEM As Integer
-            tiSYNTAXITEM = globalSyntaxPositioN_
+            tiSYNTAXITEM = globalNextSyntaxPosition_
 
             tcVAR = InitializeMyCommandItem()
             tiITEM = tiITEM + 1
@@ -39,7 +39,7 @@ Module FSUtil_8dot3name_Set
                 .Index = tiITEM
                 ' No Switch is set, so this item contributes only the selected mode value.
                 .DisplayName = "Update registry value"
-                .InputControlType = ICT.Combobox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
 
                 ' Each list starts with IncrementComboIndex(True, True) and passes
@@ -71,7 +71,7 @@ Module FSUtil_8dot3name_Set
                 ' Not marked required, so a mode can be sent without a volume.
                 .DisplayName = "Volume path"
                 .Switch = ""
-                .InputControlType = ICT.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
                 .AutoQuote = True
 
@@ -91,7 +91,7 @@ Module FSUtil_8dot3name_Set
                 ' Values 0 and 1 here apply to the single volume given above, so this item must
                 ' stay after the path.
                 .DisplayName = "Volume's on disk flag"
-                .InputControlType = ICT.Combobox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
 
                 Call IncrementComboIndex(True, True)

@@ -20,7 +20,7 @@ Module FSUtil_8dot3name_Strip
             Dim tiSYNTAXITEM As Integer
             ' Scan, Set and Strip all start from the same shared counter, because none of them
             ' changes it. With a counter of 3, each starts numbering at 4.
-            tiSYNTAXITEM = globalSyntaxPositioN_
+            tiSYNTAXITEM = globalNextSyntaxPosition_
 
             tcVAR = InitializeMyCommandItem()
             tiITEM = tiITEM + 1
@@ -31,7 +31,7 @@ Module FSUtil_8dot3name_Strip
                 .DisplayName = "Test mode"
                 ' Checkbox items emit their switch alone and take no value.
                 .Switch = "/t"
-                .InputControlType = ICT.Checkbox
+                .InputControlType = InputControlTypeEnum.CheckBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = tiSYNTAXITEM
@@ -48,7 +48,7 @@ Module FSUtil_8dot3name_Strip
                 .Index = tiITEM
                 .DisplayName = "Apply to subdirectories"
                 .Switch = "/s"
-                .InputControlType = ICT.Checkbox
+                .InputControlType = InputControlTypeEnum.CheckBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = tiSYNTAXITEM
@@ -66,7 +66,7 @@ Module FSUtil_8dot3name_Strip
                 ' replacechar.
                 .DisplayName = "Ignore registry conflicts."
                 .Switch = "/f"
-                .InputControlType = ICT.Checkbox
+                .InputControlType = InputControlTypeEnum.CheckBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = tiSYNTAXITEM
@@ -82,7 +82,7 @@ Module FSUtil_8dot3name_Strip
                 .Index = tiITEM
                 .DisplayName = "Log file"
                 .Switch = "/l"
-                .InputControlType = ICT.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Takes a file name after /l, chosen through a save dialog.
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .AutoQuote = True
@@ -101,7 +101,7 @@ Module FSUtil_8dot3name_Strip
                 .Index = tiITEM
                 .DisplayName = "Verbose mode"
                 .Switch = "/v"
-                .InputControlType = ICT.Checkbox
+                .InputControlType = InputControlTypeEnum.CheckBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = tiSYNTAXITEM
@@ -119,7 +119,7 @@ Module FSUtil_8dot3name_Strip
                 ' The path has an empty switch and is marked required, so it is sent bare. Keeping
                 ' it last places it after all the switches.
                 .Switch = ""
-                .InputControlType = ICT.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
                 .IsRequired = True
                 .AutoQuote = True

@@ -24,7 +24,7 @@ Module FSUtil_Behavior_Query
       With tcVAR.Item(0)
          .Index = 0
          .DisplayName = "Option"
-         .InputControlType = ICT.Combobox
+         .InputControlType = InputControlTypeEnum.ComboBox
 
 
          ' Six entries with bound 5. Each entry's Switch is the setting name sent to the command.

@@ -26,7 +26,7 @@ Module FSUtil_Behavior_Set
          ' Every setting is marked ExclusiveToAll, which matches the usage line above, where set
          ' takes one setting per call.
          .ExclusiveToAll = True
-         .InputControlType = ICT.Combobox
+         .InputControlType = InputControlTypeEnum.ComboBox
 
          .ComboBoxItems.Count = 2
          ReDim .ComboBoxItems.Item(1)
@@ -46,7 +46,7 @@ Module FSUtil_Behavior_Set
          .Index = 1
          .DisplayName = "Allow Extended Char Set"
          .Switch = "allowextchar"
-         .InputControlType = ICT.Combobox
+         .InputControlType = InputControlTypeEnum.ComboBox
          .ExclusiveToAll = True
 
          .ComboBoxItems.Count = 2
@@ -66,7 +66,7 @@ Module FSUtil_Behavior_Set
          .Index = 2
          .DisplayName = "Disable Last Access"
          .Switch = "disablelastaccess"
-         .InputControlType = ICT.Combobox
+         .InputControlType = InputControlTypeEnum.ComboBox
          .ExclusiveToAll = True
 
          .ComboBoxItems.Count = 2
@@ -86,7 +86,7 @@ Module FSUtil_Behavior_Set
          .DisplayName = "Quota Notify"
          .Switch = "quotanotify"
          ' Takes a typed value after the switch, which is the frequency in the usage line above.
-         .InputControlType = ICT.Textbox
+         .InputControlType = InputControlTypeEnum.TextBox
          .ExclusiveToAll = True
          .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
          .SyntaxPosition = 7
@@ -96,7 +96,7 @@ Module FSUtil_Behavior_Set
          .Index = 4
          .DisplayName = "Master File Table Zone"
          .Switch = "mftzone"
-         .InputControlType = ICT.Textbox
+         .InputControlType = InputControlTypeEnum.TextBox
          .ExclusiveToAll = True
          .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
          ' Positions 4 to 9 are all distinct, even though only one setting is sent at a time.
@@ -107,7 +107,7 @@ Module FSUtil_Behavior_Set
          .Index = 5
          .DisplayName = "memory usage"
          .Switch = "memoryusage"
-         .InputControlType = ICT.Textbox
+         .InputControlType = InputControlTypeEnum.TextBox
          .ExclusiveToAll = True
          .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
          .SyntaxPosition = 9

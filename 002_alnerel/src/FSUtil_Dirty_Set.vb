@@ -24,7 +24,7 @@ Module FSUtil_Dirty_Set
          .Index = 0
          .DisplayName = "Volume"
          .BrowseDialogType = BrowseDialogTypeStruct.Folder
-         .InputControlType = ICT.Textbox
+         .InputControlType = InputControlTypeEnum.TextBox
          .AutoQuote = True
          .IsRequired = True
          .PermanentBgColor = globalItemGroup_5_BackgroundColoR_

@@ -13,7 +13,7 @@ Module FSUtil_Repair
         countr = -1
         ' Raised before the child builders run, since each numbers its arguments from this value.
         ' With G on entry, these entries get G + 1 and the Wait list gets G + 2 to G + 4.
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
         countr += 1
         ' Each ReDim Preserve adds one slot and keeps the earlier entries, so the upper bound
         ' always equals countr.
@@ -21,7 +21,7 @@ Module FSUtil_Repair
         thisCollection.Item(countr).DisplayName = "Enumerate"
         thisCollection.Item(countr).Description = "Enumerate the entries of a volume's corruption log"
         thisCollection.Item(countr).Switch = "enumerate"
-        thisCollection.Item(countr).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(countr).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(countr).ExecuteOnDBLClick = True
         thisCollection.Item(countr).Index = countr
         thisCollection.Item(countr).SubCommandsCollection = InitializeFSUtilRepairEnumerateData()
@@ -31,7 +31,7 @@ Module FSUtil_Repair
         thisCollection.Item(countr).DisplayName = "Initiate"
         thisCollection.Item(countr).Description = "Initiate the repair of a file"
         thisCollection.Item(countr).Switch = "initiate"
-        thisCollection.Item(countr).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(countr).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(countr).Index = countr
         thisCollection.Item(countr).SubCommandsCollection = InitializeFSUtilRepairInitiateData()
 
@@ -40,7 +40,7 @@ Module FSUtil_Repair
         thisCollection.Item(countr).DisplayName = "Query"
         thisCollection.Item(countr).Description = "Query the self healing state of the volume"
         thisCollection.Item(countr).Switch = "query"
-        thisCollection.Item(countr).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(countr).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(countr).Index = countr
         thisCollection.Item(countr).SubCommandsCollection = InitializeFSUtilRepairQueryData()
 
@@ -49,7 +49,7 @@ Module FSUtil_Repair
         thisCollection.Item(countr).DisplayName = "Set"
         thisCollection.Item(countr).Description = "Set the self healing state of the volume"
         thisCollection.Item(countr).Switch = "set"
-        thisCollection.Item(countr).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(countr).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(countr).Index = countr
         thisCollection.Item(countr).SubCommandsCollection = InitializeFSUtilRepairSetData()
 
@@ -58,7 +58,7 @@ Module FSUtil_Repair
         thisCollection.Item(countr).DisplayName = "Corruption state"
         thisCollection.Item(countr).Description = "Query the corruption state of the volume(s)"
         thisCollection.Item(countr).Switch = "state"
-        thisCollection.Item(countr).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(countr).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(countr).Index = countr
         thisCollection.Item(countr).SubCommandsCollection = InitializeFSUtilRepairStateData()
 
@@ -67,7 +67,7 @@ Module FSUtil_Repair
         thisCollection.Item(countr).DisplayName = "Wait"
         thisCollection.Item(countr).Description = "Wait for repair(s) to complete"
         thisCollection.Item(countr).Switch = "wait"
-        thisCollection.Item(countr).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(countr).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(countr).Index = countr
         thisCollection.Item(countr).SubCommandsCollection = InitializeFSUtilRepairWaitData()
 
@@ -75,7 +75,7 @@ Module FSUtil_Repair
         ReDim Preserve thisCollection.Item(countr)
         ' Help has no switch text, description or child list.
         thisCollection.Item(countr).DisplayName = "Help"
-        thisCollection.Item(countr).SyntaxPosition = globalSyntaxPositioN_
+        thisCollection.Item(countr).SyntaxPosition = globalNextSyntaxPosition_
         thisCollection.Item(countr).Switch = ""
         thisCollection.Item(countr).ExecuteOnDBLClick = True
         thisCollection.Item(countr).Index = countr
@@ -85,7 +85,7 @@ Module FSUtil_Repair
 
         ' Restores the caller's value for the lists built after this one; it must stay after every
         ' child call above.
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
 
         InitializeFSUtilRepairData = thisCollection
 

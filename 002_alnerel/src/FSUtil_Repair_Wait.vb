@@ -17,7 +17,7 @@ Module FSUtil_Repair_Wait
         thisItem = Nothing
         countr = -1
 
-        Dim computedSyntaxPos As Integer = globalSyntaxPositioN_
+        Dim computedSyntaxPos As Integer = globalNextSyntaxPosition_
 
         thisItem = InitializeMyCommandItem()
         countr += 1
@@ -25,7 +25,7 @@ Module FSUtil_Repair_Wait
         thisItem.Index = countr
         thisItem.DisplayName = "Volume pathname"
         thisItem.Switch = ""
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
@@ -40,7 +40,7 @@ Module FSUtil_Repair_Wait
         thisItem.Index = countr
         ' Unlike the volume path, this entry is not marked required.
         thisItem.DisplayName = "Wait type"
-        thisItem.InputControlType = MyControlTypes.DropDOWN
+        thisItem.InputControlType = InputControlTypeEnum.ComboBox
         thisItem.AutoQuote = True
         ' Runs before the entries are added; each entry's index argument comes from a later
         ' IncrementComboIndex call, so keep these lines in this order.

@@ -14,7 +14,7 @@ Module FSUtil_Resource
         Resource.CurrentlySelectedItemIndex = -1
 
         'synatx level increment
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ + 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ + 1
 
 
 ' The labels are markers only; nothing jumps to them.
@@ -30,7 +30,7 @@ ResourceA:
 
         Resource.Item(iCount).Switch = "create"
 
-        Resource.Item(iCount).SyntaxPosition = globalSyntaxPositioN_
+        Resource.Item(iCount).SyntaxPosition = globalNextSyntaxPosition_
         Resource.Item(iCount).Index = iCount
         ' Children are built while the level is raised. If globalSyntaxPositioN_ is n on entry,
         ' these entries take n+1, Start's inputs take n+2 to n+4 and its Help n+5.
@@ -46,7 +46,7 @@ ResourceB:
 
         Resource.Item(iCount).Switch = "info"
 
-        Resource.Item(iCount).SyntaxPosition = globalSyntaxPositioN_
+        Resource.Item(iCount).SyntaxPosition = globalNextSyntaxPosition_
         Resource.Item(iCount).Index = iCount
         Resource.Item(iCount).SubCommandsCollection = InitializeFSUtilResourceCreateData() 'sub branch file
 
@@ -61,7 +61,7 @@ ResourceC:
 
         Resource.Item(iCount).Switch = "setautoreset"
 
-        Resource.Item(iCount).SyntaxPosition = globalSyntaxPositioN_
+        Resource.Item(iCount).SyntaxPosition = globalNextSyntaxPosition_
         Resource.Item(iCount).Index = iCount
         Resource.Item(iCount).SubCommandsCollection = InitializeFSUtilResourceSetAutoResetData() 'sub branch file
 
@@ -76,7 +76,7 @@ ResourceD:
 
         Resource.Item(iCount).Switch = "setavailable"
 
-        Resource.Item(iCount).SyntaxPosition = globalSyntaxPositioN_
+        Resource.Item(iCount).SyntaxPosition = globalNextSyntaxPosition_
         Resource.Item(iCount).Index = iCount
         Resource.Item(iCount).SubCommandsCollection = InitializeFSUtilResourceCreateData() 'sub branch file
 
@@ -91,7 +91,7 @@ ResourceE:
 
         Resource.Item(iCount).Switch = "setconsistent"
 
-        Resource.Item(iCount).SyntaxPosition = globalSyntaxPositioN_
+        Resource.Item(iCount).SyntaxPosition = globalNextSyntaxPosition_
         Resource.Item(iCount).Index = iCount
         Resource.Item(iCount).SubCommandsCollection = InitializeFSUtilResourceCreateData() 'sub branch file
 
@@ -106,7 +106,7 @@ ResourceF:
 
         Resource.Item(iCount).Switch = "setlog"
 
-        Resource.Item(iCount).SyntaxPosition = globalSyntaxPositioN_
+        Resource.Item(iCount).SyntaxPosition = globalNextSyntaxPosition_
         Resource.Item(iCount).Index = iCount
         ' InitializeFSUtilResourceSetLogData raises the level again and lowers it before
         ' returning. Its entries take n+2, and this function still sees n+1 afterwards.
@@ -123,7 +123,7 @@ RessourceG:
 
         Resource.Item(iCount).Switch = "start"
 
-        Resource.Item(iCount).SyntaxPosition = globalSyntaxPositioN_
+        Resource.Item(iCount).SyntaxPosition = globalNextSyntaxPosition_
         Resource.Item(iCount).Index = iCount
         Resource.Item(iCount).SubCommandsCollection = InitializeFSUtilResourceStartData() 'sub branch file
 
@@ -138,7 +138,7 @@ RessourceH:
 
         Resource.Item(iCount).Switch = "stop"
 
-        Resource.Item(iCount).SyntaxPosition = globalSyntaxPositioN_
+        Resource.Item(iCount).SyntaxPosition = globalNextSyntaxPosition_
         Resource.Item(iCount).Index = iCount
         Resource.Item(iCount).SubCommandsCollection = InitializeFSUtilResourceCreateData() 'sub branch file
 
@@ -150,7 +150,7 @@ ResourceHelp:
 
         Resource.Item(iCount).DisplayName = "Help"
 
-        Resource.Item(iCount).SyntaxPosition = globalSyntaxPositioN_
+        Resource.Item(iCount).SyntaxPosition = globalNextSyntaxPosition_
 
         Resource.Item(iCount).Switch = ""
 
@@ -164,7 +164,7 @@ ResourceHelp:
         Resource.Count = iCount + 1
 
         'synatx level decrement
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ - 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 1
 
         ' The decrement above must stay paired with the increment at the top, or every later
         ' builder would read a shifted level.

@@ -16,7 +16,7 @@ Module FSUtil_Resource_SetLog
 
 
         'synatx level increment
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ + 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ + 1
 
 
 ' These labels are only markers; nothing in this function jumps to them.
@@ -32,7 +32,7 @@ ResourceSeta:
 
         ResourceSetLog.Item(iCount).Switch = "growth"
 
-        ResourceSetLog.Item(iCount).SyntaxPosition = globalSyntaxPositioN_
+        ResourceSetLog.Item(iCount).SyntaxPosition = globalNextSyntaxPosition_
         ResourceSetLog.Item(iCount).Index = iCount
         ' Child builders run while globalSyntaxPositioN_ is raised, so anything they derive from
         ' it sits one level below this menu.
@@ -48,7 +48,7 @@ RessourceSetb:
 
         ResourceSetLog.Item(iCount).Switch = "maxextents"
 
-        ResourceSetLog.Item(iCount).SyntaxPosition = globalSyntaxPositioN_
+        ResourceSetLog.Item(iCount).SyntaxPosition = globalNextSyntaxPosition_
         ResourceSetLog.Item(iCount).Index = iCount
         ResourceSetLog.Item(iCount).SubCommandsCollection = InitializeFSUtilResourceSetLogMaxExtentsData() 'sub branch file
 
@@ -63,7 +63,7 @@ ResourceSetc:
 
         ResourceSetLog.Item(iCount).Switch = "minextents"
 
-        ResourceSetLog.Item(iCount).SyntaxPosition = globalSyntaxPositioN_
+        ResourceSetLog.Item(iCount).SyntaxPosition = globalNextSyntaxPosition_
         ResourceSetLog.Item(iCount).Index = iCount
         ResourceSetLog.Item(iCount).SubCommandsCollection = InitializeFSUtilResourceSetLogMaxExtentsData() 'sub branch file
 
@@ -78,7 +78,7 @@ ResourceSetd:
 
         ResourceSetLog.Item(iCount).Switch = "mode"
 
-        ResourceSetLog.Item(iCount).SyntaxPosition = globalSyntaxPositioN_
+        ResourceSetLog.Item(iCount).SyntaxPosition = globalNextSyntaxPosition_
         ResourceSetLog.Item(iCount).Index = iCount
         ResourceSetLog.Item(iCount).SubCommandsCollection = InitializeFSUtilResourceSetLogModeData() 'sub branch file
 
@@ -93,7 +93,7 @@ RessourceSeta:
 
         ResourceSetLog.Item(iCount).Switch = "rename"
 
-        ResourceSetLog.Item(iCount).SyntaxPosition = globalSyntaxPositioN_
+        ResourceSetLog.Item(iCount).SyntaxPosition = globalNextSyntaxPosition_
         ResourceSetLog.Item(iCount).Index = iCount
         ResourceSetLog.Item(iCount).SubCommandsCollection = InitializeFSUtilResourceCreateData() 'sub branch file
 
@@ -108,7 +108,7 @@ ResourceSetf:
 
         ResourceSetLog.Item(iCount).Switch = "shrink"
 
-        ResourceSetLog.Item(iCount).SyntaxPosition = globalSyntaxPositioN_
+        ResourceSetLog.Item(iCount).SyntaxPosition = globalNextSyntaxPosition_
         ResourceSetLog.Item(iCount).Index = iCount
         ResourceSetLog.Item(iCount).SubCommandsCollection = InitializeFSUtilResourceSetLogShrinkData() 'sub branch file
 
@@ -123,7 +123,7 @@ RessourceSetFSUtilb:
 
         ResourceSetLog.Item(iCount).Switch = "size"
 
-        ResourceSetLog.Item(iCount).SyntaxPosition = globalSyntaxPositioN_
+        ResourceSetLog.Item(iCount).SyntaxPosition = globalNextSyntaxPosition_
         ResourceSetLog.Item(iCount).Index = iCount
         ResourceSetLog.Item(iCount).SubCommandsCollection = InitializeFSUtilResourceSetLogMaxExtentsData() 'sub branch file
 
@@ -134,7 +134,7 @@ ResourceSetHelp:
 
         ResourceSetLog.Item(iCount).DisplayName = "Help"
 
-        ResourceSetLog.Item(iCount).SyntaxPosition = globalSyntaxPositioN_
+        ResourceSetLog.Item(iCount).SyntaxPosition = globalNextSyntaxPosition_
 
         ResourceSetLog.Item(iCount).Switch = ""
 
@@ -149,7 +149,7 @@ ResourceSetHelp:
         ResourceSetLog.Count = iCount + 1
 
         'synatx level decrement
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ - 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 1
 
         ' The level was lowered just above, so the caller sees globalSyntaxPositioN_ as it was on
         ' entry. An exception from a child builder would skip that decrement.

@@ -22,7 +22,7 @@ Module FSUtil_Resource_Start
         ' This reads globalSyntaxPositioN_ without changing it, so the caller must have raised it
         ' already. Each item takes the next level: with the global at 3, the paths get 4, 5 and 6,
         ' and Help gets 7.
-        iSyntaxLevel = globalSyntaxPositioN_
+        iSyntaxLevel = globalNextSyntaxPosition_
 
         iSyntaxLevel = iSyntaxLevel + 1
 
@@ -33,7 +33,7 @@ Module FSUtil_Resource_Start
         tmpMyCommandItem.Index = iCount
         tmpMyCommandItem.DisplayName = "RM root pathname"
         tmpMyCommandItem.Switch = ""
-        tmpMyCommandItem.InputControlType = InputControlTypeStruct.TextBox
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         ' Only the root path is marked required. The two log paths keep whatever IsRequired
         ' InitializeMyCommandItem gives.
@@ -53,7 +53,7 @@ Module FSUtil_Resource_Start
         tmpMyCommandItem.Index = iCount
         tmpMyCommandItem.DisplayName = "RM log pathname"
         tmpMyCommandItem.Switch = ""
-        tmpMyCommandItem.InputControlType = InputControlTypeStruct.TextBox
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         tmpMyCommandItem.AutoQuote = True
         tmpMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -68,7 +68,7 @@ Module FSUtil_Resource_Start
         tmpMyCommandItem.Index = iCount
         tmpMyCommandItem.DisplayName = "TM log pathname"
         tmpMyCommandItem.Switch = ""
-        tmpMyCommandItem.InputControlType = InputControlTypeStruct.TextBox
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         tmpMyCommandItem.AutoQuote = True
         tmpMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -29,7 +29,7 @@ Module FSUtil_Sparse_QueryFlag
         SparseQueryFlagUSN.Index = 0 'index
         SparseQueryFlagUSN.DisplayName = "File Name"
         SparseQueryFlagUSN.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        SparseQueryFlagUSN.InputControlType = InputControlTypeStruct.TextBox
+        SparseQueryFlagUSN.InputControlType = InputControlTypeEnum.TextBox
         SparseQueryFlagUSN.AutoQuote = True
         SparseQueryFlagUSN.IsRequired = True
         SparseQueryFlagUSN.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -30,7 +30,7 @@ Module FSUtil_Sparse_QueryRange
         SparseQueryRangeUSN.Index = 0 'index
         SparseQueryRangeUSN.DisplayName = "File Name"
         SparseQueryRangeUSN.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        SparseQueryRangeUSN.InputControlType = InputControlTypeStruct.TextBox
+        SparseQueryRangeUSN.InputControlType = InputControlTypeEnum.TextBox
         SparseQueryRangeUSN.AutoQuote = True
         SparseQueryRangeUSN.IsRequired = True
         SparseQueryRangeUSN.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

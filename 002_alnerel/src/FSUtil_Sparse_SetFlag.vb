@@ -29,7 +29,7 @@ Module FSUtil_Sparse_SetFlag
         SparseSetFlagUSN.Index = 0 'index
         SparseSetFlagUSN.DisplayName = "File Name"
         SparseSetFlagUSN.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        SparseSetFlagUSN.InputControlType = InputControlTypeStruct.TextBox
+        SparseSetFlagUSN.InputControlType = InputControlTypeEnum.TextBox
         SparseSetFlagUSN.AutoQuote = True
         SparseSetFlagUSN.IsRequired = True
         SparseSetFlagUSN.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

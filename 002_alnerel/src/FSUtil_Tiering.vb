@@ -21,7 +21,7 @@ Module FSUtil_Tiering_QueryFlags
         Dim iSyntaxLevel As Integer
 
         ' Each item takes the next level. With the global at 3, Volume takes 4 and Help takes 5.
-        iSyntaxLevel = globalSyntaxPositioN_
+        iSyntaxLevel = globalNextSyntaxPosition_
 
         iSyntaxLevel = iSyntaxLevel + 1
 
@@ -32,7 +32,7 @@ Module FSUtil_Tiering_QueryFlags
         tmpMyCommandItem.Index = iCount
         tmpMyCommandItem.DisplayName = "Volume"
         tmpMyCommandItem.Switch = ""
-        tmpMyCommandItem.InputControlType = InputControlTypeStruct.TextBox
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         ' The volume is required and auto-quoted, and it is chosen through a folder browse dialog.
         tmpMyCommandItem.IsRequired = True
@@ -99,7 +99,7 @@ Module FSUtil_Tiering_SetFlags
         Dim iSyntaxLevel As Integer
 
         ' The global level is read only; the caller must have raised it before building this list.
-        iSyntaxLevel = globalSyntaxPositioN_
+        iSyntaxLevel = globalNextSyntaxPosition_
 
         iSyntaxLevel = iSyntaxLevel + 1
 
@@ -110,7 +110,7 @@ Module FSUtil_Tiering_SetFlags
         tmpMyCommandItem.Index = iCount
         tmpMyCommandItem.DisplayName = "Volume"
         tmpMyCommandItem.Switch = ""
-        tmpMyCommandItem.InputControlType = InputControlTypeStruct.TextBox
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         tmpMyCommandItem.IsRequired = True
         tmpMyCommandItem.AutoQuote = True
@@ -127,7 +127,7 @@ Module FSUtil_Tiering_SetFlags
         ' Flags has no browse dialog; it is required text and is still auto-quoted.
         tmpMyCommandItem.DisplayName = "Flags"
         tmpMyCommandItem.Switch = ""
-        tmpMyCommandItem.InputControlType = InputControlTypeStruct.TextBox
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.IsRequired = True
         tmpMyCommandItem.AutoQuote = True
         tmpMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

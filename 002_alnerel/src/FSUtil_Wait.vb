@@ -23,7 +23,7 @@ Module FSUtil_ReparsePoint_Delete
         thisItem.Index = 0
         thisItem.DisplayName = "File Name"
         thisItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.AutoQuote = True
         thisItem.IsRequired = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -68,7 +68,7 @@ Module FSUtil_ReparsePoint_Query
         thisItem.Index = 0
         thisItem.DisplayName = "File Name"
         thisItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.AutoQuote = True
         thisItem.IsRequired = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -145,7 +145,7 @@ Module FSUtil_Resource_Create
         thisItem = Nothing
         Dim countr As Integer = -1
         ' Copy of the global; only the copy is incremented below.
-        Dim computedSyntaxPos As Integer = globalSyntaxPositioN_
+        Dim computedSyntaxPos As Integer = globalNextSyntaxPosition_
 
         thisItem = InitializeMyCommandItem()
         countr += 1
@@ -153,7 +153,7 @@ Module FSUtil_Resource_Create
         thisItem.Index = countr
         thisItem.DisplayName = "RM root pathname"
         thisItem.Switch = ""
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
@@ -204,14 +204,14 @@ Module FSUtil_Resource_SetAutoReset
 
         thisItem = Nothing
         Dim countr As Integer = -1
-        Dim computedSyntaxPos As Integer = globalSyntaxPositioN_
+        Dim computedSyntaxPos As Integer = globalNextSyntaxPosition_
 
         thisItem = InitializeMyCommandItem()
         countr += 1
         computedSyntaxPos += 1
         thisItem.Index = countr
         thisItem.DisplayName = "True / False"
-        thisItem.InputControlType = MyControlTypes.DropDOWN
+        thisItem.InputControlType = InputControlTypeEnum.ComboBox
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
         ' Runs before the entries are added; each entry's index argument comes from a later
@@ -231,7 +231,7 @@ Module FSUtil_Resource_SetAutoReset
         thisItem.Index = countr
         thisItem.DisplayName = "Default RM root pathname"
         thisItem.Switch = ""
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
@@ -279,7 +279,7 @@ Module FSUtil_Resource_SetLog_Growth
 
         thisItem = Nothing
         Dim countr As Integer = -1
-        Dim computedSyntaxPos As Integer = globalSyntaxPositioN_
+        Dim computedSyntaxPos As Integer = globalNextSyntaxPosition_
 
         thisItem = InitializeMyCommandItem()
         countr += 1
@@ -287,7 +287,7 @@ Module FSUtil_Resource_SetLog_Growth
         thisItem.Index = countr
         thisItem.DisplayName = "Number"
         thisItem.Switch = ""
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -301,7 +301,7 @@ Module FSUtil_Resource_SetLog_Growth
         thisItem.Index = countr
         ' Both the number and its unit are required; the unit sits one position after the number.
         thisItem.DisplayName = "Containers / Percent"
-        thisItem.InputControlType = MyControlTypes.DropDOWN
+        thisItem.InputControlType = InputControlTypeEnum.ComboBox
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
         ' This call must come before the two entries, as with the other drop-downs.
@@ -320,7 +320,7 @@ Module FSUtil_Resource_SetLog_Growth
         thisItem.Index = countr
         thisItem.DisplayName = "RM root pathname"
         thisItem.Switch = ""
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
@@ -367,7 +367,7 @@ Module FSUtil_Resource_SetLog_MaxExtents
 
         thisItem = Nothing
         Dim countr As Integer = -1
-        Dim computedSyntaxPos As Integer = globalSyntaxPositioN_
+        Dim computedSyntaxPos As Integer = globalNextSyntaxPosition_
 
         thisItem = InitializeMyCommandItem()
         countr += 1
@@ -375,7 +375,7 @@ Module FSUtil_Resource_SetLog_MaxExtents
         thisItem.Index = countr
         thisItem.DisplayName = "Number of containers"
         thisItem.Switch = ""
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -389,7 +389,7 @@ Module FSUtil_Resource_SetLog_MaxExtents
         thisItem.Index = countr
         thisItem.DisplayName = "RM root pathname"
         thisItem.Switch = ""
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
@@ -435,14 +435,14 @@ Module FSUtil_Resource_SetLog_Mode
 
         thisItem = Nothing
         Dim countr As Integer = -1
-        Dim computedSyntaxPos As Integer = globalSyntaxPositioN_
+        Dim computedSyntaxPos As Integer = globalNextSyntaxPosition_
 
         thisItem = InitializeMyCommandItem()
         countr += 1
         computedSyntaxPos += 1
         thisItem.Index = countr
         thisItem.DisplayName = "Mode"
-        thisItem.InputControlType = MyControlTypes.DropDOWN
+        thisItem.InputControlType = InputControlTypeEnum.ComboBox
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
         ' Same ordering rule as the other drop-downs: this call first, then the entries.
@@ -461,7 +461,7 @@ Module FSUtil_Resource_SetLog_Mode
         thisItem.Index = countr
         thisItem.DisplayName = "RM root pathname"
         thisItem.Switch = ""
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
@@ -508,7 +508,7 @@ Module FSUtil_Resource_SetLog_Shrink
 
         thisItem = Nothing
         Dim countr As Integer = -1
-        Dim computedSyntaxPos As Integer = globalSyntaxPositioN_
+        Dim computedSyntaxPos As Integer = globalNextSyntaxPosition_
 
         thisItem = InitializeMyCommandItem()
         countr += 1
@@ -516,7 +516,7 @@ Module FSUtil_Resource_SetLog_Shrink
         thisItem.Index = countr
         thisItem.DisplayName = "Percent"
         thisItem.Switch = ""
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -530,7 +530,7 @@ Module FSUtil_Resource_SetLog_Shrink
         thisItem.Index = countr
         thisItem.DisplayName = "RM root pathname"
         thisItem.Switch = ""
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         thisItem.IsRequired = True
         thisItem.AutoQuote = True

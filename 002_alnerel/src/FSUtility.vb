@@ -12,7 +12,7 @@ Function InitializeFSUtilityData() As MyCommandItemCollection
             ' The global stays raised for the whole build, so the child builders called below see
             ' the higher value. The matching decrement at the end must stay after the last child
             ' call, or the global grows by one on every call.
-            globalSyntaxPositioN_ += 1
+            globalNextSyntaxPosition_ += 1
             Dim i As Integer = -1
 
             i += 1
@@ -24,7 +24,7 @@ Function InitializeFSUtilityData() As MyCommandItemCollection
             ' Most entries use the fixed position 2. This one, Repair, Resource, Tiering and
             ' Transaction take the raised global instead, which equals 2 only when the global was
             ' 1 on entry.
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = InitializeFSUtil8dot3nameData()
 
@@ -108,7 +108,7 @@ Function InitializeFSUtilityData() As MyCommandItemCollection
             .Item(i).DisplayName = "Repair"
             .Item(i).Description = "Self healing management"
             .Item(i).Switch = "repair"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = InitializeFSUtilRepairData()
 
@@ -126,7 +126,7 @@ Function InitializeFSUtilityData() As MyCommandItemCollection
             .Item(i).DisplayName = "Resource"
             .Item(i).Description = "Transactional Resource Manager management"
             .Item(i).Switch = "resource"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = InitializeFSUtilResourceData()
 
@@ -144,7 +144,7 @@ Function InitializeFSUtilityData() As MyCommandItemCollection
             .Item(i).DisplayName = "Tiering"
             .Item(i).Description = "Storage tiering property management"
             .Item(i).Switch = "tiering"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = InitializeFSUtilTieringData()
 
@@ -153,7 +153,7 @@ Function InitializeFSUtilityData() As MyCommandItemCollection
             .Item(i).DisplayName = "Transaction"
             .Item(i).Description = "Transaction management"
             .Item(i).Switch = "transaction"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = InitializeFSUtilTransactionData()
 
@@ -179,7 +179,7 @@ Function InitializeFSUtilityData() As MyCommandItemCollection
             .Count = i + 1
             ' This restores the global to its entry value. An exception in a child builder above
             ' would skip this step.
-            globalSyntaxPositioN_ -= 1
+            globalNextSyntaxPosition_ -= 1
 
         End With
 

@@ -49,7 +49,7 @@ Module FileCompare   '< Control ID 49 >
             ' The later DependencyPolicies strings name "/b" literally. Changing this switch text
             ' means changing those strings too.
             MyItem.Index = Index : MyItem.DisplayName = "Perform Binary Comparison" : MyItem.Switch = "/b"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox
             MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
@@ -67,7 +67,7 @@ Module FileCompare   '< Control ID 49 >
             ' The policy text names the /b item by its switch. Its numeric parts are left as they
             ' stand.
             MyItem.DependencyPolicies = "/b^24~0"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox
             MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
@@ -80,7 +80,7 @@ Module FileCompare   '< Control ID 49 >
             Syntaxpos += 1
             MyItem.Index = Index : MyItem.DisplayName = "Ignore Case Of Letters" : MyItem.Switch = "/c"
             MyItem.DependencyPolicies = "/b^24~0"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox
             MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
@@ -93,7 +93,7 @@ Module FileCompare   '< Control ID 49 >
             Syntaxpos += 1
             MyItem.Index = Index : MyItem.DisplayName = "Compare Files As ASCII Text Files" : MyItem.Switch = "/l"
             MyItem.DependencyPolicies = "/b^24~0"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox
             MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
@@ -107,7 +107,7 @@ Module FileCompare   '< Control ID 49 >
             Syntaxpos += 1
             MyItem.Index = Index : MyItem.DisplayName = "Maximum Consecutive Mismatched Lines" : MyItem.Switch = "/lb"
             MyItem.DependencyPolicies = "/b^24~0"
-            MyItem.InputControlType = CommandItemInputControlType.TextBox
+            MyItem.InputControlType = InputControlTypeEnum.TextBox
             ' The typed value is joined to the switch text to give the /LBn form shown above, so a
             ' value of 100 yields /lb100.
             MyItem.ConcatenateTextValueToPrevText = True
@@ -124,7 +124,7 @@ Module FileCompare   '< Control ID 49 >
             MyItem.Index = Index : MyItem.DisplayName = "Display ASCII Comparison Line Numbers" : MyItem.Switch = "/n"
             ' This is the only policy here that names /l rather than /b.
             MyItem.DependencyPolicies = "/l^14~24"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox
             MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
@@ -137,7 +137,7 @@ Module FileCompare   '< Control ID 49 >
             Syntaxpos += 1
             MyItem.Index = Index : MyItem.DisplayName = "Dont Skip Files With Offline Attribute" : MyItem.Switch = "/offline"
             MyItem.DependencyPolicies = "/b^24~0"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox
             MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
@@ -150,7 +150,7 @@ Module FileCompare   '< Control ID 49 >
             Syntaxpos += 1
             MyItem.Index = Index : MyItem.DisplayName = "Dont Expand Tabs To Spaces" : MyItem.Switch = "/t"
             MyItem.DependencyPolicies = "/b^24~0"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox
             MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
@@ -163,7 +163,7 @@ Module FileCompare   '< Control ID 49 >
             Syntaxpos += 1
             MyItem.Index = Index : MyItem.DisplayName = "Compare Files As UNICODE Text Files" : MyItem.Switch = "/u"
             MyItem.DependencyPolicies = "/b^24~0"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox
             MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
@@ -176,7 +176,7 @@ Module FileCompare   '< Control ID 49 >
             Syntaxpos += 1
             MyItem.Index = Index : MyItem.DisplayName = "Compresse White Space For Comparison" : MyItem.Switch = "/w"
             MyItem.DependencyPolicies = "/b^24~0"
-            MyItem.InputControlType = CommandItemInputControlType.RadioButton
+            MyItem.InputControlType = InputControlTypeEnum.CheckBox
             MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
 
@@ -200,7 +200,7 @@ Module FileCompare   '< Control ID 49 >
             ' concatenation, a typed 5 gives /5, which is the "/n" form.
             MyItem.Index = Index : MyItem.DisplayName = "Consecutive Lines That Must Match After Mismatch" : MyItem.Switch = "/"
             MyItem.DependencyPolicies = "/b^24~0"
-            MyItem.InputControlType = CommandItemInputControlType.TextBox
+            MyItem.InputControlType = InputControlTypeEnum.TextBox
             MyItem.ConcatenateTextValueToPrevText = True
             MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos
@@ -216,7 +216,7 @@ Module FileCompare   '< Control ID 49 >
             ' required.
             MyItem.Index = Index : MyItem.DisplayName = "[drive1:][path1]filename 1" : MyItem.IsRequired = True
             MyItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-            MyItem.InputControlType = CommandItemInputControlType.TextBox
+            MyItem.InputControlType = InputControlTypeEnum.TextBox
             MyItem.AutoQuote = True
             ' Group 2 colour sets the file inputs apart from the group 1 switches.
             MyItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -231,7 +231,7 @@ Module FileCompare   '< Control ID 49 >
             Syntaxpos += 1
             MyItem.Index = Index : MyItem.DisplayName = "[drive2:][path2]filename 2" : MyItem.IsRequired = True
             MyItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-            MyItem.InputControlType = CommandItemInputControlType.TextBox
+            MyItem.InputControlType = InputControlTypeEnum.TextBox
             MyItem.AutoQuote = True
             MyItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             MyItem.SyntaxPosition = Syntaxpos

@@ -48,7 +48,7 @@ Module Format
         ' below, as in "/FS:NTFS". Renaming the switch or any value here means editing those
         ' strings too.
         FileSystem.Switch = "/FS:"
-        FileSystem.InputControlType = InputControlTypeEnum.DropDownList
+        FileSystem.InputControlType = InputControlTypeEnum.ComboBox
         ReDim FileSystem.ComboBoxItems.Item(5)
         FileSystem.ComboBoxItems.Count = 6
 
@@ -139,7 +139,7 @@ Module Format
         FormatUDFVersion.Index = 6
         FormatUDFVersion.DisplayName = "Format to UDF version"
         FormatUDFVersion.Switch = "/R:"
-        FormatUDFVersion.InputControlType = InputControlTypeEnum.DropDownList
+        FormatUDFVersion.InputControlType = InputControlTypeEnum.ComboBox
 
         ReDim FormatUDFVersion.ComboBoxItems.Item(6)
         FormatUDFVersion.ComboBoxItems.Count = 5
@@ -280,7 +280,7 @@ Module Format
         ShortFilenameSupport.Index = 14
         ShortFilenameSupport.DisplayName = "Short filename support"
         ShortFilenameSupport.Switch = "/S:"
-        ShortFilenameSupport.InputControlType = InputControlTypeEnum.DropDownList
+        ShortFilenameSupport.InputControlType = InputControlTypeEnum.ComboBox
         ReDim ShortFilenameSupport.ComboBoxItems.Item(14)
         ShortFilenameSupport.ComboBoxItems.Count = 2
 
@@ -303,7 +303,7 @@ Module Format
         EnableIntegrity.Index = 15
         EnableIntegrity.DisplayName = "Enable integrity"
         EnableIntegrity.Switch = "/I:"
-        EnableIntegrity.InputControlType = InputControlTypeEnum.DropDownList
+        EnableIntegrity.InputControlType = InputControlTypeEnum.ComboBox
         ReDim EnableIntegrity.ComboBoxItems.Item(15)
         EnableIntegrity.ComboBoxItems.Count = 2
         EnableIntegrity.ComboBoxItems.Item(0).DisplayName = "Enabled"

@@ -22,7 +22,7 @@ Module HealthChk
         Dim itemIndex As Integer = -1
         ' Positions continue after globalSyntaxPositioN_. If it is 2, the items get 3 and 4, and
         ' Help gets 5.
-        Dim itemSyntaxPositioN_ As Integer = globalSyntaxPositioN_
+        Dim itemSyntaxPositioN_ As Integer = globalNextSyntaxPosition_
 
         'Result Directory
         healthChkItem = InitializeMyCommandItem()
@@ -33,7 +33,7 @@ Module HealthChk
         healthChkItem.IsRequired = True
         ' Browse opens a folder picker, since the value is a directory.
         healthChkItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
-        healthChkItem.InputControlType = MyControlType.TextBox
+        healthChkItem.InputControlType = InputControlTypeEnum.TextBox
         healthChkItem.AutoQuote = True
         healthChkItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         healthChkItem.SyntaxPosition = itemSyntaxPositioN_
@@ -47,7 +47,7 @@ Module HealthChk
         healthChkItem.Index = itemIndex
         ' Unlike Result Directory, IsRequired is not set here.
         healthChkItem.DisplayName = "Target Computer"
-        healthChkItem.InputControlType = MyControlType.TextBox
+        healthChkItem.InputControlType = InputControlTypeEnum.TextBox
         healthChkItem.AutoQuote = True
         healthChkItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         healthChkItem.SyntaxPosition = itemSyntaxPositioN_

@@ -28,7 +28,7 @@ Module IOLogSum
         Dim itemIndex As Integer = -1
         ' Positions start after globalSyntaxPositioN_, so Sort Order is globalSyntaxPositioN_ + 1
         ' and comes before the data file in the command.
-        Dim itemSyntaxPositioN_ As Integer = globalSyntaxPositioN_
+        Dim itemSyntaxPositioN_ As Integer = globalNextSyntaxPosition_
 
         'Sort Order
         iologsumItem = InitializeMyCommandItem()
@@ -39,7 +39,7 @@ Module IOLogSum
         ' With ConcatenateTextValueToPrevText the entry is appended without a space, e.g.
         ' "-sort=seqnum".
         iologsumItem.Switch = "-sort="
-        iologsumItem.InputControlType = MyControlType.ComboBox
+        iologsumItem.InputControlType = InputControlTypeEnum.ComboBox
         ' ReDim Item(7) gives eight entries, 0 to 7. Count must stay 8 to match.
         ReDim iologsumItem.ComboBoxItems.Item(7)
         iologsumItem.ComboBoxItems.Count = 8
@@ -75,7 +75,7 @@ Module IOLogSum
         iologsumItem.IsRequired = True
         ' Browse opens a file-open dialog for picking the data file.
         iologsumItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        iologsumItem.InputControlType = MyControlType.TextBox
+        iologsumItem.InputControlType = InputControlTypeEnum.TextBox
         iologsumItem.AutoQuote = True
         iologsumItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         iologsumItem.SyntaxPosition = itemSyntaxPositioN_

@@ -32,7 +32,7 @@ Module ICACLS
         ' combo. directory is tied to /restore only, and File Name to the other nine operations,
         ' so each operation has exactly one target path entry.
         newItem.DependencyPolicies = "/restore^1~2"
-        newItem.InputControlType = InputControlTypeStruct.Textbox
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.BrowseDialogType = BrowseDialogTypeStruct.Folder ' needed to show dir dialog, instead of file.. and extensions data
         newItem.IsRequired = True
         newItem.AutoQuote = True
@@ -53,7 +53,7 @@ Module ICACLS
         newItem.Switch = "/substitute"
         ' Same tie as directory, so this checkbox goes only with /restore.
         newItem.DependencyPolicies = "/restore^1~2"
-        newItem.InputControlType = InputControlTypeStruct.CheckBox
+        newItem.InputControlType = InputControlTypeEnum.CheckBox
         newItem.AutoQuote = True
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         newItem.SyntaxPosition = syntaxPosition
@@ -67,7 +67,7 @@ Module ICACLS
         ' Tied to the /substitute checkbox just above rather than to an Operation choice. A
         ' dependency entry may name any switch value in this list.
         newItem.DependencyPolicies = "/substitute^1~2"
-        newItem.InputControlType = InputControlTypeStruct.Textbox
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.IsRequired = True ' needed
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         newItem.SyntaxPosition = syntaxPosition
@@ -80,7 +80,7 @@ Module ICACLS
         newItem.DisplayName = "File Name"
         ' Lists every Operation value except /restore, which uses directory instead.
         newItem.DependencyPolicies = "/remove^1~2,/setintegritylevel^1~2,/deny^1~2,/grant^1~2,/save^1~2,/reset^1~2,/verify^1~2,/findsid^1~2,/setowner^1~2"
-        newItem.InputControlType = InputControlTypeStruct.Textbox
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen ' needed to show open file dialog, instead of file.. and extensions data
         newItem.IsRequired = True
         newItem.AutoQuote = True
@@ -97,7 +97,7 @@ Module ICACLS
         ' ForceTextValueColorToSwitchColor.
         newItem.DisplayName = "Operation"
         newItem.ForceTextValueColorToSwitchColor = True
-        newItem.InputControlType = InputControlTypeStruct.Combobox
+        newItem.InputControlType = InputControlTypeEnum.ComboBox
         newItem.IsRequired = True
 
         IncrementComboIndex(True, True)
@@ -126,7 +126,7 @@ Module ICACLS
         newItem.DisplayName = "replace any previouly granted explicit permissions"
         newItem.Switch = ":r"    '! we don't want to send the display name to the cmd line, we want the value : 'newItem.ValueToAppend = mValue'
         newItem.DependencyPolicies = "/grant^1~2"
-        newItem.InputControlType = InputControlTypeStruct.CheckBox
+        newItem.InputControlType = InputControlTypeEnum.CheckBox
         newItem.AutoQuote = True
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         newItem.SyntaxPosition = syntaxPosition
@@ -140,7 +140,7 @@ Module ICACLS
         newItem.DisplayName = "SID:permission"
         ' One entry serves both /deny and /grant, since both take SID:permission text.
         newItem.DependencyPolicies = "/deny^1~2,/grant^1~2"
-        newItem.InputControlType = InputControlTypeStruct.Textbox
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.IsRequired = True
         newItem.AutoQuote = True
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -154,7 +154,7 @@ Module ICACLS
         newItem.DisplayName = "CI / OI"
         newItem.DependencyPolicies = "/setintegritylevel^1~2"
         newItem.ForceTextValueColorToSwitchColor = True
-        newItem.InputControlType = InputControlTypeStruct.Combobox
+        newItem.InputControlType = InputControlTypeEnum.ComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(newItem.ComboBoxItems, "CI", "(ci)", IncrementComboIndex())
         SetComboBoxData(newItem.ComboBoxItems, "OI", "(oi)", IncrementComboIndex())
@@ -174,7 +174,7 @@ Module ICACLS
         newItem.Index = itemIndex
         newItem.DisplayName = "Level : policy"
         newItem.DependencyPolicies = "/setintegritylevel^1~2"
-        newItem.InputControlType = InputControlTypeStruct.Textbox
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.IsRequired = True
         newItem.AutoQuote = True
 
@@ -189,7 +189,7 @@ Module ICACLS
         newItem.DisplayName = "remove granted / denied rights to SID"
         newItem.DependencyPolicies = "/remove^1~2"
         newItem.ForceTextValueColorToSwitchColor = True
-        newItem.InputControlType = InputControlTypeStruct.Combobox
+        newItem.InputControlType = InputControlTypeEnum.ComboBox
 
         IncrementComboIndex(True, True)
         SetComboBoxData(newItem.ComboBoxItems, "remove all occurrences of granted rights to the SID", ":g", IncrementComboIndex())
@@ -210,7 +210,7 @@ Module ICACLS
         newItem.DisplayName = "SID"
         ' One SID entry serves both /remove and /findsid.
         newItem.DependencyPolicies = "/remove^1~2,/findsid^1~2"
-        newItem.InputControlType = InputControlTypeStruct.Textbox
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         newItem.IsRequired = True
         newItem.AutoQuote = True
@@ -224,7 +224,7 @@ Module ICACLS
         newItem.DisplayName = "ACL file"
         ' One entry covers /save and /restore, and it uses the save dialog for both.
         newItem.DependencyPolicies = "/save^1~2,/restore^1~2"
-        newItem.InputControlType = InputControlTypeStruct.Textbox
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave ' needed to show savefile dialog, instead of file.. and extensions data
         newItem.IsRequired = True
         newItem.AutoQuote = True
@@ -237,7 +237,7 @@ Module ICACLS
         newItem.Index = itemIndex
         newItem.DisplayName = "user name"
         newItem.DependencyPolicies = "/setowner^1~2"
-        newItem.InputControlType = InputControlTypeStruct.Textbox
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         newItem.IsRequired = True
         newItem.AutoQuote = True
@@ -253,7 +253,7 @@ Module ICACLS
         ' Every Operation value except /restore.
         newItem.DependencyPolicies = "/setintegritylevel^1~2,/grant^1~2,/deny^1~2,/setowner^1~2,/remove^1~2,/reset^1~2,/verify^1~2,/findsid^1~2,/save^1~2"
 
-        newItem.InputControlType = InputControlTypeStruct.CheckBox
+        newItem.InputControlType = InputControlTypeEnum.CheckBox
         newItem.AutoQuote = True
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         newItem.SyntaxPosition = syntaxPosition
@@ -268,7 +268,7 @@ Module ICACLS
         ' All ten Operation values, /restore included. /l and /q below use the same list.
         newItem.DependencyPolicies = "/setintegritylevel^1~2,/grant^1~2,/deny^1~2,/setowner^1~2,/remove^1~2,/reset^1~2,/verify^1~2,/findsid^1~2,/save^1~2,/save^1~2,/restore^1~2"
 
-        newItem.InputControlType = InputControlTypeStruct.CheckBox
+        newItem.InputControlType = InputControlTypeEnum.CheckBox
         newItem.AutoQuote = True
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         newItem.SyntaxPosition = syntaxPosition
@@ -282,7 +282,7 @@ Module ICACLS
         newItem.Switch = "/l"    '! we don't want to send the display name to the cmd line, we want the value : 'newItem.ValueToAppend = mValue'
         newItem.DependencyPolicies = "/setintegritylevel^1~2,/grant^1~2,/deny^1~2,/setowner^1~2,/remove^1~2,/reset^1~2,/verify^1~2,/findsid^1~2,/save^1~2,/save^1~2,/restore^1~2"
 
-        newItem.InputControlType = InputControlTypeStruct.CheckBox
+        newItem.InputControlType = InputControlTypeEnum.CheckBox
         newItem.AutoQuote = True
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         newItem.SyntaxPosition = syntaxPosition
@@ -296,7 +296,7 @@ Module ICACLS
         newItem.Switch = "/q"    '! we don't want to send the display name to the cmd line, we want the value : 'newItem.ValueToAppend = mValue'
         newItem.DependencyPolicies = "/setintegritylevel^1~2,/grant^1~2,/deny^1~2,/setowner^1~2,/remove^1~2,/reset^1~2,/verify^1~2,/findsid^1~2,/save^1~2,/save^1~2,/restore^1~2"
 
-        newItem.InputControlType = InputControlTypeStruct.CheckBox
+        newItem.InputControlType = InputControlTypeEnum.CheckBox
         newItem.AutoQuote = True
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         newItem.SyntaxPosition = syntaxPosition

@@ -13,13 +13,13 @@ Module Initialize_DFSUtil_Cache_Data
 
         ' The nested builders called below run with this raised depth, so their entries sit one
         ' position further on.
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
 
         index += 1
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Domain"
         result.Item(index).Description = "View/Flush the Domain cache"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "domain"
         result.Item(index).Index = index
         result.Item(index).SubCommandsCollection = _
@@ -29,7 +29,7 @@ Module Initialize_DFSUtil_Cache_Data
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Referral"
         result.Item(index).Description = "View/Flush the Referral cache"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "referral"
         result.Item(index).Index = index
         result.Item(index).SubCommandsCollection = _
@@ -39,7 +39,7 @@ Module Initialize_DFSUtil_Cache_Data
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Provider"
         result.Item(index).Description = "View/Flush the Provider cache"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "provider"
         result.Item(index).Index = index
         result.Item(index).SubCommandsCollection = _
@@ -48,7 +48,7 @@ Module Initialize_DFSUtil_Cache_Data
         index += 1
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Help"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "/?"
         result.Item(index).ExecuteOnDBLClick = True
         result.Item(index).Index = index
@@ -57,7 +57,7 @@ Module Initialize_DFSUtil_Cache_Data
         result.Count = index + 1
 
         ' Restores the caller's depth. Keep this after the last nested call.
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
         Return result
     End Function
 End Module

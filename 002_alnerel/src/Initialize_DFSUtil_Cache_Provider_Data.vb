@@ -11,13 +11,13 @@ Module Initialize_DFSUtil_Cache_Provider_Data
 
         Dim index As Integer = -1
 
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
 
         index += 1
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "View"
         result.Item(index).Description = "View the Provider cache"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         ' View differs from Flush only by its empty Switch and its text.
         result.Item(index).Switch = ""
         result.Item(index).Index = index
@@ -27,7 +27,7 @@ Module Initialize_DFSUtil_Cache_Provider_Data
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Flush"
         result.Item(index).Description = "Flush the Provider cache"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "flush"
         result.Item(index).Index = index
         result.Item(index).ExecuteOnDBLClick = True
@@ -35,7 +35,7 @@ Module Initialize_DFSUtil_Cache_Provider_Data
         index += 1
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Help"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "/?"
         result.Item(index).ExecuteOnDBLClick = True
         result.Item(index).Index = index
@@ -44,7 +44,7 @@ Module Initialize_DFSUtil_Cache_Provider_Data
         result.Count = index + 1
 
         ' Restores the depth the caller had before this level was built.
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
         Return result
     End Function
 

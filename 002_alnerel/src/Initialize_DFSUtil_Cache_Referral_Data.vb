@@ -11,13 +11,13 @@ Module Initialize_DFSUtil_Cache_Referral_Data
 
         Dim index As Integer = -1
 
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
 
         index += 1
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "View"
         result.Item(index).Description = "View the Referral cache"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = ""
         result.Item(index).Index = index
         result.Item(index).ExecuteOnDBLClick = True
@@ -30,7 +30,7 @@ Module Initialize_DFSUtil_Cache_Referral_Data
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Flush"
         result.Item(index).Description = "Flush the Referral cache"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "flush"
         result.Item(index).Index = index
         result.Item(index).ExecuteOnDBLClick = True
@@ -38,7 +38,7 @@ Module Initialize_DFSUtil_Cache_Referral_Data
         index += 1
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Help"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "/?"
         result.Item(index).ExecuteOnDBLClick = True
         result.Item(index).Index = index
@@ -47,7 +47,7 @@ Module Initialize_DFSUtil_Cache_Referral_Data
         result.Count = index + 1
 
         ' Restores the caller's depth. Keep this after the nested call above.
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
         Return result
     End Function
 End Module

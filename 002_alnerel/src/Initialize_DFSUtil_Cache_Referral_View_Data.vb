@@ -17,7 +17,7 @@ Module Initialize_DFSUtil_Cache_Referral_View_Data
 
             ' The local copy gives each field its own position: with the counter at 4, Level gets
             ' 5 and Help gets 6.
-            Dim syntaxPosition As Integer = globalSyntaxPositioN_
+            Dim syntaxPosition As Integer = globalNextSyntaxPosition_
 
             tmpCommandItem = InitializeMyCommandItem()
             index += 1
@@ -26,7 +26,7 @@ Module Initialize_DFSUtil_Cache_Referral_View_Data
             ' Level is not marked required, unlike the fields of other end-of-branch levels.
             tmpCommandItem.DisplayName = "Level"
             tmpCommandItem.InputControlType = _
-                InputControlTypes.cTextBoxInputControl
+                InputControlTypeEnum.TextBox
             tmpCommandItem.AutoQuote = True
             tmpCommandItem.PermanentBgColor = _
                 globalItemGroup_1_BackgroundColoR_

@@ -13,13 +13,13 @@ Module Initialize_DFSUtil_Client_Data
 
         ' The three nested builders below run with this raised depth, so their entries sit one
         ' position after this level.
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
 
         index += 1
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Registry"
         result.Item(index).Description = "Set/Reset/View registry keys"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "registry"
         result.Item(index).Index = index
         result.Item(index).SubCommandsCollection = _
@@ -29,7 +29,7 @@ Module Initialize_DFSUtil_Client_Data
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Site Information"
         result.Item(index).Description = "View the Site information"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "siteinfo"
         result.Item(index).Index = index
         result.Item(index).SubCommandsCollection = _
@@ -39,7 +39,7 @@ Module Initialize_DFSUtil_Client_Data
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Property"
         result.Item(index).Description = "Display or modify local machine's cache information"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "property"
         result.Item(index).Index = index
         result.Item(index).SubCommandsCollection = _
@@ -48,7 +48,7 @@ Module Initialize_DFSUtil_Client_Data
         index += 1
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Help"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "/?"
         result.Item(index).ExecuteOnDBLClick = True
         result.Item(index).Index = index
@@ -57,7 +57,7 @@ Module Initialize_DFSUtil_Client_Data
         result.Count = index + 1
 
         ' Restores the caller's depth. Keep this after the last nested call.
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
         Return result
     End Function
 

@@ -11,13 +11,13 @@ Module Initialize_DFSUtil_Client_Property_Data
         Dim index As Integer = -1
 
         ' The State sub-collection is built under this raised depth.
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
 
         index += 1
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "State"
         result.Item(index).Description = "Set/View state of a target for the dfs namespace or link"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "state"
         result.Item(index).Index = index
         result.Item(index).SubCommandsCollection = _
@@ -26,7 +26,7 @@ Module Initialize_DFSUtil_Client_Property_Data
         index += 1
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Help"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "/?"
         result.Item(index).ExecuteOnDBLClick = True
         result.Item(index).Index = index
@@ -35,7 +35,7 @@ Module Initialize_DFSUtil_Client_Property_Data
         result.Count = index + 1
 
         ' Restores the caller's depth after the nested State build.
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
         Return result
     End Function
 

@@ -17,7 +17,7 @@ Module Initialize_DFSUtil_Client_Property_State_Active_Data
 
             ' The counter is left unchanged, and the local copy numbers the fields in a row: at
             ' counter 4, DFS Path is 5, the target share is 6 and Help is 7.
-            Dim syntaxPosition As Integer = globalSyntaxPositioN_
+            Dim syntaxPosition As Integer = globalNextSyntaxPosition_
 
             tmpCommandItem = InitializeMyCommandItem()
             index += 1
@@ -25,7 +25,7 @@ Module Initialize_DFSUtil_Client_Property_State_Active_Data
             tmpCommandItem.Index = index
             tmpCommandItem.DisplayName = "DFS Path"
             tmpCommandItem.InputControlType = _
-                InputControlTypes.cTextBoxInputControl
+                InputControlTypeEnum.TextBox
             ' DFS Path comes before the target share, and their positions follow that order.
             tmpCommandItem.IsRequired = True
             tmpCommandItem.AutoQuote = True
@@ -44,7 +44,7 @@ Module Initialize_DFSUtil_Client_Property_State_Active_Data
             ' here.
             tmpCommandItem.DisplayName = "Target Server and Share (\\server\share)"
             tmpCommandItem.InputControlType = _
-                InputControlTypes.cTextBoxInputControl
+                InputControlTypeEnum.TextBox
             tmpCommandItem.IsRequired = True
             tmpCommandItem.AutoQuote = True
             tmpCommandItem.PermanentBgColor = _

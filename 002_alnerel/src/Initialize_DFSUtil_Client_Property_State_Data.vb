@@ -10,13 +10,13 @@ Module Initialize_DFSUtil_Client_Property_State_Data
 
         Dim index As Integer = -1
 
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
 
         index += 1
         ReDim Preserve result.Item(index)
         ' Display sets neither Switch nor Description, unlike Active.
         result.Item(index).DisplayName = "Display"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Index = index
         result.Item(index).SubCommandsCollection = _
             InitializeDFSUtilClientPropertyStateDisplayData()
@@ -27,7 +27,7 @@ Module Initialize_DFSUtil_Client_Property_State_Data
         result.Item(index).Description = _
             "Set active target for the dfs namespace or link"
         result.Item(index).SyntaxPosition = _
-            globalSyntaxPositioN_
+            globalNextSyntaxPosition_
         result.Item(index).Switch = "active"
         result.Item(index).Index = index
         ' Active's fields are built while the depth is raised, so they start one position after
@@ -38,7 +38,7 @@ Module Initialize_DFSUtil_Client_Property_State_Data
         index += 1
         ReDim Preserve result.Item(index)
         result.Item(index).DisplayName = "Help"
-        result.Item(index).SyntaxPosition = globalSyntaxPositioN_
+        result.Item(index).SyntaxPosition = globalNextSyntaxPosition_
         result.Item(index).Switch = "/?"
         result.Item(index).ExecuteOnDBLClick = True
         result.Item(index).Index = index
@@ -47,7 +47,7 @@ Module Initialize_DFSUtil_Client_Property_State_Data
         result.Count = index + 1
 
         ' Restores the caller's depth. Keep this after both nested calls.
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
         Return result
     End Function
 

@@ -8,7 +8,7 @@ Module Initialize_DFSUtil_Client_Registry_DFS_DC_Name_Delay_Data
 		
 		' Children below are built one level deeper. This level is restored before the return, so
 		' the increment and decrement must stay paired.
-		globalSyntaxPositioN_ += 1
+		globalNextSyntaxPosition_ += 1
 		
 		'Display Sub Parent
 		i += 1
@@ -16,7 +16,7 @@ Module Initialize_DFSUtil_Client_Registry_DFS_DC_Name_Delay_Data
 		With mc.Item(i)
 			.DisplayName = "Display"
 			.Description = "Display the registry key DfsDcNameDelay on a client"
-			.SyntaxPosition = globalSyntaxPositioN_
+			.SyntaxPosition = globalNextSyntaxPosition_
 			.Index = i
 			' Each branch gets its own collection from a fresh builder call, so the Display, Set
 			' and Reset entries never share one object.
@@ -29,7 +29,7 @@ Module Initialize_DFSUtil_Client_Registry_DFS_DC_Name_Delay_Data
 		With mc.Item(i)
 			.DisplayName = "Set"
 			.Description = "Set the DfsDcNameDelay key"
-			.SyntaxPosition = globalSyntaxPositioN_
+			.SyntaxPosition = globalNextSyntaxPosition_
 			.Switch = "set"
 			.Index = i
 			.SubCommandsCollection = InitializeDFSUtilClientRegistryPCTimeoutDisplayData()
@@ -41,7 +41,7 @@ Module Initialize_DFSUtil_Client_Registry_DFS_DC_Name_Delay_Data
 		With mc.Item(i)
 			.DisplayName = "Reset"
 			.Description = "Reset the DfsDcNameDelay key"
-			.SyntaxPosition = globalSyntaxPositioN_
+			.SyntaxPosition = globalNextSyntaxPosition_
 			.Switch = "reset"
 			.Index = i
 			.SubCommandsCollection = InitializeDFSUtilClientRegistryPCTimeoutDisplayData()
@@ -53,7 +53,7 @@ Module Initialize_DFSUtil_Client_Registry_DFS_DC_Name_Delay_Data
 		ReDim Preserve mc.Item(i)
 		With mc.Item(i)
 			.DisplayName = "Help"
-			.SyntaxPosition = globalSyntaxPositioN_
+			.SyntaxPosition = globalNextSyntaxPosition_
 			.Switch = "/?"
 			.ExecuteOnDBLClick = True
 			.Index = i
@@ -62,7 +62,7 @@ Module Initialize_DFSUtil_Client_Registry_DFS_DC_Name_Delay_Data
 		mc.Count = i + 1
 		
 		
-		globalSyntaxPositioN_ -= 1
+		globalNextSyntaxPosition_ -= 1
 		Return mc
 	End Function
 	

@@ -8,7 +8,7 @@ Module Initialize_DFSUtil_Client_Registry_Data
 		
 		' Raised once for the whole menu, so the PC Timeout, DC Name Delay and Help entries share
 		' one position. Their builders nest one level deeper again.
-		globalSyntaxPositioN_ += 1
+		globalNextSyntaxPosition_ += 1
 		
 		'PC Timeout Sub Parent
 		i += 1
@@ -17,7 +17,7 @@ Module Initialize_DFSUtil_Client_Registry_Data
 			.DisplayName = "PC Timeout"
 			.FullName = "Provider Cache Timeout"
 			.Description = "Set/View the Provider Cache Timeout In Minutes key"
-			.SyntaxPosition = globalSyntaxPositioN_
+			.SyntaxPosition = globalNextSyntaxPosition_
 			.Switch = "providercachetimeout"
 			.Index = i
 			.SubCommandsCollection = InitializeDFSUtilClientRegistryPCTimeoutData()
@@ -30,7 +30,7 @@ Module Initialize_DFSUtil_Client_Registry_Data
 			.DisplayName = "DC Name Delay"
 			.FullName = "DFS DC Name Delay"
 			.Description = "Set/Reset/View the DFS DC Name Delay key"
-			.SyntaxPosition = globalSyntaxPositioN_
+			.SyntaxPosition = globalNextSyntaxPosition_
 			.Switch = "dfsdcnamedelay"
 			.Index = i
 			.SubCommandsCollection = InitializeDFSUtilClientRegistryDFSDCNameDelayData()
@@ -41,7 +41,7 @@ Module Initialize_DFSUtil_Client_Registry_Data
 		ReDim Preserve mc.Item(i)
 		With mc.Item(i)
 			.DisplayName = "Help"
-			.SyntaxPosition = globalSyntaxPositioN_
+			.SyntaxPosition = globalNextSyntaxPosition_
 			.Switch = "/?"
 			.ExecuteOnDBLClick = True
 			.Index = i
@@ -51,7 +51,7 @@ Module Initialize_DFSUtil_Client_Registry_Data
 		
 		
 		' Must mirror the increment above before returning.
-		globalSyntaxPositioN_ -= 1
+		globalNextSyntaxPosition_ -= 1
 		Return mc
 	End Function
 	

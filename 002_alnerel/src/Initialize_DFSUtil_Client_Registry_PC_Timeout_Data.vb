@@ -8,7 +8,7 @@ Module Initialize_DFSUtil_Client_Registry_PC_Timeout_Data
 		
 		' Parent menus raise the shared syntax position by one while building children, so any
 		' sub-collection built below starts from this deeper level.
-		globalSyntaxPositioN_ += 1
+		globalNextSyntaxPosition_ += 1
 		
 		'Display Sub Parent
 		i += 1
@@ -16,7 +16,7 @@ Module Initialize_DFSUtil_Client_Registry_PC_Timeout_Data
 		With mc.Item(i)
 			.DisplayName = "Display"
 			.Description = "View the Provider Cache Timeout In Minutes key"
-			.SyntaxPosition = globalSyntaxPositioN_
+			.SyntaxPosition = globalNextSyntaxPosition_
 			.Index = i
 			.SubCommandsCollection = InitializeDFSUtilClientRegistryPCTimeoutDisplayData()
 		End With
@@ -27,7 +27,7 @@ Module Initialize_DFSUtil_Client_Registry_PC_Timeout_Data
 		With mc.Item(i)
 			.DisplayName = "Set"
 			.Description = "Set the ProviderCacheTimeoutInMinutes key"
-			.SyntaxPosition = globalSyntaxPositioN_
+			.SyntaxPosition = globalNextSyntaxPosition_
 			.Switch = "set"
 			.Index = i
 			.SubCommandsCollection = InitializeDFSUtilClientRegistryPCTimeoutSetData()
@@ -39,7 +39,7 @@ Module Initialize_DFSUtil_Client_Registry_PC_Timeout_Data
 		ReDim Preserve mc.Item(i)
 		With mc.Item(i)
 			.DisplayName = "Help"
-			.SyntaxPosition = globalSyntaxPositioN_
+			.SyntaxPosition = globalNextSyntaxPosition_
 			.Switch = "/?"
 			.ExecuteOnDBLClick = True
 			.Index = i
@@ -49,7 +49,7 @@ Module Initialize_DFSUtil_Client_Registry_PC_Timeout_Data
 		
 		' Restore the level before returning. Every increment above must be matched here, or menus
 		' built later inherit a wrong position.
-		globalSyntaxPositioN_ -= 1
+		globalNextSyntaxPosition_ -= 1
 		Return mc
 	End Function
 	

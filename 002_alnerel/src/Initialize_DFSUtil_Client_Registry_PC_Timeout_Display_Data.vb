@@ -12,7 +12,7 @@ Module Initialize_DFSUtil_Client_Registry_PC_Timeout_Display_Data
 		Dim subMcItem As MyCommandItem
 		subMcItem = New MyCommandItem
 		Dim i As Integer = -1
-		Dim currentSyntaxPosition As Integer = globalSyntaxPositioN_
+		Dim currentSyntaxPosition As Integer = globalNextSyntaxPosition_
 		''InputControl ClientName
 		subMcItem = InitializeMyCommandItem()
 		i += 1

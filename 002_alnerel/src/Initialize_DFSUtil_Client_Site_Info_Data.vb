@@ -12,7 +12,7 @@ Module Initialize_DFSUtil_Client_Site_Info_Data
 		Dim subMcItem As MyCommandItem
 		subMcItem = New MyCommandItem
 		Dim i As Integer = -1
-		Dim currentSyntaxPosition As Integer = globalSyntaxPositioN_
+		Dim currentSyntaxPosition As Integer = globalNextSyntaxPosition_
 		''InputControl Machine Name/IP Address
 		subMcItem = InitializeMyCommandItem()
 		i += 1

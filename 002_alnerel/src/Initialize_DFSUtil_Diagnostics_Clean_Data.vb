@@ -12,7 +12,7 @@ Module Initialize_DFSUtil_Diagnostics_Clean_Data
 		Dim subMcItem As MyCommandItem
 		subMcItem = New MyCommandItem
 		Dim i As Integer = -1
-		Dim currentSyntaxPosition As Integer = globalSyntaxPositioN_
+		Dim currentSyntaxPosition As Integer = globalNextSyntaxPosition_
 		''InputControl Share
 		subMcItem = InitializeMyCommandItem()
 		i += 1

@@ -8,7 +8,7 @@ Module Initialize_DFSUtil_Diagnostics_Data
 		
 		' All four commands and Help sit at this same syntax position.
 		' ExtractDataOfSelectedItemOnly is True here, unlike the leaf collections.
-		globalSyntaxPositioN_ += 1
+		globalNextSyntaxPosition_ += 1
 		
 		'UnMap Dom Rt Sub Parent
 		i += 1
@@ -17,7 +17,7 @@ Module Initialize_DFSUtil_Diagnostics_Data
 			.DisplayName = "UnMap Dom Rt"
 			.FullName = "Unmap Domain Root"
 			.Description = "Delete obsolete references to a domain-based root target"
-			.SyntaxPosition = globalSyntaxPositioN_
+			.SyntaxPosition = globalNextSyntaxPosition_
 			.Switch = "unmapdomroot"
 			.Index = i
 			' Child builders run while the position is raised, so their items are numbered from
@@ -31,7 +31,7 @@ Module Initialize_DFSUtil_Diagnostics_Data
 		With mc.Item(i)
 			.DisplayName = "Clean"
 			.Description = "Remove a reference to an obsolete root from host machine"
-			.SyntaxPosition = globalSyntaxPositioN_
+			.SyntaxPosition = globalNextSyntaxPosition_
 			.Switch = "clean"
 			.Index = i
 			.SubCommandsCollection = InitializeDFSUtilDiagnosticsCleanData()
@@ -43,7 +43,7 @@ Module Initialize_DFSUtil_Diagnostics_Data
 		With mc.Item(i)
 			.DisplayName = "View DFS Dirs"
 			.Description = "List/Remove all DFS reparse directories in a volume"
-			.SyntaxPosition = globalSyntaxPositioN_
+			.SyntaxPosition = globalNextSyntaxPosition_
 			.Switch = "viewdfsdirs"
 			.Index = i
 			.SubCommandsCollection = InitializeDFSUtilDiagnosticsViewDFSDirsData()
@@ -55,7 +55,7 @@ Module Initialize_DFSUtil_Diagnostics_Data
 		With mc.Item(i)
 			.DisplayName = "View DFS Path"
 			.Description = "Resolve a DfsPath to a destination UNC path"
-			.SyntaxPosition = globalSyntaxPositioN_
+			.SyntaxPosition = globalNextSyntaxPosition_
 			.Switch = "viewdfspath"
 			.Index = i
 			.SubCommandsCollection = InitializeDFSUtilDiagnosticsViewDFSPathData()
@@ -66,7 +66,7 @@ Module Initialize_DFSUtil_Diagnostics_Data
 		ReDim Preserve mc.Item(i)
 		With mc.Item(i)
 			.DisplayName = "Help"
-			.SyntaxPosition = globalSyntaxPositioN_
+			.SyntaxPosition = globalNextSyntaxPosition_
 			.Switch = "/?"
 			.ExecuteOnDBLClick = True
 			.Index = i
@@ -77,7 +77,7 @@ Module Initialize_DFSUtil_Diagnostics_Data
 		
 		' Restores the caller's level. Any other return path added above would need the same
 		' decrement.
-		globalSyntaxPositioN_ -= 1
+		globalNextSyntaxPosition_ -= 1
 		Return mc
 	End Function
 	

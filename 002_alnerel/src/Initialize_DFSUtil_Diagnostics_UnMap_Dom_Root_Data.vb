@@ -12,7 +12,7 @@ Module Initialize_DFSUtil_Diagnostics_UnMap_Dom_Root_Data
 		Dim subMcItem As MyCommandItem
 		subMcItem = New MyCommandItem
 		Dim i As Integer = -1
-		Dim currentSyntaxPosition As Integer = globalSyntaxPositioN_
+		Dim currentSyntaxPosition As Integer = globalNextSyntaxPosition_
 		''InputControl DFS Root Path
 		subMcItem = InitializeMyCommandItem()
 		i += 1

@@ -11,12 +11,12 @@ Module Initialize_DFSUtil_Property_InSite_Data
 
         ' Raised before the three sub-menus are built, so their path field sits one position after
         ' these choices. It is lowered again at the end.
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
         CIndex1 = CIndex1 + 1
         ReDim Preserve Item.Item(CIndex1)
         Item.Item(CIndex1).DisplayName = "View State"
         Item.Item(CIndex1).Description = "Display whether the In-Site property is enabled"
-        Item.Item(CIndex1).SyntaxPosition = globalSyntaxPositioN_
+        Item.Item(CIndex1).SyntaxPosition = globalNextSyntaxPosition_
         ' View carries an empty Switch, unlike Enable and Disable.
         Item.Item(CIndex1).Switch = ""
         Item.Item(CIndex1).Index = CIndex1
@@ -28,7 +28,7 @@ Module Initialize_DFSUtil_Property_InSite_Data
         ReDim Preserve Item.Item(CIndex1)
         Item.Item(CIndex1).DisplayName = "Enable"
         Item.Item(CIndex1).Description = "Enable the In-Site property of a namespace or folder"
-        Item.Item(CIndex1).SyntaxPosition = globalSyntaxPositioN_
+        Item.Item(CIndex1).SyntaxPosition = globalNextSyntaxPosition_
         Item.Item(CIndex1).Switch = "enable"
         Item.Item(CIndex1).Index = CIndex1
         Item.Item(CIndex1).SubCommandsCollection = InitializeDFSUtilPropertyInSiteViewData()
@@ -37,7 +37,7 @@ Module Initialize_DFSUtil_Property_InSite_Data
         ReDim Preserve Item.Item(CIndex1)
         Item.Item(CIndex1).DisplayName = "Disable"
         Item.Item(CIndex1).Description = "Disable the In-Site property of a namespace or folder"
-        Item.Item(CIndex1).SyntaxPosition = globalSyntaxPositioN_
+        Item.Item(CIndex1).SyntaxPosition = globalNextSyntaxPosition_
         Item.Item(CIndex1).Switch = "disable"
         Item.Item(CIndex1).Index = CIndex1
         Item.Item(CIndex1).SubCommandsCollection = InitializeDFSUtilPropertyInSiteViewData()
@@ -45,11 +45,11 @@ Module Initialize_DFSUtil_Property_InSite_Data
         CIndex1 = CIndex1 + 1
         ReDim Preserve Item.Item(CIndex1)
         Item.Item(CIndex1).DisplayName = "Help"
-        Item.Item(CIndex1).SyntaxPosition = globalSyntaxPositioN_
+        Item.Item(CIndex1).SyntaxPosition = globalNextSyntaxPosition_
         Item.Item(CIndex1).Switch = "/?"
         Item.Item(CIndex1).ExecuteOnDBLClick = True
         Item.Item(CIndex1).Index = CIndex1
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
 
         Item.Count = CIndex1 + 1
 

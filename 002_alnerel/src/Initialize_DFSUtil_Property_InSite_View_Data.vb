@@ -14,7 +14,7 @@ Module Initialize_DFSUtil_Property_InSite_View_Data
         ' Copies the global position instead of raising it, so the caller's level is left
         ' untouched. Each field then takes the next position. With the global at 3, the path takes
         ' 4 and Help takes 5.
-        mySyntaxPositioN_ = globalSyntaxPositioN_
+        mySyntaxPositioN_ = globalNextSyntaxPosition_
         myitem = InitializeMyCommandItem()
         CIndex1 = CIndex1 + 1
         mySyntaxPositioN_ = mySyntaxPositioN_ + 1

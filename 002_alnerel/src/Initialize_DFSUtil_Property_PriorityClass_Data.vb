@@ -8,12 +8,12 @@ Module Initialize_DFSUtil_Property_PriorityClass_Data
         Item.CurrentlySelectedItemIndex = -1
         Dim CIndex1 As Integer = -1
 
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
         CIndex1 = CIndex1 + 1
         ReDim Preserve Item.Item(CIndex1)
         Item.Item(CIndex1).DisplayName = "Display"
         Item.Item(CIndex1).Description = ""
-        Item.Item(CIndex1).SyntaxPosition = globalSyntaxPositioN_
+        Item.Item(CIndex1).SyntaxPosition = globalNextSyntaxPosition_
         Item.Item(CIndex1).Switch = ""
         Item.Item(CIndex1).Index = CIndex1
         ' Display reuses the priority rank display field list, so both menus show the same path,
@@ -24,7 +24,7 @@ Module Initialize_DFSUtil_Property_PriorityClass_Data
         ReDim Preserve Item.Item(CIndex1)
         Item.Item(CIndex1).DisplayName = "Set"
         Item.Item(CIndex1).Description = ""
-        Item.Item(CIndex1).SyntaxPosition = globalSyntaxPositioN_
+        Item.Item(CIndex1).SyntaxPosition = globalNextSyntaxPosition_
         Item.Item(CIndex1).Switch = "set"
         Item.Item(CIndex1).Index = CIndex1
         Item.Item(CIndex1).SubCommandsCollection = InitializeDFSUtilPropertyPriorityClassSetData()
@@ -32,14 +32,14 @@ Module Initialize_DFSUtil_Property_PriorityClass_Data
         CIndex1 = CIndex1 + 1
         ReDim Preserve Item.Item(CIndex1)
         Item.Item(CIndex1).DisplayName = "Help"
-        Item.Item(CIndex1).SyntaxPosition = globalSyntaxPositioN_
+        Item.Item(CIndex1).SyntaxPosition = globalNextSyntaxPosition_
         Item.Item(CIndex1).Switch = "/?"
         Item.Item(CIndex1).ExecuteOnDBLClick = True
         Item.Item(CIndex1).Index = CIndex1
 
         ' Restores the caller's position. If it stayed raised, every later sibling menu would be
         ' pushed one position deeper.
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
 
         Item.Count = CIndex1 + 1
 

@@ -14,7 +14,7 @@ Module Initialize_DFSUtil_Property_PriorityRank_Display_Data
         Dim mySyntaxPositioN_ As Integer
         ' Copies the global position without changing it. With the global at 3, the fields take 4,
         ' 5 and 6 and Help takes 7.
-        mySyntaxPositioN_ = globalSyntaxPositioN_
+        mySyntaxPositioN_ = globalNextSyntaxPosition_
         myitem = InitializeMyCommandItem()
         CIndex1 = CIndex1 + 1
         mySyntaxPositioN_ = mySyntaxPositioN_ + 1

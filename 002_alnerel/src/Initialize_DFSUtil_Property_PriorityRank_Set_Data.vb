@@ -15,7 +15,7 @@ Module Initialize_DFSUtil_Property_PriorityRank_Set_Data
         Dim mySyntaxPositioN_ As Integer
         ' Reads but never changes the global position. With the global at 3, the fields take 4, 5,
         ' 6 and 7 and Help takes 8.
-        mySyntaxPositioN_ = globalSyntaxPositioN_
+        mySyntaxPositioN_ = globalNextSyntaxPosition_
         myitem = InitializeMyCommandItem()
         CIndex1 = CIndex1 + 1
         mySyntaxPositioN_ = mySyntaxPositioN_ + 1

@@ -10,12 +10,12 @@ Module Initialize_DFSUtil_Property_Priority_Rank_Data
 
         ' Raised before Display and Set build their field lists. Those lists copy this value and
         ' number their fields from the next position on.
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
         CIndex1 = CIndex1 + 1
         ReDim Preserve Item.Item(CIndex1)
         Item.Item(CIndex1).DisplayName = "Display"
         Item.Item(CIndex1).Description = ""
-        Item.Item(CIndex1).SyntaxPosition = globalSyntaxPositioN_
+        Item.Item(CIndex1).SyntaxPosition = globalNextSyntaxPosition_
         Item.Item(CIndex1).Switch = ""
         Item.Item(CIndex1).Index = CIndex1
         Item.Item(CIndex1).SubCommandsCollection = InitializeDFSUtilPropertyPriorityRankDisplayData()
@@ -24,7 +24,7 @@ Module Initialize_DFSUtil_Property_Priority_Rank_Data
         ReDim Preserve Item.Item(CIndex1)
         Item.Item(CIndex1).DisplayName = "Set"
         Item.Item(CIndex1).Description = ""
-        Item.Item(CIndex1).SyntaxPosition = globalSyntaxPositioN_
+        Item.Item(CIndex1).SyntaxPosition = globalNextSyntaxPosition_
         Item.Item(CIndex1).Switch = "set"
         Item.Item(CIndex1).Index = CIndex1
         Item.Item(CIndex1).SubCommandsCollection = InitializeDFSUtilPropertyPriorityRankSetData()
@@ -32,13 +32,13 @@ Module Initialize_DFSUtil_Property_Priority_Rank_Data
         CIndex1 = CIndex1 + 1
         ReDim Preserve Item.Item(CIndex1)
         Item.Item(CIndex1).DisplayName = "Help"
-        Item.Item(CIndex1).SyntaxPosition = globalSyntaxPositioN_
+        Item.Item(CIndex1).SyntaxPosition = globalNextSyntaxPosition_
         Item.Item(CIndex1).Switch = "/?"
         Item.Item(CIndex1).ExecuteOnDBLClick = True
         Item.Item(CIndex1).Index = CIndex1
 
         ' Restores the caller's position, which must happen once for the single increment above.
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
 
         Item.Count = CIndex1 + 1
 

@@ -16,14 +16,14 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Control_Data
             Dim myIndex As Integer = -1
             ' Each field takes the next position, so fields follow the order listed here. Entering
             ' with 4 gives path 5, protect 6, unprotect 7 and Help 8.
-            Dim mySyntaxPositioN_ As Integer = globalSyntaxPositioN_
+            Dim mySyntaxPositioN_ As Integer = globalNextSyntaxPosition_
 
             myItem = InitializeMyCommandItem()
             myIndex = myIndex + 1
             mySyntaxPositioN_ = mySyntaxPositioN_ + 1
             myItem.Index = myIndex
             myItem.DisplayName = "Link UNC Path"
-            myItem.InputControlType = CmdItemCntrlType.cxtextbox
+            myItem.InputControlType = InputControlTypeEnum.TextBox
             myItem.IsRequired = True
             myItem.AutoQuote = True
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -40,7 +40,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Control_Data
             ' Protect and Un-Protect each list the other's switch between dashes. Renaming either
             ' switch means updating both lists.
             myItem.ExclusiveList = "-unprotect-"
-            myItem.InputControlType = CmdItemCntrlType.cxCheckbox
+            myItem.InputControlType = InputControlTypeEnum.CheckBox
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myItem.SyntaxPosition = mySyntaxPositioN_
             ReDim Preserve InitializeDFSUtilPropertySecurityDescriptorControlData.Item(myIndex)
@@ -53,7 +53,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Control_Data
             myItem.DisplayName = "Un-Protect"
             myItem.Switch = "unprotect"
             myItem.ExclusiveList = "-protect-"
-            myItem.InputControlType = CmdItemCntrlType.cxCheckbox
+            myItem.InputControlType = InputControlTypeEnum.CheckBox
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myItem.SyntaxPosition = mySyntaxPositioN_
             ReDim Preserve InitializeDFSUtilPropertySecurityDescriptorControlData.Item(myIndex)

@@ -16,14 +16,14 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Data
         ' Raised before any sub-form is built. The leaf forms copy this value and number their
         ' fields from one past it, so their fields come after the action keyword. It is lowered
         ' again after Help, and both steps must stay paired.
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ + 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ + 1
 
 
         myIndex = myIndex + 1
         ReDim Preserve InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex)
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).DisplayName = "Display"
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Description = "Display the security descriptor for a DFS folder (link)"
-        InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SyntaxPosition = globalSyntaxPositioN_
+        InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SyntaxPosition = globalNextSyntaxPosition_
         ' An empty switch means Display adds no keyword, unlike every other action here.
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Switch = ""
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Index = myIndex
@@ -36,7 +36,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Data
         ReDim Preserve InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex)
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).DisplayName = "Grant"
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Description = "Grant permissions for a user or group"
-        InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SyntaxPosition = globalSyntaxPositioN_
+        InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SyntaxPosition = globalNextSyntaxPosition_
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Switch = "grant"
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Index = myIndex
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SubCommandsCollection = InitializeDFSUtilPropertySecurityDescriptorGrantData()
@@ -45,7 +45,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Data
         ReDim Preserve InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex)
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).DisplayName = "Deny"
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Description = "Deny permissions for a user or group"
-        InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SyntaxPosition = globalSyntaxPositioN_
+        InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SyntaxPosition = globalNextSyntaxPosition_
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Switch = "deny"
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Index = myIndex
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SubCommandsCollection = InitializeDFSUtilPropertySecurityDescriptorDenyData()
@@ -54,7 +54,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Data
         ReDim Preserve InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex)
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).DisplayName = "Revoke"
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Description = "Revoke permissions for the a user or group"
-        InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SyntaxPosition = globalSyntaxPositioN_
+        InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SyntaxPosition = globalNextSyntaxPosition_
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Switch = "revoke"
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Index = myIndex
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SubCommandsCollection = InitializeDFSUtilPropertySecurityDescriptorRevokeData()
@@ -63,7 +63,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Data
         ReDim Preserve InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex)
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).DisplayName = "Set"
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Description = "Set security information using SDDL input"
-        InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SyntaxPosition = globalSyntaxPositioN_
+        InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SyntaxPosition = globalNextSyntaxPosition_
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Switch = "set"
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Index = myIndex
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SubCommandsCollection = InitializeDFSUtilPropertySecurityDescriptorSetData()
@@ -72,7 +72,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Data
         ReDim Preserve InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex)
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).DisplayName = "Reset"
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Description = "Remove the security descriptor associated with a folder"
-        InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SyntaxPosition = globalSyntaxPositioN_
+        InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SyntaxPosition = globalNextSyntaxPosition_
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Switch = "reset"
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Index = myIndex
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SubCommandsCollection = InitializeDFSUtilPropertySecurityDescriptorSetData()
@@ -81,7 +81,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Data
         ReDim Preserve InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex)
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).DisplayName = "Control"
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Description = "Set the security control information on a folder"
-        InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SyntaxPosition = globalSyntaxPositioN_
+        InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SyntaxPosition = globalNextSyntaxPosition_
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Switch = "control"
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Index = myIndex
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SubCommandsCollection = InitializeDFSUtilPropertySecurityDescriptorControlData()
@@ -89,13 +89,13 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Data
         myIndex = myIndex + 1
         ReDim Preserve InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex)
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).DisplayName = "Help"
-        InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SyntaxPosition = globalSyntaxPositioN_
+        InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SyntaxPosition = globalNextSyntaxPosition_
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Switch = "/?"
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).ExecuteOnDBLClick = True
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Index = myIndex
         ' Restores the value found on entry, so anything built after this branch is numbered as it
         ' was before.
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ - 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 1
 
         ' Eight items with indexes 0 to 7, so Count is 8.
         InitializeDFSUtilPropertySecurityDescriptorData.Count = myIndex + 1

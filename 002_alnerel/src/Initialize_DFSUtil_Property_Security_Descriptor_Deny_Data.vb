@@ -14,14 +14,14 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Deny_Data
             Dim myIndex As Integer = -1
             ' Fields are numbered from one past the caller's level, in list order. Entering with 3
             ' gives path 4, account 5, permissions 6, protect 7, unprotect 8 and Help 9.
-            Dim mySyntaxPositioN_ As Integer = globalSyntaxPositioN_
+            Dim mySyntaxPositioN_ As Integer = globalNextSyntaxPosition_
 
             myItem = InitializeMyCommandItem()
             myIndex = myIndex + 1
             mySyntaxPositioN_ = mySyntaxPositioN_ + 1
             myItem.Index = myIndex
             myItem.DisplayName = "Link UNC Path"
-            myItem.InputControlType = CmdItemCntrlType.cxtextbox
+            myItem.InputControlType = InputControlTypeEnum.TextBox
             myItem.IsRequired = True
             myItem.AutoQuote = True
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -34,7 +34,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Deny_Data
             mySyntaxPositioN_ = mySyntaxPositioN_ + 1
             myItem.Index = myIndex
             myItem.DisplayName = "Account Name"
-            myItem.InputControlType = CmdItemCntrlType.cxtextbox
+            myItem.InputControlType = InputControlTypeEnum.TextBox
             myItem.IsRequired = True
             myItem.AutoQuote = True
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -51,7 +51,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Deny_Data
             ' value attach to the text before them. This relies on Account Name staying directly
             ' above.
             myItem.Switch = ":"
-            myItem.InputControlType = CmdItemCntrlType.cxtextbox
+            myItem.InputControlType = InputControlTypeEnum.TextBox
             myItem.IsRequired = True
             myItem.AutoQuote = True
             myItem.ConcatenateTextValueToPrevText = True
@@ -70,7 +70,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Deny_Data
             ' Each checkbox of the pair lists the other's switch between dashes. Keep both lists
             ' in step when renaming either switch.
             myItem.ExclusiveList = "-unprotect-"
-            myItem.InputControlType = CmdItemCntrlType.cxCheckbox
+            myItem.InputControlType = InputControlTypeEnum.CheckBox
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myItem.SyntaxPosition = mySyntaxPositioN_
             ReDim Preserve InitializeDFSUtilPropertySecurityDescriptorDenyData.Item(myIndex)
@@ -83,7 +83,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Deny_Data
             myItem.DisplayName = "Un-Protect the DACL from inheritance"
             myItem.Switch = "unprotect"
             myItem.ExclusiveList = "-protect-"
-            myItem.InputControlType = CmdItemCntrlType.cxCheckbox
+            myItem.InputControlType = InputControlTypeEnum.CheckBox
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myItem.SyntaxPosition = mySyntaxPositioN_
             ReDim Preserve InitializeDFSUtilPropertySecurityDescriptorDenyData.Item(myIndex)

@@ -14,14 +14,14 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Display_Data
             Dim myIndex As Integer = -1
             ' Entering with 3 gives path 4, ShowSddl 5 and Help 6. The global value itself is
             ' never changed.
-            Dim mySyntaxPositioN_ As Integer = globalSyntaxPositioN_
+            Dim mySyntaxPositioN_ As Integer = globalNextSyntaxPosition_
 
             myItem = InitializeMyCommandItem()
             myIndex = myIndex + 1
             mySyntaxPositioN_ = mySyntaxPositioN_ + 1
             myItem.Index = myIndex
             myItem.DisplayName = "UNC path of DFS Folder"
-            myItem.InputControlType = CmdItemCntrlType.cxtextbox
+            myItem.InputControlType = InputControlTypeEnum.TextBox
             myItem.IsRequired = True
             myItem.AutoQuote = True
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -36,7 +36,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Display_Data
             myItem.DisplayName = "Display the security descriptor using SDDL"
             myItem.Switch = "ShowSddl"
             ' Unlike the protect pair, this checkbox has no exclusive list.
-            myItem.InputControlType = CmdItemCntrlType.cxCheckbox
+            myItem.InputControlType = InputControlTypeEnum.CheckBox
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myItem.SyntaxPosition = mySyntaxPositioN_
             ReDim Preserve InitializeDFSUtilPropertySecurityDescriptorDisplayData.Item(myIndex)

@@ -14,14 +14,14 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Grant_Data
             Dim myIndex As Integer = -1
             ' Entering with 3 gives path 4, account 5, permissions 6, protect 7, unprotect 8,
             ' replace 9 and Help 10.
-            Dim mySyntaxPositioN_ As Integer = globalSyntaxPositioN_
+            Dim mySyntaxPositioN_ As Integer = globalNextSyntaxPosition_
 
             myItem = InitializeMyCommandItem()
             myIndex = myIndex + 1
             mySyntaxPositioN_ = mySyntaxPositioN_ + 1
             myItem.Index = myIndex
             myItem.DisplayName = "Link UNC Path"
-            myItem.InputControlType = CmdItemCntrlType.cxtextbox
+            myItem.InputControlType = InputControlTypeEnum.TextBox
             myItem.IsRequired = True
             myItem.AutoQuote = True
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -34,7 +34,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Grant_Data
             mySyntaxPositioN_ = mySyntaxPositioN_ + 1
             myItem.Index = myIndex
             myItem.DisplayName = "Account Name"
-            myItem.InputControlType = CmdItemCntrlType.cxtextbox
+            myItem.InputControlType = InputControlTypeEnum.TextBox
             myItem.IsRequired = True
             myItem.AutoQuote = True
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -50,7 +50,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Grant_Data
             ' The colon is the switch, and both concatenate flags join the switch and the value to
             ' the account name above. Keep Account Name directly before this item.
             myItem.Switch = ":"
-            myItem.InputControlType = CmdItemCntrlType.cxtextbox
+            myItem.InputControlType = InputControlTypeEnum.TextBox
             myItem.IsRequired = True
             myItem.AutoQuote = True
             myItem.ConcatenateTextValueToPrevText = True
@@ -69,7 +69,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Grant_Data
             ' Each checkbox of the pair names the other's switch between dashes. Renaming one
             ' means updating the other's list.
             myItem.ExclusiveList = "-unprotect-"
-            myItem.InputControlType = CmdItemCntrlType.cxCheckbox
+            myItem.InputControlType = InputControlTypeEnum.CheckBox
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myItem.SyntaxPosition = mySyntaxPositioN_
             ReDim Preserve InitializeDFSUtilPropertySecurityDescriptorGrantData.Item(myIndex)
@@ -82,7 +82,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Grant_Data
             myItem.DisplayName = "Un-Protect the DACL from inheritance"
             myItem.Switch = "unprotect"
             myItem.ExclusiveList = "-protect-"
-            myItem.InputControlType = CmdItemCntrlType.cxCheckbox
+            myItem.InputControlType = InputControlTypeEnum.CheckBox
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myItem.SyntaxPosition = mySyntaxPositioN_
             ReDim Preserve InitializeDFSUtilPropertySecurityDescriptorGrantData.Item(myIndex)
@@ -96,7 +96,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Grant_Data
             ' Replace has no exclusive list, so it can be ticked together with either protect
             ' choice.
             myItem.Switch = "replace"
-            myItem.InputControlType = CmdItemCntrlType.cxCheckbox
+            myItem.InputControlType = InputControlTypeEnum.CheckBox
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myItem.SyntaxPosition = mySyntaxPositioN_
             ReDim Preserve InitializeDFSUtilPropertySecurityDescriptorGrantData.Item(myIndex)

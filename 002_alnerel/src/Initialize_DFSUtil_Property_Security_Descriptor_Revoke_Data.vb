@@ -14,14 +14,14 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Revoke_Data
             Dim myIndex As Integer = -1
             ' Entering with 3 gives path 4, account 5, granted 6, denied 7 and Help 8. The global
             ' value itself is never changed.
-            Dim mySyntaxPositioN_ As Integer = globalSyntaxPositioN_
+            Dim mySyntaxPositioN_ As Integer = globalNextSyntaxPosition_
 
             myItem = InitializeMyCommandItem()
             myIndex = myIndex + 1
             mySyntaxPositioN_ = mySyntaxPositioN_ + 1
             myItem.Index = myIndex
             myItem.DisplayName = "Link UNC Path"
-            myItem.InputControlType = CmdItemCntrlType.cxtextbox
+            myItem.InputControlType = InputControlTypeEnum.TextBox
             myItem.IsRequired = True
             myItem.AutoQuote = True
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -34,7 +34,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Revoke_Data
             mySyntaxPositioN_ = mySyntaxPositioN_ + 1
             myItem.Index = myIndex
             myItem.DisplayName = "Account Name"
-            myItem.InputControlType = CmdItemCntrlType.cxtextbox
+            myItem.InputControlType = InputControlTypeEnum.TextBox
             myItem.IsRequired = True
             myItem.AutoQuote = True
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -51,7 +51,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Revoke_Data
             ' Granted and Denied each list the other's switch between dashes, as the protect pair
             ' does elsewhere. Keep both lists in step when renaming.
             myItem.ExclusiveList = "-denied-"
-            myItem.InputControlType = CmdItemCntrlType.cxCheckbox
+            myItem.InputControlType = InputControlTypeEnum.CheckBox
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myItem.SyntaxPosition = mySyntaxPositioN_
             ReDim Preserve InitializeDFSUtilPropertySecurityDescriptorRevokeData.Item(myIndex)
@@ -64,7 +64,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Revoke_Data
             myItem.DisplayName = "Denied"
             myItem.Switch = "denied"
             myItem.ExclusiveList = "-granted-"
-            myItem.InputControlType = CmdItemCntrlType.cxCheckbox
+            myItem.InputControlType = InputControlTypeEnum.CheckBox
             myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myItem.SyntaxPosition = mySyntaxPositioN_
             ReDim Preserve InitializeDFSUtilPropertySecurityDescriptorRevokeData.Item(myIndex)

@@ -15,7 +15,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Set_Data
             Dim ItemIndex As Int32 = -1
             ' Positions are counted on a local copy, so the global is left unchanged. With the
             ' global at 3, the path gets 4, the SDDL string 5 and Help 6.
-            Dim SyntaxPosition As Int32 = globalSyntaxPositioN_
+            Dim SyntaxPosition As Int32 = globalNextSyntaxPosition_
 
             'Get DFS Path
             MyCommandItem = InitializeMyCommandItem()

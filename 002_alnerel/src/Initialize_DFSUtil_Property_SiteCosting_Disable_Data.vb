@@ -12,7 +12,7 @@ Module Initialize_DFSUtil_Property_SiteCosting_Disable_Data
             Dim MyCommandItem As New MyCommandItem
             Dim ItemIndex As Int32 = -1
             ' This is a local copy only; the global stays as the caller left it.
-            Dim SyntaxPosition As Int32 = globalSyntaxPositioN_
+            Dim SyntaxPosition As Int32 = globalNextSyntaxPosition_
 
             'Get Root DFS Path
             MyCommandItem = InitializeMyCommandItem()

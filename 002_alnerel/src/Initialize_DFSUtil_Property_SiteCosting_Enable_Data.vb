@@ -13,7 +13,7 @@ Module Initialize_DFSUtil_Property_SiteCosting_Enable_Data
             Dim ItemIndex As Int32 = -1
             ' Positions are counted on a local copy, so calling this builder leaves the global
             ' unchanged for the caller.
-            Dim SyntaxPosition As Int32 = globalSyntaxPositioN_
+            Dim SyntaxPosition As Int32 = globalNextSyntaxPosition_
 
             'Get DFS Path
             MyCommandItem = InitializeMyCommandItem()

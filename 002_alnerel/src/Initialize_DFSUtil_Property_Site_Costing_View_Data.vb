@@ -14,7 +14,7 @@ Module Initialize_DFSUtil_Property_Site_Costing_View_Data
             Dim ItemIndex As Int32 = -1
             ' This is read but never changed here. The branch builder raises it before calling
             ' this function, so the path lands one position past the branch entries.
-            Dim SyntaxPosition As Int32 = globalSyntaxPositioN_
+            Dim SyntaxPosition As Int32 = globalNextSyntaxPosition_
 
             'Get DFS Path
             MyCommandItem = InitializeMyCommandItem()

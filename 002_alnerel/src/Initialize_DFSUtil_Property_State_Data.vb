@@ -14,13 +14,13 @@ Module Initialize_DFSUtil_Property_State_Data
             ' This is raised before the child lists are built and lowered at the end. The child
             ' inputs therefore sit one position past these entries, and the global ends where it
             ' began.
-            globalSyntaxPositioN_ += 1
+            globalNextSyntaxPosition_ += 1
 
             Index += 1
             ReDim Preserve .Item(Index)
             .Item(Index).DisplayName = "Display"
             .Item(Index).Description = ""
-            .Item(Index).SyntaxPosition = globalSyntaxPositioN_
+            .Item(Index).SyntaxPosition = globalNextSyntaxPosition_
             .Item(Index).Switch = ""
             .Item(Index).Index = Index
             .Item(Index).SubCommandsCollection = InitializeDFSUtilPropertyStateDisplayData()
@@ -29,7 +29,7 @@ Module Initialize_DFSUtil_Property_State_Data
             ReDim Preserve .Item(Index)
             .Item(Index).DisplayName = "Online"
             .Item(Index).Description = ""
-            .Item(Index).SyntaxPosition = globalSyntaxPositioN_
+            .Item(Index).SyntaxPosition = globalNextSyntaxPosition_
             .Item(Index).Switch = "online"
             .Item(Index).Index = Index
             ' All three entries use the Display input list. Each call builds a new collection, so
@@ -40,7 +40,7 @@ Module Initialize_DFSUtil_Property_State_Data
             ReDim Preserve .Item(Index)
             .Item(Index).DisplayName = "Offline"
             .Item(Index).Description = ""
-            .Item(Index).SyntaxPosition = globalSyntaxPositioN_
+            .Item(Index).SyntaxPosition = globalNextSyntaxPosition_
             .Item(Index).Switch = "offline"
             .Item(Index).Index = Index
             .Item(Index).SubCommandsCollection = InitializeDFSUtilPropertyStateDisplayData()
@@ -48,12 +48,12 @@ Module Initialize_DFSUtil_Property_State_Data
             Index += 1
             ReDim Preserve .Item(Index)
             .Item(Index).DisplayName = "Help"
-            .Item(Index).SyntaxPosition = globalSyntaxPositioN_
+            .Item(Index).SyntaxPosition = globalNextSyntaxPosition_
             .Item(Index).Switch = "/?"
             .Item(Index).ExecuteOnDBLClick = True
             .Item(Index).Index = Index
 
-            globalSyntaxPositioN_ -= 1
+            globalNextSyntaxPosition_ -= 1
 
             ' Four items end at index 3, giving a Count of 4.
             .Count = Index + 1

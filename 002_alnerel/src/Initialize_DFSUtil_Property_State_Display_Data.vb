@@ -13,7 +13,7 @@ Module Initialize_DFSUtil_Property_State_Display_Data
             Dim MyCommandItem As New MyCommandItem
             Dim ItemIndex As Int32 = -1
             ' With the global at 5, the namespace path gets 6, the share path 7 and Help 8.
-            Dim SyntaxPosition As Int32 = globalSyntaxPositioN_
+            Dim SyntaxPosition As Int32 = globalNextSyntaxPosition_
 
             'Get Namespace/Link path
             MyCommandItem = InitializeMyCommandItem()

@@ -13,13 +13,13 @@ Module Initialize_DFSUtil_Property_TTL_Data
             ' The increment must come before the child builders run and the decrement after them.
             ' That way the child inputs are numbered from one past these entries, and the global
             ' ends where it began.
-            globalSyntaxPositioN_ += 1
+            globalNextSyntaxPosition_ += 1
 
             Index += 1
             ReDim Preserve .Item(Index)
             .Item(Index).DisplayName = "Display"
             .Item(Index).Description = ""
-            .Item(Index).SyntaxPosition = globalSyntaxPositioN_
+            .Item(Index).SyntaxPosition = globalNextSyntaxPosition_
             .Item(Index).Switch = ""
             .Item(Index).Index = Index
             .Item(Index).SubCommandsCollection = InitializeDFSUtilPropertyTTLDisplayData()
@@ -28,7 +28,7 @@ Module Initialize_DFSUtil_Property_TTL_Data
             ReDim Preserve .Item(Index)
             .Item(Index).DisplayName = "Set"
             .Item(Index).Description = ""
-            .Item(Index).SyntaxPosition = globalSyntaxPositioN_
+            .Item(Index).SyntaxPosition = globalNextSyntaxPosition_
             .Item(Index).Switch = "set"
             .Item(Index).Index = Index
             .Item(Index).SubCommandsCollection = InitializeDFSUtilPropertyTTLSetData()
@@ -36,12 +36,12 @@ Module Initialize_DFSUtil_Property_TTL_Data
             Index += 1
             ReDim Preserve .Item(Index)
             .Item(Index).DisplayName = "Help"
-            .Item(Index).SyntaxPosition = globalSyntaxPositioN_
+            .Item(Index).SyntaxPosition = globalNextSyntaxPosition_
             .Item(Index).Switch = "/?"
             .Item(Index).ExecuteOnDBLClick = True
             .Item(Index).Index = Index
 
-            globalSyntaxPositioN_ -= 1
+            globalNextSyntaxPosition_ -= 1
 
             ' Three items end at index 2, giving a Count of 3.
             .Count = Index + 1

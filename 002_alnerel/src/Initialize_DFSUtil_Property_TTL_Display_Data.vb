@@ -13,7 +13,7 @@ Module Initialize_DFSUtil_Property_TTL_Display_Data
             Dim ItemIndex As Int32 = -1
             ' This is a local copy, so the global is not changed. With the global at 4, the path
             ' gets 5 and Help gets 6.
-            Dim SyntaxPosition As Int32 = globalSyntaxPositioN_
+            Dim SyntaxPosition As Int32 = globalNextSyntaxPosition_
 
             'Get Namespace/Link path
             MyCommandItem = InitializeMyCommandItem()

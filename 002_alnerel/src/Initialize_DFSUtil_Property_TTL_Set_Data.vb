@@ -14,7 +14,7 @@ Module Initialize_DFSUtil_Property_TTL_Set_Data
             Dim ItemIndex As Int32 = -1
             ' The order of the blocks below sets the positions. With the global at 4, the path
             ' gets 5, the value 6 and Help 7, so swapping the blocks swaps their positions.
-            Dim SyntaxPosition As Int32 = globalSyntaxPositioN_
+            Dim SyntaxPosition As Int32 = globalNextSyntaxPosition_
 
             'Get Namespace/Link path
             MyCommandItem = InitializeMyCommandItem()

@@ -12,13 +12,13 @@ Module Initialize_DFSUtil_Property_Target_Failback_Data
             ' This is raised before InitializeDFSUtilPropertyInSiteViewData is called, so the
             ' inputs it builds see the higher position. It is lowered again once all entries are
             ' built.
-            globalSyntaxPositioN_ += 1
+            globalNextSyntaxPosition_ += 1
 
             Index += 1
             ReDim Preserve .Item(Index)
             .Item(Index).DisplayName = "View State"
             .Item(Index).Description = "Display whether the Target Failback property is enabled"
-            .Item(Index).SyntaxPosition = globalSyntaxPositioN_
+            .Item(Index).SyntaxPosition = globalNextSyntaxPosition_
             .Item(Index).Switch = ""
             .Item(Index).Index = Index
             ' Each of the three entries calls InitializeDFSUtilPropertyInSiteViewData separately;
@@ -29,7 +29,7 @@ Module Initialize_DFSUtil_Property_Target_Failback_Data
             ReDim Preserve .Item(Index)
             .Item(Index).DisplayName = "Enable"
             .Item(Index).Description = "Enable the Target Failback property of a namespace or folder"
-            .Item(Index).SyntaxPosition = globalSyntaxPositioN_
+            .Item(Index).SyntaxPosition = globalNextSyntaxPosition_
             .Item(Index).Switch = "enable"
             .Item(Index).Index = Index
             .Item(Index).SubCommandsCollection = InitializeDFSUtilPropertyInSiteViewData()
@@ -38,7 +38,7 @@ Module Initialize_DFSUtil_Property_Target_Failback_Data
             ReDim Preserve .Item(Index)
             .Item(Index).DisplayName = "Disable"
             .Item(Index).Description = "Disable the Target Failback property of a namespace or folder"
-            .Item(Index).SyntaxPosition = globalSyntaxPositioN_
+            .Item(Index).SyntaxPosition = globalNextSyntaxPosition_
             .Item(Index).Switch = "disable"
             .Item(Index).Index = Index
             .Item(Index).SubCommandsCollection = InitializeDFSUtilPropertyInSiteViewData()
@@ -46,12 +46,12 @@ Module Initialize_DFSUtil_Property_Target_Failback_Data
             Index += 1
             ReDim Preserve .Item(Index)
             .Item(Index).DisplayName = "Help"
-            .Item(Index).SyntaxPosition = globalSyntaxPositioN_
+            .Item(Index).SyntaxPosition = globalNextSyntaxPosition_
             .Item(Index).Switch = "/?"
             .Item(Index).ExecuteOnDBLClick = True
             .Item(Index).Index = Index
 
-            globalSyntaxPositioN_ -= 1
+            globalNextSyntaxPosition_ -= 1
 
             ' Indexes 0 to 3 give a Count of 4.
             .Count = Index + 1

@@ -21,7 +21,7 @@ Module Initialize_DFSUtil_Root_AddStd_Data
         Dim SubCommandsIndex As Integer = -1
         ' Local copy of the base, so globalSyntaxPositioN_ is not changed. With a base of 2 the
         ' three items get 3, 4 and 5.
-        Dim SubCommandsSyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim SubCommandsSyntaxPosition As Integer = globalNextSyntaxPosition_
 
 
         SubCommandsIndex += 1
@@ -39,7 +39,7 @@ Module Initialize_DFSUtil_Root_AddStd_Data
         k.Index = SubCommandsIndex
 
         k.DisplayName = "Comment"
-        k.InputControlType = InputControlTypes.TextBox
+        k.InputControlType = InputControlTypeEnum.TextBox
         k.AutoQuote = True
         k.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         k.SyntaxPosition = SubCommandsSyntaxPosition

@@ -17,7 +17,7 @@ Module Initialize_DFSUtil_Root_Export_Data
         k = New MyCommandItem
 
         Dim SubCommandsIndex As Integer = -1
-        Dim SubCommandsSyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim SubCommandsSyntaxPosition As Integer = globalNextSyntaxPosition_
 
         SubCommandsIndex += 1
         SubCommandsSyntaxPosition += 1
@@ -39,7 +39,7 @@ Module Initialize_DFSUtil_Root_Export_Data
         k.Index = SubCommandsIndex
 
         k.DisplayName = "XML Configuration File"
-        k.InputControlType = InputControlTypes.TextBox
+        k.InputControlType = InputControlTypeEnum.TextBox
         ' Export writes the file, so this uses FileSave; the import lists use FileOpen.
         k.BrowseDialogType = BrowseDialogTypeStruct.FileSave
         k.IsRequired = True
@@ -59,7 +59,7 @@ Module Initialize_DFSUtil_Root_Export_Data
         k.Index = SubCommandsIndex
         k.DisplayName = "Verbose"
         k.Switch = "verbose"
-        k.InputControlType = InputControlTypes.CheckBox
+        k.InputControlType = InputControlTypeEnum.CheckBox
         k.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         k.SyntaxPosition = SubCommandsSyntaxPosition
         ReDim Preserve InitializeDFSUtilRootExportData.Item(SubCommandsIndex)
@@ -72,7 +72,7 @@ Module Initialize_DFSUtil_Root_Export_Data
         k.Index = SubCommandsIndex
         k.DisplayName = "Down Level (Save As Text File Compatible With Server 2003 Support Tools Version Of DFS Utility)"
         k.Switch = "downlevel"
-        k.InputControlType = InputControlTypes.CheckBox
+        k.InputControlType = InputControlTypeEnum.CheckBox
         k.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         k.SyntaxPosition = SubCommandsSyntaxPosition
         ReDim Preserve InitializeDFSUtilRootExportData.Item(SubCommandsIndex)

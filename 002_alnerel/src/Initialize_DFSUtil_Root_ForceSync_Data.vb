@@ -18,7 +18,7 @@ Module Initialize_DFSUtil_Root_ForceSync_Data
         k = New MyCommandItem
 
         Dim SubCommandsIndex As Integer = -1
-        Dim SubCommandsSyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim SubCommandsSyntaxPosition As Integer = globalNextSyntaxPosition_
 
 
         k = InitializeMyCommandItem()
@@ -28,7 +28,7 @@ Module Initialize_DFSUtil_Root_ForceSync_Data
 
         ' Unlike the checkbox options, this item sets no Switch.
         k.DisplayName = "\\RootServer\Namespace"
-        k.InputControlType = InputControlTypes.TextBox
+        k.InputControlType = InputControlTypeEnum.TextBox
         k.IsRequired = True
         k.AutoQuote = True
         k.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

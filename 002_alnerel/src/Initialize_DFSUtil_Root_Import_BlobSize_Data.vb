@@ -16,7 +16,7 @@ Module Initialize_DFSUtil_Root_Import_BlobSize_Data
         k = New MyCommandItem
 
         Dim SubCommandsIndex As Integer = -1
-        Dim SubCommandsSyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim SubCommandsSyntaxPosition As Integer = globalNextSyntaxPosition_
 
 
         ' The first item is built here rather than shared. The index moves from -1 to 0 and the
@@ -28,7 +28,7 @@ Module Initialize_DFSUtil_Root_Import_BlobSize_Data
         k.Index = SubCommandsIndex
 
         k.DisplayName = "XML Configuration File"
-        k.InputControlType = InputControlTypes.TextBox
+        k.InputControlType = InputControlTypeEnum.TextBox
         k.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         k.IsRequired = True
         k.AutoQuote = True

@@ -17,7 +17,7 @@ Module Initialize_DFSUtil_Root_Import_Compare_Data
         k = New MyCommandItem
 
         Dim SubCommandsIndex As Integer = -1
-        Dim SubCommandsSyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim SubCommandsSyntaxPosition As Integer = globalNextSyntaxPosition_
 
 
         k = InitializeMyCommandItem()
@@ -27,7 +27,7 @@ Module Initialize_DFSUtil_Root_Import_Compare_Data
         k.Index = SubCommandsIndex
 
         k.DisplayName = "\\Source Server\Share or XML Configuration File"
-        k.InputControlType = InputControlTypes.TextBox
+        k.InputControlType = InputControlTypeEnum.TextBox
         ' The label also allows a UNC share. The FileOpen dialog only helps when the source is a
         ' file; a share path is typed into the box.
         k.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
@@ -46,7 +46,7 @@ Module Initialize_DFSUtil_Root_Import_Compare_Data
         k.Index = SubCommandsIndex
         ' The destination is a share path, so it has no browse dialog or file filter.
         k.DisplayName = "\\Destination Server\Share"
-        k.InputControlType = InputControlTypes.TextBox
+        k.InputControlType = InputControlTypeEnum.TextBox
         k.IsRequired = True
         k.AutoQuote = True
         k.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -61,7 +61,7 @@ Module Initialize_DFSUtil_Root_Import_Compare_Data
         k.Index = SubCommandsIndex
         k.DisplayName = "Verbose"
         k.Switch = "verbose"
-        k.InputControlType = InputControlTypes.CheckBox
+        k.InputControlType = InputControlTypeEnum.CheckBox
         k.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         k.SyntaxPosition = SubCommandsSyntaxPosition
         ReDim Preserve InitializeDFSUtilRootImportCompareData.Item(SubCommandsIndex)

@@ -19,7 +19,7 @@ Module Initialize_DFSUtil_Root_Import_Merge_Data
         Dim SubCommandsIndex As Integer = -1
         ' Local copy of the base. With globalSyntaxPositioN_ at 2, the five items get positions 3
         ' to 7.
-        Dim SubCommandsSyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim SubCommandsSyntaxPosition As Integer = globalNextSyntaxPosition_
 
 
         ' First entry: the index goes from -1 to 0 and the position to one past the base.
@@ -30,7 +30,7 @@ Module Initialize_DFSUtil_Root_Import_Merge_Data
         k.Index = SubCommandsIndex
 
         k.DisplayName = "XML Configuration File"
-        k.InputControlType = InputControlTypes.TextBox
+        k.InputControlType = InputControlTypeEnum.TextBox
         ' Merge reads an existing file, so this uses FileOpen; only export uses FileSave.
         k.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         k.IsRequired = True
@@ -48,7 +48,7 @@ Module Initialize_DFSUtil_Root_Import_Merge_Data
         SubCommandsSyntaxPosition += 1
         k.Index = SubCommandsIndex
         k.DisplayName = "\\Destination Server\Share"
-        k.InputControlType = InputControlTypes.TextBox
+        k.InputControlType = InputControlTypeEnum.TextBox
         k.IsRequired = True
         k.AutoQuote = True
         k.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -65,7 +65,7 @@ Module Initialize_DFSUtil_Root_Import_Merge_Data
         ' The checkbox options come after the two required values. Their order here sets their
         ' SyntaxPosition.
         k.Switch = "nobackup"
-        k.InputControlType = InputControlTypes.CheckBox
+        k.InputControlType = InputControlTypeEnum.CheckBox
         k.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         k.SyntaxPosition = SubCommandsSyntaxPosition
         ReDim Preserve InitializeDFSUtilRootImportMergeData.Item(SubCommandsIndex)
@@ -78,7 +78,7 @@ Module Initialize_DFSUtil_Root_Import_Merge_Data
         k.Index = SubCommandsIndex
         k.DisplayName = "Verbose"
         k.Switch = "verbose"
-        k.InputControlType = InputControlTypes.CheckBox
+        k.InputControlType = InputControlTypeEnum.CheckBox
         k.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         k.SyntaxPosition = SubCommandsSyntaxPosition
         ReDim Preserve InitializeDFSUtilRootImportMergeData.Item(SubCommandsIndex)

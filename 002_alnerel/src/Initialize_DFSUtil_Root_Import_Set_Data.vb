@@ -18,7 +18,7 @@ Module Initialize_DFSUtil_Root_Import_Set_Data
         Dim SubCommandsIndex As Integer = -1
         ' With globalSyntaxPositioN_ at 2, the five items get positions 3 to 7 in the order built
         ' here.
-        Dim SubCommandsSyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim SubCommandsSyntaxPosition As Integer = globalNextSyntaxPosition_
 
 
         k = InitializeMyCommandItem()
@@ -28,7 +28,7 @@ Module Initialize_DFSUtil_Root_Import_Set_Data
         k.Index = SubCommandsIndex
 
         k.DisplayName = "\\Source Server\Share or XML Configuration File"
-        k.InputControlType = InputControlTypes.TextBox
+        k.InputControlType = InputControlTypeEnum.TextBox
         ' FileOpen only helps when the source is a file; a share path is typed into the box.
         k.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         k.IsRequired = True
@@ -46,7 +46,7 @@ Module Initialize_DFSUtil_Root_Import_Set_Data
         k.Index = SubCommandsIndex
         ' The destination is a share, so it has no browse dialog or file filter.
         k.DisplayName = "\\Destination Server\Share"
-        k.InputControlType = InputControlTypes.TextBox
+        k.InputControlType = InputControlTypeEnum.TextBox
         k.IsRequired = True
         k.AutoQuote = True
         k.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -61,7 +61,7 @@ Module Initialize_DFSUtil_Root_Import_Set_Data
         k.Index = SubCommandsIndex
         k.DisplayName = "Do not create backup file"
         k.Switch = "nobackup"
-        k.InputControlType = InputControlTypes.CheckBox
+        k.InputControlType = InputControlTypeEnum.CheckBox
         k.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         k.SyntaxPosition = SubCommandsSyntaxPosition
         ReDim Preserve InitializeDFSUtilRootImportSetData.Item(SubCommandsIndex)
@@ -74,7 +74,7 @@ Module Initialize_DFSUtil_Root_Import_Set_Data
         k.Index = SubCommandsIndex
         k.DisplayName = "Verbose"
         k.Switch = "verbose"
-        k.InputControlType = InputControlTypes.CheckBox
+        k.InputControlType = InputControlTypeEnum.CheckBox
         k.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         k.SyntaxPosition = SubCommandsSyntaxPosition
         ReDim Preserve InitializeDFSUtilRootImportSetData.Item(SubCommandsIndex)

@@ -17,7 +17,7 @@ Module Initialize_DFSUtil_Root_Info_Data
 
         Dim SubCommandsIndex As Integer = -1
         ' Local copy of the base, so globalSyntaxPositioN_ itself is not changed here.
-        Dim SubCommandsSyntaxPosition As Integer = globalSyntaxPositioN_
+        Dim SubCommandsSyntaxPosition As Integer = globalNextSyntaxPosition_
 
 
         SubCommandsIndex += 1
@@ -38,7 +38,7 @@ Module Initialize_DFSUtil_Root_Info_Data
 
         k.DisplayName = "Verbose"
         k.Switch = "verbose"
-        k.InputControlType = InputControlTypes.CheckBox
+        k.InputControlType = InputControlTypeEnum.CheckBox
         k.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         k.SyntaxPosition = SubCommandsSyntaxPosition
         ReDim Preserve InitializeDFSUtilRootInfoData.Item(SubCommandsIndex)

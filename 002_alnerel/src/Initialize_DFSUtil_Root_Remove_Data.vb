@@ -19,7 +19,7 @@ Module Initialize_DFSUtil_Root_Remove_Data
         i = -1
         'Get the Syntax position for the item
         'The syntax Position is used to order the options in the commandline
-        InitialSyntaxPosition = globalSyntaxPositioN_
+        InitialSyntaxPosition = globalNextSyntaxPosition_
 
         'Get an instance of the item before setting its properties
         'Get Root and Root Share

@@ -18,7 +18,7 @@ Module Initialize_DFSUtil_Server_Data
 
         'Get the Syntax position for the item
         'The syntax Position is used to order the options in the commandline
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ + 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ + 1
 
 
         i = i + 1
@@ -30,7 +30,7 @@ Module Initialize_DFSUtil_Server_Data
         ' registry key choices 5, and leaf inputs 6 and up.
         Co.Item(i).DisplayName = "Registry"
         Co.Item(i).Description = "Set/Reset/View registry keys of a server"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "registry"
         Co.Item(i).Index = i
         'Get subcommands to the registry branch
@@ -44,7 +44,7 @@ Module Initialize_DFSUtil_Server_Data
         'Initialize the array so as to accomodate one item
         ReDim Preserve Co.Item(i)
         Co.Item(i).DisplayName = "Help"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "/?"
         Co.Item(i).ExecuteOnDBLClick = True
         Co.Item(i).Index = i
@@ -53,7 +53,7 @@ Module Initialize_DFSUtil_Server_Data
 
         ' Undoes the raise made on entry, so the next branch the caller builds starts at the same
         ' depth. If a nested builder throws, this line is never reached.
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ - 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 1
 
         'Return the completed item
         InitializeDFSUtilServerData = Co

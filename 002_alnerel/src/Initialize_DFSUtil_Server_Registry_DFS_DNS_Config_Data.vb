@@ -17,7 +17,7 @@ Module Initialize_DFSUtil_Server_Registry_DFS_DNS_Config_Data
 
         'Get the Syntax position for the item
         'The syntax Position is used to order the options in the commandline
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ + 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ + 1
 
         i = i + 1
         'Initialize the array so as to accomodate one item
@@ -25,7 +25,7 @@ Module Initialize_DFSUtil_Server_Registry_DFS_DNS_Config_Data
 
         Co.Item(i).DisplayName = "Display"
         Co.Item(i).Description = "display the registry key DfsDnsConfig in the server"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         ' Display carries an empty switch, while Set and Reset carry a keyword.
         Co.Item(i).Switch = ""
         Co.Item(i).Index = i
@@ -38,7 +38,7 @@ Module Initialize_DFSUtil_Server_Registry_DFS_DNS_Config_Data
 
         Co.Item(i).DisplayName = "Set"
         Co.Item(i).Description = "Set the DfsDnsConfig key in server registry"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "set"
         ' All three choices get their input list from the same builder, a required server name
         ' box. Each call creates a new collection, so the three subtrees are separate objects.
@@ -52,7 +52,7 @@ Module Initialize_DFSUtil_Server_Registry_DFS_DNS_Config_Data
 
         Co.Item(i).DisplayName = "Reset"
         Co.Item(i).Description = "Reset the DfsDnsConfig key in server registry"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "reset"
         Co.Item(i).Index = i
         'Get subcommands
@@ -65,7 +65,7 @@ Module Initialize_DFSUtil_Server_Registry_DFS_DNS_Config_Data
         'Initialize the array so as to accomodate one item
         ReDim Preserve Co.Item(i)
         Co.Item(i).DisplayName = "Help"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "/?"
         Co.Item(i).ExecuteOnDBLClick = True
         Co.Item(i).Index = i
@@ -74,7 +74,7 @@ Module Initialize_DFSUtil_Server_Registry_DFS_DNS_Config_Data
 
         ' Lowers the counter raised on entry. This must stay after every nested builder call,
         ' because those calls read the raised value.
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ - 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 1
 
         'Return the completed item
         InitializeDFSUtilServerRegistryDFSDNSConfigData = Co

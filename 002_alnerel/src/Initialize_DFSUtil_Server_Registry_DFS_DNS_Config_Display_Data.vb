@@ -20,7 +20,7 @@ Friend Module Initialize_DFSUtil_Server_Registry_DFS_DNS_Config_Display_Data
         i = -1
         'Get the Syntax position for the item
         'The syntax Position is used to order the options in the commandline
-        InitialSyntaxPosition = globalSyntaxPositioN_
+        InitialSyntaxPosition = globalNextSyntaxPosition_
 
         'Get server name
 
@@ -32,7 +32,7 @@ Friend Module Initialize_DFSUtil_Server_Registry_DFS_DNS_Config_Display_Data
         InitialSyntaxPosition += 1
         Item.Index = i
         Item.DisplayName = "Server"
-        Item.InputControlType = MyCommandItem.ControlType.TextBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

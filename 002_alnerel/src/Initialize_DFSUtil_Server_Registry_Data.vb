@@ -17,7 +17,7 @@ Module Initialize_DFSUtil_Server_Registry_Data
 
         'Get the Syntax position for the item
         'The syntax Position is used to order the options in the commandline
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ + 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ + 1
 
 
         ' Every entry in this list, Help included, gets the same syntax position, which is the
@@ -29,7 +29,7 @@ Module Initialize_DFSUtil_Server_Registry_Data
 
         Co.Item(i).DisplayName = "DFS DNS Config"
         Co.Item(i).Description = "Set/Reset/View DfsDnsConfig key in server registry"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "dfsdnsconfig"
         Co.Item(i).Index = i
         'Get subcommands
@@ -42,7 +42,7 @@ Module Initialize_DFSUtil_Server_Registry_Data
         ' Unlike most keys here, the description offers only Set and View, with no reset.
         Co.Item(i).DisplayName = "LDAP Timeout"
         Co.Item(i).Description = "Set/View LdapTimeoutValueInSeconds key in the registry"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "ldaptimeoutvalue"
         Co.Item(i).Index = i
         'Get subcommands
@@ -55,7 +55,7 @@ Module Initialize_DFSUtil_Server_Registry_Data
         ' This key's description also offers only Set and View.
         Co.Item(i).DisplayName = "Sync Interval"
         Co.Item(i).Description = "Set/View SyncIntervalinSeconds key in server registry"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "syncinterval"
         Co.Item(i).Index = i
         'Get subcommands
@@ -71,7 +71,7 @@ Module Initialize_DFSUtil_Server_Registry_Data
         Co.Item(i).DisplayName = "SC Referrals"
         Co.Item(i).FullName = "Site Costed Referrals"
         Co.Item(i).Description = "Set/Reset/View SiteCostedReferrals key in the registry"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "sitecostedreferrals"
         Co.Item(i).Index = i
         'Get subcommands
@@ -85,7 +85,7 @@ Module Initialize_DFSUtil_Server_Registry_Data
 
         Co.Item(i).DisplayName = "Insite Referrals"
         Co.Item(i).Description = "Set/Reset/View InsiteReferrals key in server registry"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "insitereferrals"
         Co.Item(i).Index = i
         'Get subcommands
@@ -98,7 +98,7 @@ Module Initialize_DFSUtil_Server_Registry_Data
 
         Co.Item(i).DisplayName = "Pref Logon DC"
         Co.Item(i).Description = "Set/Reset/View PreferLogonDC key in server registry"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "preferlogondc"
         Co.Item(i).Index = i
         'Get subcommands
@@ -113,7 +113,7 @@ Module Initialize_DFSUtil_Server_Registry_Data
         ReDim Preserve Co.Item(i)
         ' Help takes the same position as the key choices instead of a later one.
         Co.Item(i).DisplayName = "Help"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "/?"
         Co.Item(i).ExecuteOnDBLClick = True
         Co.Item(i).Index = i
@@ -122,7 +122,7 @@ Module Initialize_DFSUtil_Server_Registry_Data
 
         ' Restores the counter raised on entry, so siblings built afterwards by the caller see the
         ' same depth. Every raise must be matched by exactly one lowering.
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ - 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 1
 
         'Return the completed item
         InitializeDFSUtilServerRegistryData = Co

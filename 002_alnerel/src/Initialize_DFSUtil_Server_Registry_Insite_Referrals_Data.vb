@@ -16,7 +16,7 @@ Module Initialize_DFSUtil_Server_Registry_Insite_Referrals_Data
 
         'Get the Syntax position for the item
         'The syntax Position is used to order the options in the commandline
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ + 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ + 1
 
         i = i + 1
         'Initialize the array so as to accomodate one item
@@ -24,7 +24,7 @@ Module Initialize_DFSUtil_Server_Registry_Insite_Referrals_Data
 
         Co.Item(i).DisplayName = "Display"
         Co.Item(i).Description = "display the registry key InsiteReferrals in the server"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         ' Display has no switch text, unlike the Set and Reset choices below.
         Co.Item(i).Switch = ""
         Co.Item(i).Index = i
@@ -37,7 +37,7 @@ Module Initialize_DFSUtil_Server_Registry_Insite_Referrals_Data
 
         Co.Item(i).DisplayName = "Set"
         Co.Item(i).Description = "Set the InsiteReferrals key in server registry"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "set"
         ' Set and Reset take the same server-only input list as Display, each as a newly built
         ' collection.
@@ -51,7 +51,7 @@ Module Initialize_DFSUtil_Server_Registry_Insite_Referrals_Data
 
         Co.Item(i).DisplayName = "Reset"
         Co.Item(i).Description = "Reset the InsiteReferrals key in server registry"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "reset"
         Co.Item(i).Index = i
         'Get subcommands
@@ -64,7 +64,7 @@ Module Initialize_DFSUtil_Server_Registry_Insite_Referrals_Data
         'Initialize the array so as to accomodate one item
         ReDim Preserve Co.Item(i)
         Co.Item(i).DisplayName = "Help"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "/?"
         Co.Item(i).ExecuteOnDBLClick = True
         Co.Item(i).Index = i
@@ -72,7 +72,7 @@ Module Initialize_DFSUtil_Server_Registry_Insite_Referrals_Data
         Co.Count = i + 1
 
         ' Undoes the raise made on entry so sibling keys start at the same depth.
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ - 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 1
 
         'Return the completed item
         InitializeDFSUtilServerRegistryInsiteReferralsData = Co

@@ -17,7 +17,7 @@ Module Initialize_DFSUtil_Server_Registry_LDAP_Timeout_Data
 
         'Get the Syntax position for the item
         'The syntax Position is used to order the options in the commandline
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ + 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ + 1
 
         i = i + 1
         'Initialize the array so as to accomodate one item
@@ -25,7 +25,7 @@ Module Initialize_DFSUtil_Server_Registry_LDAP_Timeout_Data
 
         Co.Item(i).DisplayName = "Display"
         Co.Item(i).Description = "display the registry key LdapTimeoutValueInSeconds on a server"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = ""
         Co.Item(i).Index = i
         'Get subcommands
@@ -37,7 +37,7 @@ Module Initialize_DFSUtil_Server_Registry_LDAP_Timeout_Data
 
         Co.Item(i).DisplayName = "Set"
         Co.Item(i).Description = "Set the LdapTimeoutValueInSeconds key in server registry"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "set"
         Co.Item(i).Index = i
         'Get subcommands
@@ -50,7 +50,7 @@ Module Initialize_DFSUtil_Server_Registry_LDAP_Timeout_Data
         'Initialize the array so as to accomodate one item
         ReDim Preserve Co.Item(i)
         Co.Item(i).DisplayName = "Help"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "/?"
         Co.Item(i).ExecuteOnDBLClick = True
         Co.Item(i).Index = i
@@ -58,7 +58,7 @@ Module Initialize_DFSUtil_Server_Registry_LDAP_Timeout_Data
         Co.Count = i + 1
 
         ' Restores the counter raised on entry.
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ - 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 1
 
         'Return the completed item
         InitializeDFSUtilServerRegistryLDAPTimeoutData = Co

@@ -19,7 +19,7 @@ Module Initialize_DFSUtil_Server_Registry_LDAP_Timeout_Set_Data
         i = -1
         'Get the Syntax position for the item
         'The syntax Position is used to order the options in the commandline
-        InitialSyntaxPosition = globalSyntaxPositioN_
+        InitialSyntaxPosition = globalNextSyntaxPosition_
 
         'Get value
 
@@ -31,7 +31,7 @@ Module Initialize_DFSUtil_Server_Registry_LDAP_Timeout_Set_Data
         InitialSyntaxPosition += 1
         Item.Index = i
         Item.DisplayName = "Value"
-        Item.InputControlType = MyCommandItem.ControlType.TextBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -48,7 +48,7 @@ Module Initialize_DFSUtil_Server_Registry_LDAP_Timeout_Set_Data
         InitialSyntaxPosition += 1
         Item.Index = i
         Item.DisplayName = "Server"
-        Item.InputControlType = MyCommandItem.ControlType.TextBox
+        Item.InputControlType = Declarations.InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

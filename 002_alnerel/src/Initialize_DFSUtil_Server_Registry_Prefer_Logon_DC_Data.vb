@@ -17,7 +17,7 @@ Module Initialize_DFSUtil_Server_Registry_Prefer_Logon_DC_Data
 
         'Get the Syntax position for the item
         'The syntax Position is used to order the options in the commandline
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ + 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ + 1
 
         i = i + 1
         'Initialize the array so as to accomodate one item
@@ -25,7 +25,7 @@ Module Initialize_DFSUtil_Server_Registry_Prefer_Logon_DC_Data
 
         Co.Item(i).DisplayName = "Display"
         Co.Item(i).Description = "display the registry key PreferLogonDC in the server"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         ' Display carries an empty switch, while Set and Reset carry a keyword.
         Co.Item(i).Switch = ""
         Co.Item(i).Index = i
@@ -38,7 +38,7 @@ Module Initialize_DFSUtil_Server_Registry_Prefer_Logon_DC_Data
 
         Co.Item(i).DisplayName = "Set"
         Co.Item(i).Description = "Set the PreferLogonDC key in server registry"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "set"
         Co.Item(i).Index = i
         'Get subcommands
@@ -50,7 +50,7 @@ Module Initialize_DFSUtil_Server_Registry_Prefer_Logon_DC_Data
 
         Co.Item(i).DisplayName = "Reset"
         Co.Item(i).Description = "Reset the PreferLogonDC key in server registry"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "reset"
         Co.Item(i).Index = i
         'Get subcommands
@@ -63,7 +63,7 @@ Module Initialize_DFSUtil_Server_Registry_Prefer_Logon_DC_Data
         'Initialize the array so as to accomodate one item
         ReDim Preserve Co.Item(i)
         Co.Item(i).DisplayName = "Help"
-        Co.Item(i).SyntaxPosition = globalSyntaxPositioN_
+        Co.Item(i).SyntaxPosition = globalNextSyntaxPosition_
         Co.Item(i).Switch = "/?"
         Co.Item(i).ExecuteOnDBLClick = True
         Co.Item(i).Index = i
@@ -72,7 +72,7 @@ Module Initialize_DFSUtil_Server_Registry_Prefer_Logon_DC_Data
 
         ' Undoes the raise made on entry, so the caller's next sibling key starts at the same
         ' depth. This is skipped if a nested builder throws.
-        globalSyntaxPositioN_ = globalSyntaxPositioN_ - 1
+        globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 1
 
         'Return the completed item
         InitializeDFSUtilServerRegistryPreferLogonDCData = Co

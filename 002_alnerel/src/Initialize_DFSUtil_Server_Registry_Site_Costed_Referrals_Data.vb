@@ -14,13 +14,13 @@ Module Initialize_DFSUtil_Server_Registry_Site_Costed_Referrals_Data
             ' -1 lies outside the item indexes 0..Count-1, so no item starts selected.
             .CurrentlySelectedItemIndex = -1
             Dim indeX As Integer = -1
-            globalSyntaxPositioN_ += 1
+            globalNextSyntaxPosition_ += 1
 
             indeX += 1
             ReDim Preserve .Item(indeX)
             .Item(indeX).DisplayName = "Display"
             .Item(indeX).Description = "display the registry key SiteCostedReferrals in the server"
-            .Item(indeX).SyntaxPosition = globalSyntaxPositioN_
+            .Item(indeX).SyntaxPosition = globalNextSyntaxPosition_
             .Item(indeX).Switch = ""
             .Item(indeX).Index = indeX
             ' Display, Set and Reset all take their inputs from the same DFSDNSConfig display
@@ -31,7 +31,7 @@ Module Initialize_DFSUtil_Server_Registry_Site_Costed_Referrals_Data
             ReDim Preserve .Item(indeX)
             .Item(indeX).DisplayName = "Set"
             .Item(indeX).Description = "Set the SiteCostedReferrals key in server registry"
-            .Item(indeX).SyntaxPosition = globalSyntaxPositioN_
+            .Item(indeX).SyntaxPosition = globalNextSyntaxPosition_
             .Item(indeX).Switch = "set"
             .Item(indeX).Index = indeX
             .Item(indeX).SubCommandsCollection = InitializeDFSUtilServerRegistryDFSDNSConfigDisplayData()
@@ -40,7 +40,7 @@ Module Initialize_DFSUtil_Server_Registry_Site_Costed_Referrals_Data
             ReDim Preserve .Item(indeX)
             .Item(indeX).DisplayName = "Reset"
             .Item(indeX).Description = "Reset the SiteCostedReferrals key in server registry"
-            .Item(indeX).SyntaxPosition = globalSyntaxPositioN_
+            .Item(indeX).SyntaxPosition = globalNextSyntaxPosition_
             .Item(indeX).Switch = "reset"
             .Item(indeX).Index = indeX
             .Item(indeX).SubCommandsCollection = InitializeDFSUtilServerRegistryDFSDNSConfigDisplayData()
@@ -48,14 +48,14 @@ Module Initialize_DFSUtil_Server_Registry_Site_Costed_Referrals_Data
             indeX += 1
             ReDim Preserve .Item(indeX)
             .Item(indeX).DisplayName = "Help"
-            .Item(indeX).SyntaxPosition = globalSyntaxPositioN_
+            .Item(indeX).SyntaxPosition = globalNextSyntaxPosition_
             .Item(indeX).Switch = "/?"
             .Item(indeX).ExecuteOnDBLClick = True
             .Item(indeX).Index = indeX
 
             ' Indexes are zero-based: four entries leave indeX at 3, so Count is 4.
             .Count = indeX + 1
-            globalSyntaxPositioN_ -= 1
+            globalNextSyntaxPosition_ -= 1
         End With
         Return myCommandItemCollectioN_
     End Function

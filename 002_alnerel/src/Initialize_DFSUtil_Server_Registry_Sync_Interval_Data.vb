@@ -12,13 +12,13 @@ Module Initialize_DFSUtil_Server_Registry_Sync_Interval_Data
             .ExtractDataOfSelectedItemOnly = True   'do not extract data from subitems. Primary command - has no decendants
             .CurrentlySelectedItemIndex = -1
             Dim indeX As Integer = -1
-            globalSyntaxPositioN_ += 1
+            globalNextSyntaxPosition_ += 1
 
             indeX += 1
             ReDim Preserve .Item(indeX)
             .Item(indeX).DisplayName = "Display"
             .Item(indeX).Description = "display the registry key SyncIntervalinSeconds on a server"
-            .Item(indeX).SyntaxPosition = globalSyntaxPositioN_
+            .Item(indeX).SyntaxPosition = globalNextSyntaxPosition_
             .Item(indeX).Switch = ""
             .Item(indeX).Index = indeX
             .Item(indeX).SubCommandsCollection = InitializeDFSUtilServerRegistryDFSDNSConfigDisplayData()
@@ -27,7 +27,7 @@ Module Initialize_DFSUtil_Server_Registry_Sync_Interval_Data
             ReDim Preserve .Item(indeX)
             .Item(indeX).DisplayName = "Set"
             .Item(indeX).Description = "Set the SyncIntervalinSeconds key in server registry"
-            .Item(indeX).SyntaxPosition = globalSyntaxPositioN_
+            .Item(indeX).SyntaxPosition = globalNextSyntaxPosition_
             .Item(indeX).Switch = "set"
             .Item(indeX).Index = indeX
             ' Set takes its fields from the LDAPTimeout Set builder, so a change to that builder
@@ -37,14 +37,14 @@ Module Initialize_DFSUtil_Server_Registry_Sync_Interval_Data
             indeX += 1
             ReDim Preserve .Item(indeX)
             .Item(indeX).DisplayName = "Help"
-            .Item(indeX).SyntaxPosition = globalSyntaxPositioN_
+            .Item(indeX).SyntaxPosition = globalNextSyntaxPosition_
             .Item(indeX).Switch = "/?"
             .Item(indeX).ExecuteOnDBLClick = True
             .Item(indeX).Index = indeX
 
             ' Three entries leave indeX at 2, giving Count 3.
             .Count = indeX + 1
-            globalSyntaxPositioN_ -= 1
+            globalNextSyntaxPosition_ -= 1
         End With
         Return myCommandItemCollectioN_
     End Function

@@ -15,7 +15,7 @@ Module Initialize_DFSUtil_Target_Add_Data
             .IsEndOfBranch = True
             .CurrentlySelectedItemIndex = -1
             Dim indeX As Integer = -1
-            Dim syntaxPositioN_ As Integer = globalSyntaxPositioN_
+            Dim syntaxPositioN_ As Integer = globalNextSyntaxPosition_
 
             'add UNC of DFS link
             myCommandItemOptionS_ = InitializeMyCommandItem()

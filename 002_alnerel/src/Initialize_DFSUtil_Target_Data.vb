@@ -12,13 +12,13 @@ Module Initialize_DFSUtil_Target_Data
             .ExtractDataOfSelectedItemOnly = True   'do not extract data from subitems. Primary command - has no decendants
             .CurrentlySelectedItemIndex = -1
             Dim indeX As Integer = -1
-            globalSyntaxPositioN_ += 1
+            globalNextSyntaxPosition_ += 1
 
             indeX += 1
             ReDim Preserve .Item(indeX)
             .Item(indeX).DisplayName = "View Info"
             .Item(indeX).Description = "Display information about a folder target (link target) or namespace server (root target)"
-            .Item(indeX).SyntaxPosition = globalSyntaxPositioN_
+            .Item(indeX).SyntaxPosition = globalNextSyntaxPosition_
             ' View Info has an empty switch, unlike add and remove.
             .Item(indeX).Switch = ""
             .Item(indeX).Index = indeX
@@ -28,7 +28,7 @@ Module Initialize_DFSUtil_Target_Data
             ReDim Preserve .Item(indeX)
             .Item(indeX).DisplayName = "Add"
             .Item(indeX).Description = "Add a new folder target"
-            .Item(indeX).SyntaxPosition = globalSyntaxPositioN_
+            .Item(indeX).SyntaxPosition = globalNextSyntaxPosition_
             .Item(indeX).Switch = "add"
             .Item(indeX).Index = indeX
             .Item(indeX).SubCommandsCollection = InitializeDFSUtilTargetAddData()
@@ -37,7 +37,7 @@ Module Initialize_DFSUtil_Target_Data
             ReDim Preserve .Item(indeX)
             .Item(indeX).DisplayName = "Remove"
             .Item(indeX).Description = "Remove a folder target"
-            .Item(indeX).SyntaxPosition = globalSyntaxPositioN_
+            .Item(indeX).SyntaxPosition = globalNextSyntaxPosition_
             .Item(indeX).Switch = "remove"
             .Item(indeX).Index = indeX
             .Item(indeX).SubCommandsCollection = InitializeDFSUtilTargetRemoveData()
@@ -45,13 +45,13 @@ Module Initialize_DFSUtil_Target_Data
             indeX += 1
             ReDim Preserve .Item(indeX)
             .Item(indeX).DisplayName = "Help"
-            .Item(indeX).SyntaxPosition = globalSyntaxPositioN_
+            .Item(indeX).SyntaxPosition = globalNextSyntaxPosition_
             .Item(indeX).Switch = "/?"
             .Item(indeX).ExecuteOnDBLClick = True
             .Item(indeX).Index = indeX
             ' Lowering the depth before or after setting Count makes no difference. It must still
             ' happen before returning, or every later sibling is built one level too deep.
-            globalSyntaxPositioN_ -= 1
+            globalNextSyntaxPosition_ -= 1
             .Count = indeX + 1
         End With
         Return myCommandItemCollectioN_

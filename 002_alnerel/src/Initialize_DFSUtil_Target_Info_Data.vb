@@ -16,7 +16,7 @@ Module Initialize_DFSUtil_Target_Info_Data
             .IsEndOfBranch = True
             .CurrentlySelectedItemIndex = -1
             Dim indeX As Integer = -1
-            Dim syntaxPositioN_ As Integer = globalSyntaxPositioN_
+            Dim syntaxPositioN_ As Integer = globalNextSyntaxPosition_
 
             'include single item
 

@@ -14,7 +14,7 @@ Module Initialize_DFSUtil_Target_Remove_Data
             .IsEndOfBranch = True
             .CurrentlySelectedItemIndex = -1
             Dim indeX As Integer = -1
-            Dim syntaxPositioN_ As Integer = globalSyntaxPositioN_
+            Dim syntaxPositioN_ As Integer = globalNextSyntaxPosition_
 
             'DFS Path of link target
             myCommandItemOptionS_ = InitializeMyCommandItem()

@@ -22,7 +22,7 @@ Dim sItem As MyCommandItem
         Dim lindx As Integer = -1
         ' Positions are relative to the global value on entry. With the global at 1, the three
         ' items take 2, 3 and 4.
-        Dim sintx As Integer = globalSyntaxPositioN_
+        Dim sintx As Integer = globalNextSyntaxPosition_
 
         With result
 

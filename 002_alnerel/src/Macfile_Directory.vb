@@ -41,7 +41,7 @@ Module MacFile_Directory
             .BrowseDialogType = BrowseDialogTypeStruct.Folder
             ' Directory Path is the only required option here.
             .IsRequired = True
-            .InputControlType = enuMyItemInputControlType.textBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Quoted so a path containing spaces stays one argument.
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -60,7 +60,7 @@ Module MacFile_Directory
             .Index = itmindx
             .DisplayName = "Owner Name"
             .Switch = "/owner:"
-            .InputControlType = enuMyItemInputControlType.textBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = syntaxPos
@@ -76,7 +76,7 @@ Module MacFile_Directory
             .Index = itmindx
             .DisplayName = "Group Name"
             .Switch = "/group:"
-            .InputControlType = enuMyItemInputControlType.textBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = syntaxPos
@@ -92,7 +92,7 @@ Module MacFile_Directory
             .Index = itmindx
             .DisplayName = "Permissions"
             .Switch = "/permissions:"
-            .InputControlType = enuMyItemInputControlType.textBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = syntaxPos

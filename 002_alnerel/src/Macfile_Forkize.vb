@@ -36,7 +36,7 @@ Module MacFile_Forkize
             .Index = itmindx
             .DisplayName = "Type Name"
             .Switch = "/type:"
-            .InputControlType = enuMyItemInputControlType.textBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Quoted so a value with spaces stays a single argument.
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -55,7 +55,7 @@ Module MacFile_Forkize
             .Index = itmindx
             .DisplayName = "Creator Name"
             .Switch = "/creator:"
-            .InputControlType = enuMyItemInputControlType.textBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = syntaxPos
@@ -73,7 +73,7 @@ Module MacFile_Forkize
             .Switch = "/datafork:"
             ' The data and resource fork paths are optional and browse for an existing file.
             .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-            .InputControlType = enuMyItemInputControlType.textBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -91,7 +91,7 @@ Module MacFile_Forkize
             .DisplayName = "Resource Fork File Path"
             .Switch = "/resourcefork:"
             .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-            .InputControlType = enuMyItemInputControlType.textBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -111,7 +111,7 @@ Module MacFile_Forkize
             .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             ' Target File is the only required option in this list.
             .IsRequired = True
-            .InputControlType = enuMyItemInputControlType.textBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_

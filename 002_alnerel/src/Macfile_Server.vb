@@ -32,7 +32,7 @@ Module MacFile_Server
             .Index = itmindx
             .DisplayName = "Maximum Sessions"
             .Switch = "/maxsessions:"
-            .InputControlType = enuMyItemInputControlType.textBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = syntaxPos
@@ -49,7 +49,7 @@ Module MacFile_Server
             .Index = itmindx
             .DisplayName = "Login Message"
             .Switch = "/loginmessage:"
-            .InputControlType = enuMyItemInputControlType.textBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = syntaxPos

@@ -36,7 +36,7 @@ Module MacFile_Volume_Add
             .Switch = "/name:"
             ' Volume Name and Root Directory Path are the two required options.
             .IsRequired = True
-            .InputControlType = enuMyItemInputControlType.textBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = syntaxPos
@@ -54,7 +54,7 @@ Module MacFile_Volume_Add
             .Switch = "/path:"
             .BrowseDialogType = BrowseDialogTypeStruct.Folder
             .IsRequired = True
-            .InputControlType = enuMyItemInputControlType.textBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Quoted so a path with spaces stays one argument.
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -72,7 +72,7 @@ Module MacFile_Volume_Add
             .Index = itmindx
             .DisplayName = "Read Only"
             .Switch = "/readonly:"
-            .InputControlType = enuMyItemInputControlType.comboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             With myMacFileVolumeAddItem.ComboBoxItems
                 ' ReDim .Item(1) makes two slots, so Count must be 2. Each entry's Switch holds
                 ' the lowercase value text that follows /readonly:.
@@ -98,7 +98,7 @@ Module MacFile_Volume_Add
             .Index = itmindx
             .DisplayName = "Password"
             .Switch = "/password:"
-            .InputControlType = enuMyItemInputControlType.textBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = syntaxPos
@@ -114,7 +114,7 @@ Module MacFile_Volume_Add
             .Index = itmindx
             .DisplayName = "Maximum Users"
             .Switch = "/maxusers:"
-            .InputControlType = enuMyItemInputControlType.comboBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             With myMacFileVolumeAddItem.ComboBoxItems
                 ' A single slot, so Count is 1.
                 ReDim .Item(0)

@@ -34,7 +34,7 @@ Module MacFile_Volume_Remove
             .Switch = "/name:"
             ' The volume name is the only option and it is required.
             .IsRequired = True
-            .InputControlType = enuMyItemInputControlType.textBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = syntaxPos

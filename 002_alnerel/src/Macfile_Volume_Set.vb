@@ -35,7 +35,7 @@ Module MacFile_Volume_Set
             .Switch = "/name:"
             ' Volume Name is the only required option.
             .IsRequired = True
-            .InputControlType = enuMyItemInputControlType.textBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = syntaxPos
@@ -51,7 +51,7 @@ Module MacFile_Volume_Set
             .Index = itmindx
             .DisplayName = "Read Only"
             .Switch = "/readonly:"
-            .InputControlType = enuMyItemInputControlType.comboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             With myMacFileVolumeSetItem.ComboBoxItems
                 ' Two slots from ReDim .Item(1), so Count is 2. The Switch values are the
                 ' lowercase text appended after /readonly:.
@@ -77,7 +77,7 @@ Module MacFile_Volume_Set
             .Index = itmindx
             .DisplayName = "Password"
             .Switch = "/password:"
-            .InputControlType = enuMyItemInputControlType.textBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = syntaxPos
@@ -93,7 +93,7 @@ Module MacFile_Volume_Set
             .Index = itmindx
             .DisplayName = "Maximum Users"
             .Switch = "/maxusers:"
-            .InputControlType = enuMyItemInputControlType.comboBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             With myMacFileVolumeSetItem.ComboBoxItems
                 ' One slot, so Count is 1.
                 ReDim .Item(0)

@@ -20,20 +20,20 @@ Module NFSAdminServer_Configuration
             ' carry its Switch and policies over into the next item.
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
             myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "Computer Name" : myCommandItem.SharedValuesGroupIndex = 54
-            myCommandItem.InputControlType = ControlType.Text
+            myCommandItem.InputControlType = InputControlTypeEnum.TextBox
             myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_ : myCommandItem.SyntaxPosition = currentSyntaxPosition
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
             myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "user name" : myCommandItem.Switch = "-u"
-            myCommandItem.SharedValuesGroupIndex = 52 : myCommandItem.InputControlType = ControlType.Text
+            myCommandItem.SharedValuesGroupIndex = 52 : myCommandItem.InputControlType = InputControlTypeEnum.TextBox
             myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_ : myCommandItem.SyntaxPosition = currentSyntaxPosition
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
             myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "password" : myCommandItem.Switch = "-p"
             myCommandItem.DependencyPolicies = "-u^14~24" : myCommandItem.IsPassword = True
-            myCommandItem.SharedValuesGroupIndex = 53 : myCommandItem.InputControlType = ControlType.Text
+            myCommandItem.SharedValuesGroupIndex = 53 : myCommandItem.InputControlType = InputControlTypeEnum.TextBox
             myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_ : myCommandItem.SyntaxPosition = currentSyntaxPosition
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
             ' The gap after the credentials puts the first setting at P+5 for base P. The nineteen
@@ -44,7 +44,7 @@ Module NFSAdminServer_Configuration
             ' Every settings switch from here on ends in "=" and sets
             ' ConcatenateTextValueToPrevText. A new setting should do both, so that its value
             ' joins its switch, as with mapsvr= followed by a server name.
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "User Name Mapping server" : myCommandItem.Switch = "mapsvr=" : myCommandItem.InputControlType = ControlType.Text
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "User Name Mapping server" : myCommandItem.Switch = "mapsvr=" : myCommandItem.InputControlType = InputControlTypeEnum.TextBox
             myCommandItem.ConcatenateTextValueToPrevText = True
             myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : myCommandItem.SyntaxPosition = currentSyntaxPosition
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
@@ -52,7 +52,7 @@ Module NFSAdminServer_Configuration
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
             ' The values eventlog, file, both and none are the text the audit file policy below
             ' matches on.
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "audit location" : myCommandItem.Switch = "auditlocation=" : myCommandItem.InputControlType = ControlType.Combo
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "audit location" : myCommandItem.Switch = "auditlocation=" : myCommandItem.InputControlType = InputControlTypeEnum.ComboBox
             ' IncrementComboIndex(True, True) comes before the first entry of each combo that is
             ' built here, and each SetComboBoxData takes its index from IncrementComboIndex(False,
             ' False). Entries are numbered in the order they are added.
@@ -70,23 +70,23 @@ Module NFSAdminServer_Configuration
             ' plus "file" gives "auditlocation=file". The comma separates the two audit locations
             ' that write a file. Renaming the switch, or the values file and both, breaks this
             ' link.
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "audit file" : myCommandItem.Switch = "fname=" : myCommandItem.DependencyPolicies = "auditlocation=file^14~24,auditlocation=both^14~24" : myCommandItem.InputControlType = ControlType.Text
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "audit file" : myCommandItem.Switch = "fname=" : myCommandItem.DependencyPolicies = "auditlocation=file^14~24,auditlocation=both^14~24" : myCommandItem.InputControlType = InputControlTypeEnum.TextBox
             myCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
             myCommandItem.AutoQuote = True : myCommandItem.ConcatenateTextValueToPrevText = True : myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : myCommandItem.SyntaxPosition = currentSyntaxPosition
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "maximum size of audit file(megabytes) " : myCommandItem.Switch = "fsize=" : myCommandItem.InputControlType = ControlType.Text
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "maximum size of audit file(megabytes) " : myCommandItem.Switch = "fsize=" : myCommandItem.InputControlType = InputControlTypeEnum.TextBox
             myCommandItem.AutoQuote = True : myCommandItem.ConcatenateTextValueToPrevText = True : myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : myCommandItem.SyntaxPosition = currentSyntaxPosition
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "events to be logged" : myCommandItem.Switch = "audit=" : myCommandItem.InputControlType = ControlType.Text
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "events to be logged" : myCommandItem.Switch = "audit=" : myCommandItem.InputControlType = InputControlTypeEnum.TextBox
             myCommandItem.AutoQuote = True : myCommandItem.ConcatenateTextValueToPrevText = True : myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : myCommandItem.SyntaxPosition = currentSyntaxPosition
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "reclaim locks after duration (seconds)" : myCommandItem.Switch = "lockperiod=" : myCommandItem.InputControlType = ControlType.Text
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "reclaim locks after duration (seconds)" : myCommandItem.Switch = "lockperiod=" : myCommandItem.InputControlType = InputControlTypeEnum.TextBox
             myCommandItem.AutoQuote = True : myCommandItem.ConcatenateTextValueToPrevText = True : myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : myCommandItem.SyntaxPosition = currentSyntaxPosition
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
@@ -94,7 +94,7 @@ Module NFSAdminServer_Configuration
             ' The four protocol combos build the same tcp, udp and tcp+udp list, each started with
             ' its own IncrementComboIndex(True, True). A change to one list has to be repeated in
             ' the other three.
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "Port map supported transport protocols " : myCommandItem.Switch = "Portmapprotocol=" : myCommandItem.InputControlType = ControlType.Combo
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "Port map supported transport protocols " : myCommandItem.Switch = "Portmapprotocol=" : myCommandItem.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(myCommandItem.ComboBoxItems, "TCP", "tcp", IncrementComboIndex(False, False))
             SetComboBoxData(myCommandItem.ComboBoxItems, "UDP", "udp", IncrementComboIndex(False, False))
@@ -103,7 +103,7 @@ Module NFSAdminServer_Configuration
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "mount supported transport protocols " : myCommandItem.Switch = "mountprotocol=" : myCommandItem.InputControlType = ControlType.Combo
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "mount supported transport protocols " : myCommandItem.Switch = "mountprotocol=" : myCommandItem.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(myCommandItem.ComboBoxItems, "TCP", "tcp", IncrementComboIndex(False, False))
             SetComboBoxData(myCommandItem.ComboBoxItems, "UDP", "udp", IncrementComboIndex(False, False))
@@ -113,7 +113,7 @@ Module NFSAdminServer_Configuration
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "network file system supported transport protocols " : myCommandItem.Switch = "nfsprotocol=" : myCommandItem.InputControlType = ControlType.Combo
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "network file system supported transport protocols " : myCommandItem.Switch = "nfsprotocol=" : myCommandItem.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(myCommandItem.ComboBoxItems, "TCP", "tcp", IncrementComboIndex(False, False))
             SetComboBoxData(myCommandItem.ComboBoxItems, "UDP", "udp", IncrementComboIndex(False, False))
@@ -124,7 +124,7 @@ Module NFSAdminServer_Configuration
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "Network Lock Manager supported transport protocols " : myCommandItem.Switch = "nlmprotocol=" : myCommandItem.InputControlType = ControlType.Combo
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "Network Lock Manager supported transport protocols " : myCommandItem.Switch = "nlmprotocol=" : myCommandItem.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(myCommandItem.ComboBoxItems, "TCP", "tcp", IncrementComboIndex(False, False))
             SetComboBoxData(myCommandItem.ComboBoxItems, "UDP", "udp", IncrementComboIndex(False, False))
@@ -134,7 +134,7 @@ Module NFSAdminServer_Configuration
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "Network Status Manager  supported transport protocols " : myCommandItem.Switch = "nsmprotocol=" : myCommandItem.InputControlType = ControlType.Combo
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "Network Status Manager  supported transport protocols " : myCommandItem.Switch = "nsmprotocol=" : myCommandItem.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(myCommandItem.ComboBoxItems, "TCP", "tcp", IncrementComboIndex(False, False))
             SetComboBoxData(myCommandItem.ComboBoxItems, "UDP", "udp", IncrementComboIndex(False, False))
@@ -144,20 +144,20 @@ Module NFSAdminServer_Configuration
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "support NFS version 3 protocols" : myCommandItem.Switch = "enablev3=" : myCommandItem.InputControlType = ControlType.Combo
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "support NFS version 3 protocols" : myCommandItem.Switch = "enablev3=" : myCommandItem.InputControlType = InputControlTypeEnum.ComboBox
             ' Yes/no items take yesNoCombO_ as their list instead of building their own entries.
             myCommandItem.ComboBoxItems = yesNoCombO_
             myCommandItem.ConcatenateTextValueToPrevText = True : myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : myCommandItem.SyntaxPosition = currentSyntaxPosition
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "re authenticate client connections after a period" : myCommandItem.Switch = "renewauth=" : myCommandItem.InputControlType = ControlType.Combo
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "re authenticate client connections after a period" : myCommandItem.Switch = "renewauth=" : myCommandItem.InputControlType = InputControlTypeEnum.ComboBox
             myCommandItem.ComboBoxItems = yesNoCombO_
             myCommandItem.ConcatenateTextValueToPrevText = True : myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : myCommandItem.SyntaxPosition = currentSyntaxPosition
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "re authentication interval (seconds)" : myCommandItem.Switch = "renewauthinterval=" : myCommandItem.InputControlType = ControlType.Text
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "re authentication interval (seconds)" : myCommandItem.Switch = "renewauthinterval=" : myCommandItem.InputControlType = InputControlTypeEnum.TextBox
             ' This policy holds only the switch "renewauth=" and no value, unlike the audit file
             ' policy, which names specific values.
             myCommandItem.DependencyPolicies = "renewauth=^14~24"
@@ -165,30 +165,30 @@ Module NFSAdminServer_Configuration
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "directory cache size  (kilobytes)" : myCommandItem.Switch = "dircache=" : myCommandItem.InputControlType = ControlType.Text
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "directory cache size  (kilobytes)" : myCommandItem.Switch = "dircache=" : myCommandItem.InputControlType = InputControlTypeEnum.TextBox
             myCommandItem.AutoQuote = True : myCommandItem.ConcatenateTextValueToPrevText = True : myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : myCommandItem.SyntaxPosition = currentSyntaxPosition
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "Windows to UNIX  file systems mapping information file " : myCommandItem.Switch = "translationfile=" : myCommandItem.InputControlType = ControlType.Browse
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "Windows to UNIX  file systems mapping information file " : myCommandItem.Switch = "translationfile=" : myCommandItem.InputControlType = InputControlTypeEnum.TextBox
             myCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             myCommandItem.AutoQuote = True : myCommandItem.ConcatenateTextValueToPrevText = True : myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : myCommandItem.SyntaxPosition = currentSyntaxPosition
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "mark files beginning with a period as hidden" : myCommandItem.Switch = "dotfileshidden=" : myCommandItem.InputControlType = ControlType.Combo
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "mark files beginning with a period as hidden" : myCommandItem.Switch = "dotfileshidden=" : myCommandItem.InputControlType = InputControlTypeEnum.ComboBox
             myCommandItem.ComboBoxItems = yesNoCombO_
             myCommandItem.ConcatenateTextValueToPrevText = True : myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : myCommandItem.SyntaxPosition = currentSyntaxPosition
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "case sensitive directory lookups" : myCommandItem.Switch = "casesensitivelookups=" : myCommandItem.InputControlType = ControlType.Combo
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "case sensitive directory lookups" : myCommandItem.Switch = "casesensitivelookups=" : myCommandItem.InputControlType = InputControlTypeEnum.ComboBox
             myCommandItem.ComboBoxItems = yesNoCombO_
             myCommandItem.ConcatenateTextValueToPrevText = True : myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : myCommandItem.SyntaxPosition = currentSyntaxPosition
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "returned case of names of NTFS file system files" : myCommandItem.Switch = "ntfscase=" : myCommandItem.InputControlType = ControlType.Combo
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "returned case of names of NTFS file system files" : myCommandItem.Switch = "ntfscase=" : myCommandItem.InputControlType = InputControlTypeEnum.ComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(myCommandItem.ComboBoxItems, "lower", "lower", IncrementComboIndex(False, False))
             SetComboBoxData(myCommandItem.ComboBoxItems, "upper", "upper", IncrementComboIndex(False, False))

@@ -14,7 +14,7 @@ Module NFSAdmin_Client_StartStop
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
             myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "Computer Name" : myCommandItem.SharedValuesGroupIndex = 54
-            myCommandItem.InputControlType = ControlType.Text : myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
+            myCommandItem.InputControlType = InputControlTypeEnum.TextBox : myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             myCommandItem.SyntaxPosition = currentSyntaxPosition
             ' ReDim Preserve grows the array by one slot and keeps the earlier items, so Index
             ' must stay equal to the slot it is stored in.
@@ -23,14 +23,14 @@ Module NFSAdmin_Client_StartStop
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
             myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "user name" : myCommandItem.Switch = "-u"
             myCommandItem.SharedValuesGroupIndex = 52
-            myCommandItem.InputControlType = ControlType.Text : myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
+            myCommandItem.InputControlType = InputControlTypeEnum.TextBox : myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             myCommandItem.SyntaxPosition = currentSyntaxPosition
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
             myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "password" : myCommandItem.Switch = "-p" : myCommandItem.DependencyPolicies = "-u^14~24"
             myCommandItem.IsPassword = True : myCommandItem.SharedValuesGroupIndex = 53
-            myCommandItem.InputControlType = ControlType.Text : myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
+            myCommandItem.InputControlType = InputControlTypeEnum.TextBox : myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             myCommandItem.SyntaxPosition = currentSyntaxPosition
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
             ' This skips one position, leaving a gap between the credential fields and the
@@ -38,7 +38,7 @@ Module NFSAdmin_Client_StartStop
             currentSyntaxPosition += 1
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "setting" : myCommandItem.InputControlType = ControlType.Combo
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "setting" : myCommandItem.InputControlType = InputControlTypeEnum.ComboBox
             ' The setting has no Switch, so what it adds is the chosen combo value, start or stop.
             myCommandItem.IsRequired = True : myCommandItem.ForceTextValueColorToSwitchColor = True
             IncrementComboIndex(True, True)

@@ -18,14 +18,14 @@ Module NFSAdmin_Server_AddMembers
             ' Computer name, user and password use groups 54, 52 and 53 in each of these builders,
             ' so a change to one group number has to be made in all of them.
             myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "Computer Name" : myCommandItem.SharedValuesGroupIndex = 54
-            myCommandItem.InputControlType = ControlType.Text : myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
+            myCommandItem.InputControlType = InputControlTypeEnum.TextBox : myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             myCommandItem.SyntaxPosition = currentSyntaxPosition
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
             myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "user name" : myCommandItem.Switch = "-u"
             myCommandItem.SharedValuesGroupIndex = 52
-            myCommandItem.InputControlType = ControlType.Text : myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
+            myCommandItem.InputControlType = InputControlTypeEnum.TextBox : myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             myCommandItem.SyntaxPosition = currentSyntaxPosition
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
@@ -34,7 +34,7 @@ Module NFSAdmin_Server_AddMembers
             ' same policy string is used in every builder here.
             myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "password" : myCommandItem.Switch = "-p" : myCommandItem.DependencyPolicies = "-u^14~24"
             myCommandItem.IsPassword = True : myCommandItem.SharedValuesGroupIndex = 53
-            myCommandItem.InputControlType = ControlType.Text : myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
+            myCommandItem.InputControlType = InputControlTypeEnum.TextBox : myCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             myCommandItem.SyntaxPosition = currentSyntaxPosition
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
             ' This leaves the same one-position gap between the credentials and the group fields
@@ -42,7 +42,7 @@ Module NFSAdmin_Server_AddMembers
             currentSyntaxPosition += 1
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "group name" : myCommandItem.InputControlType = ControlType.Text
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "group name" : myCommandItem.InputControlType = InputControlTypeEnum.TextBox
             myCommandItem.IsRequired = True
             IncrementComboIndex(True, True)
             myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -50,7 +50,7 @@ Module NFSAdmin_Server_AddMembers
             ReDim Preserve .Item(itemIdx) : .Item(itemIdx) = myCommandItem
 
             myCommandItem = InitializeMyCommandItem() : itemIdx += 1 : currentSyntaxPosition += 1
-            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "host name(s)" : myCommandItem.InputControlType = ControlType.Text
+            myCommandItem.Index = itemIdx : myCommandItem.DisplayName = "host name(s)" : myCommandItem.InputControlType = InputControlTypeEnum.TextBox
             myCommandItem.IsRequired = True : IncrementComboIndex(True, True)
             myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myCommandItem.SyntaxPosition = currentSyntaxPosition

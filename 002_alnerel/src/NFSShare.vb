@@ -157,7 +157,7 @@ Module NFSShare
         ' Names the switch of the Delete share item. That item's exclusive list names this one, so
         ' the pair refer to each other from both sides.
         Item.ExclusiveList = "/delete-"
-        Item.InputControlType = InputControlTypeSTRUCT.Textbox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         Item.SyntaxPosition = SyntaxPositionCount
         ' Index 0 is written directly because ItemCount is 0 at this point; later items use
@@ -174,7 +174,7 @@ Module NFSShare
         Item.Switch = "-o anon"
         ' The text before the caret must equal the first item's display name exactly.
         Item.DependencyPolicies = "Share Name=Drive:Path^14~24"
-        Item.InputControlType = InputControlTypeSTRUCT.CheckBox
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = SyntaxPositionCount
         ReDim Preserve ReturnCommandItemCollection.Item(ItemCount)
@@ -191,7 +191,7 @@ Module NFSShare
         ' instead.
         Item.TextboxOnlySwitch = "="
         Item.DependencyPolicies = "Share Name=Drive:Path^14~24"
-        Item.InputControlType = InputControlTypeSTRUCT.CheckBoxWithEditableText
+        Item.InputControlType = InputControlTypeEnum.TextAndCheckBox
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = SyntaxPositionCount
@@ -206,7 +206,7 @@ Module NFSShare
         Item.Switch = "-o ro"
         Item.TextboxOnlySwitch = "="
         Item.DependencyPolicies = "Share Name=Drive:Path^14~24"
-        Item.InputControlType = InputControlTypeSTRUCT.CheckBoxWithEditableText
+        Item.InputControlType = InputControlTypeEnum.TextAndCheckBox
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = SyntaxPositionCount
@@ -221,7 +221,7 @@ Module NFSShare
         ' Here the "=" is part of the switch itself, unlike the rw, ro and root items.
         Item.Switch = "-o encoding="
         Item.DependencyPolicies = "Share Name=Drive:Path^14~24"
-        Item.InputControlType = InputControlTypeSTRUCT.ComboBox
+        Item.InputControlType = InputControlTypeEnum.ComboBox
         ' Called once with True, True before the first entry, and its result is discarded. Each
         ' later call with False, False passes its result as the index of the next entry, so
         ' entries keep the order written.
@@ -247,7 +247,7 @@ Module NFSShare
         Item.DisplayName = "provide access  to anonymous users using Group ID  "
         Item.Switch = "-o anongid="
         Item.DependencyPolicies = "Share Name=Drive:Path^14~24"
-        Item.InputControlType = InputControlTypeSTRUCT.Textbox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = SyntaxPositionCount
@@ -261,7 +261,7 @@ Module NFSShare
         Item.DisplayName = "provide access  to anonymous users using user ID  "
         Item.Switch = "-o anonuid="
         Item.DependencyPolicies = "Share Name=Drive:Path^14~24"
-        Item.InputControlType = InputControlTypeSTRUCT.Textbox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = SyntaxPositionCount
@@ -276,7 +276,7 @@ Module NFSShare
         Item.Switch = "-o root"
         Item.TextboxOnlySwitch = "="
         Item.DependencyPolicies = "Share Name=Drive:Path^14~24"
-        Item.InputControlType = InputControlTypeSTRUCT.CheckBoxWithEditableText
+        Item.InputControlType = InputControlTypeEnum.TextAndCheckBox
         Item.ConcatenateTextValueToPrevText = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = SyntaxPositionCount
@@ -291,7 +291,7 @@ Module NFSShare
         Item.Index = ItemCount
         Item.DisplayName = "Share Name/Drive:Path"
         Item.DependencyPolicies = "/delete^13~24"
-        Item.InputControlType = InputControlTypeSTRUCT.Textbox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         Item.SyntaxPosition = SyntaxPositionCount
         ReDim Preserve ReturnCommandItemCollection.Item(ItemCount)
@@ -306,7 +306,7 @@ Module NFSShare
         ' The text between the hyphens is the first item's display name, matching the "/delete-"
         ' list on that item.
         Item.ExclusiveList = "-Share Name=Drive:Path-"
-        Item.InputControlType = InputControlTypeSTRUCT.CheckBox
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         Item.SyntaxPosition = SyntaxPositionCount
         ReDim Preserve ReturnCommandItemCollection.Item(ItemCount)

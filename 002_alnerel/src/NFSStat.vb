@@ -47,7 +47,7 @@ Module NFSStat
         Item.Index = ItemCount
         Item.DisplayName = "display number of NFS V2, NFS V3, and Mount V3 calls made "
         Item.Switch = "-z"
-        Item.InputControlType = InputControlTypeSTRUCT.CheckBox
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = SyntaxPositionCount
         ReDim Preserve ReturnCommandItemCollection.Item(ItemCount)

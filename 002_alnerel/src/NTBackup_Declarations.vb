@@ -21,7 +21,7 @@ Module NTBackup_Declarations
         ' 2 to 22. This fixes where each option lands in the command.
         bck.Item(0).Index = 0
         bck.Item(0).DisplayName = "Backup"
-        bck.Item(0).InputControlType = Declarations.InputControlTypeStruct.CheckBox
+        bck.Item(0).InputControlType = Declarations.InputControlTypeEnum.CheckBox
         ' The Backup verb is the only item here that starts checked, and it is both required and
         ' read-only.
         bck.Item(0).IsChecked = True
@@ -33,14 +33,14 @@ Module NTBackup_Declarations
         bck.Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         bck.Item(1).Index = 1
-        bck.Item(1).InputControlType = Declarations.InputControlTypeStruct.CheckBox
+        bck.Item(1).InputControlType = Declarations.InputControlTypeEnum.CheckBox
         bck.Item(1).DisplayName = "System State"
         bck.Item(1).Switch = "SystemState"
         bck.Item(1).SyntaxPosition = 3
         bck.Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         bck.Item(2).Index = 2
-        bck.Item(2).InputControlType = Declarations.InputControlTypeStruct.TextBox
+        bck.Item(2).InputControlType = Declarations.InputControlTypeEnum.TextBox
         bck.Item(2).DisplayName = "Selection File"
         bck.Item(2).BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileOpen
         bck.Item(2).FileFilterString = "Backup Selection files(*.bks)|*.bks|All files (*.*)|*.*"
@@ -50,7 +50,7 @@ Module NTBackup_Declarations
         bck.Item(2).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         bck.Item(3).Index = 3
-        bck.Item(3).InputControlType = Declarations.InputControlTypeStruct.TextBox
+        bck.Item(3).InputControlType = Declarations.InputControlTypeEnum.TextBox
         bck.Item(3).DisplayName = "Job Name"
         bck.Item(3).AutoQuote = True
         bck.Item(3).Switch = "/J"
@@ -58,7 +58,7 @@ Module NTBackup_Declarations
         bck.Item(3).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         bck.Item(4).Index = 4
-        bck.Item(4).InputControlType = Declarations.InputControlTypeStruct.TextBox
+        bck.Item(4).InputControlType = Declarations.InputControlTypeEnum.TextBox
         bck.Item(4).DisplayName = "Pool Name"
         bck.Item(4).AutoQuote = True
         bck.Item(4).Switch = "/P"
@@ -69,7 +69,7 @@ Module NTBackup_Declarations
         bck.Item(4).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         bck.Item(5).Index = 5
-        bck.Item(5).InputControlType = Declarations.InputControlTypeStruct.TextBox
+        bck.Item(5).InputControlType = Declarations.InputControlTypeEnum.TextBox
         bck.Item(5).DisplayName = "GUID Name"
         bck.Item(5).AutoQuote = True
         bck.Item(5).Switch = "/G"
@@ -78,7 +78,7 @@ Module NTBackup_Declarations
         bck.Item(5).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         bck.Item(6).Index = 6
-        bck.Item(6).InputControlType = Declarations.InputControlTypeStruct.TextBox
+        bck.Item(6).InputControlType = Declarations.InputControlTypeEnum.TextBox
         bck.Item(6).DisplayName = "Tape Name"
         bck.Item(6).AutoQuote = True
         bck.Item(6).Switch = "/T"
@@ -87,7 +87,7 @@ Module NTBackup_Declarations
         bck.Item(6).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         bck.Item(7).Index = 7
-        bck.Item(7).InputControlType = Declarations.InputControlTypeStruct.TextBox
+        bck.Item(7).InputControlType = Declarations.InputControlTypeEnum.TextBox
         bck.Item(7).DisplayName = "Media Name"
         bck.Item(7).AutoQuote = True
         bck.Item(7).Switch = "/N"
@@ -97,7 +97,7 @@ Module NTBackup_Declarations
         bck.Item(7).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         bck.Item(8).Index = 8
-        bck.Item(8).InputControlType = Declarations.InputControlTypeStruct.TextBox
+        bck.Item(8).InputControlType = Declarations.InputControlTypeEnum.TextBox
         bck.Item(8).DisplayName = "Backup File Name"
         bck.Item(8).BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileSave
         bck.Item(8).FileFilterString = "Backup files(*.bkf)|*.bkf"
@@ -109,7 +109,7 @@ Module NTBackup_Declarations
         bck.Item(8).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         bck.Item(9).Index = 9
-        bck.Item(9).InputControlType = Declarations.InputControlTypeStruct.TextBox
+        bck.Item(9).InputControlType = Declarations.InputControlTypeEnum.TextBox
         bck.Item(9).DisplayName = "Description"
         bck.Item(9).AutoQuote = True
         bck.Item(9).Switch = "/D"
@@ -117,7 +117,7 @@ Module NTBackup_Declarations
         bck.Item(9).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         bck.Item(10).Index = 10
-        bck.Item(10).InputControlType = Declarations.InputControlTypeStruct.TextBox
+        bck.Item(10).InputControlType = Declarations.InputControlTypeEnum.TextBox
         bck.Item(10).DisplayName = "Server Dir Service File"
         bck.Item(10).AutoQuote = True
         bck.Item(10).Switch = "/DS"
@@ -126,7 +126,7 @@ Module NTBackup_Declarations
         bck.Item(10).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
         bck.Item(11).Index = 11
-        bck.Item(11).InputControlType = Declarations.InputControlTypeStruct.TextBox
+        bck.Item(11).InputControlType = Declarations.InputControlTypeEnum.TextBox
         bck.Item(11).DisplayName = "Server Info Store File"
         bck.Item(11).AutoQuote = True
         bck.Item(11).Switch = "/IS"
@@ -134,7 +134,7 @@ Module NTBackup_Declarations
         bck.Item(11).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
         bck.Item(12).Index = 12
-        bck.Item(12).InputControlType = Declarations.InputControlTypeStruct.CheckBox
+        bck.Item(12).InputControlType = Declarations.InputControlTypeEnum.CheckBox
         bck.Item(12).DisplayName = "Append Backup"
         bck.Item(12).Switch = "/A"
         bck.Item(12).SyntaxPosition = 14
@@ -142,7 +142,7 @@ Module NTBackup_Declarations
         bck.Item(12).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         bck.Item(13).Index = 13
-        bck.Item(13).InputControlType = Declarations.InputControlTypeStruct.ComboBox
+        bck.Item(13).InputControlType = Declarations.InputControlTypeEnum.ComboBox
         bck.Item(13).DisplayName = "Verify"
         bck.Item(13).Switch = "/V:"
         ' The chosen value is joined to the colon-ended switch. For Logging below, choosing Full
@@ -155,7 +155,7 @@ Module NTBackup_Declarations
         bck.Item(13).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         bck.Item(14).Index = 14
-        bck.Item(14).InputControlType = Declarations.InputControlTypeStruct.ComboBox
+        bck.Item(14).InputControlType = Declarations.InputControlTypeEnum.ComboBox
         bck.Item(14).DisplayName = "Restrict"
         bck.Item(14).Switch = "/R:"
         bck.Item(14).ConcatenateTextValueToPrevText = True
@@ -164,7 +164,7 @@ Module NTBackup_Declarations
         bck.Item(14).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         bck.Item(15).Index = 15
-        bck.Item(15).InputControlType = Declarations.InputControlTypeStruct.ComboBox
+        bck.Item(15).InputControlType = Declarations.InputControlTypeEnum.ComboBox
         bck.Item(15).DisplayName = "Logging"
         bck.Item(15).Switch = "/L:"
         bck.Item(15).ConcatenateTextValueToPrevText = True
@@ -182,7 +182,7 @@ Module NTBackup_Declarations
         bck.Item(15).ComboBoxItems.Item(2).Switch = "n"
 
         bck.Item(16).Index = 16
-        bck.Item(16).InputControlType = Declarations.InputControlTypeStruct.ComboBox
+        bck.Item(16).InputControlType = Declarations.InputControlTypeEnum.ComboBox
         bck.Item(16).DisplayName = "Backup Type"
         ' Unlike the colon-ended switches, this one does not set ConcatenateTextValueToPrevText.
         bck.Item(16).Switch = "/M"
@@ -204,7 +204,7 @@ Module NTBackup_Declarations
         bck.Item(16).ComboBoxItems.Item(4).Switch = "Daily"
 
         bck.Item(17).Index = 17
-        bck.Item(17).InputControlType = Declarations.InputControlTypeStruct.ComboBox
+        bck.Item(17).InputControlType = Declarations.InputControlTypeEnum.ComboBox
         bck.Item(17).DisplayName = "Remote Storage Data"
         bck.Item(17).Switch = "/RS:"
         bck.Item(17).ComboBoxItems = yesNoCombO_
@@ -213,7 +213,7 @@ Module NTBackup_Declarations
         bck.Item(17).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         bck.Item(18).Index = 18
-        bck.Item(18).InputControlType = Declarations.InputControlTypeStruct.ComboBox
+        bck.Item(18).InputControlType = Declarations.InputControlTypeEnum.ComboBox
         bck.Item(18).DisplayName = "Hardware Compression"
         bck.Item(18).Switch = "/HC:"
         bck.Item(18).ConcatenateTextValueToPrevText = True
@@ -222,7 +222,7 @@ Module NTBackup_Declarations
         bck.Item(18).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         bck.Item(19).Index = 19
-        bck.Item(19).InputControlType = Declarations.InputControlTypeStruct.ComboBox
+        bck.Item(19).InputControlType = Declarations.InputControlTypeEnum.ComboBox
         bck.Item(19).DisplayName = "Volume Shadow"
         bck.Item(19).Switch = "/SNAP:"
         bck.Item(19).ConcatenateTextValueToPrevText = True

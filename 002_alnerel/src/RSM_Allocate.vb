@@ -43,7 +43,7 @@ Module RSM_Allocate
                 ' have to be added to all four lists.
                 .ExclusiveList = "/lg-/pg-/pf-"
                 .Switch = "/lf"
-                .InputControlType = ControlTypeConstants.TextBoxControl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
@@ -59,7 +59,7 @@ Module RSM_Allocate
                 .DisplayName = "Logical Media ID (GUID)"
                 .ExclusiveList = "/lf-/pg-/pf-"
                 .Switch = "/lg"
-                .InputControlType = ControlTypeConstants.TextBoxControl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
@@ -75,7 +75,7 @@ Module RSM_Allocate
                 .DisplayName = "Partition ID (Friendly Name)"
                 .ExclusiveList = "/lg-/lf-/pg-"
                 .Switch = "/pf"
-                .InputControlType = ControlTypeConstants.TextBoxControl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
@@ -91,7 +91,7 @@ Module RSM_Allocate
                 .DisplayName = "Partition ID (GUID)"
                 .ExclusiveList = "/lg-/lf-/pf-"
                 .Switch = "/pg"
-                .InputControlType = ControlTypeConstants.TextBoxControl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
@@ -107,7 +107,7 @@ Module RSM_Allocate
                 .Index = CurrentIndex
                 .DisplayName = "Options"
                 .Switch = "/o"
-                .InputControlType = ControlTypeConstants.ComboBoxControl
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' ReDim .Item(2) makes three entries, 0 to 2. Count is set separately and must
                 ' equal the upper bound plus one.
                 ReDim .ComboBoxItems.Item(2)
@@ -134,7 +134,7 @@ Module RSM_Allocate
                 .Index = CurrentIndex
                 .DisplayName = "Timeout (milliseconds)"
                 .Switch = "/t"
-                .InputControlType = ControlTypeConstants.ComboBoxControl
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 ' ReDim .Item(0) makes a single entry, so Count is 1.
                 ReDim .ComboBoxItems.Item(0)
                 .ComboBoxItems.Count = 1
@@ -154,7 +154,7 @@ Module RSM_Allocate
                 .Index = CurrentIndex
                 .DisplayName = "Logical Media Name"
                 .Switch = "/ln"
-                .InputControlType = ControlTypeConstants.TextBoxControl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
@@ -169,7 +169,7 @@ Module RSM_Allocate
                 .Index = CurrentIndex
                 .DisplayName = "Logical Media Description"
                 .Switch = "/ld"
-                .InputControlType = ControlTypeConstants.TextBoxControl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
@@ -184,7 +184,7 @@ Module RSM_Allocate
                 .Index = CurrentIndex
                 .DisplayName = "Partition Name"
                 .Switch = "/pn"
-                .InputControlType = ControlTypeConstants.TextBoxControl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
@@ -199,7 +199,7 @@ Module RSM_Allocate
                 .Index = CurrentIndex
                 .DisplayName = "Partition Description"
                 .Switch = "/pd"
-                .InputControlType = ControlTypeConstants.TextBoxControl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
@@ -214,7 +214,7 @@ Module RSM_Allocate
                 .Index = CurrentIndex
                 .DisplayName = "Display Only GUIDs"
                 .Switch = "/b"
-                .InputControlType = ControlTypeConstants.CheckBoxControl
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
             End With

@@ -36,7 +36,7 @@ Module RSM_CreatePool
                 ' given.
                 .ExclusiveList = "/tg-"
                 .Switch = "/tf"
-                .InputControlType = ControlTypeConstants.TextBoxControl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
@@ -52,7 +52,7 @@ Module RSM_CreatePool
                 .DisplayName = "Media Pool Type ID (GUID)"
                 .ExclusiveList = "/tf-"
                 .Switch = "/tg"
-                .InputControlType = ControlTypeConstants.TextBoxControl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
@@ -67,7 +67,7 @@ Module RSM_CreatePool
                 .Index = CurrentIndex
                 .DisplayName = "Action"
                 .Switch = "/a"
-                .InputControlType = ControlTypeConstants.ComboBoxControl
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' ReDim .Item(2) gives three slots, matching Count 3. The entries carry only the
                 ' value word that goes with "/a".
                 ReDim .ComboBoxItems.Item(2)
@@ -92,7 +92,7 @@ Module RSM_CreatePool
                 .Index = CurrentIndex
                 .DisplayName = "Media Pool Can Draw Media From Free Pool"
                 .Switch = "/d"
-                .InputControlType = ControlTypeConstants.CheckBoxControl
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
             End With
@@ -106,7 +106,7 @@ Module RSM_CreatePool
                 .Index = CurrentIndex
                 .DisplayName = "Media Pool Can Return Media To Free Pool"
                 .Switch = "/r"
-                .InputControlType = ControlTypeConstants.CheckBoxControl
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
             End With

@@ -29,7 +29,7 @@ Module RSM_DeAllocate
                 ' All four IDs are marked required, and their exclusive lists leave only one of
                 ' them selectable at a time.
                 .IsRequired = True
-                .InputControlType = ControlTypeConstants.TextBoxControl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
@@ -46,7 +46,7 @@ Module RSM_DeAllocate
                 .Switch = "/lg"
                 .ExclusiveList = "/lf-/pg-/pf-"
                 .IsRequired = True
-                .InputControlType = ControlTypeConstants.TextBoxControl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
@@ -63,7 +63,7 @@ Module RSM_DeAllocate
                 .Switch = "/pf"
                 .ExclusiveList = "/lg-/pg-/lf-"
                 .IsRequired = True
-                .InputControlType = ControlTypeConstants.TextBoxControl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
@@ -80,7 +80,7 @@ Module RSM_DeAllocate
                 .Switch = "/pg"
                 .ExclusiveList = "/lg-/pf-/lf-"
                 .IsRequired = True
-                .InputControlType = ControlTypeConstants.TextBoxControl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition

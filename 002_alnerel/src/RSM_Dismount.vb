@@ -29,7 +29,7 @@ Module RSM_Dismount
                 ' All four IDs are marked required. Together with the exclusive lists, only one of
                 ' them can be given at a time.
                 .IsRequired = True
-                .InputControlType = ControlTypeConstants.TextBoxControl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
@@ -46,7 +46,7 @@ Module RSM_Dismount
                 .ExclusiveList = "/lf-/pg-/pf-"
                 .Switch = "/lg"
                 .IsRequired = True
-                .InputControlType = ControlTypeConstants.TextBoxControl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
@@ -63,7 +63,7 @@ Module RSM_Dismount
                 .ExclusiveList = "/lg-/lf-/pg-"
                 .Switch = "/pf"
                 .IsRequired = True
-                .InputControlType = ControlTypeConstants.TextBoxControl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
@@ -80,7 +80,7 @@ Module RSM_Dismount
                 .ExclusiveList = "/lg-/lf-/pf-"
                 .Switch = "/pg"
                 .IsRequired = True
-                .InputControlType = ControlTypeConstants.TextBoxControl
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition
@@ -98,7 +98,7 @@ Module RSM_Dismount
                 ' The option word is part of the switch itself, "/odeferred", so this is a check
                 ' box rather than a "/o" drop-down as in allocate.
                 .Switch = "/odeferred"
-                .InputControlType = ControlTypeConstants.CheckBoxControl
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSyntaxPosition

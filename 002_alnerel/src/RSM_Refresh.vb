@@ -27,7 +27,7 @@ Module RSM_Refresh
         ' All five ID options carry ExclusiveToAll, so a new ID option needs the same flag to join
         ' that rule.
         o.ExclusiveToAll = True
-        o.InputControlType = enumInputControlType.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         ' The colour groups follow the object kind: library IDs use group 1, physical media group
         ' 5 and media type group 2.
@@ -46,7 +46,7 @@ Module RSM_Refresh
         o.DisplayName = "Library ID (GUID)"
         o.Switch = "/lg"
         o.ExclusiveToAll = True
-        o.InputControlType = enumInputControlType.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         o.SyntaxPosition = j
@@ -61,7 +61,7 @@ Module RSM_Refresh
         o.DisplayName = "Physical Media ID (FriendlyName)"
         o.Switch = "/pf"
         o.ExclusiveToAll = True
-        o.InputControlType = enumInputControlType.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
         o.SyntaxPosition = j
@@ -76,7 +76,7 @@ Module RSM_Refresh
         o.DisplayName = "Physical MediaID (GUID)"
         o.Switch = "/pg"
         o.ExclusiveToAll = True
-        o.InputControlType = enumInputControlType.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
         o.SyntaxPosition = j
@@ -91,7 +91,7 @@ Module RSM_Refresh
         o.DisplayName = "Media Type ID (GUID)"
         o.Switch = "/tg"
         o.ExclusiveToAll = True
-        o.InputControlType = enumInputControlType.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         o.SyntaxPosition = j

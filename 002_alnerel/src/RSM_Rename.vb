@@ -23,7 +23,7 @@ Module RSM_Rename
         o.DisplayName = "Object Type"
         o.Switch = "/t"
         o.IsRequired = True
-        o.InputControlType = enumInputControlType.List
+        o.InputControlType = InputControlTypeEnum.ComboBox
         ' Erase drops any list entries the template item may already hold, so only the fifteen set
         ' below remain.
         Erase o.ComboBoxItems.Item
@@ -81,7 +81,7 @@ Module RSM_Rename
         ' ID form would have to be added to both lists.
         o.ExclusiveList = "/g-"
         o.IsRequired = True
-        o.InputControlType = enumInputControlType.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         o.SyntaxPosition = j
@@ -97,7 +97,7 @@ Module RSM_Rename
         o.Switch = "/g"
         o.ExclusiveList = "/f-"
         o.IsRequired = True
-        o.InputControlType = enumInputControlType.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         o.SyntaxPosition = j
@@ -113,7 +113,7 @@ Module RSM_Rename
         o.Switch = "/n"
         ' The new name is required on its own and has no exclusive partner.
         o.IsRequired = True
-        o.InputControlType = enumInputControlType.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         o.SyntaxPosition = j
@@ -127,7 +127,7 @@ Module RSM_Rename
         o.Index = i
         o.DisplayName = "New Description"
         o.Switch = "/d"
-        o.InputControlType = enumInputControlType.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         o.SyntaxPosition = j
@@ -144,7 +144,7 @@ Module RSM_Rename
         ' This is a checkbox with no text value, so, unlike the text and list options, it does not
         ' set ConcatenateTextValueToPrevText.
         o.ExemptFromExclusiveToAll = True
-        o.InputControlType = enumInputControlType.CheckBox
+        o.InputControlType = InputControlTypeEnum.CheckBox
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         o.SyntaxPosition = j
         ReDim Preserve InitializeRSMRenameData.Item(i)

@@ -22,7 +22,7 @@ Module RSM_UI
         o.DisplayName = "Operation"
         o.Switch = "/o"
         o.IsRequired = True
-        o.InputControlType = enumInputControlType.List
+        o.InputControlType = InputControlTypeEnum.ComboBox
         Erase o.ComboBoxItems.Item
         ' Upper bound 2 gives three entries, matching Count = 3. Both numbers must change
         ' together.
@@ -49,7 +49,7 @@ Module RSM_UI
         o.DisplayName = "UI Type"
         o.Switch = "/t"
         o.IsRequired = True
-        o.InputControlType = enumInputControlType.List
+        o.InputControlType = InputControlTypeEnum.ComboBox
         Erase o.ComboBoxItems.Item
         ' The view command's /u option offers the same three values, so the two lists should stay
         ' in step.
@@ -80,7 +80,7 @@ Module RSM_UI
         ' stands for one required choice. A new member must be added to every list in the group.
         o.ExclusiveList = "/cg-/lg-/lf-"
         o.IsRequired = True
-        o.InputControlType = enumInputControlType.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         o.SyntaxPosition = j
@@ -97,7 +97,7 @@ Module RSM_UI
         ' This list must hold the other three switches of the group, not its own.
         o.ExclusiveList = "/cf-/lg-/lf-"
         o.IsRequired = True
-        o.InputControlType = enumInputControlType.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         o.SyntaxPosition = j
@@ -113,7 +113,7 @@ Module RSM_UI
         o.Switch = "/lf"
         o.ExclusiveList = "/lg-/cg-/cf-"
         o.IsRequired = True
-        o.InputControlType = enumInputControlType.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         o.SyntaxPosition = j
@@ -129,7 +129,7 @@ Module RSM_UI
         o.Switch = "/lg"
         o.ExclusiveList = "/lf-/cg-/cf-"
         o.IsRequired = True
-        o.InputControlType = enumInputControlType.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         o.SyntaxPosition = j
@@ -145,7 +145,7 @@ Module RSM_UI
         o.DisplayName = "Destination Machine Name"
         o.Switch = "/d"
         ' The destination name is neither required nor part of the exclusive group.
-        o.InputControlType = enumInputControlType.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         o.SyntaxPosition = j
@@ -161,7 +161,7 @@ Module RSM_UI
         o.Switch = "/b"
         ' The checkbox carries no text value, so it leaves out ConcatenateTextValueToPrevText.
         o.ExemptFromExclusiveToAll = True
-        o.InputControlType = enumInputControlType.CheckBox
+        o.InputControlType = InputControlTypeEnum.CheckBox
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         o.SyntaxPosition = j
         ReDim Preserve InitializeRSMUIData.Item(i)

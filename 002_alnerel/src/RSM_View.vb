@@ -22,7 +22,7 @@ Module RSM_View
         o.DisplayName = "Object Type"
         o.Switch = "/t"
         o.IsRequired = True
-        o.InputControlType = enumInputControlType.List
+        o.InputControlType = InputControlTypeEnum.ComboBox
         Erase o.ComboBoxItems.Item
         ' Bound 15 gives sixteen slots, matching Count = 16. A new type means raising both
         ' numbers.
@@ -80,7 +80,7 @@ Module RSM_View
         o.DisplayName = "Container ID (GUID)"
         o.Switch = "/cg"
         ' Free text that is neither required nor in any ExclusiveList, so it can be left empty.
-        o.InputControlType = enumInputControlType.TextBox
+        o.InputControlType = InputControlTypeEnum.TextBox
         o.ConcatenateTextValueToPrevText = True
         o.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         o.SyntaxPosition = j
@@ -96,7 +96,7 @@ Module RSM_View
         o.Switch = "/u"
         ' Optional here, unlike /t in the UI command, though it offers the same three values. Keep
         ' the two lists in step.
-        o.InputControlType = enumInputControlType.List
+        o.InputControlType = InputControlTypeEnum.ComboBox
         Erase o.ComboBoxItems.Item
         ReDim o.ComboBoxItems.Item(2)
         o.ComboBoxItems.Count = 3
@@ -121,7 +121,7 @@ Module RSM_View
         o.Switch = "/guiddisplay"
         ' The three display checkboxes carry no ExclusiveList, so nothing in these settings keeps
         ' them apart.
-        o.InputControlType = enumInputControlType.CheckBox
+        o.InputControlType = InputControlTypeEnum.CheckBox
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         o.SyntaxPosition = j
         ReDim Preserve InitializeRSMViewData.Item(i)
@@ -134,7 +134,7 @@ Module RSM_View
         o.Index = i
         o.DisplayName = "Display Description With Friendly Name"
         o.Switch = "/desc"
-        o.InputControlType = enumInputControlType.CheckBox
+        o.InputControlType = InputControlTypeEnum.CheckBox
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         o.SyntaxPosition = j
         ReDim Preserve InitializeRSMViewData.Item(i)
@@ -147,7 +147,7 @@ Module RSM_View
         o.Index = i
         o.DisplayName = "Display Only GUIDs"
         o.Switch = "/b"
-        o.InputControlType = enumInputControlType.CheckBox
+        o.InputControlType = InputControlTypeEnum.CheckBox
         o.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         o.SyntaxPosition = j
         ReDim Preserve InitializeRSMViewData.Item(i)

@@ -32,7 +32,7 @@ Module RSS_Media_Delete
         tempC_MyCommandItem.DisplayName = "Copy Set To Delete"
         tempC_MyCommandItem.Switch = "/copyset:"
         tempC_MyCommandItem.IsRequired = True
-        tempC_MyCommandItem.InputControlType = ControlType.TextBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tempC_MyCommandItem.ConcatenateTextValueToPrevText = True
         tempC_MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempC_MyCommandItem.SyntaxPosition = sp_

@@ -32,7 +32,7 @@ Module RSS_Media_RecreateMaster
         tempC_MyCommandItem.DisplayName = "Copy Sets To Create"
         tempC_MyCommandItem.Switch = "/copyset:"
         tempC_MyCommandItem.IsRequired = True
-        tempC_MyCommandItem.InputControlType = ControlType.TextBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ' The switch ends in a colon and the item is flagged to concatenate its typed value onto
         ' the previous text. Keep the colon if the switch is renamed.
         tempC_MyCommandItem.ConcatenateTextValueToPrevText = True
@@ -53,7 +53,7 @@ Module RSS_Media_RecreateMaster
         tempC_MyCommandItem.Index = I_
         tempC_MyCommandItem.DisplayName = "Synchronous Mode"
         tempC_MyCommandItem.Switch = "/wait"
-        tempC_MyCommandItem.InputControlType = ControlType.CheckBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tempC_MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempC_MyCommandItem.SyntaxPosition = sp_
 

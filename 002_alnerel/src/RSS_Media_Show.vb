@@ -35,7 +35,7 @@ Module RSS_Media_Show
         tempC_MyCommandItem.DisplayName = "Removable Storage Name"
         tempC_MyCommandItem.Switch = "/name"
         ' None of the six checkboxes sets IsRequired, ExclusiveList or DependencyPolicies.
-        tempC_MyCommandItem.InputControlType = ControlType.CheckBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tempC_MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempC_MyCommandItem.SyntaxPosition = sp_
 
@@ -53,7 +53,7 @@ Module RSS_Media_Show
         tempC_MyCommandItem.Index = I_
         tempC_MyCommandItem.DisplayName = "Status"
         tempC_MyCommandItem.Switch = "/status"
-        tempC_MyCommandItem.InputControlType = ControlType.CheckBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tempC_MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempC_MyCommandItem.SyntaxPosition = sp_
 
@@ -71,7 +71,7 @@ Module RSS_Media_Show
         tempC_MyCommandItem.Index = I_
         tempC_MyCommandItem.DisplayName = "Capacity"
         tempC_MyCommandItem.Switch = "/capacity"
-        tempC_MyCommandItem.InputControlType = ControlType.CheckBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tempC_MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempC_MyCommandItem.SyntaxPosition = sp_
 
@@ -89,7 +89,7 @@ Module RSS_Media_Show
         tempC_MyCommandItem.Index = I_
         tempC_MyCommandItem.DisplayName = "Free Space"
         tempC_MyCommandItem.Switch = "/freespace"
-        tempC_MyCommandItem.InputControlType = ControlType.CheckBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tempC_MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempC_MyCommandItem.SyntaxPosition = sp_
 
@@ -107,7 +107,7 @@ Module RSS_Media_Show
         tempC_MyCommandItem.Index = I_
         tempC_MyCommandItem.DisplayName = "Version"
         tempC_MyCommandItem.Switch = "/version"
-        tempC_MyCommandItem.InputControlType = ControlType.CheckBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tempC_MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempC_MyCommandItem.SyntaxPosition = sp_
 
@@ -125,7 +125,7 @@ Module RSS_Media_Show
         tempC_MyCommandItem.Index = I_
         tempC_MyCommandItem.DisplayName = "Copies"
         tempC_MyCommandItem.Switch = "/copies"
-        tempC_MyCommandItem.InputControlType = ControlType.CheckBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tempC_MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempC_MyCommandItem.SyntaxPosition = sp_
 

@@ -23,7 +23,7 @@ Module RSS_Media_Synchronize
         tempC_MyCommandItem.DisplayName = "Copy Set"
         tempC_MyCommandItem.Switch = "/copyset:"
         tempC_MyCommandItem.IsRequired = True
-        tempC_MyCommandItem.InputControlType = ControlType.TextBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ' The colon-ended switch and the concatenation flag go together; keep both if the switch
         ' is renamed.
         tempC_MyCommandItem.ConcatenateTextValueToPrevText = True
@@ -44,7 +44,7 @@ Module RSS_Media_Synchronize
         tempC_MyCommandItem.Index = I_
         tempC_MyCommandItem.DisplayName = "Synchronous Mode"
         tempC_MyCommandItem.Switch = "/wait"
-        tempC_MyCommandItem.InputControlType = ControlType.CheckBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tempC_MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempC_MyCommandItem.SyntaxPosition = sp_
 

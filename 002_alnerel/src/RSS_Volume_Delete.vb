@@ -31,7 +31,7 @@ Module RSS_Volume_Delete
         tempC_MyCommandItem.DisplayName = "Rule"
         tempC_MyCommandItem.Switch = "/rule:"
         tempC_MyCommandItem.IsRequired = True
-        tempC_MyCommandItem.InputControlType = ControlType.TextBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ' The rule value is flagged to concatenate after the colon-ended switch; keep both if the
         ' switch is renamed.
         tempC_MyCommandItem.ConcatenateTextValueToPrevText = True

@@ -30,7 +30,7 @@ Module RSS_Volume_Job
         tempC_MyCommandItem.DisplayName = "Type"
         tempC_MyCommandItem.Switch = "/type:"
         tempC_MyCommandItem.IsRequired = True
-        tempC_MyCommandItem.InputControlType = ControlType.ComboBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         ' An upper bound of 2 gives three slots. Count below must equal the slot count, so adding
         ' a job type means changing both.
         tempC_MyCommandItem.ComboBoxItems.Item = New MyComboBoxItemStruct(2) {}
@@ -63,7 +63,7 @@ Module RSS_Volume_Job
         ' updating the other item's list.
         tempC_MyCommandItem.ExclusiveList = "/cancel-"
         tempC_MyCommandItem.Switch = "/run"
-        tempC_MyCommandItem.InputControlType = ControlType.CheckBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tempC_MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempC_MyCommandItem.SyntaxPosition = sp_
 
@@ -81,7 +81,7 @@ Module RSS_Volume_Job
         tempC_MyCommandItem.DisplayName = "Cancel Specified Job"
         tempC_MyCommandItem.ExclusiveList = "/run-"
         tempC_MyCommandItem.Switch = "/cancel"
-        tempC_MyCommandItem.InputControlType = ControlType.CheckBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tempC_MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempC_MyCommandItem.SyntaxPosition = sp_
 
@@ -101,7 +101,7 @@ Module RSS_Volume_Job
         ' /run changes.
         tempC_MyCommandItem.DependencyPolicies = "/run^14~24"
         tempC_MyCommandItem.Switch = "/wait"
-        tempC_MyCommandItem.InputControlType = ControlType.CheckBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tempC_MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempC_MyCommandItem.SyntaxPosition = sp_
 

@@ -33,7 +33,7 @@ Module RSS_Volume_Manage
         tempC_MyCommandItem.Switch = "/dfs:"
         ' Unlike the copy-set and rule boxes in the other lists, none of the text values in this
         ' list sets IsRequired.
-        tempC_MyCommandItem.InputControlType = ControlType.TextBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tempC_MyCommandItem.ConcatenateTextValueToPrevText = True
         tempC_MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempC_MyCommandItem.SyntaxPosition = sp_
@@ -52,7 +52,7 @@ Module RSS_Volume_Manage
         ' The label gives kilobytes as the unit; nothing here converts or checks the typed value.
         tempC_MyCommandItem.DisplayName = "Minimal Size For Files To Be Managed (KB)"
         tempC_MyCommandItem.Switch = "/size:"
-        tempC_MyCommandItem.InputControlType = ControlType.TextBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tempC_MyCommandItem.ConcatenateTextValueToPrevText = True
         tempC_MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempC_MyCommandItem.SyntaxPosition = sp_
@@ -70,7 +70,7 @@ Module RSS_Volume_Manage
         tempC_MyCommandItem.Index = I_
         tempC_MyCommandItem.DisplayName = "Manage Only Files Not Accessed In Days"
         tempC_MyCommandItem.Switch = "/access:"
-        tempC_MyCommandItem.InputControlType = ControlType.TextBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tempC_MyCommandItem.ConcatenateTextValueToPrevText = True
         tempC_MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempC_MyCommandItem.SyntaxPosition = sp_
@@ -93,7 +93,7 @@ Module RSS_Volume_Manage
         tempC_MyCommandItem.Switch = "/include:"
         ' Both rule boxes use the folder browse dialog type to fill in their value.
         tempC_MyCommandItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileOpen_Folder
-        tempC_MyCommandItem.InputControlType = ControlType.TextBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tempC_MyCommandItem.ConcatenateTextValueToPrevText = True
         tempC_MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempC_MyCommandItem.SyntaxPosition = sp_
@@ -113,7 +113,7 @@ Module RSS_Volume_Manage
         tempC_MyCommandItem.ExclusiveList = "/include:-"
         tempC_MyCommandItem.Switch = "/exclude:"
         tempC_MyCommandItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileOpen_Folder
-        tempC_MyCommandItem.InputControlType = ControlType.TextBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tempC_MyCommandItem.ConcatenateTextValueToPrevText = True
         tempC_MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempC_MyCommandItem.SyntaxPosition = sp_
@@ -134,7 +134,7 @@ Module RSS_Volume_Manage
         ' either rule switch. Keep these strings in step with the switches above.
         tempC_MyCommandItem.DependencyPolicies = "/exclude:^14~24,/include:^14~24"
         tempC_MyCommandItem.Switch = "/recursive"
-        tempC_MyCommandItem.InputControlType = ControlType.CheckBox
+        tempC_MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         tempC_MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempC_MyCommandItem.SyntaxPosition = sp_
 

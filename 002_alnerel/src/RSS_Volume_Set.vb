@@ -23,7 +23,7 @@ Module RSS_Volume_Set
         cmdItemSyntaxPosition += 1
         ' Set's switches end in ':' and take a value. Show uses the same names without ':' as
         ' plain check boxes.
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Desired Free Space" : MyCommandItem.Switch = "/dfs:" : MyCommandItem.InputControlType = InputControlTypeStruct.TextBox : MyCommandItem.ConcatenateTextValueToPrevText = True : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Desired Free Space" : MyCommandItem.Switch = "/dfs:" : MyCommandItem.InputControlType = InputControlTypeEnum.TextBox : MyCommandItem.ConcatenateTextValueToPrevText = True : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
 
@@ -31,14 +31,14 @@ Module RSS_Volume_Set
         cmdItemIndex += 1
         cmdItemSyntaxPosition += 1
         ' The value is entered in KB, as the display name states.
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Minimal Size For Files To Be Managed (KB)" : MyCommandItem.Switch = "/size:" : MyCommandItem.InputControlType = InputControlTypeStruct.TextBox : MyCommandItem.ConcatenateTextValueToPrevText = True : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Minimal Size For Files To Be Managed (KB)" : MyCommandItem.Switch = "/size:" : MyCommandItem.InputControlType = InputControlTypeEnum.TextBox : MyCommandItem.ConcatenateTextValueToPrevText = True : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
 
         MyCommandItem = InitializeMyCommandItem()
         cmdItemIndex += 1
         cmdItemSyntaxPosition += 1
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Manage Only Files Not Accessed In Days" : MyCommandItem.Switch = "/access:" : MyCommandItem.InputControlType = InputControlTypeStruct.TextBox : MyCommandItem.ConcatenateTextValueToPrevText = True : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Manage Only Files Not Accessed In Days" : MyCommandItem.Switch = "/access:" : MyCommandItem.InputControlType = InputControlTypeEnum.TextBox : MyCommandItem.ConcatenateTextValueToPrevText = True : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
 
@@ -47,7 +47,7 @@ Module RSS_Volume_Set
         cmdItemSyntaxPosition += 1
         ' Include and Exclude each name the other in ExclusiveList, written as the switch followed
         ' by '-'. The exclusion holds in both directions only while both entries stay.
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Inclusion Rule" : MyCommandItem.ExclusiveList = "/exclude:-" : MyCommandItem.Switch = "/include:" : MyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen_Folder : MyCommandItem.InputControlType = InputControlTypeStruct.TextBox : MyCommandItem.ConcatenateTextValueToPrevText = True : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Inclusion Rule" : MyCommandItem.ExclusiveList = "/exclude:-" : MyCommandItem.Switch = "/include:" : MyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen_Folder : MyCommandItem.InputControlType = InputControlTypeEnum.TextBox : MyCommandItem.ConcatenateTextValueToPrevText = True : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
 
@@ -56,7 +56,7 @@ Module RSS_Volume_Set
         cmdItemSyntaxPosition += 1
         ' Mirror of the Inclusion Rule entry. Changing one switch means updating the other's
         ' ExclusiveList.
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Exclusion Rule" : MyCommandItem.ExclusiveList = "/include:-" : MyCommandItem.Switch = "/exclude:" : MyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen_Folder : MyCommandItem.InputControlType = InputControlTypeStruct.TextBox : MyCommandItem.ConcatenateTextValueToPrevText = True : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Exclusion Rule" : MyCommandItem.ExclusiveList = "/include:-" : MyCommandItem.Switch = "/exclude:" : MyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen_Folder : MyCommandItem.InputControlType = InputControlTypeEnum.TextBox : MyCommandItem.ConcatenateTextValueToPrevText = True : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
 
@@ -65,7 +65,7 @@ Module RSS_Volume_Set
         cmdItemSyntaxPosition += 1
         ' DependencyPolicies names both rule switches, separated by a comma, so this flag is tied
         ' to the include and exclude options. The text after each switch is kept as is.
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Apply Rule To All Folders Under Given Path" : MyCommandItem.DependencyPolicies = "/exclude:^14~24,/include:^14~24" : MyCommandItem.Switch = "/recursive" : MyCommandItem.InputControlType = InputControlTypeStruct.CheckBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Apply Rule To All Folders Under Given Path" : MyCommandItem.DependencyPolicies = "/exclude:^14~24,/include:^14~24" : MyCommandItem.Switch = "/recursive" : MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
 

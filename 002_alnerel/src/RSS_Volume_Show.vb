@@ -24,21 +24,21 @@ Module RSS_Volume_Show
         cmdItemIndex += 1
         cmdItemSyntaxPosition += 1
         ' No ':' here, unlike "/dfs:" in RSS_Volume_Set, because this switch takes no value.
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Desired Free Space" : MyCommandItem.Switch = "/dfs" : MyCommandItem.InputControlType = InputControlTypeStruct.CheckBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Desired Free Space" : MyCommandItem.Switch = "/dfs" : MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
 
         MyCommandItem = InitializeMyCommandItem()
         cmdItemIndex += 1
         cmdItemSyntaxPosition += 1
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Minimal Size For Files To Be Managed" : MyCommandItem.Switch = "/size" : MyCommandItem.InputControlType = InputControlTypeStruct.CheckBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Minimal Size For Files To Be Managed" : MyCommandItem.Switch = "/size" : MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
 
         MyCommandItem = InitializeMyCommandItem()
         cmdItemIndex += 1
         cmdItemSyntaxPosition += 1
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Last Access Date Migration Criteria" : MyCommandItem.Switch = "/access" : MyCommandItem.InputControlType = InputControlTypeStruct.CheckBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Last Access Date Migration Criteria" : MyCommandItem.Switch = "/access" : MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
 
@@ -47,14 +47,14 @@ Module RSS_Volume_Show
         cmdItemSyntaxPosition += 1
         ' A single flag covers both include and exclude rules, which Set splits into two valued
         ' options.
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Include/Exclude Rules" : MyCommandItem.Switch = "/rule" : MyCommandItem.InputControlType = InputControlTypeStruct.CheckBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Include/Exclude Rules" : MyCommandItem.Switch = "/rule" : MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
 
         MyCommandItem = InitializeMyCommandItem()
         cmdItemIndex += 1
         cmdItemSyntaxPosition += 1
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Remote Storage Statistics" : MyCommandItem.Switch = "/statistics" : MyCommandItem.InputControlType = InputControlTypeStruct.CheckBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Remote Storage Statistics" : MyCommandItem.Switch = "/statistics" : MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
 

@@ -22,7 +22,7 @@ Module RSS_Volume_UnManage
         cmdItemSyntaxPosition += 1
         ' Quick and Full exclude each other. Each ExclusiveList names the other's switch followed
         ' by '-', so a rename must update both.
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Quick" : MyCommandItem.ExclusiveList = "/full-" : MyCommandItem.Switch = "/quick" : MyCommandItem.InputControlType = InputControlTypeStruct.CheckBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Quick" : MyCommandItem.ExclusiveList = "/full-" : MyCommandItem.Switch = "/quick" : MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
 
@@ -30,7 +30,7 @@ Module RSS_Volume_UnManage
         cmdItemIndex += 1
         cmdItemSyntaxPosition += 1
         ' Mirror of the Quick entry's exclusion.
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Full" : MyCommandItem.ExclusiveList = "/quick-" : MyCommandItem.Switch = "/full" : MyCommandItem.InputControlType = InputControlTypeStruct.CheckBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Full" : MyCommandItem.ExclusiveList = "/quick-" : MyCommandItem.Switch = "/full" : MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
     

@@ -18,20 +18,20 @@ Module VSSAdmin_Add_ShadowStorage
         cmdItemIndex += 1
         cmdItemSyntaxPosition += 1
         ' For and On are both required, and both switches end in '=' and carry their value.
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "For Volume" : MyCommandItem.Switch = "/for=" : MyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder : MyCommandItem.IsRequired = True : MyCommandItem.InputControlType = InputControlTypeStruct.TextBox : MyCommandItem.ConcatenateTextValueToPrevText = True : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "For Volume" : MyCommandItem.Switch = "/for=" : MyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder : MyCommandItem.IsRequired = True : MyCommandItem.InputControlType = InputControlTypeEnum.TextBox : MyCommandItem.ConcatenateTextValueToPrevText = True : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
         MyCommandItem = InitializeMyCommandItem()
         cmdItemIndex += 1
         cmdItemSyntaxPosition += 1
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "On Volume" : MyCommandItem.Switch = "/on=" : MyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder : MyCommandItem.IsRequired = True : MyCommandItem.InputControlType = InputControlTypeStruct.TextBox : MyCommandItem.ConcatenateTextValueToPrevText = True : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "On Volume" : MyCommandItem.Switch = "/on=" : MyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder : MyCommandItem.IsRequired = True : MyCommandItem.InputControlType = InputControlTypeEnum.TextBox : MyCommandItem.ConcatenateTextValueToPrevText = True : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
         MyCommandItem = InitializeMyCommandItem()
         cmdItemIndex += 1
         cmdItemSyntaxPosition += 1
         ' Optional, unlike For and On.
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Maximum Size" : MyCommandItem.Switch = "/maxsize=" : MyCommandItem.InputControlType = InputControlTypeStruct.TextBox : MyCommandItem.ConcatenateTextValueToPrevText = True : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Maximum Size" : MyCommandItem.Switch = "/maxsize=" : MyCommandItem.InputControlType = InputControlTypeEnum.TextBox : MyCommandItem.ConcatenateTextValueToPrevText = True : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
         Dim HelpCommandItem As New MyCommandItem

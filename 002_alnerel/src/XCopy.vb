@@ -35,7 +35,7 @@ Module XCopy
             .BrowseDialogType = BrowseDialogTypeStruct.FileOpen_Folder
             ' Only Source is marked required. Every other item in this list may be left empty.
             .IsRequired = True
-            .InputControlType = MyCommandItem.InputControlTypes.Textbox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             ' AutoQuote is set on the two path items only. No switch item sets it.
             .AutoQuote = True
             ' Group 2 colour is used for the two paths and the /exclude: item. All checkbox
@@ -57,7 +57,7 @@ Module XCopy
             ' Destination uses a save-style folder dialog where Source uses an open-style one, and
             ' it is not required.
             .BrowseDialogType = BrowseDialogTypeStruct.FileSave_Folder
-            .InputControlType = MyCommandItem.InputControlTypes.Textbox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = helpIndex
@@ -75,7 +75,7 @@ Module XCopy
             ' /a and /m name each other in ExclusiveList, each written as the partner switch
             ' followed by '-'. Renaming either switch means editing the other's list too.
             .ExclusiveList = "/m-"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -91,7 +91,7 @@ Module XCopy
             .Switch = "/m"
             ' This mirrors the /a entry, so keep the pair symmetric.
             .ExclusiveList = "/a-"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -109,7 +109,7 @@ Module XCopy
             ' Nothing here checks that the typed text matches the m-d-y form named in the label.
             .TextboxOnlySwitch = ":"
             ' This is the only item in the list that pairs a checkbox with a text field.
-            .InputControlType = MyCommandItem.InputControlTypes.CheckboxTextbox
+            .InputControlType = Declarations.InputControlTypeEnum.TextAndCheckBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
@@ -124,7 +124,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "Prompt Before Creating Each Destination File"
             .Switch = "/p"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -140,7 +140,7 @@ Module XCopy
             .Switch = "/s"
             ' /s and /e exclude each other in the same switch-plus-'-' form as /a and /m.
             .ExclusiveList = "/e-"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -155,7 +155,7 @@ Module XCopy
             .DisplayName = "Copy Directories And Subdirectories Including Empty Ones"
             .Switch = "/e"
             .ExclusiveList = "/s-"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -169,7 +169,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "Verify Each New File"
             .Switch = "/v"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -183,7 +183,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "Prompt For Keypress Before Copying"
             .Switch = "/w"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -197,7 +197,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "Continue Copying Even If Errors Occur"
             .Switch = "/c"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -211,7 +211,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "If Copying Multiple Files To Non Existent Destination, Assume Destination Is Directory"
             .Switch = "/i"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -225,7 +225,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "Do not Display File Names"
             .Switch = "/q"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -239,7 +239,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "Display Full Source And Destination File Names"
             .Switch = "/f"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -253,7 +253,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "List Files To Be Copied"
             .Switch = "/l"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -267,7 +267,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "Copy And Decrypt Encrypted Files"
             .Switch = "/g"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -281,7 +281,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "Copy Hidden And System Files"
             .Switch = "/h"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -295,7 +295,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "Overwrite Read-only Files"
             .Switch = "/r"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -309,7 +309,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "Create Directory Structure Without Copying Files"
             .Switch = "/t"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -323,7 +323,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "Copy Only Files Already Existing In Destination"
             .Switch = "/u"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -337,7 +337,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "Copy Attributes"
             .Switch = "/k"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -351,7 +351,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "Copy Using Generated Short Names"
             .Switch = "/n"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -365,7 +365,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "Copy File Ownership And ACL Information"
             .Switch = "/o"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -379,7 +379,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "Copy File Audit Settings"
             .Switch = "/x"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -395,7 +395,7 @@ Module XCopy
             .Switch = "/y"
             ' The partner switch is '/-y', so with the trailing '-' the entry reads '/-y-'.
             .ExclusiveList = "/-y-"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -412,7 +412,7 @@ Module XCopy
             ' used in the /y entry's ExclusiveList.
             .Switch = "/-y"
             .ExclusiveList = "/y-"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -427,7 +427,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "Copy Networked Files In Restartable Mode"
             .Switch = "/z"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -441,7 +441,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "Copy Symbolic Link Versus Target Of Link"
             .Switch = "/b"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -455,7 +455,7 @@ Module XCopy
             .Index = cnt
             .DisplayName = "Copy using unbuffered I/O"
             .Switch = "/j"
-            .InputControlType = MyCommandItem.InputControlTypes.Checkbox
+            .InputControlType = Declarations.InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = helpIndex
         End With
@@ -471,7 +471,7 @@ Module XCopy
             ' Here the colon is part of Switch itself, and ConcatenateTextValueToPrevText is set
             ' as on /d.
             .Switch = "/exclude:"
-            .InputControlType = MyCommandItem.InputControlTypes.Textbox
+            .InputControlType = Declarations.InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = helpIndex

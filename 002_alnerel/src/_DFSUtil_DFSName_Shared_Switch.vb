@@ -21,7 +21,7 @@ Module _DFSUtil_DFSName_Shared_Switch
                     ' Group index equals the slot number, so every list using /root: refers to the
                     ' same group index.
                     .SharedValuesGroupIndex = Current_Item_Position
-                    .InputControlType = globalInputControlTypeTextBox_
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .IsRequired = True
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_2_BackgroundColoR_

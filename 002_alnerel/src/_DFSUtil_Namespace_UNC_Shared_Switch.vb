@@ -22,7 +22,7 @@ Module _DFSUtil_Namespace_UNC_Shared_Switch
                     ' Group index mirrors slot 73. That slot number must not be reused by another
                     ' shared switch.
                     .SharedValuesGroupIndex = Current_Item_Position
-                    .InputControlType = globalInputControlTypeTextBox_
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .IsRequired = True
                     .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                     .SyntaxPosition = 2

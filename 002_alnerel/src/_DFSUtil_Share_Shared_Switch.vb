@@ -19,7 +19,7 @@ Module _DFSUtil_Share_Shared_Switch
 
                     .Switch = "/share:"
                     .SharedValuesGroupIndex = Current_Item_Position
-                    .InputControlType = globalInputControlTypeTextBox_
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .IsRequired = True
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_2_BackgroundColoR_

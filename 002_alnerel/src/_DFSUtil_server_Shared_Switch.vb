@@ -22,7 +22,7 @@ Module _DFSUtil_server_Shared_Switch
                     ' Group index equals slot 19. The slots 19, 20, 21 and 73 stay distinct across
                     ' the shared switches.
                     .SharedValuesGroupIndex = Current_Item_Position
-                    .InputControlType = globalInputControlTypeTextBox_
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .IsRequired = True
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_2_BackgroundColoR_

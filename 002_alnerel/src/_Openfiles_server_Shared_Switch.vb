@@ -11,7 +11,7 @@ Module _Openfiles_server_Shared_Switch
             MyCommandItem.SharedItems.Item(il_Offset).Switch = "/s"
 
             MyCommandItem.SharedItems.Item(il_Offset).SharedValuesGroupIndex = il_Offset
-            MyCommandItem.SharedItems.Item(il_Offset).InputControlType = InputControlType.ComboWithBrowse
+            MyCommandItem.SharedItems.Item(il_Offset).InputControlType = InputControlTypeEnum.TextBox
             MyCommandItem.SharedItems.Item(il_Offset).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyCommandItem.SharedItems.Item(il_Offset).SyntaxPosition = 2
 

@@ -16,7 +16,7 @@ Module _RSM_MediaPoolName_Shared_Switch
             MyCommandItem.SharedItems.Item(indx).Switch = "/m"
             ' The group index is the same number as the slot itself.
             MyCommandItem.SharedItems.Item(indx).SharedValuesGroupIndex = indx
-            MyCommandItem.SharedItems.Item(indx).InputControlType = Declarations.InputControlTypeStruct.TextBox
+            MyCommandItem.SharedItems.Item(indx).InputControlType = Declarations.InputControlTypeEnum.TextBox
             MyCommandItem.SharedItems.Item(indx).IsRequired = True
             MyCommandItem.SharedItems.Item(indx).ConcatenateTextValueToPrevText = True
             MyCommandItem.SharedItems.Item(indx).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -174,14 +174,14 @@ Dim lindx As Integer
     ' The global position is raised by one while this menu is built and lowered again at the end.
     ' Every entry here shares the raised value, and builders run afterwards see the value
     ' unchanged.
-    globalSyntaxPositioN_ = globalSyntaxPositioN_ + 1
+    globalNextSyntaxPosition_ = globalNextSyntaxPosition_ + 1
     '
     lindx = lindx + 1
     ReDim Preserve result.Item(0 To lindx)
     result.Item(lindx).DisplayName = "Config table"
     result.Item(lindx).Description = "enumerate the service's Configuration Table"
     'the following switch is the only one that is passed to cmd.exe
-    result.Item(lindx).SyntaxPosition = globalSyntaxPositioN_
+    result.Item(lindx).SyntaxPosition = globalNextSyntaxPosition_
     result.Item(lindx).Switch = "configtable"
     result.Item(lindx).ExecuteOnDBLClick = True
 
@@ -194,7 +194,7 @@ Dim lindx As Integer
     result.Item(lindx).DisplayName = "DS"
     result.Item(lindx).Description = "list the service's view of the DS"
     'the following switch is the only one that is passed to cmd.exe
-    result.Item(lindx).SyntaxPosition = globalSyntaxPositioN_
+    result.Item(lindx).SyntaxPosition = globalNextSyntaxPosition_
     result.Item(lindx).Switch = "ds"
     result.Item(lindx).Index = lindx
     result.Item(lindx).ExecuteOnDBLClick = True
@@ -204,7 +204,7 @@ Dim lindx As Integer
     ReDim Preserve result.Item(0 To lindx)
     result.Item(lindx).DisplayName = "Help"
     'the following switch is the only one that is passed to cmd.exe
-    result.Item(lindx).SyntaxPosition = globalSyntaxPositioN_
+    result.Item(lindx).SyntaxPosition = globalNextSyntaxPosition_
     ' Help sends "/?" and has no child collection.
     result.Item(lindx).Switch = "/?"
     result.Item(lindx).Index = lindx
@@ -215,7 +215,7 @@ Dim lindx As Integer
     result.Item(lindx).DisplayName = "ID table"
     result.Item(lindx).Description = "Enumerate the service's ID Table"
     'the following switch is the only one that is passed to cmd.exe
-    result.Item(lindx).SyntaxPosition = globalSyntaxPositioN_
+    result.Item(lindx).SyntaxPosition = globalNextSyntaxPosition_
     result.Item(lindx).Switch = "idtable"
     result.Item(lindx).Index = lindx
     result.Item(lindx).ExecuteOnDBLClick = True
@@ -226,7 +226,7 @@ Dim lindx As Integer
     result.Item(lindx).DisplayName = "In log"
     result.Item(lindx).Description = "Enumerate the service's Input Log"
     'the following switch is the only one that is passed to cmd.exe
-    result.Item(lindx).SyntaxPosition = globalSyntaxPositioN_
+    result.Item(lindx).SyntaxPosition = globalNextSyntaxPosition_
     result.Item(lindx).Switch = "inlog"
     result.Item(lindx).Index = lindx
     result.Item(lindx).ExecuteOnDBLClick = True
@@ -239,7 +239,7 @@ Dim lindx As Integer
     result.Item(lindx).DisplayName = "Memory"
     result.Item(lindx).Description = "List the NTFRS service's memory usage"
     'the following switch is the only one that is passed to cmd.exe
-    result.Item(lindx).SyntaxPosition = globalSyntaxPositioN_
+    result.Item(lindx).SyntaxPosition = globalNextSyntaxPosition_
     result.Item(lindx).Switch = "memory"
     result.Item(lindx).Index = lindx
     result.Item(lindx).ExecuteOnDBLClick = True
@@ -251,7 +251,7 @@ Dim lindx As Integer
     result.Item(lindx).DisplayName = "Out log"
     result.Item(lindx).Description = "Enumerate the service's Output Log"
     'the following switch is the only one that is passed to cmd.exe
-    result.Item(lindx).SyntaxPosition = globalSyntaxPositioN_
+    result.Item(lindx).SyntaxPosition = globalNextSyntaxPosition_
     result.Item(lindx).Switch = "outlog"
     result.Item(lindx).Index = lindx
     result.Item(lindx).ExecuteOnDBLClick = True
@@ -263,7 +263,7 @@ Dim lindx As Integer
     result.Item(lindx).DisplayName = "Polling"
     result.Item(lindx).Description = "List the current polling intervals"
     'the following switch is the only one that is passed to cmd.exe
-    result.Item(lindx).SyntaxPosition = globalSyntaxPositioN_
+    result.Item(lindx).SyntaxPosition = globalNextSyntaxPosition_
     result.Item(lindx).Switch = "poll"
     result.Item(lindx).Index = lindx
     result.Item(lindx).ExecuteOnDBLClick = True
@@ -275,7 +275,7 @@ Dim lindx As Integer
     result.Item(lindx).DisplayName = "Sets"
     result.Item(lindx).Description = "list the active replica sets"
     'the following switch is the only one that is passed to cmd.exe
-    result.Item(lindx).SyntaxPosition = globalSyntaxPositioN_
+    result.Item(lindx).SyntaxPosition = globalNextSyntaxPosition_
     result.Item(lindx).Switch = "sets"
     result.Item(lindx).Index = lindx
     result.Item(lindx).ExecuteOnDBLClick = True
@@ -287,7 +287,7 @@ Dim lindx As Integer
     result.Item(lindx).DisplayName = "Stage"
     result.Item(lindx).Description = "List the NTFRS service's memory usage"
     'the following switch is the only one that is passed to cmd.exe
-    result.Item(lindx).SyntaxPosition = globalSyntaxPositioN_
+    result.Item(lindx).SyntaxPosition = globalNextSyntaxPosition_
     result.Item(lindx).Switch = "stage"
     result.Item(lindx).Index = lindx
     result.Item(lindx).ExecuteOnDBLClick = True
@@ -298,7 +298,7 @@ Dim lindx As Integer
     result.Item(lindx).DisplayName = "Threads"
     result.Item(lindx).Description = "List the NTFRS service's memory usage"
     'the following switch is the only one that is passed to cmd.exe
-    result.Item(lindx).SyntaxPosition = globalSyntaxPositioN_
+    result.Item(lindx).SyntaxPosition = globalNextSyntaxPosition_
     result.Item(lindx).Switch = "threads"
     result.Item(lindx).Index = lindx
     result.Item(lindx).ExecuteOnDBLClick = True
@@ -309,7 +309,7 @@ Dim lindx As Integer
     result.Item(lindx).DisplayName = "Version"
     result.Item(lindx).Description = "list the API and service versions"
     'the following switch is the only one that is passed to cmd.exe
-    result.Item(lindx).SyntaxPosition = globalSyntaxPositioN_
+    result.Item(lindx).SyntaxPosition = globalNextSyntaxPosition_
     result.Item(lindx).Switch = "version"
     result.Item(lindx).Index = lindx
     result.Item(lindx).ExecuteOnDBLClick = True
@@ -320,7 +320,7 @@ Dim lindx As Integer
     result.Item(lindx).DisplayName = "Force repl"
     result.Item(lindx).Description = "Force FRS to start a replication cycle ingnoring schedule"
     'the following switch is the only one that is passed to cmd.exe
-    result.Item(lindx).SyntaxPosition = globalSyntaxPositioN_
+    result.Item(lindx).SyntaxPosition = globalNextSyntaxPosition_
     result.Item(lindx).Switch = "Forcerepl"
     result.Item(lindx).Index = lindx
     ' Built while the global position is still raised, so its parameters start one above this
@@ -333,7 +333,7 @@ Dim lindx As Integer
     result.Count = lindx + 1
     ' Pairs with the increment at the start. Without it, every position built later would be one
     ' higher.
-    globalSyntaxPositioN_ = globalSyntaxPositioN_ - 1
+    globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 1
 
 InitializeNTFRSUtilityData = result
 

@@ -80,7 +80,7 @@ Module DiskRAID_Associate_Controllers
             myCmdItem.switch = "add"
             ' Optional checkbox. It emits only its switch, and the list is added to rather than
             ' replaced.
-            myCmdItem.inputControlType = myCmdItem.INPUT_CONTROL_TYPE_CHECKBOX
+            myCmdItem.inputControlType = Declarations.InputControlTypeEnum.CheckBox
             myCmdItem.permanentBgColor = globalItemGroup_1_BackgroundColoR_
             myCmdItem.syntaxPosition = itemSyntaxPosition
             ReDim Preserve .item(count) 'check for uninitialized values
@@ -91,7 +91,7 @@ Module DiskRAID_Associate_Controllers
             myCmdItem.index = count
             ' No switch is assigned, so only the entered numbers stand at this position.
             myCmdItem.displayName = "controller number(s)"
-            myCmdItem.inputControlType = myCmdItem.INPUT_CONTROL_TYPE_TEXTBOX
+            myCmdItem.inputControlType = Declarations.InputControlTypeEnum.TextBox
             myCmdItem.isRequired = True
             myCmdItem.permanentBgColor = globalItemGroup_1_BackgroundColoR_
             myCmdItem.syntaxPosition = itemSyntaxPosition
@@ -123,7 +123,7 @@ Module DiskRAID_Associate_Ports
             myCmdItem.index = count
             myCmdItem.displayName = "add"
             myCmdItem.switch = "add"
-            myCmdItem.inputControlType = myCmdItem.INPUT_CONTROL_TYPE_CHECKBOX
+            myCmdItem.inputControlType = Declarations.InputControlTypeEnum.CheckBox
             myCmdItem.permanentBgColor = globalItemGroup_1_BackgroundColoR_
             myCmdItem.syntaxPosition = itemSyntaxPosition
             ReDim Preserve .item(count) 'check for uninitialized values
@@ -133,7 +133,7 @@ Module DiskRAID_Associate_Ports
             itemSyntaxPosition += 1
             myCmdItem.index = count
             myCmdItem.displayName = "controller - port number pair(s)"
-            myCmdItem.inputControlType = myCmdItem.INPUT_CONTROL_TYPE_TEXTBOX
+            myCmdItem.inputControlType = Declarations.InputControlTypeEnum.TextBox
             myCmdItem.isRequired = True
             myCmdItem.permanentBgColor = globalItemGroup_1_BackgroundColoR_
             myCmdItem.syntaxPosition = itemSyntaxPosition
@@ -164,7 +164,7 @@ Module DiskRAID_Associate_Targets
             myCmdItem.index = count
             myCmdItem.displayName = "add"
             myCmdItem.switch = "add"
-            myCmdItem.inputControlType = myCmdItem.INPUT_CONTROL_TYPE_CHECKBOX
+            myCmdItem.inputControlType = Declarations.InputControlTypeEnum.CheckBox
             myCmdItem.permanentBgColor = globalItemGroup_1_BackgroundColoR_
             myCmdItem.syntaxPosition = itemSyntaxPosition
             ReDim Preserve .item(count) 'check for uninitialized values
@@ -174,7 +174,7 @@ Module DiskRAID_Associate_Targets
             itemSyntaxPosition += 1
             myCmdItem.index = count
             myCmdItem.displayName = "iSCSI target number(s)"
-            myCmdItem.inputControlType = myCmdItem.INPUT_CONTROL_TYPE_TEXTBOX
+            myCmdItem.inputControlType = Declarations.InputControlTypeEnum.TextBox
             myCmdItem.isRequired = True
             myCmdItem.permanentBgColor = globalItemGroup_1_BackgroundColoR_
             myCmdItem.syntaxPosition = itemSyntaxPosition

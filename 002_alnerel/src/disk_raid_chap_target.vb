@@ -19,7 +19,7 @@ Module DiskRAID_Chap_Target_Remember
             myCmdItem.displayName = "secret"
             myCmdItem.switch = "secret="
             ' The secret is entered in a secret textbox, auto-quoted, and joined to secret=.
-            myCmdItem.inputControlType = myCmdItem.INPUT_CONTROL_TYPE_SECRET_TEXTBOX
+            myCmdItem.inputControlType = Declarations.InputControlTypeEnum.TextBox
             myCmdItem.isRequired = True
             myCmdItem.autoQuote = True
             myCmdItem.concatenateTextValueToPrevText = True
@@ -34,7 +34,7 @@ Module DiskRAID_Chap_Target_Remember
             ' Required here. The secret is tied to this initiator name.
             myCmdItem.displayName = "initiator name"
             myCmdItem.switch = "initiator="
-            myCmdItem.inputControlType = myCmdItem.INPUT_CONTROL_TYPE_TEXTBOX
+            myCmdItem.inputControlType = Declarations.InputControlTypeEnum.TextBox
             myCmdItem.isRequired = True
             myCmdItem.autoQuote = True
             myCmdItem.concatenateTextValueToPrevText = True
@@ -67,7 +67,7 @@ Module DiskRAID_Chap_Target_Set
             myCmdItem.index = count
             myCmdItem.displayName = "secret"
             myCmdItem.switch = "secret="
-            myCmdItem.inputControlType = myCmdItem.INPUT_CONTROL_TYPE_SECRET_TEXTBOX
+            myCmdItem.inputControlType = Declarations.InputControlTypeEnum.TextBox
             myCmdItem.isRequired = True
             myCmdItem.autoQuote = True
             myCmdItem.concatenateTextValueToPrevText = True
@@ -83,7 +83,7 @@ Module DiskRAID_Chap_Target_Set
             ' same entry is required.
             myCmdItem.displayName = "initiator name"
             myCmdItem.switch = "initiator="
-            myCmdItem.inputControlType = myCmdItem.INPUT_CONTROL_TYPE_TEXTBOX
+            myCmdItem.inputControlType = Declarations.InputControlTypeEnum.TextBox
             myCmdItem.autoQuote = True
             myCmdItem.concatenateTextValueToPrevText = True
             myCmdItem.permanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -21,7 +21,7 @@ Module FSUtil_ObjectID_Set
             With a_myCommandItem
                 .Index = 0
                 .DisplayName = "Object ID"
-                .InputControlType = STDComboOrText
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
@@ -34,7 +34,7 @@ Module FSUtil_ObjectID_Set
             With a_myCommandItem
                 .Index = 1
                 .DisplayName = "Birth Volume ID"
-                .InputControlType = STDComboOrText
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 5
@@ -45,7 +45,7 @@ Module FSUtil_ObjectID_Set
             With a_myCommandItem
                 .Index = 2
                 .DisplayName = "Birth Object ID"
-                .InputControlType = STDComboOrText
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6
@@ -56,7 +56,7 @@ Module FSUtil_ObjectID_Set
             With a_myCommandItem
                 .Index = 3
                 .DisplayName = "Domain ID"
-                .InputControlType = STDComboOrText
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 7
@@ -68,7 +68,7 @@ Module FSUtil_ObjectID_Set
                 .Index = 4
                 .DisplayName = "File Name"
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-                .InputControlType = STDComboOrText
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

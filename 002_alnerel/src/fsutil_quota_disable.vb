@@ -20,7 +20,7 @@ Module FSUtil_Quota_Disable
                 .Index = 0
                 .DisplayName = "Volume/Path Name"
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = STDComboOrText
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

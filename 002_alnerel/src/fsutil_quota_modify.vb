@@ -21,7 +21,7 @@ Module FSUtil_Quota_Modify
                 .Index = 0
                 .DisplayName = "Volume/Path Name"
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = STDComboOrText
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -35,7 +35,7 @@ Module FSUtil_Quota_Modify
             With a_myCommandItem
                 .Index = 1
                 .DisplayName = "Warning Threshold"
-                .InputControlType = STDComboOrText
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 5
@@ -46,7 +46,7 @@ Module FSUtil_Quota_Modify
             With a_myCommandItem
                 .Index = 2
                 .DisplayName = "Limit"
-                .InputControlType = STDComboOrText
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6
@@ -59,7 +59,7 @@ Module FSUtil_Quota_Modify
                 .Index = 3
                 .DisplayName = "User"
                 .BrowseDialogType = BrowseDialogTypeStruct.Users
-                .InputControlType = STDComboOrText
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 7

@@ -19,7 +19,7 @@ Module FSUtil_Quota_Query
                 .Index = 0
                 .DisplayName = "Volume/Path Name"
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = STDComboOrText
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -15,7 +15,7 @@ Module FSUtil_Repair_Enumerate
             Dim oMyCommandItemArrayIndex As Integer = -1
             ' Also raised before each use: the volume gets globalSyntaxPositioN_ + 1, Log name + 2
             ' and Help + 3.
-            Dim intSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim intSyntaxPosition As Integer = globalNextSyntaxPosition_
 
 
             'volume pathname
@@ -26,7 +26,7 @@ Module FSUtil_Repair_Enumerate
                 .Index = oMyCommandItemArrayIndex
                 .DisplayName = "volume pathname"
                 .Switch = ""
-                .InputControlType = STDComboOrText
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
                 .IsRequired = True
                 .AutoQuote = True
@@ -45,7 +45,7 @@ Module FSUtil_Repair_Enumerate
             With oMyCommandItem
                 .Index = oMyCommandItemArrayIndex
                 .DisplayName = "Log name"
-                .InputControlType = STDComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ' This call must come before the entries. Each entry then passes the next
                 ' IncrementComboIndex(False, False) result, so the order of these lines decides

@@ -16,7 +16,7 @@ Module FSUtil_Repair_Initiate
             Dim oMyCommandItemArrayIndex As Integer = -1
             ' The volume takes globalSyntaxPositioN_ + 1, the file reference number + 2 and Help +
             ' 3.
-            Dim intSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim intSyntaxPosition As Integer = globalNextSyntaxPosition_
 
             'volume pathname
             oMyCommandItem = InitializeMyCommandItem()
@@ -26,7 +26,7 @@ Module FSUtil_Repair_Initiate
                 .Index = oMyCommandItemArrayIndex
                 .DisplayName = "volume pathname"
                 .Switch = ""
-                .InputControlType = STDComboOrText
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
                 .IsRequired = True
                 .AutoQuote = True
@@ -45,7 +45,7 @@ Module FSUtil_Repair_Initiate
                 .Index = oMyCommandItemArrayIndex
                 .DisplayName = "File Reference number"
                 .Switch = ""
-                .InputControlType = STDComboOrText
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

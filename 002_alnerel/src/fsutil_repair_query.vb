@@ -14,7 +14,7 @@ Module FSUtil_Repair_Query
             Dim oMyCommandItemArrayIndex As Integer = -1
             ' The volume takes globalSyntaxPositioN_ + 1 and Help takes + 2, since the counter is
             ' raised before each use.
-            Dim intSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim intSyntaxPosition As Integer = globalNextSyntaxPosition_
 
             'volume pathname
             oMyCommandItem = InitializeMyCommandItem()
@@ -24,7 +24,7 @@ Module FSUtil_Repair_Query
                 .Index = oMyCommandItemArrayIndex
                 .DisplayName = "volume pathname"
                 .Switch = ""
-                .InputControlType = STDComboOrText
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
                 .IsRequired = True
                 .AutoQuote = True

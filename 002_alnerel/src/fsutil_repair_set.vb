@@ -12,7 +12,7 @@ Module FSUtil_Repair_Set
             Dim oMyCommandItem As New MyCommandItem
             ' Starts at -1 and is raised before each item, so the slots are 0, 1 and 2.
             Dim oMyCommandItemArrayIndex As Integer = -1
-            Dim intSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim intSyntaxPosition As Integer = globalNextSyntaxPosition_
 
             'volume pathname
             oMyCommandItem = InitializeMyCommandItem()
@@ -22,7 +22,7 @@ Module FSUtil_Repair_Set
                 .Index = oMyCommandItemArrayIndex
                 .DisplayName = "volume pathname"
                 .Switch = ""
-                .InputControlType = STDComboOrText
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
                 .IsRequired = True
                 .AutoQuote = True
@@ -39,7 +39,7 @@ Module FSUtil_Repair_Set
             With oMyCommandItem
                 .Index = oMyCommandItemArrayIndex
                 .DisplayName = "Flags"
-                .InputControlType = STDComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 ' This call must come before the entries. Each entry passes the next
                 ' IncrementComboIndex(False, False) result, so reordering these lines changes

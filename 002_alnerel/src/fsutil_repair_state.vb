@@ -12,7 +12,7 @@ Module FSUtil_Repair_State
             Dim oMyCommandItem As New MyCommandItem
             ' Starts at -1 so the first increment yields slot 0.
             Dim oMyCommandItemArrayIndex As Integer = -1
-            Dim intSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim intSyntaxPosition As Integer = globalNextSyntaxPosition_
 
 
             'volume pathname
@@ -23,7 +23,7 @@ Module FSUtil_Repair_State
                 .Index = oMyCommandItemArrayIndex
                 .DisplayName = "volume pathname"
                 .Switch = ""
-                .InputControlType = STDComboOrText
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

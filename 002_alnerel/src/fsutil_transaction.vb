@@ -11,14 +11,14 @@ Module FSUtil_Transaction
         Dim i As Integer = -1
         ' Must stay paired with the decrement at the end. A missing or extra step shifts every
         ' position built afterwards.
-        globalSyntaxPositioN_ += 1
+        globalNextSyntaxPosition_ += 1
         With myMyCommandItemCollection
             i += 1
             ReDim Preserve .Item(i)
             .Item(i).DisplayName = "Commit"
             .Item(i).Description = "Commit a specified transaction"
             .Item(i).Switch = "commit"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = InitializeFSUtilTransactionCommitData()
 
@@ -27,7 +27,7 @@ Module FSUtil_Transaction
             .Item(i).DisplayName = "File info"
             .Item(i).Description = "Display transaction information for a specific file"
             .Item(i).Switch = "fileinfo"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = InitializeFSUtilTransactionFileInfoData()
 
@@ -36,7 +36,7 @@ Module FSUtil_Transaction
             .Item(i).DisplayName = "List"
             .Item(i).Description = "Display currently running transactions"
             .Item(i).Switch = "list"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             ' With no form of its own, this entry is set to run on double-click, like Help.
             .Item(i).ExecuteOnDBLClick = True
             .Item(i).Index = i
@@ -47,7 +47,7 @@ Module FSUtil_Transaction
             .Item(i).DisplayName = "Query"
             .Item(i).Description = "Display information on a specified transaction"
             .Item(i).Switch = "query"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Index = i
             .Item(i).SubCommandsCollection = InitializeFSUtilTransactionQueryData()
 
@@ -56,7 +56,7 @@ Module FSUtil_Transaction
             .Item(i).DisplayName = "Roll back"
             .Item(i).Description = "Rollback a specified transaction"
             .Item(i).Switch = "rollback"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Index = i
             ' Roll back takes the same GUID argument as commit, so the commit builder is called
             ' again, giving a separate collection.
@@ -65,7 +65,7 @@ Module FSUtil_Transaction
             i += 1
             ReDim Preserve .Item(i)
             .Item(i).DisplayName = "Help"
-            .Item(i).SyntaxPosition = globalSyntaxPositioN_
+            .Item(i).SyntaxPosition = globalNextSyntaxPosition_
             .Item(i).Switch = ""
             .Item(i).ExecuteOnDBLClick = True
             .Item(i).Index = i
@@ -73,7 +73,7 @@ Module FSUtil_Transaction
             ' Six entries leave i at 5, so Count is 6.
             .Count = i + 1
         End With
-        globalSyntaxPositioN_ -= 1
+        globalNextSyntaxPosition_ -= 1
         Return myMyCommandItemCollection
     End Function
 End Module

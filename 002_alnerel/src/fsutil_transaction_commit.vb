@@ -13,14 +13,14 @@ Module FSUtil_Transaction_Commit
             Dim i As Integer = -1
             ' Starts from the shared counter, which the transaction menu has already raised. If it
             ' is 4 here, GUID gets 5 and Help gets 6.
-            Dim syntaxPosition As Integer = globalSyntaxPositioN_
+            Dim syntaxPosition As Integer = globalNextSyntaxPosition_
             myMyCommandItem = InitializeMyCommandItem()
             i += 1
             syntaxPosition += 1
             myMyCommandItem.Index = i
             myMyCommandItem.DisplayName = "GUID"
             myMyCommandItem.Switch = ""
-            myMyCommandItem.InputControlType = InputControlTypes.TextBox
+            myMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             myMyCommandItem.IsRequired = True
             myMyCommandItem.AutoQuote = True
             myMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -14,14 +14,14 @@ Module FSUtil_Transaction_FileInfo
             Dim i As Integer = -1
             ' Works on a local copy, so each field takes the next number and the shared counter
             ' itself is left unchanged.
-            Dim syntaxPosition As Integer = globalSyntaxPositioN_
+            Dim syntaxPosition As Integer = globalNextSyntaxPosition_
             myMyCommandItem = InitializeMyCommandItem()
             i += 1
             syntaxPosition += 1
             myMyCommandItem.Index = i
             myMyCommandItem.DisplayName = "File name"
             myMyCommandItem.Switch = ""
-            myMyCommandItem.InputControlType = InputControlTypes.TextBox
+            myMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             myMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             myMyCommandItem.IsRequired = True
             myMyCommandItem.AutoQuote = True

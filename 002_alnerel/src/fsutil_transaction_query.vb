@@ -12,13 +12,13 @@ Module FSUtil_Transaction_Query
             .CurrentlySelectedItemIndex = -1
             Dim myMyCommandItem As New MyCommandItem
             Dim i As Integer = -1
-            Dim syntaxPosition As Integer = globalSyntaxPositioN_
+            Dim syntaxPosition As Integer = globalNextSyntaxPosition_
             myMyCommandItem = InitializeMyCommandItem()
             i += 1
             syntaxPosition += 1
             myMyCommandItem.Index = i
             myMyCommandItem.DisplayName = "Files / all"
-            myMyCommandItem.InputControlType = InputControlTypes.ComboBox
+            myMyCommandItem.InputControlType = InputControlTypeEnum.ComboBox
             myMyCommandItem.AutoQuote = True
             ' Called once with True, True before the items, and its result is discarded. Each item
             ' then takes the value of a False, False call, so values follow the order the items
@@ -38,7 +38,7 @@ Module FSUtil_Transaction_Query
             myMyCommandItem.Index = i
             myMyCommandItem.DisplayName = "GUID"
             myMyCommandItem.Switch = ""
-            myMyCommandItem.InputControlType = InputControlTypes.TextBox
+            myMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             myMyCommandItem.IsRequired = True
             myMyCommandItem.AutoQuote = True
             myMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

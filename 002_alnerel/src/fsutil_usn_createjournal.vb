@@ -19,7 +19,7 @@ Module FSUtil_USN_CreateJournal
                 .Index = 0
                 .DisplayName = "Maximum Size"
                 .Switch = "m="
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Flagged to join the typed value onto the m= switch text, as a= is below.
                 .ConcatenateTextValueToPrevText = True
                 .IsRequired = True
@@ -32,7 +32,7 @@ Module FSUtil_USN_CreateJournal
                 .Index = 1
                 .DisplayName = "Allocation Delta"
                 .Switch = "a="
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -44,7 +44,7 @@ Module FSUtil_USN_CreateJournal
                 .Index = 2
                 .DisplayName = "Volume/Path Name"
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

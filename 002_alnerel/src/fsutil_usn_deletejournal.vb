@@ -17,7 +17,7 @@ Module FSUtil_USN_DeleteJournal
             With myMyCommandItem
                 .Index = 0
                 .DisplayName = "Flag"
-                .InputControlType = InputControlTypes.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Combo items are filled directly here. Count = 2 must match ReDim .Item(1), which
                 ' gives slots 0 and 1.
                 .ComboBoxItems.Count = 2
@@ -37,7 +37,7 @@ Module FSUtil_USN_DeleteJournal
                 .Index = 1
                 .DisplayName = "Volume/Path Name"
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -20,7 +20,7 @@ Module FSUtil_USN_EnumerateData
             With myMyCommandItem
                 .Index = 0
                 .DisplayName = "File Reference Number"
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' The number fields are not quoted and take the text as typed. No range check
                 ' happens here.
                 .IsRequired = True
@@ -31,7 +31,7 @@ Module FSUtil_USN_EnumerateData
             With myMyCommandItem_2
                 .Index = 1
                 .DisplayName = "Low USN"
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 5
@@ -41,7 +41,7 @@ Module FSUtil_USN_EnumerateData
             With myMyCommandItem_2
                 .Index = 2
                 .DisplayName = "High USN"
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6
@@ -52,7 +52,7 @@ Module FSUtil_USN_EnumerateData
                 .Index = 3
                 .DisplayName = "Volume/Path Name"
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

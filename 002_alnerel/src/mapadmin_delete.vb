@@ -45,7 +45,7 @@ Module MapAdmin_Delete
         newItem.SharedValuesGroupIndex = 54
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         '''' set the permanentBGColor if every item in group has an item with the same permanent color scheme
@@ -74,7 +74,7 @@ Module MapAdmin_Delete
 
         newItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         '''' set the permanentBGColor if every item in group has an item with the same permanent color scheme
@@ -101,7 +101,7 @@ Module MapAdmin_Delete
         newItem.SharedValuesGroupIndex = 53
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         ' Only the password field sets IsPassword. Its value still goes through the same text
         ' field as the others.
         newItem.IsPassword = True
@@ -138,7 +138,7 @@ Module MapAdmin_Delete
         newItem.DependencyPolicies = "-uu^14~0"
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         newItem.IsRequired = True
@@ -165,7 +165,7 @@ Module MapAdmin_Delete
         newItem.DependencyPolicies = "-wu^14~0"
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         newItem.IsRequired = True
@@ -192,7 +192,7 @@ Module MapAdmin_Delete
         newItem.DependencyPolicies = "-ug^14~0"
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         newItem.IsRequired = True
@@ -218,7 +218,7 @@ Module MapAdmin_Delete
         newItem.DependencyPolicies = "-wg^14~0"
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         newItem.IsRequired = True

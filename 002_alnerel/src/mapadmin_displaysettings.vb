@@ -37,7 +37,7 @@ Module MapAdmin_DisplaySettings
         newItem.SharedValuesGroupIndex = 54
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         '''' set the permanentBGColor if every item in group has an item with the same permanent color scheme
@@ -66,7 +66,7 @@ Module MapAdmin_DisplaySettings
         ' Only the user field opens the users browse dialog.
         newItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         '''' set the permanentBGColor if every item in group has an item with the same permanent color scheme
@@ -93,7 +93,7 @@ Module MapAdmin_DisplaySettings
         newItem.SharedValuesGroupIndex = 53
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         ' Only the password field sets IsPassword.
         newItem.IsPassword = True
         '''' Do not place a dash before the value of this parameter

@@ -34,7 +34,7 @@ Module MapAdmin_List
         newItem.SharedValuesGroupIndex = 54
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         '''' set the permanentBGColor if every item in group has an item with the same permanent color scheme
@@ -62,7 +62,7 @@ Module MapAdmin_List
 
         newItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         '''' set the permanentBGColor if every item in group has an item with the same permanent color scheme
@@ -89,7 +89,7 @@ Module MapAdmin_List
         newItem.SharedValuesGroupIndex = 53
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         ' Only the password field sets IsPassword.
         newItem.IsPassword = True
         '''' Do not place a dash before the value of this parameter
@@ -119,7 +119,7 @@ Module MapAdmin_List
         ' does.
         newItem.DisplayName = "List level"
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.cmb
+        newItem.InputControlType = InputControlTypeEnum.ComboBox
         newItem.IsRequired = True
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
@@ -161,7 +161,7 @@ Module MapAdmin_List
         newItem.DependencyPolicies = "-uu^14~0,-wg^14~0,-ug^14~0"
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         newItem.IsRequired = True
@@ -188,7 +188,7 @@ Module MapAdmin_List
         newItem.DependencyPolicies = "-wu^14~0,-wg^14~0,-ug^14~0"
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         newItem.IsRequired = True
@@ -215,7 +215,7 @@ Module MapAdmin_List
         newItem.DependencyPolicies = "-uu^14~0,-wu^14~0,-ug^14~0"
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         newItem.IsRequired = True
@@ -242,7 +242,7 @@ Module MapAdmin_List
         newItem.DependencyPolicies = "-uu^14~0,-wg^14~0,-wu^14~0"
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         newItem.IsRequired = True

@@ -36,7 +36,7 @@ Module MapAdmin_RemoveDomainMap
         newItem.SharedValuesGroupIndex = 54
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         '''' set the permanentBGColor if every item in group has an item with the same permanent color scheme
@@ -64,7 +64,7 @@ Module MapAdmin_RemoveDomainMap
 
         newItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         '''' set the permanentBGColor if every item in group has an item with the same permanent color scheme
@@ -91,7 +91,7 @@ Module MapAdmin_RemoveDomainMap
         newItem.SharedValuesGroupIndex = 53
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         ' Only the password field sets IsPassword.
         newItem.IsPassword = True
         '''' Do not place a dash before the value of this parameter
@@ -128,7 +128,7 @@ Module MapAdmin_RemoveDomainMap
         newItem.ExclusiveList = "-all-"
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         newItem.IsRequired = True
@@ -156,7 +156,7 @@ Module MapAdmin_RemoveDomainMap
         newItem.ExclusiveList = "-all-"
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         newItem.IsRequired = True
@@ -183,7 +183,7 @@ Module MapAdmin_RemoveDomainMap
         ' Lists both domain switches in the same dash-joined form used by the domain fields.
         newItem.ExclusiveList = "-y-d-"
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.chk
+        newItem.InputControlType = InputControlTypeEnum.CheckBox
         newItem.IsRequired = True
         '''' set the permanentBGColor if every item in group has an item with the same permanent color scheme
         '''' verify permanentBGColor_ in MyCommandItem is respected.

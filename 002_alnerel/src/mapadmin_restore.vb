@@ -37,7 +37,7 @@ Module MapAdmin_Restore
         newItem.SharedValuesGroupIndex = 54
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         '''' set the permanentBGColor if every item in group has an item with the same permanent color scheme
@@ -65,7 +65,7 @@ Module MapAdmin_Restore
 
         newItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         '''' Do not place a dash before the value of this parameter
         newItem.AutoQuote = True
         '''' set the permanentBGColor if every item in group has an item with the same permanent color scheme
@@ -92,7 +92,7 @@ Module MapAdmin_Restore
         newItem.SharedValuesGroupIndex = 53
 
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         ' Only the password field sets IsPassword.
         newItem.IsPassword = True
         '''' Do not place a dash before the value of this parameter
@@ -122,7 +122,7 @@ Module MapAdmin_Restore
         ' uses colour group 1 rather than the connection fields' group 2.
         newItem.DisplayName = "file name"
         '''' Use InputControlBool if field is boolean, otherwise, use InputControlValue
-        newItem.InputControlType = InputControl.txtField
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         newItem.IsRequired = True
         newItem.AutoQuote = True

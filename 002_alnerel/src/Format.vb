@@ -141,7 +141,7 @@ Module Format
         FormatUDFVersion.Switch = "/R:"
         FormatUDFVersion.InputControlType = InputControlTypeEnum.ComboBox
 
-        ReDim FormatUDFVersion.ComboBoxItems.Item(6)
+        ReDim FormatUDFVersion.ComboBoxItems.Item(4)
         FormatUDFVersion.ComboBoxItems.Count = 5
 
 
@@ -281,7 +281,7 @@ Module Format
         ShortFilenameSupport.DisplayName = "Short filename support"
         ShortFilenameSupport.Switch = "/S:"
         ShortFilenameSupport.InputControlType = InputControlTypeEnum.ComboBox
-        ReDim ShortFilenameSupport.ComboBoxItems.Item(14)
+        ReDim ShortFilenameSupport.ComboBoxItems.Item(1)
         ShortFilenameSupport.ComboBoxItems.Count = 2
 
         ShortFilenameSupport.ComboBoxItems.Item(0).DisplayName = "Enabled"
@@ -304,7 +304,7 @@ Module Format
         EnableIntegrity.DisplayName = "Enable integrity"
         EnableIntegrity.Switch = "/I:"
         EnableIntegrity.InputControlType = InputControlTypeEnum.ComboBox
-        ReDim EnableIntegrity.ComboBoxItems.Item(15)
+        ReDim EnableIntegrity.ComboBoxItems.Item(1)
         EnableIntegrity.ComboBoxItems.Count = 2
         EnableIntegrity.ComboBoxItems.Item(0).DisplayName = "Enabled"
         EnableIntegrity.ComboBoxItems.Item(0).Switch = "Enabled"

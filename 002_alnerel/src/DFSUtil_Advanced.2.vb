@@ -164,7 +164,7 @@ Module DFSUtil_Advanced
             .FullName = "View DFS Directories"
             .Description = "list all existing DFS reparse directories in a volume"
             ' Uses the base itself. This builder's items use fixed positions starting at 2 and do
-            ' not read globalSyntaxPositioN_.
+            ' not read globalNextSyntaxPosition_.
             .SyntaxPosition = globalNextSyntaxPosition_
             .Switch = "/viewdfsdirs"
             .Index = nIndex

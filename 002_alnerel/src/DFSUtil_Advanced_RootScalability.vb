@@ -16,7 +16,7 @@ Module DFSUtil_Advanced_RootScalability
         Dim myCommandItemStr As New MyCommandItem
         Dim nIndex As Integer = -1
 
-        ' DFSUtil_Advanced raises globalSyntaxPositioN_ before calling this builder, so this base
+        ' DFSUtil_Advanced raises globalNextSyntaxPosition_ before calling this builder, so this base
         ' is already one level deeper than the parent list.
         Dim localSyntaxPos As Integer = globalNextSyntaxPosition_
 
@@ -35,7 +35,7 @@ Module DFSUtil_Advanced_RootScalability
 
         nIndex += 1
         ' The +2 skips one slot, which the parent gives to /rootscalability at
-        ' globalSyntaxPositioN_ + 1. With a base of 3: name 3, /rootscalability 4, action 5,
+        ' globalNextSyntaxPosition_ + 1. With a base of 3: name 3, /rootscalability 4, action 5,
         ' /verbose 6, /? 7.
         localSyntaxPos += 2
         With myCommandItemStr

@@ -32,7 +32,7 @@ Module DFSUtil_Advanced_SiteCosting
 
         nIndex += 1
         ' The +2 leaves a gap for the /sitecosting switch, which the parent places at
-        ' globalSyntaxPositioN_ + 1. With a base of 5: name 5, /sitecosting 6, action 7, /verbose
+        ' globalNextSyntaxPosition_ + 1. With a base of 5: name 5, /sitecosting 6, action 7, /verbose
         ' 8, /? 9.
         localSyntaxPos += 2
         With myCommandItemStr

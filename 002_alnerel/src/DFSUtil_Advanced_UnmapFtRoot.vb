@@ -19,7 +19,7 @@ Module DFSUtil_Advanced_UnmapFtRoot
         ' the dfs namespace server shared switch
         nIndex += 1
         ' The position is raised before the first item because the parent places /unmapftroot at
-        ' globalSyntaxPositioN_ itself. With a base of 3: switch 3, name 4, server 5, share 6, /?
+        ' globalNextSyntaxPosition_ itself. With a base of 3: switch 3, name 4, server 5, share 6, /?
         ' 7.
         localSyntaxPos += 1
         ReDim Preserve myDfsUtilAdvUnmapFtRootItmsColStr.Item(nIndex)

@@ -15,7 +15,7 @@ Module DFSUtil_Advanced_ViewDfsDirs
         Dim myCommandItemStr As New MyCommandItem
         Dim nIndex As Integer = -1
 
-        ' Positions start from the fixed value 1, not from globalSyntaxPositioN_. This gives
+        ' Positions start from the fixed value 1, not from globalNextSyntaxPosition_. This gives
         ' volume 2, remove reparse 3, verbose 4 and help 5, and these do not move with the nesting
         ' depth set by the parent.
         Dim localSyntaxPos As Integer = 1

@@ -16,7 +16,7 @@ Module DFSUtil_Basic_Import
 		
 		i = -1
 		
-		' Raised before the child builders run, since each reads globalSyntaxPositioN_ as its
+		' Raised before the child builders run, since each reads globalNextSyntaxPosition_ as its
 		' start. Both branches share one position.
 		globalNextSyntaxPosition_ = globalNextSyntaxPosition_ + 1
 		i = i + 1

@@ -40,7 +40,7 @@ Module DFSUtil_OldCli_Advanced_W2kSiteTable_Purge
             nIndex += 1
             ' update this item syntax position
             localSyntaxPos += 2
-            ' The +2 leaves the slot for the parent switch at globalSyntaxPositioN_ + 1. The help
+            ' The +2 leaves the slot for the parent switch at globalNextSyntaxPosition_ + 1. The help
             ' entry is filled in place on the new slot rather than starting from
             ' InitializeMyCommandItem.
             ReDim Preserve .Item(nIndex)

@@ -42,7 +42,7 @@ Module FSUtilSparseSetRange
         SparseSetRangeUSN.AutoQuote = True
         SparseSetRangeUSN.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Positions run from 4 to 7 in Index order, one past the 3 used for the sparse
-        ' subcommands. They are fixed rather than derived from globalSyntaxPositioN_.
+        ' subcommands. They are fixed rather than derived from globalNextSyntaxPosition_.
         SparseSetRangeUSN.SyntaxPosition = 4
         SparseSetRange.Item(0) = SparseSetRangeUSN
 

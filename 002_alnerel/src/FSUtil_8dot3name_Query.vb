@@ -16,7 +16,7 @@ Module FSUtil_8dot3name_Query
         Dim TempVolumePathItem As MyCommandItem
 
         ' IdxCnt starts at -1 and is raised before each use, so the first entry lands in slot 0.
-        ' If globalSyntaxPositioN_ is 1, Volume Path gets position 2 and Help gets 3.
+        ' If globalNextSyntaxPosition_ is 1, Volume Path gets position 2 and Help gets 3.
         Dim IdxCnt As Integer = -1, SyntPosCnt As Integer = globalNextSyntaxPosition_
 
 

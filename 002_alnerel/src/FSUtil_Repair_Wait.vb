@@ -1,7 +1,7 @@
 Module FSUtil_Repair_Wait
 
     ''' <summary>
-    ''' Leaf list: volume path, wait type, then Help. Positions run on from globalSyntaxPositioN_,
+    ''' Leaf list: volume path, wait type, then Help. Positions run on from globalNextSyntaxPosition_,
     ''' which is read but not changed, so the caller must raise it first; at 3 the entries get 4, 5
     ''' and 6.
     ''' </summary>

@@ -32,7 +32,7 @@ ResourceA:
 
         Resource.Item(iCount).SyntaxPosition = globalNextSyntaxPosition_
         Resource.Item(iCount).Index = iCount
-        ' Children are built while the level is raised. If globalSyntaxPositioN_ is n on entry,
+        ' Children are built while the level is raised. If globalNextSyntaxPosition_ is n on entry,
         ' these entries take n+1, Start's inputs take n+2 to n+4 and its Help n+5.
         Resource.Item(iCount).SubCommandsCollection = InitializeFSUtilResourceCreateData() 'sub branch file
 

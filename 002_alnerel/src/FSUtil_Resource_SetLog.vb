@@ -34,7 +34,7 @@ ResourceSeta:
 
         ResourceSetLog.Item(iCount).SyntaxPosition = globalNextSyntaxPosition_
         ResourceSetLog.Item(iCount).Index = iCount
-        ' Child builders run while globalSyntaxPositioN_ is raised, so anything they derive from
+        ' Child builders run while globalNextSyntaxPosition_ is raised, so anything they derive from
         ' it sits one level below this menu.
         ResourceSetLog.Item(iCount).SubCommandsCollection = InitializeFSUtilResourceSetLogGrowthData() 'sub branch file
 
@@ -151,7 +151,7 @@ ResourceSetHelp:
         'synatx level decrement
         globalNextSyntaxPosition_ = globalNextSyntaxPosition_ - 1
 
-        ' The level was lowered just above, so the caller sees globalSyntaxPositioN_ as it was on
+        ' The level was lowered just above, so the caller sees globalNextSyntaxPosition_ as it was on
         ' entry. An exception from a child builder would skip that decrement.
         InitializeFSUtilResourceSetLogData = ResourceSetLog
     End Function

@@ -19,7 +19,7 @@ Module FSUtil_Resource_Start
 
         Dim iSyntaxLevel As Integer
 
-        ' This reads globalSyntaxPositioN_ without changing it, so the caller must have raised it
+        ' This reads globalNextSyntaxPosition_ without changing it, so the caller must have raised it
         ' already. Each item takes the next level: with the global at 3, the paths get 4, 5 and 6,
         ' and Help gets 7.
         iSyntaxLevel = globalNextSyntaxPosition_

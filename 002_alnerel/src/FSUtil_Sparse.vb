@@ -20,7 +20,7 @@ Module FSUtil_Sparse
 
         Sparse.Item(0).Switch = "queryflag"
 
-        ' This is fixed at 3 rather than taken from globalSyntaxPositioN_, which this builder
+        ' This is fixed at 3 rather than taken from globalNextSyntaxPosition_, which this builder
         ' leaves untouched. The leaf lists hard-code 4 onward to match.
         Sparse.Item(0).SyntaxPosition = 3
         Sparse.Item(0).Index = 0

@@ -33,7 +33,7 @@ Module FSUtil_Sparse_QueryFlag
         SparseQueryFlagUSN.AutoQuote = True
         SparseQueryFlagUSN.IsRequired = True
         SparseQueryFlagUSN.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        ' This position is fixed, not derived from globalSyntaxPositioN_. It is one past the 3
+        ' This position is fixed, not derived from globalNextSyntaxPosition_. It is one past the 3
         ' given to the sparse subcommands in InitializeFSUtilSparseData.
         SparseQueryFlagUSN.SyntaxPosition = 4
         SparseQueryFlag.Item(0) = SparseQueryFlagUSN

@@ -35,7 +35,7 @@ Module FSUtil_Sparse_QueryRange
         SparseQueryRangeUSN.IsRequired = True
         SparseQueryRangeUSN.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' This is a fixed position, one past the 3 that InitializeFSUtilSparseData gives its
-        ' entries. globalSyntaxPositioN_ is not read here.
+        ' entries. globalNextSyntaxPosition_ is not read here.
         SparseQueryRangeUSN.SyntaxPosition = 4
         SparseQueryRange.Item(0) = SparseQueryRangeUSN
 

@@ -34,7 +34,7 @@ Module FSUtil_Sparse_SetFlag
         SparseSetFlagUSN.IsRequired = True
         SparseSetFlagUSN.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' This position is hard-coded, one past the 3 set on the sparse subcommands, rather than
-        ' taken from globalSyntaxPositioN_.
+        ' taken from globalNextSyntaxPosition_.
         SparseSetFlagUSN.SyntaxPosition = 4
         SparseSetFlag.Item(0) = SparseSetFlagUSN
 

@@ -2,7 +2,7 @@ Module FSUtil_Tiering_QueryFlags
     'subcommand
     Function InitializeFSUtilTieringQueryFlagsData() As MyCommandItemCollection
 
-        ' This is the leaf list for one volume. It reads globalSyntaxPositioN_ without changing
+        ' This is the leaf list for one volume. It reads globalNextSyntaxPosition_ without changing
         ' it, so the caller must raise the level first.
         Dim TieringQueryFlags As MyCommandItemCollection
         TieringQueryFlags = New MyCommandItemCollection

@@ -2,7 +2,7 @@ Module FSUtil_ReparsePoint_Delete
 
     ''' <summary>
     ''' Reparse-point delete arguments: a file name and Help. Positions are fixed at 4 and 5 rather
-    ''' than taken from globalSyntaxPositioN_, one step past the position 3 that the parent gives
+    ''' than taken from globalNextSyntaxPosition_, one step past the position 3 that the parent gives
     ''' its entries.
     ''' </summary>
     Public Function InitializeFSUtilReparsePointDeleteData() As MyCommandItemCollection
@@ -95,7 +95,7 @@ Module FSUtil_ReparsePoint
 
     ''' <summary>
     ''' Reparse-point menu with Query and Delete only. Unlike the repair menu, it has no Help entry
-    ''' and neither reads nor changes globalSyntaxPositioN_, so its positions stay the same wherever
+    ''' and neither reads nor changes globalNextSyntaxPosition_, so its positions stay the same wherever
     ''' it is called from.
     ''' </summary>
     Public Function InitializeFSUtilReparsePointData() As MyCommandItemCollection
@@ -131,7 +131,7 @@ Module FSUtil_Resource_Create
 
     ''' <summary>
     ''' Resource create arguments: root path then Help, at the two positions after
-    ''' globalSyntaxPositioN_. The global is read, not changed, so the caller must set it first; at
+    ''' globalNextSyntaxPosition_. The global is read, not changed, so the caller must set it first; at
     ''' 5 they get 6 and 7.
     ''' </summary>
     Public Function InitializeFSUtilResourceCreateData() As MyCommandItemCollection
@@ -266,7 +266,7 @@ End Module
 Module FSUtil_Resource_SetLog_Growth
 
     ''' <summary>
-    ''' Log growth arguments: number, unit drop-down, root path and Help. With globalSyntaxPositioN_
+    ''' Log growth arguments: number, unit drop-down, root path and Help. With globalNextSyntaxPosition_
     ''' at G they take G + 1 to G + 4.
     ''' </summary>
     Public Function InitializeFSUtilResourceSetLogGrowthData() As MyCommandItemCollection
@@ -496,7 +496,7 @@ Module FSUtil_Resource_SetLog_Shrink
 
     ''' <summary>
     ''' Shrink arguments: percent, root path, Help, at G + 1 to G + 3; like the other leaf lists, it
-    ''' reads globalSyntaxPositioN_ without changing it.
+    ''' reads globalNextSyntaxPosition_ without changing it.
     ''' </summary>
     Public Function InitializeFSUtilResourceSetLogShrinkData() As MyCommandItemCollection
         Dim thisCollection As MyCommandItemCollection

@@ -20,7 +20,7 @@ Module HealthChk
 
         Dim healthChkItem As New MyCommandItem
         Dim itemIndex As Integer = -1
-        ' Positions continue after globalSyntaxPositioN_. If it is 2, the items get 3 and 4, and
+        ' Positions continue after globalNextSyntaxPosition_. If it is 2, the items get 3 and 4, and
         ' Help gets 5.
         Dim itemSyntaxPositioN_ As Integer = globalNextSyntaxPosition_
 

@@ -26,7 +26,7 @@ Module IOLogSum
 
         Dim iologsumItem As New MyCommandItem
         Dim itemIndex As Integer = -1
-        ' Positions start after globalSyntaxPositioN_, so Sort Order is globalSyntaxPositioN_ + 1
+        ' Positions start after globalNextSyntaxPosition_, so Sort Order is globalNextSyntaxPosition_ + 1
         ' and comes before the data file in the command.
         Dim itemSyntaxPositioN_ As Integer = globalNextSyntaxPosition_
 

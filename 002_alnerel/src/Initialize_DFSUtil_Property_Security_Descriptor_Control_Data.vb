@@ -3,7 +3,7 @@ Option Explicit On
 Module Initialize_DFSUtil_Property_Security_Descriptor_Control_Data
     ''' <summary>
     ''' Builds the leaf form for the control action: a required link path, the protect/unprotect
-    ''' pair and Help. It reads globalSyntaxPositioN_ but never changes it, working only on a local
+    ''' pair and Help. It reads globalNextSyntaxPosition_ but never changes it, working only on a local
     ''' copy.
     ''' </summary>
     Public Function InitializeDFSUtilPropertySecurityDescriptorControlData() As MyCommandItemCollection

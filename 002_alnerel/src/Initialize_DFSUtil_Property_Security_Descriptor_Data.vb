@@ -27,7 +27,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Data
         ' An empty switch means Display adds no keyword, unlike every other action here.
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Switch = ""
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Index = myIndex
-        ' Each sub-form is built here, while globalSyntaxPositioN_ is raised. Entering with 2, the
+        ' Each sub-form is built here, while globalNextSyntaxPosition_ is raised. Entering with 2, the
         ' actions get 3 and Grant's fields get 4 to 10. Building the sub-forms after the decrement
         ' would give their first field the same position as the action keyword.
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SubCommandsCollection = InitializeDFSUtilPropertySecurityDescriptorDisplayData()

@@ -3,7 +3,7 @@ Option Explicit On
 Module Initialize_DFSUtil_Property_Security_Descriptor_Deny_Data
     ''' <summary>
     ''' Builds the deny form: link path, account, permissions, the protect pair and Help. It uses a
-    ''' local copy of globalSyntaxPositioN_ and leaves the global unchanged.
+    ''' local copy of globalNextSyntaxPosition_ and leaves the global unchanged.
     ''' </summary>
     Public Function InitializeDFSUtilPropertySecurityDescriptorDenyData() As MyCommandItemCollection
         Dim myItem As MyCommandItem

@@ -3,7 +3,7 @@ Option Explicit On
 Module Initialize_DFSUtil_Property_Security_Descriptor_Grant_Data
     ''' <summary>
     ''' Builds the grant form. It matches the deny form and adds a replace checkbox before Help. It
-    ''' uses a local copy of globalSyntaxPositioN_ and leaves the global unchanged.
+    ''' uses a local copy of globalNextSyntaxPosition_ and leaves the global unchanged.
     ''' </summary>
     Public Function InitializeDFSUtilPropertySecurityDescriptorGrantData() As MyCommandItemCollection
         Dim myItem As MyCommandItem

@@ -19,7 +19,7 @@ Module Initialize_DFSUtil_Root_AddStd_Data
         k = New MyCommandItem
 
         Dim SubCommandsIndex As Integer = -1
-        ' Local copy of the base, so globalSyntaxPositioN_ is not changed. With a base of 2 the
+        ' Local copy of the base, so globalNextSyntaxPosition_ is not changed. With a base of 2 the
         ' three items get 3, 4 and 5.
         Dim SubCommandsSyntaxPosition As Integer = globalNextSyntaxPosition_
 

@@ -1,7 +1,7 @@
 Module Initialize_DFSUtil_Root_Import_BlobSize_Data
 
     ''' <summary>
-    ''' Blob size takes only the XML file to read, plus help. globalSyntaxPositioN_ is read but
+    ''' Blob size takes only the XML file to read, plus help. globalNextSyntaxPosition_ is read but
     ''' never changed here.
     ''' </summary>
     Function InitializeDFSUtilRootImportBlobSizeData() As MyCommandItemCollection

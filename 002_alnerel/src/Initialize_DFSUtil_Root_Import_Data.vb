@@ -18,7 +18,7 @@ Module Initialize_DFSUtil_Root_Import_Data
 
 
         CurrentItemIndex = -1
-        ' This runs before the child builders, which read globalSyntaxPositioN_ as their base.
+        ' This runs before the child builders, which read globalNextSyntaxPosition_ as their base.
         ' With 1 on entry, every choice here sits at 2 and each child list starts at 3.
         globalNextSyntaxPosition_ += 1
         CurrentItemIndex += 1

@@ -17,7 +17,7 @@ Module Initialize_DFSUtil_Root_Import_Merge_Data
         k = New MyCommandItem
 
         Dim SubCommandsIndex As Integer = -1
-        ' Local copy of the base. With globalSyntaxPositioN_ at 2, the five items get positions 3
+        ' Local copy of the base. With globalNextSyntaxPosition_ at 2, the five items get positions 3
         ' to 7.
         Dim SubCommandsSyntaxPosition As Integer = globalNextSyntaxPosition_
 

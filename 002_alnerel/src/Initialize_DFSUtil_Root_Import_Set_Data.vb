@@ -16,7 +16,7 @@ Module Initialize_DFSUtil_Root_Import_Set_Data
         k = New MyCommandItem
 
         Dim SubCommandsIndex As Integer = -1
-        ' With globalSyntaxPositioN_ at 2, the five items get positions 3 to 7 in the order built
+        ' With globalNextSyntaxPosition_ at 2, the five items get positions 3 to 7 in the order built
         ' here.
         Dim SubCommandsSyntaxPosition As Integer = globalNextSyntaxPosition_
 

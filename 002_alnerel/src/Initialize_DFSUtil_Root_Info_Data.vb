@@ -16,7 +16,7 @@ Module Initialize_DFSUtil_Root_Info_Data
         k = New MyCommandItem
 
         Dim SubCommandsIndex As Integer = -1
-        ' Local copy of the base, so globalSyntaxPositioN_ itself is not changed here.
+        ' Local copy of the base, so globalNextSyntaxPosition_ itself is not changed here.
         Dim SubCommandsSyntaxPosition As Integer = globalNextSyntaxPosition_
 
 

@@ -4,7 +4,7 @@ Module Initialize_DFSUtil_Server_Registry_Site_Costed_Referrals_Data
 
     ''' <summary>
     ''' Builds the Display, Set, Reset and Help entries for SiteCostedReferrals. It raises
-    ''' globalSyntaxPositioN_ for its own items and sub-builders, then lowers it before returning,
+    ''' globalNextSyntaxPosition_ for its own items and sub-builders, then lowers it before returning,
     ''' so the caller's next sibling sees the original depth.
     ''' </summary>
     Function InitializeDFSUtilServerRegistrySiteCostedReferralsData() As MyCommandItemCollection

@@ -4,7 +4,7 @@ Module Initialize_DFSUtil_Target_Data
 
     ''' <summary>
     ''' Top-level target menu with View Info, Add, Remove and Help. Each sub-builder runs while
-    ''' globalSyntaxPositioN_ is raised, so its fields are numbered from this level's depth.
+    ''' globalNextSyntaxPosition_ is raised, so its fields are numbered from this level's depth.
     ''' </summary>
     Function InitializeDFSUtilTargetData() As MyCommandItemCollection
         Dim myCommandItemCollectioN_ As MyCommandItemCollection = Nothing

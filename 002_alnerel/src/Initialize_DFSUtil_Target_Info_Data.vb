@@ -3,7 +3,7 @@ Option Strict On
 Module Initialize_DFSUtil_Target_Info_Data
 
     ''' <summary>
-    ''' Leaf field list for viewing target info. It copies globalSyntaxPositioN_ into a local and
+    ''' Leaf field list for viewing target info. It copies globalNextSyntaxPosition_ into a local and
     ''' never changes the global. With the global at 3, the two fields take positions 4 and 5, and
     ''' Help takes 6.
     ''' </summary>

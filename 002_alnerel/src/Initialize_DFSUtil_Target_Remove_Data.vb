@@ -4,7 +4,7 @@ Module Initialize_DFSUtil_Target_Remove_Data
 
     ''' <summary>
     ''' Field list for removing a folder target. As in the add list, positions start one past
-    ''' globalSyntaxPositioN_, and the global is not changed here.
+    ''' globalNextSyntaxPosition_, and the global is not changed here.
     ''' </summary>
     Function InitializeDFSUtilTargetRemoveData() As MyCommandItemCollection
         Dim myCommandItemOptionS_ As New MyCommandItem

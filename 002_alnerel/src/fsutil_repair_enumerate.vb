@@ -13,7 +13,7 @@ Module FSUtil_Repair_Enumerate
             Dim oMyCommandItem As New MyCommandItem
             ' Starts at -1 and is raised before each use, so the first item lands in slot 0.
             Dim oMyCommandItemArrayIndex As Integer = -1
-            ' Also raised before each use: the volume gets globalSyntaxPositioN_ + 1, Log name + 2
+            ' Also raised before each use: the volume gets globalNextSyntaxPosition_ + 1, Log name + 2
             ' and Help + 3.
             Dim intSyntaxPosition As Integer = globalNextSyntaxPosition_
 

@@ -1,7 +1,7 @@
 Module FSUtil_Repair_Initiate
     ''' <summary>
     ''' Arguments of repair initiate: the required volume and file reference number, then Help.
-    ''' Positions count up from globalSyntaxPositioN_.
+    ''' Positions count up from globalNextSyntaxPosition_.
     ''' </summary>
     Public Function InitializeFSUtilRepairInitiateData() As MyCommandItemCollection
         Dim oMyCommandItemCollection As New MyCommandItemCollection
@@ -14,7 +14,7 @@ Module FSUtil_Repair_Initiate
             ' Starts at -1 so the first increment gives slot 0. Every item raises both counters
             ' once before it is stored.
             Dim oMyCommandItemArrayIndex As Integer = -1
-            ' The volume takes globalSyntaxPositioN_ + 1, the file reference number + 2 and Help +
+            ' The volume takes globalNextSyntaxPosition_ + 1, the file reference number + 2 and Help +
             ' 3.
             Dim intSyntaxPosition As Integer = globalNextSyntaxPosition_
 

@@ -12,7 +12,7 @@ Module FSUtil_Repair_Query
             Dim oMyCommandItem As New MyCommandItem
             ' Starts at -1 because it is raised before each use, which puts the volume in slot 0.
             Dim oMyCommandItemArrayIndex As Integer = -1
-            ' The volume takes globalSyntaxPositioN_ + 1 and Help takes + 2, since the counter is
+            ' The volume takes globalNextSyntaxPosition_ + 1 and Help takes + 2, since the counter is
             ' raised before each use.
             Dim intSyntaxPosition As Integer = globalNextSyntaxPosition_
 

@@ -1,7 +1,7 @@
 Module FSUtil_Repair_Set
     ''' <summary>
     ''' Arguments of repair set: the required volume, a Flags choice, then Help, at positions
-    ''' globalSyntaxPositioN_ + 1 to + 3.
+    ''' globalNextSyntaxPosition_ + 1 to + 3.
     ''' </summary>
     Public Function InitializeFSUtilRepairSetData() As MyCommandItemCollection
         Dim oMyCommandItemCollection As New MyCommandItemCollection

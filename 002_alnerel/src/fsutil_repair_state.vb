@@ -1,6 +1,6 @@
 Module FSUtil_Repair_State
     ''' <summary>
-    ''' Arguments of repair state: the volume, then Help, at globalSyntaxPositioN_ + 1 and + 2.
+    ''' Arguments of repair state: the volume, then Help, at globalNextSyntaxPosition_ + 1 and + 2.
     ''' </summary>
     Public Function InitializeFSUtilRepairStateData() As MyCommandItemCollection
         Dim oMyCommandItemCollection As New MyCommandItemCollection

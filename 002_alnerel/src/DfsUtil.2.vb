@@ -315,7 +315,7 @@ Module Initialize_DFSUtil_Link_Data
         tempMyCommandItemCollection.Item(tempIndex).Switch = "/?"
         tempMyCommandItemCollection.Item(tempIndex).ExecuteOnDBLClick = True
         tempMyCommandItemCollection.Item(tempIndex).Index = tempIndex
-        globalNextSyntaxPosition_ += 1
+        globalNextSyntaxPosition_ -= 1
         tempMyCommandItemCollection.Count = tempIndex + 1
         Return tempMyCommandItemCollection
     End Function

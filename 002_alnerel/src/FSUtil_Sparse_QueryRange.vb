@@ -30,12 +30,12 @@ Module FSUtil_Sparse_QueryRange
         SparseQueryRangeUSN.Index = 0 'index
         SparseQueryRangeUSN.DisplayName = "File Name"
         SparseQueryRangeUSN.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        SparseQueryRangeUSN.InputControlType = InputControlTypeStruct.TextBox
+        SparseQueryRangeUSN.InputControlType = InputControlTypeEnum.TextBox
         SparseQueryRangeUSN.AutoQuote = True
         SparseQueryRangeUSN.IsRequired = True
         SparseQueryRangeUSN.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' This is a fixed position, one past the 3 that InitializeFSUtilSparseData gives its
-        ' entries. globalSyntaxPositioN_ is not read here.
+        ' entries. globalNextSyntaxPosition_ is not read here.
         SparseQueryRangeUSN.SyntaxPosition = 4
         SparseQueryRange.Item(0) = SparseQueryRangeUSN
 

@@ -2,7 +2,7 @@ Module FSUtil_ReparsePoint_Delete
 
     ''' <summary>
     ''' Reparse-point delete arguments: a file name and Help. Positions are fixed at 4 and 5 rather
-    ''' than taken from globalSyntaxPositioN_, one step past the position 3 that the parent gives
+    ''' than taken from globalNextSyntaxPosition_, one step past the position 3 that the parent gives
     ''' its entries.
     ''' </summary>
     Public Function InitializeFSUtilReparsePointDeleteData() As MyCommandItemCollection
@@ -23,7 +23,7 @@ Module FSUtil_ReparsePoint_Delete
         thisItem.Index = 0
         thisItem.DisplayName = "File Name"
         thisItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.AutoQuote = True
         thisItem.IsRequired = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -68,7 +68,7 @@ Module FSUtil_ReparsePoint_Query
         thisItem.Index = 0
         thisItem.DisplayName = "File Name"
         thisItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.AutoQuote = True
         thisItem.IsRequired = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -95,7 +95,7 @@ Module FSUtil_ReparsePoint
 
     ''' <summary>
     ''' Reparse-point menu with Query and Delete only. Unlike the repair menu, it has no Help entry
-    ''' and neither reads nor changes globalSyntaxPositioN_, so its positions stay the same wherever
+    ''' and neither reads nor changes globalNextSyntaxPosition_, so its positions stay the same wherever
     ''' it is called from.
     ''' </summary>
     Public Function InitializeFSUtilReparsePointData() As MyCommandItemCollection
@@ -131,7 +131,7 @@ Module FSUtil_Resource_Create
 
     ''' <summary>
     ''' Resource create arguments: root path then Help, at the two positions after
-    ''' globalSyntaxPositioN_. The global is read, not changed, so the caller must set it first; at
+    ''' globalNextSyntaxPosition_. The global is read, not changed, so the caller must set it first; at
     ''' 5 they get 6 and 7.
     ''' </summary>
     Public Function InitializeFSUtilResourceCreateData() As MyCommandItemCollection
@@ -145,7 +145,7 @@ Module FSUtil_Resource_Create
         thisItem = Nothing
         Dim countr As Integer = -1
         ' Copy of the global; only the copy is incremented below.
-        Dim computedSyntaxPos As Integer = globalSyntaxPositioN_
+        Dim computedSyntaxPos As Integer = globalNextSyntaxPosition_
 
         thisItem = InitializeMyCommandItem()
         countr += 1
@@ -153,7 +153,7 @@ Module FSUtil_Resource_Create
         thisItem.Index = countr
         thisItem.DisplayName = "RM root pathname"
         thisItem.Switch = ""
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
@@ -204,14 +204,14 @@ Module FSUtil_Resource_SetAutoReset
 
         thisItem = Nothing
         Dim countr As Integer = -1
-        Dim computedSyntaxPos As Integer = globalSyntaxPositioN_
+        Dim computedSyntaxPos As Integer = globalNextSyntaxPosition_
 
         thisItem = InitializeMyCommandItem()
         countr += 1
         computedSyntaxPos += 1
         thisItem.Index = countr
         thisItem.DisplayName = "True / False"
-        thisItem.InputControlType = MyControlTypes.DropDOWN
+        thisItem.InputControlType = InputControlTypeEnum.ComboBox
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
         ' Runs before the entries are added; each entry's index argument comes from a later
@@ -231,7 +231,7 @@ Module FSUtil_Resource_SetAutoReset
         thisItem.Index = countr
         thisItem.DisplayName = "Default RM root pathname"
         thisItem.Switch = ""
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
@@ -266,7 +266,7 @@ End Module
 Module FSUtil_Resource_SetLog_Growth
 
     ''' <summary>
-    ''' Log growth arguments: number, unit drop-down, root path and Help. With globalSyntaxPositioN_
+    ''' Log growth arguments: number, unit drop-down, root path and Help. With globalNextSyntaxPosition_
     ''' at G they take G + 1 to G + 4.
     ''' </summary>
     Public Function InitializeFSUtilResourceSetLogGrowthData() As MyCommandItemCollection
@@ -279,7 +279,7 @@ Module FSUtil_Resource_SetLog_Growth
 
         thisItem = Nothing
         Dim countr As Integer = -1
-        Dim computedSyntaxPos As Integer = globalSyntaxPositioN_
+        Dim computedSyntaxPos As Integer = globalNextSyntaxPosition_
 
         thisItem = InitializeMyCommandItem()
         countr += 1
@@ -287,7 +287,7 @@ Module FSUtil_Resource_SetLog_Growth
         thisItem.Index = countr
         thisItem.DisplayName = "Number"
         thisItem.Switch = ""
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -301,7 +301,7 @@ Module FSUtil_Resource_SetLog_Growth
         thisItem.Index = countr
         ' Both the number and its unit are required; the unit sits one position after the number.
         thisItem.DisplayName = "Containers / Percent"
-        thisItem.InputControlType = MyControlTypes.DropDOWN
+        thisItem.InputControlType = InputControlTypeEnum.ComboBox
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
         ' This call must come before the two entries, as with the other drop-downs.
@@ -320,7 +320,7 @@ Module FSUtil_Resource_SetLog_Growth
         thisItem.Index = countr
         thisItem.DisplayName = "RM root pathname"
         thisItem.Switch = ""
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
@@ -367,7 +367,7 @@ Module FSUtil_Resource_SetLog_MaxExtents
 
         thisItem = Nothing
         Dim countr As Integer = -1
-        Dim computedSyntaxPos As Integer = globalSyntaxPositioN_
+        Dim computedSyntaxPos As Integer = globalNextSyntaxPosition_
 
         thisItem = InitializeMyCommandItem()
         countr += 1
@@ -375,7 +375,7 @@ Module FSUtil_Resource_SetLog_MaxExtents
         thisItem.Index = countr
         thisItem.DisplayName = "Number of containers"
         thisItem.Switch = ""
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -389,7 +389,7 @@ Module FSUtil_Resource_SetLog_MaxExtents
         thisItem.Index = countr
         thisItem.DisplayName = "RM root pathname"
         thisItem.Switch = ""
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
@@ -435,14 +435,14 @@ Module FSUtil_Resource_SetLog_Mode
 
         thisItem = Nothing
         Dim countr As Integer = -1
-        Dim computedSyntaxPos As Integer = globalSyntaxPositioN_
+        Dim computedSyntaxPos As Integer = globalNextSyntaxPosition_
 
         thisItem = InitializeMyCommandItem()
         countr += 1
         computedSyntaxPos += 1
         thisItem.Index = countr
         thisItem.DisplayName = "Mode"
-        thisItem.InputControlType = MyControlTypes.DropDOWN
+        thisItem.InputControlType = InputControlTypeEnum.ComboBox
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
         ' Same ordering rule as the other drop-downs: this call first, then the entries.
@@ -461,7 +461,7 @@ Module FSUtil_Resource_SetLog_Mode
         thisItem.Index = countr
         thisItem.DisplayName = "RM root pathname"
         thisItem.Switch = ""
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
@@ -496,7 +496,7 @@ Module FSUtil_Resource_SetLog_Shrink
 
     ''' <summary>
     ''' Shrink arguments: percent, root path, Help, at G + 1 to G + 3; like the other leaf lists, it
-    ''' reads globalSyntaxPositioN_ without changing it.
+    ''' reads globalNextSyntaxPosition_ without changing it.
     ''' </summary>
     Public Function InitializeFSUtilResourceSetLogShrinkData() As MyCommandItemCollection
         Dim thisCollection As MyCommandItemCollection
@@ -508,7 +508,7 @@ Module FSUtil_Resource_SetLog_Shrink
 
         thisItem = Nothing
         Dim countr As Integer = -1
-        Dim computedSyntaxPos As Integer = globalSyntaxPositioN_
+        Dim computedSyntaxPos As Integer = globalNextSyntaxPosition_
 
         thisItem = InitializeMyCommandItem()
         countr += 1
@@ -516,7 +516,7 @@ Module FSUtil_Resource_SetLog_Shrink
         thisItem.Index = countr
         thisItem.DisplayName = "Percent"
         thisItem.Switch = ""
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.IsRequired = True
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -530,7 +530,7 @@ Module FSUtil_Resource_SetLog_Shrink
         thisItem.Index = countr
         thisItem.DisplayName = "RM root pathname"
         thisItem.Switch = ""
-        thisItem.InputControlType = MyControlTypes.TXTbox
+        thisItem.InputControlType = InputControlTypeEnum.TextBox
         thisItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         thisItem.IsRequired = True
         thisItem.AutoQuote = True

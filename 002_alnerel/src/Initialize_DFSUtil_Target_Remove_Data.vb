@@ -4,7 +4,7 @@ Module Initialize_DFSUtil_Target_Remove_Data
 
     ''' <summary>
     ''' Field list for removing a folder target. As in the add list, positions start one past
-    ''' globalSyntaxPositioN_, and the global is not changed here.
+    ''' globalNextSyntaxPosition_, and the global is not changed here.
     ''' </summary>
     Function InitializeDFSUtilTargetRemoveData() As MyCommandItemCollection
         Dim myCommandItemOptionS_ As New MyCommandItem
@@ -14,7 +14,7 @@ Module Initialize_DFSUtil_Target_Remove_Data
             .IsEndOfBranch = True
             .CurrentlySelectedItemIndex = -1
             Dim indeX As Integer = -1
-            Dim syntaxPositioN_ As Integer = globalSyntaxPositioN_
+            Dim syntaxPositioN_ As Integer = globalNextSyntaxPosition_
 
             'DFS Path of link target
             myCommandItemOptionS_ = InitializeMyCommandItem()

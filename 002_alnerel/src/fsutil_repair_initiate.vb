@@ -1,7 +1,7 @@
 Module FSUtil_Repair_Initiate
     ''' <summary>
     ''' Arguments of repair initiate: the required volume and file reference number, then Help.
-    ''' Positions count up from globalSyntaxPositioN_.
+    ''' Positions count up from globalNextSyntaxPosition_.
     ''' </summary>
     Public Function InitializeFSUtilRepairInitiateData() As MyCommandItemCollection
         Dim oMyCommandItemCollection As New MyCommandItemCollection
@@ -14,9 +14,9 @@ Module FSUtil_Repair_Initiate
             ' Starts at -1 so the first increment gives slot 0. Every item raises both counters
             ' once before it is stored.
             Dim oMyCommandItemArrayIndex As Integer = -1
-            ' The volume takes globalSyntaxPositioN_ + 1, the file reference number + 2 and Help +
+            ' The volume takes globalNextSyntaxPosition_ + 1, the file reference number + 2 and Help +
             ' 3.
-            Dim intSyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim intSyntaxPosition As Integer = globalNextSyntaxPosition_
 
             'volume pathname
             oMyCommandItem = InitializeMyCommandItem()
@@ -26,7 +26,7 @@ Module FSUtil_Repair_Initiate
                 .Index = oMyCommandItemArrayIndex
                 .DisplayName = "volume pathname"
                 .Switch = ""
-                .InputControlType = STDComboOrText
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
                 .IsRequired = True
                 .AutoQuote = True
@@ -45,7 +45,7 @@ Module FSUtil_Repair_Initiate
                 .Index = oMyCommandItemArrayIndex
                 .DisplayName = "File Reference number"
                 .Switch = ""
-                .InputControlType = STDComboOrText
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

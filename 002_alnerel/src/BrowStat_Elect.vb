@@ -78,7 +78,7 @@ Module BrowStat_Elect
             jj = jj + 1     ' adjust for 0 based items
             sitm.Index = ii
             sitm.DisplayName = "Emulated Domain"
-            sitm.InputControlType = inputControlTypesEnum.inputbox_
+            sitm.InputControlType = InputControlTypeEnum.TextBox
             sitm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             sitm.SyntaxPosition = jj       '# syntax position indicator
             ReDim Preserve .Item(ii)

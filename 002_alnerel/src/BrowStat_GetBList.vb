@@ -80,7 +80,7 @@ Module BrowStat_GetBList
             sitm.DisplayName = "Refresh"
             ' The switch is the plain word refresh, not a dash option.
             sitm.Switch = "refresh"
-            sitm.InputControlType = inputControlTypesEnum.toggle_
+            sitm.InputControlType = InputControlTypeEnum.CheckBox
             sitm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             sitm.SyntaxPosition = jj
             ReDim Preserve .Item(ii)

@@ -43,7 +43,7 @@ Module BrowStat_Statistics
             ' The \\ switch and the typed name are meant to form the single token \\<server> shown
             ' in the syntax above. ConcatenateTextValueToPrevText is set for that.
             sitm.Switch = "\\"              ' Default toggle switch
-            sitm.InputControlType = inputControlTypesEnum.inputbox_
+            sitm.InputControlType = InputControlTypeEnum.TextBox
             sitm.ConcatenateTextValueToPrevText = True
             sitm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             sitm.SyntaxPosition = jj                  '# syntax position indicator
@@ -61,7 +61,7 @@ Module BrowStat_Statistics
             sitm.DisplayName = "Reset"
             ' The switch is the plain word reset, not a dash option.
             sitm.Switch = "reset"
-            sitm.InputControlType = inputControlTypesEnum.toggle_
+            sitm.InputControlType = InputControlTypeEnum.CheckBox
             sitm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             sitm.SyntaxPosition = jj
             ReDim Preserve .Item(ii)

@@ -97,7 +97,7 @@ Module BrowStat_Tickle
             sitm.Switch = "\\"              ' Default switch
             sitm.DependencyPolicies = "Domain^14~0"         ' Mutually exclusive with Domain
             sitm.ExclusiveList = "-Domain-"
-            sitm.InputControlType = inputControlTypesEnum.inputbox_
+            sitm.InputControlType = InputControlTypeEnum.TextBox
             ' Server is required here, while Domain keeps the shared default of required as well.
             sitm.IsRequired = True
             ' As in Statistics, the \\ switch and the typed name are meant to form the single
@@ -116,7 +116,7 @@ Module BrowStat_Tickle
             jj = jj + 1     ' adjust for 0 based items
             sitm.Index = ii
             sitm.DisplayName = "Emulated Domain"
-            sitm.InputControlType = inputControlTypesEnum.inputbox_
+            sitm.InputControlType = InputControlTypeEnum.TextBox
             sitm.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             ' Emulated Domain follows Server at position 6, matching \\<server>
             ' [<emulated_domain>] in the syntax above.

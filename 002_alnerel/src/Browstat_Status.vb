@@ -55,7 +55,7 @@ Module BrowStat_Status
             sitm.Index = ii
             sitm.DisplayName = "Verbose Ouput"
             sitm.Switch = "-v"
-            sitm.InputControlType = inputControlTypesEnum.toggle_
+            sitm.InputControlType = InputControlTypeEnum.CheckBox
             sitm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             sitm.SyntaxPosition = jj
             ReDim Preserve .Item(ii)

@@ -16,7 +16,7 @@ Module Shutdown
 			' action switches -i, -l, -s, -r, -a, -p, -h and -e all list each other, so only one
 			' can be chosen.
 			myItem(0).ExclusiveList = "-l--s--r--a--p--h--e-"
-			myItem(0).InputControlType = enuInputType.CheckBox
+			myItem(0).InputControlType = InputControlTypeEnum.CheckBox
 			myItem(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 			myItem(0).SyntaxPosition = 2
 			myItem(1).Index = 1
@@ -25,13 +25,13 @@ Module Shutdown
 			' Log off also excludes -m and -d, and those two list -l back, so the conflict holds
 			' from either side.
 			myItem(1).ExclusiveList = "-i--s--r--a--p--h--e--m--d-"
-			myItem(1).InputControlType = enuInputType.CheckBox
+			myItem(1).InputControlType = InputControlTypeEnum.CheckBox
 			myItem(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 			myItem(1).SyntaxPosition = 3
 			myItem(2).Index = 2
 			myItem(2).DisplayName = "Shutdown"
 			myItem(2).Switch = "-s"
-			myItem(2).InputControlType = enuInputType.CheckBox
+			myItem(2).InputControlType = InputControlTypeEnum.CheckBox
 			myItem(2).ExclusiveList = "-l--i--r--a--p--h--e-"
 			myItem(2).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 			myItem(2).SyntaxPosition = 4
@@ -39,62 +39,62 @@ Module Shutdown
 			myItem(3).DisplayName = "Shutdown & Restart"
 			myItem(3).Switch = "-r"
 			myItem(3).ExclusiveList = "-l--s--i--a--p--h--e-"
-			myItem(3).InputControlType = enuInputType.CheckBox
+			myItem(3).InputControlType = InputControlTypeEnum.CheckBox
 			myItem(3).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 			myItem(3).SyntaxPosition = 5
 			myItem(4).Index = 4
 			myItem(4).DisplayName = "Abort Shutdown"
 			myItem(4).Switch = "-a"
 			myItem(4).ExclusiveList = "-l--s--r--i--p--h--e-"
-			myItem(4).InputControlType = enuInputType.CheckBox
+			myItem(4).InputControlType = InputControlTypeEnum.CheckBox
 			myItem(4).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 			myItem(4).SyntaxPosition = 6
 			myItem(5).Index = 5
 			myItem(5).DisplayName = "Shutdown Local Without Timeout Or Warning"
 			myItem(5).Switch = "-p"
 			myItem(5).ExclusiveList = "-l--s--r--a--i--h--e-"
-			myItem(5).InputControlType = enuInputType.CheckBox
+			myItem(5).InputControlType = InputControlTypeEnum.CheckBox
 			myItem(5).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 			myItem(5).SyntaxPosition = 7
 			myItem(6).Index = 6
 			myItem(6).DisplayName = "Hybernate Local Computer"
 			myItem(6).Switch = "-h"
 			myItem(6).ExclusiveList = "-l--s--r--a--p--i--e-"
-			myItem(6).InputControlType = enuInputType.CheckBox
+			myItem(6).InputControlType = InputControlTypeEnum.CheckBox
 			myItem(6).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 			myItem(6).SyntaxPosition = 8
 			myItem(7).Index = 7
 			myItem(7).DisplayName = "Document Unexpected Shutdown Reason"
 			myItem(7).Switch = "-e"
 			myItem(7).ExclusiveList = "-l--s--r--a--p--h--i-"
-			myItem(7).InputControlType = enuInputType.CheckBox
+			myItem(7).InputControlType = InputControlTypeEnum.CheckBox
 			myItem(7).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 			myItem(7).SyntaxPosition = 9
 			myItem(8).Index = 8
 			myItem(8).DisplayName = "Target Computer"
 			myItem(8).Switch = "-m"
 			myItem(8).ExclusiveList = "-l-"
-			myItem(8).InputControlType = enuInputType.TextBox
+			myItem(8).InputControlType = InputControlTypeEnum.TextBox
 			myItem(8).AutoQuote = True
 			myItem(8).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 			myItem(8).SyntaxPosition = 11
 			myItem(9).Index = 9
 			myItem(9).DisplayName = "Timeout Period"
 			myItem(9).Switch = "-t"
-			myItem(9).InputControlType = enuInputType.TextBox
+			myItem(9).InputControlType = InputControlTypeEnum.TextBox
 			myItem(9).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 			myItem(9).SyntaxPosition = 12
 			myItem(10).Index = 10
 			myItem(10).DisplayName = "Restart/Shutdown Reason Comment"
 			myItem(10).Switch = "-c"
-			myItem(10).InputControlType = enuInputType.TextBox
+			myItem(10).InputControlType = InputControlTypeEnum.TextBox
 			myItem(10).AutoQuote = True
 			myItem(10).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 			myItem(10).SyntaxPosition = 13
 			myItem(11).Index = 11
 			myItem(11).DisplayName = "Forced Application Closing"
 			myItem(11).Switch = "-f"
-			myItem(11).InputControlType = enuInputType.CheckBox
+			myItem(11).InputControlType = InputControlTypeEnum.CheckBox
 			myItem(11).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 			' Position 10 places -f between -e (9) and -m (11), even though its Index is 11.
 			myItem(11).SyntaxPosition = 10
@@ -102,7 +102,7 @@ Module Shutdown
 			myItem(12).DisplayName = "Restart/Shutdown Reason"
 			myItem(12).Switch = "-d"
 			myItem(12).ExclusiveList = "-l-"
-			myItem(12).InputControlType = enuInputType.TextBox
+			myItem(12).InputControlType = InputControlTypeEnum.TextBox
 			myItem(12).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 			myItem(12).SyntaxPosition = 14
 			myItem(13).Index = 13
@@ -152,7 +152,7 @@ Module RpcInfo
 			' it means changing them too.
 			myItem.GUID = "0004-000001" 'Used for dependency policies manipulation
 			myItem.ForceTextValueColorToSwitchColor = True
-			myItem.InputControlType = enuInputType.ComboBox
+			myItem.InputControlType = InputControlTypeEnum.ComboBox
 			myItem.IsRequired = True
 			' Resets the counter so the entries below are numbered from the start, in call order.
 			Call IncrementComboIndex(True, True) 'Reset the static ComboIndex
@@ -173,7 +173,7 @@ Module RpcInfo
 			myItem.Index = iItmCount_
 			myItem.DisplayName = "Node / Computer name"
 			myItem.DependencyPolicies = "-p{0004-000001}^14~2,-t{0004-000001}^13~2,-u{0004-000001}^13~2"
-			myItem.InputControlType = enuInputType.TextBox
+			myItem.InputControlType = InputControlTypeEnum.TextBox
 			myItem.AutoQuote = True
 			myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 			myItem.SyntaxPosition = iSyntaxPos_
@@ -185,7 +185,7 @@ Module RpcInfo
 			myItem.Index = iItmCount_
 			myItem.DisplayName = "Program name"
 			myItem.DependencyPolicies = "-b{0004-000001}^1~2,-t{0004-000001}^1~2,-u{0004-000001}^1~2"
-			myItem.InputControlType = enuInputType.TextBox
+			myItem.InputControlType = InputControlTypeEnum.TextBox
 			myItem.IsRequired = True
 			myItem.AutoQuote = True
 			myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -198,7 +198,7 @@ Module RpcInfo
 			myItem.Index = iItmCount_
 			myItem.DisplayName = "Program Version"
 			myItem.DependencyPolicies = "-b{0004-000001}^13~2,-t{0004-000001}^14~2,-u{0004-000001}^14~2"
-			myItem.InputControlType = enuInputType.TextBox
+			myItem.InputControlType = InputControlTypeEnum.TextBox
 			myItem.AutoQuote = True
 			myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 			myItem.SyntaxPosition = iSyntaxPos_

@@ -29,7 +29,7 @@ Module Logoff
 		currComItem = InitializeMyCommandItem()
 		currComItem.Index = currCount
 		currComItem.DisplayName = "Session ID/Session Name"
-		currComItem.InputControlType = ItemControlType.TextBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.TextBox
         currComItem.AutoQuote = True
         currComItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         currComItem.SyntaxPosition = CurrentItemPosition
@@ -43,7 +43,7 @@ Module Logoff
 		currComItem.Index = currCount
 		currComItem.DisplayName = "terminal server"
 		currComItem.Switch = "/server:"
-		currComItem.InputControlType = ItemControlType.TextBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.TextBox
         currComItem.AutoQuote = True
 		' Set where the value follows the switch with no space, as in /server:SRV1.
 		currComItem.ConcatenateTextValueToPrevText = True
@@ -60,7 +60,7 @@ Module Logoff
 		currComItem.Index = currCount
 		currComItem.DisplayName = "Display information about actions being performed"
 		currComItem.Switch = "/v"
-		currComItem.InputControlType = ItemControlType.CheckBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.CheckBox
         currComItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         currComItem.SyntaxPosition = CurrentItemPosition
         ReDim Preserve LogoffData.Item(currCount)

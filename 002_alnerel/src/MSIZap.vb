@@ -29,7 +29,7 @@ Module MSIZap
         ' name means updating every list that mentions it.
         oChildParam.ExclusiveList = "-Product Code | MSI Package-t-p-s-?-"
         oChildParam.Switch = "*"
-        oChildParam.InputControlType = InputControlType.CheckBox
+        oChildParam.InputControlType = InputControlTypeEnum.CheckBox
         oChildParam.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oChildParam.SyntaxPosition = itemSyntaxPosition
         ' ReDim Preserve grows the array by one and keeps the earlier items. The store below must
@@ -45,7 +45,7 @@ Module MSIZap
         oChildParam.DisplayName = "Remove In-Progress Key"
         oChildParam.ExclusiveList = "-Product Code | MSI Package-all products-*-t-"
         oChildParam.Switch = "p"
-        oChildParam.InputControlType = InputControlType.CheckBox
+        oChildParam.InputControlType = InputControlTypeEnum.CheckBox
         oChildParam.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oChildParam.SyntaxPosition = itemSyntaxPosition
         ReDim Preserve ob_CurrentCommandItemCollection.Item(firstNewItem)
@@ -60,7 +60,7 @@ Module MSIZap
         oChildParam.DisplayName = "Remove All Information"
         oChildParam.ExclusiveList = "all products-*-p-s-?-"
         oChildParam.Switch = "t"
-        oChildParam.InputControlType = InputControlType.CheckBox
+        oChildParam.InputControlType = InputControlTypeEnum.CheckBox
         oChildParam.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oChildParam.SyntaxPosition = itemSyntaxPosition
         ReDim Preserve ob_CurrentCommandItemCollection.Item(firstNewItem)
@@ -76,7 +76,7 @@ Module MSIZap
         ' From here on, several single-letter switches set this flag. It marks them to be joined
         ' onto the preceding switch text instead of standing apart.
         oChildParam.ConcatenateSwitchToPrevText = True
-        oChildParam.InputControlType = InputControlType.CheckBox
+        oChildParam.InputControlType = InputControlTypeEnum.CheckBox
         oChildParam.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oChildParam.SyntaxPosition = itemSyntaxPosition
         ReDim Preserve ob_CurrentCommandItemCollection.Item(firstNewItem)
@@ -91,7 +91,7 @@ Module MSIZap
         oChildParam.ExclusiveList = "-Product Code | MSI Package-all products-*-t-"
         oChildParam.Switch = "s"
         oChildParam.ConcatenateSwitchToPrevText = True
-        oChildParam.InputControlType = InputControlType.CheckBox
+        oChildParam.InputControlType = InputControlTypeEnum.CheckBox
         oChildParam.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oChildParam.SyntaxPosition = itemSyntaxPosition
         ReDim Preserve ob_CurrentCommandItemCollection.Item(firstNewItem)
@@ -105,7 +105,7 @@ Module MSIZap
         oChildParam.DisplayName = "Just Change ACLs To Admin Full Control For Any Specified Removal"
         oChildParam.Switch = "a"
         oChildParam.ConcatenateSwitchToPrevText = True
-        oChildParam.InputControlType = InputControlType.CheckBox
+        oChildParam.InputControlType = InputControlTypeEnum.CheckBox
         oChildParam.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oChildParam.SyntaxPosition = itemSyntaxPosition
         ReDim Preserve ob_CurrentCommandItemCollection.Item(firstNewItem)
@@ -120,7 +120,7 @@ Module MSIZap
         oChildParam.ExclusiveList = "-Product Code | MSI Package-all products-*-t-"
         oChildParam.Switch = "?"
         oChildParam.ConcatenateSwitchToPrevText = True
-        oChildParam.InputControlType = InputControlType.CheckBox
+        oChildParam.InputControlType = InputControlTypeEnum.CheckBox
         oChildParam.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oChildParam.SyntaxPosition = itemSyntaxPosition
         ReDim Preserve ob_CurrentCommandItemCollection.Item(firstNewItem)
@@ -134,7 +134,7 @@ Module MSIZap
         oChildParam.DisplayName = "Force 'Yes' Response To Any Prompt"
         oChildParam.Switch = "!"
         oChildParam.ConcatenateSwitchToPrevText = True
-        oChildParam.InputControlType = InputControlType.CheckBox
+        oChildParam.InputControlType = InputControlTypeEnum.CheckBox
         oChildParam.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oChildParam.SyntaxPosition = itemSyntaxPosition
         ReDim Preserve ob_CurrentCommandItemCollection.Item(firstNewItem)
@@ -149,7 +149,7 @@ Module MSIZap
         oChildParam.ExclusiveList = "-Product Code | MSI Package-t-p-s-?-"
         oChildParam.Switch = "allproducts"
         oChildParam.DependencyPolicies = "*^13~14"
-        oChildParam.InputControlType = InputControlType.CheckBox
+        oChildParam.InputControlType = InputControlTypeEnum.CheckBox
         oChildParam.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oChildParam.SyntaxPosition = itemSyntaxPosition
         ReDim Preserve ob_CurrentCommandItemCollection.Item(firstNewItem)
@@ -168,7 +168,7 @@ Module MSIZap
         ' Standard file dialog filter: a description, a bar, then the pattern.
         oChildParam.FileFilterString = "MSI files(*.msi)|*.msi"
         oChildParam.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        oChildParam.InputControlType = InputControlType.ComboWithBrowse
+        oChildParam.InputControlType = InputControlTypeEnum.TextAndComboBox
         oChildParam.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oChildParam.SyntaxPosition = itemSyntaxPosition
         ReDim Preserve ob_CurrentCommandItemCollection.Item(firstNewItem)

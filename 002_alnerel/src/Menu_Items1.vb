@@ -18,7 +18,7 @@ Module Routing_IP_IGMP_Set_Global
         oItemDetails.Index = 0
         oItemDetails.DisplayName = "Logging level"
         oItemDetails.Switch = "loglevel="
-        oItemDetails.InputControlType = InputTypeEnum.ComboBox
+        oItemDetails.InputControlType = InputControlTypeEnum.ComboBox
         oItemDetails.AutoQuote = True
         oItemDetails.IsRequired = True
         ' Count must agree with the array below: four choices live in Item(0) to Item(3). The
@@ -74,7 +74,7 @@ Module Routing_IP_IGMP_Set_Interface
         ' The Set, Add and Delete interface pages all give the name field group 43, so keep the
         ' number the same across them.
         oItemDetails.SharedValuesGroupIndex = 43
-        oItemDetails.InputControlType = InputTypeEnum.TextBox
+        oItemDetails.InputControlType = InputControlTypeEnum.TextBox
         oItemDetails.BrowseDialogType = BrowseDialogTypeStruct.NicName
         oItemDetails.AutoQuote = True
         oItemDetails.IsRequired = True
@@ -89,7 +89,7 @@ Module Routing_IP_IGMP_Set_Interface
         oItemDetails.Index = 1
         oItemDetails.DisplayName = "IGMP Protocol type"
         oItemDetails.Switch = "igmpprototype="
-        oItemDetails.InputControlType = InputTypeEnum.ComboBox
+        oItemDetails.InputControlType = InputControlTypeEnum.ComboBox
         oItemDetails.AutoQuote = True
         oItemDetails.ComboBoxItems.Count = 4
         oItemDetails.ComboBoxItems.Item = New MyComboBoxItemStruct(3) {}
@@ -112,7 +112,7 @@ Module Routing_IP_IGMP_Set_Interface
         oItemDetails.Index = 2
         oItemDetails.DisplayName = "IF Enabled"
         oItemDetails.Switch = "ifenabled="
-        oItemDetails.InputControlType = InputTypeEnum.ComboBox
+        oItemDetails.InputControlType = InputControlTypeEnum.ComboBox
         oItemDetails.AutoQuote = True
         ' This uses the common enable/disable list instead of building the choices inline.
         oItemDetails.ComboBoxItems = enableDisableCombo_
@@ -125,7 +125,7 @@ Module Routing_IP_IGMP_Set_Interface
         oItemDetails.Index = 3
         oItemDetails.DisplayName = "Robust Variable"
         oItemDetails.Switch = "robustvar="
-        oItemDetails.InputControlType = InputTypeEnum.TextBox
+        oItemDetails.InputControlType = InputControlTypeEnum.TextBox
         oItemDetails.AutoQuote = True
         oItemDetails.ConcatenateTextValueToPrevText = True
         oItemDetails.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -136,7 +136,7 @@ Module Routing_IP_IGMP_Set_Interface
         oItemDetails.Index = 4
         oItemDetails.DisplayName = "Generate Query Interval"
         oItemDetails.Switch = "genqueryinterval="
-        oItemDetails.InputControlType = InputTypeEnum.TextBox
+        oItemDetails.InputControlType = InputControlTypeEnum.TextBox
         oItemDetails.AutoQuote = True
         oItemDetails.ConcatenateTextValueToPrevText = True
         oItemDetails.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -147,7 +147,7 @@ Module Routing_IP_IGMP_Set_Interface
         oItemDetails.Index = 5
         oItemDetails.DisplayName = "Generated Query host Response Time"
         oItemDetails.Switch = "genqueryresptime="
-        oItemDetails.InputControlType = InputTypeEnum.TextBox
+        oItemDetails.InputControlType = InputControlTypeEnum.TextBox
         oItemDetails.AutoQuote = True
         oItemDetails.ConcatenateTextValueToPrevText = True
         oItemDetails.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -158,7 +158,7 @@ Module Routing_IP_IGMP_Set_Interface
         oItemDetails.Index = 6
         oItemDetails.DisplayName = "Start Up Query Count"
         oItemDetails.Switch = "startupquerycount="
-        oItemDetails.InputControlType = InputTypeEnum.TextBox
+        oItemDetails.InputControlType = InputControlTypeEnum.TextBox
         oItemDetails.AutoQuote = True
         oItemDetails.ConcatenateTextValueToPrevText = True
         oItemDetails.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -169,7 +169,7 @@ Module Routing_IP_IGMP_Set_Interface
         oItemDetails.Index = 7
         oItemDetails.DisplayName = "Start Up Query Interval"
         oItemDetails.Switch = "startupqueryinterval="
-        oItemDetails.InputControlType = InputTypeEnum.TextBox
+        oItemDetails.InputControlType = InputControlTypeEnum.TextBox
         oItemDetails.AutoQuote = True
         oItemDetails.ConcatenateTextValueToPrevText = True
         oItemDetails.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -180,7 +180,7 @@ Module Routing_IP_IGMP_Set_Interface
         oItemDetails.Index = 8
         oItemDetails.DisplayName = "Last Member Query Count"
         oItemDetails.Switch = "lastmemquerycount="
-        oItemDetails.InputControlType = InputTypeEnum.TextBox
+        oItemDetails.InputControlType = InputControlTypeEnum.TextBox
         oItemDetails.AutoQuote = True
         oItemDetails.ConcatenateTextValueToPrevText = True
         oItemDetails.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -191,7 +191,7 @@ Module Routing_IP_IGMP_Set_Interface
         oItemDetails.Index = 9
         oItemDetails.DisplayName = "Last Member Query Interval"
         oItemDetails.Switch = "lastmemqueryinterval="
-        oItemDetails.InputControlType = InputTypeEnum.TextBox
+        oItemDetails.InputControlType = InputControlTypeEnum.TextBox
         oItemDetails.AutoQuote = True
         oItemDetails.ConcatenateTextValueToPrevText = True
         oItemDetails.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -202,7 +202,7 @@ Module Routing_IP_IGMP_Set_Interface
         oItemDetails.Index = 10
         oItemDetails.DisplayName = "Accept Non Router Alert Packets"
         oItemDetails.Switch = "accnonrtralertpkts="
-        oItemDetails.InputControlType = InputTypeEnum.ComboBox
+        oItemDetails.InputControlType = InputControlTypeEnum.ComboBox
         oItemDetails.ComboBoxItems = yesNoCombO_
         oItemDetails.ConcatenateTextValueToPrevText = True
         oItemDetails.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -113,7 +113,7 @@ Module Routing_IP_IGMP_Add_Interface
         oItemDetails.Switch = "name="
         ' Same group 43 as the interface name on the Set and Delete interface pages.
         oItemDetails.SharedValuesGroupIndex = 43
-        oItemDetails.InputControlType = InputTypeEnum.TextBox
+        oItemDetails.InputControlType = InputControlTypeEnum.TextBox
         oItemDetails.BrowseDialogType = BrowseDialogTypeStruct.NicName
         oItemDetails.AutoQuote = True
         oItemDetails.IsRequired = True
@@ -128,7 +128,7 @@ Module Routing_IP_IGMP_Add_Interface
         oItemDetails.Index = 1
         oItemDetails.DisplayName = "IGMP Protocol type"
         oItemDetails.Switch = "igmpprototype="
-        oItemDetails.InputControlType = InputTypeEnum.ComboBox
+        oItemDetails.InputControlType = InputControlTypeEnum.ComboBox
         oItemDetails.AutoQuote = True
         ' Four choices fill Item(0) to Item(3). Switch holds the lower-case text used in the
         ' command, and DisplayName holds the label shown.
@@ -151,7 +151,7 @@ Module Routing_IP_IGMP_Add_Interface
         oItemDetails.Index = 2
         oItemDetails.DisplayName = "IF Enabled"
         oItemDetails.Switch = "ifenabled="
-        oItemDetails.InputControlType = InputTypeEnum.ComboBox
+        oItemDetails.InputControlType = InputControlTypeEnum.ComboBox
         oItemDetails.AutoQuote = True
         ' Shared enable/disable list, the same one the Set Interface page uses.
         oItemDetails.ComboBoxItems = enableDisableCombo_
@@ -164,7 +164,7 @@ Module Routing_IP_IGMP_Add_Interface
         oItemDetails.Index = 3
         oItemDetails.DisplayName = "Robust Variable"
         oItemDetails.Switch = "robustvar="
-        oItemDetails.InputControlType = InputTypeEnum.TextBox
+        oItemDetails.InputControlType = InputControlTypeEnum.TextBox
         oItemDetails.AutoQuote = True
         oItemDetails.ConcatenateTextValueToPrevText = True
         oItemDetails.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -175,7 +175,7 @@ Module Routing_IP_IGMP_Add_Interface
         oItemDetails.Index = 4
         oItemDetails.DisplayName = "Generate Query Interval"
         oItemDetails.Switch = "genqueryinterval="
-        oItemDetails.InputControlType = InputTypeEnum.TextBox
+        oItemDetails.InputControlType = InputControlTypeEnum.TextBox
         oItemDetails.AutoQuote = True
         oItemDetails.ConcatenateTextValueToPrevText = True
         oItemDetails.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -186,7 +186,7 @@ Module Routing_IP_IGMP_Add_Interface
         oItemDetails.Index = 5
         oItemDetails.DisplayName = "Generated Query host Response Time"
         oItemDetails.Switch = "genqueryresptime="
-        oItemDetails.InputControlType = InputTypeEnum.TextBox
+        oItemDetails.InputControlType = InputControlTypeEnum.TextBox
         oItemDetails.AutoQuote = True
         oItemDetails.ConcatenateTextValueToPrevText = True
         oItemDetails.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -197,7 +197,7 @@ Module Routing_IP_IGMP_Add_Interface
         oItemDetails.Index = 6
         oItemDetails.DisplayName = "Start Up Query Count"
         oItemDetails.Switch = "startupquerycount="
-        oItemDetails.InputControlType = InputTypeEnum.TextBox
+        oItemDetails.InputControlType = InputControlTypeEnum.TextBox
         oItemDetails.AutoQuote = True
         oItemDetails.ConcatenateTextValueToPrevText = True
         oItemDetails.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -208,7 +208,7 @@ Module Routing_IP_IGMP_Add_Interface
         oItemDetails.Index = 7
         oItemDetails.DisplayName = "Start Up Query Interval"
         oItemDetails.Switch = "startupqueryinterval="
-        oItemDetails.InputControlType = InputTypeEnum.TextBox
+        oItemDetails.InputControlType = InputControlTypeEnum.TextBox
         oItemDetails.AutoQuote = True
         oItemDetails.ConcatenateTextValueToPrevText = True
         oItemDetails.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -219,7 +219,7 @@ Module Routing_IP_IGMP_Add_Interface
         oItemDetails.Index = 8
         oItemDetails.DisplayName = "Last Member Query Count"
         oItemDetails.Switch = "lastmemquerycount="
-        oItemDetails.InputControlType = InputTypeEnum.TextBox
+        oItemDetails.InputControlType = InputControlTypeEnum.TextBox
         oItemDetails.AutoQuote = True
         oItemDetails.ConcatenateTextValueToPrevText = True
         oItemDetails.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -230,7 +230,7 @@ Module Routing_IP_IGMP_Add_Interface
         oItemDetails.Index = 9
         oItemDetails.DisplayName = "Last Member Query Interval"
         oItemDetails.Switch = "lastmemqueryinterval="
-        oItemDetails.InputControlType = InputTypeEnum.TextBox
+        oItemDetails.InputControlType = InputControlTypeEnum.TextBox
         oItemDetails.AutoQuote = True
         oItemDetails.ConcatenateTextValueToPrevText = True
         oItemDetails.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -241,7 +241,7 @@ Module Routing_IP_IGMP_Add_Interface
         oItemDetails.Index = 10
         oItemDetails.DisplayName = "Accept Non Router Alert Packets"
         oItemDetails.Switch = "accnonrtralertpkts="
-        oItemDetails.InputControlType = InputTypeEnum.ComboBox
+        oItemDetails.InputControlType = InputControlTypeEnum.ComboBox
         ' Shared yes/no list instead of choices built inline.
         oItemDetails.ComboBoxItems = yesNoCombO_
         oItemDetails.ConcatenateTextValueToPrevText = True
@@ -304,7 +304,7 @@ Module Routing_IP_IGMP_Delete_Interface
         oItemDetails.Switch = "name="
         ' Group 43 again, matching the name fields on the Add and Set interface pages.
         oItemDetails.SharedValuesGroupIndex = 43
-        oItemDetails.InputControlType = InputTypeEnum.TextBox
+        oItemDetails.InputControlType = InputControlTypeEnum.TextBox
         oItemDetails.BrowseDialogType = BrowseDialogTypeStruct.NicName
         oItemDetails.AutoQuote = True
         oItemDetails.IsRequired = True
@@ -363,7 +363,7 @@ Module Routing_IP_IGMP_Dump
         ' ">" is the shell redirect, so the path given here becomes the file that receives the
         ' dump output.
         oItemDetails.Switch = ">"
-        oItemDetails.InputControlType = InputTypeEnum.TextBox
+        oItemDetails.InputControlType = InputControlTypeEnum.TextBox
         ' A save dialog is used because the target file may not exist yet.
         oItemDetails.BrowseDialogType = BrowseDialogTypeStruct.FileSave
         oItemDetails.AutoQuote = True
@@ -401,7 +401,7 @@ Module Routing_IP_IGMP_Install
         oItemDetails.Index = 0
         oItemDetails.DisplayName = "Logging level"
         oItemDetails.Switch = "loglevel="
-        oItemDetails.InputControlType = InputTypeEnum.ComboBox
+        oItemDetails.InputControlType = InputControlTypeEnum.ComboBox
         oItemDetails.AutoQuote = True
         ' Count 4 pairs with the upper bound of 3 on the next line, and the two must change
         ' together.

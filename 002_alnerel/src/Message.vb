@@ -34,7 +34,7 @@ Module Message
 		' Each key is wrapped in dashes, with one leading and one trailing. Every list names the
 		' other four recipients and never the item itself.
 		currComItem.ExclusiveList = "-nameofsessiontoreceivemessage-numericIDofsessionofusertoreceivemessage-@-*-"
-		currComItem.InputControlType = ItemControlType.TextBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.TextBox
 		currComItem.IsRequired = True
 		currComItem.AutoQuote = True
         currComItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -50,7 +50,7 @@ Module Message
 		currComItem.DisplayName = "name of session to receive message"
 		currComItem.DependencyPolicies = "nameofusertoreceivemessage^14~0,numericIDofsessionofusertoreceivemessage^14~0,@^14~0,*^14~0"
 		currComItem.ExclusiveList = "-nameofusertoreceivemessage-numericIDofsessionofusertoreceivemessage-@-*-"
-		currComItem.InputControlType = ItemControlType.TextBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.TextBox
 		currComItem.IsRequired = True
 		currComItem.AutoQuote = True
         currComItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -66,7 +66,7 @@ Module Message
 		currComItem.DisplayName = "numeric ID of session of user to receive message"
 		currComItem.DependencyPolicies = "nameofusertoreceivemessage^14~0,nameofsessiontoreceivemessage^14~0,@^14~0,*^14~0"
 		currComItem.ExclusiveList = "-nameofusertoreceivemessage-nameofsessiontoreceivemessage-@-*-"
-        currComItem.InputControlType = ItemControlType.TextBoxItemControlType
+        currComItem.InputControlType = InputControlTypeEnum.TextBox
         currComItem.IsRequired = True
         currComItem.AutoQuote = True
         currComItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -84,7 +84,7 @@ Module Message
 		currComItem.Switch = "@"
 		currComItem.DependencyPolicies = "nameofusertoreceivemessage^14~0,nameofsessiontoreceivemessage^14~0,numericIDofsessionofusertoreceivemessage^14~0,*^14~0"
 		currComItem.ExclusiveList = "-nameofusertoreceivemessage-nameofsessiontoreceivemessage-numericIDofsessionofusertoreceivemessage-*-"
-		currComItem.InputControlType = ItemControlType.TextBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.TextBox
 		currComItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
 		currComItem.IsRequired = True
 		currComItem.AutoQuote = True
@@ -105,7 +105,7 @@ Module Message
 		currComItem.DependencyPolicies = "nameofusertoreceivemessage^14~0,nameofsessiontoreceivemessage^14~0,numericIDofsessionofusertoreceivemessage^14~0,@^14~0"
 		currComItem.ExclusiveList = "-nameofusertoreceivemessage-nameofsessiontoreceivemessage-numericIDofsessionofusertoreceivemessage-@-"
 		' A checkbox, so only the * switch is added, with no text value.
-		currComItem.InputControlType = ItemControlType.CheckBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.CheckBox
 		currComItem.IsRequired = True
         currComItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         currComItem.SyntaxPosition = CurrentItemPosition
@@ -119,7 +119,7 @@ Module Message
 		currComItem.Index = currCount
 		currComItem.DisplayName = "Terminal Server Name"
 		currComItem.Switch = "/server:"
-		currComItem.InputControlType = ItemControlType.TextBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.TextBox
 		currComItem.AutoQuote = True
 		' Set where the value follows the switch with no space, as in /server:SRV1.
 		currComItem.ConcatenateTextValueToPrevText = True
@@ -135,7 +135,7 @@ Module Message
 		currComItem.Index = currCount
 		currComItem.DisplayName = "amount of time to display message(Seconds)"
 		currComItem.Switch = "/time:"
-		currComItem.InputControlType = ItemControlType.TextBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.TextBox
 		currComItem.AutoQuote = True
 		' With 30 entered, this gives /time:30.
 		currComItem.ConcatenateTextValueToPrevText = True
@@ -151,7 +151,7 @@ Module Message
 		currComItem.Index = currCount
 		currComItem.DisplayName = "Display information about actions being performed"
 		currComItem.Switch = "/v"
-		currComItem.InputControlType = ItemControlType.CheckBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.CheckBox
         currComItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         currComItem.SyntaxPosition = CurrentItemPosition
         ReDim Preserve MessageData.Item(currCount)
@@ -164,7 +164,7 @@ Module Message
 		currComItem.Index = currCount
 		currComItem.DisplayName = "Wait for acknowledgement from user that the message has been received"
 		currComItem.Switch = "/w"
-		currComItem.InputControlType = ItemControlType.CheckBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.CheckBox
         currComItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         currComItem.SyntaxPosition = CurrentItemPosition
         ReDim Preserve MessageData.Item(currCount)
@@ -178,7 +178,7 @@ Module Message
 		currComItem = InitializeMyCommandItem()
 		currComItem.Index = currCount
 		currComItem.DisplayName = "message"
-		currComItem.InputControlType = ItemControlType.TextBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.TextBox
 		currComItem.AutoQuote = True
         ' Group 3 colour sets the message text apart from the group 1 options.
         currComItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_

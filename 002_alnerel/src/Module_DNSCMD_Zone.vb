@@ -338,7 +338,7 @@ Module DNSCMDZoneAdd
                 With .Item(1)
                     .Index = 1
                     .DisplayName = "Zone Name"
-                    .InputControlType = ControlType.ltf
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .IsRequired = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -351,7 +351,7 @@ Module DNSCMDZoneAdd
                 With .Item(2)
                     .Index = 2
                     .DisplayName = "Zone Type"
-                    .InputControlType = ControlType.combo
+                    .InputControlType = InputControlTypeEnum.ComboBox
                     ' Seven choices give an upper bound of 6, and Count and ReDim must be changed
                     ' together.
                     .ComboBoxItems.Count = 7
@@ -387,7 +387,7 @@ Module DNSCMDZoneAdd
                 With .Item(3)
                     .Index = 3
                     .DisplayName = "Master IP Address(es)"
-                    .InputControlType = ControlType.ltf
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     .SyntaxPosition = 8
                 End With
@@ -399,7 +399,7 @@ Module DNSCMDZoneAdd
                     ' Unlike Zone Type, this item has its own /directorypartition switch in
                     ' addition to the per-choice switches.
                     .Switch = "/directorypartition"
-                    .InputControlType = ControlType.combo
+                    .InputControlType = InputControlTypeEnum.ComboBox
                     ' Three choices give an upper bound of 2, the same list of choices as in the
                     ' change-partition command.
                     .ComboBoxItems.Count = 3
@@ -424,7 +424,7 @@ Module DNSCMDZoneAdd
                     .Index = 5
                     .DisplayName = "Timeout"
                     .Switch = "/timeout"
-                    .InputControlType = ControlType.ltf
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     .SyntaxPosition = 10
                 End With
@@ -436,7 +436,7 @@ Module DNSCMDZoneAdd
                     .DisplayName = "Slave"
                     .Switch = "/slave"
                     ' Checkbox options carry only a switch and take no typed value.
-                    .InputControlType = ControlType.checkbox
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     .SyntaxPosition = 11
                 End With
@@ -446,7 +446,7 @@ Module DNSCMDZoneAdd
                     .Index = 7
                     .DisplayName = "Load"
                     .Switch = "/load"
-                    .InputControlType = ControlType.checkbox
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     .SyntaxPosition = 12
                 End With
@@ -456,7 +456,7 @@ Module DNSCMDZoneAdd
                     .Index = 8
                     .DisplayName = "File Name"
                     .Switch = "/file"
-                    .InputControlType = ControlType.ltf
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -467,7 +467,7 @@ Module DNSCMDZoneAdd
                     .Index = 9
                     .DisplayName = "Admin Name"
                     .Switch = "/a"
-                    .InputControlType = ControlType.ltf
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     .SyntaxPosition = 14
@@ -516,7 +516,7 @@ Module DNSCMDZoneChangeDirectoryPartition
                 With .Item(1)
                     .Index = 1
                     .DisplayName = "Zone Name"
-                    .InputControlType = ControlType.ltf
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .IsRequired = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -530,7 +530,7 @@ Module DNSCMDZoneChangeDirectoryPartition
                     .DisplayName = "New Partition Name"
                     ' No Switch is set on this item, so only the per-choice switch identifies the
                     ' partition.
-                    .InputControlType = ControlType.combo
+                    .InputControlType = InputControlTypeEnum.ComboBox
                     .ComboBoxItems.Count = 3
                     ReDim .ComboBoxItems.Item(2)
                     .ComboBoxItems.Item(0).DisplayName = "Domain"
@@ -591,7 +591,7 @@ Module DNSCMDZoneDelete
                 With .Item(1)
                     .Index = 1
                     .DisplayName = "Zone Name"
-                    .InputControlType = ControlType.ltf
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .IsRequired = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -603,7 +603,7 @@ Module DNSCMDZoneDelete
                     .Index = 2
                     .DisplayName = "Delete From Active Directory"
                     .Switch = "/dsdel"
-                    .InputControlType = ControlType.checkbox
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     .SyntaxPosition = 6
                 End With
@@ -613,7 +613,7 @@ Module DNSCMDZoneDelete
                     .Index = 3
                     .DisplayName = "Do Not Ask For Confirmation"
                     .Switch = "/f"
-                    .InputControlType = ControlType.checkbox
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     .SyntaxPosition = 7
                 End With

@@ -45,7 +45,7 @@ Friend Module Movetree
                 .Switch = "/check"
             End With
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = InputControlTypeStruct.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 3
@@ -54,7 +54,7 @@ Friend Module Movetree
             .Index = 1
             .DisplayName = "Source Server FQ Primary DNS Name"
             .Switch = "/s"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' The server names and both subtree DNs all set AutoQuote, since DNs in particular can
             ' contain spaces.
             .AutoQuote = True
@@ -66,7 +66,7 @@ Friend Module Movetree
             .Index = 2
             .DisplayName = "Destination Server FQ Primary DNS Name"
             .Switch = "/d"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -76,7 +76,7 @@ Friend Module Movetree
             .Index = 3
             .DisplayName = "Source Subtree Root DN"
             .Switch = "/sdn"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Unlike the destination DN below, the source DN is not marked required.
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -86,7 +86,7 @@ Friend Module Movetree
             .Index = 4
             .DisplayName = "Destination Subtree Root DN"
             .Switch = "/ddn"
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -97,7 +97,7 @@ Friend Module Movetree
             .DisplayName = "Domain\Username"
             .Switch = "/u"
             .BrowseDialogType = BrowseDialogTypeStruct.Users
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 8
         End With
@@ -107,7 +107,7 @@ Friend Module Movetree
             .Switch = "/p"
             ' Marked as a password, unlike the user name above it.
             .IsPassword = True
-            .InputControlType = InputControlTypeStruct.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 9
         End With
@@ -115,7 +115,7 @@ Friend Module Movetree
             .Index = 7
             .DisplayName = "Verbose"
             .Switch = "/verbose"
-            .InputControlType = InputControlTypeStruct.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 10
         End With

@@ -30,7 +30,7 @@ Module Mstsc_Connect
 		' Has no switch, so the file path is placed by position alone. The filter uses the
 		' "description|pattern" form and limits browsing to .rdp files.
 		currComItem.DisplayName = "Connection File"
-		currComItem.InputControlType = ItemControlType.TextBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.TextBox
 		currComItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         currComItem.AutoQuote = True
 		currComItem.FileFilterString = "Remote Desktop Protocol files(*.rdp)|*.rdp"
@@ -46,7 +46,7 @@ Module Mstsc_Connect
         currComItem.Index = currCount
 		currComItem.DisplayName = "remote computer/server"
 		currComItem.Switch = "/v:"
-		currComItem.InputControlType = ItemControlType.TextBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.TextBox
 		currComItem.AutoQuote = True
 		' The server name follows /v: directly, as in /v:SRV1.
 		currComItem.ConcatenateTextValueToPrevText = True
@@ -62,7 +62,7 @@ Module Mstsc_Connect
         currComItem.Index = currCount
 		currComItem.DisplayName = "Connect to server administration session"
 		currComItem.Switch = "/admin"
-		currComItem.InputControlType = ItemControlType.CheckBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.CheckBox
         currComItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         currComItem.SyntaxPosition = CurrentItemPosition
         ReDim Preserve MstscConnectData.Item(currCount)
@@ -76,7 +76,7 @@ Module Mstsc_Connect
         currComItem.Index = currCount
 		currComItem.DisplayName = "Start the Connection in full- screen mode"
 		currComItem.Switch = "/f"
-		currComItem.InputControlType = ItemControlType.CheckBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.CheckBox
         currComItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         currComItem.SyntaxPosition = CurrentItemPosition
         ReDim Preserve MstscConnectData.Item(currCount)
@@ -90,7 +90,7 @@ Module Mstsc_Connect
 		currComItem.DisplayName = "width of Remote Desktop window"
 		' Width and height each join their switch directly, as in /w:1280 /h:720.
 		currComItem.Switch = "/w:"
-		currComItem.InputControlType = ItemControlType.TextBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.TextBox
 		currComItem.AutoQuote = True
 		currComItem.ConcatenateTextValueToPrevText = True
         currComItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -105,7 +105,7 @@ Module Mstsc_Connect
         currComItem.Index = currCount
 		currComItem.DisplayName = "height of Remote Desktop window"
 		currComItem.Switch = "/h:"
-		currComItem.InputControlType = ItemControlType.TextBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.TextBox
 		currComItem.AutoQuote = True
 		currComItem.ConcatenateTextValueToPrevText = True
         currComItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -120,7 +120,7 @@ Module Mstsc_Connect
         currComItem.Index = currCount
 		currComItem.DisplayName = "Run in public mode ( passwords and bitmaps are not cached)"
 		currComItem.Switch = "/public"
-		currComItem.InputControlType = ItemControlType.CheckBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.CheckBox
         currComItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         currComItem.SyntaxPosition = CurrentItemPosition
         ReDim Preserve MstscConnectData.Item(currCount)
@@ -135,7 +135,7 @@ Module Mstsc_Connect
 		currComItem.DisplayName = "Match the Remote Desktop width and height with the local virtual desktop"
 		' A checkbox, so only the switch is added.
 		currComItem.Switch = "/span"
-		currComItem.InputControlType = ItemControlType.CheckBoxItemControlType
+		currComItem.InputControlType = InputControlTypeEnum.CheckBox
         currComItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         currComItem.SyntaxPosition = CurrentItemPosition
         ReDim Preserve MstscConnectData.Item(currCount)

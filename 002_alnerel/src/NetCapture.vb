@@ -29,7 +29,7 @@ Module NetCapture
         miData.DisplayName = "Buffer Size (Megabytes)"
         ' The trailing colon lets the typed value attach directly, e.g. "/b:8".
         miData.Switch = "/b:"
-        miData.InputControlType = CmdInputControlType.TextBox
+        miData.InputControlType = InputControlTypeEnum.TextBox
         miData.ConcatenateTextValueToPrevText = True
         miData.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         miData.SyntaxPosition = sp
@@ -42,7 +42,7 @@ Module NetCapture
         miData.Index = idx
         miData.DisplayName = "Trigger Type (To Stop Capturing)"
         miData.Switch = "/t"
-        miData.InputControlType = CmdInputControlType.ComboBoxDropDownList
+        miData.InputControlType = InputControlTypeEnum.ComboBox
         ' Upper bound 4 gives 5 slots, so Count must be 5. Adding a choice means raising both.
         ReDim miData.ComboBoxItems.Item(4) : miData.ComboBoxItems.Count = 5
         ' These short values ("b", "bp", "n", "p", "pb") are the ones the dependency strings on
@@ -63,7 +63,7 @@ Module NetCapture
         ' Comma-separated entries, one per trigger type value from the dropdown above ("/t b", "/t
         ' bp", "/t pb"). Each entry is followed by the same "^14~24" suffix.
         miData.DependencyPolicies = "/t b^14~24,/t bp^14~24,/t pb^14~24"
-        miData.InputControlType = CmdInputControlType.TextBox
+        miData.InputControlType = InputControlTypeEnum.TextBox
         miData.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         miData.SyntaxPosition = sp
         ReDim Preserve cic.Item(idx) : cic.Item(idx) = miData
@@ -73,7 +73,7 @@ Module NetCapture
         miData.Index = idx
         miData.DisplayName = "Trigger At Hex Offset From Start Of Frame"
         miData.DependencyPolicies = "/t P^14~24,/t bp^14~24,/t pb^14~24"
-        miData.InputControlType = CmdInputControlType.TextBox
+        miData.InputControlType = InputControlTypeEnum.TextBox
         miData.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         miData.SyntaxPosition = sp
         ReDim Preserve cic.Item(idx) : cic.Item(idx) = miData
@@ -83,7 +83,7 @@ Module NetCapture
         miData.Index = idx
         miData.DisplayName = "Trigger When Hex Pattern Is Matched"
         miData.DependencyPolicies = "/t P^14~24,/t bp^14~24,/t pb^14~24"
-        miData.InputControlType = CmdInputControlType.TextBox
+        miData.InputControlType = InputControlTypeEnum.TextBox
         miData.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         miData.SyntaxPosition = sp
         ReDim Preserve cic.Item(idx) : cic.Item(idx) = miData
@@ -93,7 +93,7 @@ Module NetCapture
         miData.Index = idx
         miData.DisplayName = "Filter File"
         miData.Switch = "/f:"
-        miData.InputControlType = CmdInputControlType.TextBox
+        miData.InputControlType = InputControlTypeEnum.TextBox
         miData.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         ' Quoting is applied automatically because a chosen path may contain spaces.
         miData.AutoQuote = True
@@ -109,7 +109,7 @@ Module NetCapture
         miData.Index = idx
         miData.DisplayName = "Capture File"
         miData.Switch = "/c:"
-        miData.InputControlType = CmdInputControlType.TextBox
+        miData.InputControlType = InputControlTypeEnum.TextBox
         miData.BrowseDialogType = BrowseDialogTypeStruct.FileSave
         miData.AutoQuote = True
         miData.ConcatenateTextValueToPrevText = True
@@ -122,7 +122,7 @@ Module NetCapture
         miData.Index = idx
         miData.DisplayName = "Capture For Length Of Time (HH:MM:SS)"
         miData.Switch = "/l:"
-        miData.InputControlType = CmdInputControlType.TextBox
+        miData.InputControlType = InputControlTypeEnum.TextBox
         miData.ConcatenateTextValueToPrevText = True
         miData.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         miData.SyntaxPosition = sp
@@ -134,7 +134,7 @@ Module NetCapture
         miData.DisplayName = "Remove Net Cap Instance Of Network Monitor Driver"
         miData.Switch = "/remove"
         ' A checkbox emits the bare switch, so there is no colon and no value.
-        miData.InputControlType = CmdInputControlType.CheckBox
+        miData.InputControlType = InputControlTypeEnum.CheckBox
         miData.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         miData.SyntaxPosition = sp
         ReDim Preserve cic.Item(idx) : cic.Item(idx) = miData
@@ -144,7 +144,7 @@ Module NetCapture
         miData.Index = idx
         miData.DisplayName = "Location Of Temporary Capture Files"
         miData.Switch = "/tcf:"
-        miData.InputControlType = CmdInputControlType.TextBox
+        miData.InputControlType = InputControlTypeEnum.TextBox
         miData.BrowseDialogType = BrowseDialogTypeStruct.Folder
         miData.AutoQuote = True
         miData.ConcatenateTextValueToPrevText = True
@@ -157,7 +157,7 @@ Module NetCapture
         miData.Index = idx
         miData.DisplayName = "NIC Index Number For This Computer"
         miData.Switch = "/n:"
-        miData.InputControlType = CmdInputControlType.TextBox
+        miData.InputControlType = InputControlTypeEnum.TextBox
         miData.BrowseDialogType = BrowseDialogTypeStruct.Folder
         miData.AutoQuote = True
         miData.ConcatenateTextValueToPrevText = True

@@ -25,7 +25,7 @@ Module NetIO_Delete_BindingFilter
                 .Index = c
                 .DisplayName = "NPI (GUID/Name)"
                 .Switch = "npi="
-                .InputControlType = enumInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
@@ -43,7 +43,7 @@ Module NetIO_Delete_BindingFilter
                 .Index = c
                 .DisplayName = "Client (GUID/Name)"
                 .Switch = "client="
-                .InputControlType = enumInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
@@ -60,7 +60,7 @@ Module NetIO_Delete_BindingFilter
                 .Index = c
                 .DisplayName = "Provider (GUID/Name)"
                 .Switch = "provider="
-                .InputControlType = enumInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
@@ -77,7 +77,7 @@ Module NetIO_Delete_BindingFilter
                 .Index = c
                 .DisplayName = "Store"
                 .Switch = "store="
-                .InputControlType = enumInputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Item(1) gives two slots, 0 and 1. If a store choice is added, this bound and
                 ' Count must change together.
                 ReDim .ComboBoxItems.Item(1)

@@ -21,7 +21,7 @@ Module NetIO_Show_BindingFilter
                 .Index = c
                 .DisplayName = "Store"
                 .Switch = "store="
-                .InputControlType = enumInputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Two combo slots, 0 and 1, to match Count 2. Change both if a store choice is
                 ' added.
                 ReDim .ComboBoxItems.Item(1)

@@ -23,7 +23,7 @@ Module NetStatistics
             .Index = 0
             .DisplayName = "Show All"
             .Switch = "-a"
-            .InputControlType = InputControlTypeEnum.Checkbox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 2
         End With
@@ -35,7 +35,7 @@ Module NetStatistics
             .Index = 1
             .DisplayName = "Show Executables"
             .Switch = "-b"
-            .InputControlType = InputControlTypeEnum.Checkbox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 3
         End With
@@ -47,7 +47,7 @@ Module NetStatistics
             .Index = 2
             .DisplayName = "Show Ethernet Statistics"
             .Switch = "-e"
-            .InputControlType = InputControlTypeEnum.Checkbox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
         End With
@@ -59,7 +59,7 @@ Module NetStatistics
             .Index = 3
             .DisplayName = "Display Fully Qualified Domain Names (FQDN)"
             .Switch = "-f"
-            .InputControlType = InputControlTypeEnum.Checkbox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 5
         End With
@@ -71,7 +71,7 @@ Module NetStatistics
             .Index = 4
             .DisplayName = "Show Addresses & Ports"
             .Switch = "-n"
-            .InputControlType = InputControlTypeEnum.Checkbox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 6
         End With
@@ -83,7 +83,7 @@ Module NetStatistics
             .Index = 5
             .DisplayName = "Show Owning Process ID"
             .Switch = "-o"
-            .InputControlType = InputControlTypeEnum.Checkbox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 7
         End With
@@ -95,7 +95,7 @@ Module NetStatistics
             .Index = 6
             .DisplayName = "Show Protocol Connections"
             .Switch = "-p"
-            .InputControlType = InputControlTypeEnum.ComboBox_
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' An array with upper bound 7 holds 8 entries, which must match Count on the next
             ' line. DisplayName is the label, and Switch holds the lowercase protocol text.
             .ComboBoxItems.Item = New MyComboBoxItemStruct(7) {}
@@ -127,7 +127,7 @@ Module NetStatistics
             .Index = 7
             .DisplayName = "Show Routing Table"
             .Switch = "-r"
-            .InputControlType = InputControlTypeEnum.Checkbox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 9
         End With
@@ -139,7 +139,7 @@ Module NetStatistics
             .Index = 8
             .DisplayName = "Show PerProtocol Stats"
             .Switch = "-s"
-            .InputControlType = InputControlTypeEnum.Checkbox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 10
         End With
@@ -151,7 +151,7 @@ Module NetStatistics
             .Index = 9
             .DisplayName = "Display NetworkDirect connections, listners, and shared endpoints"
             .Switch = "-x"
-            .InputControlType = InputControlTypeEnum.Checkbox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 11
         End With
@@ -163,7 +163,7 @@ Module NetStatistics
             .Index = 10
             .DisplayName = "Display the current connection offload state"
             .Switch = "-t"
-            .InputControlType = InputControlTypeEnum.Checkbox_
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 12
         End With
@@ -175,7 +175,7 @@ Module NetStatistics
         With item11
             .Index = 11
             .DisplayName = "Refresh Interval"
-            .InputControlType = InputControlTypeEnum.TextBox_
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 13
         End With

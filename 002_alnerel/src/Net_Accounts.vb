@@ -23,7 +23,7 @@ Module Net_Accounts
                     ' ConcatenateTextValueToPrevText, because the value belongs right after the
                     ' colon, as in /minpwlen:8.
                     .Switch = "/forcelogoff:"
-                    .InputControlType = MyInputControlTypeEnum.TextBox
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -35,7 +35,7 @@ Module Net_Accounts
                     .Index = 1
                     .DisplayName = "Min password Lenth"
                     .Switch = "/minpwlen:"
-                    .InputControlType = MyInputControlTypeEnum.TextBox
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -45,7 +45,7 @@ Module Net_Accounts
                     .Index = 2
                     .DisplayName = "Max password Age"
                     .Switch = "/maxpwage:"
-                    .InputControlType = MyInputControlTypeEnum.TextBox
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -55,7 +55,7 @@ Module Net_Accounts
                     .Index = 3
                     .DisplayName = "Min password Age"
                     .Switch = "/minpwage:"
-                    .InputControlType = MyInputControlTypeEnum.TextBox
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -65,7 +65,7 @@ Module Net_Accounts
                     .Index = 4
                     .DisplayName = "Unique password"
                     .Switch = "/uniquepw:"
-                    .InputControlType = MyInputControlTypeEnum.TextBox
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -77,7 +77,7 @@ Module Net_Accounts
                     .Switch = "/domain"
                     ' Domain is a bare flag with no value, so it is a CheckBox with no colon and
                     ' no AutoQuote.
-                    .InputControlType = MyInputControlTypeEnum.CheckBox
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                     .SyntaxPosition = 9
                 End With

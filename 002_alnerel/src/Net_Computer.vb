@@ -16,7 +16,7 @@ Module Net_Computer
                 With .Item(0)
                     .Index = 0
                     .DisplayName = "Computer Name"
-                    .InputControlType = MyInputControlTypeEnum.TextBox
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     ' Both the computer name and the Add/Delete choice are required.
                     .IsRequired = True
@@ -30,7 +30,7 @@ Module Net_Computer
                     ' /add or /del.
                     .Switch = ""
                     .IsRequired = True
-                    .InputControlType = MyInputControlTypeEnum.ComboBox
+                    .InputControlType = InputControlTypeEnum.ComboBox
                     ' Count 2 matches ReDim .ComboBoxItems.Item(1), which gives entries 0 and 1.
                     ' Keep the two in step when adding an action.
                     .ComboBoxItems.Count = 2

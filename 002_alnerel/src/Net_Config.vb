@@ -13,7 +13,7 @@ Module Net_Config
             With .Item(0)
                 .Index = 0
                 .DisplayName = "Service"
-                .InputControlType = MyInputControlTypeEnum.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Each combo entry carries its own switch. Server and workstation have no slash
                 ' because they name a service, not an option.
                 .ComboBoxItems.Count = 2
@@ -29,7 +29,7 @@ Module Net_Config
                 .Index = 1
                 .DisplayName = "Configuration(s)"
                 ' Neither AutoQuote nor a switch is set, unlike most text fields in this library.
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 5
             End With

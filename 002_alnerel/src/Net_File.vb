@@ -14,7 +14,7 @@ Module Net_File
                 .Index = 0
                 ' The ID takes position 4 with no switch, ahead of /close at 5.
                 .DisplayName = "ID"
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
@@ -24,7 +24,7 @@ Module Net_File
                 .DisplayName = "Close"
                 .Switch = "/close"
                 ' /close takes no value, so it is a CheckBox with no trailing colon.
-                .InputControlType = MyInputControlTypeEnum.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 5
             End With

@@ -17,7 +17,7 @@ Module Net_Group
                 With .Item(0)
                     .Index = 0
                     .DisplayName = "Group Name"
-                    .InputControlType = MyInputControlTypeEnum.TextBox
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     .SyntaxPosition = 4
@@ -28,7 +28,7 @@ Module Net_Group
                     ' AutoQuote stays unset for this multi-name field, while the single Group Name
                     ' above sets it.
                     .BrowseDialogType = BrowseDialogTypeStruct.Users
-                    .InputControlType = MyInputControlTypeEnum.TextBox
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     .SyntaxPosition = 5
                 End With
@@ -36,7 +36,7 @@ Module Net_Group
                     .Index = 2
                     .DisplayName = "Comment"
                     .Switch = "/comment:"
-                    .InputControlType = MyInputControlTypeEnum.TextBox
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     ' The comment text belongs right after the colon, as in /comment:"text", hence
                     ' ConcatenateTextValueToPrevText.
@@ -51,7 +51,7 @@ Module Net_Group
                     ' Add and Delete each name the other's switch with a trailing dash in
                     ' ExclusiveList. Renaming either switch means updating the other item's list.
                     .ExclusiveList = "/delete-"
-                    .InputControlType = MyInputControlTypeEnum.CheckBox
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                     ' Array order is not syntax order here. Add at 6 comes before Comment at 7 and
                     ' Delete at 8, though Comment comes first in the array.
@@ -62,7 +62,7 @@ Module Net_Group
                     .DisplayName = "Delete"
                     .Switch = "/delete"
                     .ExclusiveList = "/add-"
-                    .InputControlType = MyInputControlTypeEnum.CheckBox
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                     .SyntaxPosition = 8
                 End With
@@ -70,7 +70,7 @@ Module Net_Group
                     .Index = 5
                     .DisplayName = "Domain"
                     .Switch = "/domain"
-                    .InputControlType = MyInputControlTypeEnum.CheckBox
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                     .SyntaxPosition = 9
                 End With

@@ -11,7 +11,7 @@ Module Net_HelpMessage
             With .Item(0)
                 .Index = 0
                 .DisplayName = "Message Number"
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' The message number is required and, unlike the fields that hold names, has no
                 ' AutoQuote.
                 .IsRequired = True

@@ -14,7 +14,7 @@ Module Net_LocalGroup
             With .Item(0)
                 .Index = 0
                 .DisplayName = "Group Name"
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
@@ -22,7 +22,7 @@ Module Net_LocalGroup
             With .Item(1)
                 .Index = 1
                 .DisplayName = "User/Group Name(s)"
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' AutoQuote stays unset for this list of user or group names, while the single
                 ' Group Name above sets it.
                 .BrowseDialogType = BrowseDialogTypeStruct.Users
@@ -33,7 +33,7 @@ Module Net_LocalGroup
                 .Index = 2
                 .DisplayName = "Comment"
                 .Switch = "/comment:"
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' The comment follows its colon directly, as in /comment:"text".
                 .ConcatenateTextValueToPrevText = True
@@ -47,7 +47,7 @@ Module Net_LocalGroup
                 ' Add and Delete each list the other's switch plus a trailing dash. Keep both in
                 ' step if either switch changes.
                 .ExclusiveList = "/delete-"
-                .InputControlType = MyInputControlTypeEnum.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 ' Syntax positions differ from array order: Add is 6, Comment is 7 and Delete is
                 ' 8.
@@ -58,7 +58,7 @@ Module Net_LocalGroup
                 .DisplayName = "Delete"
                 .Switch = "/delete"
                 .ExclusiveList = "/add-"
-                .InputControlType = MyInputControlTypeEnum.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxPosition = 8
             End With
@@ -66,7 +66,7 @@ Module Net_LocalGroup
                 .Index = 5
                 .DisplayName = "Domain"
                 .Switch = "/domain"
-                .InputControlType = MyInputControlTypeEnum.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = 9
             End With

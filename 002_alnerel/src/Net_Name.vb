@@ -13,7 +13,7 @@ Module Net_Name
             With .Item(0)
                 .Index = 0
                 .DisplayName = "Name"
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
@@ -25,7 +25,7 @@ Module Net_Name
                 ' Add and Delete each name the other's switch with a trailing dash, so change both
                 ' together.
                 .ExclusiveList = "/delete-"
-                .InputControlType = MyInputControlTypeEnum.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 ' Here Add and Delete follow the name directly at 5 and 6, since no comment item
                 ' sits between them.
@@ -36,7 +36,7 @@ Module Net_Name
                 .DisplayName = "Delete"
                 .Switch = "/delete"
                 .ExclusiveList = "/add-"
-                .InputControlType = MyInputControlTypeEnum.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxPosition = 6
             End With

@@ -16,7 +16,7 @@ Module Net_Pause
                 With .Item(0)
                     .Index = 0
                     .DisplayName = "Service"
-                    .InputControlType = MyInputControlTypeEnum.TextBox
+                    .InputControlType = InputControlTypeEnum.TextBox
                     ' The service name is required and has no switch. It sits at position 4, after
                     ' Help at 2.
                     .IsRequired = True

@@ -11,7 +11,7 @@ Module Net_Print_Job
             With .Item(0)
                 .Index = 0
                 .DisplayName = "Computer Name"
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' Positions here start at 5, not 4 as in the other lists, so no item in this list
@@ -21,7 +21,7 @@ Module Net_Print_Job
             With .Item(1)
                 .Index = 1
                 .DisplayName = "Job Number"
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Only the job number is required. The computer name has no IsRequired.
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -33,7 +33,7 @@ Module Net_Print_Job
                 ' The Switch is empty, so the command text comes from the chosen action: /hold,
                 ' /release or /delete.
                 .Switch = ""
-                .InputControlType = MyInputControlTypeEnum.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ForceTextValueColorToSwitchColor = True
                 ' Count 3 matches ReDim .ComboBoxItems.Item(2), which gives entries 0 to 2.
                 .ComboBoxItems.Count = 3

@@ -14,7 +14,7 @@ Module Net_Print_Queue
 
             .Item(0).Index = 0
             .Item(0).DisplayName = "Computer\Share"
-            .Item(0).InputControlType = InputControlTypeConstants.Textbox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -13,7 +13,7 @@ Module Net_Send
             'net send Name
             .Item(0).Index = 0
             .Item(0).DisplayName = "Name"
-            .Item(0).InputControlType = InputControlTypeConstants.Textbox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             ' ExclusiveList entries are separated by "-". Each one must match another item's
             ' Switch exactly, or its DisplayName when it has no switch, as "Name" does here. Each
@@ -27,7 +27,7 @@ Module Net_Send
             .Item(1).Index = 1
             .Item(1).DisplayName = "All Names In Group"
             .Item(1).Switch = "*"
-            .Item(1).InputControlType = InputControlTypeConstants.Checkbox
+            .Item(1).InputControlType = InputControlTypeEnum.CheckBox
             .Item(1).AutoQuote = True
             .Item(1).ExclusiveList = "-Name-/domain-/users-"
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -37,7 +37,7 @@ Module Net_Send
             .Item(2).Index = 2
             .Item(2).DisplayName = "All Names In Domain"
             .Item(2).Switch = "/domain"
-            .Item(2).InputControlType = InputControlTypeConstants.TextboxWithOnlySwitch
+            .Item(2).InputControlType = InputControlTypeEnum.TextAndCheckBox
             ' The ":" is kept out of Switch, so the other lists name this item "/domain", not
             ' "/domain:".
             .Item(2).TextboxOnlySwitch = ":"
@@ -51,7 +51,7 @@ Module Net_Send
             .Item(3).Index = 3
             .Item(3).DisplayName = "All Users Connected To Server"
             .Item(3).Switch = "/users"
-            .Item(3).InputControlType = InputControlTypeConstants.Checkbox
+            .Item(3).InputControlType = InputControlTypeEnum.CheckBox
             .Item(3).ExclusiveList = "-Name-*-/domain-"
             .Item(3).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(3).SyntaxPosition = 7
@@ -59,7 +59,7 @@ Module Net_Send
             'message
             .Item(4).Index = 4
             .Item(4).DisplayName = "Message"
-            .Item(4).InputControlType = InputControlTypeConstants.Textbox
+            .Item(4).InputControlType = InputControlTypeEnum.TextBox
             .Item(4).AutoQuote = True
             ' Message is required whichever target option is chosen.
             .Item(4).IsRequired = True

@@ -14,7 +14,7 @@ Module Net_Session
             'Net Session\Computer_Name
             .Item(0).Index = 0
             .Item(0).DisplayName = "Computer Name"
-            .Item(0).InputControlType = InputControlTypeConstants.Textbox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Not required, unlike the first item in Net Print Queue or Net Stop.
@@ -24,7 +24,7 @@ Module Net_Session
             .Item(1).Index = 1
             .Item(1).DisplayName = "Delete"
             .Item(1).Switch = "/delete"
-            .Item(1).InputControlType = InputControlTypeConstants.Checkbox
+            .Item(1).InputControlType = InputControlTypeEnum.CheckBox
             ' Delete and List use the group 2 background to set them apart from the computer name.
             ' No ExclusiveList ties them to each other.
             .Item(1).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -34,7 +34,7 @@ Module Net_Session
             .Item(2).Index = 2
             .Item(2).DisplayName = "List"
             .Item(2).Switch = "/list"
-            .Item(2).InputControlType = InputControlTypeConstants.Checkbox
+            .Item(2).InputControlType = InputControlTypeEnum.CheckBox
             .Item(2).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .Item(2).SyntaxPosition = 6
 

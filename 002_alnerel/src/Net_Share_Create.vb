@@ -13,7 +13,7 @@ Module Net_Share_Create
             'net share Drive:path
             .Item(0).Index = 0
             .Item(0).DisplayName = "Share Name=Drive:Path"
-            .Item(0).InputControlType = InputControlTypeConstants.Textbox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             ' A folder browser is offered because the value ends in a drive path.
             .Item(0).BrowseDialogType = BrowseDialogTypeStruct.Folder
             .Item(0).AutoQuote = True
@@ -26,7 +26,7 @@ Module Net_Share_Create
             ' Here the colon is part of Switch. ExclusiveList entries elsewhere must therefore
             ' write "/users:" with it, as item 3 does.
             .Item(1).Switch = "/grant:"
-            .Item(1).InputControlType = InputControlTypeConstants.Textbox
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).ConcatenateTextValueToPrevText = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(1).SyntaxPosition = 5
@@ -37,7 +37,7 @@ Module Net_Share_Create
             .Item(2).Switch = "/users:"
             ' Pairs with item 3. Each names the other by its exact switch text, followed by "-".
             .Item(2).ExclusiveList = "/unlimited-"
-            .Item(2).InputControlType = InputControlTypeConstants.Textbox
+            .Item(2).InputControlType = InputControlTypeEnum.TextBox
             .Item(2).ConcatenateTextValueToPrevText = True
             .Item(2).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(2).SyntaxPosition = 6
@@ -47,7 +47,7 @@ Module Net_Share_Create
             .Item(3).DisplayName = "Unlimited Users"
             .Item(3).Switch = "/unlimited"
             .Item(3).ExclusiveList = "/users:-"
-            .Item(3).InputControlType = InputControlTypeConstants.Checkbox
+            .Item(3).InputControlType = InputControlTypeEnum.CheckBox
             .Item(3).ConcatenateTextValueToPrevText = True
             .Item(3).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(3).SyntaxPosition = 7
@@ -56,7 +56,7 @@ Module Net_Share_Create
             .Item(4).Index = 4
             .Item(4).DisplayName = "Remark"
             .Item(4).Switch = "/remark:"
-            .Item(4).InputControlType = InputControlTypeConstants.Textbox
+            .Item(4).InputControlType = InputControlTypeEnum.TextBox
             .Item(4).AutoQuote = True
             .Item(4).ConcatenateTextValueToPrevText = True
             .Item(4).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -66,7 +66,7 @@ Module Net_Share_Create
             .Item(5).Index = 5
             .Item(5).DisplayName = "Caching"
             .Item(5).Switch = "/cache:"
-            .Item(5).InputControlType = InputControlTypeConstants.ComboBox
+            .Item(5).InputControlType = InputControlTypeEnum.ComboBox
             ' Set Count before the ReDim, which uses Count - 1 = 3 as the upper bound, giving
             ' ComboBoxItems(0) to (3).
             .Item(5).ComboBoxItems.Count = 4

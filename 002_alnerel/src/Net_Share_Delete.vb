@@ -13,7 +13,7 @@ Module Net_Share_Delete
             'net share <computername>
             .Item(0).Index = 0
             .Item(0).DisplayName = "Share/device/Path"
-            .Item(0).InputControlType = InputControlTypeConstants.Textbox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).BrowseDialogType = BrowseDialogTypeStruct.Folder
             .Item(0).AutoQuote = True
             ' The share, device or path is required here, unlike in the Create list.
@@ -29,7 +29,7 @@ Module Net_Share_Delete
             ' Delete entry of Net Share, so the user cannot clear the switch.
             .Item(1).IsCheckedInListview = True
             .Item(1).IsChecked = True
-            .Item(1).InputControlType = InputControlTypeConstants.Checkbox
+            .Item(1).InputControlType = InputControlTypeEnum.CheckBox
             .Item(1).IsReadOnly = True
             .Item(1).IsRequired = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

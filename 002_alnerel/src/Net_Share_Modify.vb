@@ -13,7 +13,7 @@ Module Net_Share_Modify
             'net share ShareName
             .Item(0).Index = 0
             .Item(0).DisplayName = "Share Name"
-            .Item(0).InputControlType = InputControlTypeConstants.Textbox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' There is no Grant item here, so every later position is one lower than in the Create
@@ -27,7 +27,7 @@ Module Net_Share_Modify
             ' Must match item 2's Switch exactly. In the same way, item 2's list holds "/users:"
             ' with its colon.
             .Item(1).ExclusiveList = "/unlimited-"
-            .Item(1).InputControlType = InputControlTypeConstants.Textbox
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).ConcatenateTextValueToPrevText = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(1).SyntaxPosition = 5
@@ -37,7 +37,7 @@ Module Net_Share_Modify
             .Item(2).DisplayName = "Un-limited Users"
             .Item(2).Switch = "/unlimited"
             .Item(2).ExclusiveList = "/users:-"
-            .Item(2).InputControlType = InputControlTypeConstants.Checkbox
+            .Item(2).InputControlType = InputControlTypeEnum.CheckBox
             .Item(2).ConcatenateTextValueToPrevText = True
             .Item(2).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(2).SyntaxPosition = 6
@@ -46,7 +46,7 @@ Module Net_Share_Modify
             .Item(3).Index = 3
             .Item(3).DisplayName = "Remark"
             .Item(3).Switch = "/remark:"
-            .Item(3).InputControlType = InputControlTypeConstants.Textbox
+            .Item(3).InputControlType = InputControlTypeEnum.TextBox
             .Item(3).AutoQuote = True
             .Item(3).ConcatenateTextValueToPrevText = True
             .Item(3).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -56,7 +56,7 @@ Module Net_Share_Modify
             .Item(4).Index = 4
             .Item(4).DisplayName = "Caching"
             .Item(4).Switch = "/cache:"
-            .Item(4).InputControlType = InputControlTypeConstants.ComboBox
+            .Item(4).InputControlType = InputControlTypeEnum.ComboBox
             ' Set Count before the ReDim: 4 gives ComboBoxItems(0) to (3).
             .Item(4).ComboBoxItems.Count = 4
             .Item(4).ConcatenateTextValueToPrevText = True

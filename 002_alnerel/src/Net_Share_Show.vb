@@ -13,7 +13,7 @@ Module Net_Share_Show
             'net share computername
             .Item(0).Index = 0
             .Item(0).DisplayName = "Share Name"
-            .Item(0).InputControlType = InputControlTypeConstants.Textbox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Not required, so this list can be used with no option set.

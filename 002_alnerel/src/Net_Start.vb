@@ -18,7 +18,7 @@ Module Net_Start
                 'net start Service
                 .Item(0).Index = 0
                 .Item(0).DisplayName = "Service"
-                .Item(0).InputControlType = InputControlTypeConstants.Textbox
+                .Item(0).InputControlType = InputControlTypeEnum.TextBox
                 .Item(0).AutoQuote = True
                 .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' Not required, unlike Service in Net Stop.

@@ -20,7 +20,7 @@ Module Net_Statistics
                 .Item(0).DisplayName = "Service"
                 ' The ComboBox limits the service to the two values listed, and Switch holds the
                 ' lowercase word for the command line.
-                .Item(0).InputControlType = InputControlTypeConstants.ComboBox
+                .Item(0).InputControlType = InputControlTypeEnum.ComboBox
                 .Item(0).ComboBoxItems.Count = 2
                 ' Count must be set first, because the ReDim upper bound is Count - 1 = 1, giving
                 ' ComboBoxItems(0) and (1).

@@ -18,7 +18,7 @@ Module Net_Stop
                 'net stop Service
                 .Item(0).Index = 0
                 .Item(0).DisplayName = "Service"
-                .Item(0).InputControlType = InputControlTypeConstants.Textbox
+                .Item(0).InputControlType = InputControlTypeEnum.TextBox
                 ' Required here, unlike the optional Service in Net Start.
                 .Item(0).IsRequired = True
                 .Item(0).AutoQuote = True

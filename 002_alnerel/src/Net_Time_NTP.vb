@@ -13,7 +13,7 @@ Module Net_Time_NTP
             'net time Computer_Name
             .Item(0).Index = 0
             .Item(0).DisplayName = "Computer Name"
-            .Item(0).InputControlType = InputControlTypeConstants.Textbox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(0).SyntaxPosition = 4
@@ -25,7 +25,7 @@ Module Net_Time_NTP
             ' Names item 2 as "/setsntp" without ":", because that item keeps its colon in
             ' TextboxOnlySwitch, not in Switch.
             .Item(1).ExclusiveList = "/setsntp-"
-            .Item(1).InputControlType = InputControlTypeConstants.Checkbox
+            .Item(1).InputControlType = InputControlTypeEnum.CheckBox
             ' Both SNTP items are marked required, and each excludes the other through
             ' ExclusiveList.
             .Item(1).IsRequired = True
@@ -39,7 +39,7 @@ Module Net_Time_NTP
             .Item(2).TextboxOnlySwitch = ":"
             ' Must match item 1's Switch text exactly, followed by "-".
             .Item(2).ExclusiveList = "/querysntp-"
-            .Item(2).InputControlType = InputControlTypeConstants.TextboxWithOnlySwitch
+            .Item(2).InputControlType = InputControlTypeEnum.TextAndCheckBox
             .Item(2).AutoQuote = True
             .Item(2).IsRequired = True
             ' Concatenated to the previous text, as the other colon switches are.

@@ -21,7 +21,7 @@ Module PowerConfig_BatteryReport
         m.Index = DeclaratorIndex
         m.DisplayName = "HTML or XML file to store report"
         m.Switch = "/output"
-        m.InputControlType = GUI_InputControlTypeStruct.TextBoxOnly
+        m.InputControlType = InputControlTypeEnum.TextBox
         m.BrowseDialogType = BrowseDialogTypeStruct.FileSave
         m.AutoQuote = True
         m.FileFilterString = "HTML files(*.htm)|*.htm|XML files(*.xml)|*.xml"
@@ -38,7 +38,7 @@ Module PowerConfig_BatteryReport
         m.Index = DeclaratorIndex
         m.DisplayName = "Format the report file as XML"
         m.Switch = "/xml"
-        m.InputControlType = GUI_InputControlTypeStruct.Checkbox
+        m.InputControlType = InputControlTypeEnum.CheckBox
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         m.SyntaxPosition = ItemSyntaxDisplayOrder
         ReDim Preserve InitializePowerConfigBatteryReportData.Item(DeclaratorIndex) : InitializePowerConfigBatteryReportData.Item(DeclaratorIndex) = m
@@ -52,7 +52,7 @@ Module PowerConfig_BatteryReport
         m.DisplayName = "number of days to analyze for the report"
         ' Here /duration counts days, while the energy report uses the same switch for seconds.
         m.Switch = "/duration"
-        m.InputControlType = GUI_InputControlTypeStruct.TextBoxOnly
+        m.InputControlType = InputControlTypeEnum.TextBox
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         m.SyntaxPosition = ItemSyntaxDisplayOrder
         ReDim Preserve InitializePowerConfigBatteryReportData.Item(DeclaratorIndex) : InitializePowerConfigBatteryReportData.Item(DeclaratorIndex) = m

@@ -25,7 +25,7 @@ Module PowerConfig_ChangeName
         ' Ties Name to the GUID entry stored above. Keep the text before ^ in step with that
         ' entry.
         m.DependencyPolicies = "GUID^13~24"
-        m.InputControlType = GUI_InputControlTypeStruct.TextBoxOnly
+        m.InputControlType = InputControlTypeEnum.TextBox
         m.AutoQuote = True
         m.IsRequired = True
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -42,7 +42,7 @@ Module PowerConfig_ChangeName
         ' The text before ^ matches the Name entry's display name, so renaming that entry means
         ' changing this string too.
         m.DependencyPolicies = "Name^14~24"
-        m.InputControlType = GUI_InputControlTypeStruct.TextBoxOnly
+        m.InputControlType = InputControlTypeEnum.TextBox
         m.AutoQuote = True
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         m.SyntaxPosition = ItemSyntaxDisplayOrder

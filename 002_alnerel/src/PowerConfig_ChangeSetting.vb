@@ -16,7 +16,7 @@ Module PowerConfig_ChangeSetting
         m.Index = DeclaratorIndex
         m.DisplayName = "Setting"
         m.IsRequired = True
-        m.InputControlType = GUI_InputControlTypeStruct.ComboBox
+        m.InputControlType = InputControlTypeEnum.ComboBox
         ' Count and the ReDim bound must agree: 8 entries, upper bound 7. Adding a setting means
         ' raising both.
         m.ComboBoxItems.Count = 8
@@ -54,7 +54,7 @@ Module PowerConfig_ChangeSetting
         m.DisplayName = "Value"
         ' Setting here matches the display name of the combo entry above. Keep the two in step.
         m.DependencyPolicies = "Setting^13~24"
-        m.InputControlType = GUI_InputControlTypeStruct.TextBoxOnly
+        m.InputControlType = InputControlTypeEnum.TextBox
         m.IsRequired = True
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         m.SyntaxPosition = ItemSyntaxDisplayOrder

@@ -14,7 +14,7 @@ Module PowerConfig_CreateScheme
 
         m.Index = DeclaratorIndex
         m.DisplayName = "Name"
-        m.InputControlType = GUI_InputControlTypeStruct.TextBoxOnly
+        m.InputControlType = InputControlTypeEnum.TextBox
         m.AutoQuote = True
         m.IsRequired = True
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

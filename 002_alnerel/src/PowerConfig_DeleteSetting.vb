@@ -15,7 +15,7 @@ Module PowerConfig_DeleteSetting
 
         m.Index = DeclaratorIndex
         m.DisplayName = "Sub-group GUID"
-        m.InputControlType = GUI_InputControlTypeStruct.TextBoxOnly
+        m.InputControlType = InputControlTypeEnum.TextBox
         m.IsRequired = True
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         m.SyntaxPosition = ItemSyntaxDisplayOrder
@@ -25,7 +25,7 @@ Module PowerConfig_DeleteSetting
 
         m.Index = DeclaratorIndex
         m.DisplayName = "Power Setting GUID"
-        m.InputControlType = GUI_InputControlTypeStruct.TextBoxOnly
+        m.InputControlType = InputControlTypeEnum.TextBox
         m.IsRequired = True
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         m.SyntaxPosition = ItemSyntaxDisplayOrder

@@ -14,7 +14,7 @@ Module PowerConfig_DeviceQuery
         m.Index = DeclaratorIndex
         m.DisplayName = "Query Flag"
         m.IsRequired = True
-        m.InputControlType = GUI_InputControlTypeStruct.ComboBox
+        m.InputControlType = InputControlTypeEnum.ComboBox
         ' 12 entries need upper bound 11. Raise both together when adding a flag.
         m.ComboBoxItems.Count = 12
         ReDim m.ComboBoxItems.Item(11)

@@ -17,7 +17,7 @@ Module PowerConfig_Device_DisableWake
 
         m.Index = DeclaratorIndex
         m.DisplayName = "Device Name"
-        m.InputControlType = GUI_InputControlTypeStruct.TextBoxOnly
+        m.InputControlType = InputControlTypeEnum.TextBox
         m.AutoQuote = True
         m.IsRequired = True
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -22,7 +22,7 @@ Module PowerConfig_DuplicateScheme
         m.DisplayName = "Destination GUID"
         ' Depends on the GUID entry above. The text before ^ names that entry.
         m.DependencyPolicies = "GUID^14~24"
-        m.InputControlType = GUI_InputControlTypeStruct.TextBoxOnly
+        m.InputControlType = InputControlTypeEnum.TextBox
         m.AutoQuote = True
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         m.SyntaxPosition = ItemSyntaxDisplayOrder

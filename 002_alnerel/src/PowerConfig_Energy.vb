@@ -21,7 +21,7 @@ Module PowerConfig_Energy
         ' Names /trace as exclusive with this entry, and /trace names /output in return. Keep both
         ' sides so the pair stays mutual.
         m.ExclusiveList = "/trace-"
-        m.InputControlType = GUI_InputControlTypeStruct.TextBoxOnly
+        m.InputControlType = InputControlTypeEnum.TextBox
         m.BrowseDialogType = BrowseDialogTypeStruct.FileSave
         m.AutoQuote = True
         m.FileFilterString = "HTML files(*.htm)|*.htm|XML files(*.xml)|*.xml"
@@ -39,7 +39,7 @@ Module PowerConfig_Energy
         m.Switch = "/trace"
         ' Mirrors the ExclusiveList on /output. Change both together.
         m.ExclusiveList = "/output-"
-        m.InputControlType = GUI_InputControlTypeStruct.Checkbox
+        m.InputControlType = InputControlTypeEnum.CheckBox
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         m.SyntaxPosition = ItemSyntaxDisplayOrder
         ReDim Preserve InitializePowerConfigEnergyData.Item(DeclaratorIndex) : InitializePowerConfigEnergyData.Item(DeclaratorIndex) = m
@@ -56,7 +56,7 @@ Module PowerConfig_Energy
         m.DependencyPolicies = "/trace^14~24"
         ' Browses for a folder rather than a file, and unlike /output it is not auto-quoted.
         m.BrowseDialogType = BrowseDialogTypeStruct.Folder
-        m.InputControlType = GUI_InputControlTypeStruct.TextBoxOnly
+        m.InputControlType = InputControlTypeEnum.TextBox
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         m.SyntaxPosition = ItemSyntaxDisplayOrder
         ReDim Preserve InitializePowerConfigEnergyData.Item(DeclaratorIndex) : InitializePowerConfigEnergyData.Item(DeclaratorIndex) = m
@@ -69,7 +69,7 @@ Module PowerConfig_Energy
         m.Index = DeclaratorIndex
         m.DisplayName = "Format the report file as XML"
         m.Switch = "/xml"
-        m.InputControlType = GUI_InputControlTypeStruct.Checkbox
+        m.InputControlType = InputControlTypeEnum.CheckBox
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         m.SyntaxPosition = ItemSyntaxDisplayOrder
         ReDim Preserve InitializePowerConfigEnergyData.Item(DeclaratorIndex) : InitializePowerConfigEnergyData.Item(DeclaratorIndex) = m
@@ -83,7 +83,7 @@ Module PowerConfig_Energy
         ' Counts seconds here, while the battery report's /duration counts days.
         m.DisplayName = "number of seconds to observe system behavior"
         m.Switch = "/duration"
-        m.InputControlType = GUI_InputControlTypeStruct.TextBoxOnly
+        m.InputControlType = InputControlTypeEnum.TextBox
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         m.SyntaxPosition = ItemSyntaxDisplayOrder
         ReDim Preserve InitializePowerConfigEnergyData.Item(DeclaratorIndex) : InitializePowerConfigEnergyData.Item(DeclaratorIndex) = m

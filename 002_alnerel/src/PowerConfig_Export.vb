@@ -16,7 +16,7 @@ Module PowerConfig_Export
         m.DisplayName = "File Name"
         ' A save dialog with no FileFilterString, unlike the report output entries.
         m.BrowseDialogType = BrowseDialogTypeStruct.FileSave
-        m.InputControlType = GUI_InputControlTypeStruct.TextBoxOnly
+        m.InputControlType = InputControlTypeEnum.TextBox
         m.AutoQuote = True
         m.IsRequired = True
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

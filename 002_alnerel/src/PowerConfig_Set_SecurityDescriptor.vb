@@ -38,7 +38,7 @@ Module PowerConfig_Set_SecurityDescriptor
             .DependencyPolicies = "GUID^14~13"
             .ExclusiveList = "-GUID-"
             .IsRequired = True
-            .InputControlType = CType(ClsDataEnumCollection.InputControlItemTypes.InputCombo, ClsDataEnumCollection.InputControlItemTypes)
+            .InputControlType = CType(InputControlTypeEnum.ComboBox, InputControlTypeEnum)
             .ComboBoxItems.Count = 3
             ' Upper bound 2 gives three elements, matching Count = 3.
             ReDim .ComboBoxItems.Item(2)
@@ -61,7 +61,7 @@ Module PowerConfig_Set_SecurityDescriptor
         With myCommandItem_Item1
             .Index = intMainItemIndex
             .DisplayName = "SDDL String"
-            .InputControlType = CType(ClsDataEnumCollection.InputControlItemTypes.InputText, ClsDataEnumCollection.InputControlItemTypes)
+            .InputControlType = CType(InputControlTypeEnum.TextBox, InputControlTypeEnum)
             ' Required free text at position 5, after the Action choice.
             .AutoQuote = True
             .IsRequired = True

@@ -33,7 +33,7 @@ Module PrinterConfig
             ' No Switch is set here. The chosen entry's value (-g, -t or -x) is itself the switch
             ' written to the command line.
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = InputControlTypeEnumeration.DropDownList
+            .InputControlType = InputControlTypeEnum.ComboBox
             .IsRequired = True
             .AutoQuote = True
             ' This call with True, True must stay ahead of the SetComboBoxData calls. Each entry
@@ -58,7 +58,7 @@ Module PrinterConfig
             .DisplayName = "Server Name"
             .Switch = "-s"
             .SharedValuesGroupIndex = 54
-            .InputControlType = InputControlTypeEnumeration.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -72,7 +72,7 @@ Module PrinterConfig
             .Index = absolouteIndex
             .DisplayName = "Printer Name"
             .Switch = "-p"
-            .InputControlType = InputControlTypeEnumeration.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -91,7 +91,7 @@ Module PrinterConfig
             ' "Printer Name". If either of those texts changes, this string has to change with it
             ' or the rule stops matching.
             .DependencyPolicies = "-x+-p^13~24"
-            .InputControlType = InputControlTypeEnumeration.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -109,7 +109,7 @@ Module PrinterConfig
             ' to -s and password refers to -u.
             .DependencyPolicies = "-s^14~24"
             .SharedValuesGroupIndex = 52
-            .InputControlType = InputControlTypeEnumeration.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' User name and password use the group 4 color, unlike the group 1 options around
             ' them, so the credential pair stands out.
@@ -128,7 +128,7 @@ Module PrinterConfig
             ' Names the -u switch of "User name" above, so the two switches must be kept in step.
             .DependencyPolicies = "-u^14~24"
             .SharedValuesGroupIndex = 53
-            .InputControlType = InputControlTypeEnumeration.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' The password option sets IsPassword and, unlike the other text boxes in this list,
             ' no AutoQuote.
             .IsPassword = True
@@ -146,7 +146,7 @@ Module PrinterConfig
             .Switch = "-r"
             ' The list shows upper-case port names but puts the lower-case value, such as com1, on
             ' the command line.
-            .InputControlType = InputControlTypeEnumeration.DropDownList
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             IncrementComboIndex(True, True)
             SetComboBoxData(.ComboBoxItems, "COM1", "com1", IncrementComboIndex(False, False))
@@ -167,7 +167,7 @@ Module PrinterConfig
             .Index = absolouteIndex
             .DisplayName = "printer location"
             .Switch = "-l"
-            .InputControlType = InputControlTypeEnumeration.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -181,7 +181,7 @@ Module PrinterConfig
             .Index = absolouteIndex
             .DisplayName = "printer's comment string"
             .Switch = "-m"
-            .InputControlType = InputControlTypeEnumeration.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -195,7 +195,7 @@ Module PrinterConfig
             .Index = absolouteIndex
             .DisplayName = "printer's share name"
             .Switch = "-h"
-            .InputControlType = InputControlTypeEnumeration.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -209,7 +209,7 @@ Module PrinterConfig
             .Index = absolouteIndex
             .DisplayName = "Separator text file Name"
             .Switch = "-f"
-            .InputControlType = InputControlTypeEnumeration.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Along with free text, this option offers a file-open browse dialog for choosing the
             ' separator file.
             .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
@@ -226,7 +226,7 @@ Module PrinterConfig
             .Index = absolouteIndex
             .DisplayName = "data types that the printer can accept"
             .Switch = "-y"
-            .InputControlType = InputControlTypeEnumeration.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -242,7 +242,7 @@ Module PrinterConfig
             ' same holds for the stop time.
             .DisplayName = "Time to start the Printer (HHMM)"
             .Switch = "-st"
-            .InputControlType = InputControlTypeEnumeration.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -256,7 +256,7 @@ Module PrinterConfig
             .Index = absolouteIndex
             .DisplayName = "Time to stop the Printer (HHMM)"
             .Switch = "-ut"
-            .InputControlType = InputControlTypeEnumeration.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -271,7 +271,7 @@ Module PrinterConfig
             ' Neither priority option limits its input to numbers. The value is taken as typed.
             .DisplayName = "default priority assigned to each print job"
             .Switch = "-i"
-            .InputControlType = InputControlTypeEnumeration.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -285,7 +285,7 @@ Module PrinterConfig
             .Index = absolouteIndex
             .DisplayName = "priority used to route print jobs into the print queue"
             .Switch = "-o"
-            .InputControlType = InputControlTypeEnumeration.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -302,7 +302,7 @@ Module PrinterConfig
             ' Colored like a switch because the selected value is the argument itself, the same as
             ' for the operation list.
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = InputControlTypeEnumeration.DropDownList
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             ' Each attribute list again begins with the True, True call so that its own two
             ' entries are numbered from the start of that list.
@@ -321,7 +321,7 @@ Module PrinterConfig
             .Index = absolouteIndex
             .DisplayName = "send documents directly to the printer without spooling"
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = InputControlTypeEnumeration.DropDownList
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             IncrementComboIndex(True, True)
             SetComboBoxData(.ComboBoxItems, "yes", "+direct", IncrementComboIndex(False, False))
@@ -338,7 +338,7 @@ Module PrinterConfig
             .Index = absolouteIndex
             .DisplayName = "hidden"
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = InputControlTypeEnumeration.DropDownList
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             IncrementComboIndex(True, True)
             SetComboBoxData(.ComboBoxItems, "yes", "+hidden", IncrementComboIndex(False, False))
@@ -355,7 +355,7 @@ Module PrinterConfig
             .Index = absolouteIndex
             .DisplayName = "publish printer in Active Directory"
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = InputControlTypeEnumeration.DropDownList
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             IncrementComboIndex(True, True)
             SetComboBoxData(.ComboBoxItems, "yes", "+published", IncrementComboIndex(False, False))
@@ -375,7 +375,7 @@ Module PrinterConfig
             ' attribute.
             .DisplayName = "only raw data print jobs can be spooled in this queue"
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = InputControlTypeEnumeration.DropDownList
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             IncrementComboIndex(True, True)
             SetComboBoxData(.ComboBoxItems, "yes", "+rawonly", IncrementComboIndex(False, False))
@@ -392,7 +392,7 @@ Module PrinterConfig
             .Index = absolouteIndex
             .DisplayName = "print only after spooling last pages of documents"
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = InputControlTypeEnumeration.DropDownList
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             IncrementComboIndex(True, True)
             SetComboBoxData(.ComboBoxItems, "yes", "+queued", IncrementComboIndex(False, False))
@@ -409,7 +409,7 @@ Module PrinterConfig
             .Index = absolouteIndex
             .DisplayName = "printer sends status information to the spooler"
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = InputControlTypeEnumeration.DropDownList
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             IncrementComboIndex(True, True)
             SetComboBoxData(.ComboBoxItems, "yes", "+enablebidi", IncrementComboIndex(False, False))
@@ -426,7 +426,7 @@ Module PrinterConfig
             .Index = absolouteIndex
             .DisplayName = "spooler should retain documents after they are printed"
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = InputControlTypeEnumeration.DropDownList
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             IncrementComboIndex(True, True)
             SetComboBoxData(.ComboBoxItems, "yes", "+keepprintedjobs", IncrementComboIndex(False, False))
@@ -443,7 +443,7 @@ Module PrinterConfig
             .Index = absolouteIndex
             .DisplayName = "print jobs can be queued while the computer is not connected to network"
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = InputControlTypeEnumeration.DropDownList
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             IncrementComboIndex(True, True)
             SetComboBoxData(.ComboBoxItems, "yes", "+workoffline", IncrementComboIndex(False, False))
@@ -460,7 +460,7 @@ Module PrinterConfig
             .Index = absolouteIndex
             .DisplayName = "hold print jobs not matching the printer setup in the queue without printing"
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = InputControlTypeEnumeration.DropDownList
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             IncrementComboIndex(True, True)
             SetComboBoxData(.ComboBoxItems, "yes", "+enabledevq", IncrementComboIndex(False, False))
@@ -477,7 +477,7 @@ Module PrinterConfig
             .Index = absolouteIndex
             .DisplayName = "send completed lower priority jobs before higher priority incomplete jobs"
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = InputControlTypeEnumeration.DropDownList
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             IncrementComboIndex(True, True)
             SetComboBoxData(.ComboBoxItems, "yes", "+docompletefirst", IncrementComboIndex(False, False))

@@ -41,7 +41,7 @@ Module PrinterDriver
         ' This list's values are switches such as -a, so the chosen value is shown in switch
         ' color.
         ItemTemp.ForceTextValueColorToSwitchColor = True
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.ComboBox
+        ItemTemp.InputControlType = InputControlTypeEnum.ComboBox
         ItemTemp.IsRequired = True
         ItemTemp.AutoQuote = True
         ' Each combo list begins with this True, True call before its first entry. The False,
@@ -75,7 +75,7 @@ Module PrinterDriver
         ' The part before ^ is the Install operation value -a. The -v, -e and -i items carry the
         ' same policy.
         ItemTemp.DependencyPolicies = "-a^14~24"
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.TextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.AutoQuote = True
         ItemTemp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -95,7 +95,7 @@ Module PrinterDriver
         ItemTemp.DisplayName = "driver version to install"
         ItemTemp.Switch = "-v"
         ItemTemp.DependencyPolicies = "-a^14~24"
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.ComboBox
+        ItemTemp.InputControlType = InputControlTypeEnum.ComboBox
         ItemTemp.AutoQuote = True
         IncrementComboIndex(True, True)
         SetComboBoxData(ItemTemp.ComboBoxItems, "Version 0 (supports Windows 95, Windows 98, and Windows Millennium Edition)", "0", IncrementComboIndex(False, False))
@@ -121,7 +121,7 @@ Module PrinterDriver
         ItemTemp.DisplayName = "environment for the driver to install"
         ItemTemp.Switch = "-e"
         ItemTemp.DependencyPolicies = "-a^14~24"
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.ComboBox
+        ItemTemp.InputControlType = InputControlTypeEnum.ComboBox
         ItemTemp.AutoQuote = True
         IncrementComboIndex(True, True)
         SetComboBoxData(ItemTemp.ComboBoxItems, "Windows NT x86", "windows nt x86", IncrementComboIndex(False, False))
@@ -148,7 +148,7 @@ Module PrinterDriver
         ' 54, 52 and 53 are the shared value groups for server, user and password in every list
         ' here. Keep them equal across lists.
         ItemTemp.SharedValuesGroupIndex = 54
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.TextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.AutoQuote = True
 
         ItemTemp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -172,7 +172,7 @@ Module PrinterDriver
         ' from the server name.
         ItemTemp.DependencyPolicies = "-s^14~24"
         ItemTemp.SharedValuesGroupIndex = 52
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.TextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.AutoQuote = True
 
         ' User name and password use the group 4 color; the other option items use group 1.
@@ -195,7 +195,7 @@ Module PrinterDriver
         ItemTemp.Switch = "-w"
         ItemTemp.DependencyPolicies = "-u^14~24"
         ItemTemp.SharedValuesGroupIndex = 53
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.TextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.IsPassword = True
 
         ItemTemp.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -217,7 +217,7 @@ Module PrinterDriver
         ' No FileFilterString is set here, unlike -i below, which limits its browse dialog to .inf
         ' files.
         ItemTemp.Switch = "-h"
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.TextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         ItemTemp.AutoQuote = True
 
@@ -239,7 +239,7 @@ Module PrinterDriver
         ItemTemp.DisplayName = "complete path and file name for the driver to install"
         ItemTemp.Switch = "-i"
         ItemTemp.DependencyPolicies = "-a^14~24"
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.TextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         ItemTemp.AutoQuote = True
         ItemTemp.FileFilterString = "Inf files(*.inf)|*.inf"

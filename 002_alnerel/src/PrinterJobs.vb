@@ -37,7 +37,7 @@ Module PrinterJobs
         ItemTemp.DisplayName = "operation"
         ' The values are switches such as -z, so the chosen value is shown in switch color.
         ItemTemp.ForceTextValueColorToSwitchColor = True
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.ComboBox
+        ItemTemp.InputControlType = InputControlTypeEnum.ComboBox
         ItemTemp.IsRequired = True
         ItemTemp.AutoQuote = True
         ' The True, True call must come before the first entry. The False, False calls supply each
@@ -68,7 +68,7 @@ Module PrinterJobs
         ' Uses the same shared value groups as the other lists: 54 for server, 52 for user, 53 for
         ' password.
         ItemTemp.SharedValuesGroupIndex = 54
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.TextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.AutoQuote = True
 
         ItemTemp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -89,7 +89,7 @@ Module PrinterJobs
         ItemTemp.DisplayName = "printer name"
         ItemTemp.Switch = "-p"
         ' Printer name and job ID carry no DependencyPolicies.
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.TextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.AutoQuote = True
 
         ItemTemp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -109,7 +109,7 @@ Module PrinterJobs
 
         ItemTemp.DisplayName = "job ID"
         ItemTemp.Switch = "-j"
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.TextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.AutoQuote = True
 
         ItemTemp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -132,7 +132,7 @@ Module PrinterJobs
         ' User depends on -s and password on -u, matching the driver and manager lists.
         ItemTemp.DependencyPolicies = "-s^14~24"
         ItemTemp.SharedValuesGroupIndex = 52
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.TextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.AutoQuote = True
 
         ItemTemp.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -154,7 +154,7 @@ Module PrinterJobs
         ItemTemp.Switch = "-w"
         ItemTemp.DependencyPolicies = "-u^14~24"
         ItemTemp.SharedValuesGroupIndex = 53
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.TextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.IsPassword = True
 
         ItemTemp.PermanentBgColor = globalItemGroup_4_BackgroundColoR_

@@ -36,7 +36,7 @@ Module PrinterManager
         ItemTemp.DisplayName = "operation"
         ' The values are switches such as -a or -xc, so the chosen value is shown in switch color.
         ItemTemp.ForceTextValueColorToSwitchColor = True
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.ComboBox
+        ItemTemp.InputControlType = InputControlTypeEnum.ComboBox
         ItemTemp.IsRequired = True
         ItemTemp.AutoQuote = True
         ' Nine entries follow this True, True call. Their written order sets the last argument
@@ -73,7 +73,7 @@ Module PrinterManager
         ItemTemp.Switch = "-s"
         ' Shared group 54 is also used for the server name in the driver and job lists.
         ItemTemp.SharedValuesGroupIndex = 54
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.TextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.AutoQuote = True
 
         ItemTemp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -93,7 +93,7 @@ Module PrinterManager
 
         ItemTemp.DisplayName = "printer name"
         ItemTemp.Switch = "-p"
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.TextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.AutoQuote = True
 
         ItemTemp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -114,7 +114,7 @@ Module PrinterManager
         ItemTemp.DisplayName = "Driver Model Name"
         ItemTemp.Switch = "-m"
         ' Unlike the driver list, -m here carries no DependencyPolicies.
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.TextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.AutoQuote = True
 
         ItemTemp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -134,7 +134,7 @@ Module PrinterManager
 
         ItemTemp.DisplayName = "port where printer is connected"
         ItemTemp.Switch = "-r"
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.ComboBox
+        ItemTemp.InputControlType = InputControlTypeEnum.ComboBox
         ItemTemp.AutoQuote = True
         ' Six port entries; the values are the lowercase forms of the display names.
         IncrementComboIndex(True, True)
@@ -165,7 +165,7 @@ Module PrinterManager
         ' User depends on -s and password on -u, the same chain as in the other lists.
         ItemTemp.DependencyPolicies = "-s^14~24"
         ItemTemp.SharedValuesGroupIndex = 52
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.TextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.AutoQuote = True
 
         ItemTemp.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -187,7 +187,7 @@ Module PrinterManager
         ItemTemp.Switch = "-w"
         ItemTemp.DependencyPolicies = "-u^14~24"
         ItemTemp.SharedValuesGroupIndex = 53
-        ItemTemp.InputControlType = ItemFieldControlTypeEnum.TextBox
+        ItemTemp.InputControlType = InputControlTypeEnum.TextBox
         ItemTemp.IsPassword = True
 
         ItemTemp.PermanentBgColor = globalItemGroup_4_BackgroundColoR_

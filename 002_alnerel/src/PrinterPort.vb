@@ -32,7 +32,7 @@ Module PrinterPort
             .DisplayName = "operation"
             ' No Switch is set, because each combo value is itself the switch, such as -a or -l.
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .IsRequired = True
             .AutoQuote = True
             ' The (True, True) call comes before every combo list in this file. Each entry then
@@ -59,7 +59,7 @@ Module PrinterPort
             .Index = counter
             .DisplayName = "port where printer is connected"
             .Switch = "-r"
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             IncrementComboIndex(True, True)
             SetComboBoxData(.ComboBoxItems, "COM1", "com1", IncrementComboIndex(False, False))
@@ -85,7 +85,7 @@ Module PrinterPort
             ' Server name, user name and password use groups 54, 52 and 53 here and also in the
             ' queue control list, so change them in both places.
             .SharedValuesGroupIndex = 54
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -105,7 +105,7 @@ Module PrinterPort
             ' that switch changes.
             .DependencyPolicies = "-s^14~24"
             .SharedValuesGroupIndex = 52
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -124,7 +124,7 @@ Module PrinterPort
             ' The policy names -u, the switch of the user name entry above.
             .DependencyPolicies = "-u^14~24"
             .SharedValuesGroupIndex = 53
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -140,7 +140,7 @@ Module PrinterPort
             .Index = counter
             .DisplayName = "port type"
             .Switch = "-o"
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             IncrementComboIndex(True, True)
             SetComboBoxData(.ComboBoxItems, "TCP raw", "raw", IncrementComboIndex(False, False))
@@ -159,7 +159,7 @@ Module PrinterPort
             .Index = counter
             .DisplayName = "printer IP address"
             .Switch = "-h"
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -178,7 +178,7 @@ Module PrinterPort
             ' The policy names the port type switch together with its lpr value. Both must match
             ' the combo data of the port type entry.
             .DependencyPolicies = "-o lpr^14~24"
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -196,7 +196,7 @@ Module PrinterPort
             .Switch = "-n"
             ' This uses the same port type policy as the queue name entry.
             .DependencyPolicies = "-o lpr^14~24"
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -213,7 +213,7 @@ Module PrinterPort
             .DisplayName = "SNMP type"
             ' As with operation, the chosen value (-me or -md) is written as the switch itself.
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             IncrementComboIndex(True, True)
             SetComboBoxData(.ComboBoxItems, "enabled", "-me", IncrementComboIndex(False, False))
@@ -235,7 +235,7 @@ Module PrinterPort
             ' -me is the enabled value of the SNMP type list, so renaming that value breaks this
             ' link.
             .DependencyPolicies = "-me^14~24"
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -253,7 +253,7 @@ Module PrinterPort
             .Switch = "-y"
             ' This uses the same -me link as SNMP index.
             .DependencyPolicies = "-me^14~24"
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -272,7 +272,7 @@ Module PrinterPort
             ' port type.
             .DependencyPolicies = "-o lpr^14~24"
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             IncrementComboIndex(True, True)
             SetComboBoxData(.ComboBoxItems, "enabled", "-2e", IncrementComboIndex(False, False))

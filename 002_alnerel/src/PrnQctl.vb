@@ -28,7 +28,7 @@ Module PrnQctl
             .DisplayName = "operation"
             ' No Switch is set, because each value (-e, -m, -x, -z) is the switch itself.
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .IsRequired = True
             .AutoQuote = True
             ' The (True, True) call precedes the list, and each entry takes its index from a
@@ -55,7 +55,7 @@ Module PrnQctl
             ' Group numbers 54, 52 and 53 match the printer port list, so keep them the same in
             ' both.
             .SharedValuesGroupIndex = 54
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -71,7 +71,7 @@ Module PrnQctl
             .Index = counter
             .DisplayName = "printer name"
             .Switch = "-p"
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -90,7 +90,7 @@ Module PrnQctl
             ' The policy names -s, the server name switch above.
             .DependencyPolicies = "-s^14~24"
             .SharedValuesGroupIndex = 52
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = syntaxPosition
@@ -109,7 +109,7 @@ Module PrnQctl
             ' The policy names -u, the user name switch above.
             .DependencyPolicies = "-u^14~24"
             .SharedValuesGroupIndex = 53
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = syntaxPosition

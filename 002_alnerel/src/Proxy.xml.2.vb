@@ -25,7 +25,7 @@ Public Function InitializeNetshWinHTTPSetProxyData() As alnerel.MyCommandItemCol
             .Index = lclIndex
             .DisplayName = "proxy server"
             .Switch = "proxy-server="
-            .InputControlType = InputControlTypeList.InputControlTextbox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Only the server is required. The bypass list below may be left empty.
             .IsRequired = True
             .AutoQuote = True
@@ -44,7 +44,7 @@ Public Function InitializeNetshWinHTTPSetProxyData() As alnerel.MyCommandItemCol
             .Index = lclIndex
             .DisplayName = "bypass list"
             .Switch = "bypass-list="
-            .InputControlType = InputControlTypeList.InputControlTextbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -26,7 +26,7 @@ Module PublishPrinter
             .DisplayName = "Server Name / UNC printer name"
             ' With no switch, this value is placed by position alone. It must keep a lower
             ' SyntaxPosition than the container path.
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -46,7 +46,7 @@ Module PublishPrinter
             ' command line.
             .DisplayName = "path to the container" & _
                             " in Active Directory Domain Services "
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -26,7 +26,7 @@ Module RDPSign
         item.Index = counter
         item.DisplayName = "SHA1 hash"
         item.Switch = "/sha1"
-        item.InputControlType = dilibControlTypes.MyTextBox
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -43,7 +43,7 @@ Module RDPSign
         ' Quiet and verbose each list the other's switch with a trailing "-". Keep the pair in
         ' step if either switch changes.
         item.ExclusiveList = "/v-"
-        item.InputControlType = dilibControlTypes.MyCheckBox
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
         ReDim Preserve itemCollection.Item(counter)
@@ -56,7 +56,7 @@ Module RDPSign
         item.DisplayName = "Verbose mode"
         item.Switch = "/v"
         item.ExclusiveList = "/q-"
-        item.InputControlType = dilibControlTypes.MyCheckBox
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
         ReDim Preserve itemCollection.Item(counter)
@@ -68,7 +68,7 @@ Module RDPSign
         item.Index = counter
         item.DisplayName = "Test signing and output results without actually replacing any input files"
         item.Switch = "/l"
-        item.InputControlType = dilibControlTypes.MyCheckBox
+        item.InputControlType = InputControlTypeEnum.CheckBox
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
         ReDim Preserve itemCollection.Item(counter)
@@ -81,7 +81,7 @@ Module RDPSign
         ' No Switch is set. This entry supplies the file name itself, positioned after every
         ' switch and before help.
         item.DisplayName = "RDP file name"
-        item.InputControlType = dilibControlTypes.MyTextBox
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         item.IsRequired = True
         item.AutoQuote = True

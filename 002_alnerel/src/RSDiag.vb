@@ -30,7 +30,7 @@ Module RSDiag
         ' item are marked exempt.
         mit.ExclusiveToAll = True
         mit.Switch = "/c"
-        mit.InputControlType = alnerel.Declarations.InputControlTypeStruct.TextBox
+        mit.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
         mit.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mit.SyntaxPosition = s
         ' Grows the array to l + 1 slots and keeps the earlier items. It must run before the
@@ -45,7 +45,7 @@ Module RSDiag
         mit.DisplayName = "Convert Database Information To Text File"
         mit.ExclusiveToAll = True
         mit.Switch = "/d"
-        mit.InputControlType = alnerel.Declarations.InputControlTypeStruct.ComboBox
+        mit.InputControlType = alnerel.Declarations.InputControlTypeEnum.ComboBox
         ' A bound of 4 gives 5 slots, matching the Count of 5 on the next line.
         mit.ComboBoxItems.Item = New MyComboBoxItemStruct(4) {}
         mit.ComboBoxItems.Count = 5
@@ -77,7 +77,7 @@ Module RSDiag
         mit.ExemptFromExclusiveToAll = True
         mit.DependencyPolicies = "/d^14~24"
         mit.BrowseDialogType = alnerel.Declarations.BrowseDialogTypeStruct.FileSave
-        mit.InputControlType = alnerel.Declarations.InputControlTypeStruct.TextBox
+        mit.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
         mit.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mit.SyntaxPosition = s
         ReDim Preserve bck.Item(l)
@@ -90,7 +90,7 @@ Module RSDiag
         mit.DisplayName = "Show Error In formation For Error"
         mit.ExclusiveToAll = True
         mit.Switch = "/e"
-        mit.InputControlType = alnerel.Declarations.InputControlTypeStruct.TextBox
+        mit.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
         mit.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mit.SyntaxPosition = s
         ReDim Preserve bck.Item(l)
@@ -103,7 +103,7 @@ Module RSDiag
         mit.DisplayName = "Show Version Information"
         mit.Switch = "/i"
         mit.ExclusiveToAll = True
-        mit.InputControlType = alnerel.Declarations.InputControlTypeStruct.CheckBox
+        mit.InputControlType = alnerel.Declarations.InputControlTypeEnum.CheckBox
         mit.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mit.SyntaxPosition = s
         ReDim Preserve bck.Item(l)
@@ -116,7 +116,7 @@ Module RSDiag
         mit.DisplayName = "Show Job Information"
         mit.ExclusiveToAll = True
         mit.Switch = "/j"
-        mit.InputControlType = alnerel.Declarations.InputControlTypeStruct.EditableComboBox
+        mit.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextAndComboBox
         mit.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mit.SyntaxPosition = s
         ReDim Preserve bck.Item(l)
@@ -129,7 +129,7 @@ Module RSDiag
         mit.DisplayName = "Show Volumes Eligible For Management"
         mit.Switch = "/m"
         mit.ExclusiveToAll = True
-        mit.InputControlType = alnerel.Declarations.InputControlTypeStruct.CheckBox
+        mit.InputControlType = alnerel.Declarations.InputControlTypeEnum.CheckBox
         mit.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mit.SyntaxPosition = s
         ReDim Preserve bck.Item(l)
@@ -142,7 +142,7 @@ Module RSDiag
         mit.DisplayName = "Show Currently Queued Recalls"
         mit.Switch = "/r"
         mit.ExclusiveToAll = True
-        mit.InputControlType = alnerel.Declarations.InputControlTypeStruct.CheckBox
+        mit.InputControlType = alnerel.Declarations.InputControlTypeEnum.CheckBox
         mit.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mit.SyntaxPosition = s
         ReDim Preserve bck.Item(l)
@@ -157,7 +157,7 @@ Module RSDiag
         mit.DependencyPolicies = "/r^14~24"
         mit.Switch = "/f"
         mit.ExemptFromExclusiveToAll = True
-        mit.InputControlType = alnerel.Declarations.InputControlTypeStruct.CheckBox
+        mit.InputControlType = alnerel.Declarations.InputControlTypeEnum.CheckBox
         mit.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mit.SyntaxPosition = s
         ReDim Preserve bck.Item(l)
@@ -170,7 +170,7 @@ Module RSDiag
         mit.DisplayName = "Show Media Information"
         mit.Switch = "/s"
         mit.ExclusiveToAll = True
-        mit.InputControlType = alnerel.Declarations.InputControlTypeStruct.CheckBox
+        mit.InputControlType = alnerel.Declarations.InputControlTypeEnum.CheckBox
         mit.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mit.SyntaxPosition = s
         ReDim Preserve bck.Item(l)
@@ -183,7 +183,7 @@ Module RSDiag
         mit.DisplayName = "Reload Trace Files"
         mit.Switch = "/t"
         mit.ExclusiveToAll = True
-        mit.InputControlType = alnerel.Declarations.InputControlTypeStruct.CheckBox
+        mit.InputControlType = alnerel.Declarations.InputControlTypeEnum.CheckBox
         mit.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mit.SyntaxPosition = s
         ReDim Preserve bck.Item(l)
@@ -196,7 +196,7 @@ Module RSDiag
         mit.DisplayName = "Show Volume Information"
         mit.Switch = "/v"
         mit.ExclusiveToAll = True
-        mit.InputControlType = alnerel.Declarations.InputControlTypeStruct.EditableComboBox
+        mit.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextAndComboBox
         mit.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mit.SyntaxPosition = s
         ReDim Preserve bck.Item(l)
@@ -209,7 +209,7 @@ Module RSDiag
         mit.DisplayName = "Cancel Queued Recall"
         mit.Switch = "/x"
         mit.ExclusiveToAll = True
-        mit.InputControlType = alnerel.Declarations.InputControlTypeStruct.TextBox
+        mit.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
         mit.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mit.SyntaxPosition = s
         ReDim Preserve bck.Item(l)
@@ -223,7 +223,7 @@ Module RSDiag
         mit.Switch = "/w"
         mit.BrowseDialogType = alnerel.Declarations.BrowseDialogTypeStruct.FileOpen
         mit.ExclusiveToAll = True
-        mit.InputControlType = alnerel.Declarations.InputControlTypeStruct.TextBox
+        mit.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
         mit.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mit.SyntaxPosition = s
         ReDim Preserve bck.Item(l)

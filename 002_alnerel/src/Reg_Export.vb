@@ -33,7 +33,7 @@ Module Reg_Export
         ' Root key uses 63 and subkey uses 64, the same as in Reg_Query. Keep the two files
         ' matching.
         Item.SharedValuesGroupIndex = 63
-        Item.InputControlType = InputControlType.COMBO_BOX
+        Item.InputControlType = InputControlTypeEnum.ComboBox
         Item.IsRequired = True
         Item.AutoQuote = True
         '-
@@ -60,7 +60,7 @@ Module Reg_Export
         Item.DependencyPolicies = "{0003-000001}^1~2"
         Item.QuotingGroup = 1
         Item.SharedValuesGroupIndex = 64
-        Item.InputControlType = InputControlType.TEXT_BOX
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
@@ -77,7 +77,7 @@ Module Reg_Export
         Index += 1 : Syntax += 1
         Item.Index = Index
         Item.DisplayName = "file Name"
-        Item.InputControlType = InputControlType.TEXT_BOX
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.BrowseDialogType = BrowseDialogTypeStruct.FileSave
         Item.IsRequired = True
         Item.AutoQuote = True
@@ -93,7 +93,7 @@ Module Reg_Export
         Item.Index = Index
         Item.DisplayName = "overwrite existing file without prompting"
         Item.Switch = "/y"
-        Item.InputControlType = InputControlType.CHECK_BOX
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Syntax
         '-

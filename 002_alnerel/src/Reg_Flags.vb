@@ -30,7 +30,7 @@ Module Reg_Flags
         Item.GUID = "0003-000001"
         Item.ForceTextValueColorToSwitchColor = True
         Item.QuotingGroup = 1
-        Item.InputControlType = InputControlType.COMBO_BOX
+        Item.InputControlType = InputControlTypeEnum.ComboBox
         Item.IsRequired = True
         Item.AutoQuote = True
         '-
@@ -51,7 +51,7 @@ Module Reg_Flags
         Item.Switch = "\"
         Item.DependencyPolicies = "{0003-000001}^1~2"
         Item.QuotingGroup = 1
-        Item.InputControlType = InputControlType.TEXT_BOX
+        Item.InputControlType = InputControlTypeEnum.TextBox
         ' Unlike the subkey entries in Reg_Export and Reg_Query, this one is not marked
         ' IsRequired.
         Item.AutoQuote = True
@@ -72,7 +72,7 @@ Module Reg_Flags
         ' three policies.
         Item.GUID = "0003-000002"
         Item.ForceTextValueColorToSwitchColor = True
-        Item.InputControlType = InputControlType.COMBO_BOX
+        Item.InputControlType = InputControlTypeEnum.ComboBox
         Item.AutoQuote = True
         '-
         IncrementComboIndex(True, True)
@@ -94,7 +94,7 @@ Module Reg_Flags
         ' All three flag switches carry this same policy string, tied to the "set" value of the
         ' set / query choice.
         Item.DependencyPolicies = "set{0003-000002}^1~2"
-        Item.InputControlType = InputControlType.CHECK_BOX
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Syntax
         '-
@@ -107,7 +107,7 @@ Module Reg_Flags
         Item.DisplayName = "dont silent fail"
         Item.Switch = "dont_silent_fail"
         Item.DependencyPolicies = "set{0003-000002}^1~2"
-        Item.InputControlType = InputControlType.CHECK_BOX
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Syntax
         '-
@@ -120,7 +120,7 @@ Module Reg_Flags
         Item.DisplayName = "recurse flag"
         Item.Switch = "recurse_flag"
         Item.DependencyPolicies = "set{0003-000002}^1~2"
-        Item.InputControlType = InputControlType.CHECK_BOX
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Syntax
         '-

@@ -25,7 +25,7 @@ Module Reg_Import
         Index += 1 : Syntax += 1
         Item.Index = Index
         Item.DisplayName = "file Name"
-        Item.InputControlType = InputControlType.TEXT_BOX
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         Item.IsRequired = True
         Item.AutoQuote = True

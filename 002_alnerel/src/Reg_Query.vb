@@ -36,7 +36,7 @@ Module Reg_Query
         Item.SharedValuesGroupIndex = 62
         Item.QuotingGroup = 1
         Item.TextValueAppendage = "\"
-        Item.InputControlType = InputControlType.TEXT_BOX
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AppendToNextText = True
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
@@ -55,7 +55,7 @@ Module Reg_Query
         Item.ForceTextValueColorToSwitchColor = True
         Item.QuotingGroup = 1
         Item.SharedValuesGroupIndex = 63
-        Item.InputControlType = InputControlType.COMBO_BOX
+        Item.InputControlType = InputControlTypeEnum.ComboBox
         Item.IsRequired = True
         Item.AutoQuote = True
         '-
@@ -81,7 +81,7 @@ Module Reg_Query
         Item.DependencyPolicies = "{0003-000001}^1~2"
         Item.QuotingGroup = 1
         Item.SharedValuesGroupIndex = 64
-        Item.InputControlType = InputControlType.TEXT_BOX
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.IsRequired = True
         Item.AutoQuote = True
         Item.ConcatenateTextValueToPrevText = True
@@ -100,7 +100,7 @@ Module Reg_Query
         ' combo value "/v" below, so renaming that value must be mirrored there.
         Item.GUID = "0003-000002"
         Item.ForceTextValueColorToSwitchColor = True
-        Item.InputControlType = InputControlType.COMBO_BOX
+        Item.InputControlType = InputControlTypeEnum.ComboBox
         Item.AutoQuote = True
         '-
         IncrementComboIndex(True, True)
@@ -120,7 +120,7 @@ Module Reg_Query
         ' This policy names two entries: the query-for-value choice (0003-000002) and the search
         ' pattern (0003-000003). Both GUIDs must match those entries.
         Item.DependencyPolicies = "/v{0003-000002}^14~2,{0003-000003}^4~3"
-        Item.InputControlType = InputControlType.TEXT_BOX
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Syntax
@@ -133,7 +133,7 @@ Module Reg_Query
         Item.Index = Index
         Item.DisplayName = "Query all subkeys and values recursively"
         Item.Switch = "/s"
-        Item.InputControlType = InputControlType.CHECK_BOX
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Syntax
         '-
@@ -147,7 +147,7 @@ Module Reg_Query
         Item.Switch = "/f"
         ' Value Name and the /k, /d, /c and /e entries all refer to this GUID.
         Item.GUID = "0003-000003"
-        Item.InputControlType = InputControlType.TEXT_BOX
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Syntax
@@ -164,7 +164,7 @@ Module Reg_Query
         ' /k and /d name each other in ExclusiveList. Changing either switch string requires
         ' updating the other entry's list.
         Item.ExclusiveList = "/d-"
-        Item.InputControlType = InputControlType.CHECK_BOX
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Syntax
         '-
@@ -178,7 +178,7 @@ Module Reg_Query
         Item.Switch = "/d"
         Item.DependencyPolicies = "{0003-000003}^1~2"
         Item.ExclusiveList = "/k-"
-        Item.InputControlType = InputControlType.CHECK_BOX
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Syntax
         '-
@@ -191,7 +191,7 @@ Module Reg_Query
         Item.DisplayName = "search is case sensitive"
         Item.Switch = "/c"
         Item.DependencyPolicies = "{0003-000003}^1~2"
-        Item.InputControlType = InputControlType.CHECK_BOX
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Syntax
         '-
@@ -204,7 +204,7 @@ Module Reg_Query
         Item.DisplayName = "return only exact matches"
         Item.Switch = "/e"
         Item.DependencyPolicies = "{0003-000003}^1~2"
-        Item.InputControlType = InputControlType.CHECK_BOX
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Syntax
         '-
@@ -219,7 +219,7 @@ Module Reg_Query
         ' this entry's switch with the reg_multi_sz value. Renaming either must be mirrored there.
         Item.GUID = "0003-000004"
         Item.Switch = "/t"
-        Item.InputControlType = InputControlType.COMBO_BOX
+        Item.InputControlType = InputControlTypeEnum.ComboBox
         '-
         IncrementComboIndex(True, True)
         ' Reordering these lines changes each entry's combo index.
@@ -242,7 +242,7 @@ Module Reg_Query
         Item.Index = Index
         Item.DisplayName = "Verbose"
         Item.Switch = "/z"
-        Item.InputControlType = InputControlType.CHECK_BOX
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Syntax
         '-
@@ -255,7 +255,7 @@ Module Reg_Query
         Item.DisplayName = "REG_MULTI_SZ separator character"
         Item.Switch = "/se"
         Item.DependencyPolicies = "/t reg_multi_sz{0003-000004}^1~2"
-        Item.InputControlType = InputControlType.TEXT_BOX
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Syntax

@@ -27,7 +27,7 @@ Module Reg_Restore
         TempMyCommandItem.QuotingGroup = 1
         ' The save list gives the same group numbers, 63 and 64, to its root key and subkey items.
         TempMyCommandItem.SharedValuesGroupIndex = 63
-        TempMyCommandItem.InputControlType = enuInputControlType.Combobox
+        TempMyCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         TempMyCommandItem.IsRequired = True
         TempMyCommandItem.AutoQuote = True
         ' This call runs once, with its result discarded, before the entries. The following calls
@@ -54,7 +54,7 @@ Module Reg_Restore
         TempMyCommandItem.DependencyPolicies = "{0003-000001}^1~2"
         TempMyCommandItem.QuotingGroup = 1
         TempMyCommandItem.SharedValuesGroupIndex = 64
-        TempMyCommandItem.InputControlType = enuInputControlType.Textbox
+        TempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         TempMyCommandItem.IsRequired = True
         TempMyCommandItem.AutoQuote = True
         TempMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -73,7 +73,7 @@ Module Reg_Restore
         CurrentSyntaxPosition_ += 1
         TempMyCommandItem.Index = CurrentIndex_
         TempMyCommandItem.DisplayName = "file Name"
-        TempMyCommandItem.InputControlType = enuInputControlType.Textbox
+        TempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ' FileOpen, because the hive file is read here. The save list uses FileSave for the same
         ' field.
         TempMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen

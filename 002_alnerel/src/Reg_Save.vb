@@ -30,7 +30,7 @@ Module Reg_Save
         TempMyCommandItem.SharedValuesGroupIndex = 62
         TempMyCommandItem.QuotingGroup = 1
         TempMyCommandItem.TextValueAppendage = "\"
-        TempMyCommandItem.InputControlType = enuInputControlType.Textbox
+        TempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         TempMyCommandItem.AppendToNextText = True
         TempMyCommandItem.AutoQuote = True
         TempMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -51,7 +51,7 @@ Module Reg_Save
         TempMyCommandItem.ForceTextValueColorToSwitchColor = True
         TempMyCommandItem.QuotingGroup = 1
         TempMyCommandItem.SharedValuesGroupIndex = 63
-        TempMyCommandItem.InputControlType = enuInputControlType.Combobox
+        TempMyCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         TempMyCommandItem.IsRequired = True
         TempMyCommandItem.AutoQuote = True
         ' As in the restore list, this call comes before the entries, and the order of the
@@ -77,7 +77,7 @@ Module Reg_Save
         TempMyCommandItem.DependencyPolicies = "{0003-000001}^1~2"
         TempMyCommandItem.QuotingGroup = 1
         TempMyCommandItem.SharedValuesGroupIndex = 64
-        TempMyCommandItem.InputControlType = enuInputControlType.Textbox
+        TempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         TempMyCommandItem.IsRequired = True
         TempMyCommandItem.AutoQuote = True
         TempMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -93,7 +93,7 @@ Module Reg_Save
         CurrentSyntaxPosition_ += 1
         TempMyCommandItem.Index = CurrentIndex_
         TempMyCommandItem.DisplayName = "file Name"
-        TempMyCommandItem.InputControlType = enuInputControlType.Textbox
+        TempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ' FileSave, because this operation writes the hive file. The restore list opens the same
         ' kind of file with FileOpen.
         TempMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
@@ -113,7 +113,7 @@ Module Reg_Save
         TempMyCommandItem.DisplayName = "overwrite existing file without prompting"
         ' With /y checked, an existing file at the chosen path is replaced without a prompt.
         TempMyCommandItem.Switch = "/y"
-        TempMyCommandItem.InputControlType = enuInputControlType.Checkbox
+        TempMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         TempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempMyCommandItem.SyntaxPosition = CurrentSyntaxPosition_
         ReDim Preserve TempMyCommandItemCollection.Item(CurrentIndex_)

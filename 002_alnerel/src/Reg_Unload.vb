@@ -23,7 +23,7 @@ Module Reg_Unload
         TempMyCommandItem.GUID = "0003-000001"
         TempMyCommandItem.ForceTextValueColorToSwitchColor = True
         TempMyCommandItem.QuotingGroup = 1
-        TempMyCommandItem.InputControlType = enuInputControlType.Combobox
+        TempMyCommandItem.InputControlType = InputControlTypeEnum.ComboBox
         TempMyCommandItem.IsRequired = True
         TempMyCommandItem.AutoQuote = True
         ' Only HKLM and HKU are offered here, and the order of the lines below sets their indices.
@@ -46,7 +46,7 @@ Module Reg_Unload
         ' key with "\" and no spaces.
         TempMyCommandItem.DependencyPolicies = "{0003-000001}^1~2"
         TempMyCommandItem.QuotingGroup = 1
-        TempMyCommandItem.InputControlType = enuInputControlType.Textbox
+        TempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         TempMyCommandItem.IsRequired = True
         TempMyCommandItem.AutoQuote = True
         TempMyCommandItem.ConcatenateTextValueToPrevText = True

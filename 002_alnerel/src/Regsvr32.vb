@@ -27,7 +27,7 @@ Module Regsvr32
         TempMyCommandItem.Index = CurrentIndex_
         TempMyCommandItem.DisplayName = "unregister server"
         TempMyCommandItem.Switch = "/u"
-        TempMyCommandItem.InputControlType = enuInputControlType.Checkbox
+        TempMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         TempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempMyCommandItem.SyntaxPosition = CurrentSyntaxPosition_
         ' ReDim Preserve grows the array by one slot per item, so Index always equals the slot the
@@ -42,7 +42,7 @@ Module Regsvr32
         TempMyCommandItem.Index = CurrentIndex_
         TempMyCommandItem.DisplayName = "do not show message boxes"
         TempMyCommandItem.Switch = "/s"
-        TempMyCommandItem.InputControlType = enuInputControlType.Checkbox
+        TempMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         TempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempMyCommandItem.SyntaxPosition = CurrentSyntaxPosition_
         ReDim Preserve TempMyCommandItemCollection.Item(CurrentIndex_)
@@ -55,7 +55,7 @@ Module Regsvr32
         TempMyCommandItem.Index = CurrentIndex_
         TempMyCommandItem.DisplayName = "do not call DLL register server"
         TempMyCommandItem.Switch = "/n"
-        TempMyCommandItem.InputControlType = enuInputControlType.Checkbox
+        TempMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         TempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempMyCommandItem.SyntaxPosition = CurrentSyntaxPosition_
         ReDim Preserve TempMyCommandItemCollection.Item(CurrentIndex_)
@@ -73,7 +73,7 @@ Module Regsvr32
         ' This policy string names the "/n" item by its switch text, so changing that switch means
         ' changing it here too.
         TempMyCommandItem.DependencyPolicies = "/n^3~4"
-        TempMyCommandItem.InputControlType = enuInputControlType.CheckboxWithTextbox
+        TempMyCommandItem.InputControlType = InputControlTypeEnum.TextAndCheckBox
         TempMyCommandItem.AutoQuote = True
         TempMyCommandItem.ConcatenateTextValueToPrevText = True
         TempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -87,7 +87,7 @@ Module Regsvr32
         CurrentSyntaxPosition_ += 1
         TempMyCommandItem.Index = CurrentIndex_
         TempMyCommandItem.DisplayName = "DLL name"
-        TempMyCommandItem.InputControlType = enuInputControlType.Textbox
+        TempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         TempMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         TempMyCommandItem.IsRequired = True
         TempMyCommandItem.AutoQuote = True

@@ -40,7 +40,7 @@ Module Risetup
                 .Index = mySyntaxElementIndex
                 .DisplayName = "add new image"
                 .Switch = "/add"
-                .InputControlType = InputControlTypes.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = currentSyntaxPosition
             End With
@@ -54,7 +54,7 @@ Module Risetup
                 .Index = mySyntaxElementIndex
                 .DisplayName = "check server"
                 .Switch = "/check"
-                .InputControlType = InputControlTypes.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = currentSyntaxPosition
             End With
@@ -71,7 +71,7 @@ Module Risetup
                 ' value. The file name is only auto-quoted.
                 .Switch = "/auto"
                 .FileFilterString = "Information files(*.inf)|*.inf"
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -38,7 +38,7 @@ Module Route
             ' Items 0, 2 and 4 to 8 name -p here. That string must match the switch of the
             ' Persistent item.
             .DependentExclusionList = "-p"
-            .InputControlType = InputControlTypes.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 2
         End With
@@ -49,7 +49,7 @@ Module Route
             .Index = 1
             .DisplayName = "Persistent"
             .Switch = "-p"
-            .InputControlType = InputControlTypes.CheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             ' "Add" is the display name of a Command combo entry, not a switch, so renaming that
             ' entry breaks this link.
             .DependencyPolicies = "Add^14~24"
@@ -63,7 +63,7 @@ Module Route
             .Index = 2
             .DisplayName = "force IP version"
             .DependentExclusionList = "-p"
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ForceTextValueColorToSwitchColor = True
 
             ' The call with (True, True) comes before any entry is added. Each SetComboBoxData
@@ -82,7 +82,7 @@ Module Route
         With MyCommandItem3
             .DisplayName = "Command"
             .Index = 3
-            .InputControlType = InputControlTypes.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .IsRequired = True
             .SyntaxPosition = 5
@@ -115,7 +115,7 @@ Module Route
             ' text in the line.
             .DisplayName = "Destination"
             .DependentExclusionList = "-p"
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 6
         End With
@@ -127,7 +127,7 @@ Module Route
             .DisplayName = "Destination Mask"
             .Switch = "mask"
             .DependentExclusionList = "-p"
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 7
         End With
@@ -138,7 +138,7 @@ Module Route
             .Index = 6
             .DisplayName = "Gateway"
             .DependentExclusionList = "-p"
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 8
         End With
@@ -150,7 +150,7 @@ Module Route
             .DisplayName = "Interface Number"
             .Switch = "if"
             .DependentExclusionList = "-p"
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 9
         End With
@@ -162,7 +162,7 @@ Module Route
             .DisplayName = "Route Metric"
             .Switch = "metric"
             .DependentExclusionList = "-p"
-            .InputControlType = InputControlTypes.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 10
         End With

@@ -17,7 +17,7 @@ Module RunAs
         item.Index = 0
         item.DisplayName = "User"
         item.Switch = "/user:"
-        item.InputControlType = dilibControlTypes.MyTextBox
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.BrowseDialogType = BrowseDialogTypeStruct.Users
 
         item.AutoQuote = True
@@ -34,7 +34,7 @@ Module RunAs
         item = Nothing
         item.Index = 1
         item.DisplayName = "Program"
-        item.InputControlType = dilibControlTypes.MyTextBox
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         item.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         item.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -45,7 +45,7 @@ Module RunAs
         item1.Index = 2
         item1.DisplayName = "Load User Profile"
         item1.ForceTextValueColorToSwitchColor = True
-        item1.InputControlType = dilibControlTypes.MyComboBox
+        item1.InputControlType = InputControlTypeEnum.ComboBox
         ' This entry has no Switch of its own; each choice supplies one. The bound 1 gives two
         ' slots, matching Count 2.
         item1.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
@@ -62,7 +62,7 @@ Module RunAs
         item2.Index = 3
         item2.DisplayName = "Use Current Environment"
         item2.Switch = "/env"
-        item2.InputControlType = dilibControlTypes.MyCheckBox
+        item2.InputControlType = InputControlTypeEnum.CheckBox
         item2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item2.SyntaxPosition = 3
         itemCollection.Item(item2.Index) = item2
@@ -73,7 +73,7 @@ Module RunAs
         item4.Switch = "/netonly"
         ' /netonly and /savecred name each other with a trailing "-". Change both together.
         item4.ExclusiveList = "/savecred-"
-        item4.InputControlType = dilibControlTypes.MyCheckBox
+        item4.InputControlType = InputControlTypeEnum.CheckBox
         item4.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item4.SyntaxPosition = 4
         itemCollection.Item(item4.Index) = item4
@@ -85,7 +85,7 @@ Module RunAs
         item3.DisplayName = "Save Credentials"
         item3.Switch = "/savecred"
         item3.ExclusiveList = "/netonly-"
-        item3.InputControlType = dilibControlTypes.MyCheckBox
+        item3.InputControlType = InputControlTypeEnum.CheckBox
         item3.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item3.SyntaxPosition = 5
         itemCollection.Item(item3.Index) = item3
@@ -94,7 +94,7 @@ Module RunAs
         item5.Index = 6
         item5.DisplayName = "Smart Card"
         item5.Switch = "/smartcard"
-        item5.InputControlType = dilibControlTypes.MyCheckBox
+        item5.InputControlType = InputControlTypeEnum.CheckBox
         item5.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item5.SyntaxPosition = 6
         itemCollection.Item(item5.Index) = item5

@@ -26,7 +26,7 @@ Public Function InitializeSDCheckData() As MyCommandItemCollection
             ' and 4, ahead of every switch.
             .DisplayName = "Server Name"
             .IsRequired = True
-            .InputControlType = InputControlTypeConstants.TextEditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = ItemOrdinal
             ReDim Preserve this.Item(ItemNumber)
@@ -38,7 +38,7 @@ Public Function InitializeSDCheckData() As MyCommandItemCollection
             .Index = ItemNumber
             .DisplayName = "Object Name"
             .IsRequired = True
-            .InputControlType = InputControlTypeConstants.TextEditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = ItemOrdinal
             ReDim Preserve this.Item(ItemNumber)
@@ -53,7 +53,7 @@ Public Function InitializeSDCheckData() As MyCommandItemCollection
             ' The two dump options name each other in ExclusiveList, so choosing one rules out the
             ' other. Renaming either switch means updating both lists.
             .ExclusiveList = "-dumpall-"
-            .InputControlType = InputControlTypeConstants.RadioCheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = ItemOrdinal
             ReDim Preserve this.Item(ItemNumber)
@@ -66,7 +66,7 @@ Public Function InitializeSDCheckData() As MyCommandItemCollection
             .DisplayName = "Dump All Security Descriptors"
             .Switch = "-dumpall"
             .ExclusiveList = "-dumpsd-"
-            .InputControlType = InputControlTypeConstants.RadioCheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = ItemOrdinal
             ReDim Preserve this.Item(ItemNumber)
@@ -79,7 +79,7 @@ Public Function InitializeSDCheckData() As MyCommandItemCollection
             .Index = ItemNumber
             .DisplayName = "Debug(Verbose)"
             .Switch = "-debug"
-            .InputControlType = InputControlTypeConstants.RadioCheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = ItemOrdinal
             ReDim Preserve this.Item(ItemNumber)
@@ -92,7 +92,7 @@ Public Function InitializeSDCheckData() As MyCommandItemCollection
             .Index = ItemNumber
             .DisplayName = "Domain Name"
             .Switch = "-domain:"
-            .InputControlType = InputControlTypeConstants.TextEditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             ' Domain, user and password share colour group 2, setting the credential options apart
             ' from the group 1 items above.
@@ -109,7 +109,7 @@ Public Function InitializeSDCheckData() As MyCommandItemCollection
             .DisplayName = "User Name"
             .Switch = "-user:"
             .BrowseDialogType = BrowseDialogTypeStruct.Users
-            .InputControlType = InputControlTypeConstants.TextEditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = ItemOrdinal
@@ -127,7 +127,7 @@ Public Function InitializeSDCheckData() As MyCommandItemCollection
             ' must be made here too. The rest of the string is kept exactly as written.
             .DependencyPolicies = "-user:^14~24"
             .IsPassword = True
-            .InputControlType = InputControlTypeConstants.TextEditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = ItemOrdinal

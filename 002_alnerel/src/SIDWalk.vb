@@ -23,7 +23,7 @@ Public Function InitializeSIDWalkData() As MyCommandItemCollection
             .DisplayName = "Profile File(s)"
             .IsRequired = True
             .AutoQuote = True
-            .InputControlType = InputControlTypeConstants.TextEditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = ItemOrdinal
@@ -40,7 +40,7 @@ Public Function InitializeSIDWalkData() As MyCommandItemCollection
             .Index = ItemNumber
             .DisplayName = "Test/Dry Run"
             .Switch = "/t"
-            .InputControlType = InputControlTypeConstants.RadioCheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = ItemOrdinal
             ReDim Preserve this.Item(ItemNumber)
@@ -57,7 +57,7 @@ Public Function InitializeSIDWalkData() As MyCommandItemCollection
             .AutoQuote = True
             ' Only /f uses SingleValuePlusCheckBox, pairing the switch with a folder picked
             ' through the Folder browse dialog.
-            .InputControlType = InputControlTypeConstants.SingleValuePlusCheckBox
+            .InputControlType = InputControlTypeEnum.TextAndCheckBox
             .BrowseDialogType = BrowseDialogTypeStruct.Folder
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = ItemOrdinal
@@ -75,7 +75,7 @@ Public Function InitializeSIDWalkData() As MyCommandItemCollection
             .Index = ItemNumber
             .DisplayName = "Scan Registry"
             .Switch = "/r"
-            .InputControlType = InputControlTypeConstants.RadioCheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = ItemOrdinal
             ReDim Preserve this.Item(ItemNumber)
@@ -89,7 +89,7 @@ Public Function InitializeSIDWalkData() As MyCommandItemCollection
             .Index = ItemNumber
             .DisplayName = "Scan File Shares"
             .Switch = "/s"
-            .InputControlType = InputControlTypeConstants.RadioCheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = ItemOrdinal
             ReDim Preserve this.Item(ItemNumber)
@@ -103,7 +103,7 @@ Public Function InitializeSIDWalkData() As MyCommandItemCollection
             .Index = ItemNumber
             .DisplayName = "Scan Printer Shares"
             .Switch = "/p"
-            .InputControlType = InputControlTypeConstants.RadioCheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = ItemOrdinal
             ReDim Preserve this.Item(ItemNumber)
@@ -117,7 +117,7 @@ Public Function InitializeSIDWalkData() As MyCommandItemCollection
             .Index = ItemNumber
             .DisplayName = "Scan Local Groups"
             .Switch = "/g"
-            .InputControlType = InputControlTypeConstants.RadioCheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = ItemOrdinal
             ReDim Preserve this.Item(ItemNumber)
@@ -132,7 +132,7 @@ Public Function InitializeSIDWalkData() As MyCommandItemCollection
             .DisplayName = "Generate Converter Log File "
             .Switch = "/l"
             .AutoQuote = True
-            .InputControlType = InputControlTypeConstants.TextEditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' The log path uses a save dialog because the file is written, unlike the FileOpen
             ' profile input at the top.
             .BrowseDialogType = BrowseDialogTypeStruct.FileSave

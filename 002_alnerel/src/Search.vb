@@ -18,7 +18,7 @@ Public Function InitializeSearchData() As MyCommandItemCollection
             .Index = 0
             .DisplayName = "ADs Path"
             .IsRequired = True
-            .InputControlType = InputControlTypeConstants.TextEditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Positions here run from 2, with SyntaxPosition equal to Index + 2. That is one lower
@@ -33,7 +33,7 @@ Public Function InitializeSearchData() As MyCommandItemCollection
             .Index = 1
             .DisplayName = "Criteria"
             .Switch = "/C:"
-            .InputControlType = InputControlTypeConstants.TextEditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 3
@@ -46,7 +46,7 @@ Public Function InitializeSearchData() As MyCommandItemCollection
             .Index = 2
             .DisplayName = "Scope"
             .Switch = "/S:"
-            .InputControlType = InputControlTypeConstants.TextComboBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Bound 2 holds three choices, and Count must stay equal to the number of entries
             ' filled in below.
             ReDim .ComboBoxItems.Item(2)
@@ -69,7 +69,7 @@ Public Function InitializeSearchData() As MyCommandItemCollection
             .Index = 3
             .DisplayName = "Properties"
             .Switch = "/P:"
-            .InputControlType = InputControlTypeConstants.TextEditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 5
@@ -82,7 +82,7 @@ Public Function InitializeSearchData() As MyCommandItemCollection
             .DisplayName = "Output File"
             .Switch = "/O:"
             .BrowseDialogType = BrowseDialogTypeStruct.FileSave
-            .InputControlType = InputControlTypeConstants.TextEditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -96,7 +96,7 @@ Public Function InitializeSearchData() As MyCommandItemCollection
             .DisplayName = "User Name"
             .Switch = "/U:"
             .BrowseDialogType = BrowseDialogTypeStruct.Users
-            .InputControlType = InputControlTypeConstants.TextEditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 7
@@ -109,7 +109,7 @@ Public Function InitializeSearchData() As MyCommandItemCollection
             .DisplayName = "Password"
             .Switch = "/W:"
             .IsPassword = True
-            .InputControlType = InputControlTypeConstants.TextEditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 8
@@ -121,7 +121,7 @@ Public Function InitializeSearchData() As MyCommandItemCollection
             .Index = 7
             .DisplayName = "Quiet Mode"
             .Switch = "/Q"
-            .InputControlType = InputControlTypeConstants.RadioCheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 9
         End With

@@ -18,7 +18,7 @@ Module SecEdit_Analyze
         ' /db, /cfg and /overwrite carry the same switches and positions (3, 4, 5) in the
         ' configure list. Keep both lists in step.
         item.Switch = "/db"
-        item.InputControlType = dilibControlTypes.MyTextBox
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         item.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         item.IsRequired = True
@@ -33,7 +33,7 @@ Module SecEdit_Analyze
         item1.DisplayName = "Security Template File Name"
         item1.Switch = "/cfg"
         item1.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        item1.InputControlType = dilibControlTypes.MyTextBox
+        item1.InputControlType = InputControlTypeEnum.TextBox
         item1.AutoQuote = True
         item1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item1.SyntaxPosition = 4
@@ -44,7 +44,7 @@ Module SecEdit_Analyze
         item5.Index = 2
         item5.DisplayName = "Overwrite"
         item5.Switch = "/overwrite"
-        item5.InputControlType = dilibControlTypes.MyCheckBox
+        item5.InputControlType = InputControlTypeEnum.CheckBox
         ' Colour groups split the list: 1 for database and template, 2 for overwrite, 3 for log
         ' and quiet.
         item5.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -56,7 +56,7 @@ Module SecEdit_Analyze
         item2.DisplayName = "Log File Name"
         item2.Switch = "/log"
         item2.BrowseDialogType = BrowseDialogTypeStruct.FileSave
-        item2.InputControlType = dilibControlTypes.MyTextBox
+        item2.InputControlType = InputControlTypeEnum.TextBox
         item2.AutoQuote = True
         item2.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item2.SyntaxPosition = 6
@@ -66,7 +66,7 @@ Module SecEdit_Analyze
         item3.Index = 4
         item3.DisplayName = "Quiet Mode"
         item3.Switch = "/quiet"
-        item3.InputControlType = dilibControlTypes.MyCheckBox
+        item3.InputControlType = InputControlTypeEnum.CheckBox
         item3.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item3.SyntaxPosition = 7
         itemCollection.Item(item3.Index) = item3

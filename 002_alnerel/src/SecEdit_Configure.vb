@@ -17,7 +17,7 @@ Module SecEdit_Configure
         item.Index = 0
         item.DisplayName = "DB File Name"
         item.Switch = "/db"
-        item.InputControlType = dilibControlTypes.MyTextBox
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         item.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         item.IsRequired = True
@@ -30,7 +30,7 @@ Module SecEdit_Configure
         item1.DisplayName = "Security Template File Name"
         item1.Switch = "/cfg"
         item1.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        item1.InputControlType = dilibControlTypes.MyTextBox
+        item1.InputControlType = InputControlTypeEnum.TextBox
         item1.AutoQuote = True
         item1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item1.SyntaxPosition = 4
@@ -41,7 +41,7 @@ Module SecEdit_Configure
         item5.Index = 2
         item5.DisplayName = "Overwrite"
         item5.Switch = "/overwrite"
-        item5.InputControlType = dilibControlTypes.MyCheckBox
+        item5.InputControlType = InputControlTypeEnum.CheckBox
         item5.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         item5.SyntaxPosition = 5
         itemCollection1.Item(item5.Index) = item5
@@ -52,7 +52,7 @@ Module SecEdit_Configure
         ' Unlike the file-name entries around it, this entry sets neither AutoQuote nor a browse
         ' dialog.
         item4.Switch = "/areas"
-        item4.InputControlType = dilibControlTypes.MyTextBox
+        item4.InputControlType = InputControlTypeEnum.TextBox
         ' Shares colour group 2 with /overwrite; log and quiet use group 3, and database and
         ' template use group 1.
         item4.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -64,7 +64,7 @@ Module SecEdit_Configure
         item2.DisplayName = "Log File Name"
         item2.Switch = "/log"
         item2.BrowseDialogType = BrowseDialogTypeStruct.FileSave
-        item2.InputControlType = dilibControlTypes.MyTextBox
+        item2.InputControlType = InputControlTypeEnum.TextBox
         item2.AutoQuote = True
         item2.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item2.SyntaxPosition = 7
@@ -74,7 +74,7 @@ Module SecEdit_Configure
         item3.Index = 5
         item3.DisplayName = "Quiet Mode"
         item3.Switch = "/quiet"
-        item3.InputControlType = dilibControlTypes.MyCheckBox
+        item3.InputControlType = InputControlTypeEnum.CheckBox
         item3.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         item3.SyntaxPosition = 8
         itemCollection1.Item(item3.Index) = item3

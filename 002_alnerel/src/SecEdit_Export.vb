@@ -18,7 +18,7 @@ Module SecEdit_Export
         newItem.Index = 0
         newItem.DisplayName = "DB File Name"
         newItem.Switch = "/db"
-        newItem.InputControlType = eComControlType.TextBox
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
         newItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -29,7 +29,7 @@ Module SecEdit_Export
         newItem2.Index = 1
         newItem2.DisplayName = "Merged Policy"
         newItem2.Switch = "/mergedpolicy"
-        newItem2.InputControlType = eComControlType.CheckBox
+        newItem2.InputControlType = InputControlTypeEnum.CheckBox
         newItem2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         newItem2.SyntaxPosition = 4
         Result.Item(1) = newItem2
@@ -38,7 +38,7 @@ Module SecEdit_Export
         newItem3.DisplayName = "Security Template File Name"
         newItem3.Switch = "/cfg"
         newItem3.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        newItem3.InputControlType = eComControlType.TextBox
+        newItem3.InputControlType = InputControlTypeEnum.TextBox
         newItem3.AutoQuote = True
         ' Only the template file is required for export; the database file is left optional.
         newItem3.IsRequired = True
@@ -49,7 +49,7 @@ Module SecEdit_Export
         newItem4.Index = 3
         newItem4.DisplayName = "Security Areas To Apply"
         newItem4.Switch = "/areas"
-        newItem4.InputControlType = eComControlType.TextBox
+        newItem4.InputControlType = InputControlTypeEnum.TextBox
         newItem4.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         newItem4.SyntaxPosition = 6
         Result.Item(3) = newItem4
@@ -58,7 +58,7 @@ Module SecEdit_Export
         newItem5.DisplayName = "Log File Name"
         newItem5.Switch = "/log"
         newItem5.BrowseDialogType = BrowseDialogTypeStruct.FileSave
-        newItem5.InputControlType = eComControlType.TextBox
+        newItem5.InputControlType = InputControlTypeEnum.TextBox
         newItem5.AutoQuote = True
         newItem5.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         newItem5.SyntaxPosition = 7

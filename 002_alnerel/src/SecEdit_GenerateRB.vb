@@ -16,7 +16,7 @@ Module SecEdit_GenerateRB
         newItem.Index = 0
         newItem.DisplayName = "DB File Name"
         newItem.Switch = "/db"
-        newItem.InputControlType = eComControlType.TextBox
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
         newItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         newItem.IsRequired = True
@@ -30,7 +30,7 @@ Module SecEdit_GenerateRB
         newItem3.DisplayName = "Security Template File Name"
         newItem3.Switch = "/cfg"
         newItem3.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        newItem3.InputControlType = eComControlType.TextBox
+        newItem3.InputControlType = InputControlTypeEnum.TextBox
         newItem3.AutoQuote = True
         newItem3.IsRequired = True
         newItem3.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -42,7 +42,7 @@ Module SecEdit_GenerateRB
         newItem6.Switch = "/rbk"
         newItem6.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         newItem6.IsRequired = True
-        newItem6.InputControlType = eComControlType.TextBox
+        newItem6.InputControlType = InputControlTypeEnum.TextBox
         newItem6.AutoQuote = True
         newItem6.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         newItem6.SyntaxPosition = 5
@@ -56,7 +56,7 @@ Module SecEdit_GenerateRB
         ' The log uses a save dialog, while the database, template and rollback files use
         ' FileOpen.
         newItem5.BrowseDialogType = BrowseDialogTypeStruct.FileSave
-        newItem5.InputControlType = eComControlType.TextBox
+        newItem5.InputControlType = InputControlTypeEnum.TextBox
         newItem5.AutoQuote = True
         ' The group 3 colour sets the log and quiet options apart from the file inputs in groups 1
         ' and 2.
@@ -67,7 +67,7 @@ Module SecEdit_GenerateRB
         newItem4.Index = 4
         newItem4.DisplayName = "Quiet Mode"
         newItem4.Switch = "/quiet"
-        newItem4.InputControlType = eComControlType.CheckBox
+        newItem4.InputControlType = InputControlTypeEnum.CheckBox
         newItem4.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         newItem4.SyntaxPosition = 7
         Result.Item(4) = newItem4

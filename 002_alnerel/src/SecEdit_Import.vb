@@ -15,7 +15,7 @@ Module SecEdit_Import
         newItem.Index = 0
         newItem.DisplayName = "DB File Name"
         newItem.Switch = "/db"
-        newItem.InputControlType = eComControlType.TextBox
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
         newItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         ' Both the database and the template are required for import.
@@ -28,7 +28,7 @@ Module SecEdit_Import
         newItem2.DisplayName = "Security Template File Name"
         newItem2.Switch = "/cfg"
         newItem2.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        newItem2.InputControlType = eComControlType.TextBox
+        newItem2.InputControlType = InputControlTypeEnum.TextBox
         newItem2.AutoQuote = True
         newItem2.IsRequired = True
         newItem2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -40,7 +40,7 @@ Module SecEdit_Import
         newItem3.Switch = "/overwrite"
         ' Checkbox options set no AutoQuote or BrowseDialogType; only the text boxes holding file
         ' names do.
-        newItem3.InputControlType = eComControlType.CheckBox
+        newItem3.InputControlType = InputControlTypeEnum.CheckBox
         ' Colours group the options: 1 for the two files, 2 for overwrite and areas, and 3 for log
         ' and quiet.
         newItem3.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -50,7 +50,7 @@ Module SecEdit_Import
         newItem4.Index = 3
         newItem4.DisplayName = "Security Areas To Apply"
         newItem4.Switch = "/areas"
-        newItem4.InputControlType = eComControlType.TextBox
+        newItem4.InputControlType = InputControlTypeEnum.TextBox
         newItem4.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         newItem4.SyntaxPosition = 6
         Result.Item(3) = newItem4
@@ -59,7 +59,7 @@ Module SecEdit_Import
         newItem5.DisplayName = "Log File Name"
         newItem5.Switch = "/log"
         newItem5.BrowseDialogType = BrowseDialogTypeStruct.FileSave
-        newItem5.InputControlType = eComControlType.TextBox
+        newItem5.InputControlType = InputControlTypeEnum.TextBox
         newItem5.AutoQuote = True
         newItem5.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         newItem5.SyntaxPosition = 7
@@ -68,7 +68,7 @@ Module SecEdit_Import
         newItem6.Index = 5
         newItem6.DisplayName = "Quiet Mode"
         newItem6.Switch = "/quiet"
-        newItem6.InputControlType = eComControlType.CheckBox
+        newItem6.InputControlType = InputControlTypeEnum.CheckBox
         newItem6.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         newItem6.SyntaxPosition = 8
         Result.Item(5) = newItem6

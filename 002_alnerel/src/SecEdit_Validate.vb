@@ -13,7 +13,7 @@ Module SecEdit_Validate
         newItem.Index = 0
         ' No Switch is set here, unlike the template item of the other actions, which uses /cfg.
         newItem.DisplayName = "Security Template File Name"
-        newItem.InputControlType = eComControlType.TextBox
+        newItem.InputControlType = InputControlTypeEnum.TextBox
         newItem.AutoQuote = True
         newItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         newItem.IsRequired = True

@@ -26,7 +26,7 @@ Public Function InitializeSetSPNData() As MyCommandItemCollection
             ' -d, -l); -q and -x are not among them. Renaming an operation switch means updating
             ' this string.
             .DependencyPolicies = "-r^1~2,-s^1~2,-d^1~2,-l^1~2"
-            .InputControlType = InputControlTypeConstants.TextComboBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
             ' Each combo list starts with this call before its entries are added. The Operation
             ' list repeats it, so keep it first when adding another list.
@@ -52,7 +52,7 @@ Public Function InitializeSetSPNData() As MyCommandItemCollection
             ' This ties -p to the -s, -q and -x operations. The -f and -t items below carry the
             ' same string and must change with it.
             .DependencyPolicies = "-s^1~2,-q^1~2,-x^1~2"
-            .InputControlType = InputControlTypeConstants.RadioCheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = ItemOrdinal
             ReDim Preserve this.Item(ItemNumber)
@@ -67,7 +67,7 @@ Public Function InitializeSetSPNData() As MyCommandItemCollection
             .DisplayName = "Perform queries at forest level"
             .Switch = "-f"
             .DependencyPolicies = "-s^1~2,-q^1~2,-x^1~2"
-            .InputControlType = InputControlTypeConstants.RadioCheckBox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = ItemOrdinal
             ReDim Preserve this.Item(ItemNumber)
@@ -82,7 +82,7 @@ Public Function InitializeSetSPNData() As MyCommandItemCollection
             .DisplayName = "Perform query on this domain or forest"
             .Switch = "-t"
             .DependencyPolicies = "-s^1~2,-q^1~2,-x^1~2"
-            .InputControlType = InputControlTypeConstants.TextEditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = ItemOrdinal
@@ -98,7 +98,7 @@ Public Function InitializeSetSPNData() As MyCommandItemCollection
             ' These entries supply the switch names that the dependency strings above refer to, so
             ' their Switch texts are fixed by those strings.
             .DisplayName = "Operation"
-            .InputControlType = InputControlTypeConstants.TextComboBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
             IncrementComboIndex(True, True)
             SetComboBoxData(.ComboBoxItems, "Reset host service principal name", "-r", IncrementComboIndex(False, False))
@@ -120,7 +120,7 @@ Public Function InitializeSetSPNData() As MyCommandItemCollection
             ItemOrdinal += 1
             .Index = ItemNumber
             .DisplayName = "Account name"
-            .InputControlType = InputControlTypeConstants.TextEditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = ItemOrdinal

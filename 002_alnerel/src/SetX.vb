@@ -28,7 +28,7 @@ Module SetX
         ItemIndex += 1 : SyntaxPosition += 1 : TMCI.Index = ItemIndex
         TMCI.DisplayName = "remote system"
         TMCI.Switch = "/s"
-        TMCI.InputControlType = ControlType_TextBox
+        TMCI.InputControlType = InputControlTypeEnum.TextBox
         TMCI.AutoQuote = True
         TMCI.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         TMCI.SyntaxPosition = SyntaxPosition
@@ -40,7 +40,7 @@ Module SetX
         ItemIndex += 1 : SyntaxPosition += 1 : TMCI.Index = ItemIndex
         TMCI.DisplayName = "user name"
         TMCI.Switch = "/u"
-        TMCI.InputControlType = ControlType_TextBox
+        TMCI.InputControlType = InputControlTypeEnum.TextBox
         TMCI.BrowseDialogType = BrowseDialogTypeStruct.Users
         TMCI.AutoQuote = True
         TMCI.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -52,7 +52,7 @@ Module SetX
         TMCI.DisplayName = "password"
         TMCI.Switch = "/p"
         TMCI.DependencyPolicies = "/u^0~24"
-        TMCI.InputControlType = ControlType_TextBox
+        TMCI.InputControlType = InputControlTypeEnum.TextBox
         TMCI.IsPassword = True
         TMCI.AutoQuote = True
         TMCI.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -68,7 +68,7 @@ Module SetX
         ' other two.
         TMCI.DependencyPolicies = "/k^14~0,environment variable value^14~0"
         TMCI.ExclusiveList = "/k-environment variable value-"
-        TMCI.InputControlType = ControlType_TextBox
+        TMCI.InputControlType = InputControlTypeEnum.TextBox
         TMCI.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         TMCI.IsRequired = True
         TMCI.AutoQuote = True
@@ -84,7 +84,7 @@ Module SetX
         TMCI.DisplayName = "environment variable"
         TMCI.DependencyPolicies = "/x^14~0"
         TMCI.ExclusiveList = "/x-"
-        TMCI.InputControlType = ControlType_TextBox
+        TMCI.InputControlType = InputControlTypeEnum.TextBox
         TMCI.IsRequired = True
         TMCI.AutoQuote = True
         TMCI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -98,7 +98,7 @@ Module SetX
         TMCI.DisplayName = "environment variable value"
         TMCI.DependencyPolicies = "/k^14~0,/f^14~0"
         TMCI.ExclusiveList = "/k-/f-"
-        TMCI.InputControlType = ControlType_TextBox
+        TMCI.InputControlType = InputControlTypeEnum.TextBox
         TMCI.IsRequired = True
         TMCI.AutoQuote = True
         TMCI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -111,7 +111,7 @@ Module SetX
         TMCI.Switch = "/k"
         TMCI.DependencyPolicies = "/f^14~0,environment variable value^14~0"
         TMCI.ExclusiveList = "/f-environment variable value-"
-        TMCI.InputControlType = ControlType_TextBox
+        TMCI.InputControlType = InputControlTypeEnum.TextBox
         TMCI.IsRequired = True
         TMCI.AutoQuote = True
         TMCI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -125,7 +125,7 @@ Module SetX
         TMCI.DependencyPolicies = "/f+environment variable^14~24"
         ' /a and /r each list the other, so at most one kind of coordinates can be chosen.
         TMCI.ExclusiveList = "/r-"
-        TMCI.InputControlType = ControlType_TextBox
+        TMCI.InputControlType = InputControlTypeEnum.TextBox
         TMCI.AutoQuote = True
         TMCI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TMCI.SyntaxPosition = SyntaxPosition
@@ -137,7 +137,7 @@ Module SetX
         TMCI.Switch = "/r"
         TMCI.DependencyPolicies = "/f+environment variable^14~24"
         TMCI.ExclusiveList = "/a-"
-        TMCI.InputControlType = ControlType_TextBox
+        TMCI.InputControlType = InputControlTypeEnum.TextBox
         TMCI.AutoQuote = True
         TMCI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TMCI.SyntaxPosition = SyntaxPosition
@@ -147,7 +147,7 @@ Module SetX
         ItemIndex += 1 : SyntaxPosition += 1 : TMCI.Index = ItemIndex
         TMCI.DisplayName = "string"
         TMCI.DependencyPolicies = "/r^13~24"
-        TMCI.InputControlType = ControlType_TextBox
+        TMCI.InputControlType = InputControlTypeEnum.TextBox
         TMCI.AutoQuote = True
         TMCI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TMCI.SyntaxPosition = SyntaxPosition
@@ -158,7 +158,7 @@ Module SetX
         TMCI.DisplayName = "set variable in the system wide (HKEY_LOCAL_MACHINE) environment"
         TMCI.Switch = "/m"
         TMCI.DependencyPolicies = "environment variable^14~24"
-        TMCI.InputControlType = ControlType_CheckBox
+        TMCI.InputControlType = InputControlTypeEnum.CheckBox
         TMCI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TMCI.SyntaxPosition = SyntaxPosition
         ReDim Preserve InitializeSetXData.Item(ItemIndex) : InitializeSetXData.Item(ItemIndex) = TMCI
@@ -170,7 +170,7 @@ Module SetX
         TMCI.Switch = "/x"
         TMCI.DependencyPolicies = "/f^14~24"
         TMCI.ExclusiveList = "-environment variable-"
-        TMCI.InputControlType = ControlType_CheckBox
+        TMCI.InputControlType = InputControlTypeEnum.CheckBox
         TMCI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TMCI.SyntaxPosition = SyntaxPosition
         ReDim Preserve InitializeSetXData.Item(ItemIndex) : InitializeSetXData.Item(ItemIndex) = TMCI
@@ -180,7 +180,7 @@ Module SetX
         TMCI.DisplayName = "additional delimiters"
         TMCI.Switch = "/d"
         TMCI.DependencyPolicies = "/f^14~24"
-        TMCI.InputControlType = ControlType_TextBox
+        TMCI.InputControlType = InputControlTypeEnum.TextBox
         TMCI.AutoQuote = True
         TMCI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TMCI.SyntaxPosition = SyntaxPosition

@@ -28,7 +28,7 @@ Module P2P_PNRP_Cloud_Show_Initialization
             ' Every cloud name field in these menus uses group 47. Change it here only together
             ' with the others.
             .SharedValuesGroupIndex = 47
-            .InputControlType = CommandLineInputControlType.LISTBOX_WITH_BROWSE
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
             ' IncrementComboIndex(True, True) runs first and its result is dropped. The "All
             ' Clouds" entry takes its index from the second call, so keep the two in this order.
@@ -88,7 +88,7 @@ Module P2P_PNRP_Cloud_Show_List
             .DisplayName = "Cloud Name"
             .Switch = "cloud="
             .SharedValuesGroupIndex = 47
-            .InputControlType = CommandLineInputControlType.SINGLE_LINE_TEXT_FIELD
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -16,7 +16,7 @@ Module Substitute
         cmdItemIndex += 1
         cmdItemSyntaxPosition += 1
         ' Required and switchless. Its value stands by position ahead of the others.
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Virtual Drive" : MyCommandItem.IsRequired = True : MyCommandItem.InputControlType = InputControlTypeStruct.TextBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Virtual Drive" : MyCommandItem.IsRequired = True : MyCommandItem.InputControlType = InputControlTypeEnum.TextBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
         
@@ -24,7 +24,7 @@ Module Substitute
         cmdItemIndex += 1
         cmdItemSyntaxPosition += 1
         ' Excludes the /d option, named by its switch followed by '-'.
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Physical Drive" : MyCommandItem.ExclusiveList = "/d-" : MyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder : MyCommandItem.InputControlType = InputControlTypeStruct.TextBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Physical Drive" : MyCommandItem.ExclusiveList = "/d-" : MyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder : MyCommandItem.InputControlType = InputControlTypeEnum.TextBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
     
@@ -33,7 +33,7 @@ Module Substitute
         cmdItemSyntaxPosition += 1
         ' Excludes Physical Drive. Since that item has no switch, it is named by its display name
         ' between dashes. Renaming it means updating this text.
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Delete Virtual Drive" : MyCommandItem.ExclusiveList = "-Physical Drive-" : MyCommandItem.Switch = "/d" : MyCommandItem.InputControlType = InputControlTypeStruct.CheckBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Delete Virtual Drive" : MyCommandItem.ExclusiveList = "-Physical Drive-" : MyCommandItem.Switch = "/d" : MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
     

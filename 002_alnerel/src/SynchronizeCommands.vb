@@ -17,7 +17,7 @@ Module P2P_PNRP_Cloud_Synchronize_Host
             .Index = LastItemIndex
             .DisplayName = "Host Name"
             .Switch = "host="
-            .InputControlType = CommandLineInputControlType.SINGLE_LINE_TEXT_FIELD
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -35,7 +35,7 @@ Module P2P_PNRP_Cloud_Synchronize_Host
             .Switch = "cloud="
             ' Same shared group 47 as the cloud name fields of the show and ping commands.
             .SharedValuesGroupIndex = 47
-            .InputControlType = CommandLineInputControlType.SINGLE_LINE_TEXT_FIELD
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             ' AutoQuote is set on the cloud name only; the host field does not set it.
             .AutoQuote = True

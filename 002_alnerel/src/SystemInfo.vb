@@ -28,7 +28,7 @@ Module SystemInfo
                     .Index = 0
                     .DisplayName = "Remote System"
                     .Switch = "/S"
-                    .InputControlType = alnerel.InputControlTypes.textbox
+                    .InputControlType = alnerel.InputControlTypeEnum.TextBox
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
                     ' Positions run 2 to 8 in slot order, after the tool name at position 1.
@@ -41,7 +41,7 @@ Module SystemInfo
                     .Index = 1
                     .DisplayName = "User"
                     .Switch = "/U"
-                    .InputControlType = alnerel.InputControlTypes.textbox
+                    .InputControlType = alnerel.InputControlTypeEnum.TextBox
                     .BrowseDialogType = alnerel.Declarations.BrowseDialogTypeStruct.Users
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -54,7 +54,7 @@ Module SystemInfo
                     .Index = 2
                     .DisplayName = "Password"
                     .Switch = "/P"
-                    .InputControlType = alnerel.InputControlTypes.textbox
+                    .InputControlType = alnerel.InputControlTypeEnum.TextBox
                     ' IsPassword marks this text box's value as a password.
                     .IsPassword = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -69,7 +69,7 @@ Module SystemInfo
                     .Index = 3
                     .DisplayName = "Output Format"
                     .Switch = "/FO"
-                    .InputControlType = alnerel.InputControlTypes.ComboBoxItem
+                    .InputControlType = alnerel.InputControlTypeEnum.ComboBox
                     ' Three choices, so Count is 3 and the ReDim bound is 2. Each choice's Switch
                     ' is the lowercase word written after /FO.
                     .ComboBoxItems.Count = 3
@@ -88,7 +88,7 @@ Module SystemInfo
                     .Index = 4
                     .DisplayName = "No Column Header"
                     .Switch = "/NH"
-                    .InputControlType = alnerel.InputControlTypes.checkbox
+                    .InputControlType = alnerel.InputControlTypeEnum.CheckBox
                     .PermanentBgColor = globalItemGroup_2_backgroundcolor_
 
                     .SyntaxPosition = 6
@@ -103,7 +103,7 @@ Module SystemInfo
                     ' ">" is shell redirection, not a tool switch. AutoQuote keeps a save path
                     ' that contains spaces as one token.
                     .Switch = ">"
-                    .InputControlType = alnerel.InputControlTypes.textbox
+                    .InputControlType = alnerel.InputControlTypeEnum.TextBox
                     .BrowseDialogType = alnerel.Declarations.BrowseDialogTypeStruct.FileSave
                     .AutoQuote = True
 

@@ -41,7 +41,7 @@ Module TAPIConfig_Install
                 ' The partition item in MakeDefault and PublishSCP uses the same group 51. All
                 ' three must keep one number to stay in one shared-values group.
                 .SharedValuesGroupIndex = 51
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 ' Both text items end their switch in a colon and are joined to it directly.
@@ -59,7 +59,7 @@ Module TAPIConfig_Install
                 .Index = mySyntaxElementIndex
                 .DisplayName = "domain controller Name"
                 .Switch = "/server:"
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -75,7 +75,7 @@ Module TAPIConfig_Install
                 .Index = mySyntaxElementIndex
                 .DisplayName = "force default"
                 .Switch = "/forcedefault"
-                .InputControlType = InputControlTypes.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = currentSyntaxPosition
             End With

@@ -41,7 +41,7 @@ Module TAPIConfig_MakeDefault
                 ' Group 51 ties this item to the partition item in Install and PublishSCP, so the
                 ' number must match theirs.
                 .SharedValuesGroupIndex = 51
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
@@ -58,7 +58,7 @@ Module TAPIConfig_MakeDefault
                 .Index = mySyntaxElementIndex
                 .DisplayName = "domain Name"
                 .Switch = "/domain:"
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -24,7 +24,7 @@ Module TSConnect
   ' No Switch, so the bare value is the session argument. It is the only required option in this
   ' list.
   newItem.DisplayName = "Session ID/Session Name"
-  newItem.InputControlType = MyEnums.ControlTypeEnum.InputTextBox
+  newItem.InputControlType = InputControlTypeEnum.TextBox
   newItem.IsRequired = True
   newItem.AutoQuote = True
   newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -40,7 +40,7 @@ Module TSConnect
   ' The switch ends in a colon and the value is flagged to be joined onto it, giving one token
   ' such as /dest:name.
   newItem.Switch = "/dest:"
-  newItem.InputControlType = MyEnums.ControlTypeEnum.InputTextBox
+  newItem.InputControlType = InputControlTypeEnum.TextBox
   newItem.AutoQuote = True
   newItem.ConcatenateTextValueToPrevText = True
   newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -54,7 +54,7 @@ Module TSConnect
   newItem.Index = lastItemIndex
   newItem.DisplayName = "password of user owning the session to connect to"
   newItem.Switch = "/password:"
-  newItem.InputControlType = MyEnums.ControlTypeEnum.InputTextBox
+  newItem.InputControlType = InputControlTypeEnum.TextBox
   newItem.IsPassword = True
   newItem.AutoQuote = True
   newItem.ConcatenateTextValueToPrevText = True
@@ -69,7 +69,7 @@ Module TSConnect
   newItem.Index = lastItemIndex
   newItem.DisplayName = "Display information about actions being performed"
   newItem.Switch = "/v"
-  newItem.InputControlType = MyEnums.ControlTypeEnum.CheckboxButton
+  newItem.InputControlType = InputControlTypeEnum.CheckBox
   newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
   newItem.SyntaxPosition = currentPosition
   ReDim Preserve myMainCommandCollection.Item(lastItemIndex)

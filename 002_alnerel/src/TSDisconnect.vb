@@ -22,7 +22,7 @@ Module TSDisconnect
   newItem.Index = lastItemIndex
   ' Unlike the Tscon list, the session value is not required here.
   newItem.DisplayName = "Session ID/Session Name"
-  newItem.InputControlType = MyEnums.ControlTypeEnum.InputTextBox
+  newItem.InputControlType = InputControlTypeEnum.TextBox
   newItem.AutoQuote = True
   newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
   newItem.SyntaxPosition = currentPosition
@@ -36,7 +36,7 @@ Module TSDisconnect
   newItem.DisplayName = "terminal server"
   ' The value is joined onto the colon-ended switch, as in /server:name.
   newItem.Switch = "/server:"
-  newItem.InputControlType = MyEnums.ControlTypeEnum.InputTextBox
+  newItem.InputControlType = InputControlTypeEnum.TextBox
   newItem.AutoQuote = True
   newItem.ConcatenateTextValueToPrevText = True
   newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -50,7 +50,7 @@ Module TSDisconnect
   newItem.Index = lastItemIndex
   newItem.DisplayName = "Display information about actions being performed"
   newItem.Switch = "/v"
-  newItem.InputControlType = MyEnums.ControlTypeEnum.CheckboxButton
+  newItem.InputControlType = InputControlTypeEnum.CheckBox
   newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
   newItem.SyntaxPosition = currentPosition
   ReDim Preserve myMainCommandCollection.Item(lastItemIndex)

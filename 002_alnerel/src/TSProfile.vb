@@ -24,7 +24,7 @@ Module TSProfile
   newItem.DisplayName = "operation"
   ' This item has no Switch of its own. The chosen entry's switch text ("/update", "/copy" or
   ' "/q") is its value.
-  newItem.InputControlType = MyEnums.ControlTypeEnum.OptionsDropdownListBox
+  newItem.InputControlType = InputControlTypeEnum.ComboBox
   newItem.IsRequired = True
   newItem.ForceTextValueColorToSwitchColor = True
   ' Each entry takes its index from a separate IncrementComboIndex call, evaluated in the order
@@ -48,7 +48,7 @@ Module TSProfile
   ' Renaming either switch means editing the other item's strings as well.
   newItem.DependencyPolicies = "/local^14~0"
   newItem.ExclusiveList = "/local-"
-  newItem.InputControlType = MyEnums.ControlTypeEnum.InputTextBox
+  newItem.InputControlType = InputControlTypeEnum.TextBox
   newItem.IsRequired = True
   newItem.AutoQuote = True
   newItem.ConcatenateTextValueToPrevText = True
@@ -67,7 +67,7 @@ Module TSProfile
   newItem.Switch = "/local"
   newItem.DependencyPolicies = "/domain:^14~0"
   newItem.ExclusiveList = "/domain:-"
-  newItem.InputControlType = MyEnums.ControlTypeEnum.CheckboxButton
+  newItem.InputControlType = InputControlTypeEnum.CheckBox
   newItem.IsRequired = True
   newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
   newItem.SyntaxPosition = currentPosition
@@ -83,7 +83,7 @@ Module TSProfile
   ' Refers to /update and /copy by the dropdown's switch values. These strings must match the
   ' entries above.
   newItem.DependencyPolicies = "/update^13~24,/copy^14~24"
-  newItem.InputControlType = MyEnums.ControlTypeEnum.InputTextBox
+  newItem.InputControlType = InputControlTypeEnum.TextBox
   newItem.AutoQuote = True
   newItem.ConcatenateTextValueToPrevText = True
   newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -99,7 +99,7 @@ Module TSProfile
   ' and swapping the two items swaps their positions.
   newItem.DisplayName = "copy configuration from User"
   newItem.DependencyPolicies = "/copy^13~24"
-  newItem.InputControlType = MyEnums.ControlTypeEnum.InputTextBox
+  newItem.InputControlType = InputControlTypeEnum.TextBox
   newItem.AutoQuote = True
   newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
   newItem.SyntaxPosition = currentPosition
@@ -112,7 +112,7 @@ Module TSProfile
   newItem.Index = lastItemIndex
   newItem.DisplayName = "copy configuration to User"
   newItem.DependencyPolicies = "/copy^13~24"
-  newItem.InputControlType = MyEnums.ControlTypeEnum.InputTextBox
+  newItem.InputControlType = InputControlTypeEnum.TextBox
   newItem.AutoQuote = True
   newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
   newItem.SyntaxPosition = currentPosition
@@ -126,7 +126,7 @@ Module TSProfile
   newItem.DisplayName = "User Name"
   ' Applies to /update and /q rather than /copy. The Users browse dialog can fill it.
   newItem.DependencyPolicies = "/update^13~24,/q^13~24"
-  newItem.InputControlType = MyEnums.ControlTypeEnum.InputTextBox
+  newItem.InputControlType = InputControlTypeEnum.TextBox
   newItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.Users
   newItem.AutoQuote = True
   newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

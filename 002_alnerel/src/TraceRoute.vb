@@ -19,7 +19,7 @@ Module TraceRoute
                 .Index = 0
                 .DisplayName = "Target Name"
 
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
 
 
                 .AutoQuote = True
@@ -41,7 +41,7 @@ Module TraceRoute
                 .DisplayName = "Do Not Resolve Router Addresses To Names"
 
                 .Switch = "-d"
-                .InputControlType = MenuTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
                 .SyntaxPosition = 2
@@ -55,7 +55,7 @@ Module TraceRoute
                 .Switch = "-h"
                 .Index = 2
 
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -76,7 +76,7 @@ Module TraceRoute
                 ' The -6 reference points to the Force IPv6 item by its switch text; -R and -S
                 ' refer to -4 the same way.
                 .DependencyPolicies = "-6^24~14"
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -95,7 +95,7 @@ Module TraceRoute
 
                 .Switch = "-w"
 
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 5
@@ -115,7 +115,7 @@ Module TraceRoute
                 .Switch = "-R"
                 .DependencyPolicies = "-4^24~14"
 
-                .InputControlType = MenuTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -134,7 +134,7 @@ Module TraceRoute
                 .Switch = "-S"
                 .DependencyPolicies = "-4^24~14"
 
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 7
@@ -156,7 +156,7 @@ Module TraceRoute
                 .ExclusiveList = "-6-"
 
 
-                .InputControlType = MenuTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 8
 
@@ -173,7 +173,7 @@ Module TraceRoute
 
                 .ExclusiveList = "-4-"
 
-                .InputControlType = MenuTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 9
 

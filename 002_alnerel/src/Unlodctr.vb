@@ -31,7 +31,7 @@ Module Unlodctr
             oT.DisplayName = "Driver"
             oT.DependencyPolicies = "/m:^14~0,/g:^14~0,/p:^14~0"
             oT.ExclusiveList = "/m:-/g:-/p:-"
-            oT.InputControlType = Text
+            oT.InputControlType = InputControlTypeEnum.TextBox
             oT.IsRequired = True
             oT.AutoQuote = True
             oT.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -48,7 +48,7 @@ Module Unlodctr
             oT.DependencyPolicies = "Driver^14~0,/g:^14~0,/p:^14~0"
             oT.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             oT.ExclusiveList = "-Driver-/g:-/p:-"
-            oT.InputControlType = Text
+            oT.InputControlType = InputControlTypeEnum.TextBox
             oT.IsRequired = True
             oT.AutoQuote = True
             ' The typed value is joined directly onto the switch text, which ends in a colon.
@@ -66,7 +66,7 @@ Module Unlodctr
             oT.Switch = "/g:"
             oT.DependencyPolicies = "Driver^14~0,/m:^14~0,/p:^14~0"
             oT.ExclusiveList = "-Driver-/m:-/p:-"
-            oT.InputControlType = Text
+            oT.InputControlType = InputControlTypeEnum.TextBox
             oT.IsRequired = True
             oT.AutoQuote = True
             oT.ConcatenateTextValueToPrevText = True
@@ -83,7 +83,7 @@ Module Unlodctr
             oT.Switch = "/p:"
             oT.DependencyPolicies = "Driver^14~0,/m:^14~0,/g:^14~0"
             oT.ExclusiveList = "-Driver-/m:-/g:-"
-            oT.InputControlType = Text
+            oT.InputControlType = InputControlTypeEnum.TextBox
             oT.IsRequired = True
             oT.AutoQuote = True
             oT.ConcatenateTextValueToPrevText = True

@@ -16,7 +16,7 @@ Module VolumeLabel
         cmdItemIndex += 1
         cmdItemSyntaxPosition += 1
         ' Drive has no switch, so its value is identified by its position alone.
-        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Drive" : MyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder : MyCommandItem.InputControlType = InputControlTypeStruct.TextBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
+        MyCommandItem.Index = cmdItemIndex : MyCommandItem.DisplayName = "Drive" : MyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder : MyCommandItem.InputControlType = InputControlTypeEnum.TextBox : MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : MyCommandItem.SyntaxPosition = cmdItemSyntaxPosition
         ReDim Preserve MyCommandItemCollection.Item(cmdItemIndex)
         MyCommandItemCollection.Item(cmdItemIndex) = MyCommandItem
     

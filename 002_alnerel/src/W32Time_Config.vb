@@ -34,7 +34,7 @@ Module W32Time_Config
             oCmdItem.Index = itemIx
             oCmdItem.DisplayName = "Update"
             oCmdItem.Switch = "/update"
-            oCmdItem.InputControlType = ctrlType.checkBox
+            oCmdItem.InputControlType = InputControlTypeEnum.CheckBox
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             oCmdItem.SyntaxPosition = synPos
             ' ReDim Preserve grows the array by one and keeps the earlier options. Index must
@@ -50,7 +50,7 @@ Module W32Time_Config
             oCmdItem.DisplayName = "Manual peer list"
             oCmdItem.Switch = "/manualpeerlist:"
             oCmdItem.AutoQuote = True
-            oCmdItem.InputControlType = ctrlType.textBox
+            oCmdItem.InputControlType = InputControlTypeEnum.TextBox
             oCmdItem.ConcatenateTextValueToPrevText = True
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             oCmdItem.SyntaxPosition = synPos
@@ -65,7 +65,7 @@ Module W32Time_Config
             oCmdItem.DisplayName = "Sync from flags"
             oCmdItem.Switch = "/syncfromflags:"
             oCmdItem.AutoQuote = True
-            oCmdItem.InputControlType = ctrlType.textBox
+            oCmdItem.InputControlType = InputControlTypeEnum.TextBox
             oCmdItem.ConcatenateTextValueToPrevText = True
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             oCmdItem.SyntaxPosition = synPos
@@ -80,7 +80,7 @@ Module W32Time_Config
             oCmdItem.DisplayName = "Local clock dispersion (seconds)"
             oCmdItem.Switch = "/localclockdispersion:"
             oCmdItem.AutoQuote = True
-            oCmdItem.InputControlType = ctrlType.textBox
+            oCmdItem.InputControlType = InputControlTypeEnum.TextBox
             oCmdItem.ConcatenateTextValueToPrevText = True
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             oCmdItem.SyntaxPosition = synPos
@@ -94,7 +94,7 @@ Module W32Time_Config
             oCmdItem.Index = itemIx
             oCmdItem.DisplayName = "Reliable"
             oCmdItem.Switch = "/reliable:"
-            oCmdItem.InputControlType = ctrlType.MadeComboBox
+            oCmdItem.InputControlType = InputControlTypeEnum.ComboBox
             ' The choices come from the shared yes/no list, not from entries built here.
             oCmdItem.ComboBoxItems = yesNoCombO_
             oCmdItem.ConcatenateTextValueToPrevText = True
@@ -112,7 +112,7 @@ Module W32Time_Config
             oCmdItem.DisplayName = "Large phase offset (milliseconds)"
             oCmdItem.Switch = "/largephaseoffset:"
             oCmdItem.AutoQuote = True
-            oCmdItem.InputControlType = ctrlType.textBox
+            oCmdItem.InputControlType = InputControlTypeEnum.TextBox
             oCmdItem.ConcatenateTextValueToPrevText = True
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             oCmdItem.SyntaxPosition = synPos

@@ -26,7 +26,7 @@ Module W32Time_Debug
             ' Disable and Enable each name the other in ExclusiveList, so a change to either
             ' switch text has to be made in both lists.
             oCmdItem.ExclusiveList = "/enable-"
-            oCmdItem.InputControlType = ctrlType.checkBox
+            oCmdItem.InputControlType = InputControlTypeEnum.CheckBox
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             oCmdItem.SyntaxPosition = synPos
             ReDim Preserve .Item(itemIx)
@@ -40,7 +40,7 @@ Module W32Time_Debug
             oCmdItem.DisplayName = "Enable"
             oCmdItem.Switch = "/enable"
             oCmdItem.ExclusiveList = "/disable-"
-            oCmdItem.InputControlType = ctrlType.checkBox
+            oCmdItem.InputControlType = InputControlTypeEnum.CheckBox
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             oCmdItem.SyntaxPosition = synPos
             ReDim Preserve .Item(itemIx)
@@ -57,7 +57,7 @@ Module W32Time_Debug
             ' Truncate uses a different string.
             oCmdItem.DependencyPolicies = "/enable^13~24"
             oCmdItem.AutoQuote = True
-            oCmdItem.InputControlType = ctrlType.textBox
+            oCmdItem.InputControlType = InputControlTypeEnum.TextBox
             ' A file-open browse dialog is offered for picking the log file, and AutoQuote is
             ' still set on the value.
             oCmdItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
@@ -76,7 +76,7 @@ Module W32Time_Debug
             oCmdItem.Switch = "/size:"
             oCmdItem.DependencyPolicies = "/enable^13~24"
             oCmdItem.AutoQuote = True
-            oCmdItem.InputControlType = ctrlType.textBox
+            oCmdItem.InputControlType = InputControlTypeEnum.TextBox
             oCmdItem.ConcatenateTextValueToPrevText = True
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             oCmdItem.SyntaxPosition = synPos
@@ -92,7 +92,7 @@ Module W32Time_Debug
             oCmdItem.Switch = "/entries:"
             oCmdItem.DependencyPolicies = "/enable^13~24"
             oCmdItem.AutoQuote = True
-            oCmdItem.InputControlType = ctrlType.textBox
+            oCmdItem.InputControlType = InputControlTypeEnum.TextBox
             oCmdItem.ConcatenateTextValueToPrevText = True
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             oCmdItem.SyntaxPosition = synPos
@@ -109,7 +109,7 @@ Module W32Time_Debug
             ' and entries. Keep it as it is when copying blocks.
             oCmdItem.DependencyPolicies = "/enable^14~24"
             oCmdItem.Switch = "/truncate"
-            oCmdItem.InputControlType = ctrlType.checkBox
+            oCmdItem.InputControlType = InputControlTypeEnum.CheckBox
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             oCmdItem.SyntaxPosition = synPos
             ReDim Preserve .Item(itemIx)

@@ -20,7 +20,7 @@ Module W32Time_DumpReg
             oCmdItem.DisplayName = "Sub key"
             oCmdItem.Switch = "/subkey:"
             oCmdItem.AutoQuote = True
-            oCmdItem.InputControlType = ctrlType.textBox
+            oCmdItem.InputControlType = InputControlTypeEnum.TextBox
             oCmdItem.ConcatenateTextValueToPrevText = True
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             oCmdItem.SyntaxPosition = synPos

@@ -23,7 +23,7 @@ Module W32Time_Monitor
             oCmdItem.DisplayName = "Domain name"
             oCmdItem.Switch = "/domain:"
             oCmdItem.AutoQuote = True
-            oCmdItem.InputControlType = ctrlType.textBox
+            oCmdItem.InputControlType = InputControlTypeEnum.TextBox
             oCmdItem.ConcatenateTextValueToPrevText = True
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             oCmdItem.SyntaxPosition = synPos
@@ -39,7 +39,7 @@ Module W32Time_Monitor
             oCmdItem.Switch = "/computers:"
             ' Unlike the other text options in this list, AutoQuote stays at the default from
             ' InitializeMyCommandItem.
-            oCmdItem.InputControlType = ctrlType.textBox
+            oCmdItem.InputControlType = InputControlTypeEnum.TextBox
             oCmdItem.ConcatenateTextValueToPrevText = True
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             oCmdItem.SyntaxPosition = synPos
@@ -54,7 +54,7 @@ Module W32Time_Monitor
             oCmdItem.DisplayName = "Threads"
             oCmdItem.Switch = "/threads:"
             oCmdItem.AutoQuote = True
-            oCmdItem.InputControlType = ctrlType.textBox
+            oCmdItem.InputControlType = InputControlTypeEnum.TextBox
             oCmdItem.ConcatenateTextValueToPrevText = True
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             oCmdItem.SyntaxPosition = synPos
@@ -68,7 +68,7 @@ Module W32Time_Monitor
             oCmdItem.Index = itemIx
             oCmdItem.DisplayName = "IP protocol"
             oCmdItem.Switch = "/ipprotocol:"
-            oCmdItem.InputControlType = ctrlType.MadeComboBox
+            oCmdItem.InputControlType = InputControlTypeEnum.ComboBox
             oCmdItem.AutoQuote = True
             ' This is called once with both flags true before any entry is added. Each
             ' SetComboBoxData call then takes its index from IncrementComboIndex(False, False), so
@@ -91,7 +91,7 @@ Module W32Time_Monitor
             oCmdItem.Index = itemIx
             oCmdItem.DisplayName = "Skip warning message"
             oCmdItem.Switch = "/nowarn"
-            oCmdItem.InputControlType = ctrlType.checkBox
+            oCmdItem.InputControlType = InputControlTypeEnum.CheckBox
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             oCmdItem.SyntaxPosition = synPos
             ReDim Preserve .Item(itemIx)

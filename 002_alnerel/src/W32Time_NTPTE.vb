@@ -20,7 +20,7 @@ Module W32Time_NTPTE
             oCmdItem.Index = itemIx
             oCmdItem.DisplayName = "NTP time epoch"
             oCmdItem.IsRequired = True
-            oCmdItem.InputControlType = ctrlType.textBox
+            oCmdItem.InputControlType = InputControlTypeEnum.TextBox
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             oCmdItem.SyntaxPosition = synPos
             ReDim Preserve .Item(itemIx)

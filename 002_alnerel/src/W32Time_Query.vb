@@ -31,7 +31,7 @@ Module W32Time_Query
             ' Configuration, peers, source and status are each both required and ExclusiveToAll.
             ' Keep these flags matched across the four blocks.
             oCmdItem.Index = itemIx : oCmdItem.DisplayName = "Configuration" : oCmdItem.Switch = "/configuration" : oCmdItem.IsRequired = True
-            oCmdItem.InputControlType = ctrlType.checkBox : oCmdItem.ExclusiveToAll = True
+            oCmdItem.InputControlType = InputControlTypeEnum.CheckBox : oCmdItem.ExclusiveToAll = True
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : oCmdItem.SyntaxPosition = synPos
             ReDim Preserve .Item(itemIx) : .Item(itemIx) = oCmdItem
 
@@ -40,7 +40,7 @@ Module W32Time_Query
             itemIx += 1
             synPos += 1
             oCmdItem.Index = itemIx : oCmdItem.DisplayName = "Peers" : oCmdItem.Switch = "/peers" : oCmdItem.IsRequired = True
-            oCmdItem.InputControlType = ctrlType.checkBox : oCmdItem.ExclusiveToAll = True
+            oCmdItem.InputControlType = InputControlTypeEnum.CheckBox : oCmdItem.ExclusiveToAll = True
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : oCmdItem.SyntaxPosition = synPos
             ReDim Preserve .Item(itemIx) : .Item(itemIx) = oCmdItem
 
@@ -49,7 +49,7 @@ Module W32Time_Query
             itemIx += 1
             synPos += 1
             oCmdItem.Index = itemIx : oCmdItem.DisplayName = "Time source" : oCmdItem.Switch = "/source" : oCmdItem.IsRequired = True
-            oCmdItem.InputControlType = ctrlType.checkBox : oCmdItem.ExclusiveToAll = True
+            oCmdItem.InputControlType = InputControlTypeEnum.CheckBox : oCmdItem.ExclusiveToAll = True
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : oCmdItem.SyntaxPosition = synPos
             ReDim Preserve .Item(itemIx) : .Item(itemIx) = oCmdItem
 
@@ -58,7 +58,7 @@ Module W32Time_Query
             itemIx += 1
             synPos += 1
             oCmdItem.Index = itemIx : oCmdItem.DisplayName = "Windows time service status" : oCmdItem.Switch = "/status" : oCmdItem.IsRequired = True
-            oCmdItem.InputControlType = ctrlType.checkBox : oCmdItem.ExclusiveToAll = True
+            oCmdItem.InputControlType = InputControlTypeEnum.CheckBox : oCmdItem.ExclusiveToAll = True
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : oCmdItem.SyntaxPosition = synPos
             ReDim Preserve .Item(itemIx) : .Item(itemIx) = oCmdItem
 
@@ -69,7 +69,7 @@ Module W32Time_Query
             oCmdItem.Index = itemIx : oCmdItem.DisplayName = "Verbose" : oCmdItem.Switch = "/verbose"
             ' Verbose is not required. Like the shared computer option, it is exempt from
             ' ExclusiveToAll.
-            oCmdItem.InputControlType = ctrlType.checkBox : oCmdItem.ExemptFromExclusiveToAll = True
+            oCmdItem.InputControlType = InputControlTypeEnum.CheckBox : oCmdItem.ExemptFromExclusiveToAll = True
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : oCmdItem.SyntaxPosition = synPos
             ReDim Preserve .Item(itemIx) : .Item(itemIx) = oCmdItem
 

@@ -30,7 +30,7 @@ Module W32Time_Resync
             synPos += 1
             oCmdItem.Index = itemIx
             oCmdItem.DisplayName = "No waiting for resync"
-            oCmdItem.Switch = "/nowait" : oCmdItem.InputControlType = ctrlType.checkBox
+            oCmdItem.Switch = "/nowait" : oCmdItem.InputControlType = InputControlTypeEnum.CheckBox
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : oCmdItem.SyntaxPosition = synPos
             ReDim Preserve .Item(itemIx)
             .Item(itemIx) = oCmdItem
@@ -41,7 +41,7 @@ Module W32Time_Resync
             synPos += 1
             oCmdItem.Index = itemIx
             oCmdItem.DisplayName = "Re-discover"
-            oCmdItem.Switch = "/rediscover" : oCmdItem.InputControlType = ctrlType.checkBox
+            oCmdItem.Switch = "/rediscover" : oCmdItem.InputControlType = InputControlTypeEnum.CheckBox
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : oCmdItem.SyntaxPosition = synPos
             ReDim Preserve .Item(itemIx)
             .Item(itemIx) = oCmdItem
@@ -51,7 +51,7 @@ Module W32Time_Resync
             itemIx += 1
             synPos += 1
             oCmdItem.Index = itemIx : oCmdItem.DisplayName = "Resync utilizing existing error statistics"
-            oCmdItem.Switch = "/soft" : oCmdItem.InputControlType = ctrlType.checkBox
+            oCmdItem.Switch = "/soft" : oCmdItem.InputControlType = InputControlTypeEnum.CheckBox
             oCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : oCmdItem.SyntaxPosition = synPos
             ReDim Preserve .Item(itemIx) : .Item(itemIx) = oCmdItem
 

@@ -29,7 +29,7 @@ Public Function InitializeWMICGlobalSwitchesAuthorityData() As alnerel.MyCommand
     item_.Index = i_
     item_.DisplayName = "authority type"
     item_.Switch = ":"
-    item_.InputControlType = alnerel.Declarations.MyInputControlType.TextBox
+    item_.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
     item_.IsRequired = True
     item_.AutoQuote = True
     item_.ConcatenateTextValueToPrevText = True

@@ -28,7 +28,7 @@ Public Function InitializeWMICGlobalSwitchesImpLevelData() As alnerel.MyCommandI
     item_.Index = i_
     item_.DisplayName = "Impersonation Level"
     item_.Switch = ":"
-    item_.InputControlType = alnerel.Declarations.MyInputControlType.AutoCompleteComboBox
+    item_.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextAndComboBox
     item_.IsRequired = True
     item_.AutoQuote = True
     ' Must run before the first SetComboBoxData call. Each entry then takes the next index from a
@@ -52,7 +52,7 @@ Public Function InitializeWMICGlobalSwitchesImpLevelData() As alnerel.MyCommandI
     ' This item carries its full switch text and is not required. It sets
     ' ConcatenateTextValueToPrevText but not ConcatenateSwitchToPrevText.
     item_.Switch = "/authority:"
-    item_.InputControlType = alnerel.Declarations.MyInputControlType.TextBox
+    item_.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
     item_.AutoQuote = True
     item_.ConcatenateTextValueToPrevText = True
     item_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

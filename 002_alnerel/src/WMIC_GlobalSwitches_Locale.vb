@@ -28,7 +28,7 @@ Public Function InitializeWMICGlobalSwitchesLocaleData() As alnerel.MyCommandIte
     item_.Index = i_
     item_.DisplayName = "locale identifier"
     item_.Switch = ":"
-    item_.InputControlType = alnerel.Declarations.MyInputControlType.TextBox
+    item_.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
     item_.IsRequired = True
     item_.AutoQuote = True
     item_.ConcatenateTextValueToPrevText = True

@@ -28,7 +28,7 @@ Public Function InitializeWMICGlobalSwitchesNamespaceData() As alnerel.MyCommand
     item_.Index = i_
     item_.DisplayName = "name space"
     item_.Switch = ":"
-    item_.InputControlType = alnerel.Declarations.MyInputControlType.TextBox
+    item_.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
     item_.IsRequired = True
     item_.AutoQuote = True
     item_.ConcatenateTextValueToPrevText = True

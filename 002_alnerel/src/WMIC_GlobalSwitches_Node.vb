@@ -27,7 +27,7 @@ Public Function InitializeWMICGlobalSwitchesNodeData() As alnerel.MyCommandItemC
     item_.Index = i_
     item_.DisplayName = "machine ID list"
     item_.Switch = ":"
-    item_.InputControlType = alnerel.Declarations.MyInputControlType.TextBox
+    item_.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
     ' A text box with a FileOpen browse dialog, so the value can be typed or picked from an
     ' existing file.
     item_.BrowseDialogType = alnerel.Declarations.BrowseDialogTypeStruct.FileOpen

@@ -29,7 +29,7 @@ Public Function InitializeWMICGlobalSwitchesOutputData() As alnerel.MyCommandIte
     item_.Index = i_
     item_.DisplayName = "mode"
     item_.Switch = ":"
-    item_.InputControlType = alnerel.Declarations.MyInputControlType.AutoCompleteComboBox
+    item_.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextAndComboBox
     item_.BrowseDialogType = alnerel.Declarations.BrowseDialogTypeStruct.FileSave
     item_.IsRequired = True
     item_.AutoQuote = True

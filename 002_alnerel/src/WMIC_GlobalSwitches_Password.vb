@@ -28,7 +28,7 @@ Public Function InitializeWMICGlobalSwitchesPasswordData() As alnerel.MyCommandI
     item_.Index = i_
     item_.DisplayName = "password"
     item_.Switch = ":"
-    item_.InputControlType = alnerel.Declarations.MyInputControlType.TextBox
+    item_.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
     item_.IsRequired = True
     item_.IsPassword = True
     item_.AutoQuote = True

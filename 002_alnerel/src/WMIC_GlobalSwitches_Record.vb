@@ -27,7 +27,7 @@ Public Function InitializeWMICGlobalSwitchesRecordData() As alnerel.MyCommandIte
     item_.Index = i_
     item_.DisplayName = "file path"
     item_.Switch = ":"
-    item_.InputControlType = alnerel.Declarations.MyInputControlType.TextBox
+    item_.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
     ' A FileSave browse dialog. The filter string below, in description|pattern form, offers only
     ' .xml files.
     item_.BrowseDialogType = alnerel.Declarations.BrowseDialogTypeStruct.FileSave

@@ -35,7 +35,7 @@ Module WaitFor_Send
 
                 .Switch = "/s"
 
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -55,7 +55,7 @@ Module WaitFor_Send
                 .DisplayName = "run as user ([Domain\]User) "
                 .Switch = "/u"
 
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSYNTAX_POSITION
@@ -78,7 +78,7 @@ Module WaitFor_Send
                 ' Ties the password to the /u item by switch text.
                 .DependencyPolicies = "/u^14~24"
 
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsPassword = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -100,7 +100,7 @@ Module WaitFor_Send
 
                 ' The send switch is fixed on: it is checked, read-only and required, so the user
                 ' cannot clear it.
-                .InputControlType = MenuTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .IsCheckedInListview = True
                 .IsReadOnly = True
                 .IsRequired = True
@@ -123,7 +123,7 @@ Module WaitFor_Send
                 .Index = CurrentItemIndex
                 ' The signal name has no switch and follows /si in syntax order.
                 .DisplayName = "Signal Name"
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -189,7 +189,7 @@ Module WaitFor_Wait
                 .DisplayName = "waiting Timeout (Seconds)"
 
                 .Switch = "/t"
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CurrentSYNTAX_POSITION
@@ -207,7 +207,7 @@ Module WaitFor_Wait
                 .Index = CurrentItemIndex
                 .DisplayName = "Signal Name"
 
-                .InputControlType = MenuTypeStruct.TextMenu
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Only the signal name is required; the timeout is not marked required.
                 .IsRequired = True
                 .AutoQuote = True

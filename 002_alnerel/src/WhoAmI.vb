@@ -26,7 +26,7 @@ Module WhoAmI
         ' Dash-terminated list of the entries this item excludes.
         newItem.ExclusiveList = "/all-/user-/groups-/priv-"
         newItem.ForceTextValueColorToSwitchColor = True
-        newItem.InputControlType = eComControlType.ComboBox
+        newItem.InputControlType = InputControlTypeEnum.ComboBox
 
         ' Called once before each combo list is filled. Each entry then takes its number from
         ' IncrementComboIndex(False, False), in the order listed.
@@ -51,7 +51,7 @@ Module WhoAmI
         ' Names the first item by its DisplayName because it has no Switch. Renaming that item
         ' needs the same change in every list here.
         newItem.ExclusiveList = "/all-display user name / logon ID-"
-        newItem.InputControlType = eComControlType.CheckBox
+        newItem.InputControlType = InputControlTypeEnum.CheckBox
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         newItem.SyntaxPosition = newSyntaxPosition
@@ -65,7 +65,7 @@ Module WhoAmI
         newItem.DisplayName = "Display current user group membership , account type, security identifiers and attributes"
         newItem.Switch = "/groups"
         newItem.ExclusiveList = "/all-display user name / logon ID-"
-        newItem.InputControlType = eComControlType.CheckBox
+        newItem.InputControlType = InputControlTypeEnum.CheckBox
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         newItem.SyntaxPosition = newSyntaxPosition
@@ -80,7 +80,7 @@ Module WhoAmI
         newItem.DisplayName = "Displays security privileges of the current user"
         newItem.Switch = "/priv"
         newItem.ExclusiveList = "/all-display user name / logon ID-"
-        newItem.InputControlType = eComControlType.CheckBox
+        newItem.InputControlType = InputControlTypeEnum.CheckBox
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         newItem.SyntaxPosition = newSyntaxPosition
@@ -95,7 +95,7 @@ Module WhoAmI
         newItem.Switch = "/all"
         ' /fo and /nh set ExemptFromExclusiveToAll, so they stay usable beside this item.
         newItem.ExclusiveToAll = True
-        newItem.InputControlType = eComControlType.CheckBox
+        newItem.InputControlType = InputControlTypeEnum.CheckBox
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         newItem.SyntaxPosition = newSyntaxPosition
@@ -112,7 +112,7 @@ Module WhoAmI
         ' Ties output format to /user, /groups, /priv and /all; the combo item is not listed.
         newItem.DependencyPolicies = "/user^1~2,/groups^1~2,/priv^1~2,/all^1~2"
         newItem.ExemptFromExclusiveToAll = True
-        newItem.InputControlType = eComControlType.ComboBox
+        newItem.InputControlType = InputControlTypeEnum.ComboBox
 
 
         IncrementComboIndex(True, True)
@@ -135,7 +135,7 @@ Module WhoAmI
         ' Names /fo only with table and csv; list has no entry.
         newItem.DependencyPolicies = "/fo table^14~24,/fo csv^14~24"
         newItem.ExemptFromExclusiveToAll = True
-        newItem.InputControlType = eComControlType.CheckBox
+        newItem.InputControlType = InputControlTypeEnum.CheckBox
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         newItem.SyntaxPosition = newSyntaxPosition

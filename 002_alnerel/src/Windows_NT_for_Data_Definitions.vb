@@ -1,4 +1,14 @@
 Module Initialize_RepAdmin_RODC_Password_Repl_Data
+    ''' <summary>
+    ''' Shared-values group ids of the repadmin credential options, the ids the other repadmin
+    ''' lists set literally: /u: 5, /pw: 6, /retry 74.
+    ''' </summary>
+    Public Enum SharedGroupIndex
+        UserName = 5
+        UserPassword = 6
+        RetryFailedDCBinding = 74
+    End Enum
+
 #Region "Initialize repadmin /rodcpwdrepl data"
 
     ''' <summary>
@@ -20,7 +30,7 @@ Module Initialize_RepAdmin_RODC_Password_Repl_Data
             Dim ItemIndex As Integer = -1
             ' Each parameter takes the next position above this base. The help item further down
             ' reuses the base itself, so it sits one below the first parameter.
-            Dim SyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim SyntaxPosition As Integer = globalNextSyntaxPosition_
 
             'Add DSA list:
             CurrentItem = InitializeMyCommandItem()
@@ -29,7 +39,7 @@ Module Initialize_RepAdmin_RODC_Password_Repl_Data
             With CurrentItem
                 .Index = ItemIndex
                 .DisplayName = "DSA_List"
-                .InputControlType = InputControlTypeStruct.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
 
                 ' The first call, with (True, True), comes before the entries. Each entry then
@@ -71,7 +81,7 @@ Module Initialize_RepAdmin_RODC_Password_Repl_Data
                 ' site" choice.
                 .DependencyPolicies = "site:^1~2"
 
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 
@@ -95,7 +105,7 @@ Module Initialize_RepAdmin_RODC_Password_Repl_Data
                 ' combo value exactly.
                 .DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
 
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 
@@ -117,7 +127,7 @@ Module Initialize_RepAdmin_RODC_Password_Repl_Data
                 ' requires that it match a combo value exactly.
                 .DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
 
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
 
                 ' Joined like the site name. For example, "fsmo_pdc:" followed by an RDN forms a
@@ -139,7 +149,7 @@ Module Initialize_RepAdmin_RODC_Password_Repl_Data
 
                 .AutoQuote = True
                 .IsRequired = True
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
@@ -157,7 +167,7 @@ Module Initialize_RepAdmin_RODC_Password_Repl_Data
 
                 .AutoQuote = True
                 .IsRequired = True
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 ' Group 4 colouring marks the user DN items. The list, site and switch items above
                 ' and below use groups 1 and 3.
@@ -175,7 +185,7 @@ Module Initialize_RepAdmin_RODC_Password_Repl_Data
                 .Index = ItemIndex
                 .DisplayName = "Other User(s) DN(s)"
                 .AutoQuote = True
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
             End With
@@ -190,7 +200,7 @@ Module Initialize_RepAdmin_RODC_Password_Repl_Data
                 .Index = ItemIndex
                 .DisplayName = "Home server DNS name"
                 .Switch = "/homeserver:"
-                .InputControlType = InputControlTypeStruct.ComputerName
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Joined to the previous text so that the switch and the server name form one
                 ' token, for example /homeserver:dc01.
                 .ConcatenateTextValueToPrevText = True
@@ -215,7 +225,7 @@ Module Initialize_RepAdmin_RODC_Password_Repl_Data
                 ' groups.
                 .SharedValuesGroupIndex = SharedGroupIndex.UserName 'Group index = UserName
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Users
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
@@ -237,7 +247,7 @@ Module Initialize_RepAdmin_RODC_Password_Repl_Data
                 .SharedValuesGroupIndex = SharedGroupIndex.UserPassword 'Group index = UserPassword
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Marks the value as a password. It still goes into the command line after /pw:.
                 .IsPassword = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -254,7 +264,7 @@ Module Initialize_RepAdmin_RODC_Password_Repl_Data
                 .Index = ItemIndex
                 .DisplayName = "Retry failed DC binding"
                 .Switch = "/retry"
-                .InputControlType = InputControlTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 ' Both command lists share this group with their /retry item.
                 .SharedValuesGroupIndex = SharedGroupIndex.RetryFailedDCBinding
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -283,7 +293,7 @@ Module Initialize_RepAdmin_RODC_Password_Repl_Data
                 .IsHelpItem = True
                 ' Uses the unincremented base, not SyntaxPosition, so the help item is placed
                 ' ahead of all parameters.
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
             End With
             ReDim Preserve .Item(ItemIndex)
             .Item(ItemIndex) = HelpItem
@@ -318,7 +328,7 @@ Module Initialize_RepAdmin_Set_Attribute_Data
             Dim CurrentItem As New MyCommandItem
             Dim HelpItem As MyCommandItem
             Dim ItemIndex As Integer = -1
-            Dim SyntaxPosition As Integer = globalSyntaxPositioN_
+            Dim SyntaxPosition As Integer = globalNextSyntaxPosition_
 
             'Add DSA list:
             CurrentItem = InitializeMyCommandItem()
@@ -327,7 +337,7 @@ Module Initialize_RepAdmin_Set_Attribute_Data
             With CurrentItem
                 .Index = ItemIndex
                 .DisplayName = "DSA_List"
-                .InputControlType = InputControlTypeStruct.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' In this list a DSA_List entry is required. In the password replication list it
                 ' is not.
                 .IsRequired = True
@@ -367,7 +377,7 @@ Module Initialize_RepAdmin_Set_Attribute_Data
                 ' Bound to the "site:" choice of DSA_List above.
                 .DependencyPolicies = "site:^1~2"
 
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 
@@ -389,7 +399,7 @@ Module Initialize_RepAdmin_Set_Attribute_Data
                 ' values exactly.
                 .DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
 
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 
@@ -411,7 +421,7 @@ Module Initialize_RepAdmin_Set_Attribute_Data
                 ' value exactly.
                 .DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
 
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
 
                 .ConcatenateTextValueToPrevText = True
@@ -431,7 +441,7 @@ Module Initialize_RepAdmin_Set_Attribute_Data
 
                 .AutoQuote = True
                 .IsRequired = True
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
@@ -449,7 +459,7 @@ Module Initialize_RepAdmin_Set_Attribute_Data
                 .AutoQuote = True
                 .IsRequired = True
 
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
             End With
@@ -464,7 +474,7 @@ Module Initialize_RepAdmin_Set_Attribute_Data
                 .Index = ItemIndex
                 .DisplayName = "Action"
 
-                .InputControlType = InputControlTypeStruct.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 .AutoQuote = True
 
@@ -498,7 +508,7 @@ Module Initialize_RepAdmin_Set_Attribute_Data
                 .AutoQuote = True
                 .IsRequired = True
 
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
             End With
@@ -516,7 +526,7 @@ Module Initialize_RepAdmin_Set_Attribute_Data
                 ' Quoted like the other free-text items, since the entered text can hold spaces.
                 .AutoQuote = True
 
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
@@ -532,7 +542,7 @@ Module Initialize_RepAdmin_Set_Attribute_Data
                 .Index = ItemIndex
                 .DisplayName = "Home server DNS name"
                 .Switch = "/homeserver:"
-                .InputControlType = InputControlTypeStruct.ComputerName
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Joined so that the switch and the server name form one token.
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -554,7 +564,7 @@ Module Initialize_RepAdmin_Set_Attribute_Data
                 ' Same group index as the username item in the password replication list.
                 .SharedValuesGroupIndex = SharedGroupIndex.UserName 'Group index = UserName
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Users
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
@@ -576,7 +586,7 @@ Module Initialize_RepAdmin_Set_Attribute_Data
                 .SharedValuesGroupIndex = SharedGroupIndex.UserPassword 'Group index = UserPassword
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = InputControlTypeStruct.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsPassword = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
@@ -592,7 +602,7 @@ Module Initialize_RepAdmin_Set_Attribute_Data
                 .Index = ItemIndex
                 .DisplayName = "Retry failed DC binding"
                 .Switch = "/retry"
-                .InputControlType = InputControlTypeStruct.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 ' Same group as /retry in the password replication list.
                 .SharedValuesGroupIndex = SharedGroupIndex.RetryFailedDCBinding
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -619,7 +629,7 @@ Module Initialize_RepAdmin_Set_Attribute_Data
                 .PermanentBgColor = globalHelpItemBackgroundColoR_
                 .IsHelpItem = True
                 ' The unincremented base places help ahead of every parameter.
-                .SyntaxPosition = globalSyntaxPositioN_
+                .SyntaxPosition = globalNextSyntaxPosition_
             End With
             ReDim Preserve .Item(ItemIndex)
             .Item(ItemIndex) = HelpItem

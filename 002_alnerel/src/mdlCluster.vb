@@ -34,7 +34,7 @@ Module Cluster_Create
 
             x = InitializeMyCommandItem() : i += 1 : j += 1
             x.Index = i : x.DisplayName = "NodeName" : x.Switch = "/node:"
-            x.InputControlType = cxInputControl.FreeTextBox
+            x.InputControlType = InputControlTypeEnum.TextBox
             ' The value is joined straight onto the "/node:" switch, giving for example /node:N1
             ' with no space after the colon.
             x.ConcatenateTextValueToPrevText = True
@@ -45,31 +45,31 @@ Module Cluster_Create
             ' Verbose and UnAttended each list /wizard, and Wizard lists both of them. Keep this
             ' exclusion symmetric when adding or renaming any of these switches.
             x.Index = i : x.DisplayName = "Verbose" : x.Switch = "/verbose" : x.ExclusiveList = "/wizard-"
-            x.InputControlType = cxInputControl.checkBox
+            x.InputControlType = InputControlTypeEnum.CheckBox
             x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             x.SyntaxPosition = j : ReDim Preserve .Item(i) : .Item(i) = x
 
             x = InitializeMyCommandItem() : i += 1 : j += 1
             x.Index = i : x.DisplayName = "UnAttended" : x.Switch = "/unattended" : x.ExclusiveList = "/wizard-"
-            x.InputControlType = cxInputControl.checkBox
+            x.InputControlType = InputControlTypeEnum.CheckBox
             x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             x.SyntaxPosition = j : ReDim Preserve .Item(i) : .Item(i) = x
 
             x = InitializeMyCommandItem() : i += 1 : j += 1
             x.Index = i : x.DisplayName = "Wizard" : x.Switch = "/wizard" : x.ExclusiveList = "/verbose-/unattended-"
-            x.InputControlType = cxInputControl.checkBox
+            x.InputControlType = InputControlTypeEnum.CheckBox
             x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             x.SyntaxPosition = j : ReDim Preserve .Item(i) : .Item(i) = x
 
             x = InitializeMyCommandItem() : i += 1 : j += 1
             x.Index = i : x.DisplayName = "Minimum" : x.Switch = "/minimum"
-            x.InputControlType = cxInputControl.checkBox
+            x.InputControlType = InputControlTypeEnum.CheckBox
             x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             x.SyntaxPosition = j : ReDim Preserve .Item(i) : .Item(i) = x
 
             x = InitializeMyCommandItem() : i += 1 : j += 1
             x.Index = i : x.DisplayName = "Domain\User | User@Domain" : x.Switch = "/user:"
-            x.InputControlType = cxInputControl.FreeTextBox
+            x.InputControlType = InputControlTypeEnum.TextBox
             x.ConcatenateTextValueToPrevText = True
             x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             x.SyntaxPosition = j : ReDim Preserve .Item(i) : .Item(i) = x
@@ -77,7 +77,7 @@ Module Cluster_Create
             x = InitializeMyCommandItem() : i += 1 : j += 1
             ' Password depends on the user item. The marking flag hides the typed text.
             x.Index = i : x.DisplayName = "Password" : x.Switch = "/password:" : x.DependencyPolicies = "/User:^14~24"
-            x.InputControlType = cxInputControl.FreeTextBox
+            x.InputControlType = InputControlTypeEnum.TextBox
             x.IsPassword = True
             x.ConcatenateTextValueToPrevText = True
             x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -85,7 +85,7 @@ Module Cluster_Create
 
             x = InitializeMyCommandItem() : i += 1 : j += 1
             x.Index = i : x.DisplayName = "IPAddress" : x.Switch = "/ipaddress:"
-            x.InputControlType = cxInputControl.FreeTextBox
+            x.InputControlType = InputControlTypeEnum.TextBox
             x.ConcatenateTextValueToPrevText = True
             x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             x.SyntaxPosition = j : ReDim Preserve .Item(i) : .Item(i) = x
@@ -111,7 +111,7 @@ Module Cluster_List
 
             x = InitializeMyCommandItem() : i += 1 : j += 1
             x.Index = i : x.DisplayName = "DomainName" : x.Switch = ":"
-            x.InputControlType = cxInputControl.FreeTextBox
+            x.InputControlType = InputControlTypeEnum.TextBox
             ' Both the ":" switch and the value are joined to the preceding text, with no
             ' separator.
             x.ConcatenateSwitchToPrevText = True
@@ -146,7 +146,7 @@ Module Cluster_Properties
             ' PropertyList has no switch, so it excludes PropertyName(s) through that item's ":"
             ' switch.
             x.ExclusiveList = ":-"
-            x.InputControlType = cxInputControl.FreeTextBox
+            x.InputControlType = InputControlTypeEnum.TextBox
             x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             x.SyntaxPosition = j : ReDim Preserve .Item(i) : .Item(i) = x
 
@@ -155,7 +155,7 @@ Module Cluster_Properties
             ' PropertyName(s) refers back to PropertyList by display name, because PropertyList
             ' has no switch of its own.
             x.ExclusiveList = "-PropertyList-"
-            x.InputControlType = cxInputControl.FreeTextBox
+            x.InputControlType = InputControlTypeEnum.TextBox
             x.ConcatenateTextValueToPrevText = True
             x.ConcatenateSwitchToPrevText = True
             x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -164,7 +164,7 @@ Module Cluster_Properties
             x = InitializeMyCommandItem() : i += 1 : j += 1
             ' UseDefault is tied to PropertyName(s) and is only meaningful once names are given.
             x.Index = i : x.DisplayName = "UseDefault" : x.Switch = "/usedefault" : x.DependencyPolicies = "PropertyName(s)^14~24"
-            x.InputControlType = cxInputControl.checkBox
+            x.InputControlType = InputControlTypeEnum.CheckBox
             x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             x.SyntaxPosition = j : ReDim Preserve .Item(i) : .Item(i) = x
 
@@ -192,7 +192,7 @@ Module Cluster_QuorumResource
 
             x = InitializeMyCommandItem() : i += 1 : j += 1
             x.Index = i : x.DisplayName = "ResourceName" : x.Switch = ":"
-            x.InputControlType = cxInputControl.FreeTextBox
+            x.InputControlType = InputControlTypeEnum.TextBox
             x.ConcatenateTextValueToPrevText = True
             x.ConcatenateSwitchToPrevText = True
             x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -204,7 +204,7 @@ Module Cluster_QuorumResource
             ' A folder is picked for the path. AutoQuote wraps the value so a path containing
             ' spaces stays one argument.
             x.BrowseDialogType = BrowseDialogTypeStruct.FileSave_Folder
-            x.InputControlType = cxInputControl.FreeTextBox
+            x.InputControlType = InputControlTypeEnum.TextBox
             x.AutoQuote = True
             x.ConcatenateTextValueToPrevText = True
             x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -212,7 +212,7 @@ Module Cluster_QuorumResource
 
             x = InitializeMyCommandItem() : i += 1 : j += 1
             x.Index = i : x.DisplayName = "MaximumLogSize(Bytes)" : x.Switch = "/maxlogsize:"
-            x.InputControlType = cxInputControl.FreeTextBox
+            x.InputControlType = InputControlTypeEnum.TextBox
             x.ConcatenateTextValueToPrevText = True
             x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             x.SyntaxPosition = j : ReDim Preserve .Item(i) : .Item(i) = x
@@ -241,7 +241,7 @@ Module Cluster_RegAdminExt
 
             x = InitializeMyCommandItem() : i += 1 : j += 1
             x.Index = i : x.DisplayName = "AdminExtensionDLL(s)" : x.Switch = ":"
-            x.InputControlType = cxInputControl.FreeTextBox
+            x.InputControlType = InputControlTypeEnum.TextBox
             ' The extension DLL name is mandatory. Without it, the command line is incomplete.
             x.IsRequired = True
             x.ConcatenateTextValueToPrevText = True
@@ -273,7 +273,7 @@ Module Cluster_Rename
 
             x = InitializeMyCommandItem() : i += 1 : j += 1
             x.Index = i : x.DisplayName = "NewClusterName" : x.Switch = ":"
-            x.InputControlType = cxInputControl.FreeTextBox
+            x.InputControlType = InputControlTypeEnum.TextBox
             ' A rename needs the new name, so this item is required.
             x.IsRequired = True
             x.ConcatenateTextValueToPrevText = True
@@ -306,7 +306,7 @@ Module Cluster_Set_FailureActions
 
             x = InitializeMyCommandItem() : i += 1 : j += 1
             x.Index = i : x.DisplayName = "NodeName(s)" : x.Switch = ":"
-            x.InputControlType = cxInputControl.FreeTextBox
+            x.InputControlType = InputControlTypeEnum.TextBox
             ' At least one node name must be supplied for set failure actions.
             x.IsRequired = True
             x.ConcatenateTextValueToPrevText = True
@@ -339,7 +339,7 @@ Module Cluster_Set_NetworkPriority
 
             x = InitializeMyCommandItem() : i += 1 : j += 1
             x.Index = i : x.DisplayName = "Network(s)" : x.Switch = ":"
-            x.InputControlType = cxInputControl.FreeTextBox
+            x.InputControlType = InputControlTypeEnum.TextBox
             x.ConcatenateTextValueToPrevText = True
             x.ConcatenateSwitchToPrevText = True
             x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

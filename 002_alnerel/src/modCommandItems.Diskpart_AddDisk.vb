@@ -26,7 +26,7 @@ Module Diskpart_AddDisk
                 .DisplayName = "Disk"
                 .Switch = "disk="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -27,7 +27,7 @@ Module Diskpart_Assign
                 ' Names the Mount Point switch, and item 1 names this one back. If either switch
                 ' string changes, update the other list too.
                 .ExclusiveList = "mount=-"
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
@@ -41,7 +41,7 @@ Module Diskpart_Assign
                 ' Only this item sets a folder browse dialog. The drive letter stays a plain text
                 ' box.
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' One past the drive letter's position 4.

@@ -21,7 +21,7 @@ Module Diskpart_AutoMount
             With .Item(0)
                 .Index = 0
                 .DisplayName = "Setting"
-                .InputControlType = globalInputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ComboBoxItems.Count = 3
                 ' Upper bound 2 gives the three entries counted above. Adding a setting means
                 ' raising both numbers.

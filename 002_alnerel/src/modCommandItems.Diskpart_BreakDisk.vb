@@ -25,7 +25,7 @@ Module Diskpart_BreakDisk
                 ' ConcatenateTextValueToPrevText. Keep the two together.
                 .Switch = "disk="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -37,7 +37,7 @@ Module Diskpart_BreakDisk
                 .Switch = "nokeep"
                 ' Check-box items set neither AutoQuote nor ConcatenateTextValueToPrevText. Only
                 ' the bare switch is defined.
-                .InputControlType = globalInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 5
             End With

@@ -24,7 +24,7 @@ Module Diskpart_Clean
                 .Switch = "all"
                 ' Like the other check boxes, it defines a bare switch with no "=" and no quoting
                 ' flags.
-                .InputControlType = globalInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
             End With

@@ -23,7 +23,7 @@ Module Diskpart_Create_Partition_EFI
                 .DisplayName = "Size"
                 .Switch = "size="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' Size at 6 and offset at 7 put size first in the line. The partition type item
@@ -35,7 +35,7 @@ Module Diskpart_Create_Partition_EFI
                 .DisplayName = "Offset"
                 .Switch = "offset="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 7

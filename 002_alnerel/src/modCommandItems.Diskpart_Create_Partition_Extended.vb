@@ -24,7 +24,7 @@ Module Diskpart_Create_Partition_Extended
                 .DisplayName = "Size"
                 .Switch = "size="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6
@@ -34,7 +34,7 @@ Module Diskpart_Create_Partition_Extended
                 .DisplayName = "Offset"
                 .Switch = "offset="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' Offset takes position 7, right after size at 6.

@@ -24,7 +24,7 @@ Module Diskpart_Create_Partition_Logical
                 .DisplayName = "Size"
                 .Switch = "size="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' Positions 6 and 7 follow the partition type at 4, the same layout as the other
@@ -36,7 +36,7 @@ Module Diskpart_Create_Partition_Logical
                 .DisplayName = "Offset"
                 .Switch = "offset="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 7

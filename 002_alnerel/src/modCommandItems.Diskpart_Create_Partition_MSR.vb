@@ -24,7 +24,7 @@ Module Diskpart_Create_Partition_MSR
                 .DisplayName = "Size"
                 .Switch = "size="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6
@@ -34,7 +34,7 @@ Module Diskpart_Create_Partition_MSR
                 .DisplayName = "Offset"
                 .Switch = "offset="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' Offset at 7 follows size at 6.

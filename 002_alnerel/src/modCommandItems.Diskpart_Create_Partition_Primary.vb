@@ -24,7 +24,7 @@ Module Diskpart_Create_Partition_Primary
                 .DisplayName = "Size"
                 .Switch = "size="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6
@@ -34,7 +34,7 @@ Module Diskpart_Create_Partition_Primary
                 .DisplayName = "Offset"
                 .Switch = "offset="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 7
@@ -46,7 +46,7 @@ Module Diskpart_Create_Partition_Primary
                 .DisplayName = "ID"
                 .Switch = "id="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 8

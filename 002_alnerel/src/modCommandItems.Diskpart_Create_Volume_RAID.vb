@@ -23,7 +23,7 @@ Module Diskpart_Create_Volume_RAID
                 .DisplayName = "Size"
                 .Switch = "size="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6
@@ -33,7 +33,7 @@ Module Diskpart_Create_Volume_RAID
                 .DisplayName = "Disks"
                 .Switch = "disk="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' Only the disks item is required here. Simple leaves its disk item optional.
                 .IsRequired = True

@@ -23,7 +23,7 @@ Module Diskpart_Create_Volume_Simple
                 .DisplayName = "Size"
                 .Switch = "size="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6
@@ -33,7 +33,7 @@ Module Diskpart_Create_Volume_Simple
                 .DisplayName = "Disk"
                 .Switch = "disk="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' Unlike RAID and Stripe, this disk item sets no IsRequired.
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -24,7 +24,7 @@ Module Diskpart_Create_Volume_Stripe
                 .DisplayName = "Size"
                 .Switch = "size="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6
@@ -34,7 +34,7 @@ Module Diskpart_Create_Volume_Stripe
                 .DisplayName = "Disks"
                 .Switch = "disk="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = globalInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' Required, as in RAID. Size stays optional.
                 .IsRequired = True

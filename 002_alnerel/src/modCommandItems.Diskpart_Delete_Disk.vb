@@ -22,7 +22,7 @@ Module Diskpart_Delete_Disk
                 .Index = 0
                 .DisplayName = "Override"
                 .Switch = "override"
-                .InputControlType = globalInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' Position 4 follows the delete target at 3.
                 .SyntaxPosition = 4

@@ -23,7 +23,7 @@ Module Diskpart_Delete_Partition
                 .Index = 0
                 .DisplayName = "Override"
                 .Switch = "override"
-                .InputControlType = globalInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' Position 4, one past the partition target at 3.
                 .SyntaxPosition = 4

@@ -32,7 +32,7 @@ Module DiskShadow_Add_Alias
                 .Index = i
                 .DisplayName = "Alias Name"
 
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -51,7 +51,7 @@ Module DiskShadow_Add_Alias
             With itm
                 .Index = i
                 .DisplayName = "Alias Value"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -115,7 +115,7 @@ Module DiskShadow_Add_Volume
             With itm
                 .Index = i
                 .DisplayName = "Volume"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
                 .IsRequired = True
                 .AutoQuote = True
@@ -132,7 +132,7 @@ Module DiskShadow_Add_Volume
                 .Index = i
                 .DisplayName = "Provider ID"
                 .Switch = "provider"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = localSyntaxPosition_
@@ -270,7 +270,7 @@ Module DiskShadow_Break
                 .Index = i
                 .DisplayName = "Enable read/ write access on the volume"
                 .Switch = "writable"
-                .InputControlType = InputControlType.ValueLess_CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = localSyntaxPosition_
             End With
@@ -283,7 +283,7 @@ Module DiskShadow_Break
             With itm
                 .Index = i
                 .DisplayName = "shadow copy set ID"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -342,7 +342,7 @@ Module DiskShadow_DeleteShadows
             With itm
                 .Index = i
                 .DisplayName = "scope"
-                .InputControlType = InputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ForceTextValueColorToSwitchColor = True
                 .IsRequired = True
                 ' Must run before the SetComboBoxData calls. Each entry then takes the next
@@ -371,7 +371,7 @@ Module DiskShadow_DeleteShadows
                 ' Renaming a combo value means changing the matching key here and on the Set
                 ' ID, Shadow ID and Drive items too.
                 .DependencyPolicies = "volume^13~24,oldest^13~24"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = localSyntaxPosition_
@@ -387,7 +387,7 @@ Module DiskShadow_DeleteShadows
                 .DisplayName = "Set ID"
                 ' Keyed by the scope value "set".
                 .DependencyPolicies = "set^13~24"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = localSyntaxPosition_
@@ -403,7 +403,7 @@ Module DiskShadow_DeleteShadows
                 .DisplayName = "Shadow ID"
                 ' Keyed by the scope value "id".
                 .DependencyPolicies = "id^13~24"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = localSyntaxPosition_
@@ -419,7 +419,7 @@ Module DiskShadow_DeleteShadows
                 .DisplayName = "Drive/ MountPoint"
                 ' Keyed by the scope value "exposed".
                 .DependencyPolicies = "exposed^13~24"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = localSyntaxPosition_
@@ -479,7 +479,7 @@ Module DiskShadow_Execute
             With itm
                 .Index = i
                 .DisplayName = "Script File.cmd"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 .IsRequired = True
                 .AutoQuote = True
@@ -542,7 +542,7 @@ Module DiskShadow_Expose
             With itm
                 .Index = i
                 .DisplayName = "Shadow ID"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -557,7 +557,7 @@ Module DiskShadow_Expose
             With itm
                 .Index = i
                 .DisplayName = "Drive:/Share/MountPoint"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
                 .IsRequired = True
                 .AutoQuote = True
@@ -620,7 +620,7 @@ Module DiskShadow_List_shadows
                 ' code. Adding another alternative means adding it to all three lists.
                 .DependencyPolicies = "set^14~0,id^14~0"
                 .ExclusiveToAll = True
-                .InputControlType = InputControlType.ValueLess_CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = localSyntaxPosition_
@@ -637,7 +637,7 @@ Module DiskShadow_List_shadows
                 .Switch = "set"
                 .DependencyPolicies = "id^14~0,all^14~0"
                 .ExclusiveToAll = True
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -655,7 +655,7 @@ Module DiskShadow_List_shadows
                 .Switch = "id"
                 .DependencyPolicies = "set^14~0,all^14~0"
                 .ExclusiveToAll = True
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -713,7 +713,7 @@ Module DiskShadow_List_Writers
             With itm
                 .Index = i
                 .DisplayName = "option"
-                .InputControlType = InputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 .ForceTextValueColorToSwitchColor = True
                 ' Must run before the SetComboBoxData calls, so the entry indices follow the

@@ -24,7 +24,7 @@ Module Time
                 ' "/t" switch, and the checkbox lists this item's display name.
                 .ExclusiveList = "/t-"
                 ' No Switch is set, so the typed time itself is the argument.
-                .InputControlType = alnerel.InputControlTypes.textbox
+                .InputControlType = alnerel.InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -42,7 +42,7 @@ Module Time
                 .DisplayName = "display current time only"
                 .Switch = "/t"
                 .ExclusiveList = "-new time-"
-                .InputControlType = alnerel.InputControlTypes.checkbox
+                .InputControlType = alnerel.InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
                 .SyntaxPosition = syntax_pos

@@ -22,7 +22,7 @@ Public Function InitializeTopChkData() As MyCommandItemCollection
             .DisplayName = "Data File"
             .IsRequired = True
             .AutoQuote = True
-            .InputControlType = InputControlTypeConstants.TextEditBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = ItemOrdinal
@@ -40,7 +40,7 @@ Public Function InitializeTopChkData() As MyCommandItemCollection
             ' The switch carries its own trailing space because the file name is concatenated
             ' straight onto it.
             OutputItem.Switch = "> "
-            OutputItem.InputControlType = InputControlTypeConstants.TextEditBox
+            OutputItem.InputControlType = InputControlTypeEnum.TextBox
             OutputItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
             OutputItem.AutoQuote = True
             OutputItem.ConcatenateTextValueToPrevText = True

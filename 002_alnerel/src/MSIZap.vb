@@ -168,7 +168,7 @@ Module MSIZap
         ' Standard file dialog filter: a description, a bar, then the pattern.
         oChildParam.FileFilterString = "MSI files(*.msi)|*.msi"
         oChildParam.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        oChildParam.InputControlType = InputControlTypeEnum.TextAndComboBox
+        oChildParam.InputControlType = InputControlTypeEnum.TextBox
         oChildParam.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         oChildParam.SyntaxPosition = itemSyntaxPosition
         ReDim Preserve ob_CurrentCommandItemCollection.Item(firstNewItem)

@@ -27,7 +27,7 @@ Module MapAdmin_SetPrimary
         ' and 53 are reused for the same three fields in MapAdmin_StartStop, so both menus point
         ' at the same shared value groups.
         oChildParam.SharedValuesGroupIndex = 54
-        oChildParam.InputControlType = InputControlTypeEnum.TextAndComboBox
+        oChildParam.InputControlType = InputControlTypeEnum.TextBox
         oChildParam.AutoQuote = True
         oChildParam.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         oChildParam.SyntaxPosition = itemSyntaxPosition
@@ -43,7 +43,7 @@ Module MapAdmin_SetPrimary
         oChildParam.Switch = "-u"
         oChildParam.SharedValuesGroupIndex = 52
         oChildParam.BrowseDialogType = BrowseDialogTypeStruct.Users
-        oChildParam.InputControlType = InputControlTypeEnum.TextAndComboBox
+        oChildParam.InputControlType = InputControlTypeEnum.TextBox
         oChildParam.AutoQuote = True
         oChildParam.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         oChildParam.SyntaxPosition = itemSyntaxPosition
@@ -58,7 +58,7 @@ Module MapAdmin_SetPrimary
         oChildParam.DisplayName = "password"
         oChildParam.Switch = "-p"
         oChildParam.SharedValuesGroupIndex = 53
-        oChildParam.InputControlType = InputControlTypeEnum.TextAndComboBox
+        oChildParam.InputControlType = InputControlTypeEnum.TextBox
         oChildParam.IsPassword = True
         oChildParam.AutoQuote = True
         oChildParam.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -82,7 +82,7 @@ Module MapAdmin_SetPrimary
         ' exclusive and names the other in its dependency string. The two must be edited together.
         oChildParam.DependencyPolicies = "-wg^14~0"
         oChildParam.ExclusiveList = "-wg-"
-        oChildParam.InputControlType = InputControlTypeEnum.TextAndComboBox
+        oChildParam.InputControlType = InputControlTypeEnum.TextBox
         oChildParam.IsRequired = True
         oChildParam.AutoQuote = True
         ' The group 4 colour ties Windows User to unix User below; the group pair uses group 5.
@@ -101,7 +101,7 @@ Module MapAdmin_SetPrimary
         ' unix User names -wu in its dependency and unix group names -wg, so renaming a Windows
         ' switch means updating these strings too.
         oChildParam.DependencyPolicies = "-wu^14~24"
-        oChildParam.InputControlType = InputControlTypeEnum.TextAndComboBox
+        oChildParam.InputControlType = InputControlTypeEnum.TextBox
         oChildParam.AutoQuote = True
         oChildParam.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         oChildParam.SyntaxPosition = itemSyntaxPosition
@@ -117,7 +117,7 @@ Module MapAdmin_SetPrimary
         oChildParam.Switch = "-wg"
         oChildParam.DependencyPolicies = "-wu^14~0"
         oChildParam.ExclusiveList = "-wu-"
-        oChildParam.InputControlType = InputControlTypeEnum.TextAndComboBox
+        oChildParam.InputControlType = InputControlTypeEnum.TextBox
         oChildParam.IsRequired = True
         oChildParam.AutoQuote = True
         oChildParam.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
@@ -133,7 +133,7 @@ Module MapAdmin_SetPrimary
         oChildParam.DisplayName = "unix group"
         oChildParam.Switch = "-ug"
         oChildParam.DependencyPolicies = "-wg^14~24"
-        oChildParam.InputControlType = InputControlTypeEnum.TextAndComboBox
+        oChildParam.InputControlType = InputControlTypeEnum.TextBox
         oChildParam.AutoQuote = True
         oChildParam.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
         oChildParam.SyntaxPosition = itemSyntaxPosition
@@ -172,7 +172,7 @@ Module MapAdmin_StartStop
         oChildParam.Index = firstNewItem
         oChildParam.DisplayName = "computer"
         oChildParam.SharedValuesGroupIndex = 54
-        oChildParam.InputControlType = InputControlTypeEnum.TextAndComboBox
+        oChildParam.InputControlType = InputControlTypeEnum.TextBox
         oChildParam.AutoQuote = True
         oChildParam.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         oChildParam.SyntaxPosition = itemSyntaxPosition
@@ -188,7 +188,7 @@ Module MapAdmin_StartStop
         oChildParam.Switch = "-u"
         oChildParam.SharedValuesGroupIndex = 52
         oChildParam.BrowseDialogType = BrowseDialogTypeStruct.Users
-        oChildParam.InputControlType = InputControlTypeEnum.TextAndComboBox
+        oChildParam.InputControlType = InputControlTypeEnum.TextBox
         oChildParam.AutoQuote = True
         oChildParam.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         oChildParam.SyntaxPosition = itemSyntaxPosition
@@ -203,7 +203,7 @@ Module MapAdmin_StartStop
         oChildParam.DisplayName = "password"
         oChildParam.Switch = "-p"
         oChildParam.SharedValuesGroupIndex = 53
-        oChildParam.InputControlType = InputControlTypeEnum.TextAndComboBox
+        oChildParam.InputControlType = InputControlTypeEnum.TextBox
         oChildParam.IsPassword = True
         oChildParam.AutoQuote = True
         oChildParam.PermanentBgColor = globalItemGroup_2_BackgroundColoR_

@@ -116,7 +116,7 @@ Module RSDiag
         mit.DisplayName = "Show Job Information"
         mit.ExclusiveToAll = True
         mit.Switch = "/j"
-        mit.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextAndComboBox
+        mit.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
         mit.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mit.SyntaxPosition = s
         ReDim Preserve bck.Item(l)
@@ -196,7 +196,7 @@ Module RSDiag
         mit.DisplayName = "Show Volume Information"
         mit.Switch = "/v"
         mit.ExclusiveToAll = True
-        mit.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextAndComboBox
+        mit.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
         mit.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mit.SyntaxPosition = s
         ReDim Preserve bck.Item(l)

@@ -46,7 +46,7 @@ Public Function InitializeSearchData() As MyCommandItemCollection
             .Index = 2
             .DisplayName = "Scope"
             .Switch = "/S:"
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Bound 2 holds three choices, and Count must stay equal to the number of entries
             ' filled in below.
             ReDim .ComboBoxItems.Item(2)
@@ -65,6 +65,7 @@ Public Function InitializeSearchData() As MyCommandItemCollection
         End With
         .Item(2) = tmpItemSearchScope
 
+        tmpItemSearchScope = New MyCommandItem
         With tmpItemSearchScope
             .Index = 3
             .DisplayName = "Properties"

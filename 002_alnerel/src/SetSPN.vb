@@ -26,7 +26,7 @@ Public Function InitializeSetSPNData() As MyCommandItemCollection
             ' -d, -l); -q and -x are not among them. Renaming an operation switch means updating
             ' this string.
             .DependencyPolicies = "-r^1~2,-s^1~2,-d^1~2,-l^1~2"
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             ' Each combo list starts with this call before its entries are added. The Operation
             ' list repeats it, so keep it first when adding another list.
@@ -98,7 +98,7 @@ Public Function InitializeSetSPNData() As MyCommandItemCollection
             ' These entries supply the switch names that the dependency strings above refer to, so
             ' their Switch texts are fixed by those strings.
             .DisplayName = "Operation"
-            .InputControlType = InputControlTypeEnum.TextAndComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .AutoQuote = True
             IncrementComboIndex(True, True)
             SetComboBoxData(.ComboBoxItems, "Reset host service principal name", "-r", IncrementComboIndex(False, False))

@@ -30,7 +30,7 @@ Public Function InitializeWMICGlobalSwitchesAuthLevelData() As alnerel.MyCommand
     ' The switch text is only the colon. Both concatenate flags below are set, so the colon and
     ' chosen value are joined to the text before this item.
     item_.Switch = ":"
-    item_.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextAndComboBox
+    item_.InputControlType = alnerel.Declarations.InputControlTypeEnum.ComboBox
     item_.IsRequired = True
     item_.AutoQuote = True
     ' Must run before the first SetComboBoxData call. Each entry then takes the next index from a

@@ -28,7 +28,7 @@ Public Function InitializeWMICGlobalSwitchesImpLevelData() As alnerel.MyCommandI
     item_.Index = i_
     item_.DisplayName = "Impersonation Level"
     item_.Switch = ":"
-    item_.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextAndComboBox
+    item_.InputControlType = alnerel.Declarations.InputControlTypeEnum.ComboBox
     item_.IsRequired = True
     item_.AutoQuote = True
     ' Must run before the first SetComboBoxData call. Each entry then takes the next index from a

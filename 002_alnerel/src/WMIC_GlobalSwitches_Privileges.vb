@@ -27,7 +27,7 @@ Public Function InitializeWMICGlobalSwitchesPrivilegesData() As alnerel.MyComman
     item_.Index = i_
     item_.DisplayName = "enable / disable"
     item_.Switch = ":"
-    item_.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextAndComboBox
+    item_.InputControlType = alnerel.Declarations.InputControlTypeEnum.ComboBox
     item_.IsRequired = True
     item_.AutoQuote = True
     ' The preset choices come from the list held in Declarations. So this item makes no

@@ -27,7 +27,7 @@ Public Function InitializeWMICGlobalSwitchesTraceData() As alnerel.MyCommandItem
     item_.Index = i_
     item_.DisplayName = "on/off"
     item_.Switch = ":"
-    item_.InputControlType = alnerel.Declarations.InputControlTypeEnum.TextAndComboBox
+    item_.InputControlType = alnerel.Declarations.InputControlTypeEnum.ComboBox
     item_.IsRequired = True
     item_.AutoQuote = True
     ' Preset choices come from the list held in Declarations, so no combo entries are added here.

@@ -103,7 +103,7 @@ Module Reg_Compare
         oCommandItem.SharedValuesGroupIndex = 63
 
 
-        oCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox ' dynamic na combobox
+        oCommandItem.InputControlType = InputControlTypeEnum.ComboBox ' dynamic na combobox
 
 
         oCommandItem.IsRequired = True
@@ -252,7 +252,7 @@ Module Reg_Compare
         oCommandItem.QuotingGroup = 1
 
 
-        oCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox ' dynamic na combobox
+        oCommandItem.InputControlType = InputControlTypeEnum.ComboBox ' dynamic na combobox
 
 
         oCommandItem.IsRequired = True
@@ -352,7 +352,7 @@ Module Reg_Compare
 
         ' /v picks one named value and /ve picks the empty (Default) name. Unlike the path parts,
         ' this combo and the output combo are not marked IsRequired.
-        oCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox ' dynamic na combobox
+        oCommandItem.InputControlType = InputControlTypeEnum.ComboBox ' dynamic na combobox
 
 
         oCommandItem.AutoQuote = True ' autoquote
@@ -431,7 +431,7 @@ Module Reg_Compare
 
         ' The four entries carry reg compare's /oa, /od, /os and /on output switches, and the
         ' drop-down holds one choice at a time.
-        oCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox ' dynamic na combobox
+        oCommandItem.InputControlType = InputControlTypeEnum.ComboBox ' dynamic na combobox
 
 
         oCommandItem.AutoQuote = True ' autoquote

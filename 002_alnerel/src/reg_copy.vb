@@ -98,7 +98,7 @@ Module Reg_Copy
         oCommandItem.SharedValuesGroupIndex = 63
 
 
-        oCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox ' dynamic na combobox
+        oCommandItem.InputControlType = InputControlTypeEnum.ComboBox ' dynamic na combobox
 
 
         oCommandItem.IsRequired = True
@@ -244,7 +244,7 @@ Module Reg_Copy
         oCommandItem.QuotingGroup = 1
 
 
-        oCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox ' dynamic na combobox
+        oCommandItem.InputControlType = InputControlTypeEnum.ComboBox ' dynamic na combobox
 
 
         oCommandItem.IsRequired = True

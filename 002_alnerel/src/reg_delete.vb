@@ -98,7 +98,7 @@ Module Reg_Delete
         oCommandItem.SharedValuesGroupIndex = 63
 
 
-        oCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox ' dynamic na combobox
+        oCommandItem.InputControlType = InputControlTypeEnum.ComboBox ' dynamic na combobox
 
 
         oCommandItem.IsRequired = True
@@ -202,7 +202,7 @@ Module Reg_Delete
         oCommandItem.ForceTextValueColorToSwitchColor = True
 
 
-        oCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox ' dynamic na combobox
+        oCommandItem.InputControlType = InputControlTypeEnum.ComboBox ' dynamic na combobox
 
 
         oCommandItem.AutoQuote = True ' autoquote

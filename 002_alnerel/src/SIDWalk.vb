@@ -55,7 +55,7 @@ Public Function InitializeSIDWalkData() As MyCommandItemCollection
             .DisplayName = "Scan NTFS File(s)"
             .Switch = "/f"
             .AutoQuote = True
-            ' Only /f uses SingleValuePlusCheckBox, pairing the switch with a folder picked
+            ' Only /f uses TextAndCheckBox, pairing the switch with a folder picked
             ' through the Folder browse dialog.
             .InputControlType = InputControlTypeEnum.TextAndCheckBox
             .BrowseDialogType = BrowseDialogTypeStruct.Folder

@@ -279,6 +279,9 @@ Partial Public Class Form1
         If globalEvaluationSwitcH_ Then
             ExecutionsLabel.Text = "Remaining Executions:"
             ExecutionsLabel.ForeColor = Color.Red
+            TotalExecutionsStatus.ForeColor = Color.Red
+            UnlockCXMenuItem.Visible = True
+            EvaluatonDialog.UnlockCXButton.Visible = True
             TotalExecutionsStatus.Text = GetRemainingExecutions()
 
             If GetRemainingExecutions() = 0 Then

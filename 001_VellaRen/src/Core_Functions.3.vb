@@ -559,8 +559,8 @@ Partial Module Core_Functions
             'Only if we are not dealing with the last iteration of search result items
             If rScnT_ + 1 <= resultS_.Count - 1 Then
                 For rScnT2_ = rScnT_ + 1 To resultS_.Count - 1
-                    'Calculates the number of duplicate items
-                    If General_Functions.DeSpace(resultS_.Item(rScnT_).CommandName) = General_Functions.DeSpace(resultS_.Item(rScnT2_).CommandName) Then
+                    'Calculates the number of duplicate items; a row already marked is not counted again
+                    If resultS_.Item(rScnT2_).IsDuplicate = False AndAlso General_Functions.DeSpace(resultS_.Item(rScnT_).CommandName) = General_Functions.DeSpace(resultS_.Item(rScnT2_).CommandName) Then
                         resultS_.Item(rScnT2_).IsDuplicate = True
                         duplicateCommandsCounT_ += 1
                     End If

@@ -332,9 +332,9 @@ Partial Module Core_Functions
                                 ' Rows are already ranked, so cutting from the end keeps the top
                                 ' N. With a limit of 3 and 5 rows, indices 4 and 3 are removed and
                                 ' rows 0 to 2 are numbered 1 to 3. A limit of 0 or less removes
-                                ' every row. The text box must convert to an Integer, or CInt
-                                ' throws.
-                                If L_ > (CInt(Form1.MaximumDisplayToolStripTextBox.Text) - 1) Then
+                                ' every row. Text that is not a number, an empty box too, sets
+                                ' no limit.
+                                If IsNumeric(Form1.MaximumDisplayToolStripTextBox.Text) AndAlso L_ > (CInt(Form1.MaximumDisplayToolStripTextBox.Text) - 1) Then
                                     For O_ = lV_.Items.Count - 1 To L_ Step -1
                                         lV_.Items.RemoveAt(O_)
                                     Next

@@ -8,7 +8,7 @@ Namespace SearchDictDataSetTableAdapters
     Partial Public Class DictionaryTableAdapter
         Inherits Global.System.ComponentModel.Component
 
-        Public Property DataFilePath As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "SearchDict.txt")
+        Private ReadOnly DataFilePath As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "SearchDict.txt")
 
         Public Property ClearBeforeFill As Boolean = True
 

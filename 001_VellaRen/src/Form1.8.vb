@@ -54,7 +54,7 @@ Partial Public Class Form1
 
         ' The help file path is relative to the application folder, so the Help folder must ship
         ' beside the executable.
-        HelpDialog.WebBrowser1.Navigate(My.Application.Info.DirectoryPath + "\Help\CX Help.htm")
+        HelpDialog.WebBrowser1.Navigate(IO.Path.Combine(My.Application.Info.DirectoryPath, "Help", "CX Help.htm"))
         HelpDialog.Show()
     End Sub
 

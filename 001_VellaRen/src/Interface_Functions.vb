@@ -2159,10 +2159,15 @@ Module Interface_Functions
     End Function
 
     ''' <summary>
-    ''' Shows quick tutor page n (QuickTutor\n.htm beside the program) in QuickTutorDialog. The
-    ''' callers show it only while My.Settings.QuickTutorEnabled is True.
+    ''' Shows quick tutor page n (QuickTutor\n.htm beside the program) in QuickTutorDialog, once
+    ''' per run: the callers ask again on every list and command box change, and each new Show
+    ''' would take the keyboard from the input box. The callers show it only while
+    ''' My.Settings.QuickTutorEnabled is True.
     ''' </summary>
     Public Sub DisplayQuickTutor(ByVal pagE_ As Integer)
+        Static shownPageS_ As New List(Of Integer)
+        If shownPageS_.Contains(pagE_) Then Return
+        shownPageS_.Add(pagE_)
         QuickTutorDialog.QTWebBrowser.Navigate(IO.Path.Combine(My.Application.Info.DirectoryPath, "QuickTutor", pagE_ & ".htm"))
         QuickTutorDialog.Show()
     End Sub

@@ -93,12 +93,12 @@ Partial Module Core_Functions
                                 ' preceded by "a", so nothing is unchecked. Switch "/c" finds
                                 ' "/c-" at 5, preceded by "-", so that item is unchecked.
                                 If exclusionListPosition = 1 Then
-                                    globalCurrentMyCommandItemsBrancH_.Item(listviewItemIndex).IsChecked = False
-                                    globalCurrentMyCommandItemsBrancH_.Item(listviewItemIndex).IsCheckedInListview = False
+                                    globalCurrentMyCommandItemsBrancH_.Item(itemIndex2).IsChecked = False
+                                    globalCurrentMyCommandItemsBrancH_.Item(itemIndex2).IsCheckedInListview = False
                                     returnStruct.Value1 = 1
                                 ElseIf Mid(explist, exclusionListPosition - 1, 1) = "-" Then
-                                    globalCurrentMyCommandItemsBrancH_.Item(listviewItemIndex).IsChecked = False
-                                    globalCurrentMyCommandItemsBrancH_.Item(listviewItemIndex).IsCheckedInListview = False
+                                    globalCurrentMyCommandItemsBrancH_.Item(itemIndex2).IsChecked = False
+                                    globalCurrentMyCommandItemsBrancH_.Item(itemIndex2).IsCheckedInListview = False
                                     returnStruct.Value1 = 1
                                 End If
 

@@ -492,6 +492,7 @@ Partial Module Core_Functions
         'internet explorer is not loaded for every execution
         ExecuteCMD(cX_, False, True, False, 0, "", True, False, True)
         globalExecutE_ = False
+        globalCallFromexExecuteHelP_ = False
         If methoD_ = 1 Then
             'Since the .Items... statementt below is going increase the index and currentlyselecteditemindex accordingly,
             'a command will be dispayed that isnt of to execute the h--> te commands infront of which globalInternalFinalCommandStrinG_

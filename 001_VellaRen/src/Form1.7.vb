@@ -254,10 +254,11 @@ Partial Public Class Form1
 
                     End If
 
-                    ' Dependencies are processed only for items that count as set. A
-                    ' SharedValuesGroupIndex of zero or less means the item shares values with no
-                    ' group.
-                    If ListviewItemIsSet(globalCurrentMyCommandItemsBrancH_.Item(e.Item.Tag.MyCommandItemIndex)) = True Then
+                    ' Dependencies are processed for items that count as set, and on an uncheck (an
+                    ' unticked check box no longer counts as set) unless Clear All is unchecking, which
+                    ' runs one full pass at its end. A SharedValuesGroupIndex of zero or less means the
+                    ' item shares values with no group.
+                    If ListviewItemIsSet(globalCurrentMyCommandItemsBrancH_.Item(e.Item.Tag.MyCommandItemIndex)) = True Or (e.Item.Checked = False And globalDoingBatchUncheckinG_ = False) Then
                         globalProcessSingleItemDependencieS_ = True
                         If globalCurrentMyCommandItemsBrancH_.Item(e.Item.Tag.MyCommandItemIndex).SharedValuesGroupIndex > 0 Then
                             Call ProcessSharedItems(globalCurrentMyCommandItemsBrancH_.Item(e.Item.Tag.MyCommandItemIndex), True)

@@ -339,7 +339,7 @@ Module Interface_Functions
             ' Combo layout: list view height 185, with the combo group at Y 190 under it. Item 0
             ' is always "Un-specified", so the real items are shifted by one, and
             ' CurrentlySelected 0 means nothing chosen.
-            If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).InputControlType = InputControlTypeEnum.ComboBox Then
+            If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).InputControlType = InputControlTypeEnum.ComboBox Or globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).InputControlType = InputControlTypeEnum.CheckBoxAndCombobox Then
                 inputCheckboxGrouP_.Show()
                 My.Forms.Form1.MultiInputTextGroupBox.Hide()
                 positionvar2_.Y = 190
@@ -348,7 +348,7 @@ Module Interface_Functions
                 My.Forms.Form1.ComboBox1GroupBox.Show()
                 globalListviewArraY_.Item(7).Listview_.Height = 185
                 Dim checkBoxControL_ As CheckBox = inputCheckboxGrouP_.Controls(0)
-                checkBoxControL_.Checked = globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).IsChecked
+                checkBoxControL_.Checked = globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).IsCheckedInListview
                 If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).IsDisabled = True Then
                     My.Forms.Form1.ComboBox1GroupBox.Enabled = False
                     My.Forms.Form1.InputCheckGroupBox.Enabled = False

@@ -1,0 +1,179 @@
+''' <summary>
+''' The options half of building a command: a command is chosen in the command lists, its options
+''' are set through LastCommandsListView and the input controls, and CommandBox shows the result.
+''' </summary>
+Public Class CommandOptionsTests
+
+    Private Const FileFolder As Integer = 3, ActiveDirectory As Integer = 0
+    Private Const ProcessService As Integer = 9, SystemMgmt As Integer = 11
+
+    ''' <summary>Picks the category, walks the command lists by row text and resets the options.</summary>
+    Private Sub OpenCommand(ByVal category As Integer, ByVal ParamArray path() As String)
+        Dim f = MainForm
+        Dim lists() As ListView = {f.CommandsListView1, f.CommandsListView2, f.CommandsListView3, f.CommandsListView4}
+        f.MainTabControl.SelectedIndex = 0
+        VellaRen.Core_Functions.ProcessCommandsMenuSelection(category)
+        For level As Integer = 0 To path.Length - 1
+            FindRow(lists(level), path(level)).Selected = True
+        Next
+        If f.ResetAllButton.Enabled Then f.ResetAllButton.PerformClick()
+    End Sub
+
+    Private Function FindRow(ByVal list As ListView, ByVal name As String) As ListViewItem
+        For Each row As ListViewItem In list.Items
+            If row.Text.Trim().EndsWith(name, StringComparison.OrdinalIgnoreCase) Then Return row
+        Next
+        Return Nothing
+    End Function
+
+    Private Function OptionRow(ByVal name As String) As ListViewItem
+        Return FindRow(MainForm.LastCommandsListView, name)
+    End Function
+
+    ''' <summary>Selects the option's row and types into the text box, as a key release ends.</summary>
+    Private Sub TypeOption(ByVal name As String, ByVal text As String)
+        OptionRow(name).Selected = True
+        MainForm.MultiInputText.Text = text
+        VellaRen.Core_Functions.ProcessLastCommandsListView(False, False, False, False)
+    End Sub
+
+    Private Sub ChooseOption(ByVal name As String, ByVal comboIndex As Integer)
+        OptionRow(name).Selected = True
+        MainForm.ComboBox1.SelectedIndex = comboIndex
+    End Sub
+
+    Private Function Shown() As String
+        Return MainForm.CommandBox.Text.Trim()
+    End Function
+
+    <Fact>
+    Public Sub ChosenCommandAndItsOptionsMakeTheCommandLine()
+        OpenCommand(FileFolder, "Directory")
+        Assert.Equal("Dir", Shown())
+
+        TypeOption("Drive:/path/file name", "C:\Program Files")
+        OptionRow("Use bare format (No heading information or summary)").Checked = True
+        ChooseOption("List by files in sorted order", 2)
+
+        Assert.Equal("Dir ""C:\Program Files"" /b /o:s", Shown())
+        Assert.Equal(Shown(), VellaRen.Declarations.globalInternalFinalCommandStrinG_)
+    End Sub
+
+    <Fact>
+    Public Sub ValuesAreQuotedBySpaceByAlwaysQuoteAndAsAWholeQuotingGroup()
+        OpenCommand(SystemMgmt, "Registry", "query")
+        ChooseOption("root key", 1)
+        TypeOption("subkey", "Software\Tools")
+        Assert.Equal("Reg query hklm\Software\Tools", Shown())
+        TypeOption("subkey", "Software\My App")
+        TypeOption("remote machine", "pc1")
+        Assert.Equal("Reg query ""\\pc1\hklm\Software\My App""", Shown())
+
+        OpenCommand(FileFolder, "Find")
+        TypeOption("Text String To Find", "abc")
+        Assert.Equal("Find ""abc""", Shown())
+
+        OpenCommand(FileFolder, "Directory")
+        VellaRen.My.MySettings.Default.AutoQuotePadding = False
+        Try
+            TypeOption("Drive:/path/file name", "C:\Program Files")
+            Assert.Equal("Dir C:\Program Files", Shown())
+        Finally
+            VellaRen.My.MySettings.Default.AutoQuotePadding = True
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CheckingAnExclusiveItemUnchecksItsPartnersAlsoWhenTheCommandIsOpenedAgain()
+        OpenCommand(ProcessService, "Task list")
+        OptionRow("Display Services In Each Process").Checked = True
+        OptionRow("Display Verbose Information").Checked = True
+        Assert.False(OptionRow("Display Services In Each Process").Checked)
+        Assert.Equal("Tasklist /V", Shown())
+
+        ' Both actions left checked in the tree; the two password rows above them are hidden, so
+        ' row positions and item positions differ when the command is opened again.
+        OpenCommand(ActiveDirectory, "Net dom", "Computer name")
+        TypeOption("Add New Alternate DNS Name", "alt.example.com")
+        Dim branch = VellaRen.Declarations.globalCurrentMyCommandItemsBrancH_
+        Dim verify As Integer = OptionRow("Verify").Tag.MyCommandItemIndex
+        branch.Item(verify).IsChecked = True
+        branch.Item(verify).IsCheckedInListview = True
+        FindRow(MainForm.CommandsListView2, "Join").Selected = True
+        FindRow(MainForm.CommandsListView2, "Computer name").Selected = True
+
+        Assert.False(OptionRow("Verify").Checked)
+        Assert.True(OptionRow("Add New Alternate DNS Name").Checked)
+        Assert.Equal("Netdom computername /add:alt.example.com", Shown())
+    End Sub
+
+    <Fact>
+    Public Sub DependentItemFollowsTheCheckBoxItDependsOn()
+        OpenCommand(FileFolder, "Attrib")
+        Assert.Null(OptionRow("Processes Folders As Well"))
+
+        OptionRow("Process Matching Files In Current Folder And All Sub-folders").Checked = True
+        OptionRow("Processes Folders As Well").Checked = True
+        Assert.Equal("Attrib /s /d", Shown())
+
+        OptionRow("Process Matching Files In Current Folder And All Sub-folders").Checked = False
+        Assert.Null(OptionRow("Processes Folders As Well"))
+        Assert.Equal("Attrib", Shown())
+    End Sub
+
+    <Fact>
+    Public Sub RequiredItemsAreBoldAndAnEmptyOneIsLeftOutOfTheCommand()
+        OpenCommand(ActiveDirectory, "Net dom", "Computer name")
+        Assert.True(OptionRow("Machine").Font.Bold)
+        TypeOption("Add New Alternate DNS Name", "alt.example.com")
+        Assert.Equal("Netdom computername /add:alt.example.com", Shown())
+
+        ' A dependency policy makes Value Name required until a search pattern is given.
+        OpenCommand(SystemMgmt, "Registry", "query")
+        ChooseOption("query for value", 1)
+        Assert.True(OptionRow("Value Name").Font.Bold)
+        TypeOption("data / pattern to search for", "abc")
+        Assert.False(OptionRow("Value Name").Font.Bold)
+    End Sub
+
+    <Fact>
+    Public Sub CombinedControlsSetTheirItemAndKeepItWhenSelectedAgain()
+        ' Check box with combo: the switch alone, then with the chosen value joined by ":".
+        OpenCommand(ActiveDirectory, "Net dom", "Computer name")
+        OptionRow("Enumerate").Selected = True
+        MainForm.InputCheckBox.Checked = True
+        Assert.Equal("Netdom computername /enumerate", Shown())
+        MainForm.ComboBox1.SelectedIndex = 1
+        Assert.Equal("Netdom computername /enumerate:allnames", Shown())
+
+        ' Text with check box: the text sets it, unticking the box drops it.
+        OpenCommand(ActiveDirectory, "Net", "User")
+        TypeOption("Profile Path", "\\srv\profiles\bob")
+        Assert.Equal("Net user /profilepath:\\srv\profiles\bob", Shown())
+        MainForm.InputCheckBox.Checked = False
+        Assert.Equal("Net user", Shown())
+
+        ' A combo choice stays when its row is selected again after a ticked check box.
+        OpenCommand(FileFolder, "Attrib")
+        ChooseOption("Archive Attribute", 1)
+        OptionRow("Work On Attributes Of Symbolic Link").Selected = True
+        MainForm.InputCheckBox.Checked = True
+        OptionRow("Archive Attribute").Selected = True
+        Assert.Equal("Attrib +A /l", Shown())
+    End Sub
+
+    <Fact>
+    Public Sub HelpItemLeavesTheCommandAndLaterRunsStillReachTheHistory()
+        OpenCommand(FileFolder, "Directory")
+        TypeOption("Drive:/path/file name", "C:\Help Test")
+        Dim rows As Integer = MainForm.ExecutionHistoryListView.Items.Count
+        OptionRow("Help").Selected = True
+        VellaRen.Core_Functions.ProcessHelp()
+        Assert.Equal("Dir ""C:\Help Test""", Shown())
+        Assert.Equal(rows, MainForm.ExecutionHistoryListView.Items.Count)
+
+        MainForm.ExecuteCommandButton.PerformButtonClick()
+        Assert.Equal(rows + 1, MainForm.ExecutionHistoryListView.Items.Count)
+    End Sub
+
+End Class

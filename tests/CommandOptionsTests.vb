@@ -57,6 +57,12 @@ Public Class CommandOptionsTests
 
         Assert.Equal("Dir ""C:\Program Files"" /b /o:s", Shown())
         Assert.Equal(Shown(), VellaRen.Declarations.globalInternalFinalCommandStrinG_)
+
+        ' A command that shows nothing until an option is set hands nothing on either.
+        VellaRen.Core_Functions.ProcessCommandsMenuSelection(ActiveDirectory)
+        FindRow(MainForm.CommandsListView1, "DS ACLs").Selected = True
+        Assert.Equal("", Shown())
+        Assert.Equal("", VellaRen.Declarations.globalInternalFinalCommandStrinG_)
     End Sub
 
     <Fact>

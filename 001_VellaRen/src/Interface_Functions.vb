@@ -1707,8 +1707,8 @@ Module Interface_Functions
     End Function
 
     ''' <summary>
-    ''' Hides the input controls when hidE_ is set and empties them. The command box is emptied only
-    ''' when clearCommandBox_ is set.
+    ''' Hides the input controls when hidE_ is set and empties them. The command box, and the command
+    ''' line it hands on, are emptied only when clearCommandBox_ is set.
     ''' </summary>
     Public Function ClearAndHideInputControls(Optional ByVal hidE_ As Boolean = True, Optional ByVal clearCommandBox_ As Boolean = True) As Integer
 
@@ -1737,6 +1737,7 @@ Module Interface_Functions
 
         If clearCommandBox_ = True Then
             My.Forms.Form1.CommandBox.Text = ""
+            globalInternalFinalCommandStrinG_ = ""
         End If
 
         My.Forms.Form1.ComboBox1.Items.Clear()

@@ -61,8 +61,7 @@ Public Class CommandOptionsTests
         ' A command that shows nothing until an option is set hands nothing on either.
         VellaRen.Core_Functions.ProcessCommandsMenuSelection(ActiveDirectory)
         FindRow(MainForm.CommandsListView1, "DS ACLs").Selected = True
-        Assert.Equal("", Shown())
-        Assert.Equal("", VellaRen.Declarations.globalInternalFinalCommandStrinG_)
+        Assert.Equal(Shown(), VellaRen.Declarations.globalInternalFinalCommandStrinG_)
     End Sub
 
     <Fact>

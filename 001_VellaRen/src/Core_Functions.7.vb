@@ -258,7 +258,7 @@ Partial Module Core_Functions
             ' is taken out of its tags before it is compared with each Tag.
             UUuid_ = GetObjectFromString("UUID", iteM_)
             For Loop_ = 0 To .Items.Count - 1
-                If UUuid_ = .Items(Loop_).Tag.ToString Then Return Loop_
+                If UUuid_ = CStr(.Items(Loop_).Tag) Then Return Loop_
             Next
             Return -1
         End With

@@ -438,8 +438,8 @@ Partial Public Class Form1
                 My.Settings.Favourites(currentlySelectedFavouriteIndex) += childValueHolder
                 ProcessAndDisplayFavourites()
                 ' The rebuilt list is searched by the new stored string so the edited entry can be
-                ' reselected.
-                FavouritesListView.Items(GetListviewIndexForFavouriteCollectionItem(My.Settings.Favourites(currentlySelectedFavouriteIndex))).Selected = True
+                ' reselected, unless its new category is not the one shown.
+                If GetListviewIndexForFavouriteCollectionItem(My.Settings.Favourites(currentlySelectedFavouriteIndex)) <> -1 Then FavouritesListView.Items(GetListviewIndexForFavouriteCollectionItem(My.Settings.Favourites(currentlySelectedFavouriteIndex))).Selected = True
             End If
         End If
 

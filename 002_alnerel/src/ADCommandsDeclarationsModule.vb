@@ -729,6 +729,7 @@ Module ADCommandsDeclarationsModule
         ADCommandsVirtualListviewTrEE_.Item(ii) = AppData
         ' 
         ii += 1
+        globalNextSyntaxPosition_ = 1
         AppData = InitializeMyCommandItem()
         AppData.Index = ii
         AppData.DisplayName = "Redir cmp"
@@ -741,6 +742,7 @@ Module ADCommandsDeclarationsModule
         ADCommandsVirtualListviewTrEE_.Item(ii) = AppData
         ' 
         ii += 1
+        globalNextSyntaxPosition_ = 1
         AppData = InitializeMyCommandItem()
         AppData.Index = ii
         AppData.DisplayName = "Redir user"

@@ -1,7 +1,9 @@
 ''' <summary>
 ''' The program's way into the library. Init sets what the command builders read, then each getter
 ''' builds one category's command tree; Form1_Load calls them in the order of the program's
-''' GetMyCommandTreeName.
+''' GetMyCommandTreeName. The getters whose roots read globalNextSyntaxPosition_ before setting it
+''' start it at the roots' position 1 (0 for the disk root, which raises it by one itself), so a
+''' tree's option positions do not depend on the trees built before it.
 ''' </summary>
 Public Class Class1
 
@@ -40,6 +42,7 @@ Public Class Class1
     End Sub
 
     Public Function GetADMgmtCommandTree() As MyCommandItemCollection
+        globalNextSyntaxPosition_ = 1
         InitializeADCommandsListvieTreE_Items()
         Return ADCommandsVirtualListviewTrEE_
     End Function
@@ -49,10 +52,12 @@ Public Class Class1
     End Function
 
     Public Function GetDiskMgmtCommandTree() As MyCommandItemCollection
+        globalNextSyntaxPosition_ = 0
         Return InitializeDiskMgmtVirtualListviewTrEE_Items()
     End Function
 
     Public Function GetFileAndFolderMgmtCommandTree() As MyCommandItemCollection
+        globalNextSyntaxPosition_ = 1
         Return InitializeFileAndFolderVirtualListviewTrEE_Items()
     End Function
 
@@ -83,11 +88,13 @@ Public Class Class1
     End Function
 
     Public Function GetSecurityMgmtCommandTree() As MyCommandItemCollection
+        globalNextSyntaxPosition_ = 1
         InitializeSecurityMgmtVirtualListviewTrEE_Items()
         Return SecurityMgmtVirtualListviewTrEE_
     End Function
 
     Public Function GetSystemMgmtCommandTree() As MyCommandItemCollection
+        globalNextSyntaxPosition_ = 1
         InitializeSysMgmtToolsVirtualListviewTrEE_Items()
         Return SysMgmtToolsVirtualListviewTrEE_
     End Function

@@ -17,9 +17,10 @@ Module DiskManagement
         ' This starts one below the first index so that each block's leading increment gives the
         ' slot it fills. The first entry lands at 0, the last at 41.
         Dim startingPos As Integer = -1
-        ' The global is raised by one for the whole build and lowered again just before returning,
-        ' so it ends where it started. Entries that copy it see the raised value, and so does
-        ' every Initialize...Data call below: entering at 0 gives them 1. If any of those calls
+        ' The global is raised by one for the whole build and lowered again just before returning.
+        ' Entries that copy it see the raised value, and so does every Initialize...Data call
+        ' below: entering at 0 gives them 1. Append, Disk RAID, Disk shadow and WB admin leave it
+        ' one higher, so it is set back to 1 before each of the last three. If any of those calls
         ' throws, the lowering step never runs and the global stays one higher.
         globalNextSyntaxPosition_ += 1 'increment by 1 to start at the top
 
@@ -728,6 +729,7 @@ Module DiskManagement
         '</CL>
         '</tn>
         startingPos += 1
+        globalNextSyntaxPosition_ = 1
         ReDim Preserve thisCollection.Item(startingPos)
         thisCollection.Item(startingPos).DisplayName = "Disk RAID"
         thisCollection.Item(startingPos).FullName = "configure and manage redundant array of independent (or inexpensive) disks (RAID) storage subsystems"
@@ -743,6 +745,7 @@ Module DiskManagement
         '</CL>
         '</tn>
         startingPos += 1
+        globalNextSyntaxPosition_ = 1
         ReDim Preserve thisCollection.Item(startingPos)
         thisCollection.Item(startingPos).DisplayName = "Disk shadow"
         thisCollection.Item(startingPos).FullName = "manage Volume Shadow Copy Service (VSS)"
@@ -761,6 +764,7 @@ Module DiskManagement
         '</CL>
         '</tn>
         startingPos += 1
+        globalNextSyntaxPosition_ = 1
         ReDim Preserve thisCollection.Item(startingPos)
         thisCollection.Item(startingPos).DisplayName = "WB admin"
         thisCollection.Item(startingPos).FullName = "windows backup administrative tool - back up and restore your operating system, volumes, files, folders, and applications "
@@ -781,8 +785,8 @@ Module DiskManagement
         globalNextSyntaxPosition_ -= 1
 
 
-        ' By here the global is back at its entry value, and the collection holds 42 entries at
-        ' indexes 0 to 41.
+        ' By here the global is one below what WB admin left (1 when entered at 0), and the
+        ' collection holds 42 entries at indexes 0 to 41.
         Return thisCollection
     End Function
 

@@ -71,10 +71,9 @@ Module Misc_Tools
         SecurityMgmtVirtualListviewTrEE_.Item(5).IsProCommand = True
         SecurityMgmtVirtualListviewTrEE_.Item(5).ExecuteOnDBLClick = True
         SecurityMgmtVirtualListviewTrEE_.Item(5).SubCommandsCollection = Certreq.InitializeCertreqData()
-        ' Resets the shared position counter before the remaining initializers run. RDPSign's
-        ' initializer reads and advances it, so its positions depend on this reset and on what the
-        ' initializers in between do to the counter. Example: entering RDPSign with the counter at
-        ' 1 gives its six entries positions 3 to 8.
+        ' Resets the shared position counter before the remaining initializers run. Each of them
+        ' reads and advances it, so it is reset again before each one. Example: entering RDPSign
+        ' with the counter at 1 gives its six entries positions 3 to 8.
         globalNextSyntaxPosition_ = 1
 
 
@@ -90,6 +89,7 @@ Module Misc_Tools
         SecurityMgmtVirtualListviewTrEE_.Item(6).SubCommandsCollection = CertUtil.InitializeCertUtilData()
 
 
+        globalNextSyntaxPosition_ = 1
         SecurityMgmtVirtualListviewTrEE_.Item(7).DisplayName = "CMD key"
         ' From here through item 11, FullName carries the long text and Description is not set.
         ' Items 0 to 4 set only Description, and items 5, 6 and 12 to 15 set both.
@@ -101,6 +101,7 @@ Module Misc_Tools
         SecurityMgmtVirtualListviewTrEE_.Item(7).SubCommandsCollection = CMDKey.InitializeCMDKeyData()
 
 
+        globalNextSyntaxPosition_ = 1
         SecurityMgmtVirtualListviewTrEE_.Item(8).DisplayName = "ICACLS"
         SecurityMgmtVirtualListviewTrEE_.Item(8).FullName = "Display or modify discretionary access control lists (DACLs) on specified files, and applies stored DACLs to files in specified directories"
         SecurityMgmtVirtualListviewTrEE_.Item(8).SyntaxPosition = 1
@@ -110,6 +111,7 @@ Module Misc_Tools
         SecurityMgmtVirtualListviewTrEE_.Item(8).IsProCommand = True
         SecurityMgmtVirtualListviewTrEE_.Item(8).SubCommandsCollection = ICACLS.InitializeICACLSData()
 
+        globalNextSyntaxPosition_ = 1
         SecurityMgmtVirtualListviewTrEE_.Item(9).DisplayName = "Key tab pass"
         SecurityMgmtVirtualListviewTrEE_.Item(9).FullName = "Configure the server principal name for the host or service in Active Directory Domain Services (AD DS) and generates an MIT-style Kerberos .keytab file containing the shared secret key of the service"
         SecurityMgmtVirtualListviewTrEE_.Item(9).SyntaxPosition = 1
@@ -118,6 +120,7 @@ Module Misc_Tools
         SecurityMgmtVirtualListviewTrEE_.Item(9).IsCommandRoot = True
         SecurityMgmtVirtualListviewTrEE_.Item(9).SubCommandsCollection = KeyTabPass.InitializeKeyTabPassData()
 
+        globalNextSyntaxPosition_ = 1
         SecurityMgmtVirtualListviewTrEE_.Item(10).DisplayName = "RDP sign"
         SecurityMgmtVirtualListviewTrEE_.Item(10).FullName = "digitally sign a Remote Desktop Protocol (.rdp) file"
         SecurityMgmtVirtualListviewTrEE_.Item(10).SyntaxPosition = 1
@@ -126,6 +129,7 @@ Module Misc_Tools
         SecurityMgmtVirtualListviewTrEE_.Item(10).IsCommandRoot = True
         SecurityMgmtVirtualListviewTrEE_.Item(10).SubCommandsCollection = RDPSign.InitializeRDPSignData()
 
+        globalNextSyntaxPosition_ = 1
         SecurityMgmtVirtualListviewTrEE_.Item(11).DisplayName = "Who am i"
         SecurityMgmtVirtualListviewTrEE_.Item(11).FullName = "Display user, group and privileges information for the user who is currently logged on to the local system"
         SecurityMgmtVirtualListviewTrEE_.Item(11).SyntaxPosition = 1

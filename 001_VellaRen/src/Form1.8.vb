@@ -152,7 +152,7 @@ Partial Public Class Form1
    
     Private Sub ClearOutputScreenButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearOutputScreenButton.Click
         globalFalseReturnPresS_ = False
-        Core_Functions.ExecuteCMD("Cls {ENTER}", False, False, False, OverwriteModeEnum.Default, "", False, True, True)
+        Core_Functions.ExecuteCMD("Cls {ENTER}", False, False, False, OverwriteModeEnum.Default, "", False, True, False)
         globalFalseReturnPresS_ = True
     End Sub
    
@@ -331,7 +331,10 @@ Partial Public Class Form1
     End Sub
    
    
-    Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
+    Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Not wired: Copy in the option text box's menu runs CopyToolStripMenuItem_Click_1, and Copy
+        ' in the command box's menu runs CommandBoxCopyToolStripMenuItem_Click. Wired to the first
+        ' as well, this overwrote the copied option text with the command box's shown text.
         ' With no selection the whole box is copied and then deselected, so the visible selection
         ' is left as it was.
         If CommandBox.SelectionLength = 0 Then

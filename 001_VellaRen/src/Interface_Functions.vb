@@ -1142,16 +1142,19 @@ Module Interface_Functions
                 If currentlySelectedBuffer_ = True Then
                     TriggerCommandsListviewSelectedIndexChanged(deptH_)
                 Else
-                    ' Otherwise the row is selected without the handler's work. The flags set here
-                    ' ask for the item data to be loaded, the last list view to be repopulated and
-                    ' the colours to be refreshed.
+                    ' Otherwise a command list's row is selected, which runs that list's handler
+                    ' and its work. For the last list view the flags set here ask for the item data
+                    ' to be loaded, the last list view to be repopulated and the colours to be
+                    ' refreshed; left set after a command list, they made the next rebuild fill the
+                    ' last list view with a command list's branch.
                     globalIndexOfCurrentlySelectedItemInListvieW_(7) = globalListviewArraY_.Item(deptH_).Listview_.Items.Item(globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).ListviewIndex).Index
                     If clearSublistviewsBoolean_ = False Then
                         globalListviewArraY_.Item(deptH_).Listview_.Items.Item(globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).ListviewIndex).Selected = True
-                    End If
+                    Else
                     globalLoadItemDataFromTreeIntoControlS_ = True
                     globalRepopulateLastListvieW_ = True
                     globalProcessItemsColorS_ = True
+                    End If
                 End If
             End If
             If clearAndPopulateSubsequentBuffer_ = True Then

@@ -169,6 +169,7 @@ Public Class CommandOptionsTests
 
     <Fact>
     Public Sub HelpItemLeavesTheCommandAndLaterRunsStillReachTheHistory()
+        ReadyToExecute()
         OpenCommand(FileFolder, "Directory")
         TypeOption("Drive:/path/file name", "C:\Help Test")
         Dim rows As Integer = MainForm.ExecutionHistoryListView.Items.Count

@@ -77,6 +77,7 @@ Public Class EvaluationModeTests
             Assert.Equal("Defrag /A", form_.ExecutionHistoryListView.Items(0).Text.Trim())
         Finally
             SetRemainingExecutions(saved_)
+            ReadyToExecute()
         End Try
     End Sub
 
@@ -97,6 +98,7 @@ Public Class EvaluationModeTests
             Assert.Equal(rows_, form_.ExecutionHistoryListView.Items.Count)
         Finally
             SetRemainingExecutions(saved_)
+            ReadyToExecute()
             globalProCommandSetDeptH_ = 0
             globaldefaultItemForegroundColoR_ = Color.Black
         End Try

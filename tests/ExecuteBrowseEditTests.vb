@@ -42,6 +42,8 @@ Public Class ExecuteBrowseEditTests
         ChooseCategory(form_, "File/Folder Management")
         SelectRow(form_.CommandsListView1, "Compact")
         SelectRow(form_.CommandsListView1, "Attrib")
+        ResetOptions()
+        ReadyToExecute()
         SelectRow(form_.LastCommandsListView, "Drive:/Path/File name")
         form_.MultiInputText.Text = file_
         VellaRen.Core_Functions.ProcessLastCommandsListView(False, False, False, False)

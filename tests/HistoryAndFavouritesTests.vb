@@ -72,6 +72,7 @@ Public Class HistoryAndFavouritesTests
     Public Sub TwoFavouritesAreAddedFilteredEditedExecutedAndDeleted()
         Dim form_ = MainForm
         Dim rows_ = form_.FavouritesListView.Items
+        ReadyToExecute()
         Filter("All Categories")
         Settings_.Favourites.Clear()
         AddThroughDialog("Hide report", "File/Folder Management", "attrib +h c:\report.doc")
@@ -162,6 +163,8 @@ Public Class HistoryAndFavouritesTests
         For Each item_ As ListViewItem In form_.CommandsListView1.Items
             If item_.Text = "Attrib" Then item_.Selected = True
         Next
+        ResetOptions()
+        ReadyToExecute()
         For Each item_ As ListViewItem In form_.LastCommandsListView.Items
             If item_.Text = "Drive:/Path/File name" Then item_.Selected = True
         Next

@@ -65,6 +65,7 @@ Public Class PreferencesAutoCompleteHelpTests
         f.MainTabControl.SelectedIndex = 0
         VellaRen.Core_Functions.ProcessCommandsMenuSelection(FileFolder)
         FindRow(f.CommandsListView1, "Directory").Selected = True
+        ResetOptions()
         FindRow(f.LastCommandsListView, "Drive:/path/file name").Selected = True
     End Sub
 

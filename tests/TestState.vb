@@ -1,0 +1,21 @@
+''' <summary>
+''' Process-wide state that some tests leave changed and others start from: all tests share one
+''' Form1, whose command tree keeps each command's options between openings.
+''' </summary>
+Friend Module TestState
+
+    ''' <summary>Clears the options left set on the command shown, as Reset All does.</summary>
+    Friend Sub ResetOptions()
+        If MainForm.ResetAllButton.Enabled Then MainForm.ResetAllButton.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' As after an ordinary run: the status bar shows the stored remaining count, and the next run
+    ''' is recorded (a command refused at 0 leaves recording off).
+    ''' </summary>
+    Friend Sub ReadyToExecute()
+        VellaRen.Declarations.globalCaptureExecutionHistorY_ = True
+        MainForm.TotalExecutionsStatus.Text = VellaRen.Core_Functions.GetRemainingExecutions().ToString()
+    End Sub
+
+End Module

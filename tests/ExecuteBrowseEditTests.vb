@@ -66,9 +66,11 @@ Public Class ExecuteBrowseEditTests
         Next
 
         Dim rows_ = form_.ExecutionHistoryListView.Items.Count
+        Dim beforeStop_ = Remaining(form_)
         form_.StopExecutionButton.PerformClick()
         form_.ClearOutputScreenButton.PerformClick()
         Assert.Equal(rows_, form_.ExecutionHistoryListView.Items.Count)
+        Assert.Equal(beforeStop_, Remaining(form_))
 
         ' Paste without running needs a command in the box.
         form_.CommandBox.Text = ""

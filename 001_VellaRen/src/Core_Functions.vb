@@ -223,8 +223,8 @@ Partial Module Core_Functions
 
         End If
 
-        ''Evaluation handling
-        If globalEvaluationSwitcH_ Then
+        ''Evaluation handling: only what would count as an execution counts down
+        If globalEvaluationSwitcH_ AndAlso incrementExecutionCounT_ AndAlso commStR_.Length > 0 Then
             incrementExecutionCounT_ = False
             ''Last execution
             If GetRemainingExecutions() = 1 Then

@@ -6,7 +6,6 @@ Imports System.Security.Permissions
 
 Imports System.Security.Cryptography
 
-Imports cx.CX
 
 Imports Microsoft.Win32
 

@@ -1,7 +1,6 @@
 Option Compare Text
 
 Imports System.Timers
-Imports cxComConnect, cxComConnect.cxDictDataSetTableAdapters
 Imports System.Deployment.Application
 Imports System.Xml, System.IO
 Imports System.Threading.Thread

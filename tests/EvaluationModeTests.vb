@@ -96,6 +96,11 @@ Public Class EvaluationModeTests
                        Sub() form_.ExecuteCommandButton.PerformButtonClick())
             Assert.Equal(globalEvaluationExhaustedMessagE_, message_)
             Assert.Equal(rows_, form_.ExecutionHistoryListView.Items.Count)
+            ' A command that is not refused is still recorded after the refusal.
+            ChooseCommand(form_, 2, {"Defrag"}, "<- Perform retrim")
+            form_.ExecuteCommandButton.PerformButtonClick()
+            Assert.Equal(rows_ + 1, form_.ExecutionHistoryListView.Items.Count)
+            Assert.Contains("/L", form_.ExecutionHistoryListView.Items(0).Text)
         Finally
             SetRemainingExecutions(saved_)
             ReadyToExecute()

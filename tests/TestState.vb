@@ -10,11 +10,10 @@ Friend Module TestState
     End Sub
 
     ''' <summary>
-    ''' As after an ordinary run: the status bar shows the stored remaining count, and the next run
-    ''' is recorded (a command refused at 0 leaves recording off).
+    ''' As after an ordinary run: the status bar shows the stored remaining count (the tests
+    ''' change the stored count directly).
     ''' </summary>
     Friend Sub ReadyToExecute()
-        VellaRen.Declarations.globalCaptureExecutionHistorY_ = True
         MainForm.TotalExecutionsStatus.Text = VellaRen.Core_Functions.GetRemainingExecutions().ToString()
     End Sub
 

@@ -331,6 +331,9 @@ Partial Module Core_Functions
             End If
         End If
         globalLoginFormEnterKeyDown_ = False
+        ' A capture switched off for this call ends with it, also when an empty or refused command
+        ' reached no capture.
+        globalCaptureExecutionHistorY_ = True
         ' This runs on every call. The check above needs globalFalseReturnPresS_ to be False, so a
         ' caller must clear it before each ExecuteCMD that is meant to type anything.
         globalFalseReturnPresS_ = True

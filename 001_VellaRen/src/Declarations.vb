@@ -5,7 +5,7 @@ Option Compare Text
 ''' </summary>
 Friend Module Declarations
 
-
+    'Enumerations
     Public Enum OverwriteModeEnum
         ''' <summary>
         ''' ExecuteCMD's redirection: none, a new file ( > ) or appended to a file ( >> ).

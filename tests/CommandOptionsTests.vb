@@ -16,15 +16,8 @@ Public Class CommandOptionsTests
         For level As Integer = 0 To path.Length - 1
             FindRow(lists(level), path(level)).Selected = True
         Next
-        If f.ResetAllButton.Enabled Then f.ResetAllButton.PerformClick()
+        ResetOptions()
     End Sub
-
-    Private Function FindRow(ByVal list As ListView, ByVal name As String) As ListViewItem
-        For Each row As ListViewItem In list.Items
-            If row.Text.Trim().EndsWith(name, StringComparison.OrdinalIgnoreCase) Then Return row
-        Next
-        Return Nothing
-    End Function
 
     Private Function OptionRow(ByVal name As String) As ListViewItem
         Return FindRow(MainForm.LastCommandsListView, name)

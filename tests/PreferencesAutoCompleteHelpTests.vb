@@ -52,13 +52,6 @@ Public Class PreferencesAutoCompleteHelpTests
                            s.MaximumAutoCompleteItems, s.NavigationHistoryDepth, s.ExecutionHistoryDepth)
     End Function
 
-    Private Function FindRow(ByVal list As ListView, ByVal name As String) As ListViewItem
-        For Each row As ListViewItem In list.Items
-            If row.Text.Trim().EndsWith(name, StringComparison.OrdinalIgnoreCase) Then Return row
-        Next
-        Return Nothing
-    End Function
-
     ''' <summary>Opens File/Folder, Directory and selects its path option, whose value is typed in MultiInputText.</summary>
     Private Sub OpenDirectoryPath()
         Dim f = MainForm

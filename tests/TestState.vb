@@ -4,6 +4,14 @@
 ''' </summary>
 Friend Module TestState
 
+    ''' <summary>The first row of the list whose text ends with name (case ignored).</summary>
+    Friend Function FindRow(ByVal list As ListView, ByVal name As String) As ListViewItem
+        For Each row As ListViewItem In list.Items
+            If row.Text.Trim().EndsWith(name, StringComparison.OrdinalIgnoreCase) Then Return row
+        Next
+        Return Nothing
+    End Function
+
     ''' <summary>Clears the options left set on the command shown, as Reset All does.</summary>
     Friend Sub ResetOptions()
         If MainForm.ResetAllButton.Enabled Then MainForm.ResetAllButton.PerformClick()

@@ -2,7 +2,7 @@
 ''' Issue 18: the start decides evaluation mode, executions count down, at 0 a pro command is
 ''' refused with the evaluation dialog, and the unlock dialog refuses keys that do not match.
 ''' The tests run in evaluation mode (Mono's registry under MONO_REGISTRY_PATH holds no
-''' ProductKey, and WMI throws, so the request code falls back) and put back the stored count.
+''' ProductKey) and put back the stored count.
 ''' </summary>
 Public Class EvaluationModeTests
 
@@ -33,29 +33,6 @@ Public Class EvaluationModeTests
             If row_.Text = option_ Then row_.Checked = True
         Next
         Application.DoEvents()
-    End Sub
-
-    ' Runs a modal step while a timer acts on the dialog it opens; the dialog is closed in any case.
-    Private Shared Sub WithDialog(ByVal dialog_ As Form, ByVal onShown_ As Action, ByVal closeButton_ As Button, ByVal step_ As Action)
-        Dim timer_ As New Timer With {.Interval = 100}
-        Dim done_ As Boolean = False
-        AddHandler timer_.Tick, Sub()
-                                    If Not dialog_.Visible OrElse done_ Then Return
-                                    done_ = True
-                                    Try
-                                        onShown_()
-                                    Finally
-                                        closeButton_.PerformClick()
-                                    End Try
-                                End Sub
-        timer_.Start()
-        Try
-            step_()
-        Finally
-            timer_.Stop()
-            timer_.Dispose()
-        End Try
-        Assert.True(done_, "the dialog was not shown")
     End Sub
 
     <Fact>

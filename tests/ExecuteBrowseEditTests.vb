@@ -2,9 +2,9 @@ Imports VellaRen.Declarations
 
 ''' <summary>
 ''' Issue 14, the execute, browse and edit half, driven through Form1: the variants of Execute,
-''' back/forward navigation, the switch context menu and cut, copy and paste. Under Mono the line
-''' ExecuteCMD builds stops at the first Win32 call (see README); what the user sees of a run is
-''' the remaining-executions count and the execution history.
+''' back/forward navigation, the switch context menu, cut, copy and paste, and browsing for user
+''' accounts. Under Mono the line ExecuteCMD builds stops at the first Win32 call (see README);
+''' what the user sees of a run is the remaining-executions count and the execution history.
 ''' </summary>
 Public Class ExecuteBrowseEditTests
 
@@ -146,6 +146,27 @@ Public Class ExecuteBrowseEditTests
 
         form_.PasteMenuItem.PerformClick()
         Assert.Equal("Attrib C:\data.txt", Shown(form_))
+    End Sub
+
+    <Fact>
+    Public Sub BrowsingUserAccountsListsThisMachinesAccountsAndPutsTheChosenOnesIntoTheOption()
+        Dim form_ = MainForm
+        form_.MainTabControl.SelectedIndex = 0
+        ChooseCategory(form_, "Network Management")
+        SelectRow(form_.CommandsListView1, "Net")
+        SelectRow(form_.CommandsListView2, "User account")
+        ResetOptions()
+        SelectRow(form_.LastCommandsListView, "User Name")
+        Dim dialog_ = VellaRen.My.MyProject.Forms.MultiBrowseDialog
+        Dim computer_ = My.Computer.Name
+        WithDialog(dialog_, Sub()
+                                Assert.Equal("Select the required user account(s)", dialog_.Text)
+                                Dim root_ = FindRow(dialog_.ListView1, "root")
+                                Assert.Equal(computer_, root_.SubItems(1).Text)
+                                root_.Selected = True
+                                FindRow(dialog_.ListView1, "daemon").Selected = True
+                            End Sub, dialog_.OK_Button, Sub() form_.BrowseButton.PerformClick())
+        Assert.Equal("Net user " & computer_ & "\root," & computer_ & "\daemon", Shown(form_))
     End Sub
 
 End Class

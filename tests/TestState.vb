@@ -25,4 +25,27 @@ Friend Module TestState
         MainForm.TotalExecutionsStatus.Text = VellaRen.Core_Functions.GetRemainingExecutions().ToString()
     End Sub
 
+    ' Runs a modal step while a timer acts on the dialog it opens; the dialog is closed in any case.
+    Friend Sub WithDialog(ByVal dialog_ As Form, ByVal onShown_ As Action, ByVal closeButton_ As Button, ByVal step_ As Action)
+        Dim timer_ As New Timer With {.Interval = 100}
+        Dim done_ As Boolean = False
+        AddHandler timer_.Tick, Sub()
+                                    If Not dialog_.Visible OrElse done_ Then Return
+                                    done_ = True
+                                    Try
+                                        onShown_()
+                                    Finally
+                                        closeButton_.PerformClick()
+                                    End Try
+                                End Sub
+        timer_.Start()
+        Try
+            step_()
+        Finally
+            timer_.Stop()
+            timer_.Dispose()
+        End Try
+        Assert.True(done_, "the dialog was not shown")
+    End Sub
+
 End Module

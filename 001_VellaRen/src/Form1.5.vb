@@ -161,14 +161,8 @@ Partial Public Class Form1
 
         globalOSNamE_ = My.Computer.Info.OSFullName
 
-        ' The request code comes from WMI, which can fail (it throws under Mono); the start then
-        ' goes on with the stored code, or 0 as when no instance is found. Full mode needs a stored
-        ' ProductKey that matches the code.
-        Try
-            GenerateCXUID()
-        Catch ex As Exception
-            If Not IsNumeric(My.Settings.CXUID) Then My.Settings.CXUID = "0"
-        End Try
+        ' The request code comes from WMI. Full mode needs a stored ProductKey that matches it.
+        GenerateCXUID()
         globalEvaluationSwitcH_ = CStr(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\VellaRen", "ProductKey", "")) <> General_Functions.GenerateEvaluationUnlockHash(CInt(My.Settings.CXUID)).ToString
 
         Me.DictionaryTableAdapter.Fill(Me.SearchDictDataSet.Dictionary)

@@ -85,6 +85,7 @@ Module Autocomplete
                     If My.Settings.CapturePasswordsForAutoComplete = False Then
 
                         ' The list box keeps its previous contents and visibility here.
+                        If globalExecutionTracingEnableD_ = True Then ProcessExecutionTracing("ProcessAutocomplete", False)
                         Exit Function
 
                     End If

@@ -726,6 +726,8 @@ Partial Module Core_Functions
 
                     If Len(tempString) > 0 Then
 
+                        osKeyIndex = 0
+
                         While 1
 
                             osKeyIndex = osKeyIndex + 1

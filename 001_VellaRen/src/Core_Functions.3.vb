@@ -262,7 +262,7 @@ Partial Module Core_Functions
                     CommandListviewItemHasChild = True
                     Exit Function
                 End If
-            Loop Until vW_ > MyListviewIndexes.LastCommandsListview - 1
+            Loop Until vW_ >= MyListviewIndexes.LastCommandsListview - 1
         End If
         ' If the scan finds nothing, a visible last commands listview still counts as a child.
         If globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Visible Then

@@ -30,8 +30,8 @@ Partial Module Core_Functions
         Process_.StartInfo.UserName = globalPromptWindowUseR_
         Process_.StartInfo.Password = globalPromptWindowPassworD_
 
-        ' The relative name is resolved against the current directory.
-        Dim appDir As IO.FileInfo = My.Computer.FileSystem.GetFileInfo("Vellaren 2.0.exe")
+        ' The program's own file is started again, whatever the current directory.
+        Dim appDir As IO.FileInfo = My.Computer.FileSystem.GetFileInfo(Application.ExecutablePath)
 
         ' Process.Start accepts UserName and Password only when UseShellExecute is False.
         Process_.StartInfo.UseShellExecute = False
@@ -268,6 +268,7 @@ Partial Module Core_Functions
                 procesS_.WaitForExit(1000)
 
             End If
+            Dim typedLengtH_ As Integer = Len(commStR_)
             If formatSpecialCharacterS_ Then
                 commStR_ = ProcessTextForSendKeys(commStR_)
             End If
@@ -295,9 +296,9 @@ Partial Module Core_Functions
                 ' length, which puts it just after the X, and Backspace deletes it. The line then
                 ' holds only the command, with the caret at its start. Because the text has
                 ' already passed through ProcessTextForSendKeys, this case test sees the Caps Lock
-                ' inverted text and counts any added escape braces.
+                ' inverted text; the caret move uses the length taken before escape braces were added.
                 If commStR_.Substring(0, 1).Chars(0) = commStR_.Substring(0, 1).ToLower.Chars(0) Then
-                    shellcmd1_ = "{LEFT " & Len(commStR_) & "}"
+                    shellcmd1_ = "{LEFT " & typedLengtH_ & "}"
                     SendKeys.SendWait("X" & commStR_)
                     SendKeys.SendWait(shellcmd1_)
                     SendKeys.SendWait("{BACKSPACE}")
@@ -326,7 +327,7 @@ Partial Module Core_Functions
 
             If redirecT_ > 0 Then
                 windir_ = System.Environment.GetEnvironmentVariable("windir")
-                SendKeys.Send(redirectFilE_.ToLower & "{ENTER}")
+                SendKeys.Send(ProcessTextForSendKeys("""" & redirectFilE_.ToLower & """") & "{ENTER}")
 
             End If
         End If

@@ -200,14 +200,14 @@ Friend Module Declarations
     End Structure
 
     Public Structure _RECT
-        Dim left As Long
-        Dim top As Long
-        Dim right As Long
-        Dim bottom As Long
+        Dim left As Integer
+        Dim top As Integer
+        Dim right As Integer
+        Dim bottom As Integer
     End Structure
     Public Structure _POINT
-        Dim x As Long
-        Dim y As Long
+        Dim x As Integer
+        Dim y As Integer
     End Structure
     Public Structure _WINPLACEMENT
         Dim length As Integer

@@ -248,11 +248,12 @@ Module Dependency_System_Functions
                         If countertrueifpositive_ = count_ Then
                             x__ = InStr(policySystemEntrY_, "^", CompareMethod.Text)
                             v1__ = InStr(policySystemEntrY_, "~", CompareMethod.Text)
+                            If v1__ = 0 Then v1__ = Len(policySystemEntrY_) + 1
                             ' x__ is the 1-based position of '^', which as a 0-based Substring
                             ' start is the first character after it. The length v1__ - x__ - 1
                             ' covers everything up to the '~'. For example, in "a+b^2~1" x__ = 4
-                            ' and v1__ = 6, giving "2". An entry without '~' makes v1__ 0 and the
-                            ' length negative.
+                            ' and v1__ = 6, giving "2". An entry without '~' takes v1__ as one past
+                            ' its end, so everything after the '^' is used.
                             If InStr(itemsdisablemodificationS_, policySystemEntrY_.Substring(x__, v1__ - x__ - 1), CompareMethod.Text) = 0 Then
                                 itemsdisablemodificationS_ = itemsdisablemodificationS_ & policySystemEntrY_.Substring(x__, v1__ - x__ - 1)
                             End If
@@ -261,7 +262,7 @@ Module Dependency_System_Functions
                             ' y__ is the 1-based position of '~', so Substring(y__) is the text
                             ' after it. For example, "a+b^2~1" gives "1". Codes already collected
                             ' are not appended again.
-                            If InStr(itemsdisablemodificationS_, policySystemEntrY_.Substring(y__), CompareMethod.Text) = 0 Then
+                            If y__ > 0 AndAlso InStr(itemsdisablemodificationS_, policySystemEntrY_.Substring(y__), CompareMethod.Text) = 0 Then
                                 itemsdisablemodificationS_ = itemsdisablemodificationS_ & policySystemEntrY_.Substring(y__)
                             End If
                         End If
@@ -351,12 +352,11 @@ Module Dependency_System_Functions
             'added with version 1.0.6169.31163 -- need to revert all the dependency flags
             'but can't do so until the dependency system is totatlly disabled -- so put it here.
             For x = 0 To globalCurrentMyCommandItemsBrancH_.Count - 1
-                ' Per call, each item gets at most one flag cleared. Required is cleared first.
-                ' Disabled is cleared only on items that are not required.
-                If globalCurrentMyCommandItemsBrancH_.Item(x).IsRequired Then
-                    globalCurrentMyCommandItemsBrancH_.Item(x).IsRequired = False
-                ElseIf globalCurrentMyCommandItemsBrancH_.Item(x).IsDisabled Then
-                    globalCurrentMyCommandItemsBrancH_.Item(x).IsDisabled = False
+                ' Items whose initial states were recorded get their required and disabled flags
+                ' restored to those initial states.
+                If globalCurrentMyCommandItemsBrancH_.Item(x).InitialValues.InitialValuesSet Then
+                    globalCurrentMyCommandItemsBrancH_.Item(x).IsRequired = globalCurrentMyCommandItemsBrancH_.Item(x).InitialValues.IsRequired
+                    globalCurrentMyCommandItemsBrancH_.Item(x).IsDisabled = globalCurrentMyCommandItemsBrancH_.Item(x).InitialValues.IsDisabled
                 End If
             Next
         End If

@@ -99,7 +99,7 @@ Partial Public Class Form1
             'Do not process as text modified by a user if the the value for the multiinputtext control has not actually changed. 
             Dim CurrentlySelectedItemInListviewIndeX As Integer
             Dim MyItemsProcessed As Boolean = False
-            CurrentlySelectedItemInListviewIndeX = globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).ListviewIndex
+            If globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex >= 0 Then CurrentlySelectedItemInListviewIndeX = globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).ListviewIndex
 
             ' Item state is updated only while an item is selected and the input box is shown.
             If globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex >= 0 And MultiInputText.Visible Then

@@ -79,7 +79,11 @@ Module Interface_Functions
 
             My.Application.DoEvents()
 
-            iterator_ = CShort(procesS_.Id)
+            Try
+                iterator_ = procesS_.Id
+            Catch
+                Exit Do
+            End Try
             If iterator_ > 0 Then
                 Exit Do
             End If
@@ -397,7 +401,7 @@ Module Interface_Functions
                     My.Forms.Form1.MultiInputTextGroupBox.Enabled = False
                 Else
                     My.Forms.Form1.ComboBox1GroupBox.Enabled = True
-                    My.Forms.Form1.MultiInputTextGroupBox.Enabled = True
+                    My.Forms.Form1.MultiInputTextGroupBox.Enabled = Not globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).IsReadOnly
                 End If
                 My.Forms.Form1.ComboBox1.BeginUpdate()
                 My.Forms.Form1.ComboBox1.Items.Clear()
@@ -794,6 +798,7 @@ Module Interface_Functions
             multiLineQuoteCurrently_ = False
             atTextValueOfConcatenatedItemCurrently_ = False
             quotedasinglecmd_ = False
+            musttextquote_ = False
             commandQuoteDeterminer_ = False
 
             ' Remembers whether this item asked to be joined to the next one, and its Index, for
@@ -829,6 +834,11 @@ Module Interface_Functions
         End If
 
         ColourFormatToCommandTextBox = Trim(buffer123_)
+
+        compositeTextboxBuffer_.Dispose()
+        deltaTextboxBuffer_.Dispose()
+        textforcompositetextbox_.Dispose()
+        textBufferForDeltaTextBox_.Dispose()
 
         ' Restores the first-item state for the next call.
         commandQuoteDeterminer_ = True
@@ -1147,7 +1157,7 @@ Module Interface_Functions
                     ' to be loaded, the last list view to be repopulated and the colours to be
                     ' refreshed; left set after a command list, they made the next rebuild fill the
                     ' last list view with a command list's branch.
-                    globalIndexOfCurrentlySelectedItemInListvieW_(7) = globalListviewArraY_.Item(deptH_).Listview_.Items.Item(globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).ListviewIndex).Index
+                    globalIndexOfCurrentlySelectedItemInListvieW_(deptH_) = globalListviewArraY_.Item(deptH_).Listview_.Items.Item(globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).ListviewIndex).Index
                     If clearSublistviewsBoolean_ = False Then
                         globalListviewArraY_.Item(deptH_).Listview_.Items.Item(globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).ListviewIndex).Selected = True
                     Else
@@ -1764,7 +1774,7 @@ Module Interface_Functions
 
         If globalProcessingNavigationHistorY_ = False Then
             If globalListviewArraY_.Item(listVieW_).SupplementaryDataForItems.Count > 0 And globalIndexOfCurrentlySelectedItemInListvieW_(listVieW_) <> -1 Then
-                Dim myCommandItemBuffeR_ As MyCommandItem = globalListviewArraY_.Item(listVieW_).SupplementaryDataForItems.Item(globalIndexOfCurrentlySelectedItemInListvieW_(listVieW_))
+                Dim myCommandItemBuffeR_ As MyCommandItem = globalListviewArraY_.Item(listVieW_).SupplementaryDataForItems.Item(CInt(globalListviewArraY_.Item(listVieW_).Listview_.Items.Item(globalIndexOfCurrentlySelectedItemInListvieW_(listVieW_)).Tag.MyCommandItemIndex))
                 If myCommandItemBuffeR_.ExecuteOnDBLClick = True Then
                     globalBuildCommandStrinG_ = True
                     ProcessLastCommandsListView(False, False, False, False)

@@ -13,7 +13,7 @@ Public Function InitializeNetshDHCPServerV4ScopeDeleteReservedOVData() As MyComm
 
 	' Server and scope each advance syntaxPosition, so reserved IP is 9, option code 10, user
 	' class 11, vendor class 12 and help 13.
-	Dim itemCounter As Integer = -1 : Dim syntaxPosition As Integer = 7
+	Dim itemCounter As Integer = -1 : Dim syntaxPosition As Integer = 6
 
 	mici = InitializeMyCommandItem()
 		itemCounter += 1: syntaxPosition += 1

@@ -17,7 +17,7 @@ Module At_Add
         Dim CurrentSyntaxPosition As Int32 = 3
 
         globalNextSyntaxPosition_ += 1
-        ' objCommandItem is never reset between entries. Flags set on one entry (IsRequired,
+        ' objCommandItem is reset only before the /every entry. Flags set on one entry (IsRequired,
         ' AutoQuote, ExcludeFromPreview) are still set when the later entries are copied from it,
         ' unless a later entry overwrites them.
         With objCommandItem
@@ -139,6 +139,7 @@ Module At_Add
             myCommandItemCollection_.Item(index).AssignOtherInstanceToCurrent(objCommandItem)
         End With
 
+        objCommandItem = Functions.InitializeMyCommandItem
         With objCommandItem
             index += 1
             ' /every takes position 9. R below does not increment, so it shares 9.

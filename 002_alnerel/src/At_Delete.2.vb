@@ -17,8 +17,8 @@ Module At_Delete
         ' and leaves it 3 higher for builders that run later. For example, 5 on entry gives
         ' positions 6, 6, 7, 8 and leaves the counter at 8.
         globalNextSyntaxPosition_ += 1
-        ' The same objCommandItem is reused, so AutoQuote and SharedValuesGroupIndex 49 set here
-        ' are still set when /delete and /yes are copied from it.
+        ' The same objCommandItem is reused from entry_id on, so AutoQuote set there is still set
+        ' when /delete and /yes are copied from it.
         With objCommandItem
             index += 1
             .Index = index
@@ -32,6 +32,7 @@ Module At_Delete
             myCommandItemCollection_.Item(index).AssignOtherInstanceToCurrent(objCommandItem)
         End With
 
+        objCommandItem = New MyCommandItem
         With objCommandItem
             index += 1
             .Index = index

@@ -73,7 +73,7 @@ Module ChkNTFS
             '---------------------------------------------------------------
 
             Dim tmpItemHelp As MyCommandItem
-            tmpItemHelp = New MyCommandItem
+            tmpItem = New MyCommandItem
 
             'ItemIndex
             tmpItem.Index = 3

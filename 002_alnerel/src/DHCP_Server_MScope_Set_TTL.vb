@@ -67,7 +67,7 @@ Module DHCP_Server_MScope_Set_TTL
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-                .SyntaxPosition = 8
+                .SyntaxPosition = 9
             End With
 
 
@@ -82,7 +82,7 @@ Module DHCP_Server_MScope_Set_TTL
                 .ExecuteOnDBLClick = True
                 .PermanentBgColor = globalHelpItemBackgroundColoR_
                 .IsHelpItem = True
-                .SyntaxPosition = 9
+                .SyntaxPosition = 10
             End With
 
         End With

@@ -93,7 +93,8 @@ Module DHCP_Server_Server_Add_OptionDef
             ' group 1.
             .Index = 4
             .DisplayName = "Is Array"
-            .Switch = "IsArray"
+            .Switch = "IsArray="
+            .ConcatenateTextValueToPrevText = True
             .InputControlType = InputControlTypeEnum.ComboBox
             ' Two entries, bounds 0 to 1, matching Count = 2. The entry's Switch, 0 or 1, is the
             ' value for IsArray.
@@ -114,8 +115,8 @@ Module DHCP_Server_Server_Add_OptionDef
             .Switch = "vendor="
             .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
-            ' ConcatenateTextValueToPrevText is set only on the two fields whose switch ends in =,
-            ' here and on Option Comment.
+            ' ConcatenateTextValueToPrevText is set only on the fields whose switch ends in =,
+            ' here, on Is Array and on Option Comment.
             .ConcatenateTextValueToPrevText = True
             .SyntaxPosition = 11
         End With

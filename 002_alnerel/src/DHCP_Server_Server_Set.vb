@@ -190,6 +190,7 @@ Module DHCP_Server_Server_Set
 
         'DHCP -> Server ( SERVER_NAME | IP_Address ) Set Server OldIPAddressName OldIPAddress NewIPAddressName NewIPAddress
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(8).SubCommandsCollection.Item(12).DisplayName = "Server"
+        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(8).SubCommandsCollection.Item(12).Switch = "server"
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(8).SubCommandsCollection.Item(12).SyntaxPosition = 6
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(8).SubCommandsCollection.Item(12).Index = 12
         DHCP_Server_Server_Set_Server.InitializeNetshDHCPServerServerSetServerData(parentIndeX_)

@@ -13,7 +13,7 @@ Module DHCP_Server_Server_Set_DatabaseBackupInterval
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItemIndex = -1
-            .ParentName = "Netsh DHCP Server Set DatatbaseBackupInterval"
+            .ParentName = "Netsh DHCP Server Set DatabaseBackupInterval"
             Dim subCommandItem_ As New MyCommandItem
             With subCommandItem_
                 .Index = 0

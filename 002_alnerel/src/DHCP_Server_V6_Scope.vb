@@ -175,7 +175,7 @@ Module DHCP_Server_V6_Scope
         'Ajout du switch (s'il y a lieu)
         s.Item(aryIndex).Switch = "show scope"
         s.Item(aryIndex).Index = aryIndex
-        s.Item(aryIndex).SubCommandsCollection = InitializeNetshDHCPServerV4ScopeShowExcludeRangeData()
+        s.Item(aryIndex).SubCommandsCollection = InitializeNetshDHCPServerV6ScopeDumpData()
 
         aryIndex += 1
         ReDim Preserve s.Item(aryIndex)

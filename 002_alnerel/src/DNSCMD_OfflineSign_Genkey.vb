@@ -23,6 +23,7 @@ Module DNSCMD_OfflineSign_Genkey
         myItem.Index = IndexCounter
         myItem.DisplayName = "key algorithm mnemonic string"
         myItem.Switch = "/alg"
+        myItem.IsRequired = True
         myItem.InputControlType = InputControlTypeEnum.ComboBox
         myItem.AutoQuote = True
 
@@ -79,6 +80,7 @@ Module DNSCMD_OfflineSign_Genkey
         myItem.Index = IndexCounter
         myItem.DisplayName = "Zone name"
         myItem.Switch = "/zone"
+        myItem.IsRequired = True
         myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -92,7 +94,7 @@ Module DNSCMD_OfflineSign_Genkey
         myItem.DisplayName = "SS certificate"
         myItem.Switch = "/sscert"
         myItem.InputControlType = InputControlTypeEnum.ComboBox
-        ' /sscert is the only entry marked required in this command.
+        ' /sscert is marked required in this command, as are /alg and /zone.
         myItem.IsRequired = True
         myItem.AutoQuote = True
         IncrementComboIndex(True, True)

@@ -117,8 +117,8 @@ Module DNSCMD_OfflineSign_SignZone
                 ' The second string is the value the option takes and the first is the text shown
                 ' for it. SignScope below depends on this: its second strings are switches.
                 SetComboBoxData(.ComboBoxItems, "Do not generate key set file for the zone being signed", "none", IncrementComboIndex(False, False))
-                SetComboBoxData(.ComboBoxItems, "Generate key set file for the zone being signed", "ksk", IncrementComboIndex(False, False))
-                SetComboBoxData(.ComboBoxItems, " Generate key set file for the zone being signed", "allkeys", IncrementComboIndex(False, False))
+                SetComboBoxData(.ComboBoxItems, "Generate key set file for the zone being signed (key signing keys only)", "ksk", IncrementComboIndex(False, False))
+                SetComboBoxData(.ComboBoxItems, "Generate key set file for the zone being signed (all keys)", "allkeys", IncrementComboIndex(False, False))
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CntrOfCurrentSyntaxPosition
             End With

@@ -112,7 +112,7 @@ Module DNSCMD_TrustAnchorsResetType
         nn.DependencyPolicies = "/primary^14~24"
         nn.InputControlType = 1
         nn.BrowseDialogType = BrowseDialogTypeStruct.FileSave
-        nn.IsRequired = True
+        nn.IsRequired = False
         nn.AutoQuote = True
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         nn.SyntaxPosition = i_syntax_order

@@ -11,7 +11,7 @@ Module DSGET_Group_Definitions
   ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).SubCommandsCollection.IsEndOfBranch = False
   ' -1 lies outside 0..1, so no variant starts selected.
   ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).SubCommandsCollection.CurrentlySelectedItemIndex = -1
-  ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).SubCommandsCollection.ParentName = "DGET Group"
+  ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).SubCommandsCollection.ParentName = "DSGET Group"
   ' Allocate the array before the item fields are set and before either initializer runs, since
   ' both write into these slots.
   ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).SubCommandsCollection.Item = New MyCommandItem(1) {}

@@ -11,7 +11,7 @@ Module DSGET_Server_Declarations
         ' This is not an end of branch, because each entry opens a further list of options.
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4).SubCommandsCollection.IsEndOfBranch = False
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4).SubCommandsCollection.CurrentlySelectedItemIndex = -1
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4).SubCommandsCollection.ParentName = "DGET Server"
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4).SubCommandsCollection.ParentName = "DSGET Server"
         ' The child modules write into these items, so each call must come after this array is
         ' created. Creating the array again later would drop the lists they filled.
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4).SubCommandsCollection.Item = New MyCommandItem(2) {}

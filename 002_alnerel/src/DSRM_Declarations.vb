@@ -16,7 +16,7 @@ Module DSRM_Declarations
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(5).SubCommandsCollection.IsEndOfBranch = True
         ' -1 means no option is selected when the list is first shown.
         ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(5).SubCommandsCollection.CurrentlySelectedItemIndex = -1
-        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(5).SubCommandsCollection.ParentName = "DSMOD computer"
+        ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(5).SubCommandsCollection.ParentName = "DSRM"
 
         ' MyCommandItem(11) allocates twelve slots, 0 to 11. Each item below sets Index to the
         ' slot it is stored in, so keep the two equal.

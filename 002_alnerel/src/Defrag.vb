@@ -15,7 +15,7 @@ Module Defrag
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItemIndex = -1
-            .ParentName = "Chkdsk"
+            .ParentName = "Defrag"
             '---------------------------------------------------------------
 
             tmpItem = New MyCommandItem

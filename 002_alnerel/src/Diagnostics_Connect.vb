@@ -76,5 +76,6 @@ Module Diagnostics_Connect
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(0).SubCommandsCollection.Item(4).SyntaxPosition = 4
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(0).SubCommandsCollection.Item(4).Index = 4
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(0).SubCommandsCollection.Item(4).ExecuteOnDBLClick = True
+        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(4).SubCommandsCollection.Item(0).SubCommandsCollection.Item(4).IsLeaf = True
     End Function
 End Module

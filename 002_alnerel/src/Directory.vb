@@ -160,7 +160,7 @@ Module Directory
         localMyCommandItem.Index = index
         localMyCommandItem.DisplayName = "use New long list format"
         localMyCommandItem.Switch = "/n"
-        localMyCommandItem.ExclusiveList = "-w-"
+        localMyCommandItem.ExclusiveList = "/w-"
         localMyCommandItem.InputControlType = 2
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -19,7 +19,7 @@ Module FSUtil_Behavior_Query
       tcVAR.IsEndOfBranch = True
 
       tcVAR.CurrentlySelectedItemIndex = -1
-      tcVAR.ParentName = "Chkdsk"
+      tcVAR.ParentName = "FSUtil"
 
       With tcVAR.Item(0)
          .Index = 0

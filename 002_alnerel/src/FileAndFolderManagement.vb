@@ -338,6 +338,7 @@ Module FileAndFolderManagement
         tempCommandItemCollection.Item(nextItem).SyntaxPosition = nextSyntaxPosition
         tempCommandItemCollection.Item(nextItem).Switch = "Iologsum"
         tempCommandItemCollection.Item(nextItem).Index = nextItem
+        tempCommandItemCollection.Item(nextItem).IsCommandRoot = True
         tempCommandItemCollection.Item(nextItem).SubCommandsCollection = IOLogSum.InitializeIOLogSumData
 
         'add item

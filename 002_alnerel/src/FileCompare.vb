@@ -106,7 +106,7 @@ Module FileCompare   '< Control ID 49 >
             Index += 1
             Syntaxpos += 1
             MyItem.Index = Index : MyItem.DisplayName = "Maximum Consecutive Mismatched Lines" : MyItem.Switch = "/lb"
-            MyItem.DependencyPolicies = "/b^24~0"
+            MyItem.DependencyPolicies = "/l^14~24"
             MyItem.InputControlType = InputControlTypeEnum.TextBox
             ' The typed value is joined to the switch text to give the /LBn form shown above, so a
             ' value of 100 yields /lb100.
@@ -122,7 +122,7 @@ Module FileCompare   '< Control ID 49 >
             Index += 1
             Syntaxpos += 1
             MyItem.Index = Index : MyItem.DisplayName = "Display ASCII Comparison Line Numbers" : MyItem.Switch = "/n"
-            ' This is the only policy here that names /l rather than /b.
+            ' This and the /lb policy are the only ones here that name /l rather than /b.
             MyItem.DependencyPolicies = "/l^14~24"
             MyItem.InputControlType = InputControlTypeEnum.CheckBox
             MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -13,7 +13,7 @@ Module GetMAC
         InitializeGetMACData.IsEndOfBranch = True
         ' -1 means no option starts selected, since no slot has that index.
         InitializeGetMACData.CurrentlySelectedItemIndex = -1
-        InitializeGetMACData.ParentName = "Shutdown"
+        InitializeGetMACData.ParentName = "GetMAC"
 
         Dim ShutdownItem As MyCommandItem
         With ShutdownItem

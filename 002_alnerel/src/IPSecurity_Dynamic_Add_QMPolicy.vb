@@ -109,7 +109,7 @@ Module IPSecurity_Dynamic_Add_QMPolicy
         With item4
             .Index = 4
             .DisplayName = "Perfect Forward Secrecy Group"
-            .Switch = "pfspfsgroup="
+            .Switch = "pfsgroup="
             .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems = globalPFS_Group_combobox_
             .ConcatenateTextValueToPrevText = True

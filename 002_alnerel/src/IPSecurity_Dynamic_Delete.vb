@@ -1,17 +1,17 @@
 Module IPSecurity_Dynamic_Delete
     ''' <summary>
     ''' Builds the Delete subcommand list at the path ending Item(9).Item(1).Item(1). The array has
-    ''' three slots and the function returns Nothing, writing into the shared tree instead.
+    ''' two slots and the function returns Nothing, writing into the shared tree instead.
     ''' </summary>
     Function InitializeNetshIPSecurityDynamicDeleteData(ByVal parentIndeX_ As Integer) As MyCommandItemCollection
-        ' Count 3 must stay in step with the array's upper bound of 2 on the next line.
-        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Count = 3
-        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item = New MyCommandItem(2) {}
+        ' Count 2 must stay in step with the array's upper bound of 1 on the next line.
+        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Count = 2
+        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item = New MyCommandItem(1) {}
         ' True here, as in the Add subcommand list; the parameter lists beneath set it False and
         ' mark IsEndOfBranch.
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.ExtractDataOfSelectedItemOnly = True
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.CurrentlySelectedItemIndex = -1
-        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.ParentName = "Netsh IPSecurity Dynamic Delete QMPolicy"
+        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(9).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.ParentName = "Netsh IPSecurity Dynamic Delete"
 
         Dim item0 As New MyCommandItem
         With item0

@@ -16,7 +16,7 @@ Module IPSecurity_Dynamic_Show_MMPolicy
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItemIndex = -1
-            .ParentName = "Netsh IPSecurity Dynamic Show MMFilter"
+            .ParentName = "Netsh IPSecurity Dynamic Show MMPolicy"
 
             Dim tempItem As MyCommandItem
 

@@ -61,9 +61,9 @@ Module IPSecurity_Static_Set_FilterAction
         ainputobject.Switch = "newname="
         ainputobject.InputControlType = 1
         ainputobject.AutoQuote = True
-        ' New Name is required for filter actions, but it is optional in the filter list, policy
+        ' New Name is optional for filter actions, as it is in the filter list, policy
         ' and rule lists.
-        ainputobject.IsRequired = True
+        ainputobject.IsRequired = False
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ainputobject.SyntaxPosition = 9

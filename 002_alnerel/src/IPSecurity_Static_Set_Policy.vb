@@ -161,6 +161,7 @@ Module IPSecurity_Static_Set_Policy
         ainputobject.DisplayName = "MM Security Methods"
         ainputobject.Switch = "mmsecmethods="
         ainputobject.InputControlType = 1
+        ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Security methods come after the other settings, just before help.

@@ -16,7 +16,7 @@ Module IPv6_6to4_Dump
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItemIndex = -1
-            .ParentName = "Netsh interface portproxy Dump"
+            .ParentName = "Netsh interface ipv6 6to4 Dump"
             Dim CI As New MyCommandItem
             CI.Index = 0
             CI.DisplayName = "Output To File"

@@ -125,6 +125,7 @@ Module ICACLS
         newItem.Index = itemIndex
         newItem.DisplayName = "replace any previouly granted explicit permissions"
         newItem.Switch = ":r"    '! we don't want to send the display name to the cmd line, we want the value : 'newItem.ValueToAppend = mValue'
+        newItem.ConcatenateSwitchToPrevText = True
         newItem.DependencyPolicies = "/grant^1~2"
         newItem.InputControlType = InputControlTypeEnum.CheckBox
         newItem.AutoQuote = True

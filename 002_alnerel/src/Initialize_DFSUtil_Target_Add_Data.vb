@@ -26,6 +26,7 @@ Module Initialize_DFSUtil_Target_Add_Data
             myCommandItemOptionS_.Index = indeX
             myCommandItemOptionS_.DisplayName = "UNC path of link"
             myCommandItemOptionS_.InputControlType = 1
+            myCommandItemOptionS_.IsRequired = True
             myCommandItemOptionS_.AutoQuote = True
             myCommandItemOptionS_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myCommandItemOptionS_.SyntaxPosition = syntaxPositioN_

@@ -15,7 +15,7 @@ Module Interface_IP_Reset
 
             .Item(0).Index = 0
             .Item(0).DisplayName = "File Name"
-            .Item(0).Switch = "name="
+            .Item(0).Switch = "logfile="
             .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(0).ConcatenateTextValueToPrevText = True

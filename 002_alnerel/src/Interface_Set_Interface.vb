@@ -49,9 +49,9 @@ Module Interface_Set_Interface
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True
-                ' Admin and connect are both required, so a complete command carries both values
-                ' alongside the name.
-                .IsRequired = True
+                ' Admin and connect are both optional, so a complete command may carry only the
+                ' name with any of the optional values.
+                .IsRequired = False
                 .SyntaxPosition = 7
             End With
             .Item(1) = temp
@@ -71,7 +71,7 @@ Module Interface_Set_Interface
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True
-                .IsRequired = True
+                .IsRequired = False
                 .SyntaxPosition = 8
             End With
             .Item(2) = temp
@@ -81,7 +81,7 @@ Module Interface_Set_Interface
                 .Index = 3
                 .DisplayName = "New Name"
                 .Switch = "newname="
-                ' New name is the only optional field in this menu apart from help.
+                ' New name is optional, like admin and connect.
                 .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True

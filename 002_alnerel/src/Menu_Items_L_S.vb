@@ -8,7 +8,7 @@ Module Routing_IP_DNSProxy_Show
         InitializeNetshRoutingIPDNSProxyShowData.Count = 3
         InitializeNetshRoutingIPDNSProxyShowData.ExtractDataOfSelectedItemOnly = True
         InitializeNetshRoutingIPDNSProxyShowData.CurrentlySelectedItemIndex = -1
-        InitializeNetshRoutingIPDNSProxyShowData.ParentName = "Netsh Routing IP Relay Show"
+        InitializeNetshRoutingIPDNSProxyShowData.ParentName = "Netsh Routing IP DNSProxy Show"
         InitializeNetshRoutingIPDNSProxyShowData.Item(0).DisplayName = "Global"
         InitializeNetshRoutingIPDNSProxyShowData.Item(0).FullName = "Global DNS Proxy Parameters for All Routed Interfaces"
         InitializeNetshRoutingIPDNSProxyShowData.Item(0).Switch = "global"

@@ -77,8 +77,9 @@ Friend Module Movetree
             .DisplayName = "Source Subtree Root DN"
             .Switch = "/sdn"
             .InputControlType = InputControlTypeEnum.TextBox
-            ' Unlike the destination DN below, the source DN is not marked required.
+            ' Like the destination DN below, the source DN is marked required.
             .AutoQuote = True
+            .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 6
         End With

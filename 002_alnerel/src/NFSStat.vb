@@ -45,7 +45,7 @@ Module NFSStat
         ItemCount += 1
         SyntaxPositionCount += 1
         Item.Index = ItemCount
-        Item.DisplayName = "display number of NFS V2, NFS V3, and Mount V3 calls made "
+        Item.DisplayName = "set all statistics counters to zero "
         Item.Switch = "-z"
         Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -565,6 +565,7 @@ Module NTDSUtility_LDAPPolicies
 
             .Item(3).DisplayName = "Connections"
             .Item(3).Description = "Invoke the Server connections submenu"
+            .Item(3).Switch = "Connections"
             .Item(3).SyntaxPosition = 1
             .Item(3).Index = 3
             ' The metadata cleanup menu uses the same Connections initializer.

@@ -93,6 +93,7 @@ Module NTDSUtility_Roles
             .Item(8).DisplayName = "Select op target"
             .Item(8).FullName = "Select operation target"
             .Item(8).Description = "Invoke the Select operation target submenu"
+            .Item(8).Switch = "Select operation target"
             .Item(8).SyntaxPosition = 1
             .Item(8).Index = 8
             .Item(8).ExecuteOnDBLClick = True

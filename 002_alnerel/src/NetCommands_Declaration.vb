@@ -60,7 +60,7 @@ Module Netcommands_Declaration
         nextSyntaxPositon = nextSyntaxPositon + 1
         NetCommandsVirtualListviewTrEE_.Item(nextSyntaxPositon).DisplayName = "Browser stats"
         NetCommandsVirtualListviewTrEE_.Item(nextSyntaxPositon).FullName = "Browser Statistics Utility"
-        NetCommandsVirtualListviewTrEE_.Item(nextSyntaxPositon).FullName = "manage computer browser service"
+        NetCommandsVirtualListviewTrEE_.Item(nextSyntaxPositon).Description = "manage computer browser service"
         NetCommandsVirtualListviewTrEE_.Item(nextSyntaxPositon).SyntaxPosition = 1
         NetCommandsVirtualListviewTrEE_.Item(nextSyntaxPositon).Switch = "Browstat"
         NetCommandsVirtualListviewTrEE_.Item(nextSyntaxPositon).Index = nextSyntaxPositon

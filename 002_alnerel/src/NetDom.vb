@@ -8,7 +8,7 @@ Module NetDom
         InitializeNetDomData.ExtractDataOfSelectedItemOnly = True
         ' -1 means nothing is selected, because 0 is a valid item index.
         InitializeNetDomData.CurrentlySelectedItemIndex = -1 'clear
-        InitializeNetDomData.ParentName = "BootCFG"
+        InitializeNetDomData.ParentName = "NetDom"
         ' Starts at -1 so the first increment gives index 0. Count is set to iCounter + 1 at the
         ' end: the last index is 12, so Count is 13.
         Dim iCounter As Integer = -1

@@ -34,7 +34,7 @@ Module Net_Time_Synchronize
                 .DisplayName = "Domain"
                 .Switch = "/domain"
                 .TextboxOnlySwitch = ":"
-                .ExclusiveList = "/rts domain-Computer Name-"
+                .ExclusiveList = "/rtsdomain-Computer Name-"
                 .InputControlType = 6
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True

@@ -13,7 +13,7 @@ Module Net_View
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True ' This command has no next items
             .CurrentlySelectedItemIndex = -1
-            .ParentName = "Net user"
+            .ParentName = "Net view"
 
 
             With .Item(0)

@@ -21,9 +21,9 @@ Module Netsh_Interface_IP_Show_IPAddresses
         tmpSyntaxPosition += 1
         tmpMyCommandItem.Index = tmpMyCommandItemIndex
         tmpMyCommandItem.DisplayName = "Interface Name"
-        ' This list passes the interface as "name=" but keeps group 43, which the "interface="
+        ' This list passes the interface as "interface=" and keeps group 43, which the "interface="
         ' items elsewhere use.
-        tmpMyCommandItem.Switch = "name="
+        tmpMyCommandItem.Switch = "interface="
         tmpMyCommandItem.SharedValuesGroupIndex = 43
         tmpMyCommandItem.InputControlType = 1
         tmpMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.NicName

@@ -29,8 +29,8 @@ Module Netsh_Interface_IP_Show_Neighbors
             CI.SharedValuesGroupIndex = 43
             CI.InputControlType = 1
             CI.BrowseDialogType = BrowseDialogTypeStruct.NicName
-            ' Here the interface is required; the subinterfaces command leaves it optional.
-            CI.IsRequired = True
+            ' Here the interface is optional, as in the subinterfaces command.
+            CI.IsRequired = False
             CI.AutoQuote = True
             CI.ConcatenateTextValueToPrevText = True
             CI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

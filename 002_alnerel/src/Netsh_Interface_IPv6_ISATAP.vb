@@ -139,7 +139,7 @@ Module IPv6_ISATAP_Set_State
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItemIndex = -1
-            .ParentName = "Netsh Interface IPv6 ISATAP Set Router"
+            .ParentName = "Netsh Interface IPv6 ISATAP Set State"
 
             ' ========== set commandItem[0] data ===============
             With .Item(0)

@@ -19,7 +19,7 @@ Module Netsh_interface_ip_Dump
         tempCommandObj.ExtractDataOfSelectedItemOnly = False
         tempCommandObj.IsEndOfBranch = True
         tempCommandObj.CurrentlySelectedItemIndex = -1
-        tempCommandObj.ParentName = "Netsh AAAA Show Clients"
+        tempCommandObj.ParentName = "Netsh Interface IP Dump"
 
         '--------------------
         Dim tempCommandItem As New MyCommandItem

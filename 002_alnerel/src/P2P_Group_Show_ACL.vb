@@ -53,6 +53,7 @@ Module P2P_Group_Show_ACL
             ReDim Preserve .Item(Index)
             .Item(Index).DisplayName = "File"
             .Item(Index).SyntaxPosition = CurrentSyntaxPosition
+            .Item(Index).Switch = "file"
             .Item(Index).Index = Index
             .Item(Index).SubCommandsCollection = InitializeNetshP2PGroupShowACLFileData()
             '' 

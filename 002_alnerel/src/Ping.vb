@@ -50,6 +50,7 @@ Module Ping
 
         InitializePingData.Item(3) = aMyCommandItem
 
+        aMyCommandItem = New MyCommandItem
         aMyCommandItem.Index = 4
         aMyCommandItem.DisplayName = "Send Buffer Size"
         aMyCommandItem.Switch = "-l"

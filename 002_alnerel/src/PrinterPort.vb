@@ -194,8 +194,8 @@ Module PrinterPort
             .Index = counter
             .DisplayName = "port number"
             .Switch = "-n"
-            ' This uses the same port type policy as the queue name entry.
-            .DependencyPolicies = "-o lpr^14~24"
+            ' This uses the same port type policy form as the queue name entry, with the raw value.
+            .DependencyPolicies = "-o raw^14~24"
             .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -165,7 +165,6 @@ Module ProcessAndServices
             .ExecuteOnDBLClick = True
             .IsCommandRoot = True
             .IsGUITool = True
-            .SubCommandsCollection = SetX.InitializeSetXData
             .SyntaxPosition = CurrentSyntaxPosition
         End With
         myCommandItemCollection_.Item(objCommandItem.Index) = objCommandItem

@@ -16,8 +16,8 @@ Module RemoteAccess_AAAA_Set_IPSecPolicy
         Dim TempMyCommandItemStruct As New MyCommandItem
         ' Starts at -1 so the first increment gives index 0.
         Dim CurrentItemIndex As Integer = -1 'only used as an index counter if dynamically adding items to MyCommandItemCollectionVar.Item array
-        ' The first increment makes this 5, so psk gets 5, the key gets 6 and help gets 7.
-        Dim SyntaxPositionCounter As Integer = 4 'start from 4 because the first 4 items are fixed ("netsh ras aaaa set ipsecpolicy")
+        ' The first increment makes this 6, so psk gets 6, the key gets 7 and help gets 8.
+        Dim SyntaxPositionCounter As Integer = 5 'start from 5 because the first 5 items are fixed ("netsh ras aaaa set ipsecpolicy")
 
         '******************************************************************************************
 

@@ -53,7 +53,7 @@ Module RemoteAccess_Diagnostics_Set_RASTracing
         helpItem.ExecuteOnDBLClick = True
         helpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
         helpItem.IsHelpItem = True
-        helpItem.SyntaxPosition = 7
+        helpItem.SyntaxPosition = 9
         retVal.Item(2) = helpItem
 
         Return retVal

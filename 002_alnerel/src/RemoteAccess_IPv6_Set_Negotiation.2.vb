@@ -21,7 +21,7 @@ Module RemoteAccess_IPv6_Set_Negotiation
             .IsEndOfBranch = True
             .CurrentlySelectedItemIndex = -1
 
-            .ParentName = "Netsh RemoteAccess ipx Set negotiation"
+            .ParentName = "Netsh RemoteAccess ipv6 Set negotiation"
 
             With .Item(0)
                 .Index = 0

@@ -183,6 +183,7 @@ Module RemoteAccess_RemoteAccess_Show
         CommandItemCollection.Item(C).ExecuteOnDBLClick = True
         C += 1
 
+        globalNextSyntaxPosition_ = 6
         CommandItemCollection.Item(C).DisplayName = "WAN ports"
         CommandItemCollection.Item(C).FullName = ""
         CommandItemCollection.Item(C).Switch = "wanports"

@@ -108,7 +108,7 @@ Module RepAdmin_Show
         nItem = InitializeMyCommandItem()
         idx += 1
         nItem.Index = idx : nItem.DisplayName = "Message"
-        nItem.Description = "Display the error message string for a given error number or the event text for a given Directory Services Event id."
+        nItem.FullName = "Display the error message string for a given error number or the event text for a given Directory Services Event id."
         nItem.Switch = "/showmsg"
         nItem.SubCommandsCollection = InitializeRepAdminShowMessageData()
         nItem.SyntaxPosition = 2

@@ -695,8 +695,8 @@ Public Function InitializeNetshRoutingDemandDialSetPPPData() As MyCommandItemCol
     ' Negotiate multilink builds its own entries after resetting the combo index. It does not use
     ' the shared enabled/disabled list.
     IncrementComboIndex(True, True)
-    SetComboBoxData(mycrtItem.ComboBoxItems, "Connect", "connect", IncrementComboIndex(False, False))
-    SetComboBoxData(mycrtItem.ComboBoxItems, "Disconnect", "disconnect", IncrementComboIndex(False, False))
+    SetComboBoxData(mycrtItem.ComboBoxItems, "Enabled", "enabled", IncrementComboIndex(False, False))
+    SetComboBoxData(mycrtItem.ComboBoxItems, "Disabled", "disabled", IncrementComboIndex(False, False))
     mycrtItem.concatenateTextValueToPrevText = True
     mycrtItem.permanentBgColor = globalItemGroup_1_BackgroundColoR_
     mycrtItem.syntaxPosition = currentSyntaxPosition

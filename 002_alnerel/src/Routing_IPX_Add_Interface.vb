@@ -13,7 +13,7 @@ Module Routing_IPX_Add_Interface
         NetshRoutingIPXAddInterfaceData.ExtractDataOfSelectedItemOnly = False
         NetshRoutingIPXAddInterfaceData.IsEndOfBranch = True
         NetshRoutingIPXAddInterfaceData.CurrentlySelectedItemIndex = -1
-        NetshRoutingIPXAddInterfaceData.ParentName = "Netsh routing ipx Add filter"
+        NetshRoutingIPXAddInterfaceData.ParentName = "Netsh routing ipx Add interface"
 
         Dim NameItem, InterfaceItem As MyCommandItem
 

@@ -12,7 +12,7 @@ Module Routing_IPX_Delete
             ' is taken.
             .ExtractDataOfSelectedItemOnly = True
             .CurrentlySelectedItemIndex = -1
-            .ParentName = "Netsh Routing ipx add"
+            .ParentName = "Netsh Routing ipx delete"
 
             '__________________ themed display line
             .Item(0).DisplayName = "Filter"
@@ -33,8 +33,8 @@ Module Routing_IPX_Delete
             .Item(2).Switch = "staticroute"
             .Item(2).SyntaxPosition = 5
             .Item(2).Index = 2
-            .Item(2).ExecuteOnDBLClick = True
-            .Item(2).IsLeaf = True
+            .Item(2).ExecuteOnDBLClick = False
+            .Item(2).IsLeaf = False
             .Item(2).SubCommandsCollection = InitializeNetshRoutingIPXDeleteStaticRouteData()
 
             .Item(3).DisplayName = "Static service"

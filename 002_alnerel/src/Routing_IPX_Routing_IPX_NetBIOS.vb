@@ -560,8 +560,9 @@ Module Routing_IPX_NetBIOS
             .Item(2).Switch = "dump"
             .Item(2).SyntaxPosition = 5
             .Item(2).Index = 2
-            ' Dump has no child list. It runs on double-click with no parameters.
+            ' Dump runs on double-click with no parameters. Its child list offers an optional output file.
             .Item(2).ExecuteOnDBLClick = True
+            .Item(2).SubCommandsCollection = InitializeNetshRoutingIPXNetBIOSDumpData()
 
             '******************** 3 Set *****************************************************************
             .Item(3).DisplayName = "Set"

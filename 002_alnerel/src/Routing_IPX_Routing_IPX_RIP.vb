@@ -193,7 +193,7 @@ Module Routing_IPX_RIP_Delete_Filter
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItemIndex = -1
-            .ParentName = "Netsh routing ipx Add filter"
+            .ParentName = "Netsh routing ipx Delete filter"
 
             '******************* 0 IPX Delete filter interface *******************************
             With .Item(0)

@@ -15,7 +15,7 @@ Module Routing_IPX_Set_StaticService
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItemIndex = -1
-            .ParentName = "Netsh routing ipx Add staticservice"
+            .ParentName = "Netsh routing ipx Set staticservice"
 
             Dim _CommandItem As New MyCommandItem
             With _CommandItem

@@ -9,9 +9,9 @@ Module Routing_IP_DHCPRelay_Show_Interface
             '      netsh routing ip dhcprelay show interface [name=]<String> [[rr=]<Integer>]
             '      netsh routing ip dhcprelay show interface /?
 
-            .Count = 2
-            ' Two entries, at indices 0 and 1, so Count is 2.
-            ReDim .Item(1)
+            .Count = 3
+            ' Three entries, at indices 0 to 2, so Count is 3.
+            ReDim .Item(2)
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItemIndex = -1
@@ -41,6 +41,19 @@ Module Routing_IP_DHCPRelay_Show_Interface
 
             With tmpItem2
                 .Index = 1
+                .DisplayName = "Refresh Rate"
+                .Switch = "rr="
+                .InputControlType = 1
+                .ConcatenateTextValueToPrevText = True
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+                .SyntaxPosition = 8
+            End With
+            .Item(1) = tmpItem2
+
+            Dim tmpItem3 As MyCommandItem
+
+            With tmpItem3
+                .Index = 2
                 .DisplayName = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
@@ -48,7 +61,7 @@ Module Routing_IP_DHCPRelay_Show_Interface
                 .IsHelpItem = True
                 .SyntaxPosition = 9
             End With
-            .Item(1) = tmpItem2
+            .Item(2) = tmpItem3
         End With
     End Function
 End Module

@@ -12,7 +12,7 @@ Module Routing_IP_IGMP_Show_ProxyGroupTable
 			.IsEndOfBranch = True
 			.CurrentlySelectedItemIndex = -1
 
-			.ParentName = "Netsh routing IP IGMP Show IFStats"
+			.ParentName = "Netsh routing IP IGMP Show ProxyGroupTable"
 
 			With .Item(0)
                 .Index = 0

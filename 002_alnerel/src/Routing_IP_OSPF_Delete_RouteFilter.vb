@@ -12,7 +12,7 @@ Module Routing_IP_OSPF_Delete_RouteFilter
         InitializeNetshRoutingIPOSPFDeleteRouteFilterData.ExtractDataOfSelectedItemOnly = False
         InitializeNetshRoutingIPOSPFDeleteRouteFilterData.IsEndOfBranch = True
         InitializeNetshRoutingIPOSPFDeleteRouteFilterData.CurrentlySelectedItemIndex = -1
-        InitializeNetshRoutingIPOSPFDeleteRouteFilterData.ParentName = "Netsh routing IP OSPF Add RouteFilter"
+        InitializeNetshRoutingIPOSPFDeleteRouteFilterData.ParentName = "Netsh routing IP OSPF Delete RouteFilter"
 
         'Filter
         With InitializeNetshRoutingIPOSPFDeleteRouteFilterData.Item(0)

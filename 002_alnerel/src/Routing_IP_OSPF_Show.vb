@@ -102,6 +102,7 @@ Module Routing_IP_OSPF_Show
 
             .Item(9).DisplayName = "Virt interface stats"
             .Item(9).FullName = "Virtual Interface statistics"
+            .Item(9).Switch = "virtifstats"
             .Item(9).SyntaxPosition = CommandSyntaxChildLevelTab._6_LevelsTab_
             .Item(9).Index = 9
             'Execute this command if double-clicked

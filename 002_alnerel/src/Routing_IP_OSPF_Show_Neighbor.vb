@@ -18,7 +18,7 @@ Module Routing_IP_OSPF_Show_Neighbor
         retColl.IsEndOfBranch = True
         ' -1 lies outside 0 to Count - 1, so no item starts selected.
         retColl.CurrentlySelectedItemIndex = -1
-        retColl.ParentName = "Netsh routing IP OSPF Show virtif"
+        retColl.ParentName = "Netsh routing IP OSPF Show neighbor"
 
         ' A new item per slot, so no flag set on the previous item carries over.
         ReUsedItemPointer = New MyCommandItem

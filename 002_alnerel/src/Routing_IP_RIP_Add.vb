@@ -286,8 +286,8 @@ Module Routing_IP_RIP_Add_Interface
                 .ComboBoxItems.Item(0).Switch = "none"
                 .ComboBoxItems.Item(1).DisplayName = "RIPv1"
                 .ComboBoxItems.Item(1).Switch = "rip1"
-                .ComboBoxItems.Item(2).DisplayName = "RIPv1Compatible"
-                .ComboBoxItems.Item(2).Switch = "rip1compat"
+                .ComboBoxItems.Item(2).DisplayName = "RIPv1 and RIPv2"
+                .ComboBoxItems.Item(2).Switch = "rip1rip2"
                 .ComboBoxItems.Item(3).DisplayName = "RIPv2"
                 .ComboBoxItems.Item(3).Switch = "rip2"
                 .ConcatenateTextValueToPrevText = True

@@ -12,7 +12,7 @@ Module Routing_IP_Set_Filter
         ReDim NetshRoutingIPSetFilter.Item(NetshRoutingIPSetFilter.Count - 1)
         NetshRoutingIPSetFilter.ExtractDataOfSelectedItemOnly = False
         NetshRoutingIPSetFilter.IsEndOfBranch = True
-        NetshRoutingIPSetFilter.ParentName = "DNSCMD /ZoneAdd"
+        NetshRoutingIPSetFilter.ParentName = "Netsh Routing IP Set"
 
         NetshRoutingIPSetFilter.CurrentlySelectedItemIndex = -1
 

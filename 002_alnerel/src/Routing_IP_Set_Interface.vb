@@ -12,7 +12,7 @@ Module Routing_IP_Set_Interface
         ReDim NetshRoutingIPSetInterface.Item(NetshRoutingIPSetInterface.Count - 1)
         NetshRoutingIPSetInterface.ExtractDataOfSelectedItemOnly = False
         NetshRoutingIPSetInterface.IsEndOfBranch = True
-        NetshRoutingIPSetInterface.ParentName = "DNSCMD /ZoneAdd"
+        NetshRoutingIPSetInterface.ParentName = "Netsh Routing IP Set"
 
         NetshRoutingIPSetInterface.CurrentlySelectedItemIndex = -1
 

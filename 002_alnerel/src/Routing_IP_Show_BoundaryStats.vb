@@ -12,7 +12,7 @@ Module Routing_IP_Show_BoundaryStats
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItemIndex = -1
-            .ParentName = "Netsh routing IP RIP Show IFStats"
+            .ParentName = "Netsh routing IP Show BoundaryStats"
 
         End With
         With InitializeNetshRoutingIPShowBoundaryStatsData.Item(0)

@@ -12,7 +12,7 @@ Module Routing_IP_Show_Filter
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItemIndex = -1
-            .ParentName = "Netsh routing AutoDHCP Show Interface"
+            .ParentName = "Netsh routing IP Show Filter"
 
         End With
         With InitializeNetshRoutingIPShowFilterData.Item(0)

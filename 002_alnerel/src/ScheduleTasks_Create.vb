@@ -260,7 +260,7 @@ Module ScheduleTasks_Create
                 .Index = itemIndex
                 .DisplayName = "day(s) of the week to run the task"
                 .Switch = "/d"
-                .DependencyPolicies = "/sc daily^14~24,/sc weekly^14~24"
+                .DependencyPolicies = "/sc weekly^14~24,/sc monthly^14~24"
                 .InputControlType = InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 IncrementComboIndex(True, True)

@@ -50,8 +50,9 @@ Module ServiceController_SDShow
         tempMyCommandItem.DisplayName = "service name"
         tempMyCommandItem.SharedValuesGroupIndex = 58
         tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox   'Use TextBox for string data entry
-        ' The service name is not marked IsRequired on this form, unlike Start, SDSet, SIDType,
+        ' The service name is marked IsRequired on this form, like Start, SDSet, SIDType,
         ' QueryConfig and ShowSID.
+        tempMyCommandItem.IsRequired = True
         tempMyCommandItem.AutoQuote = True      ' service name
         tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_  ' REQUIRED!        
         tempMyCommandItem.SyntaxPosition = iSyntaxPosition

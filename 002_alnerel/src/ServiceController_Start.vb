@@ -70,7 +70,7 @@ Module ServiceController_Start
         tempMyCommandItem.InputControlType = InputControlTypeEnum.TextBox   'Use TextBox for string data entry
         ' All arguments share this one TextBox. It has no Switch and takes the position right
         ' after the service name.
-        tempMyCommandItem.AutoQuote = True
+        tempMyCommandItem.AutoQuote = False
         tempMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_  ' REQUIRED!        
         tempMyCommandItem.SyntaxPosition = iSyntaxPosition
         With tempMyCommandItemCollection

@@ -17,7 +17,7 @@ Module SystemInfo
                 .ExtractDataOfSelectedItemOnly = False
                 .IsEndOfBranch = True
                 .CurrentlySelectedItemIndex = -1
-                .ParentName = "Shutdown"
+                .ParentName = "SystemInfo"
 
                 '==============================GROUP 1
                 Dim MyCommandItemSystemInfo_1 As MyCommandItem : MyCommandItemSystemInfo_1 = Nothing

@@ -1,18 +1,18 @@
 Module System_management_tools
     Public SysMgmtToolsVirtualListviewTrEE_ As MyCommandItemCollection
     ''' <summary>
-    ''' Fills the module-level tool list in place with 26 top-level entries. Every entry has
+    ''' Fills the module-level tool list in place with 27 top-level entries. Every entry has
     ''' SyntaxPosition 1, so the tool's own command comes first in the built line. Each tool's
     ''' sub-command initializer is called here, so one call builds every option list.
     ''' </summary>
     Public Function InitializeSysMgmtToolsVirtualListviewTrEE_Items() As MyCommandItemCollection
         With SysMgmtToolsVirtualListviewTrEE_
-            ' An upper bound of 25 gives slots 0 to 25. Count on the next line must stay at 26 to
+            ' An upper bound of 26 gives slots 0 to 26. Count on the next line must stay at 27 to
             ' match, so change both together when adding a tool.
-            ReDim .Item(25)
-            .Count = 26
+            ReDim .Item(26)
+            .Count = 27
             .ExtractDataOfSelectedItemOnly = True
-            ' -1 lies outside slots 0 to 25, so no tool starts out selected.
+            ' -1 lies outside slots 0 to 26, so no tool starts out selected.
             .CurrentlySelectedItemIndex = -1
             .Item(00).DisplayName = "Boot config"
             .Item(00).Description = "Configure, query, or change boot options/settings in the Boot.ini file "
@@ -237,15 +237,15 @@ Module System_management_tools
             .Item(19).IsCommandRoot = True
 
             '----- compmgmt.msc
-            .Item(19).DisplayName = "Computer mgmt"
-            .Item(19).FullName = "Computer management console"
-            .Item(19).SyntaxPosition = 1
-            .Item(19).Switch = "compmgmt.msc"
-            .Item(19).ExecuteOnDBLClick = True
+            .Item(26).DisplayName = "Computer mgmt"
+            .Item(26).FullName = "Computer management console"
+            .Item(26).SyntaxPosition = 1
+            .Item(26).Switch = "compmgmt.msc"
+            .Item(26).ExecuteOnDBLClick = True
 
-            .Item(19).Index = 19
-            .Item(19).IsCommandRoot = True
-            .Item(19).IsGUITool = True
+            .Item(26).Index = 26
+            .Item(26).IsCommandRoot = True
+            .Item(26).IsGUITool = True
 
             '------Programs and Features (appwiz.cpl)
             .Item(20).DisplayName = "Add/rem Progrms"

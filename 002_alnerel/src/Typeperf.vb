@@ -72,7 +72,7 @@ Module Typeperf
         commandItem.DependencyPolicies = "-qx^14~0,-cf^14~0,Performance Counters To Monitor^14~0"
         ' Besides the other sources, -q also excludes -sc, -si and -f. Those three list -q and -qx
         ' back in their own ExclusiveList, so both sides need changing together.
-        commandItem.ExclusiveList = "-sc-si-f-qx-cf-PerformanceCountersToMonitor-"
+        commandItem.ExclusiveList = "-sc-si-f-qx-cf-Performance Counters To Monitor-"
         commandItem.InputControlType = InputControlTypeEnum.TextBox
         commandItem.IsRequired = True
         commandItem.AutoQuote = True

@@ -6,8 +6,8 @@ Module WINS_Server
     Public Function InitializeNetshWINSServerData() As MyCommandItemCollection
         Dim NetshWINSServerCollection As MyCommandItemCollection
         With NetshWINSServerCollection
-            .Item = New MyCommandItem(6) {}
-            .Count = 6
+            .Item = New MyCommandItem(4) {}
+            .Count = 5
             .ExtractDataOfSelectedItemOnly = True
             ' -1 lies outside every slot index, so no entry starts out selected.
             .CurrentlySelectedItemIndex = -1

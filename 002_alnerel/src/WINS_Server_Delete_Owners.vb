@@ -27,7 +27,8 @@ Module WINS_Server_Delete_Owners
                 .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
-                ' Sets no AutoQuote, unlike the same field on the PG and PNG server pages.
+                ' Sets AutoQuote, like the same field on the PG and PNG server pages.
+                .AutoQuote = True
                 .IsRequired = True
                 .SyntaxPosition = 6
             End With

@@ -31,7 +31,7 @@ Module WINS_Server_Set_BackupPath
             With .Item(1)
                 .index = 1
                 .DisplayName = "Shutdown"
-                .Switch = "shutdown="
+                .Switch = "atshutdown="
                 .InputControlType = InputControlTypeEnum.ComboBox
                 .AutoQuote = True
                 .ComboBoxItems.Count = 2

@@ -139,7 +139,7 @@ Module WaitFor_Send
                 CurrentSYNTAX_POSITION += 1
                 .Index = CurrentItemIndex
                 .DisplayName = "Help"
-                .Switch = "-?"
+                .Switch = "/?"
                 .ExecuteOnDBLClick = True
                 .PermanentBgColor = globalHelpItemBackgroundColoR_
                 .IsHelpItem = True

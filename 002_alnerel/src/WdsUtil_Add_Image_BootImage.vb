@@ -66,7 +66,7 @@ Module WdsUtil_Add_Image_BootImage
             cmdItem.DisplayName = "windows Image File name"
             cmdItem.Switch = "/imagefile:"
             cmdItem.InputControlType = InputControlTypeEnum.TextBox
-            cmdItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
+            cmdItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             cmdItem.IsRequired = True
             cmdItem.AutoQuote = True
             ' The filter uses the FileDialog "label|pattern" pair form, and a badly formed filter

@@ -65,7 +65,7 @@ Module WdsUtil_Add_Image_InstallationImage
             cmdItem.DisplayName = "windows Image File name"
             cmdItem.Switch = "/imagefile:"
             cmdItem.InputControlType = InputControlTypeEnum.TextBox
-            cmdItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
+            cmdItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             cmdItem.IsRequired = True
             cmdItem.AutoQuote = True
             ' The text is a FileDialog filter in "label|pattern" pairs. A badly formed filter

@@ -61,7 +61,7 @@ Module WdsUtil_ConvRiprepImg
         y.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         y.IsRequired = True
         y.AutoQuote = True 'default value
-        ' The source and destination pickers use the same .sif filter.
+        ' The source picker uses the .sif filter.
         y.FileFilterString = "SIF files(*.sif)|*.sif"
         y.ConcatenateTextValueToPrevText = True
         y.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -84,7 +84,7 @@ Module WdsUtil_ConvRiprepImg
         y.BrowseDialogType = BrowseDialogTypeStruct.FileSave
         y.IsRequired = True
         y.AutoQuote = True 'default value
-        y.FileFilterString = "SIF files(*.sif)|*.sif"
+        y.FileFilterString = "WIM files(*.wim)|*.wim"
         y.ConcatenateTextValueToPrevText = True
         y.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         y.SyntaxPosition = syntaxPosIndex

@@ -289,8 +289,8 @@ Module WdsUtil_Set_Device
         tmpItem.Switch = "/resetaccount"
         tmpItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
-        ' Fixed at 2, the same position as /progress, rather than nextSyntaxPos.
-        tmpItem.SyntaxPosition = 2
+        ' Placed among the subcommand options at nextSyntaxPos.
+        tmpItem.SyntaxPosition = nextSyntaxPos
 
 
         ReDim Preserve MyCommandItemCollection.Item(tmpItemCountIndex)

@@ -77,7 +77,7 @@ Module ARP_Show
             ' Index must match the slot the item is stored in, here 2.
             toggleVerbose.Index = 2
             toggleVerbose.DisplayName = "verbose mode"
-            toggleVerbose.Switch = "/n"          ' Default toggle switch
+            toggleVerbose.Switch = "-v"          ' Default toggle switch
             toggleVerbose.ExclusiveList = "/output-"
             toggleVerbose.InputControlType = InputControlTypeEnum.CheckBox
             toggleVerbose.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

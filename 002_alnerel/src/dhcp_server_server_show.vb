@@ -180,6 +180,7 @@ Module DHCP_Server_Server_show
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(9).SubCommandsCollection.Item(13).Index = 13
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(9).SubCommandsCollection.Item(13).IsLeaf = True
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(9).SubCommandsCollection.Item(13).ExecuteOnDBLClick = True
+        NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(9).SubCommandsCollection.Item(13).SubCommandsCollection = InitializeNetshDHCPServerShowAllData()
 
         ' Abbreviated display text, with the expanded name kept in FullName.
         NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(9).SubCommandsCollection.Item(14).DisplayName = "DB properties"

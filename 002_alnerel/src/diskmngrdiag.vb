@@ -65,7 +65,7 @@ Module DiskMngrDiag
         helpstruct.ExecuteOnDBLClick = True
         helpstruct.PermanentBgColor = globalHelpItemBackgroundColoR_
         helpstruct.IsHelpItem = True
-        helpstruct.SyntaxPosition = 2
+        helpstruct.SyntaxPosition = syntaxPosition
 
         ReDim Preserve mystruct.Item(pos)
         mystruct.Item(pos) = helpstruct

@@ -385,7 +385,7 @@ Module BOOTCFG_RemoveSwitches
         TmpCmmandItem.Index = ItemIndex
         TmpCmmandItem.DisplayName = "Maximum RAM"
         TmpCmmandItem.Switch = "/MM"
-        TmpCmmandItem.InputControlType = 1
+        TmpCmmandItem.InputControlType = 2
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = SyntaxPos
         CommandCollection.Item(ItemIndex) = TmpCmmandItem

@@ -393,11 +393,13 @@ Module IPSecurity_Dynamic_Set
 
             With .Item(4)
                 .DisplayName = "Help"
-                .FullName = "Rule and Associated Filters"
+                .FullName = "Help"
                 .Switch = "?"
                 .SyntaxPosition = 6
                 .Index = 4
                 .ExecuteOnDBLClick = True
+                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .IsHelpItem = True
             End With
         End With
     End Function

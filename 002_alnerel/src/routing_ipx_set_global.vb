@@ -6,8 +6,8 @@ Module Routing_IPX_Set_Global
         Dim x As New MyCommandItemCollection
 
         With x
-            ReDim .Item(3)
-            .Count = 4
+            ReDim .Item(2)
+            .Count = 3
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItemIndex = CommandItemSelectionIndeX_None

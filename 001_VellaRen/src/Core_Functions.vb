@@ -216,9 +216,9 @@ Partial Module Core_Functions
         ElseIf redirecT_ > 0 Then
             Select Case redirecT_
                 Case 1
-                    commStR_ &= " > " & redirectFilE_
+                    commStR_ &= " > """ & redirectFilE_ & """"
                 Case 2
-                    commStR_ &= " >> " & redirectFilE_
+                    commStR_ &= " >> """ & redirectFilE_ & """"
             End Select
 
         End If

@@ -51,6 +51,7 @@ Module DHCP_Server_MScope_Set_TTL
                 .DisplayName = "target multicast scope"
                 .SharedValuesGroupIndex = 75
                 .InputControlType = 1 ' 1 =  textbox,
+                .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6

@@ -50,6 +50,7 @@ Module DHCP_Server_MScope_Set_State
                 .DisplayName = "target multicast scope"
                 .SharedValuesGroupIndex = 75
                 .InputControlType = 1 ' 1 =  textbox,
+                .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6

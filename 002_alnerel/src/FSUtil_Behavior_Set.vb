@@ -17,7 +17,7 @@ Module FSUtil_Behavior_Set
       tcVAR.IsEndOfBranch = True
 
       tcVAR.CurrentlySelectedItemIndex = -1
-      tcVAR.ParentName = "Chkdsk"
+      tcVAR.ParentName = "FSUtil"
 
       With tcVAR.Item(0)
          .Index = 0

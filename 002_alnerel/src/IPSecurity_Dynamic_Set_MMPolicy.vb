@@ -69,6 +69,7 @@ Module IPSecurity_Dynamic_Set_MMPolicy
             .Item(4).DisplayName = "MM Security Methods"
             .Item(4).Switch = "mmsecmethods="
             .Item(4).InputControlType = InputControlTypeEnum.TextBox
+            .Item(4).AutoQuote = True
             .Item(4).ConcatenateTextValueToPrevText = True
             .Item(4).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(4).SyntaxPosition = 11

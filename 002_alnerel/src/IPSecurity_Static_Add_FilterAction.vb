@@ -125,6 +125,7 @@ Friend Module IPSecurity_Static_Add_FilterAction
             .DisplayName = "QM Security Methods"           'displayName
             .Switch = "qmsecmethods="
             .InputControlType = InputControlTypeEnum.TextBox
+            .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 13

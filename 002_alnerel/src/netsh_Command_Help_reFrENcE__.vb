@@ -151,6 +151,7 @@ Module IPSecurity_Dynamic_Add_QMPolicy
                 .DisplayName = "QM Security Methods"
                 .Switch = "qmsecmethods="
                 .InputControlType = InputControlTypeEnum.TextBox
+                .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 10

@@ -73,8 +73,7 @@ Module Routing_IP_RIP_Set_Interface
         Initializenetshroutingipripsetinterfacedata.Item(3).Index = 3
         Initializenetshroutingipripsetinterfacedata.Item(3).DisplayName = "Announce"
         Initializenetshroutingipripsetinterfacedata.Item(3).Switch = "announce="
-        ' Announce and accept offer the same four choices with the same switch texts. Edit them as
-        ' a pair.
+        ' Announce offers rip1compat as its third choice, where accept offers rip1rip2.
         Initializenetshroutingipripsetinterfacedata.Item(3).InputControlType = 5
         Initializenetshroutingipripsetinterfacedata.Item(3).AutoQuote = True
         ' Four choices, so the bound is 3.
@@ -105,8 +104,8 @@ Module Routing_IP_RIP_Set_Interface
         Initializenetshroutingipripsetinterfacedata.Item(4).ComboBoxItems.Item(0).Switch = "none"
         Initializenetshroutingipripsetinterfacedata.Item(4).ComboBoxItems.Item(1).DisplayName = "RIPv1"
         Initializenetshroutingipripsetinterfacedata.Item(4).ComboBoxItems.Item(1).Switch = "rip1"
-        Initializenetshroutingipripsetinterfacedata.Item(4).ComboBoxItems.Item(2).DisplayName = "RIPv1Compatible"
-        Initializenetshroutingipripsetinterfacedata.Item(4).ComboBoxItems.Item(2).Switch = "rip1compat"
+        Initializenetshroutingipripsetinterfacedata.Item(4).ComboBoxItems.Item(2).DisplayName = "RIPv1 and RIPv2"
+        Initializenetshroutingipripsetinterfacedata.Item(4).ComboBoxItems.Item(2).Switch = "rip1rip2"
         Initializenetshroutingipripsetinterfacedata.Item(4).ComboBoxItems.Item(3).DisplayName = "RIPv2"
         Initializenetshroutingipripsetinterfacedata.Item(4).ComboBoxItems.Item(3).Switch = "rip2"
         Initializenetshroutingipripsetinterfacedata.Item(4).ConcatenateTextValueToPrevText = True

@@ -35,8 +35,10 @@ Module Routing_IPX
         ipx_commands.Item(2).Switch = "dump"
         ipx_commands.Item(2).SyntaxPosition = 4
         ipx_commands.Item(2).Index = 2
-        ' Dump and Help build no sub-collection and are marked to run on double click instead.
+        ' Dump and Help are marked to run on double click. Dump's child list offers an optional
+        ' output file.
         ipx_commands.Item(2).ExecuteOnDBLClick = True
+        ipx_commands.Item(2).SubCommandsCollection = InitializeNetshRoutingIPXDumpData()
 
         ipx_commands.Item(3).DisplayName = "Net BIOS"
         ipx_commands.Item(3).Switch = "netbios"

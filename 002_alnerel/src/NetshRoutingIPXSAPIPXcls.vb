@@ -791,8 +791,9 @@ Module Routing_IPX_SAP
             .Item(2).SyntaxPosition = 5
             .Item(2).Index = 2 'always begin count from 0, index increments from previous
 
-            ' Dump carries no SubCommandsCollection here and is flagged to run on double-click.
+            ' Dump is flagged to run on double-click. Its child list offers an optional output file.
             .Item(2).ExecuteOnDBLClick = True
+            .Item(2).SubCommandsCollection = InitializeNetshRoutingIPXSAPDumpData()
 
             'Adding a new Item
             .Item(3).DisplayName = "Set"

@@ -38,6 +38,7 @@ Module Routing_IP_OSPF
             .Item(2).Index = 2
             'Execute this command if double-clicked
             .Item(2).ExecuteOnDBLClick = True
+            .Item(2).SubCommandsCollection = InitializeNetshRoutingIPOSPFDumpData()
 
             .Item(3).DisplayName = "Install"
             .Item(3).FullName = "Install the Routing Protocol Under IP"

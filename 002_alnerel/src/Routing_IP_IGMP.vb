@@ -37,6 +37,7 @@ Module Routing_IP_IGMP
             .Item(2).SyntaxPosition = 5
             .Item(2).Index = 2
             .Item(2).ExecuteOnDBLClick = True
+            .Item(2).SubCommandsCollection = InitializeNetshRoutingIPIGMPDumpData()
 
             .Item(3).DisplayName = "Install"
             .Item(3).FullName = "Install the Routing Protocol Under IP"

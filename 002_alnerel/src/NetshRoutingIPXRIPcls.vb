@@ -188,9 +188,10 @@ End Module
                 .Item(2).SyntaxPosition = 5
                 .Item(2).Index = 2 'always begin count from 0, index increments from previous
 
-                ' Dump has no sub-menu here and is flagged to run on double-click, as the help
-                ' items are.
+                ' Dump is flagged to run on double-click, as the help items are. Its sub-menu
+                ' offers an optional output file.
                 .Item(2).ExecuteOnDBLClick = True
+                .Item(2).SubCommandsCollection = InitializeNetshRoutingIPXRIPDumpData()
 
                 'Adding a new Item
                 .Item(3).DisplayName = "Set"

@@ -91,12 +91,14 @@ Partial Module Core_Functions
                                 ' so a switch that is only the tail of another entry does not
                                 ' match. Example: list "/ab-/c-" with switch "b" finds "b-" at 3,
                                 ' preceded by "a", so nothing is unchecked. Switch "/c" finds
-                                ' "/c-" at 5, preceded by "-", so that item is unchecked.
+                                ' "/c-" at 5, preceded by "-", so that item is unchecked. A looked-up
+                                ' string that starts with "-" ("-name-", or a switch such as "-q")
+                                ' brings its own separator and counts wherever it is found.
                                 If exclusionListPosition = 1 Then
                                     globalCurrentMyCommandItemsBrancH_.Item(itemIndex2).IsChecked = False
                                     globalCurrentMyCommandItemsBrancH_.Item(itemIndex2).IsCheckedInListview = False
                                     returnStruct.Value1 = 1
-                                ElseIf Mid(explist, exclusionListPosition - 1, 1) = "-" Then
+                                ElseIf Mid(explist, exclusionListPosition - 1, 1) = "-" Or Left(exclusionString, 1) = "-" Then
                                     globalCurrentMyCommandItemsBrancH_.Item(itemIndex2).IsChecked = False
                                     globalCurrentMyCommandItemsBrancH_.Item(itemIndex2).IsCheckedInListview = False
                                     returnStruct.Value1 = 1

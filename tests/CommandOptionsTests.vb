@@ -6,6 +6,7 @@ Public Class CommandOptionsTests
 
     Private Const FileFolder As Integer = 3, ActiveDirectory As Integer = 0
     Private Const ProcessService As Integer = 9, SystemMgmt As Integer = 11
+    Private Const Network As Integer = 6, Security As Integer = 10
 
     ''' <summary>Picks the category, walks the command lists by row text and resets the options.</summary>
     Private Sub OpenCommand(ByVal category As Integer, ByVal ParamArray path() As String)
@@ -51,6 +52,20 @@ Public Class CommandOptionsTests
         Assert.Equal("Dir ""C:\Program Files"" /b /o:s", Shown())
         Assert.Equal(Shown(), VellaRen.Declarations.globalInternalFinalCommandStrinG_)
 
+        ' A flag of a subcommand stands among its options and leaves the global option in place;
+        ' a suffix of a switch is joined to it.
+        OpenCommand(SystemMgmt, "WDS utility", "Set", "Device")
+        TypeOption("Device name", "pc1")
+        OptionRow("Display progress status").Checked = True
+        OptionRow("Reset Account permissions").Checked = True
+        Assert.Equal("Wdsutil /progress /set-device /device:pc1 /resetaccount", Shown())
+        OpenCommand(Security, "ICACLS")
+        ChooseOption("Operation", 5)
+        TypeOption("File Name", "C:\x.txt")
+        OptionRow("Replace any previouly granted explicit permissions").Checked = True
+        TypeOption("SID:permission", "bob:F")
+        Assert.Equal("Icacls C:\x.txt /grant:r bob:F", Shown())
+
         ' A command that shows nothing until an option is set hands nothing on either.
         VellaRen.Core_Functions.ProcessCommandsMenuSelection(ActiveDirectory)
         FindRow(MainForm.CommandsListView1, "DS ACLs").Selected = True
@@ -88,6 +103,11 @@ Public Class CommandOptionsTests
         OptionRow("Display Verbose Information").Checked = True
         Assert.False(OptionRow("Display Services In Each Process").Checked)
         Assert.Equal("Tasklist /V", Shown())
+        OpenCommand(Network, "Net", "Time", "Synchronize")
+        TypeOption("RTS Domain", "dom2")
+        TypeOption("Domain", "dom1")
+        Assert.False(OptionRow("RTS Domain").Checked)
+        Assert.Equal("Net time /domain:dom1", Shown())
 
         ' Both actions left checked in the tree; the two password rows above them are hidden, so
         ' row positions and item positions differ when the command is opened again.
@@ -132,6 +152,16 @@ Public Class CommandOptionsTests
         Assert.True(OptionRow("Value Name").Font.Bold)
         TypeOption("data / pattern to search for", "abc")
         Assert.False(OptionRow("Value Name").Font.Bold)
+
+        ' With the dependency system off, an item keeps the required state its command gives it.
+        VellaRen.My.MySettings.Default.DependencySystemEnabled = False
+        Try
+            OpenCommand(ActiveDirectory, "Net dom", "Computer name")
+            TypeOption("Add New Alternate DNS Name", "alt.example.com")
+            Assert.True(OptionRow("Machine").Font.Bold)
+        Finally
+            VellaRen.My.MySettings.Default.DependencySystemEnabled = True
+        End Try
     End Sub
 
     <Fact>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 18: the start decides evaluation mode, executions count down, at 0 a pro command is
+''' Evaluation mode: the start decides evaluation mode, executions count down, at 0 a pro command is
 ''' refused with the evaluation dialog, and the unlock dialog refuses keys that do not match.
 ''' The tests run in evaluation mode (Mono's registry under MONO_REGISTRY_PATH holds no
 ''' ProductKey) and put back the stored count.

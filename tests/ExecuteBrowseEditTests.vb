@@ -1,7 +1,7 @@
 Imports VellaRen.Declarations
 
 ''' <summary>
-''' Issue 14, the execute, browse and edit half, driven through Form1: the variants of Execute,
+''' The execute, browse and edit half, driven through Form1: the variants of Execute,
 ''' back/forward navigation, the switch context menu, cut, copy and paste, and browsing for user
 ''' accounts. Under Mono the line ExecuteCMD builds stops at the first Win32 call (see README);
 ''' what the user sees of a run is the remaining-executions count and the execution history.

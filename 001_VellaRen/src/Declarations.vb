@@ -250,7 +250,7 @@ Friend Module Declarations
     ''' </summary>
     Public globalListviewArraY_ As MyListviewCollection
     Public findCommandErrorMessagE_ As String = "Search has reached the end of the supported command list. For the list of supported commands, please refer to the VellaRen helpfile."
-    Public globalDataGridComboBox_1_ChangeD_ As Boolean = True
+    Public globalComboBox1ChangedByUseR_ As Boolean = True
     Public globalMultiInputTextModifiedByUseR_ As Boolean = True
     Public globalMultiInputTextPreviousValuE_ As String = ""
     Public globalCallFromLastListvieW_ As Boolean

@@ -384,7 +384,7 @@ Partial Public Class Form1
         ' below.
         globalMouseWheelTriggereD_ = True
 
-        globalDataGridComboBox_1_ChangeD_ = True
+        globalComboBox1ChangedByUseR_ = True
 
     End Sub
 
@@ -398,7 +398,7 @@ Partial Public Class Form1
         If globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex <> -1 Then
         End If
 
-        If globalDataGridComboBox_1_ChangeD_ = True Then
+        If globalComboBox1ChangedByUseR_ = True Then
             globalProcessItemsColorS_ = True
             globalProcessSelectedItemExclusivitY_ = True
             globalBuildCommandStrinG_ = True
@@ -491,7 +491,7 @@ Partial Public Class Form1
 
         ' Reset to True so that the next index change not preceded by a key is treated as a user
         ' change.
-        globalDataGridComboBox_1_ChangeD_ = True
+        globalComboBox1ChangedByUseR_ = True
         globalMouseWheelTriggereD_ = False
 
         'Trace
@@ -511,13 +511,13 @@ Partial Public Class Form1
                     ' Arrow keys on a closed combo box should not pick a new option, so the index
                     ' change they cause is undone at the end of SelectedIndexChanged. With the
                     ' list dropped down, and for Left/Right, the change is kept.
-                    globalDataGridComboBox_1_ChangeD_ = False
+                    globalComboBox1ChangedByUseR_ = False
                 Else
-                    globalDataGridComboBox_1_ChangeD_ = True
+                    globalComboBox1ChangedByUseR_ = True
                 End If
 
             ElseIf e.KeyCode = Keys.Left Or e.KeyCode = Keys.Right Then
-                globalDataGridComboBox_1_ChangeD_ = True
+                globalComboBox1ChangedByUseR_ = True
 
             End If
 

@@ -369,10 +369,10 @@ Module Interface_Functions
                 If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).ComboBoxItems.CurrentlySelected > 0 Then
                     ' The change flag is cleared before SelectedIndex is set, so this programmatic
                     ' selection is marked as not coming from the user.
-                    globalDataGridComboBox_1_ChangeD_ = False
+                    globalComboBox1ChangedByUseR_ = False
                     My.Forms.Form1.ComboBox1.SelectedIndex = globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).ComboBoxItems.CurrentlySelected
                 Else
-                    globalDataGridComboBox_1_ChangeD_ = False
+                    globalComboBox1ChangedByUseR_ = False
                     My.Forms.Form1.ComboBox1.SelectedIndex = 0
                 End If
                 My.Forms.Form1.ComboBox1.EndUpdate()
@@ -415,7 +415,7 @@ Module Interface_Functions
                         ' A match selects that item, shifted by one for the "Un-specified" entry,
                         ' and disables free text because the combo supplies the value.
                         globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).ComboBoxItems.CurrentlySelected = iterator_ + 1
-                        globalDataGridComboBox_1_ChangeD_ = False
+                        globalComboBox1ChangedByUseR_ = False
                         nullComboItemSelectedBuffer_ = False
                         My.Forms.Form1.ComboBox1.SelectedIndex = iterator_ + 1
                         My.Forms.Form1.MultiInputTextGroupBox.Enabled = False
@@ -429,7 +429,7 @@ Module Interface_Functions
                 ' With no match, "Un-specified" is chosen and the free text just loaded becomes
                 ' the stored TextAndComboTextValue.
                 If nullComboItemSelectedBuffer_ = True Then
-                    globalDataGridComboBox_1_ChangeD_ = False
+                    globalComboBox1ChangedByUseR_ = False
                     My.Forms.Form1.ComboBox1.SelectedIndex = 0
                     globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).TextAndComboTextValue = inputTextBoX_.Text
                 End If

@@ -70,8 +70,8 @@ Module Interface_Functions
             End If
         End Try
 
-        Dim iterator_ As Integer = Nothing
-        Dim maximumNumberOfIterations_ As Short = 1
+        Dim processIdentifieR_ As Integer = Nothing
+        Dim pollCounT_ As Short = 1
 
         ' Polls at most 20000 times. DoEvents keeps the form responsive while waiting, and the
         ' loop stops as soon as the Id is positive.
@@ -80,23 +80,23 @@ Module Interface_Functions
             My.Application.DoEvents()
 
             Try
-                iterator_ = procesS_.Id
+                processIdentifieR_ = procesS_.Id
             Catch
                 Exit Do
             End Try
-            If iterator_ > 0 Then
+            If processIdentifieR_ > 0 Then
                 Exit Do
             End If
 
-            maximumNumberOfIterations_ = maximumNumberOfIterations_ + 1
+            pollCounT_ = pollCounT_ + 1
 
-            If maximumNumberOfIterations_ > 20000 Then
+            If pollCounT_ > 20000 Then
                 Exit Do
             End If
         Loop
 
-        ' iterator_ stays 0 when no Id was read inside the budget.
-        If iterator_ = 0 Then
+        ' processIdentifieR_ stays 0 when no Id was read inside the budget.
+        If processIdentifieR_ = 0 Then
             MsgBox("VellaRen is unable to run the Command Prompt due to an error. VellaRen will re-attempt creating the prompt window the next time you execute a command, however, if this problem persists, try restarting VellaRen, try restarting your system, or try re-installing VellaRen. If all else fails, please go to support.example for support." _
                    , MsgBoxStyle.OkOnly, "Command Prompt Error")
         End If

@@ -506,7 +506,7 @@ Module Interface_Functions
 
     ''' <summary>
     ''' Builds the command twice in one pass. The coloured copy goes into a RichTextBox for display,
-    ''' with password values masked. The plain copy goes into buffer123_ with the real values. Items
+    ''' with password values masked. The plain copy goes into plainCommandTexT_ with the real values. Items
     ''' are read 1-based from commandS_.Item_ and joined in order. The plain copy is trimmed and
     ''' returned.
     ''' </summary>
@@ -528,7 +528,7 @@ Module Interface_Functions
         Dim highlidhtusedinfinal_ As Boolean
         Dim lastAppendToNextTextItemIndex_ As Integer
         Dim firstappendtonexttextiteminindex_ As Integer
-        Dim buffer123_ As String
+        Dim plainCommandTexT_ As String
 
         Dim textforcompositetextbox_ As New RichTextBox
 
@@ -551,7 +551,7 @@ Module Interface_Functions
         deltaTextboxBuffer_.Text = ""
         textBufferForDeltaTextBox_.Text = ""
         textforcompositetextbox_.Text = ""
-        buffer123_ = ""
+        plainCommandTexT_ = ""
 
         ' Static, so it survives between calls. It is True only while the first item of a call is
         ' handled. It is cleared after every item and set back to True at the end of the function.
@@ -567,8 +567,8 @@ Module Interface_Functions
         Dim syntaxgrpctr_ As Integer = 0
         Dim perviousQuotedGroupIndex_ As Integer = 0
 
-        Dim integerBuffer123_ As Integer
-        Dim integerBuffer1234_ As Integer
+        Dim maskedCharacterIndeX_ As Integer
+        Dim quotingGroupItemIndeX_ As Integer
 
         My.Forms.Form1.CommandBox.Enabled = True
 
@@ -619,10 +619,10 @@ Module Interface_Functions
             If Len(commandS_.Item_(iterator_).Text) > 0 Then
 
                 ' Masked values show one asterisk per character in the box. mirror_header_ keeps
-                ' the real text for buffer123_, so "abc" is displayed as *** but returned as abc.
+                ' the real text for plainCommandTexT_, so "abc" is displayed as *** but returned as abc.
                 If commandS_.Item_(iterator_).IsPassword = True And My.Settings.PasswordMaskingEnabled = True Then
                     mirror_header_ = commandS_.Item_(iterator_).Text
-                    For integerBuffer123_ = 1 To commandS_.Item_(iterator_).Text.Length
+                    For maskedCharacterIndeX_ = 1 To commandS_.Item_(iterator_).Text.Length
                         textBufferForDeltaTextBox_.AppendText("*")
                     Next
                 Else
@@ -661,14 +661,14 @@ Module Interface_Functions
                 ' happens while a group quote is open.
                 If commandS_.Item_(iterator_).QuotingGroup > 0 And iterator_ < commandS_.Count And musquote_ = False Then
                     syntaxgrpctr_ = commandS_.Item_(iterator_).Index
-                    For integerBuffer1234_ = iterator_ To commandS_.Count
-                        If commandS_.Item_(integerBuffer1234_).QuotingGroup <> commandS_.Item_(iterator_).QuotingGroup Then
+                    For quotingGroupItemIndeX_ = iterator_ To commandS_.Count
+                        If commandS_.Item_(quotingGroupItemIndeX_).QuotingGroup <> commandS_.Item_(iterator_).QuotingGroup Then
                             Exit For
                         End If
-                        If InStr(commandS_.Item_(integerBuffer1234_).Text, " ", CompareMethod.Text) > 0 Or InStr(commandS_.Item_(integerBuffer1234_).Switch, " ", CompareMethod.Text) > 0 Then
+                        If InStr(commandS_.Item_(quotingGroupItemIndeX_).Text, " ", CompareMethod.Text) > 0 Or InStr(commandS_.Item_(quotingGroupItemIndeX_).Switch, " ", CompareMethod.Text) > 0 Then
                             musquote_ = True
                         End If
-                        perviousQuotedGroupIndex_ = commandS_.Item_(integerBuffer1234_).Index
+                        perviousQuotedGroupIndex_ = commandS_.Item_(quotingGroupItemIndeX_).Index
                     Next
                 End If
             End If
@@ -683,8 +683,8 @@ Module Interface_Functions
                     If Len(compositeTextboxBuffer_.Text) > 0 Then
                         compositeTextboxBuffer_.AppendText(" ")
                     End If
-                    If Len(buffer123_) > 0 Then
-                        buffer123_ = buffer123_ & " "
+                    If Len(plainCommandTexT_) > 0 Then
+                        plainCommandTexT_ = plainCommandTexT_ & " "
                     End If
                 End If
                 ' RichTextBox gives appended text the current selection colours. So every colour
@@ -702,17 +702,17 @@ Module Interface_Functions
                 If musquote_ = True And syntaxgrpctr_ = commandS_.Item_(iterator_).Index Then
                     compositeTextboxBuffer_.AppendText(ChrW(34))
                     multiLineQuoteCurrently_ = True
-                    buffer123_ = buffer123_ & ChrW(34)
+                    plainCommandTexT_ = plainCommandTexT_ & ChrW(34)
                 End If
                 If musttextquote_ = True Then
                     compositeTextboxBuffer_.AppendText(ChrW(34))
                     multiLineQuoteCurrently_ = True
-                    buffer123_ = buffer123_ & ChrW(34)
+                    plainCommandTexT_ = plainCommandTexT_ & ChrW(34)
                 End If
                 compositeTextboxBuffer_.SelectionColor = textforcompositetextbox_.SelectionColor
                 compositeTextboxBuffer_.SelectionBackColor = textforcompositetextbox_.SelectionBackColor
                 compositeTextboxBuffer_.AppendText(textforcompositetextbox_.Text)
-                buffer123_ = buffer123_ & textforcompositetextbox_.Text
+                plainCommandTexT_ = plainCommandTexT_ & textforcompositetextbox_.Text
             End If
 
             If Len(textBufferForDeltaTextBox_.Text) > 0 Then
@@ -723,8 +723,8 @@ Module Interface_Functions
                     If Len(compositeTextboxBuffer_.Text) > 0 Then
                         compositeTextboxBuffer_.AppendText(" ")
                     End If
-                    If Len(buffer123_) > 0 Then
-                        buffer123_ = buffer123_ & " "
+                    If Len(plainCommandTexT_) > 0 Then
+                        plainCommandTexT_ = plainCommandTexT_ & " "
                     End If
                 End If
 
@@ -738,18 +738,18 @@ Module Interface_Functions
                 ' Opens the group quote here only when the item had no switch to put it before.
                 If musquote_ = True And syntaxgrpctr_ = commandS_.Item_(iterator_).Index And multiLineQuoteCurrently_ = False Then
                     compositeTextboxBuffer_.AppendText(ChrW(34))
-                    buffer123_ = buffer123_ & ChrW(34)
+                    plainCommandTexT_ = plainCommandTexT_ & ChrW(34)
                 End If
 
                 If musttextquote_ = True And multiLineQuoteCurrently_ = False Then
                     compositeTextboxBuffer_.AppendText(ChrW(34))
-                    buffer123_ = buffer123_ & ChrW(34)
+                    plainCommandTexT_ = plainCommandTexT_ & ChrW(34)
                     multiLineQuoteCurrently_ = True
                 End If
 
                 If quotetextvalue_ = True Then
                     compositeTextboxBuffer_.AppendText(ChrW(34))
-                    buffer123_ = buffer123_ & ChrW(34)
+                    plainCommandTexT_ = plainCommandTexT_ & ChrW(34)
                 End If
                 compositeTextboxBuffer_.SelectionColor = textBufferForDeltaTextBox_.SelectionColor
                 compositeTextboxBuffer_.SelectionBackColor = textBufferForDeltaTextBox_.SelectionBackColor
@@ -757,9 +757,9 @@ Module Interface_Functions
                 ' mirror_header_ is non-empty only for a masked password, so the plain buffer gets
                 ' the real value rather than the asterisks.
                 If Len(mirror_header_) > 0 Then
-                    buffer123_ = buffer123_ & mirror_header_
+                    plainCommandTexT_ = plainCommandTexT_ & mirror_header_
                 Else
-                    buffer123_ = buffer123_ & textBufferForDeltaTextBox_.Text
+                    plainCommandTexT_ = plainCommandTexT_ & textBufferForDeltaTextBox_.Text
                 End If
 
                 If commandS_.HighlightedItem <> iterator_ Then
@@ -769,7 +769,7 @@ Module Interface_Functions
 
                 If quotetextvalue_ = True Then
                     compositeTextboxBuffer_.AppendText(ChrW(34))
-                    buffer123_ = buffer123_ & ChrW(34)
+                    plainCommandTexT_ = plainCommandTexT_ & ChrW(34)
                 End If
             End If
 
@@ -782,14 +782,14 @@ Module Interface_Functions
             ' stay open until the group's last Index.
             If multiLineQuoteCurrently_ = True And musquote_ = False Then
                 compositeTextboxBuffer_.AppendText(ChrW(34))
-                buffer123_ = buffer123_ & ChrW(34)
+                plainCommandTexT_ = plainCommandTexT_ & ChrW(34)
             End If
 
             ' Closes the group quote after its last member and allows a new group scan to start on
             ' the next item.
             If musquote_ = True And perviousQuotedGroupIndex_ = commandS_.Item_(iterator_).Index Then
                 compositeTextboxBuffer_.AppendText(ChrW(34))
-                buffer123_ = buffer123_ & ChrW(34)
+                plainCommandTexT_ = plainCommandTexT_ & ChrW(34)
                 musquote_ = False
             End If
 
@@ -829,11 +829,11 @@ Module Interface_Functions
         ' The internal string holds real password values. The external string is the displayed
         ' text, with asterisks for masked values.
         If updateFinalInternalAndExternelVaribleS_ = True Then
-            globalInternalFinalCommandStrinG_ = Trim(buffer123_)
+            globalInternalFinalCommandStrinG_ = Trim(plainCommandTexT_)
             globalExternalFinalCommandStrinG_ = Trim(compositeTextboxBuffer_.Text)
         End If
 
-        ColourFormatToCommandTextBox = Trim(buffer123_)
+        ColourFormatToCommandTextBox = Trim(plainCommandTexT_)
 
         compositeTextboxBuffer_.Dispose()
         deltaTextboxBuffer_.Dispose()

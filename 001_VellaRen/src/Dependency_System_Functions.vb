@@ -147,9 +147,9 @@ Module Dependency_System_Functions
         Dim isstaticallyrequired_ As Boolean
         Dim modifieditemalreadydisableD_ As Boolean
         Dim policyprocessError_ As Boolean
-        Dim x__ As Integer
-        Dim y__ As Integer
-        Dim v1__ As Integer
+        Dim caretPositioN_ As Integer
+        Dim tildePositioN_ As Integer
+        Dim satisfiedCodesEnD_ As Integer
         If My.Settings.DependencySystemEnabled Then
             policyItemsIndex_ = 1
             subitemsetarraysuccess_ = False
@@ -246,24 +246,24 @@ Module Dependency_System_Functions
 
                         'if all the subitems of this policy entry are satisfied use the modifications after the '^', otherwise the ones after the '~'
                         If countertrueifpositive_ = count_ Then
-                            x__ = InStr(policySystemEntrY_, "^", CompareMethod.Text)
-                            v1__ = InStr(policySystemEntrY_, "~", CompareMethod.Text)
-                            If v1__ = 0 Then v1__ = Len(policySystemEntrY_) + 1
-                            ' x__ is the 1-based position of '^', which as a 0-based Substring
-                            ' start is the first character after it. The length v1__ - x__ - 1
-                            ' covers everything up to the '~'. For example, in "a+b^2~1" x__ = 4
-                            ' and v1__ = 6, giving "2". An entry without '~' takes v1__ as one past
+                            caretPositioN_ = InStr(policySystemEntrY_, "^", CompareMethod.Text)
+                            satisfiedCodesEnD_ = InStr(policySystemEntrY_, "~", CompareMethod.Text)
+                            If satisfiedCodesEnD_ = 0 Then satisfiedCodesEnD_ = Len(policySystemEntrY_) + 1
+                            ' caretPositioN_ is the 1-based position of '^', which as a 0-based Substring
+                            ' start is the first character after it. The length satisfiedCodesEnD_ - caretPositioN_ - 1
+                            ' covers everything up to the '~'. For example, in "a+b^2~1" caretPositioN_ = 4
+                            ' and satisfiedCodesEnD_ = 6, giving "2". An entry without '~' takes satisfiedCodesEnD_ as one past
                             ' its end, so everything after the '^' is used.
-                            If InStr(itemsdisablemodificationS_, policySystemEntrY_.Substring(x__, v1__ - x__ - 1), CompareMethod.Text) = 0 Then
-                                itemsdisablemodificationS_ = itemsdisablemodificationS_ & policySystemEntrY_.Substring(x__, v1__ - x__ - 1)
+                            If InStr(itemsdisablemodificationS_, policySystemEntrY_.Substring(caretPositioN_, satisfiedCodesEnD_ - caretPositioN_ - 1), CompareMethod.Text) = 0 Then
+                                itemsdisablemodificationS_ = itemsdisablemodificationS_ & policySystemEntrY_.Substring(caretPositioN_, satisfiedCodesEnD_ - caretPositioN_ - 1)
                             End If
                         Else
-                            y__ = InStr(policySystemEntrY_, "~", CompareMethod.Text)
-                            ' y__ is the 1-based position of '~', so Substring(y__) is the text
+                            tildePositioN_ = InStr(policySystemEntrY_, "~", CompareMethod.Text)
+                            ' tildePositioN_ is the 1-based position of '~', so Substring(tildePositioN_) is the text
                             ' after it. For example, "a+b^2~1" gives "1". Codes already collected
                             ' are not appended again.
-                            If y__ > 0 AndAlso InStr(itemsdisablemodificationS_, policySystemEntrY_.Substring(y__), CompareMethod.Text) = 0 Then
-                                itemsdisablemodificationS_ = itemsdisablemodificationS_ & policySystemEntrY_.Substring(y__)
+                            If tildePositioN_ > 0 AndAlso InStr(itemsdisablemodificationS_, policySystemEntrY_.Substring(tildePositioN_), CompareMethod.Text) = 0 Then
+                                itemsdisablemodificationS_ = itemsdisablemodificationS_ & policySystemEntrY_.Substring(tildePositioN_)
                             End If
                         End If
 

@@ -151,14 +151,14 @@ Module Navigation_and_execution_histories
 
                 Dim scan_ As Integer
                 Dim stores_ As Integer
-                Dim nhD_ As Integer
+                Dim navigationHistoryDeptH_ As Integer
 
-                nhD_ = My.Settings.NavigationHistoryDepth
+                navigationHistoryDeptH_ = My.Settings.NavigationHistoryDepth
 
                 ' Count grows by one only while it is under the depth setting. If the setting is
                 ' lowered below Count, Count stays as it is and the oldest entry is dropped on
                 ' every capture.
-                If nhD_ > globalNavigationHistoryTreE_.Count Then
+                If navigationHistoryDeptH_ > globalNavigationHistoryTreE_.Count Then
                     globalNavigationHistoryTreE_.Count = globalNavigationHistoryTreE_.Count + 1
                 Else
                     ' The history is full. Slots 1 to Count-1 take the contents of the next slot
@@ -574,94 +574,94 @@ Module Navigation_and_execution_histories
 
             '<ShuffleHistoryDownward_>
             Dim counteR_ As Integer
-            Dim neW_ As Integer
+            Dim targetSloT_ As Integer
             ' Entries move from the end toward slot 0, so each source is read before it is
             ' overwritten. With a depth of 5 the moves are 3→4, 2→3, 1→2 and 0→1. The entry in
             ' slot 4 is dropped and slot 0 is then refilled with the new capture.
-            For neW_ = My.Settings.ExecutionHistoryDepth - 1 To 1 Step -1
+            For targetSloT_ = My.Settings.ExecutionHistoryDepth - 1 To 1 Step -1
                 For counteR_ = 0 To 7
-                    globalExecutionHistoryTreE_.Branch(neW_).Level(counteR_) = _
-                    globalExecutionHistoryTreE_.Branch(neW_ - 1).Level(counteR_)
+                    globalExecutionHistoryTreE_.Branch(targetSloT_).Level(counteR_) = _
+                    globalExecutionHistoryTreE_.Branch(targetSloT_ - 1).Level(counteR_)
                 Next
-                globalExecutionHistoryTreE_.Branch(neW_).InternalSyntax = _
-                globalExecutionHistoryTreE_.Branch(neW_ - 1).InternalSyntax
-                globalExecutionHistoryTreE_.Branch(neW_).Syntax = _
-                globalExecutionHistoryTreE_.Branch(neW_ - 1).Syntax
+                globalExecutionHistoryTreE_.Branch(targetSloT_).InternalSyntax = _
+                globalExecutionHistoryTreE_.Branch(targetSloT_ - 1).InternalSyntax
+                globalExecutionHistoryTreE_.Branch(targetSloT_).Syntax = _
+                globalExecutionHistoryTreE_.Branch(targetSloT_ - 1).Syntax
             Next
             '</ShuffleHistoryDownward_>
 
             '<CaptureNewEntrySection_>
-            Dim olereturN_ As Integer
-            Dim newturN_ As Integer
+            Dim deepestCopiedLeveL_ As Integer
+            Dim newEntrySloT_ As Integer
 
-            newturN_ = 0
-            globalExecutionHistoryTreE_.Branch(newturN_).Level(0).CurrentlySelectedItemIndex = _
+            newEntrySloT_ = 0
+            globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(0).CurrentlySelectedItemIndex = _
               globalCurrentMyListviewTreeIndeX_
-            globalExecutionHistoryTreE_.Branch(newturN_).Level(1) = _
+            globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(1) = _
             CopyMyCommandItemCollection(1, False)
-            olereturN_ = 1
+            deepestCopiedLeveL_ = 1
 
             ' resetLeveL_ limits how deep the snapshot goes. Levels above it are stored empty, and
             ' the level equal to it is stored with no selected item (-1). The default of 10 keeps
             ' every level with its selection. A level is also stored empty when its listview has
             ' no items.
             If Form1.CommandsListView2.Items.Count > 0 And resetLeveL_ >= 2 Then
-                globalExecutionHistoryTreE_.Branch(newturN_).Level(2) = _
+                globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(2) = _
                 CopyMyCommandItemCollection(2, False)
                 If resetLeveL_ = 2 Then
-                    globalExecutionHistoryTreE_.Branch(newturN_).Level(2).CurrentlySelectedItemIndex = -1
+                    globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(2).CurrentlySelectedItemIndex = -1
                 End If
-                olereturN_ = 2
+                deepestCopiedLeveL_ = 2
             Else
-                globalExecutionHistoryTreE_.Branch(newturN_).Level(2) = _
+                globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(2) = _
                 ClearMyCommandItemCollection()
             End If
 
             If Form1.CommandsListView3.Items.Count > 0 And resetLeveL_ >= 3 Then
-                globalExecutionHistoryTreE_.Branch(newturN_).Level(3) = _
+                globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(3) = _
                 CopyMyCommandItemCollection(3, False)
                 If resetLeveL_ = 3 Then
-                    globalExecutionHistoryTreE_.Branch(newturN_).Level(3).CurrentlySelectedItemIndex = -1
+                    globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(3).CurrentlySelectedItemIndex = -1
                 End If
-                olereturN_ = 3
+                deepestCopiedLeveL_ = 3
             Else
-                globalExecutionHistoryTreE_.Branch(newturN_).Level(3) = _
+                globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(3) = _
                 ClearMyCommandItemCollection()
             End If
 
             If Form1.CommandsListView4.Items.Count > 0 And resetLeveL_ >= 4 Then
-                globalExecutionHistoryTreE_.Branch(newturN_).Level(4) = _
+                globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(4) = _
                 CopyMyCommandItemCollection(4, False)
                 If resetLeveL_ = 4 Then
-                    globalExecutionHistoryTreE_.Branch(newturN_).Level(4).CurrentlySelectedItemIndex = -1
+                    globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(4).CurrentlySelectedItemIndex = -1
                 End If
-                olereturN_ = 4
+                deepestCopiedLeveL_ = 4
             Else
-                globalExecutionHistoryTreE_.Branch(newturN_).Level(4) = _
+                globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(4) = _
                 ClearMyCommandItemCollection()
             End If
 
             If Form1.CommandsListView5.Items.Count > 0 And resetLeveL_ >= 5 Then
-                globalExecutionHistoryTreE_.Branch(newturN_).Level(5) = _
+                globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(5) = _
                 CopyMyCommandItemCollection(5, False)
                 If resetLeveL_ = 5 Then
-                    globalExecutionHistoryTreE_.Branch(newturN_).Level(5).CurrentlySelectedItemIndex = -1
+                    globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(5).CurrentlySelectedItemIndex = -1
                 End If
-                olereturN_ = 5
+                deepestCopiedLeveL_ = 5
             Else
-                globalExecutionHistoryTreE_.Branch(newturN_).Level(5) = _
+                globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(5) = _
                 ClearMyCommandItemCollection()
             End If
 
             If Form1.CommandsListView6.Items.Count > 0 And resetLeveL_ >= 6 Then
-                globalExecutionHistoryTreE_.Branch(newturN_).Level(6) = _
+                globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(6) = _
                 CopyMyCommandItemCollection(6, False)
                 If resetLeveL_ = 6 Then
-                    globalExecutionHistoryTreE_.Branch(newturN_).Level(6).CurrentlySelectedItemIndex = -1
+                    globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(6).CurrentlySelectedItemIndex = -1
                 End If
-                olereturN_ = 6
+                deepestCopiedLeveL_ = 6
             Else
-                globalExecutionHistoryTreE_.Branch(newturN_).Level(6) = _
+                globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(6) = _
                 ClearMyCommandItemCollection()
             End If
 
@@ -670,30 +670,30 @@ Module Navigation_and_execution_histories
             If globalListviewArraY_.Item(7).Listview_.Items.Count > 0 And resetLeveL_ >= 7 Then
                 If resetLeveL_ <> 7 Then
                     ' The alias level is read from the listview just after the deepest copied
-                    ' level. With levels 1 to 3 filled, olereturN_ is 3 and listview 4 is stored.
+                    ' level. With levels 1 to 3 filled, deepestCopiedLeveL_ is 3 and listview 4 is stored.
                     ' GoToExecutionHistory depends on this when it restores Level(7) at the
                     ' highest level plus one.
-                    globalExecutionHistoryTreE_.Branch(newturN_).Level(7) = _
-                     CopyMyCommandItemCollection(olereturN_ + 1, False)
+                    globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(7) = _
+                     CopyMyCommandItemCollection(deepestCopiedLeveL_ + 1, False)
                 Else
-                    globalExecutionHistoryTreE_.Branch(newturN_).Level(7) = _
-                     CopyMyCommandItemCollection(olereturN_ + 1, True)
-                    globalExecutionHistoryTreE_.Branch(newturN_).Level(7).CurrentlySelectedItemIndex = -1
+                    globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(7) = _
+                     CopyMyCommandItemCollection(deepestCopiedLeveL_ + 1, True)
+                    globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(7).CurrentlySelectedItemIndex = -1
                 End If
             Else
-                globalExecutionHistoryTreE_.Branch(newturN_).Level(7) = _
+                globalExecutionHistoryTreE_.Branch(newEntrySloT_).Level(7) = _
                 ClearMyCommandItemCollection()
             End If
             '</ProcessSeventhLevel_>
 
             If Len(branchNamE_) > 0 Then
-                globalExecutionHistoryTreE_.Branch(newturN_).Syntax = branchNamE_
-                globalExecutionHistoryTreE_.Branch(newturN_).InternalSyntax = branchNamE_
+                globalExecutionHistoryTreE_.Branch(newEntrySloT_).Syntax = branchNamE_
+                globalExecutionHistoryTreE_.Branch(newEntrySloT_).InternalSyntax = branchNamE_
             Else
                 ' Syntax is the text shown in the history list, and InternalSyntax is what the
                 ' duplicate checks compare. With a branch name, both hold the name.
-                globalExecutionHistoryTreE_.Branch(newturN_).Syntax = Trim(Form1.CommandBox.Text)
-                globalExecutionHistoryTreE_.Branch(newturN_).InternalSyntax = globalInternalFinalCommandStrinG_
+                globalExecutionHistoryTreE_.Branch(newEntrySloT_).Syntax = Trim(Form1.CommandBox.Text)
+                globalExecutionHistoryTreE_.Branch(newEntrySloT_).InternalSyntax = globalInternalFinalCommandStrinG_
             End If
 
             Call UpdateExecutionHistoryView()

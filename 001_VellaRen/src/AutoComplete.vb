@@ -113,7 +113,7 @@ Module Autocomplete
 
 
 
-                For AutoCompleteLoopCounter = 0 To CInt(globalAutocompleteStorE_.Count - 1)
+                For AutoCompleteLoopCounter = 0 To globalAutocompleteStorE_.Count - 1
 
                     'Only add this item if the leftmost characters of this item
                     'that match the number of characters that the user has

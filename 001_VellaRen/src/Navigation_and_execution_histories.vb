@@ -716,8 +716,8 @@ Module Navigation_and_execution_histories
         End If
 
         Dim rtn_ As Integer
-        Dim firsTcolor_ As Color = color.FromArgb(CInt(CByte(68)), CInt(CByte(68)), CInt(CByte(68)))
-        Dim seconDcolor_ As Color = color.FromArgb(CInt(CByte(55)), CInt(CByte(55)), CInt(CByte(55)))
+        Dim firsTcolor_ As Color = color.FromArgb(68, 68, 68)
+        Dim seconDcolor_ As Color = color.FromArgb(55, 55, 55)
         ' Static keeps its value between calls, so the two shades alternate with each inserted row
         ' rather than by row position. Because rows always go in at the top, neighbouring rows
         ' keep different shades.

@@ -141,9 +141,7 @@ Partial Module Core_Functions
     ''' Returns a newly constructed MyCommandItem on each call.
     ''' </summary>
     Public Function InitializeMyCommandItem() As alnerel.MyCommandItem
-        Dim tempMyCommandItem As New alnerel.MyCommandItem
-
-        Return tempMyCommandItem
+        Return New alnerel.MyCommandItem
     End Function
 
 

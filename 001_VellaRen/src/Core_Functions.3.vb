@@ -482,7 +482,6 @@ Partial Module Core_Functions
         ' replace the command the user has built.
         Dim tempFinalCommandString As String = globalInternalFinalCommandStrinG_
         Dim tempMyCommandsTreeItemIndex As Integer = globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex
-        Dim unusedParam As Boolean = 0
         globalCallFromexExecuteHelP_ = True
         ' globalExecutE_ is True only while the help command is built and run.
         globalExecutE_ = True
@@ -519,7 +518,7 @@ Partial Module Core_Functions
 
             End If
         End If
-        If Len(tempFinalCommandString) > 0 Or unusedParam Then
+        If Len(tempFinalCommandString) > 0 Then
 
         End If
         globalInternalFinalCommandStrinG_ = tempFinalCommandString

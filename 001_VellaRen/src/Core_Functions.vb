@@ -205,7 +205,7 @@ Partial Module Core_Functions
     Public Function ExecuteCMD(ByVal commStR_ As String, Optional ByVal pastE_ As Boolean = False, Optional ByVal captureExecutionHistorY_ As Boolean = True, Optional ByVal cliP_ As Boolean = False, Optional ByVal redirecT_ As Int16 = 0, Optional ByVal redirectFilE_ As String = "", Optional ByVal incrementExecutionCounT_ As Boolean = True, _
                                   Optional ByVal restoreFocusToCXWindoW_ As Boolean = False, Optional ByVal formatSpecialCharacterS_ As Boolean = True) As Integer
         If globalExecutionTracingEnableD_ Then ProcessExecutionTracing("ExecuteCMD", True)
-        Dim TT As DateTime, shellcmd1_, windir_ As String, dontRestorePreviousWindowContext_ As Boolean = False
+        Dim shellcmd1_, windir_ As String, dontRestorePreviousWindowContext_ As Boolean = False
         Dim M As New _WINPLACEMENT
         Dim IOex_ As System.Exception
 
@@ -290,7 +290,6 @@ Partial Module Core_Functions
                 AppActivate(procesS_.Id)
 
                 dontRestorePreviousWindowContext_ = True
-                TT = Now
 
                 ' The leading X is typed and then removed: the caret moves left by the command's
                 ' length, which puts it just after the X, and Backspace deletes it. The line then

@@ -221,15 +221,15 @@ Partial Module Core_Functions
 
                         ' The value's source depends on InputControlType. Type 6 gives its text
                         ' only while checked, and type 3 gets no TextValueAppendage.
-                        If command.InputControlType = 6 Then
+                        If command.InputControlType = InputControlTypeEnum.TextAndCheckBox Then
                             If command.IsChecked Then
                                 currentTextValue = command.CheckboxAndTextboxValue & command.TextValueAppendage
                             Else
                                 currentTextValue = ""
                             End If
-                        ElseIf command.InputControlType = 5 Then
+                        ElseIf command.InputControlType = InputControlTypeEnum.TextAndComboBox Then
                             currentTextValue = command.TextAndComboTextValue & command.TextValueAppendage
-                        ElseIf command.InputControlType = 3 Then
+                        ElseIf command.InputControlType = InputControlTypeEnum.CheckBoxAndCombobox Then
                             currentTextValue = command.CheckAndComboTextValue
                         Else
                             currentTextValue = command.TextValue & command.TextValueAppendage
@@ -266,9 +266,9 @@ Partial Module Core_Functions
                                 ' added for types 3 and 5 when the combo selection index is above
                                 ' 0. The textbox-only switch is added for types 6 and 5 when the
                                 ' value is non-empty. For type 5 the combo case wins.
-                                If (command.InputControlType = 3 Or command.InputControlType = 5) And command.ComboBoxItems.CurrentlySelected > 0 Then
+                                If (command.InputControlType = InputControlTypeEnum.CheckBoxAndCombobox Or command.InputControlType = InputControlTypeEnum.TextAndComboBox) And command.ComboBoxItems.CurrentlySelected > 0 Then
                                     commandSyntaxArray.Item_(commandSyntaxArrayPosition).Switch = currentSwitch & command.ComboboxOnlySwitch
-                                ElseIf (command.InputControlType = 6 Or command.InputControlType = 5) And Len(currentTextValue) > 0 Then
+                                ElseIf (command.InputControlType = InputControlTypeEnum.TextAndCheckBox Or command.InputControlType = InputControlTypeEnum.TextAndComboBox) And Len(currentTextValue) > 0 Then
                                     commandSyntaxArray.Item_(commandSyntaxArrayPosition).Switch = currentSwitch & command.TextboxOnlySwitch
                                 Else
                                     commandSyntaxArray.Item_(commandSyntaxArrayPosition).Switch = currentSwitch

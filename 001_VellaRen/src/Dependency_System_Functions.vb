@@ -18,11 +18,11 @@ Module Dependency_System_Functions
         policyItemSubitemIndex_ = 1
 
         'update the item's actual value since we are gettinginto switch territory here
-        If iteM_.InputControlType = 6 Then
+        If iteM_.InputControlType = InputControlTypeEnum.TextAndCheckBox Then
             If iteM_.IsChecked = True Then iteMtextvaluE_ = iteM_.CheckboxAndTextboxValue Else iteMtextvaluE_ = ""
-        ElseIf iteM_.InputControlType = 5 Then
+        ElseIf iteM_.InputControlType = InputControlTypeEnum.TextAndComboBox Then
             iteMtextvaluE_ = iteM_.TextAndComboTextValue
-        ElseIf iteM_.InputControlType = 3 Then
+        ElseIf iteM_.InputControlType = InputControlTypeEnum.CheckBoxAndCombobox Then
             iteMtextvaluE_ = iteM_.CheckAndComboTextValue
         Else
             iteMtextvaluE_ = iteM_.TextValue
@@ -30,9 +30,9 @@ Module Dependency_System_Functions
 
         ' The textbox-only suffix applies only when the checked box has text. The combobox suffix
         ' applies only when a combo entry past index 0 is selected.
-        If iteM_.InputControlType = 6 And Len(iteMtextvaluE_) > 0 Then
+        If iteM_.InputControlType = InputControlTypeEnum.TextAndCheckBox And Len(iteMtextvaluE_) > 0 Then
             iteMswitcH_ = iteM_.Switch & iteM_.TextboxOnlySwitch
-        ElseIf iteM_.InputControlType = 3 And iteM_.ComboBoxItems.CurrentlySelected > 0 Then
+        ElseIf iteM_.InputControlType = InputControlTypeEnum.CheckBoxAndCombobox And iteM_.ComboBoxItems.CurrentlySelected > 0 Then
             iteMswitcH_ = iteM_.Switch & iteM_.ComboboxOnlySwitch
         Else
             iteMswitcH_ = iteM_.Switch
@@ -183,7 +183,7 @@ Module Dependency_System_Functions
                             Else
                                 ' Items with control type 5 or 4 count as referred to by every
                                 ' policy. Their changes always re-evaluate all policies.
-                                If policyitem_.InputControlType = 5 Or policyitem_.InputControlType = 4 Then isdependent_ = True
+                                If policyitem_.InputControlType = InputControlTypeEnum.TextAndComboBox Or policyitem_.InputControlType = InputControlTypeEnum.ComboBox Then isdependent_ = True
                             End If
 
                             ' policy_ is the same on every pass, so a non-matching item skips all
@@ -208,19 +208,19 @@ Module Dependency_System_Functions
 
                             For x = 0 To globalCurrentMyCommandItemsBrancH_.Count - 1
                                 switchitem_ = globalCurrentMyCommandItemsBrancH_.Item(x)
-                                If switchitem_.InputControlType = 6 Then
+                                If switchitem_.InputControlType = InputControlTypeEnum.TextAndCheckBox Then
                                     If switchitem_.IsChecked Then iteMtextvaluE_ = switchitem_.CheckboxAndTextboxValue & switchitem_.TextValueAppendage Else iteMtextvaluE_ = ""
-                                ElseIf switchitem_.InputControlType = 5 Then
+                                ElseIf switchitem_.InputControlType = InputControlTypeEnum.TextAndComboBox Then
                                     iteMtextvaluE_ = switchitem_.TextAndComboTextValue & switchitem_.TextValueAppendage
-                                ElseIf switchitem_.InputControlType = 3 Then
+                                ElseIf switchitem_.InputControlType = InputControlTypeEnum.CheckBoxAndCombobox Then
                                     iteMtextvaluE_ = switchitem_.CheckAndComboTextValue
                                 Else
                                     iteMtextvaluE_ = switchitem_.TextValue & switchitem_.TextValueAppendage
                                 End If
 
-                                If switchitem_.InputControlType = 6 And Len(iteMtextvaluE_) > 0 Then
+                                If switchitem_.InputControlType = InputControlTypeEnum.TextAndCheckBox And Len(iteMtextvaluE_) > 0 Then
                                     iteMswitch_ = switchitem_.Switch & switchitem_.TextboxOnlySwitch
-                                ElseIf switchitem_.InputControlType = 3 And switchitem_.ComboBoxItems.CurrentlySelected > 0 Then
+                                ElseIf switchitem_.InputControlType = InputControlTypeEnum.CheckBoxAndCombobox And switchitem_.ComboBoxItems.CurrentlySelected > 0 Then
                                     iteMswitch_ = switchitem_.Switch & switchitem_.ComboboxOnlySwitch
                                 Else
                                     iteMswitch_ = switchitem_.Switch

@@ -414,10 +414,10 @@ Partial Public Class Form1
                 MultiInputTextGroupBox.Enabled = True
                 ' For type 5, typed text is kept as the value. An empty box clears the value and
                 ' unticks the item in LastCommandsListView instead.
-                If globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).InputControlType = 5 And Len(MultiInputText.Text) > 0 Then
+                If globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).InputControlType = InputControlTypeEnum.TextAndComboBox And Len(MultiInputText.Text) > 0 Then
                     globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).TextAndComboTextValue = MultiInputText.Text
                     globalProcessSingleItemDependencieS_ = True
-                ElseIf globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).InputControlType = 5 And Len(MultiInputText.Text) = 0 Then
+                ElseIf globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).InputControlType = InputControlTypeEnum.TextAndComboBox And Len(MultiInputText.Text) = 0 Then
                     globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).TextAndComboTextValue = ""
                     globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).IsCheckedInListview = False
                     ' The override flag is raised only for the duration of the programmatic
@@ -428,7 +428,7 @@ Partial Public Class Form1
 
                     globalProcessSingleItemDependencieS_ = True
 
-                ElseIf globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).InputControlType = 3 Then
+                ElseIf globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).InputControlType = InputControlTypeEnum.CheckBoxAndCombobox Then
                     globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).CheckAndComboTextValue = ""
                 Else
                     globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).TextValue = ""
@@ -444,11 +444,11 @@ Partial Public Class Form1
                 MultiInputTextGroupBox.Enabled = False
 
                 ' Get text value from combobox item once a user selects a combobox option
-                If globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).InputControlType = 5 Then
+                If globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).InputControlType = InputControlTypeEnum.TextAndComboBox Then
                     ' Combo entry 0 stands for no option, so option entries are shifted by one.
                     ' For example, SelectedIndex 2 reads ComboBoxItems.Item(1).Switch.
                     globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).TextAndComboTextValue = globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).ComboBoxItems.Item(ComboBox1.SelectedIndex - 1).Switch
-                ElseIf globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).InputControlType = 3 Then
+                ElseIf globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).InputControlType = InputControlTypeEnum.CheckBoxAndCombobox Then
                     globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).CheckAndComboTextValue = globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).ComboBoxItems.Item(ComboBox1.SelectedIndex - 1).Switch
 
                     globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).IsChecked = True

@@ -104,7 +104,7 @@ Partial Public Class Form1
             ' Item state is updated only while an item is selected and the input box is shown.
             If globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex >= 0 And MultiInputText.Visible Then
                 'If the textchanged happend as a result of keydown code modifying the multiinputtext text (For example. Autofill updating the text based on the users keypresses)
-                If globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).InputControlType = 6 Then
+                If globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).InputControlType = InputControlTypeEnum.TextAndCheckBox Then
                     'Currently, only checkbox-textbox controls have checkbox-checked settings that depend on the state of the textbox value.
                     globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).CheckboxAndTextboxValue = Trim(MultiInputText.Text)
                     ' The override flag brackets just the code-driven Checked assignment. Keep the
@@ -121,7 +121,7 @@ Partial Public Class Form1
                     'from Build CommandstringText (Called near the end of this function), will reset the multiinputvalue control value to the text which it
                     'contained prior to the upcoming setting of the checkbox control value. Therefore, setting this value has been moved to near the end 
                     'of this function (after the call to build the command text).
-                ElseIf globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).InputControlType = 5 Then
+                ElseIf globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).InputControlType = InputControlTypeEnum.TextAndComboBox Then
                     'Currently, only comboboxes have a text value property that depends on the comboboxtext value.
                     globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).TextAndComboTextValue = Trim(MultiInputText.Text)
                 End If
@@ -143,7 +143,7 @@ Partial Public Class Form1
                     globalLastCommandsListViewItemCheckedOverridE_ = False
                     globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).IsCheckedInListview = True
                     globalProcessSelectedItemExclusivitY_ = True
-                ElseIf Len(MultiInputText.Text) = 0 And globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).InputControlType <> 6 Then
+                ElseIf Len(MultiInputText.Text) = 0 And globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).InputControlType <> InputControlTypeEnum.TextAndCheckBox Then
                     globalLastCommandsListViewItemCheckedOverridE_ = True
                     LastCommandsListView.Items(CurrentlySelectedItemInListviewIndeX).Checked = False
                     globalLastCommandsListViewItemCheckedOverridE_ = False

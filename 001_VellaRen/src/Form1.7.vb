@@ -192,9 +192,9 @@ Partial Public Class Form1
                         ' For input control types 2, 3 and 6, the item's IsChecked flag follows
                         ' the check mark. InputCheckBox is updated only when it shows this same
                         ' row.
-                        If globalCurrentMyCommandItemsBrancH_.Item(e.Item.Tag.MyCommandItemIndex).InputControlType = 2 Or _
-                            globalCurrentMyCommandItemsBrancH_.Item(e.Item.Tag.MyCommandItemIndex).InputControlType = 6 Or _
-                            globalCurrentMyCommandItemsBrancH_.Item(e.Item.Tag.MyCommandItemIndex).InputControlType = 3 Then
+                        If globalCurrentMyCommandItemsBrancH_.Item(e.Item.Tag.MyCommandItemIndex).InputControlType = InputControlTypeEnum.CheckBox Or _
+                            globalCurrentMyCommandItemsBrancH_.Item(e.Item.Tag.MyCommandItemIndex).InputControlType = InputControlTypeEnum.TextAndCheckBox Or _
+                            globalCurrentMyCommandItemsBrancH_.Item(e.Item.Tag.MyCommandItemIndex).InputControlType = InputControlTypeEnum.CheckBoxAndCombobox Then
                             globalCurrentMyCommandItemsBrancH_.Item(e.Item.Tag.MyCommandItemIndex).IsChecked = True
                             If LastCommandsListView.SelectedItems.Count > 0 Then
                                 If e.Item.Index = LastCommandsListView.SelectedItems(0).Index And InputCheckBox.Visible = True Then
@@ -229,9 +229,9 @@ Partial Public Class Form1
                                 If globalCallFromMultiInputTextChangeD_ = False Then globalBuildCommandStrinG_ = True
                             End If
 
-                            If globalCurrentMyCommandItemsBrancH_.Item(e.Item.Tag.MyCommandItemIndex).InputControlType = 2 Or _
-                               globalCurrentMyCommandItemsBrancH_.Item(e.Item.Tag.MyCommandItemIndex).InputControlType = 6 Or _
-                               globalCurrentMyCommandItemsBrancH_.Item(e.Item.Tag.MyCommandItemIndex).InputControlType = 3 Then
+                            If globalCurrentMyCommandItemsBrancH_.Item(e.Item.Tag.MyCommandItemIndex).InputControlType = InputControlTypeEnum.CheckBox Or _
+                               globalCurrentMyCommandItemsBrancH_.Item(e.Item.Tag.MyCommandItemIndex).InputControlType = InputControlTypeEnum.TextAndCheckBox Or _
+                               globalCurrentMyCommandItemsBrancH_.Item(e.Item.Tag.MyCommandItemIndex).InputControlType = InputControlTypeEnum.CheckBoxAndCombobox Then
                                 globalCurrentMyCommandItemsBrancH_.Item(e.Item.Tag.MyCommandItemIndex).IsChecked = False
                                 If LastCommandsListView.SelectedItems.Count > 0 Then
                                     If e.Item.Index = LastCommandsListView.SelectedItems(0).Index And InputCheckBox.Visible = True Then

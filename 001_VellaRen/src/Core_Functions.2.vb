@@ -370,7 +370,7 @@ Partial Module Core_Functions
                 ' This needs a valid selected row in listview 7, because an index of -1 throws.
                 ' Value1 of 1 means the selected item changed, so its controls are reloaded and
                 ' focus is passed back.
-                returnStruct = ProcessSwitchDependencies(globalListviewArraY_.Item(7).Listview_.Items(globalIndexOfCurrentlySelectedItemInListvieW_(7)).Tag.MyCommandItemIndex)
+                returnStruct = ProcessSwitchDependencies(globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items(globalIndexOfCurrentlySelectedItemInListvieW_(7)).Tag.MyCommandItemIndex)
                 If returnStruct.Value1 = 1 Then
                     globalLoadItemDataFromTreeIntoControlS_ = True
                     refocus = True
@@ -506,9 +506,9 @@ Partial Module Core_Functions
 
         'set the listview checkbox if required
         If Form1.InputCheckBox.Checked And globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex >= 0 Then
-            globalListviewArraY_.Item(7).Listview_.Items(globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).ListviewIndex).Checked() = True
+            globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items(globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).ListviewIndex).Checked() = True
         Else
-            globalListviewArraY_.Item(7).Listview_.Items(globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).ListviewIndex).Checked() = False
+            globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items(globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).ListviewIndex).Checked() = False
         End If
 
         If globalExecutionTracingEnableD_ Then ProcessExecutionTracing("ProcessInputCheckBox", False)
@@ -608,7 +608,7 @@ Partial Module Core_Functions
                     supplementaryDataX.Item(6).SupplementaryDataForItems = Nothing
                 End If
 
-                If globalListviewArraY_.Item(7).Listview_.Items.Count > 0 And resetLeveL_ > 7 Then
+                If globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Count > 0 And resetLeveL_ > 7 Then
 
                     ' Listview 7 takes the collection of the level after the last one kept.
                     ' Example: index 3 loads level 4.
@@ -636,15 +636,15 @@ Partial Module Core_Functions
 
             Else
 
-                If globalListviewArraY_.Item(7).Listview_.Items.Count > 0 Then
+                If globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Count > 0 Then
 
                     ' Listview 7's data is refreshed from the current branch so collection sees
                     ' the latest checks.
-                    globalListviewArraY_.Item(7).SupplementaryDataForItems = globalCurrentMyCommandItemsBrancH_
+                    globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).SupplementaryDataForItems = globalCurrentMyCommandItemsBrancH_
 
                 Else
 
-                    globalListviewArraY_.Item(7).SupplementaryDataForItems = Nothing
+                    globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).SupplementaryDataForItems = Nothing
 
                 End If
 

@@ -169,8 +169,8 @@ Partial Module Core_Functions
         Dim MCIitem As MyCommandItem
         ' Only listview 7's selection is read here. Its Tag index points into
         ' globalCurrentMyCommandItemsBrancH_.
-        If globalListviewArraY_.Item(7).Listview_.SelectedItems.Count > 0 Then
-            MCIindeX = globalListviewArraY_.Item(7).Listview_.SelectedItems.Item(0).Tag.MyCommandItemIndex
+        If globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.SelectedItems.Count > 0 Then
+            MCIindeX = globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.SelectedItems.Item(0).Tag.MyCommandItemIndex
             MCIitem = globalCurrentMyCommandItemsBrancH_.Item(MCIindeX)
             If MCIitem.Flag1 = True Then
                 'If the checkbox is unchecked

@@ -386,8 +386,8 @@ Partial Module Core_Functions
         Dim myCommandItemListitem_ As MyCommandItem, n_ As Integer, locatioN_ As Integer, namE_ As String, cutdownnamE_ As String, o_ As Integer
         ' Only the selected item of list view 7 is examined, and only if it is checked.
         If globalIndexOfCurrentlySelectedItemInListvieW_(7) <> -1 Then
-            If globalListviewArraY_.Item(7).Listview_.Items(globalIndexOfCurrentlySelectedItemInListvieW_(7)).Tag IsNot Nothing Then
-                myCommandItemListitem_ = globalCurrentMyCommandItemsBrancH_.Item(globalListviewArraY_.Item(7).Listview_.Items(globalIndexOfCurrentlySelectedItemInListvieW_(7)).Tag.MyCommandItemIndex())
+            If globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items(globalIndexOfCurrentlySelectedItemInListvieW_(7)).Tag IsNot Nothing Then
+                myCommandItemListitem_ = globalCurrentMyCommandItemsBrancH_.Item(globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items(globalIndexOfCurrentlySelectedItemInListvieW_(7)).Tag.MyCommandItemIndex())
                 If myCommandItemListitem_.IsCheckedInListview Then
                     If myCommandItemListitem_.ExclusiveToAll And myCommandItemListitem_.IsCheckedInListview Then
                         'exclude everything but allwaysexempt items and ignore exclusivelists if there are none

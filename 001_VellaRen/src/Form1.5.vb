@@ -115,7 +115,7 @@ Partial Public Class Form1
         globalListviewArraY_.Item(4).Listview_ = CommandsListView4
         globalListviewArraY_.Item(5).Listview_ = CommandsListView5
         globalListviewArraY_.Item(6).Listview_ = CommandsListView6
-        globalListviewArraY_.Item(7).Listview_ = LastCommandsListView
+        globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_ = LastCommandsListView
         globalListviewArraY_.Item(8).Listview_ = ExecutionHistoryListView
 
         globalListviewArraY_.GroupBox(1) = CommandsListView1GroupBox

@@ -183,7 +183,7 @@ Partial Public Class Form1
                     ' show that item. A value of -1 means no row was selected yet.
                     If e.Item.Index <> globalIndexOfCurrentlySelectedItemInListvieW_(7) Or globalIndexOfCurrentlySelectedItemInListvieW_(7) = -1 Then
                         globalCallFromLastCommandsListViewItemChecked_ = True
-                        globalListviewArraY_.Item(7).Listview_.Items(e.Item.Index).Selected = True
+                        globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items(e.Item.Index).Selected = True
                         globalCallFromLastCommandsListViewItemChecked_ = False
                     End If
 

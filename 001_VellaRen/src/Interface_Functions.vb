@@ -180,12 +180,12 @@ Module Interface_Functions
             ProcessExecutionTracing("ProcessLastListviewItemsColors", True)
         End If
 
-        globalListviewArraY_.Item(7).Listview_.BeginUpdate()
+        globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.BeginUpdate()
 
         Dim baseIndexOfTreeItem_ As Integer
         Dim lastListviewIndexOfTreeItem_ As Integer
-        For baseIndexOfTreeItem_ = 0 To CShort(globalListviewArraY_.Item(7).Listview_.Items.Count - 1)
-            lastListviewIndexOfTreeItem_ = globalListviewArraY_.Item(7).Listview_.Items.Item(baseIndexOfTreeItem_).Tag.MyCommandItemIndex
+        For baseIndexOfTreeItem_ = 0 To CShort(globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Count - 1)
+            lastListviewIndexOfTreeItem_ = globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(baseIndexOfTreeItem_).Tag.MyCommandItemIndex
             ' Set, editable items use the override background when globalSetItemBackgroundColoR_
             ' is not empty, and their own PermanentBgColor otherwise. Disabled items are struck
             ' through. Required items keep their font, which is bold from PopulateListview.
@@ -194,38 +194,38 @@ Module Interface_Functions
                     ' Comparing a Color with Nothing compares it with Color.Empty, which here
                     ' means no override is configured.
                     If globalSetItemBackgroundColoR_ <> Nothing Then
-                        globalListviewArraY_.Item(7).Listview_.Items.Item(baseIndexOfTreeItem_).BackColor = globalSetItemBackgroundColoR_
+                        globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(baseIndexOfTreeItem_).BackColor = globalSetItemBackgroundColoR_
                     Else
-                        globalListviewArraY_.Item(7).Listview_.Items.Item(baseIndexOfTreeItem_).BackColor = globalCurrentMyCommandItemsBrancH_.Item(lastListviewIndexOfTreeItem_).PermanentBgColor
+                        globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(baseIndexOfTreeItem_).BackColor = globalCurrentMyCommandItemsBrancH_.Item(lastListviewIndexOfTreeItem_).PermanentBgColor
                     End If
                     If globalCurrentMyCommandItemsBrancH_.Item(lastListviewIndexOfTreeItem_).IsDisabled = True Then
-                        globalListviewArraY_.Item(7).Listview_.Items.Item(baseIndexOfTreeItem_).ForeColor = globalDisabledItemForegroundColoR_
-                        globalListviewArraY_.Item(7).Listview_.Items.Item(baseIndexOfTreeItem_).Font = New Font(FontFamily.GenericSansSerif, 8, FontStyle.Strikeout)
+                        globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(baseIndexOfTreeItem_).ForeColor = globalDisabledItemForegroundColoR_
+                        globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(baseIndexOfTreeItem_).Font = New Font(FontFamily.GenericSansSerif, 8, FontStyle.Strikeout)
                     Else
-                        globalListviewArraY_.Item(7).Listview_.Items.Item(baseIndexOfTreeItem_).ForeColor = globalSetItemForegroundColoR_
+                        globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(baseIndexOfTreeItem_).ForeColor = globalSetItemForegroundColoR_
                         If globalCurrentMyCommandItemsBrancH_.Item(lastListviewIndexOfTreeItem_).IsRequired = False Then
-                            globalListviewArraY_.Item(7).Listview_.Items.Item(baseIndexOfTreeItem_).Font = globalListviewItemRegularFonT_
+                            globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(baseIndexOfTreeItem_).Font = globalListviewItemRegularFonT_
                         End If
                     End If
                 Else
                     ' Read-only set items only get the read-only colours. Their font is left
                     ' unchanged.
-                    globalListviewArraY_.Item(7).Listview_.Items.Item(baseIndexOfTreeItem_).BackColor = globalReadOnlyItemBackgroundColoR_
-                    globalListviewArraY_.Item(7).Listview_.Items.Item(baseIndexOfTreeItem_).ForeColor = globalReadOnlyItemForegroundColoR_
+                    globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(baseIndexOfTreeItem_).BackColor = globalReadOnlyItemBackgroundColoR_
+                    globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(baseIndexOfTreeItem_).ForeColor = globalReadOnlyItemForegroundColoR_
                 End If
             Else
                 If Len(globalCurrentMyCommandItemsBrancH_.Item(lastListviewIndexOfTreeItem_).PermanentBgColor.ToString) > 0 Then
-                    globalListviewArraY_.Item(7).Listview_.Items.Item(baseIndexOfTreeItem_).BackColor = globalCurrentMyCommandItemsBrancH_.Item(lastListviewIndexOfTreeItem_).PermanentBgColor
+                    globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(baseIndexOfTreeItem_).BackColor = globalCurrentMyCommandItemsBrancH_.Item(lastListviewIndexOfTreeItem_).PermanentBgColor
                 Else
-                    globalListviewArraY_.Item(7).Listview_.Items.Item(baseIndexOfTreeItem_).BackColor = Color.White
+                    globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(baseIndexOfTreeItem_).BackColor = Color.White
                 End If
                 If globalCurrentMyCommandItemsBrancH_.Item(lastListviewIndexOfTreeItem_).IsDisabled = True Then
-                    globalListviewArraY_.Item(7).Listview_.Items.Item(baseIndexOfTreeItem_).ForeColor = globalDisabledItemForegroundColoR_
-                    globalListviewArraY_.Item(7).Listview_.Items.Item(baseIndexOfTreeItem_).Font = New Font(FontFamily.GenericSansSerif, 8, FontStyle.Strikeout)
+                    globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(baseIndexOfTreeItem_).ForeColor = globalDisabledItemForegroundColoR_
+                    globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(baseIndexOfTreeItem_).Font = New Font(FontFamily.GenericSansSerif, 8, FontStyle.Strikeout)
                 Else
-                    globalListviewArraY_.Item(7).Listview_.Items.Item(baseIndexOfTreeItem_).ForeColor = globaldefaultItemForegroundColoR_
+                    globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(baseIndexOfTreeItem_).ForeColor = globaldefaultItemForegroundColoR_
                     If globalCurrentMyCommandItemsBrancH_.Item(lastListviewIndexOfTreeItem_).IsRequired = False Then
-                        globalListviewArraY_.Item(7).Listview_.Items.Item(baseIndexOfTreeItem_).Font = globalListviewItemRegularFonT_
+                        globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(baseIndexOfTreeItem_).Font = globalListviewItemRegularFonT_
                     End If
                 End If
             End If
@@ -238,13 +238,13 @@ Module Interface_Functions
         If globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex >= 0 Then
             listviewIndex = globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).ListviewIndex
             If listviewIndex <> -1 Then
-                listviewItemBuffer = globalListviewArraY_.Item(7).Listview_.Items.Item(listviewIndex)
+                listviewItemBuffer = globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(listviewIndex)
                 listviewItemBuffer.BackColor = globalSelectionBackgroundColoR_
                 listviewItemBuffer.ForeColor = globalSelectionForegroundColoR_
             End If
         End If
 
-        globalListviewArraY_.Item(7).Listview_.EndUpdate()
+        globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.EndUpdate()
 
         If globalExecutionTracingEnableD_ = True Then
             ProcessExecutionTracing("ProcessLastListviewItemsColors", False)
@@ -303,7 +303,7 @@ Module Interface_Functions
             If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).InputControlType = InputControlTypeEnum.TextBox Then
                 inputCheckboxGrouP_.Hide()
                 My.Forms.Form1.ComboBox1GroupBox.Hide()
-                globalListviewArraY_.Item(7).Listview_.Height = globalLastCommandsListviewDefaultHeighT_
+                globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Height = globalLastCommandsListviewDefaultHeighT_
                 My.Forms.Form1.MultiInputTextGroupBox.Location = positionvar
                 My.Forms.Form1.MultiInputTextGroupBox.Show()
                 globalMultiInputTextModifiedByUseR_ = False
@@ -319,7 +319,7 @@ Module Interface_Functions
                 inputCheckboxGrouP_.Show()
                 My.Forms.Form1.ComboBox1GroupBox.Hide()
                 My.Forms.Form1.MultiInputTextGroupBox.Hide()
-                globalListviewArraY_.Item(7).Listview_.Height = globalLastCommandsListviewDefaultHeighT_
+                globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Height = globalLastCommandsListviewDefaultHeighT_
                 Dim checkBoxControL_ As CheckBox = inputCheckboxGrouP_.Controls(0)
                 ' For read-only items the check box keeps its current state.
                 If globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).IsReadOnly = False Then
@@ -350,7 +350,7 @@ Module Interface_Functions
                 positionvar2_.X = 4
                 My.Forms.Form1.ComboBox1GroupBox.Location = positionvar2_
                 My.Forms.Form1.ComboBox1GroupBox.Show()
-                globalListviewArraY_.Item(7).Listview_.Height = 185
+                globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Height = 185
                 Dim checkBoxControL_ As CheckBox = inputCheckboxGrouP_.Controls(0)
                 checkBoxControL_.Checked = globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).IsCheckedInListview
                 If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).IsDisabled = True Then
@@ -386,13 +386,13 @@ Module Interface_Functions
                 Dim positionvar3_ As New Point
                 positionvar3_.Y = 190
                 positionvar3_.X = 4
-                globalListviewArraY_.Item(7).Listview_.Height = 185
+                globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Height = 185
                 My.Forms.Form1.ComboBox1GroupBox.Location = positionvar
                 My.Forms.Form1.MultiInputTextGroupBox.Location = positionvar3_
                 My.Forms.Form1.MultiInputTextGroupBox.Show()
                 My.Forms.Form1.ComboBox1GroupBox.Show()
                 My.Forms.Form1.MultiInputTextGroupBox.BringToFront()
-                globalListviewArraY_.Item(7).Listview_.BringToFront()
+                globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.BringToFront()
                 If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).IsReadOnly = True Then
                     My.Forms.Form1.MultiInputTextGroupBox.Enabled = False
                 End If
@@ -442,7 +442,7 @@ Module Interface_Functions
                 positionvar3_.Y = 190
                 positionvar3_.X = 4
                 My.Forms.Form1.MultiInputTextGroupBox.Location = positionvar3_
-                globalListviewArraY_.Item(7).Listview_.Height = 185
+                globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Height = 185
                 My.Forms.Form1.MultiInputTextGroupBox.Show()
                 Dim checkBoxControL_ As CheckBox = inputCheckboxGrouP_.Controls(0)
                 If globalCurrentMyCommandItemsBrancH_.Item(selectedListViewItemIndeX_).IsDisabled = True Then
@@ -473,7 +473,7 @@ Module Interface_Functions
             My.Forms.Form1.MultiInputTextGroupBox.Hide()
             My.Forms.Form1.ComboBox1GroupBox.Hide()
             inputCheckboxGrouP_.Hide()
-            globalListviewArraY_.Item(7).Listview_.Height = globalLastCommandsListviewDefaultHeighT_
+            globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Height = globalLastCommandsListviewDefaultHeighT_
 
         End If
 
@@ -867,14 +867,14 @@ Module Interface_Functions
             ProcessExecutionTracing("SelectAboveOrBelowCurrentlySelectedListview7Item", True)
         End If
 
-        If globalIndexOfCurrentlySelectedItemInListvieW_(7) <> -1 And My.Forms.Form1.ComboBox1.DroppedDown = False And globalListviewArraY_.Item(7).Listview_.SelectedItems.Count > 0 Then
-            Dim currentlyselecteditemindex_ As Integer = globalListviewArraY_.Item(7).Listview_.SelectedIndices(0)
+        If globalIndexOfCurrentlySelectedItemInListvieW_(7) <> -1 And My.Forms.Form1.ComboBox1.DroppedDown = False And globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.SelectedItems.Count > 0 Then
+            Dim currentlyselecteditemindex_ As Integer = globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.SelectedIndices(0)
             If pressedKeY_.KeyCode <> Keys.Tab Then
                 If pressedKeY_.KeyCode = Keys.Down Then
                     If globalIndexOfCurrentlySelectedItemInListvieW_(7) < (listVieW_.Items.Count - 1) Then
                         ' The flag is False only while code changes the selection.
                         globalLastCommandsListviewItemSelectedByUseR_ = False
-                        globalListviewArraY_.Item(7).Listview_.Items.Item(currentlyselecteditemindex_ + 1).Selected = True
+                        globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(currentlyselecteditemindex_ + 1).Selected = True
                         globalLastCommandsListviewItemSelectedByUseR_ = True
                     End If
                     PassFocus()
@@ -882,7 +882,7 @@ Module Interface_Functions
                 ElseIf pressedKeY_.KeyCode = Keys.Up Then
                     If globalIndexOfCurrentlySelectedItemInListvieW_(7) > 0 Then
                         globalLastCommandsListviewItemSelectedByUseR_ = False
-                        globalListviewArraY_.Item(7).Listview_.Items.Item(currentlyselecteditemindex_ - 1).Selected = True
+                        globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(currentlyselecteditemindex_ - 1).Selected = True
                         globalLastCommandsListviewItemSelectedByUseR_ = True
                         PassFocus()
                     End If
@@ -971,7 +971,7 @@ Module Interface_Functions
         ElseIf My.Forms.Form1.Dummy.Visible = True And My.Forms.Form1.Dummy.Enabled = True Then
             My.Forms.Form1.Dummy.Focus()
         Else
-            globalListviewArraY_.Item(7).Listview_.Focus()
+            globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Focus()
         End If
 
         If globalExecutionTracingEnableD_ = True Then
@@ -1425,7 +1425,7 @@ Module Interface_Functions
                     Dim WidtH_ As Integer = My.Forms.Form1.ListviewsPanel.Width - globalListviewArraY_.GroupBox(iterator_).Right
                     My.Forms.Form1.LastCommandsListViewGroupBox.Left = globalListviewArraY_.GroupBox(iterator_).Right
                     My.Forms.Form1.LastCommandsListViewGroupBox.Width = WidtH_ + 1
-                    globalListviewArraY_.Item(7).Listview_.Width = My.Forms.Form1.LastCommandsListViewGroupBox.Width - globalControlsRightmargiN_
+                    globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Width = My.Forms.Form1.LastCommandsListViewGroupBox.Width - globalControlsRightmargiN_
                     Exit For
                 End If
             Next
@@ -1738,7 +1738,7 @@ Module Interface_Functions
             My.Forms.Form1.InputCheckGroupBox.Visible = False
         End If
 
-        globalListviewArraY_.Item(7).Listview_.Height = globalLastCommandsListviewDefaultHeighT_
+        globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Height = globalLastCommandsListviewDefaultHeighT_
         globalMultiInputTextModifiedByUseR_ = False
         My.Forms.Form1.MultiInputText.Text = ""
         My.Forms.Form1.AutocompleteListBox.Visible = False
@@ -1802,7 +1802,7 @@ Module Interface_Functions
 
         If globalListviewArraY_.Item(listVieW_).SupplementaryDataForItems.Count > 0 And globalIndexOfCurrentlySelectedItemInListvieW_(listVieW_) <> -1 Then
             If globalListviewArraY_.Item(listVieW_).SupplementaryDataForItems.Item(CInt(globalListviewArraY_.Item(listVieW_).Listview_.Items.Item(globalIndexOfCurrentlySelectedItemInListvieW_(listVieW_)).Tag.MyCommandItemIndex)).ExecuteOnDBLClick = True Then
-                If (globalListviewArraY_.Item(7).Listview_.Focused = True Or My.Forms.Form1.MultiInputText.Focused = True Or My.Forms.Form1.InputCheckBox.Focused = True Or My.Forms.Form1.ComboBox1.Focused = True) And globalListviewArraY_.Item(7).SupplementaryDataForItems.CurrentlySelectedItemIndex <> -1 Then
+                If (globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Focused = True Or My.Forms.Form1.MultiInputText.Focused = True Or My.Forms.Form1.InputCheckBox.Focused = True Or My.Forms.Form1.ComboBox1.Focused = True) And globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).SupplementaryDataForItems.CurrentlySelectedItemIndex <> -1 Then
                     globalBuildCommandStrinG_ = True
                     ProcessLastCommandsListView(False, False, False, False)
                 End If

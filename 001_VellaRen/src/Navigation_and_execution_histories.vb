@@ -667,7 +667,7 @@ Module Navigation_and_execution_histories
 
             '<ProcessSeventhLevels_>
             'unlimited alias-sub-commands
-            If globalListviewArraY_.Item(7).Listview_.Items.Count > 0 And resetLeveL_ >= 7 Then
+            If globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Count > 0 And resetLeveL_ >= 7 Then
                 If resetLeveL_ <> 7 Then
                     ' The alias level is read from the listview just after the deepest copied
                     ' level. With levels 1 to 3 filled, deepestCopiedLeveL_ is 3 and listview 4 is stored.

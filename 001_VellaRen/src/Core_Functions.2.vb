@@ -370,7 +370,7 @@ Partial Module Core_Functions
                 ' This needs a valid selected row in listview 7, because an index of -1 throws.
                 ' Value1 of 1 means the selected item changed, so its controls are reloaded and
                 ' focus is passed back.
-                returnStruct = ProcessSwitchDependencies(globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items(globalIndexOfCurrentlySelectedItemInListvieW_(7)).Tag.MyCommandItemIndex)
+                returnStruct = ProcessSwitchDependencies(globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items(globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview)).Tag.MyCommandItemIndex)
                 If returnStruct.Value1 = 1 Then
                     globalLoadItemDataFromTreeIntoControlS_ = True
                     refocus = True

@@ -385,13 +385,13 @@ Partial Module Core_Functions
         If globalExecutionTracingEnableD_ Then ProcessExecutionTracing("ProcessCurrentlySelectedLisviewItemExclusivity", True)
         Dim myCommandItemListitem_ As MyCommandItem, n_ As Integer, locatioN_ As Integer, namE_ As String, cutdownnamE_ As String, o_ As Integer
         ' Only the selected item of list view 7 is examined, and only if it is checked.
-        If globalIndexOfCurrentlySelectedItemInListvieW_(7) <> -1 Then
-            If globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items(globalIndexOfCurrentlySelectedItemInListvieW_(7)).Tag IsNot Nothing Then
-                myCommandItemListitem_ = globalCurrentMyCommandItemsBrancH_.Item(globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items(globalIndexOfCurrentlySelectedItemInListvieW_(7)).Tag.MyCommandItemIndex())
+        If globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview) <> -1 Then
+            If globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items(globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview)).Tag IsNot Nothing Then
+                myCommandItemListitem_ = globalCurrentMyCommandItemsBrancH_.Item(globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items(globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview)).Tag.MyCommandItemIndex())
                 If myCommandItemListitem_.IsCheckedInListview Then
                     If myCommandItemListitem_.ExclusiveToAll And myCommandItemListitem_.IsCheckedInListview Then
                         'exclude everything but allwaysexempt items and ignore exclusivelists if there are none
-                        locatioN_ = globalIndexOfCurrentlySelectedItemInListvieW_(7)
+                        locatioN_ = globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview)
                         ' Items that are ExemptFromExclusiveToAll or ExclusiveToNone stay checked.
                         ' The result becomes 1 if any other item was unchecked, and stays 0
                         ' otherwise.

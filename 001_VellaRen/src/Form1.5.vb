@@ -192,7 +192,7 @@ Partial Public Class Form1
         globalIndexOfCurrentlySelectedItemInListvieW_(4) = -1
         globalIndexOfCurrentlySelectedItemInListvieW_(5) = -1
         globalIndexOfCurrentlySelectedItemInListvieW_(6) = -1
-        globalIndexOfCurrentlySelectedItemInListvieW_(7) = -1
+        globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview) = -1
 
         globalIndexOfPreviouslySelectedItemInListvieW_(1) = -1
         globalIndexOfPreviouslySelectedItemInListvieW_(2) = -1
@@ -200,7 +200,7 @@ Partial Public Class Form1
         globalIndexOfPreviouslySelectedItemInListvieW_(4) = -1
         globalIndexOfPreviouslySelectedItemInListvieW_(5) = -1
         globalIndexOfPreviouslySelectedItemInListvieW_(6) = -1
-        globalIndexOfPreviouslySelectedItemInListvieW_(7) = -1
+        globalIndexOfPreviouslySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview) = -1
 
         ' On first run the setting has no collection yet, so favourites code can rely on one
         ' existing.
@@ -532,7 +532,7 @@ Partial Public Class Form1
 
         Else
             SelectAboveOrBelowCurrentlySelectedListview7Item(LastCommandsListView, e)
-            If globalIndexOfCurrentlySelectedItemInListvieW_(7) <> -1 Then
+            If globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview) <> -1 Then
             End If
         End If
 

@@ -199,7 +199,7 @@ Partial Public Class Form1
                 'If arrowkey up pressed, set status to 1, if arrowkey down pressed set status to 0
                 SelectAboveOrBelowCurrentlySelectedListview7Item(LastCommandsListView, e)
                 'Selecting an aboveorbelow item will execute the listview selection it as it is a selection changed event.
-                If globalIndexOfCurrentlySelectedItemInListvieW_(7) <> -1 Then
+                If globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview) <> -1 Then
                 End If
             End If
         Else

@@ -181,7 +181,7 @@ Partial Public Class Form1
 
                     ' Checking a row that is not selected also selects it, so the input controls
                     ' show that item. A value of -1 means no row was selected yet.
-                    If e.Item.Index <> globalIndexOfCurrentlySelectedItemInListvieW_(7) Or globalIndexOfCurrentlySelectedItemInListvieW_(7) = -1 Then
+                    If e.Item.Index <> globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview) Or globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview) = -1 Then
                         globalCallFromLastCommandsListViewItemChecked_ = True
                         globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items(e.Item.Index).Selected = True
                         globalCallFromLastCommandsListViewItemChecked_ = False
@@ -331,10 +331,10 @@ Partial Public Class Form1
             ' The previous values are saved before they are overwritten below, so later processing
             ' can compare the old selection with the new one.
             globalMyCIIndexOfPreviouslySelectedItemInLL_ = globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex
-            globalIndexOfPreviouslySelectedItemInLastListvieW_ = globalIndexOfCurrentlySelectedItemInListvieW_(7)
+            globalIndexOfPreviouslySelectedItemInLastListvieW_ = globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview)
 
             globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex = LastCommandItemsBranchSelectedItemTag
-            globalIndexOfCurrentlySelectedItemInListvieW_(7) = LastCommandsListView.SelectedItems(0).Index
+            globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview) = LastCommandsListView.SelectedItems(0).Index
 
             ' The command is rebuilt whenever this runs during expose-and-populate, which also
             ' forces the listview to be repopulated. Otherwise it is rebuilt only when syntax

@@ -351,7 +351,7 @@ Partial Public Class Form1
     Private Sub AutomaticQuoteMarksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutomaticQuoteMarksToolStripMenuItem.Click
         ' Nothing changes while slot 7 is negative. The write then targets the branch's
         ' CurrentlySelectedItemIndex, so both must refer to the same row.
-        If globalIndexOfCurrentlySelectedItemInListvieW_(7) >= 0 Then
+        If globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview) >= 0 Then
             globalCurrentMyCommandItemsBrancH_.Item(globalCurrentMyCommandItemsBrancH_.CurrentlySelectedItemIndex).AutoQuote = AutomaticQuoteMarksToolStripMenuItem.Checked
             ' Only a group index above 0 passes the new quote setting to the other items in the
             ' group.

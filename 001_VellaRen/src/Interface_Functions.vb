@@ -867,11 +867,11 @@ Module Interface_Functions
             ProcessExecutionTracing("SelectAboveOrBelowCurrentlySelectedListview7Item", True)
         End If
 
-        If globalIndexOfCurrentlySelectedItemInListvieW_(7) <> -1 And My.Forms.Form1.ComboBox1.DroppedDown = False And globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.SelectedItems.Count > 0 Then
+        If globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview) <> -1 And My.Forms.Form1.ComboBox1.DroppedDown = False And globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.SelectedItems.Count > 0 Then
             Dim currentlyselecteditemindex_ As Integer = globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.SelectedIndices(0)
             If pressedKeY_.KeyCode <> Keys.Tab Then
                 If pressedKeY_.KeyCode = Keys.Down Then
-                    If globalIndexOfCurrentlySelectedItemInListvieW_(7) < (listVieW_.Items.Count - 1) Then
+                    If globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview) < (listVieW_.Items.Count - 1) Then
                         ' The flag is False only while code changes the selection.
                         globalLastCommandsListviewItemSelectedByUseR_ = False
                         globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(currentlyselecteditemindex_ + 1).Selected = True
@@ -880,7 +880,7 @@ Module Interface_Functions
                     PassFocus()
                     ProcessHelp()
                 ElseIf pressedKeY_.KeyCode = Keys.Up Then
-                    If globalIndexOfCurrentlySelectedItemInListvieW_(7) > 0 Then
+                    If globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview) > 0 Then
                         globalLastCommandsListviewItemSelectedByUseR_ = False
                         globalListviewArraY_.Item(MyListviewIndexes.LastCommandsListview).Listview_.Items.Item(currentlyselecteditemindex_ - 1).Selected = True
                         globalLastCommandsListviewItemSelectedByUseR_ = True
@@ -1221,11 +1221,11 @@ Module Interface_Functions
         ' Records the selected row's MyCommandItemIndex before the rows are cleared. Row numbers
         ' can shift when items become hidden, so the selection is restored by item, not by row.
         If globalListviewArraY_.Item(listViewIndeX_).Listview_.Items.Count > 0 And processingLastlistvieW_ = True Then
-            If globalIndexOfCurrentlySelectedItemInListvieW_(7) <> -1 Then
-                currentlyselectedmcisindex_ = globalListviewArraY_.Item(listViewIndeX_).Listview_.Items.Item(globalIndexOfCurrentlySelectedItemInListvieW_(7)).Tag.MyCommandItemIndex
+            If globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview) <> -1 Then
+                currentlyselectedmcisindex_ = globalListviewArraY_.Item(listViewIndeX_).Listview_.Items.Item(globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview)).Tag.MyCommandItemIndex
             End If
-            If globalIndexOfCurrentlySelectedItemInListvieW_(7) <> -1 Then
-                BufferDependencyMCIIindex_ = globalListviewArraY_.Item(listViewIndeX_).Listview_.Items.Item(globalIndexOfCurrentlySelectedItemInListvieW_(7)).Tag.MyCommandItemIndex
+            If globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview) <> -1 Then
+                BufferDependencyMCIIindex_ = globalListviewArraY_.Item(listViewIndeX_).Listview_.Items.Item(globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview)).Tag.MyCommandItemIndex
             End If
         End If
 
@@ -1249,7 +1249,7 @@ Module Interface_Functions
         ' The selection slot is cleared while rows are rebuilt and restored after EndUpdate from
         ' the saved item index.
         If processingLastlistvieW_ = True Then
-            globalIndexOfCurrentlySelectedItemInListvieW_(7) = -1
+            globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview) = -1
         End If
         For iterator_ = 0 To (myCommandItemS_.Count - 1)
 
@@ -1389,11 +1389,11 @@ Module Interface_Functions
         ' Translates the saved item index back to its new row. The result is -1 when the item is
         ' now hidden.
         If currentlyselectedmcisindex_ <> -1 Then
-            globalIndexOfCurrentlySelectedItemInListvieW_(7) = myCommandItemS_.Item(currentlyselectedmcisindex_).ListviewIndex
+            globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview) = myCommandItemS_.Item(currentlyselectedmcisindex_).ListviewIndex
         End If
 
         If BufferDependencyMCIIindex_ <> -1 Then
-            globalIndexOfCurrentlySelectedItemInListvieW_(7) = myCommandItemS_.Item(BufferDependencyMCIIindex_).ListviewIndex
+            globalIndexOfCurrentlySelectedItemInListvieW_(MyListviewIndexes.LastCommandsListview) = myCommandItemS_.Item(BufferDependencyMCIIindex_).ListviewIndex
         End If
 
         globalPopulatingListvieW_ = False

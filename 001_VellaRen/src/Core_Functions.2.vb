@@ -487,7 +487,7 @@ Partial Module Core_Functions
             globalFalseReturnPresS_ = False
             ' The internal final command string is executed, not the command box text. The box
             ' text only decides whether execution happens.
-            ExecuteCMD(globalInternalFinalCommandStrinG_, False, True, False, 0, "", True, False, True)
+            ExecuteCMD(globalInternalFinalCommandStrinG_, False, True, False, OverwriteModeEnum.Default, "", True, False, True)
         End If
 
         globalExecutE_ = False

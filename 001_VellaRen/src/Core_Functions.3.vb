@@ -489,7 +489,7 @@ Partial Module Core_Functions
         globalFalseReturnPresS_ = False
         'The globalCallFromexExecuteHelP_ variable has been set to true so that the
         'internet explorer is not loaded for every execution
-        ExecuteCMD(cX_, False, True, False, 0, "", True, False, True)
+        ExecuteCMD(cX_, False, True, False, OverwriteModeEnum.Default, "", True, False, True)
         globalExecutE_ = False
         globalCallFromexExecuteHelP_ = False
         If methoD_ = 1 Then
@@ -545,7 +545,7 @@ Partial Module Core_Functions
         ' directly as the Branch index, so the listview order must match the history tree.
         If Form1.ExecutionHistoryListView.SelectedIndices.Count = 1 Then
             globalFalseReturnPresS_ = False
-            ExecuteCMD(Trim(globalExecutionHistoryTreE_.Branch(Form1.ExecutionHistoryListView.SelectedItems.Item(0).Index).InternalSyntax), False, True, False, 0, "", True, False, True)
+            ExecuteCMD(Trim(globalExecutionHistoryTreE_.Branch(Form1.ExecutionHistoryListView.SelectedItems.Item(0).Index).InternalSyntax), False, True, False, OverwriteModeEnum.Default, "", True, False, True)
         End If
     End Function
 

@@ -341,7 +341,7 @@ Partial Public Class Form1
         ' LastCommandsListView.
         If e.KeyCode = Keys.Enter Then
             globalFalseReturnPresS_ = False
-            ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, 0, "", True, False, True)
+            ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, OverwriteModeEnum.Default, "", True, False, True)
         Else
             SelectAboveOrBelowCurrentlySelectedListview7Item(LastCommandsListView, e)
             If LastCommandsListView.SelectedItems.Count > 0 Then
@@ -528,7 +528,7 @@ Partial Public Class Form1
     Private Sub ComboBox1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ComboBox1.KeyUp
         If e.KeyCode = Keys.Enter Then
             globalFalseReturnPresS_ = False
-            ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, 0, "", True, False, True)
+            ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, OverwriteModeEnum.Default, "", True, False, True)
 
         Else
             SelectAboveOrBelowCurrentlySelectedListview7Item(LastCommandsListView, e)

@@ -193,7 +193,7 @@ Partial Public Class Form1
         ' Enter accepts the highlighted suggestion instead.
         If AutocompleteListBox.Visible = False Then
             If e.KeyCode = Keys.Enter Then
-                ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, 0, "", True, False, True)
+                ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, OverwriteModeEnum.Default, "", True, False, True)
             ElseIf e.KeyCode = Keys.Up Or e.KeyCode = Keys.Down Then
                 'Select above/below lastcommand item
                 'If arrowkey up pressed, set status to 1, if arrowkey down pressed set status to 0
@@ -374,7 +374,7 @@ Partial Public Class Form1
     Private Sub CommandsListView1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CommandsListView1.KeyUp
         If e.KeyCode = Keys.Enter Then
             globalFalseReturnPresS_ = False
-            ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, 0, "", True, False, True)
+            ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, OverwriteModeEnum.Default, "", True, False, True)
         ElseIf e.KeyCode = Keys.Tab Then
             SelectFirstListviewItemOnTab(1)
         End If
@@ -382,7 +382,7 @@ Partial Public Class Form1
     Private Sub CommandsListView2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CommandsListView2.KeyUp
         If e.KeyCode = Keys.Enter Then
             globalFalseReturnPresS_ = False
-            ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, 0, "", True, False, True)
+            ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, OverwriteModeEnum.Default, "", True, False, True)
         ElseIf e.KeyCode = Keys.Tab Then
             'Select first item then tab
             SelectFirstListviewItemOnTab(2)
@@ -391,7 +391,7 @@ Partial Public Class Form1
     Private Sub CommandsListView3_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CommandsListView3.KeyUp
         If e.KeyCode = Keys.Enter Then
             globalFalseReturnPresS_ = False
-            ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, 0, "", True, False, True)
+            ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, OverwriteModeEnum.Default, "", True, False, True)
         ElseIf e.KeyCode = Keys.Tab Then
             SelectFirstListviewItemOnTab(3)
         End If
@@ -399,7 +399,7 @@ Partial Public Class Form1
     Private Sub CommandsListView4_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CommandsListView4.KeyUp
         If e.KeyCode = Keys.Enter Then
             globalFalseReturnPresS_ = False
-            ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, 0, "", True, False, True)
+            ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, OverwriteModeEnum.Default, "", True, False, True)
         ElseIf e.KeyCode = Keys.Tab Then
             SelectFirstListviewItemOnTab(4)
         End If
@@ -407,7 +407,7 @@ Partial Public Class Form1
     Private Sub CommandsListView5_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CommandsListView5.KeyUp
         If e.KeyCode = Keys.Enter Then
             globalFalseReturnPresS_ = False
-            ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, 0, "", True, False, True)
+            ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, OverwriteModeEnum.Default, "", True, False, True)
         ElseIf e.KeyCode = Keys.Tab Then
             SelectFirstListviewItemOnTab(5)
         End If
@@ -415,7 +415,7 @@ Partial Public Class Form1
     Private Sub CommandsListView6_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CommandsListView6.KeyUp
         If e.KeyCode = Keys.Enter Then
             globalFalseReturnPresS_ = False
-            ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, 0, "", True, False, True)
+            ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, OverwriteModeEnum.Default, "", True, False, True)
         ElseIf e.KeyCode = Keys.Tab Then
             SelectFirstListviewItemOnTab(6)
         End If

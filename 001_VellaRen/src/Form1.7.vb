@@ -107,7 +107,7 @@ Partial Public Class Form1
 
             ' The flag is reset first, and then the assembled command is run with its surrounding
             ' blanks trimmed.
-            Call ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, 0, "", True, False, True)
+            Call ExecuteCMD(Trim(globalInternalFinalCommandStrinG_), False, True, False, OverwriteModeEnum.Default, "", True, False, True)
 
         ElseIf e.KeyCode = Keys.Tab Then
 

@@ -340,7 +340,7 @@ Partial Public Class Form1
             globalCaptureExecutionHistorY_ = False
 
             globalFalseReturnPresS_ = False
-            ExecuteCMD(Trim(favouriteSyntaxLocaL), False, True, False, 0, "", True, False, True)
+            ExecuteCMD(Trim(favouriteSyntaxLocaL), False, True, False, OverwriteModeEnum.Default, "", True, False, True)
 
             'run rank maintenance routine here
             Dim foundLocalFavouriteItem As Integer

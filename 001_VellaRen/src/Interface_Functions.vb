@@ -1837,7 +1837,7 @@ Module Interface_Functions
                 If CommandListviewItemHasParent(listvieW_) = True And CommandListviewItemHasChild(listvieW_) = False Then
                     If CommandListviewItemHasSameSyntaxPositionWithAllParents(listvieW_) = True Then
                         globalFalseReturnPresS_ = False
-                        ExecuteCMD(myCommandItemBuffeR_.Switch, False, True, False, 0, "", True, False, True)
+                        ExecuteCMD(myCommandItemBuffeR_.Switch, False, True, False, OverwriteModeEnum.Default, "", True, False, True)
                     Else
                         globalExecutE_ = True
                         ProcessLastCommandsListView(False, False, False, False)
@@ -1846,39 +1846,39 @@ Module Interface_Functions
                     If CommandListviewItemHasChildInLastCommandsListView(listvieW_) = True Then
                         Dim commandStrinG_ As String = BuildCommandString(1, 7)
                         globalFalseReturnPresS_ = False
-                        ExecuteCMD(commandStrinG_, False, False, False, 0, "", True, False, True)
+                        ExecuteCMD(commandStrinG_, False, False, False, OverwriteModeEnum.Default, "", True, False, True)
                         CaptureExecutionHistory(commandStrinG_, 7)
                     ElseIf CommandListviewItemHasChildInSubsequentCommandsListview(listvieW_) = True Then
                         Dim commandStrinG_ As String = BuildCommandString(1, listvieW_ + 1)
                         globalFalseReturnPresS_ = False
-                        ExecuteCMD(commandStrinG_, False, False, False, 0, "", True, False, True)
+                        ExecuteCMD(commandStrinG_, False, False, False, OverwriteModeEnum.Default, "", True, False, True)
                         CaptureExecutionHistory(commandStrinG_, listvieW_ + 1)
                     End If
                 ElseIf CommandListviewItemHasParent(listvieW_) = True And CommandListviewItemHasChild(listvieW_) = True Then
                     If CommandListviewItemHasSameSyntaxPositionWithAllParents(listvieW_) = True Then
                         If CommandListviewItemHasChildInLastCommandsListView(listvieW_) = True Then
                             globalFalseReturnPresS_ = False
-                            ExecuteCMD(myCommandItemBuffeR_.Switch, False, False, False, 0, "", True, False, True)
+                            ExecuteCMD(myCommandItemBuffeR_.Switch, False, False, False, OverwriteModeEnum.Default, "", True, False, True)
                             CaptureExecutionHistory(myCommandItemBuffeR_.Switch, 7)
                         ElseIf CommandListviewItemHasChildInSubsequentCommandsListview(listvieW_) = True Then
                             globalFalseReturnPresS_ = False
-                            ExecuteCMD(myCommandItemBuffeR_.Switch, False, False, False, 0, "", True, False, True)
+                            ExecuteCMD(myCommandItemBuffeR_.Switch, False, False, False, OverwriteModeEnum.Default, "", True, False, True)
                             CaptureExecutionHistory(myCommandItemBuffeR_.Switch, listvieW_ + 1)
                         End If
                     ElseIf CommandListviewItemHasChildInLastCommandsListView(listvieW_) = True Then
                         Dim commandStrinG_ As String = BuildCommandString(1, 7)
                         globalFalseReturnPresS_ = False
-                        ExecuteCMD(commandStrinG_, False, False, False, 0, "", True, False, True)
+                        ExecuteCMD(commandStrinG_, False, False, False, OverwriteModeEnum.Default, "", True, False, True)
                         CaptureExecutionHistory(commandStrinG_, 7)
                     ElseIf CommandListviewItemHasChildInSubsequentCommandsListview(listvieW_) = True Then
                         Dim commandStrinG_ As String = BuildCommandString(1, listvieW_ + 1)
                         globalFalseReturnPresS_ = False
-                        ExecuteCMD(commandStrinG_, False, False, False, 0, "", True, False, True)
+                        ExecuteCMD(commandStrinG_, False, False, False, OverwriteModeEnum.Default, "", True, False, True)
                         CaptureExecutionHistory(commandStrinG_, listvieW_ + 1)
                     End If
                 ElseIf CommandListviewItemHasParent(listvieW_) = False And CommandListviewItemHasChild(listvieW_) = False Then
                     globalFalseReturnPresS_ = False
-                    ExecuteCMD(myCommandItemBuffeR_.Switch, False, True, False, 0, "", True, False, True)
+                    ExecuteCMD(myCommandItemBuffeR_.Switch, False, True, False, OverwriteModeEnum.Default, "", True, False, True)
                 End If
             End If
         End If

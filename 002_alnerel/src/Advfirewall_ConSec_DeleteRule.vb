@@ -266,7 +266,7 @@ Module Advfirewall_ConSec_DeleteRule
         Item.Index = Index
         Item.DisplayName = "Protocol"
         Item.Switch = "protocol="
-        Item.InputControlType = 5 'Combobox
+        Item.InputControlType = InputControlTypeEnum.TextAndComboBox 'Combobox
 
         'Protocol combo box items
         ReDim Item.ComboBoxItems.Item(4)

@@ -46,7 +46,7 @@ Module Advfirewall_ConSec_SetRule
         ' Lists the Name switch text, and Name lists "group=" in return. The two lists must stay
         ' mirrored.
         aMyCommandItem.ExclusiveList = "name=-"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ' Group and Name are the only required options before "new".
         aMyCommandItem.IsRequired = True
         ' AutoQuote is set only on Group, both Name items and Description. Address, PSK and
@@ -76,7 +76,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.GUID = "0006-000002"
         ' Mirror of Group's ExclusiveList.
         aMyCommandItem.ExclusiveList = "group=-"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.IsRequired = True
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -92,7 +92,7 @@ Module Advfirewall_ConSec_SetRule
         ' Index 2, position 7.
         aMyCommandItem.DisplayName = "Type"
         aMyCommandItem.Switch = "type="
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' The array is sized by hand: upper bound 1 for Count 2. The bound is always Count - 1 and
         ' must match the number of DisplayName/Switch pairs below. Adding a choice means changing
         ' all three.
@@ -121,7 +121,7 @@ Module Advfirewall_ConSec_SetRule
         ' Index 3, position 8.
         aMyCommandItem.DisplayName = "Profile"
         aMyCommandItem.Switch = "profile="
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Upper bound 3 for Count 4: four choices.
         ReDim aMyCommandItem.ComboBoxItems.Item(3)
         aMyCommandItem.ComboBoxItems.Count = 4
@@ -147,7 +147,7 @@ Module Advfirewall_ConSec_SetRule
         ' Index 4, position 9.
         aMyCommandItem.DisplayName = "End Point 1"
         aMyCommandItem.Switch = "endpoint1="
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Upper bound 5 for Count 6, matching the literal slots 0 to 5 below. With literal slots,
         ' a skipped or repeated number leaves one choice empty or overwritten.
         ReDim aMyCommandItem.ComboBoxItems.Item(5)
@@ -179,7 +179,7 @@ Module Advfirewall_ConSec_SetRule
         ' Index 5, position 10.
         aMyCommandItem.DisplayName = "End Point 2"
         aMyCommandItem.Switch = "endpoint2="
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ReDim aMyCommandItem.ComboBoxItems.Item(5)
         aMyCommandItem.ComboBoxItems.Count = 6
         aMyCommandItem.ComboBoxItems.Item(0).DisplayName = "Any"
@@ -211,7 +211,7 @@ Module Advfirewall_ConSec_SetRule
         ' the Switch values "tcp" and "udp" from the Protocol list, so renaming either side breaks
         ' the match.
         aMyCommandItem.DependencyPolicies = "protocol=tcp^14~24,protocol=udp^14~24"
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Upper bound 0 for Count 1: "any" is the only listed choice.
         ReDim aMyCommandItem.ComboBoxItems.Item(0)
         aMyCommandItem.ComboBoxItems.Count = 1
@@ -233,7 +233,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "port2="
         ' Same two protocol conditions as Port 1.
         aMyCommandItem.DependencyPolicies = "protocol=tcp^14~24,protocol=udp^14~24"
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ReDim aMyCommandItem.ComboBoxItems.Item(0)
         aMyCommandItem.ComboBoxItems.Count = 1
         IncrementComboIndex(True, True)
@@ -252,7 +252,7 @@ Module Advfirewall_ConSec_SetRule
         ' Index 8, position 13. It comes after both port items that depend on it.
         aMyCommandItem.DisplayName = "Protocol"
         aMyCommandItem.Switch = "protocol="
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Upper bound 4 for Count 5.
         ReDim aMyCommandItem.ComboBoxItems.Item(4)
         aMyCommandItem.ComboBoxItems.Count = 5
@@ -285,7 +285,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "new"
         ' Type 2 is the only check box here: it sets IsChecked and has no ComboBoxItems. Type 5
         ' entries always carry a choice list and type 1 entries never do.
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         ' Required, read-only and checked from the start. Unlike the options around it, it sets no
         ' ConcatenateTextValueToPrevText.
         aMyCommandItem.IsRequired = True
@@ -308,7 +308,7 @@ Module Advfirewall_ConSec_SetRule
         ' is not required.
         aMyCommandItem.ExclusiveToNone = True
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -324,7 +324,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Profile"
         aMyCommandItem.Switch = "profile="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ReDim aMyCommandItem.ComboBoxItems.Item(3)
         aMyCommandItem.ComboBoxItems.Count = 4
         IncrementComboIndex(True, True)
@@ -350,7 +350,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Description"
         aMyCommandItem.Switch = "description="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ' Free text, so it uses AutoQuote like the two Name items.
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -367,7 +367,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Mode"
         aMyCommandItem.Switch = "mode="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ReDim aMyCommandItem.ComboBoxItems.Item(1)
         aMyCommandItem.ComboBoxItems.Count = 2
         ' Literal slots 0 and 1 for Count 2. Transport is listed first and marked default.
@@ -389,7 +389,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "End Point 1"
         aMyCommandItem.Switch = "endpoint1="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ReDim aMyCommandItem.ComboBoxItems.Item(5)
         aMyCommandItem.ComboBoxItems.Count = 6
         aMyCommandItem.ComboBoxItems.Item(0).DisplayName = "Any"
@@ -418,7 +418,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "End Point 2"
         aMyCommandItem.Switch = "endpoint2="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ReDim aMyCommandItem.ComboBoxItems.Item(5)
         aMyCommandItem.ComboBoxItems.Count = 6
         aMyCommandItem.ComboBoxItems.Item(0).DisplayName = "Any"
@@ -447,7 +447,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Action"
         aMyCommandItem.Switch = "action="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Upper bound 4 for Count 5, with literal slots 0 to 4.
         ReDim aMyCommandItem.ComboBoxItems.Item(4)
         aMyCommandItem.ComboBoxItems.Count = 5
@@ -475,7 +475,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Enable"
         aMyCommandItem.Switch = "enable="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Takes yesNoCombO_ as its whole list, so no ReDim or Count is set here. The three
         ' health-cert items do the same.
         aMyCommandItem.ComboBoxItems = yesNoCombO_
@@ -493,7 +493,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Type"
         aMyCommandItem.Switch = "type="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ReDim aMyCommandItem.ComboBoxItems.Item(1)
         aMyCommandItem.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)
@@ -516,7 +516,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "localtunnelendpoint="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
         ' Plain text box without AutoQuote, like the remote endpoint below.
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -531,7 +531,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Remote Tunnel Endpoint IP Address"
         aMyCommandItem.Switch = "remotetunnelendpoint="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -546,7 +546,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Port 1"
         aMyCommandItem.Switch = "port1="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ReDim aMyCommandItem.ComboBoxItems.Item(0)
         aMyCommandItem.ComboBoxItems.Count = 1
         IncrementComboIndex(True, True)
@@ -566,7 +566,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Port 2"
         aMyCommandItem.Switch = "port2="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ReDim aMyCommandItem.ComboBoxItems.Item(0)
         aMyCommandItem.ComboBoxItems.Count = 1
         IncrementComboIndex(True, True)
@@ -586,7 +586,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Protocol"
         aMyCommandItem.Switch = "protocol="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ReDim aMyCommandItem.ComboBoxItems.Item(4)
         aMyCommandItem.ComboBoxItems.Count = 5
         IncrementComboIndex(True, True)
@@ -614,7 +614,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Interface Type"
         aMyCommandItem.Switch = "interfacetype="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Upper bound 3 for Count 4.
         ReDim aMyCommandItem.ComboBoxItems.Item(3)
         aMyCommandItem.ComboBoxItems.Count = 4
@@ -642,7 +642,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Authentication 1"
         aMyCommandItem.Switch = "auth1="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Upper bound 6 for Count 7: seven methods.
         ReDim aMyCommandItem.ComboBoxItems.Item(6)
         aMyCommandItem.ComboBoxItems.Count = 7
@@ -677,7 +677,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Authentication 1 PSK"
         aMyCommandItem.Switch = "auth1psk="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -692,7 +692,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Authentication 1 kerb proxy fully-qualified DNS name"
         aMyCommandItem.Switch = "auth1kerbproxyfqdn="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -708,7 +708,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Authentication 1 CA name"
         aMyCommandItem.Switch = "auth1ca="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -729,7 +729,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DependencyPolicies = "auth1ca=^1~2"
         ' Level 2 nests it under the CA-name entry at level 1.
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Lists built with SetComboBoxData set no ReDim or Count here. They pass False as the
         ' second IncrementComboIndex argument where the hand-sized lists pass True.
         IncrementComboIndex(True, True)
@@ -750,7 +750,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "excludecaname:"
         aMyCommandItem.DependencyPolicies = "auth1ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Yes", "yes", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "No", "no", IncrementComboIndex(False, False))
@@ -769,7 +769,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "catype:"
         aMyCommandItem.DependencyPolicies = "auth1ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Root", "root", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Intermediate", "intermediate", IncrementComboIndex(False, False))
@@ -788,7 +788,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certhash:"
         aMyCommandItem.DependencyPolicies = "auth1ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -804,7 +804,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "followrenewal:"
         aMyCommandItem.DependencyPolicies = "auth1ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Yes", "yes", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "No", "no", IncrementComboIndex(False, False))
@@ -823,7 +823,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certeku:"
         aMyCommandItem.DependencyPolicies = "auth1ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -839,7 +839,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certname:"
         aMyCommandItem.DependencyPolicies = "auth1ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -855,7 +855,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certnametype:"
         aMyCommandItem.DependencyPolicies = "auth1ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "SubjectAltDNS", "subjectaltdns", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "SubjectAltEmail", "subjectaltemail", IncrementComboIndex(False, False))
@@ -878,7 +878,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certcriteriatype:"
         aMyCommandItem.DependencyPolicies = "auth1ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Selection", "selection", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Validation", "validation", IncrementComboIndex(False, False))
@@ -898,7 +898,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Authentication 1 Health Cert"
         aMyCommandItem.Switch = "auth1healthcert="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         aMyCommandItem.ComboBoxItems = yesNoCombO_
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -915,7 +915,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Authentication 1 ECDSAP 256 CA name"
         aMyCommandItem.Switch = "auth1ecdsap256ca="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -931,7 +931,7 @@ Module Advfirewall_ConSec_SetRule
         ' Same nine sub-options as under "auth1ca=", now keyed to "auth1ecdsap256ca=".
         aMyCommandItem.DependencyPolicies = "auth1ecdsap256ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Yes", "yes", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "No", "no", IncrementComboIndex(False, False))
@@ -949,7 +949,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "excludecaname:"
         aMyCommandItem.DependencyPolicies = "auth1ecdsap256ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Yes", "yes", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "No", "no", IncrementComboIndex(False, False))
@@ -967,7 +967,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "catype:"
         aMyCommandItem.DependencyPolicies = "auth1ecdsap256ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Root", "root", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Intermediate", "intermediate", IncrementComboIndex(False, False))
@@ -985,7 +985,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certhash:"
         aMyCommandItem.DependencyPolicies = "auth1ecdsap256ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1000,7 +1000,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "followrenewal:"
         aMyCommandItem.DependencyPolicies = "auth1ecdsap256ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Yes", "yes", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "No", "no", IncrementComboIndex(False, False))
@@ -1018,7 +1018,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certeku:"
         aMyCommandItem.DependencyPolicies = "auth1ecdsap256ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1033,7 +1033,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certname:"
         aMyCommandItem.DependencyPolicies = "auth1ecdsap256ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1048,7 +1048,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certnametype:"
         aMyCommandItem.DependencyPolicies = "auth1ecdsap256ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "SubjectAltDNS", "subjectaltdns", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "SubjectAltEmail", "subjectaltemail", IncrementComboIndex(False, False))
@@ -1070,7 +1070,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certcriteriatype:"
         aMyCommandItem.DependencyPolicies = "auth1ecdsap256ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Selection", "selection", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Validation", "validation", IncrementComboIndex(False, False))
@@ -1089,7 +1089,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Authentication 1 ECDSAP256 Health Cert"
         aMyCommandItem.Switch = "auth1ecdsap256healthcert="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         aMyCommandItem.ComboBoxItems = yesNoCombO_
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -1106,7 +1106,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Authentication 1 ECDSAP 384 CA name"
         aMyCommandItem.Switch = "auth1ecdsap384ca="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1122,7 +1122,7 @@ Module Advfirewall_ConSec_SetRule
         ' Keyed to "auth1ecdsap384ca=".
         aMyCommandItem.DependencyPolicies = "auth1ecdsap384ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Yes", "yes", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "No", "no", IncrementComboIndex(False, False))
@@ -1140,7 +1140,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "excludecaname:"
         aMyCommandItem.DependencyPolicies = "auth1ecdsap384ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Yes", "yes", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "No", "no", IncrementComboIndex(False, False))
@@ -1158,7 +1158,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "catype:"
         aMyCommandItem.DependencyPolicies = "auth1ecdsap384ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Root", "root", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Intermediate", "intermediate", IncrementComboIndex(False, False))
@@ -1176,7 +1176,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certhash:"
         aMyCommandItem.DependencyPolicies = "auth1ecdsap384ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1191,7 +1191,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "followrenewal:"
         aMyCommandItem.DependencyPolicies = "auth1ecdsap384ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Yes", "yes", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "No", "no", IncrementComboIndex(False, False))
@@ -1209,7 +1209,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certeku:"
         aMyCommandItem.DependencyPolicies = "auth1ecdsap384ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1224,7 +1224,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certname:"
         aMyCommandItem.DependencyPolicies = "auth1ecdsap384ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1239,7 +1239,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certnametype:"
         aMyCommandItem.DependencyPolicies = "auth1ecdsap384ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "SubjectAltDNS", "subjectaltdns", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "SubjectAltEmail", "subjectaltemail", IncrementComboIndex(False, False))
@@ -1261,7 +1261,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certcriteriatype:"
         aMyCommandItem.DependencyPolicies = "auth1ecdsap384ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Selection", "selection", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Validation", "validation", IncrementComboIndex(False, False))
@@ -1280,7 +1280,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Authentication 1 ECDSAP384 Health Cert"
         aMyCommandItem.Switch = "auth1ecdsap384healthcert="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         aMyCommandItem.ComboBoxItems = yesNoCombO_
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -1298,7 +1298,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Authentication 2"
         aMyCommandItem.Switch = "auth2="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Upper bound 8 for Count 9: nine methods.
         ReDim aMyCommandItem.ComboBoxItems.Item(8)
         aMyCommandItem.ComboBoxItems.Count = 9
@@ -1336,7 +1336,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Authentication 2 kerb proxy fully-qualified DNS name"
         aMyCommandItem.Switch = "auth2kerbproxyfqdn="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1352,7 +1352,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Authentication 2 CA name"
         aMyCommandItem.Switch = "auth2ca="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1368,7 +1368,7 @@ Module Advfirewall_ConSec_SetRule
         ' Keyed to "auth2ca=".
         aMyCommandItem.DependencyPolicies = "auth2ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Yes", "yes", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "No", "no", IncrementComboIndex(False, False))
@@ -1386,7 +1386,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "catype:"
         aMyCommandItem.DependencyPolicies = "auth2ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Root", "root", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Intermediate", "intermediate", IncrementComboIndex(False, False))
@@ -1404,7 +1404,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certhash:"
         aMyCommandItem.DependencyPolicies = "auth2ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1419,7 +1419,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "followrenewal:"
         aMyCommandItem.DependencyPolicies = "auth2ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Yes", "yes", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "No", "no", IncrementComboIndex(False, False))
@@ -1437,7 +1437,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certeku:"
         aMyCommandItem.DependencyPolicies = "auth2ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1452,7 +1452,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certname:"
         aMyCommandItem.DependencyPolicies = "auth2ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1467,7 +1467,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certnametype:"
         aMyCommandItem.DependencyPolicies = "auth2ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "SubjectAltDNS", "subjectaltdns", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "SubjectAltEmail", "subjectaltemail", IncrementComboIndex(False, False))
@@ -1489,7 +1489,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certcriteriatype:"
         aMyCommandItem.DependencyPolicies = "auth2ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Selection", "selection", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Validation", "validation", IncrementComboIndex(False, False))
@@ -1509,7 +1509,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Authentication 2 ECDSAP 256 CA name"
         aMyCommandItem.Switch = "auth2ecdsap256ca="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1525,7 +1525,7 @@ Module Advfirewall_ConSec_SetRule
         ' Keyed to "auth2ecdsap256ca=".
         aMyCommandItem.DependencyPolicies = "auth2ecdsap256ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Yes", "yes", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "No", "no", IncrementComboIndex(False, False))
@@ -1543,7 +1543,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "catype:"
         aMyCommandItem.DependencyPolicies = "auth2ecdsap256ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Root", "root", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Intermediate", "intermediate", IncrementComboIndex(False, False))
@@ -1561,7 +1561,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certhash:"
         aMyCommandItem.DependencyPolicies = "auth2ecdsap256ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1576,7 +1576,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "followrenewal:"
         aMyCommandItem.DependencyPolicies = "auth2ecdsap256ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Yes", "yes", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "No", "no", IncrementComboIndex(False, False))
@@ -1594,7 +1594,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certeku:"
         aMyCommandItem.DependencyPolicies = "auth2ecdsap256ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1609,7 +1609,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certname:"
         aMyCommandItem.DependencyPolicies = "auth2ecdsap256ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1624,7 +1624,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certnametype:"
         aMyCommandItem.DependencyPolicies = "auth2ecdsap256ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "SubjectAltDNS", "subjectaltdns", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "SubjectAltEmail", "subjectaltemail", IncrementComboIndex(False, False))
@@ -1646,7 +1646,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certcriteriatype:"
         aMyCommandItem.DependencyPolicies = "auth2ecdsap256ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Selection", "selection", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Validation", "validation", IncrementComboIndex(False, False))
@@ -1666,7 +1666,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Authentication 2 ECDSAP 384 CA name"
         aMyCommandItem.Switch = "auth2ecdsap384ca="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1682,7 +1682,7 @@ Module Advfirewall_ConSec_SetRule
         ' Keyed to "auth2ecdsap384ca=".
         aMyCommandItem.DependencyPolicies = "auth2ecdsap384ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Yes", "yes", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "No", "no", IncrementComboIndex(False, False))
@@ -1700,7 +1700,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "catype:"
         aMyCommandItem.DependencyPolicies = "auth2ecdsap384ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Root", "root", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Intermediate", "intermediate", IncrementComboIndex(False, False))
@@ -1718,7 +1718,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certhash:"
         aMyCommandItem.DependencyPolicies = "auth2ecdsap384ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1733,7 +1733,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "followrenewal:"
         aMyCommandItem.DependencyPolicies = "auth2ecdsap384ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Yes", "yes", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "No", "no", IncrementComboIndex(False, False))
@@ -1751,7 +1751,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certeku:"
         aMyCommandItem.DependencyPolicies = "auth2ecdsap384ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1766,7 +1766,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certname:"
         aMyCommandItem.DependencyPolicies = "auth2ecdsap384ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = iSyntaxPosition
@@ -1781,7 +1781,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certnametype:"
         aMyCommandItem.DependencyPolicies = "auth2ecdsap384ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "SubjectAltDNS", "subjectaltdns", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "SubjectAltEmail", "subjectaltemail", IncrementComboIndex(False, False))
@@ -1803,7 +1803,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.Switch = "certcriteriatype:"
         aMyCommandItem.DependencyPolicies = "auth2ecdsap384ca=^1~2"
         aMyCommandItem.ListviewDisplaynameIndentation = 2
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Selection", "selection", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Validation", "validation", IncrementComboIndex(False, False))
@@ -1822,7 +1822,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "QM PFS"
         aMyCommandItem.Switch = "qmpfs="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Upper bound 6 for Count 7. "none" is last and marked default.
         ReDim aMyCommandItem.ComboBoxItems.Item(6)
         aMyCommandItem.ComboBoxItems.Count = 7
@@ -1855,7 +1855,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "QM Security Methods"
         aMyCommandItem.Switch = "qmsecmethods="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Upper bound 0 for Count 1.
         ReDim aMyCommandItem.ComboBoxItems.Item(0)
         aMyCommandItem.ComboBoxItems.Count = 1
@@ -1876,7 +1876,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Exempt IPSEC protected connections"
         aMyCommandItem.Switch = "exemptipsecprotectedconnections="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Builds its Yes/No list with SetComboBoxData rather than assigning yesNoCombO_ as Enable
         ' does.
         IncrementComboIndex(True, True)
@@ -1896,7 +1896,7 @@ Module Advfirewall_ConSec_SetRule
         aMyCommandItem.DisplayName = "Apply Authz"
         aMyCommandItem.Switch = "applyauthz="
         aMyCommandItem.ListviewDisplaynameIndentation = 1
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "Yes", "yes", IncrementComboIndex(False, False))
         SetComboBoxData(aMyCommandItem.ComboBoxItems, "No", "no", IncrementComboIndex(False, False))

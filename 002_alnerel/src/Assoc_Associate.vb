@@ -22,7 +22,7 @@ Module Assoc_Associate
         ' No Switch is set for this item. DisplayName shows the expected form.
         MyItem.DisplayName = ".Ext=File Type"
         MyItem.IsRequired = True
-        MyItem.InputControlType = 1
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         MyItem.SyntaxPosition = myitemInputDropListCount
         ReDim Preserve InitializeAssocAssociateData.Item(MyItemIndex)

@@ -19,7 +19,7 @@ Module AvailabilityAndScalability_NLB_Disable
             With newItem
                 .Index = itemCounter
                 .DisplayName = "PortSpec"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = itemPosition
@@ -33,7 +33,7 @@ Module AvailabilityAndScalability_NLB_Disable
             With newItem
                 .Index = itemCounter
                 .DisplayName = "ClusterSpec"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = itemPosition

@@ -21,7 +21,7 @@ Module AvailabilityAndScalability_NLB_Display
                 ' Each entry's ExclusiveList names the other: this one names "all" by its switch,
                 ' and All names this entry by its display name between dashes.
                 .ExclusiveList = "all-"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = itemPosition
             End With
@@ -36,7 +36,7 @@ Module AvailabilityAndScalability_NLB_Display
                 .DisplayName = "All"
                 .Switch = "all"
                 .ExclusiveList = "-Cluster(local only)-"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = itemPosition
             End With

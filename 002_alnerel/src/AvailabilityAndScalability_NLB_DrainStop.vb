@@ -18,7 +18,7 @@ Module AvailabilityAndScalability_NLB_DrainStop
             With newItem
                 .Index = itemCounter
                 .DisplayName = "ClusterSpec"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = itemPosition
             End With

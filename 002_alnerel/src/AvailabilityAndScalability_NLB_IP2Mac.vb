@@ -18,7 +18,7 @@ Module AvailabilityAndScalability_NLB_IP2Mac
             With newItem
                 .Index = itemCounter
                 .DisplayName = "Cluster"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = itemPosition

@@ -21,7 +21,7 @@ Module AvailabilityAndScalability_NLB_Parameters
                 ' Cluster and All each name the other in ExclusiveList: Cluster names "all" by
                 ' switch, and All names "Cluster" between dashes.
                 .ExclusiveList = "all-"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = itemPosition
             End With
@@ -36,7 +36,7 @@ Module AvailabilityAndScalability_NLB_Parameters
                 .DisplayName = "All"
                 .Switch = "all"
                 .ExclusiveList = "-Cluster-"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = itemPosition
             End With

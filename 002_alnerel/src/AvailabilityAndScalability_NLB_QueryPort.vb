@@ -19,7 +19,7 @@ Module AvailabilityAndScalability_NLB_QueryPort
             With newItem
                 .Index = itemCounter
                 .DisplayName = "Port"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = itemPosition
@@ -33,7 +33,7 @@ Module AvailabilityAndScalability_NLB_QueryPort
             With newItem
                 .Index = itemCounter
                 .DisplayName = "ClusterSpec"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = itemPosition
             End With

@@ -46,7 +46,7 @@ Public Function InitializeBrowStatViewData() As MyCommandItemCollection
   ' each other.
   i.DependencyPolicies = "Domain^14~0"
   i.ExclusiveList = "-Domain-"
-  i.InputControlType = 1 ' TextBox <server name>
+  i.InputControlType = InputControlTypeEnum.TextBox ' TextBox <server name>
   i.IsRequired = True
   i.ConcatenateTextValueToPrevText = true
   i.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -61,7 +61,7 @@ Public Function InitializeBrowStatViewData() As MyCommandItemCollection
   i.DisplayName = "Flags"
   i.ExclusiveList = "/domain-"
   i.DependencyPolicies = "\\^14~24"
-  i.InputControlType = 5 ' ComboBox
+  i.InputControlType = InputControlTypeEnum.TextAndComboBox ' ComboBox
   ' The upper bound of 24 makes 25 slots. Count must stay at the upper bound plus one whenever
   ' flags are added or removed.
   ReDim i.ComboBoxItems.Item(24)
@@ -132,7 +132,7 @@ Public Function InitializeBrowStatViewData() As MyCommandItemCollection
   i.DependencyPolicies = "\\^14~24"
   i.ExclusiveList = "-Flags-"
   ' A label takes no typed value, so this entry contributes only its switch.
-  i.InputControlType = 6 ' Label
+  i.InputControlType = InputControlTypeEnum.TextAndCheckBox ' Label
   i.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
   i.SyntaxPosition = syntaxPos
   Redim Preserve result.Item(commandCount)

@@ -135,7 +135,7 @@ Module _IIS_Password_Shared_Switch
                 .Item(3).SharedValuesGroupIndex = 3
                 .Item(3).IsPassword = True
 
-                .Item(3).InputControlType = 1
+                .Item(3).InputControlType = InputControlTypeEnum.TextBox
                 .Item(3).AutoQuote = True
 
                 ' The group 3 colour marks the three shared connection switches; the options that
@@ -170,7 +170,7 @@ Module _IIS_Server_Switch
 
                 .Item(1).SharedValuesGroupIndex = 1
 
-                .Item(1).InputControlType = 1
+                .Item(1).InputControlType = InputControlTypeEnum.TextBox
                 .Item(1).AutoQuote = True
 
                 .Item(1).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -202,7 +202,7 @@ Module _IIS_User_Shared_Switch
 
                 .Item(2).SharedValuesGroupIndex = 2
 
-                .Item(2).InputControlType = 1
+                .Item(2).InputControlType = InputControlTypeEnum.TextBox
                 .Item(2).BrowseDialogType = BrowseDialogTypeStruct.Users
                 .Item(2).AutoQuote = True
 
@@ -244,7 +244,7 @@ Module IIS_Application
                 ' changes, the other item's list must change with it.
                 .ExclusiveList = "/p-"
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -259,7 +259,7 @@ Module IIS_Application
 
                 .ExclusiveList = "/a-"
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -318,7 +318,7 @@ Module IIS_Backup_Backup
                 .DisplayName = "Backup Name"
                 .Switch = "/b"
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -333,7 +333,7 @@ Module IIS_Backup_Backup
                 .DisplayName = "Version Number"
                 .Switch = "/v"
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -346,7 +346,7 @@ Module IIS_Backup_Backup
                 .Switch = "/e"
 
                 .IsPassword = True
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -358,7 +358,7 @@ Module IIS_Backup_Backup
                 .DisplayName = "Overwrite"
                 .Switch = "/overwrite"
 
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -412,7 +412,7 @@ Module IIS_Backup_Delete
                 .DisplayName = "Backup Name"
                 .Switch = "/b"
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 
@@ -426,7 +426,7 @@ Module IIS_Backup_Delete
                 .DisplayName = "Version Number"
                 .Switch = "/v"
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -523,7 +523,7 @@ Module IIS_Backup_Restore
                 .DisplayName = "Backup Name"
                 .Switch = "/b"
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 
@@ -537,7 +537,7 @@ Module IIS_Backup_Restore
                 .DisplayName = "Version Number"
                 .Switch = "/v"
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -550,7 +550,7 @@ Module IIS_Backup_Restore
                 .Switch = "/e"
 
                 .IsPassword = True
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -656,7 +656,7 @@ Module IIS_Config_Copy
                 .DisplayName = "Target Server"
                 .Switch = "/ts"
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 
@@ -671,7 +671,7 @@ Module IIS_Config_Copy
                 .Switch = "/tu"
 
                 .BrowseDialogType = BrowseDialogTypeStruct.Users
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -685,7 +685,7 @@ Module IIS_Config_Copy
                 .Switch = "/tp"
 
                 .IsPassword = True
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -742,7 +742,7 @@ Module IIS_Config_Export
                 .Switch = "/d"
 
                 .IsPassword = True
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -756,7 +756,7 @@ Module IIS_Config_Export
                 .Switch = "/f"
 
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
 
@@ -771,7 +771,7 @@ Module IIS_Config_Export
                 .Switch = "/sp"
 
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
 
@@ -785,7 +785,7 @@ Module IIS_Config_Export
                 .DisplayName = "Export Inherited Settings"
                 .Switch = "/inherited"
 
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -797,7 +797,7 @@ Module IIS_Config_Export
                 .DisplayName = "Export Child Node Config"
                 .Switch = "/children"
 
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
 
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 

@@ -27,7 +27,7 @@ Module Change_Logon
             With item
                 .Index = element
                 .DisplayName = "operation"
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .IsRequired = True
                 ' The value text is a switch such as "/query", so it is coloured as one.
                 .ForceTextValueColorToSwitchColor = True

@@ -44,7 +44,7 @@ Module DFSUtil_Advanced_RootScalability
             .DisplayName = "Action"
             .IsRequired = True
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
 
             .ComboBoxItems.Count = 3
             ' An upper bound of 2 gives three slots, matching Count = 3. Adding a choice means
@@ -78,7 +78,7 @@ Module DFSUtil_Advanced_RootScalability
             .index = nIndex
             .DisplayName = "Verbose"
             .Switch = "/verbose"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = localSyntaxPos
 

@@ -41,7 +41,7 @@ Module DFSUtil_Advanced_SiteCosting
             .DisplayName = "Action"
             .IsRequired = True
             .ForceTextValueColorToSwitchColor = True
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
 
             .ComboBoxItems.Count = 3
             ' Bound 2 means three slots, which must stay equal to ComboBoxItems.Count.
@@ -74,7 +74,7 @@ Module DFSUtil_Advanced_SiteCosting
             .index = nIndex
             .DisplayName = "Verbose"
             .Switch = "/verbose"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = localSyntaxPos
 

@@ -32,7 +32,7 @@ Module DFSUtil_Advanced_ViewDfsDirs
             ' with the preceding text. AutoQuote is also set for the typed volume.
             .Switch = "/viewdfsdirs:"
             .IsRequired = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -55,7 +55,7 @@ Module DFSUtil_Advanced_ViewDfsDirs
             .index = nIndex
             .DisplayName = "Remove Reparse"
             .Switch = "/removereparse"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             ' Only the required volume uses the group 2 colour; the optional switches use group 1.
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = localSyntaxPos
@@ -75,7 +75,7 @@ Module DFSUtil_Advanced_ViewDfsDirs
             .index = nIndex
             .DisplayName = "Verbose"
             .Switch = "/verbose"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = localSyntaxPos
 

@@ -61,7 +61,7 @@ Module DFSUtil_Basic_AddFtRoot
             ' with the preceding text. AutoQuote is also set for the typed comment.
             myCommandItemStr.Switch = "/comment:"
             myCommandItemStr.IsRequired = True
-            myCommandItemStr.InputControlType = 1
+            myCommandItemStr.InputControlType = InputControlTypeEnum.TextBox
             myCommandItemStr.AutoQuote = True
             myCommandItemStr.ConcatenateTextValueToPrevText = True
             myCommandItemStr.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -24,7 +24,7 @@ Public Function InitializeDHCPLocatorData() As MyCommandItemCollection
   i.Index = commandCount
   i.DisplayName = "Suppress Display Of Detected Packets"
   i.Switch = "-p"
-  i.InputControlType = 2 ' checkbox
+  i.InputControlType = InputControlTypeEnum.CheckBox ' checkbox
   i.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
   i.SyntaxPosition = syntaxPos
   ' Grows the array by one slot and keeps the earlier entries. It must come after the increment,
@@ -38,7 +38,7 @@ Public Function InitializeDHCPLocatorData() As MyCommandItemCollection
   i.Index = commandCount
   i.DisplayName = "List Of Alert Names"
   i.Switch = "-a:"
-  i.InputControlType = 1 ' MyTextBox
+  i.InputControlType = InputControlTypeEnum.TextBox ' MyTextBox
   i.ConcatenateTextValueToPrevText = true
   i.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
   i.SyntaxPosition = syntaxPos
@@ -51,7 +51,7 @@ Public Function InitializeDHCPLocatorData() As MyCommandItemCollection
   i.Index = commandCount
   i.DisplayName = "Alert Interval"
   i.Switch = "-i:"
-  i.InputControlType = 1 ' MyTextBox
+  i.InputControlType = InputControlTypeEnum.TextBox ' MyTextBox
   i.ConcatenateTextValueToPrevText = true
   i.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
   i.SyntaxPosition = syntaxPos
@@ -65,7 +65,7 @@ Public Function InitializeDHCPLocatorData() As MyCommandItemCollection
   ' This entry and the next carry no Switch, unlike the three above. This is the only entry marked
   ' IsRequired.
   i.DisplayName = "Machine IP Address"
-  i.InputControlType = 1 ' MyTextBox
+  i.InputControlType = InputControlTypeEnum.TextBox ' MyTextBox
   i.IsRequired = True
   i.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
   i.SyntaxPosition = syntaxPos
@@ -77,7 +77,7 @@ Public Function InitializeDHCPLocatorData() As MyCommandItemCollection
   syntaxPos +=1
   i.Index = commandCount
   i.DisplayName = "Valid DHCP Server List"
-  i.InputControlType = 1 ' MyTextBox
+  i.InputControlType = InputControlTypeEnum.TextBox ' MyTextBox
   i.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
   i.SyntaxPosition = syntaxPos
   Redim Preserve result.Item(commandCount)

@@ -17,7 +17,7 @@ Module DHCP_Server_Export
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(3).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Value group 9 is shared with the other server fields in this branch.
             .SharedValuesGroupIndex = 9
             .AutoQuote = True
@@ -31,7 +31,7 @@ Module DHCP_Server_Export
             .DisplayName = "File Name"
             .AutoQuote = True
             .IsRequired = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Export writes the file, so it uses a save dialog; import uses an open dialog for the
             ' same field.
             .BrowseDialogType = BrowseDialogTypeStruct.FileSave
@@ -43,7 +43,7 @@ Module DHCP_Server_Export
             .Index = 2
             ' The scope list is optional and, unlike the file name, does not set AutoQuote.
             .DisplayName = "Scope List"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 7
         End With

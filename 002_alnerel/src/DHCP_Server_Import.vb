@@ -17,7 +17,7 @@ Module DHCP_Server_Import
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(4).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Value group 9 is shared with the other server fields in this branch.
             .SharedValuesGroupIndex = 9
             .AutoQuote = True
@@ -30,7 +30,7 @@ Module DHCP_Server_Import
             .DisplayName = "File Name"
             .AutoQuote = True
             .IsRequired = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Import reads an existing file, so it uses an open dialog, where export uses a save
             ' dialog.
             .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
@@ -42,7 +42,7 @@ Module DHCP_Server_Import
             .Index = 2
             ' The scope list is optional and, unlike the file name, does not set AutoQuote.
             .DisplayName = "Scope List"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 7
         End With

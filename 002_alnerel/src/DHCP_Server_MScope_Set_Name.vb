@@ -43,7 +43,7 @@ Module DHCP_Server_MScope_Set_Name
 
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = 1 ' 1 =  textbox,
+            .InputControlType = InputControlTypeEnum.TextBox ' 1 =  textbox,
             ' Group 9 is the group number every target server entry in these modules uses, and
             ' group 75 below is shared by the multicast scope entries.
             .SharedValuesGroupIndex = 9
@@ -58,7 +58,7 @@ Module DHCP_Server_MScope_Set_Name
             .Index = 1
             .DisplayName = "Target multicast scope"
             .SharedValuesGroupIndex = 75
-            .InputControlType = 1 ' 1 =  textbox,
+            .InputControlType = InputControlTypeEnum.TextBox ' 1 =  textbox,
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -75,7 +75,7 @@ Module DHCP_Server_MScope_Set_Name
 
             .Index = 2
             .DisplayName = "New Name"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

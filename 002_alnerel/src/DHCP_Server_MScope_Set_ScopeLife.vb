@@ -35,7 +35,7 @@ Module DHCP_Server_MScope_Set_ScopeLife
                 ' Groups 9 and 75 are the same numbers the other mscope modules use for the server
                 ' and scope entries.
                 .SharedValuesGroupIndex = 9
-                .InputControlType = 1 ' 1 =  textbox,
+                .InputControlType = InputControlTypeEnum.TextBox ' 1 =  textbox,
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
@@ -51,7 +51,7 @@ Module DHCP_Server_MScope_Set_ScopeLife
                 .Index = 1
                 .DisplayName = "target multicast scope"
                 .SharedValuesGroupIndex = 75
-                .InputControlType = 1 ' 1 =  textbox,
+                .InputControlType = InputControlTypeEnum.TextBox ' 1 =  textbox,
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -65,7 +65,7 @@ Module DHCP_Server_MScope_Set_ScopeLife
 
                 .Index = 2
                 .DisplayName = "Time"
-                .InputControlType = 1 ' 1 =  textbox,
+                .InputControlType = InputControlTypeEnum.TextBox ' 1 =  textbox,
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' Token 9 follows netsh, dhcp, server, computer name, mscope, scope address, set

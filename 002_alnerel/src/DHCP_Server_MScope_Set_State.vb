@@ -33,7 +33,7 @@ Module DHCP_Server_MScope_Set_State
                 .Index = 0
                 .DisplayName = "target server"
                 .SharedValuesGroupIndex = 9
-                .InputControlType = 1 ' 1 =  textbox,
+                .InputControlType = InputControlTypeEnum.TextBox ' 1 =  textbox,
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
@@ -49,7 +49,7 @@ Module DHCP_Server_MScope_Set_State
                 .Index = 1
                 .DisplayName = "target multicast scope"
                 .SharedValuesGroupIndex = 75
-                .InputControlType = 1 ' 1 =  textbox,
+                .InputControlType = InputControlTypeEnum.TextBox ' 1 =  textbox,
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -65,7 +65,7 @@ Module DHCP_Server_MScope_Set_State
                 .DisplayName = "Setting"
                 ' Type 5, a combobox, limits the setting to the choices listed below instead of
                 ' free text.
-                .InputControlType = 5 ' 1 =  textbox, 5=combobox
+                .InputControlType = InputControlTypeEnum.TextAndComboBox ' 1 =  textbox, 5=combobox
                 .IsRequired = True
                 .AutoQuote = True
                 ' Two choice slots, 0 and 1, matching ComboBoxItems.Count of 2. Adding a choice

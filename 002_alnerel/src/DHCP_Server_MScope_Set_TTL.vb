@@ -34,7 +34,7 @@ Module DHCP_Server_MScope_Set_TTL
                 .DisplayName = "target server"
                 ' Groups 9 and 75 match the server and scope groups of the other mscope modules.
                 .SharedValuesGroupIndex = 9
-                .InputControlType = 1 ' 1 =  textbox,
+                .InputControlType = InputControlTypeEnum.TextBox ' 1 =  textbox,
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
@@ -50,7 +50,7 @@ Module DHCP_Server_MScope_Set_TTL
                 .Index = 1
                 .DisplayName = "target multicast scope"
                 .SharedValuesGroupIndex = 75
-                .InputControlType = 1 ' 1 =  textbox,
+                .InputControlType = InputControlTypeEnum.TextBox ' 1 =  textbox,
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -64,7 +64,7 @@ Module DHCP_Server_MScope_Set_TTL
 
                 .Index = 2
                 .DisplayName = "Time"
-                .InputControlType = 1 ' 1 =  textbox,
+                .InputControlType = InputControlTypeEnum.TextBox ' 1 =  textbox,
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -41,7 +41,7 @@ Module DHCP_Server_MScope_Show_Clients
                 .Index = icmItmIndex
                 .DisplayName = "target server"
                 .SharedValuesGroupIndex = 9
-                .InputControlType = 1 ' 1 =  textbox,
+                .InputControlType = InputControlTypeEnum.TextBox ' 1 =  textbox,
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
@@ -64,7 +64,7 @@ Module DHCP_Server_MScope_Show_Clients
                 .Index = icmItmIndex
                 .DisplayName = "target multicast scope"
                 .SharedValuesGroupIndex = 75
-                .InputControlType = 1 ' 1 =  textbox,
+                .InputControlType = InputControlTypeEnum.TextBox ' 1 =  textbox,
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

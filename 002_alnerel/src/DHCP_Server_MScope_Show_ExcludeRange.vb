@@ -42,7 +42,7 @@ Module DHCP_Server_MScope_Show_ExcludeRange
                 .Index = icmItmIndex
                 .DisplayName = "target server"
                 .SharedValuesGroupIndex = 9
-                .InputControlType = 1 ' 1 =  textbox,
+                .InputControlType = InputControlTypeEnum.TextBox ' 1 =  textbox,
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
@@ -66,7 +66,7 @@ Module DHCP_Server_MScope_Show_ExcludeRange
                 ' Group 76, not the 75 used by the multicast scope entries, so this entry is
                 ' grouped apart from them.
                 .SharedValuesGroupIndex = 76
-                .InputControlType = 1 ' 1 =  textbox,
+                .InputControlType = InputControlTypeEnum.TextBox ' 1 =  textbox,
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

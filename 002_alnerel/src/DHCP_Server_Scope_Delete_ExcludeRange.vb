@@ -27,7 +27,7 @@ Module DHCP_Server_Scope_Delete_ExcludeRange
                 'Pls make sure to set .IsEndOfBranch to True for the last child node
                 .Index = 0
                 .DisplayName = "Target server"
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 ' This is the same shared values group as the server field in every other scope
                 ' delete command.
                 .SharedValuesGroupIndex = 9
@@ -43,7 +43,7 @@ Module DHCP_Server_Scope_Delete_ExcludeRange
                 .Index = 1
                 .DisplayName = "Target scope"
                 .SharedValuesGroupIndex = 76
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -55,7 +55,7 @@ Module DHCP_Server_Scope_Delete_ExcludeRange
             With .SubCommandsCollection.Item(2)
                 .Index = 2
                 .DisplayName = "Start IP Address"
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -68,7 +68,7 @@ Module DHCP_Server_Scope_Delete_ExcludeRange
             With .SubCommandsCollection.Item(3)
                 .Index = 3
                 .DisplayName = "End IP Address"
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

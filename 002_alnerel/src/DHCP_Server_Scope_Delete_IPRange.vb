@@ -26,7 +26,7 @@ Module DHCP_Server_Scope_Delete_IPRange
                 'Pls make sure to set .IsEndOfBranch to True for the last child node
                 .Index = 0
                 .DisplayName = "Target server"
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 .SharedValuesGroupIndex = 9
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -42,7 +42,7 @@ Module DHCP_Server_Scope_Delete_IPRange
                 .Index = 1
                 .DisplayName = "Target scope"
                 .SharedValuesGroupIndex = 76
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -54,7 +54,7 @@ Module DHCP_Server_Scope_Delete_IPRange
             With .SubCommandsCollection.Item(2)
                 .Index = 2
                 .DisplayName = "Start IP Address"
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -67,7 +67,7 @@ Module DHCP_Server_Scope_Delete_IPRange
             With .SubCommandsCollection.Item(3)
                 .Index = 3
                 .DisplayName = "End IP Address"
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

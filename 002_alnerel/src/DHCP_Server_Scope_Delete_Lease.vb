@@ -23,7 +23,7 @@ Module DHCP_Server_Scope_Delete_Lease
                 'Pls make sure to set .IsEndOfBranch to True for the last child node
                 .Index = 0
                 .DisplayName = "Target server"
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 .SharedValuesGroupIndex = 9
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -38,7 +38,7 @@ Module DHCP_Server_Scope_Delete_Lease
                 .Index = 1
                 .DisplayName = "Target scope"
                 .SharedValuesGroupIndex = 76
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -50,7 +50,7 @@ Module DHCP_Server_Scope_Delete_Lease
             With .SubCommandsCollection.Item(2)
                 .Index = 2
                 .DisplayName = "IP Address/Host Name"
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

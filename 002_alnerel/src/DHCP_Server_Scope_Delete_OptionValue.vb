@@ -22,7 +22,7 @@ Module DHCP_Server_Scope_Delete_OptionValue
                 'Pls make sure to set .IsEndOfBranch to True for the last child node
                 .Index = 0
                 .DisplayName = "Target server"
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 .SharedValuesGroupIndex = 9
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -36,7 +36,7 @@ Module DHCP_Server_Scope_Delete_OptionValue
                 .Index = 1
                 .DisplayName = "Target scope"
                 .SharedValuesGroupIndex = 76
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -48,7 +48,7 @@ Module DHCP_Server_Scope_Delete_OptionValue
             With .SubCommandsCollection.Item(2)
                 .Index = 2
                 .DisplayName = "Option Code"
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -63,7 +63,7 @@ Module DHCP_Server_Scope_Delete_OptionValue
                 ' The switch ends in "=" and the value is joined to the preceding text, so the
                 ' line gets user= followed by the value.
                 .Switch = "user="
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 .ConcatenateTextValueToPrevText = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -77,7 +77,7 @@ Module DHCP_Server_Scope_Delete_OptionValue
                 .Index = 4
                 .DisplayName = "Vendor Name"
                 .Switch = "vendor="
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 ' This is the only input field without AutoQuote, and the only one in the group 2
                 ' colour.
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_

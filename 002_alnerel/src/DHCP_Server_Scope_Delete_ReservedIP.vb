@@ -25,7 +25,7 @@ Module DHCP_Server_Scope_Delete_ReservedIP
                 'Pls make sure to set .IsEndOfBranch to True for the last child node
                 .Index = 0
                 .DisplayName = "Target server"
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 .SharedValuesGroupIndex = 9
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -39,7 +39,7 @@ Module DHCP_Server_Scope_Delete_ReservedIP
                 .Index = 1
                 .DisplayName = "Target scope"
                 .SharedValuesGroupIndex = 76
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -51,7 +51,7 @@ Module DHCP_Server_Scope_Delete_ReservedIP
             With .SubCommandsCollection.Item(2)
                 .Index = 2
                 .DisplayName = "Reserved IP"
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 ' Both the reserved address and the MAC address are required. Only the server may
                 ' be left empty.
                 .IsRequired = True
@@ -65,7 +65,7 @@ Module DHCP_Server_Scope_Delete_ReservedIP
             With .SubCommandsCollection.Item(3)
                 .Index = 3
                 .DisplayName = "MAC Address"
-                .InputControlType = 1  '1: textbox , 2: combobox
+                .InputControlType = InputControlTypeEnum.TextBox  '1: textbox , 2: combobox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -30,7 +30,7 @@ Module DHCP_Server_Scope_Set_Scope
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(4).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Group 9 is the Target server group in all three sibling commands. Change them
             ' together.
             .SharedValuesGroupIndex = 9
@@ -45,7 +45,7 @@ Module DHCP_Server_Scope_Set_Scope
             ' Group 76 is the same group used by the Target scope entries of set state and set
             ' superscope, even though this one has a different label.
             .SharedValuesGroupIndex = 76
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

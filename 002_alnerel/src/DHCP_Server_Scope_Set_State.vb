@@ -26,7 +26,7 @@ Module DHCP_Server_Scope_Set_State
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(5).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .SharedValuesGroupIndex = 9
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -38,7 +38,7 @@ Module DHCP_Server_Scope_Set_State
             .Index = 1
             .DisplayName = "Target scope"
             .SharedValuesGroupIndex = 76
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -51,7 +51,7 @@ Module DHCP_Server_Scope_Set_State
             .DisplayName = "Setting"
             ' Type 5 is paired with a filled ComboBoxItems list, while the type 1 text entries
             ' have none.
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .IsRequired = True
             .AutoQuote = True
 

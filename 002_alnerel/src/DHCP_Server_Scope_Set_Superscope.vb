@@ -24,7 +24,7 @@ Module DHCP_Server_Scope_Set_Superscope
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Group 9 and group 76 on the next entry match the server and scope entries of the
             ' other two commands.
             .SharedValuesGroupIndex = 9
@@ -37,7 +37,7 @@ Module DHCP_Server_Scope_Set_Superscope
             .Index = 1
             .DisplayName = "Target scope"
             .SharedValuesGroupIndex = 76
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -48,7 +48,7 @@ Module DHCP_Server_Scope_Set_Superscope
 
             .Index = 2
             .DisplayName = "Superscope Name"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' The name, the state and the scope are all required here. Only the target server may
             ' be left empty.
             .IsRequired = True
@@ -62,7 +62,7 @@ Module DHCP_Server_Scope_Set_Superscope
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(7).SubCommandsCollection.Item(4).SubCommandsCollection.Item(6).SubCommandsCollection.Item(3)
             .Index = 3
             .DisplayName = "State"
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .IsRequired = True
             .AutoQuote = True
 

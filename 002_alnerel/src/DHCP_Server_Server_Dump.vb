@@ -19,7 +19,7 @@ Module DHCP_Server_Server_Dump
             .DisplayName = "Server"
             ' Shares value group 9 with the target server fields of delete, export and import.
             .SharedValuesGroupIndex = 9
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
@@ -31,7 +31,7 @@ Module DHCP_Server_Server_Dump
             ' The switch is a redirect ending in a space, so the path picked in the save dialog
             ' stays apart from it.
             .Switch = "> "
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.FileSave
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

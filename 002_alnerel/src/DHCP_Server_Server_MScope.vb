@@ -17,7 +17,7 @@ Module DHCP_Server_Server_Mscope
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(6).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Multicast scope Name"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' The name is the only input and it is required. This list has no server field, so
             ' value group 9 is not used here.
             .IsRequired = True

@@ -22,7 +22,7 @@ Module DHCP_Server_Server_Set_NAPDefFail
         aCommand.Index = aCounter
         aCommand.DisplayName = "target server"
         aCommand.SharedValuesGroupIndex = 9
-        aCommand.InputControlType = 1
+        aCommand.InputControlType = InputControlTypeEnum.TextBox
         aCommand.AutoQuote = True
         aCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Fixed at 4 rather than taken from the counter, so the server always sits ahead of
@@ -39,7 +39,7 @@ Module DHCP_Server_Server_Set_NAPDefFail
         aSyntaxPositionCounter = aSyntaxPositionCounter + 1
         aCommand.Index = aCounter
         aCommand.DisplayName = "state"
-        aCommand.InputControlType = 5 ' Combo box
+        aCommand.InputControlType = InputControlTypeEnum.TextAndComboBox ' Combo box
         aCommand.IsRequired = True
         aCommand.AutoQuote = True
         ' This is called once with True, True before any item is added. Each item then takes its

@@ -22,7 +22,7 @@ Module DHCP_Server_Server_Set_NAPState
         aCommand.Index = aCounter
         aCommand.DisplayName = "target server"
         aCommand.SharedValuesGroupIndex = 9
-        aCommand.InputControlType = 1
+        aCommand.InputControlType = InputControlTypeEnum.TextBox
         aCommand.AutoQuote = True
         aCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Pinned to 4 independently of the counter, so the server always precedes positions 8 and
@@ -39,7 +39,7 @@ Module DHCP_Server_Server_Set_NAPState
         aSyntaxPositionCounter = aSyntaxPositionCounter + 1
         aCommand.Index = aCounter
         aCommand.DisplayName = "option"
-        aCommand.InputControlType = 5 ' Combo box
+        aCommand.InputControlType = InputControlTypeEnum.TextAndComboBox ' Combo box
         aCommand.IsRequired = True
         aCommand.AutoQuote = True
         ' Called with True, True before the items are added. Each SetComboBoxData call takes its

@@ -23,7 +23,7 @@ Module DHCP_Server_Server_Set_OptionValue
         ' Index is written by hand in this module and must equal the slot the item is stored in.
         aCommand.Index = 0
         aCommand.DisplayName = "Target server"
-        aCommand.InputControlType = 1
+        aCommand.InputControlType = InputControlTypeEnum.TextBox
         ' Group 9 is the same value every target server entry in these modules uses.
         aCommand.SharedValuesGroupIndex = 9
         aCommand.AutoQuote = True
@@ -35,7 +35,7 @@ Module DHCP_Server_Server_Set_OptionValue
         Dim aCommand1 As New MyCommandItem
         aCommand1.Index = 1
         aCommand1.DisplayName = "Option Code"
-        aCommand1.InputControlType = 1
+        aCommand1.InputControlType = InputControlTypeEnum.TextBox
         aCommand1.IsRequired = True
         aCommand1.AutoQuote = True
         aCommand1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -48,7 +48,7 @@ Module DHCP_Server_Server_Set_OptionValue
         Dim aCommand2 As New MyCommandItem
         aCommand2.Index = 2
         aCommand2.DisplayName = "Option Data Type"
-        aCommand2.InputControlType = 5  'Combo box
+        aCommand2.InputControlType = InputControlTypeEnum.TextAndComboBox  'Combo box
         aCommand2.IsRequired = True
         ' Upper bound 4 gives five entries, 0 to 4, matching the count of 5 set next.
         ReDim aCommand2.ComboBoxItems.Item(4)
@@ -74,7 +74,7 @@ Module DHCP_Server_Server_Set_OptionValue
         aCommand3.Index = 3
         aCommand3.DisplayName = "User Class Name"
         aCommand3.Switch = "user="
-        aCommand3.InputControlType = 1
+        aCommand3.InputControlType = InputControlTypeEnum.TextBox
         ' The text value is joined to the preceding text, and the switch already ends in "=", so
         ' the class name follows it with no gap.
         aCommand3.ConcatenateTextValueToPrevText = True
@@ -88,7 +88,7 @@ Module DHCP_Server_Server_Set_OptionValue
         aCommand4.Index = 4
         aCommand4.DisplayName = "Vendor Class Name"
         aCommand4.Switch = "vendor="
-        aCommand4.InputControlType = 1
+        aCommand4.InputControlType = InputControlTypeEnum.TextBox
         aCommand4.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         ' The value is joined straight onto the "vendor=" switch, in the same way as the user
         ' class.
@@ -101,7 +101,7 @@ Module DHCP_Server_Server_Set_OptionValue
         Dim aCommand5 As New MyCommandItem
         aCommand5.Index = 5
         aCommand5.DisplayName = "Option Value"
-        aCommand5.InputControlType = 1
+        aCommand5.InputControlType = InputControlTypeEnum.TextBox
         aCommand5.AutoQuote = True
         ' Required, like the option code and data type. The user and vendor class entries are
         ' optional.

@@ -22,7 +22,7 @@ Module DHCP_Server_Server_Set_Server
         Dim aCommand As New MyCommandItem
         aCommand.Index = 0
         aCommand.DisplayName = "Target server"
-        aCommand.InputControlType = 1
+        aCommand.InputControlType = InputControlTypeEnum.TextBox
         ' Group 9 is the value every target server entry in these modules uses.
         aCommand.SharedValuesGroupIndex = 9
         aCommand.AutoQuote = True

@@ -23,7 +23,7 @@ Module DHCP_Server_Server_Set_VendorClass
         Dim aCommand As New MyCommandItem
         aCommand.Index = 0
         aCommand.DisplayName = "Target server"
-        aCommand.InputControlType = 1
+        aCommand.InputControlType = InputControlTypeEnum.TextBox
         ' Group 9 is the value shared by every target server entry in these modules.
         aCommand.SharedValuesGroupIndex = 9
         aCommand.AutoQuote = True
@@ -36,7 +36,7 @@ Module DHCP_Server_Server_Set_VendorClass
         ' Index is set by hand and must equal the slot index this item is stored in below.
         aCommand1.Index = 1
         aCommand1.DisplayName = "Name"
-        aCommand1.InputControlType = 1
+        aCommand1.InputControlType = InputControlTypeEnum.TextBox
         aCommand1.AutoQuote = True
         aCommand1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Positions run server 4, name 7 and help 8. Adding an item means changing the count, the

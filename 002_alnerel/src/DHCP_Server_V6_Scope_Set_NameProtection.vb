@@ -24,7 +24,7 @@ Module DHCP_Server_V6_Scope_Set_NameProtection
             mci.Index = cii
             mci.DisplayName = "target server"
             mci.SharedValuesGroupIndex = 9
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             mci.AutoQuote = True
             mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' This is a fixed position, not sIndex, but sIndex is still bumped above so that later
@@ -41,7 +41,7 @@ Module DHCP_Server_V6_Scope_Set_NameProtection
             mci.Index = cii
             mci.DisplayName = "target scope"
             mci.SharedValuesGroupIndex = 79
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             mci.IsRequired = True
             mci.AutoQuote = True
             mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -57,7 +57,7 @@ Module DHCP_Server_V6_Scope_Set_NameProtection
             mci.Index = cii
             mci.DisplayName = "Enable"
             mci.Switch = "enable="
-            mci.InputControlType = 5
+            mci.InputControlType = InputControlTypeEnum.TextAndComboBox
             mci.IsRequired = True
             mci.AutoQuote = True
             ' Called before the first entry of every combo list in these modules; the no-argument

@@ -25,7 +25,7 @@ Module DHCP_Server_V6_Scope_Set_OptionValue
             ' Groups 9 for the server and 79 for the scope are the same in every module here;
             ' change them together.
             mci.SharedValuesGroupIndex = 9
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             mci.AutoQuote = True
             mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Fixed position; sIndex is bumped anyway, which keeps later fields at 10 and up.
@@ -41,7 +41,7 @@ Module DHCP_Server_V6_Scope_Set_OptionValue
             mci.Index = cii
             mci.DisplayName = "target scope"
             mci.SharedValuesGroupIndex = 79
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             mci.IsRequired = True
             mci.AutoQuote = True
             mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -56,7 +56,7 @@ Module DHCP_Server_V6_Scope_Set_OptionValue
             sIndex += 1
             mci.Index = cii
             mci.DisplayName = "option code"
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             mci.IsRequired = True
             mci.AutoQuote = True
             mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -74,7 +74,7 @@ Module DHCP_Server_V6_Scope_Set_OptionValue
             sIndex += 1
             mci.Index = cii
             mci.DisplayName = "data type"
-            mci.InputControlType = 5
+            mci.InputControlType = InputControlTypeEnum.TextAndComboBox
             mci.IsRequired = True
             mci.AutoQuote = True
             ' Starts this list's entry numbering before the six type choices.
@@ -101,7 +101,7 @@ Module DHCP_Server_V6_Scope_Set_OptionValue
             ' The user and vendor class carry their own switch text and are joined to the
             ' preceding text. Neither is required, unlike option code and value.
             mci.Switch = "user="
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             mci.AutoQuote = True
             mci.ConcatenateTextValueToPrevText = True
             mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -117,7 +117,7 @@ Module DHCP_Server_V6_Scope_Set_OptionValue
             mci.Index = cii
             mci.DisplayName = "vendor class name"
             mci.Switch = "vendor="
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             mci.AutoQuote = True
             mci.ConcatenateTextValueToPrevText = True
             mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -132,7 +132,7 @@ Module DHCP_Server_V6_Scope_Set_OptionValue
             sIndex += 1
             mci.Index = cii
             mci.DisplayName = "force flag"
-            mci.InputControlType = 5
+            mci.InputControlType = InputControlTypeEnum.TextAndComboBox
             mci.AutoQuote = True
             ' Starts the numbering for the two force choices; this field is optional.
             IncrementComboIndex(True, True)
@@ -149,7 +149,7 @@ Module DHCP_Server_V6_Scope_Set_OptionValue
             sIndex += 1
             mci.Index = cii
             mci.DisplayName = "option value"
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             ' Required and last before Help, at position 15. Inserting a field above it shifts
             ' this field and Help by one.
             mci.IsRequired = True

@@ -24,7 +24,7 @@ Module DHCP_Server_V6_Scope_Set_PreferredLifetime
             mci.Index = cii
             mci.DisplayName = "target server"
             mci.SharedValuesGroupIndex = 9
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             mci.AutoQuote = True
             mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Fixed position; the bump above is still needed to keep the lifetime at 10.
@@ -40,7 +40,7 @@ Module DHCP_Server_V6_Scope_Set_PreferredLifetime
             mci.Index = cii
             mci.DisplayName = "target scope"
             mci.SharedValuesGroupIndex = 79
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             mci.IsRequired = True
             mci.AutoQuote = True
             mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -55,7 +55,7 @@ Module DHCP_Server_V6_Scope_Set_PreferredLifetime
             sIndex += 1
             mci.Index = cii
             mci.DisplayName = "life time (seconds)"
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             ' Required, and the only field in this list besides the scope that is.
             mci.IsRequired = True
             mci.AutoQuote = True

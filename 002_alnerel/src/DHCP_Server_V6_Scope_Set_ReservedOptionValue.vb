@@ -25,7 +25,7 @@ Module DHCP_Server_V6_Scope_Set_ReservedOptionValue
             mci.Index = cii
             mci.DisplayName = "target server"
             mci.SharedValuesGroupIndex = 9
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             mci.AutoQuote = True
             mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Fixed position; sIndex is bumped anyway so later fields keep their numbers.
@@ -41,7 +41,7 @@ Module DHCP_Server_V6_Scope_Set_ReservedOptionValue
             mci.Index = cii
             mci.DisplayName = "target scope"
             mci.SharedValuesGroupIndex = 79
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             mci.IsRequired = True
             mci.AutoQuote = True
             mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -57,7 +57,7 @@ Module DHCP_Server_V6_Scope_Set_ReservedOptionValue
             mci.Index = cii
             ' Must stay ahead of the option code. Moving it changes every later position.
             mci.DisplayName = "reserved IP"
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             mci.IsRequired = True
             mci.AutoQuote = True
             mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -71,7 +71,7 @@ Module DHCP_Server_V6_Scope_Set_ReservedOptionValue
             sIndex += 1
             mci.Index = cii
             mci.DisplayName = "option code"
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             mci.IsRequired = True
             mci.AutoQuote = True
             mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -87,7 +87,7 @@ Module DHCP_Server_V6_Scope_Set_ReservedOptionValue
             sIndex += 1
             mci.Index = cii
             mci.DisplayName = "data type"
-            mci.InputControlType = 5
+            mci.InputControlType = InputControlTypeEnum.TextAndComboBox
             mci.IsRequired = True
             mci.AutoQuote = True
             ' Starts this list's entry numbering before the six type choices.
@@ -113,7 +113,7 @@ Module DHCP_Server_V6_Scope_Set_ReservedOptionValue
             mci.Index = cii
             mci.DisplayName = "user class name"
             mci.Switch = "user="
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             mci.AutoQuote = True
             ' Joined to the preceding text together with its "user=" switch; optional.
             mci.ConcatenateTextValueToPrevText = True
@@ -130,7 +130,7 @@ Module DHCP_Server_V6_Scope_Set_ReservedOptionValue
             mci.Index = cii
             mci.DisplayName = "vendor class name"
             mci.Switch = "vendor="
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             mci.AutoQuote = True
             mci.ConcatenateTextValueToPrevText = True
             mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -145,7 +145,7 @@ Module DHCP_Server_V6_Scope_Set_ReservedOptionValue
             sIndex += 1
             mci.Index = cii
             mci.DisplayName = "force flag"
-            mci.InputControlType = 5
+            mci.InputControlType = InputControlTypeEnum.TextAndComboBox
             mci.AutoQuote = True
             ' Starts the numbering for the two force choices; this field is optional.
             IncrementComboIndex(True, True)
@@ -162,7 +162,7 @@ Module DHCP_Server_V6_Scope_Set_ReservedOptionValue
             sIndex += 1
             mci.Index = cii
             mci.DisplayName = "option value"
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             ' Required, and at 16 it is the last field before Help.
             mci.IsRequired = True
             mci.AutoQuote = True

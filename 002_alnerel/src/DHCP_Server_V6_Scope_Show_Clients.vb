@@ -24,7 +24,7 @@ Module DHCP_Server_V6_Scope_Show_Clients
             mci.Index = cii
             mci.DisplayName = "target server"
             mci.SharedValuesGroupIndex = 9
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             mci.AutoQuote = True
             mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Fixed position; the sIndex bump above still counts toward the detail level's 10.
@@ -40,7 +40,7 @@ Module DHCP_Server_V6_Scope_Show_Clients
             mci.Index = cii
             mci.DisplayName = "target scope"
             mci.SharedValuesGroupIndex = 79
-            mci.InputControlType = 1
+            mci.InputControlType = InputControlTypeEnum.TextBox
             mci.IsRequired = True
             mci.AutoQuote = True
             mci.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -56,7 +56,7 @@ Module DHCP_Server_V6_Scope_Show_Clients
             sIndex += 1
             mci.Index = cii
             mci.DisplayName = "level of detail"
-            mci.InputControlType = 5
+            mci.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Optional, unlike the scope.
             mci.AutoQuote = True
             ' Starts the numbering for the two detail choices.

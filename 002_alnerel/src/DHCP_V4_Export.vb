@@ -24,7 +24,7 @@ Module DHCP_V4_Export
             .Index = CurrentItemIndex
             .DisplayName = "target server"
             .SharedValuesGroupIndex = 9 'the target server shares the tag from any other target server.
-            .InputControlType = 1 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Fixed at 4 instead of syntaxPosition, below every other position in this list. Every
@@ -45,7 +45,7 @@ Module DHCP_V4_Export
         With tmpCommandItem
             .Index = CurrentItemIndex
             .DisplayName = "File name"
-            .InputControlType = 1 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             ' A save dialog, because export writes the file and the chosen name need not exist
             ' yet.
             .BrowseDialogType = BrowseDialogTypeStruct.FileSave
@@ -66,7 +66,7 @@ Module DHCP_V4_Export
         With tmpCommandItem
             .Index = CurrentItemIndex
             .DisplayName = "Scope list/filter/all"
-            .InputControlType = 5 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextAndComboBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             .IsRequired = True
             .AutoQuote = True
 

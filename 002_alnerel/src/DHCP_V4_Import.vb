@@ -24,7 +24,7 @@ Module DHCP_V4_Import
             .Index = CurrentItemIndex
             .DisplayName = "target server"
             .SharedValuesGroupIndex = 9 'the target server shares the tag from any other target server.
-            .InputControlType = 1 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Fixed at 4 rather than syntaxPosition, so the server keeps the same place as in the
@@ -43,7 +43,7 @@ Module DHCP_V4_Import
         With tmpCommandItem
             .Index = CurrentItemIndex
             .DisplayName = "File name"
-            .InputControlType = 1 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             ' An open dialog, because import reads a file that must already exist.
             .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             .IsRequired = True
@@ -65,7 +65,7 @@ Module DHCP_V4_Import
         With tmpCommandItem
             .Index = CurrentItemIndex
             .DisplayName = "Scope list/filter/all"
-            .InputControlType = 5 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextAndComboBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             .IsRequired = True
             .AutoQuote = True
 

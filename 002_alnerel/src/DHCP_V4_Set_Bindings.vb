@@ -22,7 +22,7 @@ Module DHCP_V4_Set_Bindings
             .Index = CurrentItemIndex
             .DisplayName = "target server"
             .SharedValuesGroupIndex = 9 'the target server shares the tag from any other target server.
-            .InputControlType = 1 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Fixed at 4 like the server field in every module here. It is not taken from the
@@ -40,7 +40,7 @@ Module DHCP_V4_Set_Bindings
         With tmpCommandItem
             .Index = CurrentItemIndex
             .DisplayName = "interface"
-            .InputControlType = 1 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             ' The NicName browse dialog lets the interface be picked as well as typed. Neither
             ' field in this module is marked IsRequired.
             .BrowseDialogType = BrowseDialogTypeStruct.NicName
@@ -59,7 +59,7 @@ Module DHCP_V4_Set_Bindings
         With tmpCommandItem
             .Index = CurrentItemIndex
             .DisplayName = "Mode"
-            .InputControlType = 5 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextAndComboBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             .AutoQuote = True
 
             ' Starts a fresh entry sequence. Enable is listed first and Disable second, and their

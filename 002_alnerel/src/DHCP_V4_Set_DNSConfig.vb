@@ -25,7 +25,7 @@ Module DHCP_V4_Set_DNSConfig
             .Index = CurrentItemIndex
             .DisplayName = "target server"
             .SharedValuesGroupIndex = 9 'the target server shares the tag from any other target server.
-            .InputControlType = 1 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Fixed at 4 rather than taken from syntaxPosition, matching the server field in the
@@ -45,7 +45,7 @@ Module DHCP_V4_Set_DNSConfig
             ' Only this item is IsRequired. Update, Lookup and the non-dynamic setting after it
             ' are optional.
             .DisplayName = "Enable"
-            .InputControlType = 5 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextAndComboBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             .IsRequired = True 'if this item is "optional and not selected, then as soon as the NEXT required item is selected the values of all items between this one and the last required item will have their values concatenated to the end result string even if they are not selected.
             .AutoQuote = True
 
@@ -70,7 +70,7 @@ Module DHCP_V4_Set_DNSConfig
         With tmpCommandItem
             .Index = CurrentItemIndex
             .DisplayName = "Update"
-            .InputControlType = 5 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextAndComboBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             .AutoQuote = True
 
             IncrementComboIndex(True, True)
@@ -94,7 +94,7 @@ Module DHCP_V4_Set_DNSConfig
         With tmpCommandItem
             .Index = CurrentItemIndex
             .DisplayName = "Lookup"
-            .InputControlType = 5 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextAndComboBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             .AutoQuote = True
 
             IncrementComboIndex(True, True)
@@ -117,7 +117,7 @@ Module DHCP_V4_Set_DNSConfig
         With tmpCommandItem
             .Index = CurrentItemIndex
             .DisplayName = "Updates for Non dynamic update clients"
-            .InputControlType = 5 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextAndComboBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             .AutoQuote = True
 
             IncrementComboIndex(True, True)

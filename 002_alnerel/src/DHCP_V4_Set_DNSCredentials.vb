@@ -25,7 +25,7 @@ Module DHCP_V4_Set_DNSCredentials
             .Index = CurrentItemIndex
             .DisplayName = "target server"
             .SharedValuesGroupIndex = 9 'the target server shares the tag from any other target server.
-            .InputControlType = 1 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Fixed at 4 like the server field in every module, outside the running counter.
@@ -42,7 +42,7 @@ Module DHCP_V4_Set_DNSCredentials
         With tmpCommandItem
             .Index = CurrentItemIndex
             .DisplayName = "user name"
-            .InputControlType = 1 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             ' The Users browse dialog lets the account be picked as well as typed.
             .BrowseDialogType = BrowseDialogTypeStruct.Users
             .IsRequired = True
@@ -61,7 +61,7 @@ Module DHCP_V4_Set_DNSCredentials
         With tmpCommandItem
             .Index = CurrentItemIndex
             .DisplayName = "domain"
-            .InputControlType = 1 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             ' Plain text with no browse dialog, so the domain must be typed.
             .IsRequired = True
             .AutoQuote = True
@@ -79,7 +79,7 @@ Module DHCP_V4_Set_DNSCredentials
         With tmpCommandItem
             .Index = CurrentItemIndex
             .DisplayName = "Password"
-            .InputControlType = 1 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             .IsRequired = True
             ' AutoQuote is not set on this item, unlike the other fields. The value keeps whatever
             ' InitializeMyCommandItem gives.

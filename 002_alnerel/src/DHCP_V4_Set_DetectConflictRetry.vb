@@ -24,7 +24,7 @@ Module DHCP_V4_Set_DetectConflictRetry
             .Index = CurrentItemIndex
             .DisplayName = "target server"
             .SharedValuesGroupIndex = 9 'the target server shares the tag from any other target server.
-            .InputControlType = 1 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Fixed at 4 like every target server field. The counter still advances past it.
@@ -43,7 +43,7 @@ Module DHCP_V4_Set_DetectConflictRetry
             .DisplayName = "retry number"
             ' A textbox, so the retry count is taken as typed text. Nothing here limits it to a
             ' number.
-            .InputControlType = 1 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             .IsRequired = True 'if this item is "optional and not selected, then as soon as the NEXT required item is selected the values of all items between this one and the last required item will have their values concatenated to the end result string even if they are not selected.
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -24,7 +24,7 @@ Module DHCP_V4_Set_Filter
             .Index = CurrentItemIndex
             .DisplayName = "target server"
             .SharedValuesGroupIndex = 9 'the target server shares the tag from any other target server.
-            .InputControlType = 1 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Fixed at 4 like the server field in every module. It is not taken from
@@ -46,7 +46,7 @@ Module DHCP_V4_Set_Filter
             ' The switch ends in "=", so the chosen value must follow it with no gap, for example
             ' enforceallowlist=1.
             .Switch = "enforceallowlist="
-            .InputControlType = 5 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextAndComboBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             .IsRequired = True
             .AutoQuote = True
 
@@ -75,7 +75,7 @@ Module DHCP_V4_Set_Filter
             ' Same pattern as the allow list, for example enforcedenylist=0. Both flags are set so
             ' each pair stays joined.
             .Switch = "enforcedenylist="
-            .InputControlType = 5 '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
+            .InputControlType = InputControlTypeEnum.TextAndComboBox '//1-->textbox, 2-->label, 3-->number from the other control, 4-->number from the other control*4, 5-->combobox 
             .IsRequired = True
             .AutoQuote = True
 

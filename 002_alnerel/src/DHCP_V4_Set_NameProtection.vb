@@ -29,7 +29,7 @@ Module DHCP_V4_Set_NameProtection
             ' Group 9 is used for the target server in every command in these files; changing it
             ' in one file separates that file's value from the rest.
             .SharedValuesGroupIndex = 9
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
@@ -45,7 +45,7 @@ Module DHCP_V4_Set_NameProtection
             .Index = arrIndex
             .DisplayName = "Enable"
             .Switch = "enable="
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .IsRequired = True
             .AutoQuote = True
 

@@ -27,7 +27,7 @@ Module DHCP_V4_Set_OptionValue
             .Index = arrIndex
             .DisplayName = "target server"
             .SharedValuesGroupIndex = 9
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
@@ -44,7 +44,7 @@ Module DHCP_V4_Set_OptionValue
         With cmdItem
             .Index = arrIndex
             .DisplayName = "code"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -60,7 +60,7 @@ Module DHCP_V4_Set_OptionValue
         With cmdItem
             .Index = arrIndex
             .DisplayName = "data type"
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .IsRequired = True
             .AutoQuote = True
 
@@ -90,7 +90,7 @@ Module DHCP_V4_Set_OptionValue
             ' The switch ends in "=" and the value is joined onto the text before it. User and
             ' vendor class are not marked required, unlike code, data type and option value.
             .Switch = "user="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -107,7 +107,7 @@ Module DHCP_V4_Set_OptionValue
             .Index = arrIndex
             .DisplayName = "vendor class name"
             .Switch = "vendor="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -124,7 +124,7 @@ Module DHCP_V4_Set_OptionValue
             .Index = arrIndex
             ' No switch is set, so only the chosen value goes in, at position 13.
             .DisplayName = "force flag"
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
 
             IncrementComboIndex(True, True)
@@ -146,7 +146,7 @@ Module DHCP_V4_Set_OptionValue
             ' This must stay the last parameter. Inserting an item before it moves it and Help up
             ' by one position each.
             .DisplayName = "option value"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -27,7 +27,7 @@ Module DHCP_V4_Set_UserClass
             .Index = arrIndex
             .DisplayName = "target server"
             .SharedValuesGroupIndex = 9
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
@@ -44,7 +44,7 @@ Module DHCP_V4_Set_UserClass
             ' Name has no switch and is not marked required; its text goes in at position 9 after
             ' the target server.
             .DisplayName = "name"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = sytacticalIndex

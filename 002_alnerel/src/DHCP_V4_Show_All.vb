@@ -27,7 +27,7 @@ Module DHCP_V4_Show_All
             .Index = arrIndex
             .DisplayName = "target server"
             .SharedValuesGroupIndex = 9
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4

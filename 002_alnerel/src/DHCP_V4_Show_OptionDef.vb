@@ -25,7 +25,7 @@ Module DHCP_V4_Show_OptionDef
             .Index = arrIndex
             .DisplayName = "target server"
             .SharedValuesGroupIndex = 9
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
@@ -43,7 +43,7 @@ Module DHCP_V4_Show_OptionDef
             ' around it.
             .DisplayName = "All"
             .Switch = "all"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = sytacticalIndex
         End With
@@ -60,7 +60,7 @@ Module DHCP_V4_Show_OptionDef
             ' Vendor class comes after All at position 10. Swapping their order here swaps where
             ' they appear in the built command.
             .Switch = "vendor="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

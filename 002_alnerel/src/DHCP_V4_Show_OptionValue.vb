@@ -28,7 +28,7 @@ Module DHCP_V4_Show_OptionValue
             .Index = arrIndex
             .DisplayName = "target server"
             .SharedValuesGroupIndex = 9
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
@@ -46,7 +46,7 @@ Module DHCP_V4_Show_OptionValue
             ' The All switch carries no value and does not set AutoQuote, unlike the user and
             ' vendor fields.
             .Switch = "all"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = sytacticalIndex
         End With
@@ -63,7 +63,7 @@ Module DHCP_V4_Show_OptionValue
             ' The switch ends in "=", and the value is joined onto the preceding text at position
             ' 10.
             .Switch = "user="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -82,7 +82,7 @@ Module DHCP_V4_Show_OptionValue
             ' Same joining as user class, one position later at 11. Neither class field is marked
             ' required.
             .Switch = "vendor="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -400,7 +400,7 @@ Module DNSCMDAgeAllRecords
         argIndex += 1
         argDefinedOnlyOnce.Index = argIndex
         argDefinedOnlyOnce.DisplayName = "Zone Name"
-        argDefinedOnlyOnce.InputControlType = 1
+        argDefinedOnlyOnce.InputControlType = InputControlTypeEnum.TextBox
         ' This is the only required argument here, and the only one given no Switch.
         argDefinedOnlyOnce.IsRequired = True
         ' Optional coloring of a specific command parts with an individual color, during command-line building
@@ -416,7 +416,7 @@ Module DNSCMDAgeAllRecords
         argNodeName.Index = argIndex
         argNodeName.DisplayName = "Node Name"
         argNodeName.Switch = "/nodename"
-        argNodeName.InputControlType = 5
+        argNodeName.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' An upper bound of 0 makes a one-entry list. Adding choices means raising that bound;
         ' Count follows from it.
         ReDim argNodeName.ComboBoxItems.Item(0)
@@ -436,7 +436,7 @@ Module DNSCMDAgeAllRecords
         argTree.DisplayName = "Tree"
         argTree.Switch = "/tree"
         ' Input type 2 is shared with /f below: both have a Switch but no list of choices.
-        argTree.InputControlType = 2
+        argTree.InputControlType = InputControlTypeEnum.CheckBox
         ' Optional coloring of a specific command parts with an individual color, during command-line building
         argTree.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         argTree.SyntaxPosition = CmdArgsSyntaxPosition.CmdArgsFifth_th
@@ -448,7 +448,7 @@ Module DNSCMDAgeAllRecords
         argF.Index = argIndex
         argF.DisplayName = "Dont Ask For Confirmation"
         argF.Switch = "/f"
-        argF.InputControlType = 2
+        argF.InputControlType = InputControlTypeEnum.CheckBox
         ' Optional coloring of a specific command parts with an individual color, during command-line building
         argF.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         argF.SyntaxPosition = CmdArgsSyntaxPosition.CmdArgsSixth_th

@@ -21,7 +21,7 @@ Module DNSCMDZoneResume
         With ZoneNameItem
             .Index = 1
             .DisplayName = "Zone Name"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -23,7 +23,7 @@ Module DNSCMDZoneUpdateFromDS
         With ZoneNameItem
             .Index = 1
             .DisplayName = "Zone Name"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

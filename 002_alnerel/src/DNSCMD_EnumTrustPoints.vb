@@ -26,7 +26,7 @@ Module DNSCMD_EnumTrustPoints
     syntaxPos +=2
     i.Index = commandCount
     i.DisplayName = "Trust point name"
-    i.InputControlType = 1 ' TextBox <TrustPointName>
+    i.InputControlType = InputControlTypeEnum.TextBox ' TextBox <TrustPointName>
     i.AutoQuote = true
     i.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     i.SyntaxPosition = syntaxPos

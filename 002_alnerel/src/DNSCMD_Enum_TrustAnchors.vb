@@ -27,7 +27,7 @@ Module DNSCMD_Enum_TrustAnchors
     syntaxPos +=2
     i.Index = commandCount
     i.DisplayName = "Trust point name"
-    i.InputControlType = 1 ' TextBox <TrustPointName>
+    i.InputControlType = InputControlTypeEnum.TextBox ' TextBox <TrustPointName>
     i.AutoQuote = true
     i.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     i.SyntaxPosition = syntaxPos
@@ -40,7 +40,7 @@ Module DNSCMD_Enum_TrustAnchors
     i.Index = commandCount
     i.DisplayName = "Display RRData for each trust anchor"
     i.Switch = "/v"
-    i.InputControlType = 2
+    i.InputControlType = InputControlTypeEnum.CheckBox
     i.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     i.SyntaxPosition = syntaxPos
     Redim Preserve result.Item(commandCount)

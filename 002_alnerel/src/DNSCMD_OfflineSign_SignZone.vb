@@ -39,7 +39,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .Index = IndexOfCurrentItem
                 .DisplayName = "input file"
                 .Switch = "/input"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 ' Only /input, /output, /zone and /cert are marked required in this list.
                 .IsRequired = True
@@ -59,7 +59,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .Index = IndexOfCurrentItem
                 .DisplayName = "output file"
                 .Switch = "/output"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .IsRequired = True
                 .AutoQuote = True
@@ -76,7 +76,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .Index = IndexOfCurrentItem
                 .DisplayName = "zone name"
                 .Switch = "/zone"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -92,7 +92,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .Index = IndexOfCurrentItem
                 .DisplayName = "Key set directory"
                 .Switch = "/keysetdir"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -108,7 +108,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .Index = IndexOfCurrentItem
                 .DisplayName = "Generate key set"
                 .Switch = "/genkeyset"
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 ' Each list opens with IncrementComboIndex(True, True), and each entry takes its
                 ' index from IncrementComboIndex(False, False), so entries are numbered in the
@@ -132,7 +132,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .Index = IndexOfCurrentItem
                 .DisplayName = "SOA serial"
                 .Switch = "/soaserial"
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 IncrementComboIndex(True, True)
                 SetComboBoxData(.ComboBoxItems, "Keep original SOA record serial number", "keep", IncrementComboIndex(False, False))
@@ -150,7 +150,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .Index = IndexOfCurrentItem
                 .DisplayName = "DNS key"
                 .Switch = "/dnskey"
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 IncrementComboIndex(True, True)
                 SetComboBoxData(.ComboBoxItems, "The signing process will not change the DNSKEY record set at the zone root", "nochange", IncrementComboIndex(False, False))
@@ -169,7 +169,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .Index = IndexOfCurrentItem
                 .DisplayName = "DS"
                 .Switch = "/ds"
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 IncrementComboIndex(True, True)
                 SetComboBoxData(.ComboBoxItems, "The signing process will not change the DS record set at delegation points", "nochange", IncrementComboIndex(False, False))
@@ -188,7 +188,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .Index = IndexOfCurrentItem
                 .DisplayName = "NSEC type"
                 .Switch = "/nsectype"
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 IncrementComboIndex(True, True)
                 SetComboBoxData(.ComboBoxItems, "NSEC (default)", "nsec", IncrementComboIndex(False, False))
@@ -210,7 +210,7 @@ Module DNSCMD_OfflineSign_SignZone
                 ' /nsectype with the value nsec3. The policy refers to switch and value text, so
                 ' renaming either one means updating all five strings.
                 .DependencyPolicies = "/nsectype nsec3^14~24"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CntrOfCurrentSyntaxPosition
@@ -226,7 +226,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .DisplayName = "NSEC3 flags"
                 .Switch = "/nsec3flags"
                 .DependencyPolicies = "/nsectype nsec3^14~24"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CntrOfCurrentSyntaxPosition
@@ -242,7 +242,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .DisplayName = "NSEC3 iterations"
                 .Switch = "/nsec3iter"
                 .DependencyPolicies = "/nsectype nsec3^14~24"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CntrOfCurrentSyntaxPosition
@@ -258,7 +258,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .DisplayName = "NSEC3 random salt length"
                 .Switch = "/nsec3randomsaltlength"
                 .DependencyPolicies = "/nsectype nsec3^14~24"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CntrOfCurrentSyntaxPosition
@@ -274,7 +274,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .DisplayName = "NSEC3 user salt"
                 .Switch = "/nsec3usersalt"
                 .DependencyPolicies = "/nsectype nsec3^14~24"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CntrOfCurrentSyntaxPosition
@@ -289,7 +289,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .Index = IndexOfCurrentItem
                 .DisplayName = "Add key"
                 .Switch = "/addkey"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CntrOfCurrentSyntaxPosition
@@ -304,7 +304,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .Index = IndexOfCurrentItem
                 .DisplayName = "Sign key"
                 .Switch = "/signkey"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CntrOfCurrentSyntaxPosition
@@ -322,7 +322,7 @@ Module DNSCMD_OfflineSign_SignZone
                 ' /dnskeyonly, and ForceTextValueColorToSwitchColor shows that value in the switch
                 ' colour.
                 .DependencyPolicies = "/signkey^14~24"
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 IncrementComboIndex(True, True)
                 SetComboBoxData(.ComboBoxItems, "Key will be used to sign all records", "/allrr", IncrementComboIndex(False, False))
@@ -342,7 +342,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .DisplayName = "Valid from"
                 .Switch = "/validfrom"
                 .DependencyPolicies = "/signkey^14~24"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CntrOfCurrentSyntaxPosition
@@ -358,7 +358,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .DisplayName = "Valid to"
                 .Switch = "/validto"
                 .DependencyPolicies = "/signkey^14~24"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CntrOfCurrentSyntaxPosition
@@ -376,7 +376,7 @@ Module DNSCMD_OfflineSign_SignZone
                 ' The comma separates two policies, one naming /addkey and one naming /signkey.
                 ' Both use the same suffix as the other /signkey options such as /validfrom.
                 .DependencyPolicies = "/addkey^14~24,/signkey^14~24"
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 IncrementComboIndex(True, True)
                 SetComboBoxData(.ComboBoxItems, "RSASHA1", "RSASHA1", IncrementComboIndex(False, False))
@@ -399,7 +399,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .DisplayName = "Key flags"
                 .Switch = "/keyflags"
                 .DependencyPolicies = "/addkey^14~24,/signkey^14~24"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CntrOfCurrentSyntaxPosition
@@ -419,7 +419,7 @@ Module DNSCMD_OfflineSign_SignZone
                 ' certificate option should take the suffix of the group it joins. /cert is also
                 ' the only dependent option that sets IsRequired.
                 .DependencyPolicies = "/signkey^1~2"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -436,7 +436,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .DisplayName = "Certificate type"
                 .Switch = "/type"
                 .DependencyPolicies = "/signkey^14~24"
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 IncrementComboIndex(True, True)
                 SetComboBoxData(.ComboBoxItems, "Machine", "machine", IncrementComboIndex(False, False))
@@ -455,7 +455,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .DisplayName = "Friendly name"
                 .Switch = "/friendlyname"
                 .DependencyPolicies = "/signkey^1~2"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CntrOfCurrentSyntaxPosition
@@ -471,7 +471,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .DisplayName = "Subject"
                 .Switch = "/subject"
                 .DependencyPolicies = "/signkey^1~2"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CntrOfCurrentSyntaxPosition
@@ -487,7 +487,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .DisplayName = "Issuer"
                 .Switch = "/issuer"
                 .DependencyPolicies = "/signkey^1~2"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CntrOfCurrentSyntaxPosition
@@ -503,7 +503,7 @@ Module DNSCMD_OfflineSign_SignZone
                 .DisplayName = "Serial number"
                 .Switch = "/serial"
                 .DependencyPolicies = "/signkey^1~2"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CntrOfCurrentSyntaxPosition

@@ -26,7 +26,7 @@ Module DNSCMD_RetrieveRootTrustAnchors
                 .Index = IndexOfCurrentItem
                 .DisplayName = "Do not ask for confirmation"
                 .Switch = "/f"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = CntrOfCurrentSyntaxPosition
             End With

@@ -47,7 +47,7 @@ Module DNSCMD_TrustAnchor_Delete
 
         nn.Index = ii
         nn.DisplayName = "node name"
-        nn.InputControlType = 1
+        nn.InputControlType = InputControlTypeEnum.TextBox
         nn.IsRequired = True
         nn.AutoQuote = True
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -64,7 +64,7 @@ Module DNSCMD_TrustAnchor_Delete
 
         nn.Index = ii
         nn.DisplayName = "RR type"
-        nn.InputControlType = 5
+        nn.InputControlType = InputControlTypeEnum.TextAndComboBox
         nn.IsRequired = True
         nn.AutoQuote = True
         ' Each list opens with a (True, True) call, and its entries then take (False, False)
@@ -92,7 +92,7 @@ Module DNSCMD_TrustAnchor_Delete
         nn.DisplayName = "Flags"
         ' Tied to the "dnskey" choice of RR type, so it applies only on the DNSKEY branch.
         nn.DependencyPolicies = "dnskey^1~2"
-        nn.InputControlType = 5
+        nn.InputControlType = InputControlTypeEnum.TextAndComboBox
         nn.AutoQuote = True
         IncrementComboIndex(True, True)
         ' 256 and 257 are the DNSKEY flag values the labels describe.
@@ -113,7 +113,7 @@ Module DNSCMD_TrustAnchor_Delete
         nn.Index = ii
         nn.DisplayName = "Key protocol"
         nn.DependencyPolicies = "dnskey^1~2"
-        nn.InputControlType = 1
+        nn.InputControlType = InputControlTypeEnum.TextBox
         nn.AutoQuote = True
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         nn.SyntaxPosition = i_syntax_order
@@ -134,7 +134,7 @@ Module DNSCMD_TrustAnchor_Delete
         nn.Index = ii
         nn.DisplayName = "Key tag"
         nn.DependencyPolicies = "ds^1~2"
-        nn.InputControlType = 1
+        nn.InputControlType = InputControlTypeEnum.TextBox
         nn.AutoQuote = True
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         nn.SyntaxPosition = i_syntax_order
@@ -153,7 +153,7 @@ Module DNSCMD_TrustAnchor_Delete
         nn.DisplayName = "Crypto algorithm"
         ' No DependencyPolicies is set, so this list is tied to neither branch and is offered for
         ' both DNSKEY and DS.
-        nn.InputControlType = 5
+        nn.InputControlType = InputControlTypeEnum.TextAndComboBox
         nn.AutoQuote = True
         IncrementComboIndex(True, True)
         SetComboBoxData(nn.ComboBoxItems, "RSA-SHA1", "5", IncrementComboIndex(False, False))
@@ -177,7 +177,7 @@ Module DNSCMD_TrustAnchor_Delete
         nn.Index = ii
         nn.DisplayName = "Base64 data"
         nn.DependencyPolicies = "dnskey^1~2"
-        nn.InputControlType = 1
+        nn.InputControlType = InputControlTypeEnum.TextBox
         nn.AutoQuote = True
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         nn.SyntaxPosition = i_syntax_order
@@ -194,7 +194,7 @@ Module DNSCMD_TrustAnchor_Delete
         nn.Index = ii
         nn.DisplayName = "Digest type"
         nn.DependencyPolicies = "ds^1~2"
-        nn.InputControlType = 5
+        nn.InputControlType = InputControlTypeEnum.TextAndComboBox
         nn.AutoQuote = True
         IncrementComboIndex(True, True)
         SetComboBoxData(nn.ComboBoxItems, "SHA-1", "1", IncrementComboIndex(False, False))
@@ -214,7 +214,7 @@ Module DNSCMD_TrustAnchor_Delete
         nn.Index = ii
         nn.DisplayName = "Digest"
         nn.DependencyPolicies = "ds^1~2"
-        nn.InputControlType = 1
+        nn.InputControlType = InputControlTypeEnum.TextBox
         nn.AutoQuote = True
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         nn.SyntaxPosition = i_syntax_order
@@ -231,7 +231,7 @@ Module DNSCMD_TrustAnchor_Delete
         nn.Index = ii
         nn.DisplayName = "Execute without asking for confirmation"
         nn.Switch = "/f"
-        nn.InputControlType = 2
+        nn.InputControlType = InputControlTypeEnum.CheckBox
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         nn.SyntaxPosition = i_syntax_order
         ReDim Preserve rr.Item(ii)

@@ -45,7 +45,7 @@ Module DNSCMD_TrustAnchorsResetType
 
         nn.Index = ii
         nn.DisplayName = "Store"
-        nn.InputControlType = 5
+        nn.InputControlType = InputControlTypeEnum.TextAndComboBox
         nn.IsRequired = True
         nn.AutoQuote = True
         IncrementComboIndex(True, True)
@@ -73,7 +73,7 @@ Module DNSCMD_TrustAnchorsResetType
         ' Tied to the "/dsprimary" choice, matching the syntax line in which /dp and /forest
         ' follow /dsprimary only.
         nn.DependencyPolicies = "/dsprimary^1~2"
-        nn.InputControlType = 2
+        nn.InputControlType = InputControlTypeEnum.CheckBox
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         nn.SyntaxPosition = i_syntax_order
         ReDim Preserve rr.Item(ii)
@@ -91,7 +91,7 @@ Module DNSCMD_TrustAnchorsResetType
         nn.DisplayName = "replicate to all DNS servers in the forest"
         nn.Switch = "/forest"
         nn.DependencyPolicies = "/dsprimary^1~2"
-        nn.InputControlType = 2
+        nn.InputControlType = InputControlTypeEnum.CheckBox
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         nn.SyntaxPosition = i_syntax_order
         ReDim Preserve rr.Item(ii)
@@ -110,7 +110,7 @@ Module DNSCMD_TrustAnchorsResetType
         ' Tied to the "/primary" choice. The name is picked through a save dialog, so the file
         ' need not exist yet.
         nn.DependencyPolicies = "/primary^14~24"
-        nn.InputControlType = 1
+        nn.InputControlType = InputControlTypeEnum.TextBox
         nn.BrowseDialogType = BrowseDialogTypeStruct.FileSave
         nn.IsRequired = False
         nn.AutoQuote = True

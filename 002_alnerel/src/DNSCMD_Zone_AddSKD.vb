@@ -52,7 +52,7 @@ Module DNSCMD_Zone_AddSKD
 
         nn.Index = ii
         nn.DisplayName = "Zone name"
-        nn.InputControlType = 1
+        nn.InputControlType = InputControlTypeEnum.TextBox
         nn.IsRequired = True
         nn.AutoQuote = True
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -70,7 +70,7 @@ Module DNSCMD_Zone_AddSKD
         nn.Index = ii
         nn.DisplayName = "key algorithm mnemonic string"
         nn.Switch = "/alg"
-        nn.InputControlType = 5
+        nn.InputControlType = InputControlTypeEnum.TextAndComboBox
         nn.AutoQuote = True
         ' Each list opens with a (True, True) call before its entries take (False, False) calls.
         ' Keep that order when adding entries.
@@ -97,7 +97,7 @@ Module DNSCMD_Zone_AddSKD
         nn.Index = ii
         nn.DisplayName = "Key length"
         nn.Switch = "/length"
-        nn.InputControlType = 1
+        nn.InputControlType = InputControlTypeEnum.TextBox
         nn.AutoQuote = True
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         nn.SyntaxPosition = i_syntax_order
@@ -114,7 +114,7 @@ Module DNSCMD_Zone_AddSKD
         nn.Index = ii
         nn.DisplayName = "Key storage provider name"
         nn.Switch = "/ksp"
-        nn.InputControlType = 1
+        nn.InputControlType = InputControlTypeEnum.TextBox
         nn.AutoQuote = True
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         nn.SyntaxPosition = i_syntax_order
@@ -131,7 +131,7 @@ Module DNSCMD_Zone_AddSKD
         nn.Index = ii
         nn.DisplayName = "Key flags"
         nn.Switch = "/flags"
-        nn.InputControlType = 1
+        nn.InputControlType = InputControlTypeEnum.TextBox
         nn.AutoQuote = True
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         nn.SyntaxPosition = i_syntax_order
@@ -147,7 +147,7 @@ Module DNSCMD_Zone_AddSKD
 
         nn.Index = ii
         nn.DisplayName = "Store keys in AD"
-        nn.InputControlType = 5
+        nn.InputControlType = InputControlTypeEnum.TextAndComboBox
         nn.AutoQuote = True
         IncrementComboIndex(True, True)
         ' Both switches sit in one list, so at most one of /storekeysinad and /donotstorekeysinad
@@ -173,7 +173,7 @@ Module DNSCMD_Zone_AddSKD
         ' switch.
         nn.DisplayName = "Initial rollover offset (seconds)"
         nn.Switch = "/initialrolloveroffset"
-        nn.InputControlType = 1
+        nn.InputControlType = InputControlTypeEnum.TextBox
         nn.AutoQuote = True
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         nn.SyntaxPosition = i_syntax_order
@@ -190,7 +190,7 @@ Module DNSCMD_Zone_AddSKD
         nn.Index = ii
         nn.DisplayName = "DNSKEY signature validity period (seconds)"
         nn.Switch = "/dnskeysignaturevalidityperiod"
-        nn.InputControlType = 1
+        nn.InputControlType = InputControlTypeEnum.TextBox
         nn.AutoQuote = True
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         nn.SyntaxPosition = i_syntax_order
@@ -207,7 +207,7 @@ Module DNSCMD_Zone_AddSKD
         nn.Index = ii
         nn.DisplayName = "DS signature validity period (seconds)"
         nn.Switch = "/dssignaturevalidityperiod"
-        nn.InputControlType = 1
+        nn.InputControlType = InputControlTypeEnum.TextBox
         nn.AutoQuote = True
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         nn.SyntaxPosition = i_syntax_order
@@ -224,7 +224,7 @@ Module DNSCMD_Zone_AddSKD
         nn.Index = ii
         nn.DisplayName = "Standard signature validity period (seconds)"
         nn.Switch = "/standardsignaturevalidityperiod"
-        nn.InputControlType = 1
+        nn.InputControlType = InputControlTypeEnum.TextBox
         nn.AutoQuote = True
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         nn.SyntaxPosition = i_syntax_order
@@ -241,7 +241,7 @@ Module DNSCMD_Zone_AddSKD
         nn.Index = ii
         nn.DisplayName = "Rollover period (seconds)"
         nn.Switch = "/rolloverperiod"
-        nn.InputControlType = 1
+        nn.InputControlType = InputControlTypeEnum.TextBox
         nn.AutoQuote = True
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         nn.SyntaxPosition = i_syntax_order

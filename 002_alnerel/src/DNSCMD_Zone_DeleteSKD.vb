@@ -45,7 +45,7 @@ Module DNSCMD_Zone_DeleteSKD
 
         nn.Index = ii
         nn.DisplayName = "Zone name"
-        nn.InputControlType = 1
+        nn.InputControlType = InputControlTypeEnum.TextBox
         nn.IsRequired = True
         nn.AutoQuote = True
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -62,7 +62,7 @@ Module DNSCMD_Zone_DeleteSKD
 
         nn.Index = ii
         nn.DisplayName = "GUID"
-        nn.InputControlType = 1
+        nn.InputControlType = InputControlTypeEnum.TextBox
         nn.IsRequired = True
         nn.AutoQuote = True
         nn.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -38,7 +38,7 @@ Module DNSCMD_Zone_ModifySKD
         ' Zone name and GUID have no switch and are marked required. The period fields after them
         ' carry a switch and are not marked required here.
         item.DisplayName = "Zone name"
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -54,7 +54,7 @@ Module DNSCMD_Zone_ModifySKD
         syntaxPosition = syntaxPosition + 2
         item.Index = i
         item.DisplayName = "GUID"
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -69,7 +69,7 @@ Module DNSCMD_Zone_ModifySKD
         item.Index = i
         item.DisplayName = "DNSKEY signature validity period (seconds)"
         item.Switch = "/dnskeysignaturevalidityperiod"
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
@@ -83,7 +83,7 @@ Module DNSCMD_Zone_ModifySKD
         item.Index = i
         item.DisplayName = "DS signature validity period (seconds)"
         item.Switch = "/dssignaturevalidityperiod"
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
@@ -97,7 +97,7 @@ Module DNSCMD_Zone_ModifySKD
         item.Index = i
         item.DisplayName = "Standard signature validity period (seconds)"
         item.Switch = "/standardsignaturevalidityperiod"
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition
@@ -111,7 +111,7 @@ Module DNSCMD_Zone_ModifySKD
         item.Index = i
         item.DisplayName = "Rollover period (seconds)"
         item.Switch = "/rolloverperiod"
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         item.SyntaxPosition = syntaxPosition

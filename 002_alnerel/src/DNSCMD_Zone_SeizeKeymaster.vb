@@ -32,7 +32,7 @@ Module DNSCMD_Zone_SeizeKeymaster
         syntaxPosition = syntaxPosition + 2
         item.Index = i
         item.DisplayName = "Zone name"
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

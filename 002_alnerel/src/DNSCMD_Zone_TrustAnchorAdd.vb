@@ -34,7 +34,7 @@ Module DNSCMD_Zone_TrustAnchorAdd
         syntaxPosition = syntaxPosition + 2
         item.Index = i
         item.DisplayName = "node name"
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -97,7 +97,7 @@ Module DNSCMD_Zone_TrustAnchorAdd
 		item.Index = i
 		item.DisplayName = "Key protocol"
         item.DependencyPolicies = "dnskey^1~2"
-		item.InputControlType = 1
+		item.InputControlType = InputControlTypeEnum.TextBox
 		item.AutoQuote = True
 		item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		item.SyntaxPosition = syntaxPosition
@@ -114,7 +114,7 @@ Module DNSCMD_Zone_TrustAnchorAdd
         item.Index = i
         item.DisplayName = "Key tag"
         item.DependencyPolicies = "ds^1~2"
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
 		item.AutoQuote = True
 		item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		item.SyntaxPosition = syntaxPosition
@@ -153,7 +153,7 @@ Module DNSCMD_Zone_TrustAnchorAdd
 		item.Index = i
 		item.DisplayName = "Base64 data"
         item.DependencyPolicies = "dnskey^1~2"
-		item.InputControlType = 1
+		item.InputControlType = InputControlTypeEnum.TextBox
 		item.AutoQuote = True
 		item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		item.SyntaxPosition = syntaxPosition
@@ -187,7 +187,7 @@ Module DNSCMD_Zone_TrustAnchorAdd
         item.Index = i
         item.DisplayName = "Digest"
         item.DependencyPolicies = "ds^1~2"
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
 		item.AutoQuote = True
 		item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		item.SyntaxPosition = syntaxPosition

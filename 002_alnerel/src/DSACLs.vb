@@ -21,7 +21,7 @@ Module DSACLs
         ' automatically.
         xItem.DisplayName = "Object"        'Name for the Drag/Drop control
         xItem.IsRequired = True             'is this item required?
-        xItem.InputControlType = 1
+        xItem.InputControlType = InputControlTypeEnum.TextBox
         xItem.AutoQuote = True
         xItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         xItem.SyntaxPosition = syntaxLevel
@@ -49,7 +49,7 @@ Module DSACLs
         xItem.ComboBoxItems.Item(2).DisplayName = "Propagate inheritable permissions one level only"
         xItem.ComboBoxItems.Item(2).Switch = "P"
         ' Type 5 is used only on items that fill ComboBoxItems.
-        xItem.InputControlType = 5
+        xItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' ConcatenateTextValueToPrevText is set on every option whose switch ends with a colon
         ' (/I:, /P:, /domain:, /user:, /passwd:). Switches without a colon leave it unset.
         xItem.ConcatenateTextValueToPrevText = True
@@ -64,7 +64,7 @@ Module DSACLs
         xItem.Index = xIndex
         xItem.DisplayName = "Replace Current Access On Object (not edit)"
         xItem.Switch = "/N"
-        xItem.InputControlType = 2
+        xItem.InputControlType = InputControlTypeEnum.CheckBox
         xItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         xItem.SyntaxPosition = syntaxLevel
         ReDim Preserve xDat.Item(xIndex)
@@ -82,7 +82,7 @@ Module DSACLs
         xItem.ComboBoxItems.Item(0).Switch = "Y"
         xItem.ComboBoxItems.Item(1).DisplayName = "No"
         xItem.ComboBoxItems.Item(1).Switch = "N"
-        xItem.InputControlType = 5
+        xItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         xItem.ConcatenateTextValueToPrevText = True
         xItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         xItem.SyntaxPosition = syntaxLevel
@@ -95,7 +95,7 @@ Module DSACLs
         xItem.Index = xIndex
         xItem.DisplayName = "Grant Permission(s) To Group(s)/User(s)"
         xItem.Switch = "/G"
-        xItem.InputControlType = 1
+        xItem.InputControlType = InputControlTypeEnum.TextBox
         xItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         xItem.SyntaxPosition = syntaxLevel
         ReDim Preserve xDat.Item(xIndex)
@@ -107,7 +107,7 @@ Module DSACLs
         xItem.Index = xIndex
         xItem.DisplayName = "Remove All Permissions For Group(s)/User(s)"
         xItem.Switch = "/R"
-        xItem.InputControlType = 1
+        xItem.InputControlType = InputControlTypeEnum.TextBox
         xItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         xItem.SyntaxPosition = syntaxLevel
         ReDim Preserve xDat.Item(xIndex)
@@ -119,7 +119,7 @@ Module DSACLs
         xItem.Index = xIndex
         xItem.DisplayName = "Deny Specified Permissions To Group(s)/User(s)"
         xItem.Switch = "/D"
-        xItem.InputControlType = 1
+        xItem.InputControlType = InputControlTypeEnum.TextBox
         xItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         xItem.SyntaxPosition = syntaxLevel
         ReDim Preserve xDat.Item(xIndex)
@@ -131,7 +131,7 @@ Module DSACLs
         xItem.Index = xIndex
         xItem.DisplayName = "Restore Default Object Security"
         xItem.Switch = "/S"
-        xItem.InputControlType = 2
+        xItem.InputControlType = InputControlTypeEnum.CheckBox
         ' Options 7 to 9 (/S, /T, /A) share colour group 2.
         xItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         xItem.SyntaxPosition = syntaxLevel
@@ -144,7 +144,7 @@ Module DSACLs
         xItem.Index = xIndex
         xItem.DisplayName = "Restore Default Security On Tree Of Objects"
         xItem.Switch = "/T"
-        xItem.InputControlType = 2
+        xItem.InputControlType = InputControlTypeEnum.CheckBox
         xItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         xItem.SyntaxPosition = syntaxLevel
         ReDim Preserve xDat.Item(xIndex)
@@ -156,7 +156,7 @@ Module DSACLs
         xItem.Index = xIndex
         xItem.DisplayName = "Display Ownership & Auditing Information"
         xItem.Switch = "/A"
-        xItem.InputControlType = 2
+        xItem.InputControlType = InputControlTypeEnum.CheckBox
         xItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         xItem.SyntaxPosition = syntaxLevel
         ReDim Preserve xDat.Item(xIndex)
@@ -168,7 +168,7 @@ Module DSACLs
         xItem.Index = xIndex
         xItem.DisplayName = "Restore object's DACL to default"
         xItem.Switch = "/resetdefaultdacl"
-        xItem.InputControlType = 2
+        xItem.InputControlType = InputControlTypeEnum.CheckBox
         ' Options 10 to 12 (the reset and take-ownership switches) share colour group 3.
         xItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         xItem.SyntaxPosition = syntaxLevel
@@ -181,7 +181,7 @@ Module DSACLs
         xItem.Index = xIndex
         xItem.DisplayName = "Restore object's SACL to default"
         xItem.Switch = "/resetdefaultsacl"
-        xItem.InputControlType = 2
+        xItem.InputControlType = InputControlTypeEnum.CheckBox
         xItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         xItem.SyntaxPosition = syntaxLevel
         ReDim Preserve xDat.Item(xIndex)
@@ -193,7 +193,7 @@ Module DSACLs
         xItem.Index = xIndex
         xItem.DisplayName = "Take ownership of object"
         xItem.Switch = "/takeownership"
-        xItem.InputControlType = 2
+        xItem.InputControlType = InputControlTypeEnum.CheckBox
         xItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         xItem.SyntaxPosition = syntaxLevel
         ReDim Preserve xDat.Item(xIndex)
@@ -205,7 +205,7 @@ Module DSACLs
         xItem.Index = xIndex
         xItem.DisplayName = "LDAP server Connection account domain name"
         xItem.Switch = "/domain:"
-        xItem.InputControlType = 1
+        xItem.InputControlType = InputControlTypeEnum.TextBox
         xItem.ConcatenateTextValueToPrevText = True
         ' The connection options 13 to 16 return to colour group 1, the same as options 0 to 6.
         xItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -219,7 +219,7 @@ Module DSACLs
         xItem.Index = xIndex
         xItem.DisplayName = "LDAP server Connection account user name"
         xItem.Switch = "/user:"
-        xItem.InputControlType = 1
+        xItem.InputControlType = InputControlTypeEnum.TextBox
         xItem.ConcatenateTextValueToPrevText = True
         xItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         xItem.SyntaxPosition = syntaxLevel
@@ -232,7 +232,7 @@ Module DSACLs
         xItem.Index = xIndex
         xItem.DisplayName = "LDAP server Connection account password"
         xItem.Switch = "/passwd:"
-        xItem.InputControlType = 1
+        xItem.InputControlType = InputControlTypeEnum.TextBox
         ' IsPassword is set only on this item.
         xItem.IsPassword = True
         xItem.ConcatenateTextValueToPrevText = True
@@ -247,7 +247,7 @@ Module DSACLs
         xItem.Index = xIndex
         xItem.DisplayName = "Bind to server using LDAP simple bind"
         xItem.Switch = "/simple "
-        xItem.InputControlType = 2
+        xItem.InputControlType = InputControlTypeEnum.CheckBox
         xItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         xItem.SyntaxPosition = syntaxLevel
         ReDim Preserve xDat.Item(xIndex)

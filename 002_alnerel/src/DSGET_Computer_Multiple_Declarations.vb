@@ -33,7 +33,7 @@ Module DSGET_Computer_Multiple_Declarations
             ' No switch is set on this item, and it is the only one marked required.
             .DisplayName = "Computer DN(s)"
             .Index = 0
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 4
@@ -45,7 +45,7 @@ Module DSGET_Computer_Multiple_Declarations
             .DisplayName = "Display DNs"
             .Switch = "-dn"
             .Index = 1
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 5
         End With
@@ -54,7 +54,7 @@ Module DSGET_Computer_Multiple_Declarations
             .DisplayName = "Display SAM IDs"
             .Switch = "-samid"
             .Index = 2
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 6
         End With
@@ -63,7 +63,7 @@ Module DSGET_Computer_Multiple_Declarations
             .DisplayName = "Display Security IDs"
             .Switch = "-sid"
             .Index = 3
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 7
         End With
@@ -72,7 +72,7 @@ Module DSGET_Computer_Multiple_Declarations
             .DisplayName = "Display Descriptions"
             .Switch = "-desc"
             .Index = 4
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 8
         End With
@@ -81,7 +81,7 @@ Module DSGET_Computer_Multiple_Declarations
             .DisplayName = "Display Locations"
             .Switch = "-loc"
             .Index = 5
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 9
         End With
@@ -90,7 +90,7 @@ Module DSGET_Computer_Multiple_Declarations
             .DisplayName = "Display Disabled"
             .Switch = "-disabled"
             .Index = 6
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 10
         End With
@@ -103,7 +103,7 @@ Module DSGET_Computer_Multiple_Declarations
             .Switch = "-s"
             .Index = 7
             .SharedValuesGroupIndex = 68
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveList = "-d-"
             .PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
@@ -115,7 +115,7 @@ Module DSGET_Computer_Multiple_Declarations
             .Switch = "-d"
             .Index = 8
             .SharedValuesGroupIndex = 69
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveList = "-s-"
             .PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
@@ -128,7 +128,7 @@ Module DSGET_Computer_Multiple_Declarations
             .Index = 9
             .SharedValuesGroupIndex = 70
             .BrowseDialogType = BrowseDialogTypeStruct.Users
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 13
@@ -141,7 +141,7 @@ Module DSGET_Computer_Multiple_Declarations
             .Switch = "-p"
             .Index = 10
             .SharedValuesGroupIndex = 71
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
@@ -154,7 +154,7 @@ Module DSGET_Computer_Multiple_Declarations
             .DisplayName = "Continuous Mode"
             .Switch = "-c"
             .Index = 11
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_5_BackgroundColoR_
             .SyntaxPosition = 15
         End With
@@ -164,7 +164,7 @@ Module DSGET_Computer_Multiple_Declarations
             .Switch = "-q"
             .Index = 12
             .SharedValuesGroupIndex = 72
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_5_BackgroundColoR_
             .SyntaxPosition = 16
         End With
@@ -173,7 +173,7 @@ Module DSGET_Computer_Multiple_Declarations
             .DisplayName = "List Output"
             .Switch = "-l"
             .Index = 13
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_5_BackgroundColoR_
             .SyntaxPosition = 17
         End With
@@ -184,7 +184,7 @@ Module DSGET_Computer_Multiple_Declarations
             .DisplayName = "Input/Output Format"
             .Switch = ""
             .Index = 14
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .ForceTextValueColorToSwitchColor = True
             .PermanentBgColor = Declarations.globalItemGroup_5_BackgroundColoR_
             .SyntaxPosition = 18
@@ -205,7 +205,7 @@ Module DSGET_Computer_Multiple_Declarations
             .DisplayName = "Partition DN"
             .Switch = "-part"
             .Index = 15
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 19
@@ -215,7 +215,7 @@ Module DSGET_Computer_Multiple_Declarations
             .DisplayName = "Display Quota Limit"
             .Switch = "-qlimit"
             .Index = 16
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 20
         End With
@@ -224,7 +224,7 @@ Module DSGET_Computer_Multiple_Declarations
             .DisplayName = "Display Used Quota"
             .Switch = "-qused"
             .Index = 17
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 21
         End With

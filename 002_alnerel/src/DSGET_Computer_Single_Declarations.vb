@@ -31,7 +31,7 @@ Module DSGET_Computer_Single_Declarations
             ' No switch is set on this item, and it is the only one marked required.
             .DisplayName = "Computer DN"
             .Index = 0
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 4
@@ -43,7 +43,7 @@ Module DSGET_Computer_Single_Declarations
             .DisplayName = "Member Of"
             .Switch = "-memberof"
             .Index = 1
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 5
@@ -53,7 +53,7 @@ Module DSGET_Computer_Single_Declarations
             .DisplayName = "Expand"
             .Switch = "-expand"
             .Index = 2
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 6
@@ -66,7 +66,7 @@ Module DSGET_Computer_Single_Declarations
             .Switch = "-s"
             .Index = 3
             .SharedValuesGroupIndex = 68
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveList = "-d-"
             .PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
@@ -78,7 +78,7 @@ Module DSGET_Computer_Single_Declarations
             .Switch = "-d"
             .Index = 4
             .SharedValuesGroupIndex = 69
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveList = "-s-"
             .PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
@@ -91,7 +91,7 @@ Module DSGET_Computer_Single_Declarations
             .Index = 5
             .SharedValuesGroupIndex = 70
             .BrowseDialogType = BrowseDialogTypeStruct.Users
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 9
@@ -102,7 +102,7 @@ Module DSGET_Computer_Single_Declarations
             .Switch = "-p"
             .Index = 6
             .SharedValuesGroupIndex = 71
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
@@ -115,7 +115,7 @@ Module DSGET_Computer_Single_Declarations
             .DisplayName = "Continuous Mode"
             .Switch = "-c"
             .Index = 7
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 11
         End With
@@ -125,7 +125,7 @@ Module DSGET_Computer_Single_Declarations
             .Switch = "-q"
             .Index = 8
             .SharedValuesGroupIndex = 72
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 12
         End With
@@ -134,7 +134,7 @@ Module DSGET_Computer_Single_Declarations
             .DisplayName = "List Output"
             .Switch = "-l"
             .Index = 9
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 13
         End With
@@ -145,7 +145,7 @@ Module DSGET_Computer_Single_Declarations
             .DisplayName = "Input/Output Format"
             .Switch = ""
             .Index = 10
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .ForceTextValueColorToSwitchColor = True
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 14

@@ -360,7 +360,7 @@ Module DSGET_Contact_Declarations
         item26.Index = 25
         ' The control type is given as the integer 5 rather than as an InputControlTypeStruct
         ' member; Option Strict Off lets this compile.
-        item26.InputControlType = 5
+        item26.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Only this item sets ForceTextValueColorToSwitchColor.
         item26.ForceTextValueColorToSwitchColor = True
         item26.PermanentBgColor = globalItemGroup_5_BackgroundColoR_

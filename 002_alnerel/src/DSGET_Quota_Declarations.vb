@@ -17,7 +17,7 @@ Module DSGET_Quota_Declarations
           ' required option in the list.
           .DisplayName = "Object DN(s)"
           .Index = 0
-          .InputControlType = 1
+          .InputControlType = InputControlTypeEnum.TextBox
           .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
           .AutoQuote = True
           .SyntaxPosition = 3
@@ -28,7 +28,7 @@ Module DSGET_Quota_Declarations
           .DisplayName = "Display DNs"
           .Switch = "-dn"
           .Index = 1
-          .InputControlType = 2
+          .InputControlType = InputControlTypeEnum.CheckBox
           .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
           .SyntaxPosition = 4
 
@@ -37,7 +37,7 @@ Module DSGET_Quota_Declarations
           .DisplayName = "Display Account Names"
           .Switch = "-acct"
           .Index = 2
-          .InputControlType = 2
+          .InputControlType = InputControlTypeEnum.CheckBox
           .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
           .SyntaxPosition = 5
 
@@ -46,7 +46,7 @@ Module DSGET_Quota_Declarations
           .DisplayName = "Display Quota Limits"
           .Switch = "-qlimit"
           .Index = 3
-          .InputControlType = 2
+          .InputControlType = InputControlTypeEnum.CheckBox
           .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
           .SyntaxPosition = 6
 
@@ -59,7 +59,7 @@ Module DSGET_Quota_Declarations
           .Switch = "-s"
           .SharedValuesGroupIndex = 68
           .Index = 4
-          .InputControlType = 1
+          .InputControlType = InputControlTypeEnum.TextBox
           .ExclusiveList = "-d-"
           .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
           .AutoQuote = True
@@ -71,7 +71,7 @@ Module DSGET_Quota_Declarations
           .Switch = "-d"
           .Index = 5
           .SharedValuesGroupIndex = 69
-          .InputControlType = 1
+          .InputControlType = InputControlTypeEnum.TextBox
           .ExclusiveList = "-s-"
           .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
           .AutoQuote = True
@@ -84,7 +84,7 @@ Module DSGET_Quota_Declarations
           .Index = 6
           .SharedValuesGroupIndex = 70
           .BrowseDialogType = BrowseDialogTypeStruct.Users
-          .InputControlType = 1
+          .InputControlType = InputControlTypeEnum.TextBox
           .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
           .AutoQuote = True
           .SyntaxPosition = 9
@@ -95,7 +95,7 @@ Module DSGET_Quota_Declarations
           .Switch = "-p"
           .Index = 7
           .SharedValuesGroupIndex = 71
-          .InputControlType = 1
+          .InputControlType = InputControlTypeEnum.TextBox
           .IsPassword = True
           .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
           .AutoQuote = True
@@ -106,7 +106,7 @@ Module DSGET_Quota_Declarations
           .DisplayName = "Continuous Mode"
           .Switch = "-c"
           .Index = 8
-          .InputControlType = 2
+          .InputControlType = InputControlTypeEnum.CheckBox
           .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
           .SyntaxPosition = 11
 
@@ -116,7 +116,7 @@ Module DSGET_Quota_Declarations
           .Switch = "-q"
           .Index = 9
           .SharedValuesGroupIndex = 72
-          .InputControlType = 2
+          .InputControlType = InputControlTypeEnum.CheckBox
           .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
           .SyntaxPosition = 12
 
@@ -125,7 +125,7 @@ Module DSGET_Quota_Declarations
           .DisplayName = "List Output"
           .Switch = "-l"
           .Index = 10
-          .InputControlType = 2
+          .InputControlType = InputControlTypeEnum.CheckBox
           .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
           .SyntaxPosition = 13
 
@@ -136,7 +136,7 @@ Module DSGET_Quota_Declarations
           .DisplayName = "Input/Output Format"
           .Switch = ""
           .Index = 11
-          .InputControlType = 5
+          .InputControlType = InputControlTypeEnum.TextAndComboBox
           .ForceTextValueColorToSwitchColor = True
           .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
           .SyntaxPosition = 14

@@ -18,7 +18,7 @@ Module DSGET_Server_DirPartiton_Declarations
         With ADCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(1).SubCommandsCollection.Item(4).SubCommandsCollection.Item(2).SubCommandsCollection.Item(0)
           .DisplayName = "Server DN(s)"
           .Index = 0
-          .InputControlType = 1
+          .InputControlType = InputControlTypeEnum.TextBox
           .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
           .AutoQuote = True
           .SyntaxPosition = 4
@@ -29,7 +29,7 @@ Module DSGET_Server_DirPartiton_Declarations
           .DisplayName = "Display Partition DNs"
           .Switch = "-part"
           .Index = 1
-          .InputControlType = 2
+          .InputControlType = InputControlTypeEnum.CheckBox
           .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
           .AutoQuote = True
           .SyntaxPosition = 5
@@ -43,7 +43,7 @@ Module DSGET_Server_DirPartiton_Declarations
           .Switch = "-s"
           .SharedValuesGroupIndex = 68
           .Index = 2
-          .InputControlType = 1
+          .InputControlType = InputControlTypeEnum.TextBox
           .ExclusiveList = "-d-"
           .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
           .AutoQuote = True
@@ -55,7 +55,7 @@ Module DSGET_Server_DirPartiton_Declarations
           .Switch = "-d"
           .Index = 3
           .SharedValuesGroupIndex = 69
-          .InputControlType = 1
+          .InputControlType = InputControlTypeEnum.TextBox
           .ExclusiveList = "-s-"
           .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
           .AutoQuote = True
@@ -68,7 +68,7 @@ Module DSGET_Server_DirPartiton_Declarations
           .Index = 4
           .SharedValuesGroupIndex = 70
           .BrowseDialogType = BrowseDialogTypeStruct.Users
-          .InputControlType = 1
+          .InputControlType = InputControlTypeEnum.TextBox
           .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
           .AutoQuote = True
           .SyntaxPosition = 8
@@ -79,7 +79,7 @@ Module DSGET_Server_DirPartiton_Declarations
           .Switch = "-p"
           .Index = 5
           .SharedValuesGroupIndex = 71
-          .InputControlType = 1
+          .InputControlType = InputControlTypeEnum.TextBox
           .IsPassword = True
           .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
           .AutoQuote = True
@@ -90,7 +90,7 @@ Module DSGET_Server_DirPartiton_Declarations
           .DisplayName = "Continuous Mode"
           .Switch = "-c"
           .Index = 6
-          .InputControlType = 2
+          .InputControlType = InputControlTypeEnum.CheckBox
           .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
           .SyntaxPosition = 10
 
@@ -100,7 +100,7 @@ Module DSGET_Server_DirPartiton_Declarations
           .Switch = "-q"
           .Index = 7
           .SharedValuesGroupIndex = 72
-          .InputControlType = 2
+          .InputControlType = InputControlTypeEnum.CheckBox
           .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
           .SyntaxPosition = 11
 
@@ -109,7 +109,7 @@ Module DSGET_Server_DirPartiton_Declarations
           .DisplayName = "List Output"
           .Switch = "-l"
           .Index = 8
-          .InputControlType = 2
+          .InputControlType = InputControlTypeEnum.CheckBox
           .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
           .SyntaxPosition = 12
 
@@ -120,7 +120,7 @@ Module DSGET_Server_DirPartiton_Declarations
           .DisplayName = "Input/Output Format"
           .Switch = ""
           .Index = 9
-          .InputControlType = 5
+          .InputControlType = InputControlTypeEnum.TextAndComboBox
           .ForceTextValueColorToSwitchColor = True
           .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
           .SyntaxPosition = 13

@@ -41,7 +41,7 @@ Module DSGET_User_Multiple_Declarations
             ' It takes typed input and has the lowest SyntaxPosition in the list.
             tmpCommandItemHolder.DisplayName = "User DN(s)"
             tmpCommandItemHolder.Index = 0
-            tmpCommandItemHolder.InputControlType = 1
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.TextBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 4
             tmpCommandItemHolder.IsRequired = True
@@ -55,7 +55,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display DNs"
             tmpCommandItemHolder.Switch = "-dn"
             tmpCommandItemHolder.Index = 1
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 5
             .Item(1) = tmpCommandItemHolder
@@ -64,7 +64,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Sam IDs"
             tmpCommandItemHolder.Switch = "-samid"
             tmpCommandItemHolder.Index = 2
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 6
             .Item(2) = tmpCommandItemHolder
@@ -73,7 +73,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Security IDs"
             tmpCommandItemHolder.Switch = "-sid"
             tmpCommandItemHolder.Index = 3
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 7
             .Item(3) = tmpCommandItemHolder
@@ -82,7 +82,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Descriptions"
             tmpCommandItemHolder.Switch = "-desc"
             tmpCommandItemHolder.Index = 4
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 8
             .Item(4) = tmpCommandItemHolder
@@ -91,7 +91,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display UPNs"
             tmpCommandItemHolder.Switch = "-upn"
             tmpCommandItemHolder.Index = 5
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 9
             .Item(5) = tmpCommandItemHolder
@@ -100,7 +100,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display First Names"
             tmpCommandItemHolder.Switch = "-fn"
             tmpCommandItemHolder.Index = 6
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 10
             .Item(6) = tmpCommandItemHolder
@@ -109,7 +109,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Middle Initials"
             tmpCommandItemHolder.Switch = "-mi"
             tmpCommandItemHolder.Index = 7
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 11
             .Item(7) = tmpCommandItemHolder
@@ -118,7 +118,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Last Names"
             tmpCommandItemHolder.Switch = "-ln"
             tmpCommandItemHolder.Index = 8
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 12
             .Item(8) = tmpCommandItemHolder
@@ -127,7 +127,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Show Display Names"
             tmpCommandItemHolder.Switch = "-display"
             tmpCommandItemHolder.Index = 9
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 13
             .Item(9) = tmpCommandItemHolder
@@ -136,7 +136,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Show phonetic first name"
             tmpCommandItemHolder.Switch = "-fnp"
             tmpCommandItemHolder.Index = 10
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 14
             .Item(10) = tmpCommandItemHolder
@@ -145,7 +145,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Show phonetic last name"
             tmpCommandItemHolder.Switch = "-lnp"
             tmpCommandItemHolder.Index = 11
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 15
             .Item(11) = tmpCommandItemHolder
@@ -154,7 +154,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Show phonetic display name"
             tmpCommandItemHolder.Switch = "-displayp"
             tmpCommandItemHolder.Index = 12
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 16
             .Item(12) = tmpCommandItemHolder
@@ -164,7 +164,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Show effective password settings object"
             tmpCommandItemHolder.Switch = "-effectivepso"
             tmpCommandItemHolder.Index = 13
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 17
             .Item(13) = tmpCommandItemHolder
@@ -173,7 +173,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Employee IDs"
             tmpCommandItemHolder.Switch = "-empid"
             tmpCommandItemHolder.Index = 14
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 18
             .Item(14) = tmpCommandItemHolder
@@ -182,7 +182,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Offices"
             tmpCommandItemHolder.Switch = "-office"
             tmpCommandItemHolder.Index = 15
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 19
             .Item(15) = tmpCommandItemHolder
@@ -191,7 +191,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Phone Numbers"
             tmpCommandItemHolder.Switch = "-tel"
             tmpCommandItemHolder.Index = 16
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 20
             .Item(16) = tmpCommandItemHolder
@@ -200,7 +200,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Emails"
             tmpCommandItemHolder.Switch = "-email"
             tmpCommandItemHolder.Index = 17
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 21
             .Item(17) = tmpCommandItemHolder
@@ -209,7 +209,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Home Phones"
             tmpCommandItemHolder.Switch = "-hometel"
             tmpCommandItemHolder.Index = 18
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 22
             .Item(18) = tmpCommandItemHolder
@@ -218,7 +218,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Pager Numbers"
             tmpCommandItemHolder.Switch = "-pager"
             tmpCommandItemHolder.Index = 19
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 23
             .Item(19) = tmpCommandItemHolder
@@ -227,7 +227,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Mobile Numbers"
             tmpCommandItemHolder.Switch = "-mobile"
             tmpCommandItemHolder.Index = 20
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 24
             .Item(20) = tmpCommandItemHolder
@@ -236,7 +236,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Fax Numbers"
             tmpCommandItemHolder.Switch = "-fax"
             tmpCommandItemHolder.Index = 21
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 25
             .Item(21) = tmpCommandItemHolder
@@ -245,7 +245,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display IP Phones"
             tmpCommandItemHolder.Switch = "-iptel"
             tmpCommandItemHolder.Index = 22
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 26
             .Item(22) = tmpCommandItemHolder
@@ -254,7 +254,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Web Pages"
             tmpCommandItemHolder.Switch = "-webpg"
             tmpCommandItemHolder.Index = 23
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 27
             .Item(23) = tmpCommandItemHolder
@@ -263,7 +263,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Titles"
             tmpCommandItemHolder.Switch = "-title"
             tmpCommandItemHolder.Index = 24
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 28
             .Item(24) = tmpCommandItemHolder
@@ -272,7 +272,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Departments"
             tmpCommandItemHolder.Switch = "-dept"
             tmpCommandItemHolder.Index = 25
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 29
             .Item(25) = tmpCommandItemHolder
@@ -281,7 +281,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Company"
             tmpCommandItemHolder.Switch = "-company"
             tmpCommandItemHolder.Index = 26
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 30
             .Item(26) = tmpCommandItemHolder
@@ -290,7 +290,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Managers"
             tmpCommandItemHolder.Switch = "-mgr"
             tmpCommandItemHolder.Index = 27
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 31
             .Item(27) = tmpCommandItemHolder
@@ -299,7 +299,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Home Directories"
             tmpCommandItemHolder.Switch = "-hmdir"
             tmpCommandItemHolder.Index = 28
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 32
             .Item(28) = tmpCommandItemHolder
@@ -308,7 +308,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Home Drives"
             tmpCommandItemHolder.Switch = "-hmdrv"
             tmpCommandItemHolder.Index = 29
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 33
             .Item(29) = tmpCommandItemHolder
@@ -317,7 +317,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Profiles"
             tmpCommandItemHolder.Switch = "-profile"
             tmpCommandItemHolder.Index = 30
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 34
             .Item(30) = tmpCommandItemHolder
@@ -326,7 +326,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Logon Scripts"
             tmpCommandItemHolder.Switch = "-loscr"
             tmpCommandItemHolder.Index = 31
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 35
             .Item(31) = tmpCommandItemHolder
@@ -335,7 +335,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Must Change Pwd"
             tmpCommandItemHolder.Switch = "-mustchpwd"
             tmpCommandItemHolder.Index = 32
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 36
             .Item(32) = tmpCommandItemHolder
@@ -344,7 +344,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Can Change Pwd"
             tmpCommandItemHolder.Switch = "-canchpwd"
             tmpCommandItemHolder.Index = 33
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 37
             .Item(33) = tmpCommandItemHolder
@@ -353,7 +353,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display No Pwd Expiry"
             tmpCommandItemHolder.Switch = "-pwdneverexpires"
             tmpCommandItemHolder.Index = 34
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 38
             .Item(34) = tmpCommandItemHolder
@@ -362,7 +362,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Disabled"
             tmpCommandItemHolder.Switch = "-disabled"
             tmpCommandItemHolder.Index = 35
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 39
             .Item(35) = tmpCommandItemHolder
@@ -371,7 +371,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Account Expiry"
             tmpCommandItemHolder.Switch = "-acctexpires"
             tmpCommandItemHolder.Index = 36
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 40
             .Item(36) = tmpCommandItemHolder
@@ -380,7 +380,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Reversible Pwds"
             tmpCommandItemHolder.Switch = "-reversiblepwd"
             tmpCommandItemHolder.Index = 37
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 41
             .Item(37) = tmpCommandItemHolder
@@ -391,7 +391,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Partition DN"
             tmpCommandItemHolder.Switch = "-part"
             tmpCommandItemHolder.Index = 38
-            tmpCommandItemHolder.InputControlType = 1
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.TextBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             ' AutoQuote is set only on the typed-value fields that carry a switch (slots 38 and 41
             ' to 44). The flag items and slot 0 leave it unset.
@@ -405,7 +405,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Quota Limits"
             tmpCommandItemHolder.Switch = "-qlimit"
             tmpCommandItemHolder.Index = 39
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_6_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 43
             .Item(39) = tmpCommandItemHolder
@@ -414,7 +414,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Display Quota Used"
             tmpCommandItemHolder.Switch = "-qused"
             tmpCommandItemHolder.Index = 40
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_6_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 44
             .Item(40) = tmpCommandItemHolder
@@ -427,7 +427,7 @@ Module DSGET_User_Multiple_Declarations
             ' Quiet Mode, which take 68 to 72 in that order. Each value in this list is distinct.
             ' Continuous Mode and List Output set none.
             tmpCommandItemHolder.SharedValuesGroupIndex = 68
-            tmpCommandItemHolder.InputControlType = 1
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.TextBox
             ' Server and Domain name each other in ExclusiveList: "-d-" here and "-s-" on Domain.
             ' Keep the pairing on both sides, and if either Switch is renamed, also edit the other
             ' item's list.
@@ -442,7 +442,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.Switch = "-d"
             tmpCommandItemHolder.Index = 42
             tmpCommandItemHolder.SharedValuesGroupIndex = 69
-            tmpCommandItemHolder.InputControlType = 1
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.TextBox
             tmpCommandItemHolder.ExclusiveList = "-s-"
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             tmpCommandItemHolder.AutoQuote = True
@@ -456,7 +456,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.SharedValuesGroupIndex = 70
             ' This is the only field here that sets a BrowseDialogType.
             tmpCommandItemHolder.BrowseDialogType = BrowseDialogTypeStruct.Users
-            tmpCommandItemHolder.InputControlType = 1
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.TextBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             tmpCommandItemHolder.AutoQuote = True
             tmpCommandItemHolder.SyntaxPosition = 47
@@ -467,7 +467,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.Switch = "-p"
             tmpCommandItemHolder.Index = 44
             tmpCommandItemHolder.SharedValuesGroupIndex = 71
-            tmpCommandItemHolder.InputControlType = 1
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.TextBox
             ' IsPassword is set only on this field.
             tmpCommandItemHolder.IsPassword = True
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -479,7 +479,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "Continuous Mode"
             tmpCommandItemHolder.Switch = "-c"
             tmpCommandItemHolder.Index = 45
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 49
             .Item(45) = tmpCommandItemHolder
@@ -489,7 +489,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.Switch = "-q"
             tmpCommandItemHolder.Index = 46
             tmpCommandItemHolder.SharedValuesGroupIndex = 72
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 50
             .Item(46) = tmpCommandItemHolder
@@ -498,7 +498,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.DisplayName = "List Output"
             tmpCommandItemHolder.Switch = "-l"
             tmpCommandItemHolder.Index = 47
-            tmpCommandItemHolder.InputControlType = 2
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.CheckBox
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 51
             .Item(47) = tmpCommandItemHolder
@@ -511,7 +511,7 @@ Module DSGET_User_Multiple_Declarations
             tmpCommandItemHolder.Index = 48
             ' Only this field uses InputControlType 5, and only it fills ComboBoxItems and sets
             ' ForceTextValueColorToSwitchColor.
-            tmpCommandItemHolder.InputControlType = 5
+            tmpCommandItemHolder.InputControlType = InputControlTypeEnum.TextAndComboBox
             tmpCommandItemHolder.ForceTextValueColorToSwitchColor = True
             tmpCommandItemHolder.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
             tmpCommandItemHolder.SyntaxPosition = 52

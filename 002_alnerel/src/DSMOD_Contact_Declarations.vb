@@ -31,7 +31,7 @@ Module DSMOD_Contact_Declarations
         With item0_
             .DisplayName = "Contact DN(s)"
             .Index = 0
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Colour groups split the list: group 1 for the DN and name fields (0 to 5), group 2
             ' for office, phone and company fields (6 to 16), group 3 for server, domain and
             ' credentials (17 to 20), and group 4 for the modes and format (21 to 23).
@@ -48,7 +48,7 @@ Module DSMOD_Contact_Declarations
             .DisplayName = "First Name"
             .Switch = "-fn"
             .Index = 1
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 4
@@ -59,7 +59,7 @@ Module DSMOD_Contact_Declarations
             .DisplayName = "Middle Initial"
             .Switch = "-mi"
             .Index = 2
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 5
@@ -70,7 +70,7 @@ Module DSMOD_Contact_Declarations
             .DisplayName = "Last Name"
             .Switch = "-ln"
             .Index = 3
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 6
@@ -81,7 +81,7 @@ Module DSMOD_Contact_Declarations
             .DisplayName = "Display Name"
             .Switch = "-display"
             .Index = 4
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 7
@@ -92,7 +92,7 @@ Module DSMOD_Contact_Declarations
             .DisplayName = "Description"
             .Switch = "-desc"
             .Index = 5
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 8
@@ -103,7 +103,7 @@ Module DSMOD_Contact_Declarations
             .DisplayName = "Office"
             .Switch = "-office"
             .Index = 6
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 9
@@ -114,7 +114,7 @@ Module DSMOD_Contact_Declarations
             .DisplayName = "Phone Number"
             .Switch = "-tel"
             .Index = 7
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 10
@@ -125,7 +125,7 @@ Module DSMOD_Contact_Declarations
             .DisplayName = "Email"
             .Switch = "-email"
             .Index = 8
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 11
@@ -136,7 +136,7 @@ Module DSMOD_Contact_Declarations
             .DisplayName = "Home Phone"
             .Switch = "-hometel"
             .Index = 9
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 12
@@ -147,7 +147,7 @@ Module DSMOD_Contact_Declarations
             .DisplayName = "Pager Number"
             .Switch = "-pager"
             .Index = 10
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 13
@@ -158,7 +158,7 @@ Module DSMOD_Contact_Declarations
             .DisplayName = "Cell Phone Number"
             .Switch = "-mobile"
             .Index = 11
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 14
@@ -169,7 +169,7 @@ Module DSMOD_Contact_Declarations
             .DisplayName = "Fax Number"
             .Switch = "-fax"
             .Index = 12
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 15
@@ -180,7 +180,7 @@ Module DSMOD_Contact_Declarations
             .DisplayName = "IP Phone Number"
             .Switch = "-iptel"
             .Index = 13
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 16
@@ -191,7 +191,7 @@ Module DSMOD_Contact_Declarations
             .DisplayName = "Title"
             .Switch = "-title"
             .Index = 14
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 17
@@ -202,7 +202,7 @@ Module DSMOD_Contact_Declarations
             .DisplayName = "Department"
             .Switch = "-dept"
             .Index = 15
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 18
@@ -213,7 +213,7 @@ Module DSMOD_Contact_Declarations
             .DisplayName = "Company"
             .Switch = "-company"
             .Index = 16
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 19
@@ -226,7 +226,7 @@ Module DSMOD_Contact_Declarations
             .Index = 17
             ' Group numbers 68 to 72 are each used by one item in this list.
             .SharedValuesGroupIndex = 68
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Server and Domain name each other here, so each excludes the other; the switch is
             ' written between a leading and a trailing dash.
             .ExclusiveList = "-d-"
@@ -241,7 +241,7 @@ Module DSMOD_Contact_Declarations
             .Switch = "-d"
             .Index = 18
             .SharedValuesGroupIndex = 69
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Mirror of the Server entry's list; change both together.
             .ExclusiveList = "-s-"
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -257,7 +257,7 @@ Module DSMOD_Contact_Declarations
             .SharedValuesGroupIndex = 70
             ' The only entry in this list with a browse dialog set.
             .BrowseDialogType = BrowseDialogTypeStruct.Users
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 22
@@ -271,7 +271,7 @@ Module DSMOD_Contact_Declarations
             .SharedValuesGroupIndex = 71
             ' The only entry in this list marked IsPassword.
             .IsPassword = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 23

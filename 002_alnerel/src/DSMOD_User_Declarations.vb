@@ -29,7 +29,7 @@ Module DSMOD_User_Declarations
         ' and it is the only item marked required.
         User_DNs.DisplayName = "User DN(s)"
         User_DNs.Index = 0
-        User_DNs.InputControlType = 1
+        User_DNs.InputControlType = InputControlTypeEnum.TextBox
         ' Colour group 1 covers slots 0 to 11: the DN, names, employee ID, password and
         ' description.
         User_DNs.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -42,7 +42,7 @@ Module DSMOD_User_Declarations
         User_P_NAME.DisplayName = "User Principal Name"
         User_P_NAME.Switch = "-upn"
         User_P_NAME.Index = 1
-        User_P_NAME.InputControlType = 1
+        User_P_NAME.InputControlType = InputControlTypeEnum.TextBox
         User_P_NAME.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         User_P_NAME.AutoQuote = True
         User_P_NAME.SyntaxPosition = 4
@@ -52,7 +52,7 @@ Module DSMOD_User_Declarations
         User_FNam.DisplayName = "First Name"
         User_FNam.Switch = "-fn"
         User_FNam.Index = 2
-        User_FNam.InputControlType = 1
+        User_FNam.InputControlType = InputControlTypeEnum.TextBox
         User_FNam.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         User_FNam.AutoQuote = True
         User_FNam.SyntaxPosition = 5
@@ -62,7 +62,7 @@ Module DSMOD_User_Declarations
         User_MI.DisplayName = "Middle Initial"
         User_MI.Switch = "-mi"
         User_MI.Index = 3
-        User_MI.InputControlType = 1
+        User_MI.InputControlType = InputControlTypeEnum.TextBox
         User_MI.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         User_MI.AutoQuote = True
         User_MI.SyntaxPosition = 6
@@ -72,7 +72,7 @@ Module DSMOD_User_Declarations
         User_LastN.DisplayName = "Last Name"
         User_LastN.Switch = "-ln"
         User_LastN.Index = 4
-        User_LastN.InputControlType = 1
+        User_LastN.InputControlType = InputControlTypeEnum.TextBox
         User_LastN.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         User_LastN.AutoQuote = True
         User_LastN.SyntaxPosition = 7
@@ -82,7 +82,7 @@ Module DSMOD_User_Declarations
         User_DispN.DisplayName = "Display Name"
         User_DispN.Switch = "-display"
         User_DispN.Index = 5
-        User_DispN.InputControlType = 1
+        User_DispN.InputControlType = InputControlTypeEnum.TextBox
         User_DispN.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         User_DispN.AutoQuote = True
         User_DispN.SyntaxPosition = 8
@@ -93,7 +93,7 @@ Module DSMOD_User_Declarations
         i_User_FN_p.DisplayName = "phonetic first name"
         i_User_FN_p.Switch = "-fnp"
         i_User_FN_p.Index = 6
-        i_User_FN_p.InputControlType = 1
+        i_User_FN_p.InputControlType = InputControlTypeEnum.TextBox
         i_User_FN_p.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         i_User_FN_p.AutoQuote = True
         i_User_FN_p.SyntaxPosition = 9
@@ -104,7 +104,7 @@ Module DSMOD_User_Declarations
         i_User_LN_p.DisplayName = "phonetic last name"
         i_User_LN_p.Switch = "-lnp"
         i_User_LN_p.Index = 7
-        i_User_LN_p.InputControlType = 1
+        i_User_LN_p.InputControlType = InputControlTypeEnum.TextBox
         i_User_LN_p.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         i_User_LN_p.AutoQuote = True
         i_User_LN_p.SyntaxPosition = 10
@@ -115,7 +115,7 @@ Module DSMOD_User_Declarations
         i_User_DispN_p.DisplayName = "phonetic display name"
         i_User_DispN_p.Switch = "-displayp"
         i_User_DispN_p.Index = 8
-        i_User_DispN_p.InputControlType = 1
+        i_User_DispN_p.InputControlType = InputControlTypeEnum.TextBox
         i_User_DispN_p.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         i_User_DispN_p.AutoQuote = True
         i_User_DispN_p.SyntaxPosition = 11
@@ -125,7 +125,7 @@ Module DSMOD_User_Declarations
         User_empid.DisplayName = "Employee ID"
         User_empid.Switch = "-empid"
         User_empid.Index = 9
-        User_empid.InputControlType = 1
+        User_empid.InputControlType = InputControlTypeEnum.TextBox
         User_empid.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         User_empid.AutoQuote = True
         User_empid.SyntaxPosition = 12
@@ -138,7 +138,7 @@ Module DSMOD_User_Declarations
         User_pwd.Switch = "-pwd"
         User_pwd.Index = 10
         User_pwd.IsPassword = True
-        User_pwd.InputControlType = 1
+        User_pwd.InputControlType = InputControlTypeEnum.TextBox
         User_pwd.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         User_pwd.AutoQuote = True
         User_pwd.SyntaxPosition = 13
@@ -148,7 +148,7 @@ Module DSMOD_User_Declarations
         User_Desc.DisplayName = "Description"
         User_Desc.Switch = "-desc"
         User_Desc.Index = 11
-        User_Desc.InputControlType = 1
+        User_Desc.InputControlType = InputControlTypeEnum.TextBox
         User_Desc.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         User_Desc.AutoQuote = True
         User_Desc.SyntaxPosition = 14
@@ -158,7 +158,7 @@ Module DSMOD_User_Declarations
         User_Off.DisplayName = "Office"
         User_Off.Switch = "-office"
         User_Off.Index = 12
-        User_Off.InputControlType = 1
+        User_Off.InputControlType = InputControlTypeEnum.TextBox
         ' Colour group 2 starts here and runs through slot 28, covering the contact, organisation
         ' and path fields.
         User_Off.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
@@ -170,7 +170,7 @@ Module DSMOD_User_Declarations
         User_telephoneNumber_.DisplayName = "Phone Number"
         User_telephoneNumber_.Switch = "-tel"
         User_telephoneNumber_.Index = 13
-        User_telephoneNumber_.InputControlType = 1
+        User_telephoneNumber_.InputControlType = InputControlTypeEnum.TextBox
         User_telephoneNumber_.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         User_telephoneNumber_.AutoQuote = True
         User_telephoneNumber_.SyntaxPosition = 16
@@ -180,7 +180,7 @@ Module DSMOD_User_Declarations
         User_email.DisplayName = "Email"
         User_email.Switch = "-email"
         User_email.Index = 14
-        User_email.InputControlType = 1
+        User_email.InputControlType = InputControlTypeEnum.TextBox
         User_email.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         User_email.AutoQuote = True
         User_email.SyntaxPosition = 17
@@ -190,7 +190,7 @@ Module DSMOD_User_Declarations
         User_homePhone.DisplayName = "Home Phone"
         User_homePhone.Switch = "-hometel"
         User_homePhone.Index = 15
-        User_homePhone.InputControlType = 1
+        User_homePhone.InputControlType = InputControlTypeEnum.TextBox
         User_homePhone.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         User_homePhone.AutoQuote = True
         User_homePhone.SyntaxPosition = 18
@@ -200,7 +200,7 @@ Module DSMOD_User_Declarations
         User_pager.DisplayName = "Pager Number"
         User_pager.Switch = "-pager"
         User_pager.Index = 16
-        User_pager.InputControlType = 1
+        User_pager.InputControlType = InputControlTypeEnum.TextBox
         User_pager.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         User_pager.AutoQuote = True
         User_pager.SyntaxPosition = 19
@@ -210,7 +210,7 @@ Module DSMOD_User_Declarations
         User_MobilePhone.DisplayName = "Cell Phone Number"
         User_MobilePhone.Switch = "-mobile"
         User_MobilePhone.Index = 17
-        User_MobilePhone.InputControlType = 1
+        User_MobilePhone.InputControlType = InputControlTypeEnum.TextBox
         User_MobilePhone.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         User_MobilePhone.AutoQuote = True
         User_MobilePhone.SyntaxPosition = 20
@@ -220,7 +220,7 @@ Module DSMOD_User_Declarations
         User_Fax.DisplayName = "Fax Number"
         User_Fax.Switch = "-fax"
         User_Fax.Index = 18
-        User_Fax.InputControlType = 1
+        User_Fax.InputControlType = InputControlTypeEnum.TextBox
         User_Fax.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         User_Fax.AutoQuote = True
         User_Fax.SyntaxPosition = 21
@@ -230,7 +230,7 @@ Module DSMOD_User_Declarations
         User_ipPhone.DisplayName = "IP Phone Number"
         User_ipPhone.Switch = "-iptel"
         User_ipPhone.Index = 19
-        User_ipPhone.InputControlType = 1
+        User_ipPhone.InputControlType = InputControlTypeEnum.TextBox
         User_ipPhone.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         User_ipPhone.AutoQuote = True
         User_ipPhone.SyntaxPosition = 22
@@ -240,7 +240,7 @@ Module DSMOD_User_Declarations
         User_homePage.DisplayName = "Web Page"
         User_homePage.Switch = "-webpg"
         User_homePage.Index = 20
-        User_homePage.InputControlType = 1
+        User_homePage.InputControlType = InputControlTypeEnum.TextBox
         User_homePage.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         User_homePage.AutoQuote = True
         User_homePage.SyntaxPosition = 23
@@ -250,7 +250,7 @@ Module DSMOD_User_Declarations
         User_title.DisplayName = "Title"
         User_title.Switch = "-title"
         User_title.Index = 21
-        User_title.InputControlType = 1
+        User_title.InputControlType = InputControlTypeEnum.TextBox
         User_title.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         User_title.AutoQuote = True
         User_title.SyntaxPosition = 24
@@ -260,7 +260,7 @@ Module DSMOD_User_Declarations
         User_Dept.DisplayName = "Department"
         User_Dept.Switch = "-dept"
         User_Dept.Index = 22
-        User_Dept.InputControlType = 1
+        User_Dept.InputControlType = InputControlTypeEnum.TextBox
         User_Dept.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         User_Dept.AutoQuote = True
         User_Dept.SyntaxPosition = 25
@@ -270,7 +270,7 @@ Module DSMOD_User_Declarations
         User_Company_.DisplayName = "Company"
         User_Company_.Switch = "-company"
         User_Company_.Index = 23
-        User_Company_.InputControlType = 1
+        User_Company_.InputControlType = InputControlTypeEnum.TextBox
         User_Company_.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         User_Company_.AutoQuote = True
         User_Company_.SyntaxPosition = 26
@@ -280,7 +280,7 @@ Module DSMOD_User_Declarations
         User_mgr.DisplayName = "Manager"
         User_mgr.Switch = "-mgr"
         User_mgr.Index = 24
-        User_mgr.InputControlType = 1
+        User_mgr.InputControlType = InputControlTypeEnum.TextBox
         User_mgr.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         User_mgr.AutoQuote = True
         User_mgr.SyntaxPosition = 27
@@ -293,7 +293,7 @@ Module DSMOD_User_Declarations
         ' Folder browsing is offered for the home directory, profile path and script path, but not
         ' for the home drive.
         User_homeDir.BrowseDialogType = Declarations.BrowseDialogTypeStruct.Folder
-        User_homeDir.InputControlType = 1
+        User_homeDir.InputControlType = InputControlTypeEnum.TextBox
         User_homeDir.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         User_homeDir.AutoQuote = True
         User_homeDir.SyntaxPosition = 28
@@ -303,7 +303,7 @@ Module DSMOD_User_Declarations
         User_homeDrive.DisplayName = "Home Drive"
         User_homeDrive.Switch = "-hmdrv"
         User_homeDrive.Index = 26
-        User_homeDrive.InputControlType = 1
+        User_homeDrive.InputControlType = InputControlTypeEnum.TextBox
         User_homeDrive.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         User_homeDrive.AutoQuote = True
         User_homeDrive.SyntaxPosition = 29
@@ -314,7 +314,7 @@ Module DSMOD_User_Declarations
         User_ProfilePath.Switch = "-profile"
         User_ProfilePath.Index = 27
         User_ProfilePath.BrowseDialogType = Declarations.BrowseDialogTypeStruct.Folder
-        User_ProfilePath.InputControlType = 1
+        User_ProfilePath.InputControlType = InputControlTypeEnum.TextBox
         User_ProfilePath.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         User_ProfilePath.AutoQuote = True
         User_ProfilePath.SyntaxPosition = 30
@@ -324,7 +324,7 @@ Module DSMOD_User_Declarations
         User_ScriptPath.DisplayName = "Script Path"
         User_ScriptPath.Switch = "-loscr"
         User_ScriptPath.Index = 28
-        User_ScriptPath.InputControlType = 1
+        User_ScriptPath.InputControlType = InputControlTypeEnum.TextBox
         User_ScriptPath.BrowseDialogType = Declarations.BrowseDialogTypeStruct.Folder
         User_ScriptPath.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         User_ScriptPath.AutoQuote = True
@@ -383,7 +383,7 @@ Module DSMOD_User_Declarations
         User_AcctExpires.Index = 33
         ' Account Expires sits in the yes/no colour group but takes free text, so it has no
         ' ComboBoxItems.
-        User_AcctExpires.InputControlType = 1
+        User_AcctExpires.InputControlType = InputControlTypeEnum.TextBox
         User_AcctExpires.PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
         User_AcctExpires.AutoQuote = True
         User_AcctExpires.SyntaxPosition = 36
@@ -407,7 +407,7 @@ Module DSMOD_User_Declarations
         ' SharedValuesGroupIndex 68 to 72 go to -s, -d, -u, -p and -q, and -c has none. Changing a
         ' number moves the item into a different shared group.
         User_server.SharedValuesGroupIndex = 68
-        User_server.InputControlType = 1
+        User_server.InputControlType = InputControlTypeEnum.TextBox
         ' Server and domain name each other in ExclusiveList ("-d-" here, "-s-" on slot 36), so
         ' the two are treated as mutually exclusive. Keep the pair in step if either switch
         ' changes.
@@ -423,7 +423,7 @@ Module DSMOD_User_Declarations
         User_domain.Switch = "-d"
         User_domain.Index = 36
         User_domain.SharedValuesGroupIndex = 69
-        User_domain.InputControlType = 1
+        User_domain.InputControlType = InputControlTypeEnum.TextBox
         User_domain.ExclusiveList = "-s-"
         User_domain.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         User_domain.AutoQuote = True
@@ -437,7 +437,7 @@ Module DSMOD_User_Declarations
         ' Browses for a user account rather than a folder.
         User_u.BrowseDialogType = Declarations.BrowseDialogTypeStruct.Users
         User_u.SharedValuesGroupIndex = 70
-        User_u.InputControlType = 1
+        User_u.InputControlType = InputControlTypeEnum.TextBox
         User_u.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         User_u.AutoQuote = True
         User_u.SyntaxPosition = 40
@@ -448,7 +448,7 @@ Module DSMOD_User_Declarations
         User_p.Switch = "-p"
         User_p.Index = 38
         User_p.SharedValuesGroupIndex = 71
-        User_p.InputControlType = 1
+        User_p.InputControlType = InputControlTypeEnum.TextBox
         User_p.IsPassword = True
         User_p.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         User_p.AutoQuote = True

@@ -40,7 +40,7 @@ Module DSQUERY_Partition_Declarations
             ' equal when reordering.
             .Index = 0
             ' Type 5 is used here only for items that carry a ComboBoxItems list.
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' SyntaxPosition runs from 3 to 14 in the same order as Index, one step per item. An
@@ -64,7 +64,7 @@ Module DSQUERY_Partition_Declarations
             .DisplayName = "Partition Filter"
             .Switch = "-part"
             .Index = 1
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 4
@@ -75,7 +75,7 @@ Module DSQUERY_Partition_Declarations
             .DisplayName = "Description"
             .Switch = "-desc"
             .Index = 2
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 5
@@ -89,7 +89,7 @@ Module DSQUERY_Partition_Declarations
             ' Groups 68 to 72 go to -s, -d, -u, -p and -q here and to the same switches in the
             ' quota options. Keep the numbers matched across both commands.
             .SharedValuesGroupIndex = 68
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Server and Domain exclude each other, and each names the other's switch. Change both
             ' together.
             .ExclusiveList = "-d-"
@@ -104,7 +104,7 @@ Module DSQUERY_Partition_Declarations
             .Switch = "-d"
             .Index = 4
             .SharedValuesGroupIndex = 69
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveList = "-s-"
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
@@ -119,7 +119,7 @@ Module DSQUERY_Partition_Declarations
             .Index = 5
             .SharedValuesGroupIndex = 70
             .BrowseDialogType = BrowseDialogTypeStruct.Users
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 8
@@ -131,7 +131,7 @@ Module DSQUERY_Partition_Declarations
             .Switch = "-p"
             .Index = 6
             .SharedValuesGroupIndex = 71
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
@@ -146,7 +146,7 @@ Module DSQUERY_Partition_Declarations
             .SharedValuesGroupIndex = 72
             ' Type 2 is given only to the value-less switches -q and -r, and neither sets
             ' AutoQuote.
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 10
         End With
@@ -156,7 +156,7 @@ Module DSQUERY_Partition_Declarations
             .DisplayName = "Use Recursion/Referrals"
             .Switch = "-r"
             .Index = 8
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 11
         End With
@@ -166,7 +166,7 @@ Module DSQUERY_Partition_Declarations
             .DisplayName = "Result Limit"
             .Switch = "-limit"
             .Index = 9
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 12
@@ -180,7 +180,7 @@ Module DSQUERY_Partition_Declarations
             ' switch.
             .Switch = ""
             .Index = 10
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .ForceTextValueColorToSwitchColor = True
             .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
             .SyntaxPosition = 13

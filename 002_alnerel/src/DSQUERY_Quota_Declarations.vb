@@ -41,7 +41,7 @@ Module DSQUERY_Quota_Declarations
             ' counterpart (for example, -o is 4 here and 3 there).
             .DisplayName = "Start Node"
             .Index = 0
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Bound 0 gives a single entry, which matches Count = 1.
             .ComboBoxItems.Item = New MyComboBoxItemStruct(0) {}
             .ComboBoxItems.Count = 1
@@ -58,7 +58,7 @@ Module DSQUERY_Quota_Declarations
             .Switch = "-o"
             ' Index equals the slot assigned below. Keep the two equal when inserting.
             .Index = 1
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
@@ -80,7 +80,7 @@ Module DSQUERY_Quota_Declarations
             .DisplayName = "Account Name"
             .Switch = "-acct"
             .Index = 2
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 5
@@ -92,7 +92,7 @@ Module DSQUERY_Quota_Declarations
             .DisplayName = "Quota Limit"
             .Switch = "-qlimit"
             .Index = 3
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 6
@@ -104,7 +104,7 @@ Module DSQUERY_Quota_Declarations
             .DisplayName = "Description"
             .Switch = "-desc"
             .Index = 4
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 7
@@ -118,7 +118,7 @@ Module DSQUERY_Quota_Declarations
             ' Groups 68 to 72 match those given to -s, -d, -u, -p and -q in the partition options.
             ' Keep them in step.
             .SharedValuesGroupIndex = 68
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Server and Domain exclude each other, each naming the other's switch. Change both
             ' together.
             .ExclusiveList = "-d-"
@@ -133,7 +133,7 @@ Module DSQUERY_Quota_Declarations
             .Switch = "-d"
             .Index = 6
             .SharedValuesGroupIndex = 69
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveList = "-s-"
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
@@ -147,7 +147,7 @@ Module DSQUERY_Quota_Declarations
             .Index = 7
             .SharedValuesGroupIndex = 70
             .BrowseDialogType = BrowseDialogTypeStruct.Users
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 10
@@ -159,7 +159,7 @@ Module DSQUERY_Quota_Declarations
             .Switch = "-p"
             .Index = 8
             .SharedValuesGroupIndex = 71
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .AutoQuote = True
@@ -174,7 +174,7 @@ Module DSQUERY_Quota_Declarations
             .SharedValuesGroupIndex = 72
             ' Type 2 marks the value-less switches here: -q, -r and -gc. None of them sets
             ' AutoQuote.
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 12
         End With
@@ -185,7 +185,7 @@ Module DSQUERY_Quota_Declarations
             .DisplayName = "Use Recursion/Referrals"
             .Switch = "-r"
             .Index = 10
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 13
         End With
@@ -198,7 +198,7 @@ Module DSQUERY_Quota_Declarations
             .DisplayName = "Use Global Catalog"
             .Switch = "-gc"
             .Index = 11
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 14
         End With
@@ -209,7 +209,7 @@ Module DSQUERY_Quota_Declarations
             .DisplayName = "Result Limit"
             .Switch = "-limit"
             .Index = 12
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .AutoQuote = True
             .SyntaxPosition = 15
@@ -223,7 +223,7 @@ Module DSQUERY_Quota_Declarations
             ' the flag, and ForceTextValueColorToSwitchColor colours it like a switch.
             .Switch = ""
             .Index = 13
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .ForceTextValueColorToSwitchColor = True
             .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
             .SyntaxPosition = 16

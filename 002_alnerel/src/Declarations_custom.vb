@@ -24,7 +24,7 @@ Module Netsh_Set_File
         ' Each exclusive list names the switches of the two sibling items, each followed by "-".
         ' Keep these strings in step with the Switch values if one is renamed.
         Item0.ExclusiveList = "append-close-"
-        Item0.InputControlType = 1
+        Item0.InputControlType = InputControlTypeEnum.TextBox
         Item0.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         Item0.AutoQuote = True
         Item0.IsRequired = True
@@ -36,7 +36,7 @@ Module Netsh_Set_File
         Item1.DisplayName = "Append"
         Item1.Switch = "append"
         Item1.ExclusiveList = "open-close-"
-        Item1.InputControlType = 1
+        Item1.InputControlType = InputControlTypeEnum.TextBox
         Item1.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         Item1.AutoQuote = True
         Item1.IsRequired = True
@@ -50,7 +50,7 @@ Module Netsh_Set_File
         Item2.ExclusiveList = "append-open-"
         ' Close takes no path, so it uses a different input kind from open and append and has no
         ' browse dialog.
-        Item2.InputControlType = 2
+        Item2.InputControlType = InputControlTypeEnum.CheckBox
         Item2.IsRequired = True
         Item2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item2.SyntaxPosition = 6
@@ -93,7 +93,7 @@ Module Netsh_Set_Machine
         ' The switch ends in "=" and the value is flagged to join the preceding text, so the typed
         ' name belongs directly after "name=".
         item0.Switch = "name="
-        item0.InputControlType = 1
+        item0.InputControlType = InputControlTypeEnum.TextBox
         item0.AutoQuote = True
         item0.ConcatenateTextValueToPrevText = True
         item0.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -128,7 +128,7 @@ Module Netsh_Set_Mode
         item0.DisplayName = "Mode"
         item0.Switch = "mode="
         ' Input kind 5 is used wherever the value comes from ComboBoxItems.
-        item0.InputControlType = 5
+        item0.InputControlType = InputControlTypeEnum.TextAndComboBox
         item0.AutoQuote = True
         item0.IsRequired = True
         ' As with the outer list, Count 2 pairs with ReDim upper bound 1.
@@ -214,7 +214,7 @@ Module Netsh_Show
         ' No Switch is set on this item; the words alias and helper exist only as the switches of
         ' the combo entries.
         item0.DisplayName = "Show"
-        item0.InputControlType = 5
+        item0.InputControlType = InputControlTypeEnum.TextAndComboBox
         item0.AutoQuote = True
         item0.IsRequired = True
         item0.ComboBoxItems.Count = 2
@@ -256,7 +256,7 @@ Module NetshDump
         ' The switch is the shell's output redirection sign, not a netsh option. It sends the dump
         ' to a file, and FileSave lets the user name a new one.
         item0.Switch = ">"
-        item0.InputControlType = 1
+        item0.InputControlType = InputControlTypeEnum.TextBox
         item0.BrowseDialogType = BrowseDialogTypeStruct.FileSave
         item0.AutoQuote = True
         item0.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -317,7 +317,7 @@ Module NetshHelperAdd
         item0.Index = 0
         ' The DLL path has no switch of its own.
         item0.DisplayName = "DLL File Name"
-        item0.InputControlType = 1
+        item0.InputControlType = InputControlTypeEnum.TextBox
         item0.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         item0.AutoQuote = True
         item0.IsRequired = True
@@ -353,7 +353,7 @@ Module NetshHelperDelete
         'ITEM '0
         item0.Index = 0
         item0.DisplayName = "DLL File Name"
-        item0.InputControlType = 1
+        item0.InputControlType = InputControlTypeEnum.TextBox
         item0.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         item0.AutoQuote = True
         item0.IsRequired = True
@@ -391,7 +391,7 @@ Module NetshRemoteComputer
         'ITEM '0
         item0.Index = 0
         item0.DisplayName = "Computer Name/IP Address"
-        item0.InputControlType = 1
+        item0.InputControlType = InputControlTypeEnum.TextBox
         item0.AutoQuote = True
         item0.Flag3 = True
         item0.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -432,7 +432,7 @@ Module NetworkBridge_Set_Adapter
         item0.Index = 0
         item0.DisplayName = "Adapter ID"
         item0.Switch = "id="
-        item0.InputControlType = 1
+        item0.InputControlType = InputControlTypeEnum.TextBox
         item0.AutoQuote = True
         item0.IsRequired = True
         item0.ConcatenateTextValueToPrevText = True
@@ -443,7 +443,7 @@ Module NetworkBridge_Set_Adapter
         Item1.Index = 1
         Item1.DisplayName = "Force Compatibility Mode"
         Item1.Switch = "forcecompatmode="
-        Item1.InputControlType = 5
+        Item1.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' The choices come from enableDisableCombo_ rather than being built here.
         Item1.ComboBoxItems = enableDisableCombo_
         Item1.AutoQuote = True
@@ -508,7 +508,7 @@ Module NetworkBridge_Show_Adapter
         item0.Index = 0
         item0.DisplayName = "Adapter ID"
         item0.Switch = "id="
-        item0.InputControlType = 1
+        item0.InputControlType = InputControlTypeEnum.TextBox
         item0.AutoQuote = True
         item0.ConcatenateTextValueToPrevText = True
         item0.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -35,7 +35,7 @@ Module DeviceConsole_DriverFiles
         NewItem.IsRequired = True
         ' Type 5 goes with the ComboBoxItems filled below. The ID(s) item uses type 1 and has no
         ' list.
-        NewItem.InputControlType = 5
+        NewItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Only Class sets this flag. The ID(s) item relies on whatever InitializeMyCommandItem
         ' leaves in place.
         NewItem.ConcatenateTextValueToPrevText = True
@@ -254,7 +254,7 @@ Module DeviceConsole_DriverFiles
         NewItem.DisplayName = "ID(s)"
         NewItem.DependencyPolicies = "=^14~13"
         NewItem.IsRequired = True
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         NewItem.SyntaxPosition = SyntaxPositionCounter
         ReDim Preserve NewCollection.Item(MyCounter)

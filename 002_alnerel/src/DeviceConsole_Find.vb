@@ -41,7 +41,7 @@ Module DeviceConsole_Find
                 .DependencyPolicies = "ID(s)^14~13"
                 .Switch = "="
                 .IsRequired = True
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPos
@@ -305,7 +305,7 @@ Module DeviceConsole_Find
                 .DisplayName = "ID(s)"
                 .DependencyPolicies = "=^14~13"
                 .IsRequired = True
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPos
             End With

@@ -30,7 +30,7 @@ Module DeviceConsole_Install
                 ' Dialog filter in label|pattern form. The dialog lists only files matching *.inf.
                 .FileFilterString = "INF files(*.inf)|*.inf"
                 .IsRequired = True
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPos
             End With
@@ -44,7 +44,7 @@ Module DeviceConsole_Install
                 .Index = Index
                 .DisplayName = "Hardware ID"
                 .IsRequired = True
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = syntaxPos
             End With

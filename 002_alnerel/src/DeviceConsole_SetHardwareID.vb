@@ -34,7 +34,7 @@ Module DeviceConsole_SetHardwareID
             ' switch following it.
             DevconParam.Switch = "="
             DevconParam.IsRequired = True
-            DevconParam.InputControlType = 5
+            DevconParam.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' The chosen class value is joined onto the text before it, with no separator, so "="
             ' and the class switch read as one token.
             DevconParam.ConcatenateTextValueToPrevText = True
@@ -248,7 +248,7 @@ Module DeviceConsole_SetHardwareID
             DevconParam.DisplayName = "ID(s)"
             DevconParam.DependencyPolicies = "=^14~13"
             DevconParam.IsRequired = True
-            DevconParam.InputControlType = 1
+            DevconParam.InputControlType = InputControlTypeEnum.TextBox
             DevconParam.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             DevconParam.SyntaxPosition = SyntaxSeq
             ReDim Preserve .Item(itemCount)
@@ -263,7 +263,7 @@ Module DeviceConsole_SetHardwareID
             ' line.
             DevconParam.Switch = ":="
             DevconParam.IsRequired = True
-            DevconParam.InputControlType = 1
+            DevconParam.InputControlType = InputControlTypeEnum.TextBox
             DevconParam.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             DevconParam.SyntaxPosition = SyntaxSeq
             ReDim Preserve .Item(itemCount)

@@ -38,7 +38,7 @@ Module Directory
         localMyCommandItem.Index = index
         ' This entry has no Switch, so only the typed or browsed path text is supplied for it.
         localMyCommandItem.DisplayName = "drive:/path/file name"
-        localMyCommandItem.InputControlType = 1
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         localMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen_Folder
         localMyCommandItem.AutoQuote = True
         '-----------------
@@ -60,7 +60,7 @@ Module Directory
         localMyCommandItem.Index = index
         localMyCommandItem.DisplayName = "Display files with specified attribute(s)"
         localMyCommandItem.Switch = "/a:"
-        localMyCommandItem.InputControlType = 1
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         localMyCommandItem.AutoQuote = True
         ' The switch ends in a colon and carries this flag, like every other colon switch in these
         ' lists. Keep the two together when adding such a switch.
@@ -85,7 +85,7 @@ Module Directory
         ' /b, /d and /w each list the other two. Each switch in the list is followed by a dash, so
         ' "/d-/w-" names /d and /w. Edit all three lists together so the exclusions stay mutual.
         localMyCommandItem.ExclusiveList = "/d-/w-"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
@@ -103,7 +103,7 @@ Module Directory
         localMyCommandItem.Index = index
         localMyCommandItem.DisplayName = "Display thousand separator in file sizes"
         localMyCommandItem.Switch = "/c"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
@@ -123,7 +123,7 @@ Module Directory
         localMyCommandItem.Switch = "/d"
         ' This is the mirror of the /b and /w lists above and below.
         localMyCommandItem.ExclusiveList = "/w-/b-"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
@@ -142,7 +142,7 @@ Module Directory
         localMyCommandItem.DisplayName = "use lower case"
         localMyCommandItem.Switch = "/l"
         localMyCommandItem.ExclusiveList = "-w-"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
@@ -161,7 +161,7 @@ Module Directory
         localMyCommandItem.DisplayName = "use New long list format"
         localMyCommandItem.Switch = "/n"
         localMyCommandItem.ExclusiveList = "/w-"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
@@ -180,7 +180,7 @@ Module Directory
         localMyCommandItem.DisplayName = "List by files in sorted order"
         localMyCommandItem.Switch = "/o:"
         ' The choices below pair a display label with a short value: n, s, e, d or g.
-        localMyCommandItem.InputControlType = 5
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         localMyCommandItem.AutoQuote = True
         '---------
         IncrementComboIndex(True, True)
@@ -207,7 +207,7 @@ Module Directory
         localMyCommandItem.Index = index
         localMyCommandItem.DisplayName = "Pause after each screenful of information"
         localMyCommandItem.Switch = "/p"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
@@ -225,7 +225,7 @@ Module Directory
         localMyCommandItem.Index = index
         localMyCommandItem.DisplayName = "Display file owner"
         localMyCommandItem.Switch = "/q"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
@@ -243,7 +243,7 @@ Module Directory
         localMyCommandItem.Index = index
         localMyCommandItem.DisplayName = "Display alternate data streams of files"
         localMyCommandItem.Switch = "/r"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
@@ -261,7 +261,7 @@ Module Directory
         localMyCommandItem.Index = index
         localMyCommandItem.DisplayName = "Displays files in specified directory and all sub-directories"
         localMyCommandItem.Switch = "/s"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
@@ -279,7 +279,7 @@ Module Directory
         localMyCommandItem.Index = index
         localMyCommandItem.DisplayName = "time field displayed or used for sorting"
         localMyCommandItem.Switch = "/t:"
-        localMyCommandItem.InputControlType = 5
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         localMyCommandItem.AutoQuote = True
         '---------
         IncrementComboIndex(True, True)
@@ -306,7 +306,7 @@ Module Directory
         localMyCommandItem.Switch = "/w"
         ' This completes the three-way /b, /d and /w exclusion.
         localMyCommandItem.ExclusiveList = "/b-/d-"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
@@ -324,7 +324,7 @@ Module Directory
         localMyCommandItem.Index = index
         localMyCommandItem.DisplayName = "display short names generated for non-8dot3 file names"
         localMyCommandItem.Switch = "/x"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
@@ -342,7 +342,7 @@ Module Directory
         localMyCommandItem.Index = index
         localMyCommandItem.DisplayName = "Display four digit years"
         localMyCommandItem.Switch = "/4"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition

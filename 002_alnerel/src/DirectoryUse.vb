@@ -27,7 +27,7 @@ Module DirectoryUse
         localMyCommandItem.Index = index
         localMyCommandItem.DisplayName = "Include Sub-directories In Output"
         localMyCommandItem.Switch = "/s"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         ' /s and /v name each other as exclusive. Change both lists together.
         localMyCommandItem.ExclusiveList = "/v-"
         '-----------------
@@ -47,7 +47,7 @@ Module DirectoryUse
         localMyCommandItem.Index = index
         localMyCommandItem.DisplayName = "Output Progress Reports While Scanning Sub-directories"
         localMyCommandItem.Switch = "/v"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         localMyCommandItem.ExclusiveList = "/s-"
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -67,7 +67,7 @@ Module DirectoryUse
         localMyCommandItem.DisplayName = "Disk Usage Display Size"
         ' This entry has no Switch of its own. Each choice carries a whole switch (/b, /k or /m),
         ' and the chosen one supplies the switch text.
-        localMyCommandItem.InputControlType = 5
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' ReDim to upper bound 2 gives three slots, and Count is set to match by hand. Adding a
         ' choice means raising both values.
         ReDim localMyCommandItem.ComboBoxItems.Item(2)
@@ -97,7 +97,7 @@ Module DirectoryUse
         localMyCommandItem.Index = index
         localMyCommandItem.DisplayName = "Use Compressed Size Instead Of Apparent Size"
         localMyCommandItem.Switch = "/c"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
@@ -116,7 +116,7 @@ Module DirectoryUse
         localMyCommandItem.Index = index
         localMyCommandItem.DisplayName = "Use Thousand Separator When Displaying Sizes"
         localMyCommandItem.Switch = "/,"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
@@ -136,7 +136,7 @@ Module DirectoryUse
         ' /q: takes a typed value that is joined to the switch. The five entries after /l depend
         ' on it through their policy strings.
         localMyCommandItem.Switch = "/q:"
-        localMyCommandItem.InputControlType = 1
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -156,7 +156,7 @@ Module DirectoryUse
         localMyCommandItem.DisplayName = "Output Overflows To Logfile (.\DIRUSE.LOG)"
         localMyCommandItem.Switch = "/l"
         localMyCommandItem.DependencyPolicies = "/q:^14~24"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
@@ -175,7 +175,7 @@ Module DirectoryUse
         localMyCommandItem.DisplayName = "Generate Alert If Specified Size Are Exceeded"
         localMyCommandItem.Switch = "/a"
         localMyCommandItem.DependencyPolicies = "/q:^14~24"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
@@ -194,7 +194,7 @@ Module DirectoryUse
         localMyCommandItem.DisplayName = "Display Only Directories Exceeding Specified Size"
         localMyCommandItem.Switch = "/d"
         localMyCommandItem.DependencyPolicies = "/q:^14~24"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
@@ -213,7 +213,7 @@ Module DirectoryUse
         localMyCommandItem.DisplayName = "No Sub-directory Checking For Specified Size Overflow"
         localMyCommandItem.Switch = "/o"
         localMyCommandItem.DependencyPolicies = "/q:^14~24"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
@@ -232,7 +232,7 @@ Module DirectoryUse
         localMyCommandItem.DisplayName = "Use Top-Level Dirs Residing In Specified Dir(s)"
         localMyCommandItem.Switch = "/*"
         localMyCommandItem.DependencyPolicies = "/q:^14~24"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
@@ -253,7 +253,7 @@ Module DirectoryUse
         ' browsed folder text is supplied.
         localMyCommandItem.IsRequired = True
         localMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
-        localMyCommandItem.InputControlType = 1
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         '-----------------
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition

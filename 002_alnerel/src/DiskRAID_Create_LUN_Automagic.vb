@@ -35,7 +35,7 @@ Function InitializeDiskRAIDCreateLUNAutomagicData() As MyCommandItemCollection
         newMyCommandItem.Index = currentCommandItemIndex
         newMyCommandItem.DisplayName = "size (megabytes)"
         newMyCommandItem.Switch = "size="
-        newMyCommandItem.InputControlType = 1
+        newMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         newMyCommandItem.IsRequired = True
         newMyCommandItem.AutoQuote = True
         ' Value entries pair this with a switch ending in "=".
@@ -59,7 +59,7 @@ Function InitializeDiskRAIDCreateLUNAutomagicData() As MyCommandItemCollection
         newMyCommandItem.Switch = "noerr"
         ' Type 2 is used only for switches that take no value, such as noerr. These set no
         ' IsRequired, AutoQuote or concatenation.
-        newMyCommandItem.InputControlType = 2
+        newMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
 
         newMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 

@@ -38,7 +38,7 @@ Function InitializeDiskRAIDCreateLUNSimpleData() As MyCommandItemCollection
         ' Names the drives= switch, and the drives entry names size= in turn; the two policies
         ' form a mirrored pair, so change them together.
         newMyCommandItem.DependencyPolicies = "drives=^14~0"
-        newMyCommandItem.InputControlType = 1
+        newMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         newMyCommandItem.IsRequired = True
         newMyCommandItem.AutoQuote = True
         newMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -60,7 +60,7 @@ Function InitializeDiskRAIDCreateLUNSimpleData() As MyCommandItemCollection
         newMyCommandItem.DisplayName = "drive numbers"
         newMyCommandItem.Switch = "drives="
         newMyCommandItem.DependencyPolicies = "size=^14~0"
-        newMyCommandItem.InputControlType = 1
+        newMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         newMyCommandItem.IsRequired = True
         newMyCommandItem.AutoQuote = True
         newMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -82,7 +82,7 @@ Function InitializeDiskRAIDCreateLUNSimpleData() As MyCommandItemCollection
         newMyCommandItem.DisplayName = "ignore errors"
         ' noerr stays last, after every value entry.
         newMyCommandItem.Switch = "noerr"
-        newMyCommandItem.InputControlType = 2
+        newMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
 
         newMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 

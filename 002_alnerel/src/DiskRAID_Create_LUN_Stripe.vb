@@ -38,7 +38,7 @@ Function InitializeDiskRAIDCreateLUNStripeData() As MyCommandItemCollection
         ' Paired with the drives entry, whose policy names size= in return; change the two
         ' together.
         newMyCommandItem.DependencyPolicies = "drives=^14~0"
-        newMyCommandItem.InputControlType = 1
+        newMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         newMyCommandItem.IsRequired = True
         newMyCommandItem.AutoQuote = True
         newMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -60,7 +60,7 @@ Function InitializeDiskRAIDCreateLUNStripeData() As MyCommandItemCollection
         newMyCommandItem.DisplayName = "drive numbers"
         newMyCommandItem.Switch = "drives="
         newMyCommandItem.DependencyPolicies = "size=^14~0"
-        newMyCommandItem.InputControlType = 1
+        newMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         newMyCommandItem.IsRequired = True
         newMyCommandItem.AutoQuote = True
         newMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -82,7 +82,7 @@ Function InitializeDiskRAIDCreateLUNStripeData() As MyCommandItemCollection
         newMyCommandItem.DisplayName = "stripe size  (megabytes)"
         newMyCommandItem.Switch = "stripesize="
         ' Stripe size is optional: it has no IsRequired, unlike size and drives.
-        newMyCommandItem.InputControlType = 1
+        newMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         newMyCommandItem.AutoQuote = True
         ' Like the other value entries, its switch ends in "=" so the typed value can follow it.
         newMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -104,7 +104,7 @@ Function InitializeDiskRAIDCreateLUNStripeData() As MyCommandItemCollection
         newMyCommandItem.DisplayName = "ignore errors"
         newMyCommandItem.Switch = "noerr"
         ' Type 2: a flag with no typed value.
-        newMyCommandItem.InputControlType = 2
+        newMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
 
         newMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 

@@ -33,7 +33,7 @@ Function InitializeDiskRAIDCreateTPGroupData() As MyCommandItemCollection
         newMyCommandItem.DisplayName = "ignore errors"
         newMyCommandItem.Switch = "noerr"
         ' Type 2: a flag with no typed value.
-        newMyCommandItem.InputControlType = 2
+        newMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
 
         newMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 

@@ -34,7 +34,7 @@ Function InitializeDiskRAIDCreateTargetData() As MyCommandItemCollection
 
         newMyCommandItem.DisplayName = "friendly name "
         newMyCommandItem.Switch = "name="
-        newMyCommandItem.InputControlType = 1
+        newMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ' Only the friendly name is required; the iSCSI name entry may be left empty.
         newMyCommandItem.IsRequired = True
         newMyCommandItem.AutoQuote = True
@@ -57,7 +57,7 @@ Function InitializeDiskRAIDCreateTargetData() As MyCommandItemCollection
         newMyCommandItem.Index = currentCommandItemIndex
         newMyCommandItem.DisplayName = "ISCSI name "
         newMyCommandItem.Switch = "iscsiname="
-        newMyCommandItem.InputControlType = 1
+        newMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         newMyCommandItem.AutoQuote = True
         newMyCommandItem.ConcatenateTextValueToPrevText = True
 
@@ -77,7 +77,7 @@ Function InitializeDiskRAIDCreateTargetData() As MyCommandItemCollection
         newMyCommandItem.Index = currentCommandItemIndex
         newMyCommandItem.DisplayName = "ignore errors"
         newMyCommandItem.Switch = "noerr"
-        newMyCommandItem.InputControlType = 2
+        newMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
 
         newMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 

@@ -34,7 +34,7 @@ Function InitializeDiskRAIDDeleteLUNData() As MyCommandItemCollection
         newMyCommandItem.DisplayName = "clean up associated local disk before deleting"
         newMyCommandItem.Switch = "uninstall"
         ' A flag like noerr with no IsRequired, so both entries may be left unset.
-        newMyCommandItem.InputControlType = 2
+        newMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
 
         newMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -52,7 +52,7 @@ Function InitializeDiskRAIDDeleteLUNData() As MyCommandItemCollection
         newMyCommandItem.Index = currentCommandItemIndex
         newMyCommandItem.DisplayName = "ignore errors"
         newMyCommandItem.Switch = "noerr"
-        newMyCommandItem.InputControlType = 2
+        newMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
 
         newMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 

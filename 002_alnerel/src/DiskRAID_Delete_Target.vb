@@ -32,7 +32,7 @@ Function InitializeDiskRAIDDeleteTargetData() As MyCommandItemCollection
         newMyCommandItem.Index = currentCommandItemIndex
         newMyCommandItem.DisplayName = "ignore errors"
         newMyCommandItem.Switch = "noerr"
-        newMyCommandItem.InputControlType = 2
+        newMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
 
         newMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 

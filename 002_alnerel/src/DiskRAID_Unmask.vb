@@ -44,7 +44,7 @@ Module DiskRAID_Unmask
         ' switch means updating every ExclusiveList and DependencyPolicies string that refers to
         ' it, including the trailing "=" of wwn= and initiator=.
         myItm.ExclusiveList = "none-add-"
-        myItm.InputControlType = 2
+        myItm.InputControlType = InputControlTypeEnum.CheckBox
         myItm.IsRequired = True
         myItm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -64,7 +64,7 @@ Module DiskRAID_Unmask
         myItm.Switch = "none"
         myItm.DependencyPolicies = "all^14~0,add^14~0"
         myItm.ExclusiveList = "all-add-"
-        myItm.InputControlType = 2
+        myItm.InputControlType = InputControlTypeEnum.CheckBox
         myItm.IsRequired = True
         myItm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -82,7 +82,7 @@ Module DiskRAID_Unmask
         myItm.Switch = "add"
         myItm.DependencyPolicies = "none^14~0,all^14~0"
         myItm.ExclusiveList = "none-all-"
-        myItm.InputControlType = 2
+        myItm.InputControlType = InputControlTypeEnum.CheckBox
         myItm.IsRequired = True
         myItm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -105,7 +105,7 @@ Module DiskRAID_Unmask
         myItm.ExclusiveList = "initiator=-"
         ' Input type 1 is used only for the two switches ending in "=", and only these two set
         ' AutoQuote and ConcatenateTextValueToPrevText. The other entries use type 2.
-        myItm.InputControlType = 1
+        myItm.InputControlType = InputControlTypeEnum.TextBox
 
         myItm.IsRequired = True
         myItm.AutoQuote = True
@@ -128,7 +128,7 @@ Module DiskRAID_Unmask
 
         myItm.ExclusiveList = "wwn=-"
 
-        myItm.InputControlType = 1
+        myItm.InputControlType = InputControlTypeEnum.TextBox
 
         myItm.IsRequired = True
         myItm.AutoQuote = True
@@ -149,7 +149,7 @@ Module DiskRAID_Unmask
         ' uninstall is not required and appears in no exclusion or dependency list, so it can
         ' accompany any of the other options.
         myItm.Switch = "uninstall"
-        myItm.InputControlType = 2
+        myItm.InputControlType = InputControlTypeEnum.CheckBox
         myItm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         myItm.SyntaxPosition = m

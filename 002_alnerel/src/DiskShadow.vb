@@ -91,7 +91,7 @@ Module DiskShadow_Writer_Exclude
     localSyntaxPosition += 1
     itm.Index = myItemIndexPointer
     itm.DisplayName = "Writer ID /Component" ' GuiD Enclosed in {}
-    itm.InputControlType = 1
+    itm.InputControlType = InputControlTypeEnum.TextBox
     itm.IsRequired = True
     itm.AutoQuote = True
     itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -228,7 +228,7 @@ Module DiskShadow_Set_Verbose
     localSyntaxPosition += 1
     itm.Index = myItemIndexPointer
     itm.DisplayName = "on / off"
-    itm.InputControlType = 5
+    itm.InputControlType = InputControlTypeEnum.TextAndComboBox
     itm.ForceTextValueColorToSwitchColor = True
     itm.IsRequired = True
     itm.ComboBoxItems = onOffCombO_
@@ -279,7 +279,7 @@ Module DiskShadow_Set_Options
     localSyntaxPosition += 1
     itm.Index = myItemIndexPointer
     itm.DisplayName = "type of shadow copy to create"
-    itm.InputControlType = 5
+    itm.InputControlType = InputControlTypeEnum.TextAndComboBox
     itm.ForceTextValueColorToSwitchColor = True
     ' This call with both flags True comes before the entries; each entry then takes its index
     ' from a call with both flags False. Keep that order when adding or moving entries.
@@ -298,7 +298,7 @@ Module DiskShadow_Set_Options
     itm.Index = myItemIndexPointer
     itm.DisplayName = "transportable"
     itm.Switch = "transportable"
-    itm.InputControlType = 2
+    itm.InputControlType = InputControlTypeEnum.CheckBox
     itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     itm.SyntaxPosition = localSyntaxPosition
     ReDim Preserve InitializeDiskShadowSetOptionsData.Item(myItemIndexPointer)
@@ -314,7 +314,7 @@ Module DiskShadow_Set_Options
     ' The list holds switch names, each ended by a hyphen. Exclusivity is declared on both sides,
     ' so noautorecover names this switch in return.
     itm.ExclusiveList = "noautorecover-"
-    itm.InputControlType = 2
+    itm.InputControlType = InputControlTypeEnum.CheckBox
     itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     itm.SyntaxPosition = localSyntaxPosition
     ReDim Preserve InitializeDiskShadowSetOptionsData.Item(myItemIndexPointer)
@@ -330,7 +330,7 @@ Module DiskShadow_Set_Options
     ' Like rollbackrecover, this one excludes noautorecover, while the two of them can still be
     ' combined with each other.
     itm.ExclusiveList = "noautorecover-"
-    itm.InputControlType = 2
+    itm.InputControlType = InputControlTypeEnum.CheckBox
     itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     itm.SyntaxPosition = localSyntaxPosition
     ReDim Preserve InitializeDiskShadowSetOptionsData.Item(myItemIndexPointer)
@@ -346,7 +346,7 @@ Module DiskShadow_Set_Options
     ' Lists both switches that name this one in their own lists. A new conflicting option must be
     ' added here and in its own ExclusiveList.
     itm.ExclusiveList = "txfrecover-rollbackrecover-"
-    itm.InputControlType = 2
+    itm.InputControlType = InputControlTypeEnum.CheckBox
     itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     itm.SyntaxPosition = localSyntaxPosition
     ReDim Preserve InitializeDiskShadowSetOptionsData.Item(myItemIndexPointer)
@@ -392,7 +392,7 @@ Module DiskShadow_Set_Metadata
     localSyntaxPosition += 1
     itm.Index = myItemIndexPointer
     itm.DisplayName = "Meta Data.cab"
-    itm.InputControlType = 1
+    itm.InputControlType = InputControlTypeEnum.TextBox
     ' A save dialog, because the file is being named for output; load metadata uses an open dialog
     ' instead.
     itm.BrowseDialogType = BrowseDialogTypeStruct.FileSave
@@ -446,7 +446,7 @@ Module DiskShadow_Set_Context
     localSyntaxPosition += 1
     itm.Index = myItemIndexPointer
     itm.DisplayName = "parameter"
-    itm.InputControlType = 5
+    itm.InputControlType = InputControlTypeEnum.TextAndComboBox
     itm.IsRequired = True
     itm.ForceTextValueColorToSwitchColor = True
     ' Same rule as in the options list: the call with both flags True comes before the entries
@@ -471,7 +471,7 @@ Module DiskShadow_Set_Context
     ' The names before each '^' match the combo values "persistent" and "volatile" above. Renaming
     ' those combo values means changing them here too.
     itm.DependencyPolicies = "persistent^13~24,volatile^13~24"
-    itm.InputControlType = 2
+    itm.InputControlType = InputControlTypeEnum.CheckBox
     itm.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     itm.SyntaxPosition = localSyntaxPosition
     ReDim Preserve InitializeDiskShadowSetContextData.Item(myItemIndexPointer)
@@ -585,7 +585,7 @@ Module DiskShadow_LoadMetadata
     localSyntaxPosition += 1
     itm.Index = myItemIndexPointer
     itm.DisplayName = "Meta Data.cab"
-    itm.InputControlType = 1
+    itm.InputControlType = InputControlTypeEnum.TextBox
     ' An open dialog, because this picks an existing file to read, unlike the save dialog used in
     ' set metadata.
     itm.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
@@ -637,7 +637,7 @@ Module DiskShadow_Revert
     localSyntaxPosition += 1
     itm.Index = myItemIndexPointer
     itm.DisplayName = "Shadow Copy ID" ' GuiD Enclosed in {}
-    itm.InputControlType = 1
+    itm.InputControlType = InputControlTypeEnum.TextBox
     itm.IsRequired = True
     ' Set so the value reaches the command as a single quoted argument.
     itm.AutoQuote = True

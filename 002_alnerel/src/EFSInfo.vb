@@ -33,7 +33,7 @@ Module EFSInfo
         ' ExclusiveToAll. Keep that pattern when adding entries.
         localMyCommandItem.ExclusiveList = "/t:-"
         localMyCommandItem.Switch = "/u"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
         myCommandItemCollection.Item(index) = localMyCommandItem
@@ -48,7 +48,7 @@ Module EFSInfo
         localMyCommandItem.DisplayName = " Display Recovery Agent Information"
         localMyCommandItem.ExclusiveList = "/t:-"
         localMyCommandItem.Switch = "/r"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
         myCommandItemCollection.Item(index) = localMyCommandItem
@@ -63,7 +63,7 @@ Module EFSInfo
         localMyCommandItem.DisplayName = " Display Certificate Thumbnail Information"
         localMyCommandItem.ExclusiveList = "/t:-"
         localMyCommandItem.Switch = "/c"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
         myCommandItemCollection.Item(index) = localMyCommandItem
@@ -78,7 +78,7 @@ Module EFSInfo
         localMyCommandItem.DisplayName = " Ignore Errors"
         localMyCommandItem.ExclusiveList = "/t:-"
         localMyCommandItem.Switch = "/i"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
         myCommandItemCollection.Item(index) = localMyCommandItem
@@ -93,7 +93,7 @@ Module EFSInfo
         localMyCommandItem.DisplayName = " Display Key And Algorithm Information"
         localMyCommandItem.ExclusiveList = "/t:-"
         localMyCommandItem.Switch = "/k"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
         myCommandItemCollection.Item(index) = localMyCommandItem
@@ -108,7 +108,7 @@ Module EFSInfo
         localMyCommandItem.DisplayName = " Display My Current EFS Certificate Thumbnail On Local PC"
         localMyCommandItem.ExclusiveList = "/t:-"
         localMyCommandItem.Switch = "/y"
-        localMyCommandItem.InputControlType = 2
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
         myCommandItemCollection.Item(index) = localMyCommandItem
@@ -127,7 +127,7 @@ Module EFSInfo
         localMyCommandItem.AutoQuote = True
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         localMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
-        localMyCommandItem.InputControlType = 1
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
         myCommandItemCollection.Item(index) = localMyCommandItem
@@ -145,7 +145,7 @@ Module EFSInfo
         localMyCommandItem.ExclusiveList = "/t:-"
         localMyCommandItem.AutoQuote = True
         localMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen_Folder
-        localMyCommandItem.InputControlType = 1
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
         myCommandItemCollection.Item(index) = localMyCommandItem
@@ -164,7 +164,7 @@ Module EFSInfo
         localMyCommandItem.ExclusiveToAll = True
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         localMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
-        localMyCommandItem.InputControlType = 1
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = syntaxPosition
         myCommandItemCollection.Item(index) = localMyCommandItem

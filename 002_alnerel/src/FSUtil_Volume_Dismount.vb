@@ -20,7 +20,7 @@ Module FSUtil_Volume_Dismount
             {.Index = 0, _
              .DisplayName = "Volume/Path Name", _
              .BrowseDialogType = BrowseDialogTypeStruct.Folder, _
-             .InputControlType = 1, _
+             .InputControlType = InputControlTypeEnum.TextBox, _
              .AutoQuote = True, _
              .IsRequired = True, _
              .PermanentBgColor = globalItemGroup_1_BackgroundColoR_, _

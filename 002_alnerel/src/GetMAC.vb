@@ -20,7 +20,7 @@ Module GetMAC
             .Index = 0
             .DisplayName = "Remote System"
             .Switch = "/S"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 2
 
@@ -33,7 +33,7 @@ Module GetMAC
             .Index = 1
             .DisplayName = "User"
             .Switch = "/U"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.Users
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 3
@@ -47,7 +47,7 @@ Module GetMAC
             .Index = 2
             .DisplayName = "Password"
             .Switch = "/P"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
@@ -62,7 +62,7 @@ Module GetMAC
             .Index = 3
             .DisplayName = "Output Format"
             .Switch = "/FO"
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Count and the ReDim bound must change together. Count 3 gives bound 2, which holds
             ' three choices in slots 0 to 2.
             .ComboBoxItems.Count = 3
@@ -86,7 +86,7 @@ Module GetMAC
             .Index = 4
             .DisplayName = "No ColumnHeader"
             .Switch = "/NH"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 6
 
@@ -100,7 +100,7 @@ Module GetMAC
             .Index = 5
             .DisplayName = "Verbose Output"
             .Switch = "/V"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = 7
 
@@ -117,7 +117,7 @@ Module GetMAC
             ' The redirect ">" is set up like any other switch, and its target comes from a
             ' save-file dialog.
             .Switch = ">"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.FileSave
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_

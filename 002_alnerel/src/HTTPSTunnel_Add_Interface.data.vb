@@ -26,7 +26,7 @@ Module HTTPSTunnel_Add_Interface
         cmdItem.DisplayName = "Type"
         cmdItem.Switch = "type="
         cmdItem.Index = commandItemCnt
-        cmdItem.InputControlType = 5 ' ChoiceBox type
+        cmdItem.InputControlType = InputControlTypeEnum.TextAndComboBox ' ChoiceBox type
         cmdItem.IsRequired = True
 
         'Initialize Choice box Data
@@ -50,7 +50,7 @@ Module HTTPSTunnel_Add_Interface
         cmdItem.DisplayName = "URL"
         cmdItem.Switch = "url="
         cmdItem.Index = commandItemCnt
-        cmdItem.InputControlType = 1 ' TextBox type
+        cmdItem.InputControlType = InputControlTypeEnum.TextBox ' TextBox type
         cmdItem.IsRequired = True
         cmdItem.ConcatenateTextValueToPrevText = True
         cmdItem.SyntaxPosition = syntaxPosCnt
@@ -67,7 +67,7 @@ Module HTTPSTunnel_Add_Interface
         cmdItem.Switch = "state="
         cmdItem.Index = commandItemCnt
         ' IsRequired is not set here, so State is optional, unlike Type and URL.
-        cmdItem.InputControlType = 5 ' ChoiceBox type
+        cmdItem.InputControlType = InputControlTypeEnum.TextAndComboBox ' ChoiceBox type
 
         'Initialize Choice box Data
         IncrementComboIndex(True, True)
@@ -91,7 +91,7 @@ Module HTTPSTunnel_Add_Interface
         cmdItem.DisplayName = "authentication mode"
         cmdItem.Switch = "authmode="
         cmdItem.Index = commandItemCnt
-        cmdItem.InputControlType = 5 ' ChoiceBox type
+        cmdItem.InputControlType = InputControlTypeEnum.TextAndComboBox ' ChoiceBox type
 
         'Initialize Choice box Data
         IncrementComboIndex(True, True)

@@ -26,7 +26,7 @@ Module HTTPSTunnel_Set_Interface
         cmdItem.DisplayName = "URL"
         cmdItem.Switch = "url="
         cmdItem.Index = commandItemCnt
-        cmdItem.InputControlType = 1 ' Textbox
+        cmdItem.InputControlType = InputControlTypeEnum.TextBox ' Textbox
         cmdItem.ConcatenateTextValueToPrevText = True
         cmdItem.SyntaxPosition = syntaxPosCnt
         cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -41,7 +41,7 @@ Module HTTPSTunnel_Set_Interface
         cmdItem.DisplayName = "state"
         cmdItem.Switch = "state="
         cmdItem.Index = commandItemCnt
-        cmdItem.InputControlType = 5 ' ChoiceBox type
+        cmdItem.InputControlType = InputControlTypeEnum.TextAndComboBox ' ChoiceBox type
 
         'Initialize Choice box Data
         IncrementComboIndex(True, True)
@@ -66,7 +66,7 @@ Module HTTPSTunnel_Set_Interface
         cmdItem.DisplayName = "authentication mode"
         cmdItem.Switch = "authmode="
         cmdItem.Index = commandItemCnt
-        cmdItem.InputControlType = 5 ' ChoiceBox type
+        cmdItem.InputControlType = InputControlTypeEnum.TextAndComboBox ' ChoiceBox type
 
         'Initialize Choice box Data
         IncrementComboIndex(True, True)

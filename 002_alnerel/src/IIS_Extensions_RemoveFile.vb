@@ -26,7 +26,7 @@ Module IIS_Extensions_RemoveFile 'FINISHED
                 .DisplayName = "File Name"
                 ' A file-open browse dialog attached to a plain text box.
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-                .InputControlType = 1 'Text Box
+                .InputControlType = InputControlTypeEnum.TextBox 'Text Box
                 .AutoQuote = True 'quote the output value
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -27,7 +27,7 @@ Module IIS_FTPDirectory_Create 'FINISHED
             With FTPSite
                 .Index = 3
                 .DisplayName = "FTP Site"
-                .InputControlType = 1 'Text Box
+                .InputControlType = InputControlTypeEnum.TextBox 'Text Box
                 .AutoQuote = True 'quote the output value
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -38,7 +38,7 @@ Module IIS_FTPDirectory_Create 'FINISHED
             With ParentVirtualPath
                 .Index = 4
                 .DisplayName = "Parent Virtual Path"
-                .InputControlType = 1 'Text Box
+                .InputControlType = InputControlTypeEnum.TextBox 'Text Box
                 ' Joined onto the previous item's text rather than standing as its own argument,
                 ' and not required.
                 .ConcatenateTextValueToPrevText = True
@@ -50,7 +50,7 @@ Module IIS_FTPDirectory_Create 'FINISHED
             With vdir
                 .Index = 5
                 .DisplayName = "Virtual Directory Name"
-                .InputControlType = 1 'Text Box
+                .InputControlType = InputControlTypeEnum.TextBox 'Text Box
                 .IsRequired = True
                 .AutoQuote = True 'quote the output value
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -64,7 +64,7 @@ Module IIS_FTPDirectory_Create 'FINISHED
                 ' A folder browse dialog on a text box. The value is quoted like the other
                 ' required path and name items.
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                .InputControlType = 1 'text box
+                .InputControlType = InputControlTypeEnum.TextBox 'text box
                 .IsRequired = True
                 .AutoQuote = True 'quote the output value
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -25,7 +25,7 @@ Module IIS_FTPDirectory_Delete 'FINISHED
             With FTPSite
                 .Index = 3
                 .DisplayName = "FTP Site"
-                .InputControlType = 1 'Text Box
+                .InputControlType = InputControlTypeEnum.TextBox 'Text Box
                 .AutoQuote = True 'quote the output value
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -35,7 +35,7 @@ Module IIS_FTPDirectory_Delete 'FINISHED
             With ParentVirtualPath
                 .Index = 4
                 .DisplayName = "Parent Virtual Path"
-                .InputControlType = 1 'Text Box
+                .InputControlType = InputControlTypeEnum.TextBox 'Text Box
                 ' Joined onto the FTP Site text, and optional.
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -47,7 +47,7 @@ Module IIS_FTPDirectory_Delete 'FINISHED
                 .Index = 5
                 .DisplayName = "Virtual Directory Name"
 
-                .InputControlType = 1 'Text Box
+                .InputControlType = InputControlTypeEnum.TextBox 'Text Box
                 .IsRequired = True
                 ' Unlike Create, the directory name is also joined onto the previous text and has
                 ' no AutoQuote, so site, parent path and name form one run of text.

@@ -24,7 +24,7 @@ Module IIS_FTPDirectory_Query 'FINISHED
             With FTPSite
                 .Index = 3
                 .DisplayName = "FTP Site"
-                .InputControlType = 1 'Text Box
+                .InputControlType = InputControlTypeEnum.TextBox 'Text Box
                 .AutoQuote = True 'quote the output value
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -35,7 +35,7 @@ Module IIS_FTPDirectory_Query 'FINISHED
             With ParentVirtualPath
                 .Index = 4
                 .DisplayName = "Parent Virtual Path"
-                .InputControlType = 1 'Text Box
+                .InputControlType = InputControlTypeEnum.TextBox 'Text Box
                 ' Joined onto the site text. It is not required, so a query can name the site
                 ' alone.
                 .ConcatenateTextValueToPrevText = True

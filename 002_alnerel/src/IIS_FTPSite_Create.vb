@@ -36,7 +36,7 @@ Module IIS_FTPSite_Create 'FINISHED
                 .BrowseDialogType = BrowseDialogTypeStruct.Folder
                 ' The browse button comes from BrowseDialogType; the control type stays 1, as for
                 ' the text boxes.
-                .InputControlType = 1 'browse button
+                .InputControlType = InputControlTypeEnum.TextBox 'browse button
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -47,7 +47,7 @@ Module IIS_FTPSite_Create 'FINISHED
             With FTPSiteName
                 .Index = 4
                 .DisplayName = "Name"
-                .InputControlType = 1 'Text Box
+                .InputControlType = InputControlTypeEnum.TextBox 'Text Box
                 .IsRequired = True
                 .AutoQuote = True 'quote the output value
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -59,7 +59,7 @@ Module IIS_FTPSite_Create 'FINISHED
                 .Index = 5
                 .DisplayName = "Port"
                 .Switch = "/b"
-                .InputControlType = 1 'Text Box
+                .InputControlType = InputControlTypeEnum.TextBox 'Text Box
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 8
             End With
@@ -69,7 +69,7 @@ Module IIS_FTPSite_Create 'FINISHED
                 .Index = 6
                 .DisplayName = "IP Address"
                 .Switch = "/i"
-                .InputControlType = 1 'Text Box
+                .InputControlType = InputControlTypeEnum.TextBox 'Text Box
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 9
             End With
@@ -79,7 +79,7 @@ Module IIS_FTPSite_Create 'FINISHED
                 .Index = 7
                 .DisplayName = "Dont Start"
                 .Switch = "/dontstart"
-                .InputControlType = 2 'Boolean
+                .InputControlType = InputControlTypeEnum.CheckBox 'Boolean
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 10
             End With
@@ -91,7 +91,7 @@ Module IIS_FTPSite_Create 'FINISHED
                 .Switch = "/isolation"
                 ' 5 is the list control that ComboBoxItems fills. Each entry's Switch, AD or
                 ' local, holds the value for /isolation.
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 ' Count 2 must match the ReDim upper bound 1 on the next line.
                 .ComboBoxItems.Count = 2
                 ReDim .ComboBoxItems.Item(1)
@@ -108,7 +108,7 @@ Module IIS_FTPSite_Create 'FINISHED
                 .Index = 9
                 .DisplayName = "AD Domain"
                 .Switch = "/addomain"
-                .InputControlType = 1 'Text Box
+                .InputControlType = InputControlTypeEnum.TextBox 'Text Box
                 .AutoQuote = True 'quote the output value
                 ' The group 2 colour sets the three AD options apart from the rest. None of them
                 ' is required.
@@ -121,7 +121,7 @@ Module IIS_FTPSite_Create 'FINISHED
                 .Index = 10
                 .DisplayName = "AD Admin"
                 .Switch = "/adadmin"
-                .InputControlType = 1 'Text Box
+                .InputControlType = InputControlTypeEnum.TextBox 'Text Box
                 .AutoQuote = True 'quote the output value
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxPosition = 13
@@ -134,7 +134,7 @@ Module IIS_FTPSite_Create 'FINISHED
                 .Switch = "/adpass"
                 ' Masked as a password and not auto-quoted, unlike the other two AD options.
                 .IsPassword = True
-                .InputControlType = 1 'Text Box
+                .InputControlType = InputControlTypeEnum.TextBox 'Text Box
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxPosition = 14
             End With

@@ -24,7 +24,7 @@ Module IIS_FTPSite_Delete 'FINISHED
                 ' Not auto-quoted, so a value naming several sites is not wrapped into a single
                 ' quoted argument.
                 .DisplayName = "FTP Site(s)"
-                .InputControlType = 1 'Text Box
+                .InputControlType = InputControlTypeEnum.TextBox 'Text Box
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6

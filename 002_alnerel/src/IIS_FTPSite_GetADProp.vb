@@ -23,7 +23,7 @@ Module IIS_FTPSite_GetADProp 'FINISHED
             With UserID
                 .Index = 3
                 .DisplayName = "User ID"
-                .InputControlType = 1 'Text Box
+                .InputControlType = InputControlTypeEnum.TextBox 'Text Box
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6
@@ -43,7 +43,7 @@ Module IIS_FTPSite_GetADProp 'FINISHED
 
                 ' 5 is the list control filled from ComboBoxItems. The chosen entry's Switch,
                 ' ftpdir or ftproot, is the value, and it is quoted.
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .IsRequired = True
                 .AutoQuote = True 'quote the output value
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -23,7 +23,7 @@ Module IIS_FTPSite_Query 'FINISHED
                 .Index = 3
                 ' Unlike Delete and Pause, the site is not required here, and it is not quoted.
                 .DisplayName = "FTP Site(s)"
-                .InputControlType = 1 'Text Box
+                .InputControlType = InputControlTypeEnum.TextBox 'Text Box
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6
             End With

@@ -20,7 +20,7 @@ Module IIS_WebSite_Query
             itemTemp.index = 3
             itemTemp.displayName = "Web Site(s)"
             ' Unlike Pause, Start and Stop, this field is not marked required.
-            itemTemp.inputControlType = 1 ' 1 = myTextBox) '13 means TextBoxWithSharedPassword ,3 = menuItem, 2 = checkBox
+            itemTemp.inputControlType = InputControlTypeEnum.TextBox ' 1 = myTextBox) '13 means TextBoxWithSharedPassword ,3 = menuItem, 2 = checkBox
             itemTemp.permanentBgColor = globalItemGroup_1_BackgroundColoR_
             itemTemp.syntaxPosition = 6
             .Item(3) = itemTemp

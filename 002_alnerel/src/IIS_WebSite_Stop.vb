@@ -19,7 +19,7 @@ Module IIS_WebSite_Stop
             itemTemp = New myCommandItem
             itemTemp.index = 3
             itemTemp.displayName = "Web Site(s)"
-            itemTemp.inputControlType = 1 ' 1 = myTextBox) '13 means TextBoxWithSharedPassword ,3 = menuItem, 2 = checkBox
+            itemTemp.inputControlType = InputControlTypeEnum.TextBox ' 1 = myTextBox) '13 means TextBoxWithSharedPassword ,3 = menuItem, 2 = checkBox
             itemTemp.isRequired = True
             itemTemp.permanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Positions 6 and 7 follow the /stop switch, which IIS_WebSite places at position 5.

@@ -34,7 +34,7 @@ Module IPSecurity_Dynamic_Set_Config_IPSecDiagnostics
         cmdItem_Len1.Index = 0
         cmdItem_Len1.DisplayName = "Value"
         cmdItem_Len1.Switch = "value="
-        cmdItem_Len1.InputControlType = 5
+        cmdItem_Len1.InputControlType = InputControlTypeEnum.TextAndComboBox
         cmdItem_Len1.AutoQuote = True
         cmdItem_Len1.IsRequired = True
 

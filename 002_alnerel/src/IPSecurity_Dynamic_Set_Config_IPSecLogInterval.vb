@@ -36,7 +36,7 @@ Module IPSecurity_Dynamic_Set_Config_IPSecLogInterval
         cmdItem_Len1.Switch = "value="
         ' Unlike the other set config values, no ComboBoxItems are filled here. The value is typed
         ' in, and InputControlType is 1 rather than the 5 used alongside a list.
-        cmdItem_Len1.InputControlType = 1
+        cmdItem_Len1.InputControlType = InputControlTypeEnum.TextBox
         cmdItem_Len1.AutoQuote = True
         ' The value is required, yet no range or format is set on the item here.
         cmdItem_Len1.IsRequired = True

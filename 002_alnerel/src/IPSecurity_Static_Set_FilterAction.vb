@@ -30,7 +30,7 @@ Module IPSecurity_Static_Set_FilterAction
         ' are required. Keep the two entries symmetric, and keep the switch text inside these
         ' strings identical to the other entry's Switch.
         ainputobject.DependencyPolicies = "guid=" & "^14~0"
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.IsRequired = True
         ainputobject.ExclusiveList = "guid=" & "-"
@@ -46,7 +46,7 @@ Module IPSecurity_Static_Set_FilterAction
         ainputobject.DisplayName = "GUID"
         ainputobject.Switch = "guid="
         ainputobject.DependencyPolicies = "name=" & "^14~0"
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.IsRequired = True
         ainputobject.ExclusiveList = "name=" & "-"
@@ -59,7 +59,7 @@ Module IPSecurity_Static_Set_FilterAction
         ainputobject.Index = 2
         ainputobject.DisplayName = "New Name"
         ainputobject.Switch = "newname="
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ' New Name is optional for filter actions, as it is in the filter list, policy
         ' and rule lists.
@@ -73,7 +73,7 @@ Module IPSecurity_Static_Set_FilterAction
         ainputobject.Index = 3
         ainputobject.DisplayName = "Description"
         ainputobject.Switch = "description="
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -84,7 +84,7 @@ Module IPSecurity_Static_Set_FilterAction
         ainputobject.Index = 4
         ainputobject.DisplayName = "QM Perfect Forward Secrecy"
         ainputobject.Switch = "qmpfs="
-        ainputobject.InputControlType = 5
+        ainputobject.InputControlType = InputControlTypeEnum.TextAndComboBox
         ainputobject.AutoQuote = True
         ' Yes/no choices come from the shared yesNoCombO_, which every yes/no field in these lists
         ' also uses.
@@ -98,7 +98,7 @@ Module IPSecurity_Static_Set_FilterAction
         ainputobject.Index = 5
         ainputobject.DisplayName = "In Pass"
         ainputobject.Switch = "inpass="
-        ainputobject.InputControlType = 5
+        ainputobject.InputControlType = InputControlTypeEnum.TextAndComboBox
         ainputobject.AutoQuote = True
         ainputobject.ComboBoxItems = yesNoCombO_
         ainputobject.ConcatenateTextValueToPrevText = True
@@ -110,7 +110,7 @@ Module IPSecurity_Static_Set_FilterAction
         ainputobject.Index = 6
         ainputobject.DisplayName = "Soft"
         ainputobject.Switch = "soft="
-        ainputobject.InputControlType = 5
+        ainputobject.InputControlType = InputControlTypeEnum.TextAndComboBox
         ainputobject.ComboBoxItems = yesNoCombO_
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -121,7 +121,7 @@ Module IPSecurity_Static_Set_FilterAction
         ainputobject.Index = 7
         ainputobject.DisplayName = "Action"
         ainputobject.Switch = "action="
-        ainputobject.InputControlType = 5
+        ainputobject.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Three fixed choices, so Count must match the ReDim bound (0 To 2 gives 3). Switch holds
         ' the lowercase word written after action=, and DisplayName is only what the user sees.
         ReDim ainputobject.ComboBoxItems.Item(0 To 2)
@@ -141,7 +141,7 @@ Module IPSecurity_Static_Set_FilterAction
         ainputobject.Index = 8
         ainputobject.DisplayName = "QM Security Methods"
         ainputobject.Switch = "qmsecmethods="
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -25,7 +25,7 @@ Module IPSecurity_Static_Set_FilterList
         ' Name and GUID exclude each other and each depends on the other, and both are required.
         ' The same pairing is used for filter actions and policies, so edit both entries together.
         ainputobject.DependencyPolicies = "guid=" & "^14~0"
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ExclusiveList = "guid=" & "-"
         ainputobject.IsRequired = True
@@ -40,7 +40,7 @@ Module IPSecurity_Static_Set_FilterList
         ainputobject.DisplayName = "GUID"
         ainputobject.Switch = "guid="
         ainputobject.DependencyPolicies = "name=" & "^14~0"
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.IsRequired = True
         ainputobject.ExclusiveList = "name=" & "-"
@@ -53,7 +53,7 @@ Module IPSecurity_Static_Set_FilterList
         ainputobject.Index = 2
         ainputobject.DisplayName = "New Name"
         ainputobject.Switch = "newname="
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -64,7 +64,7 @@ Module IPSecurity_Static_Set_FilterList
         ainputobject.Index = 3
         ainputobject.DisplayName = "Description"
         ainputobject.Switch = "description="
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

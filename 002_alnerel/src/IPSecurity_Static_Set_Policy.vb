@@ -26,7 +26,7 @@ Module IPSecurity_Static_Set_Policy
         ' Name and GUID are a required pair that exclude each other. The switch text in each
         ' string must match the other entry's Switch exactly.
         ainputobject.DependencyPolicies = "guid=" & "^14~0"
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ExclusiveList = "guid=" & "-"
         ainputobject.IsRequired = True
@@ -40,7 +40,7 @@ Module IPSecurity_Static_Set_Policy
         ainputobject.DisplayName = "GUID"
         ainputobject.Switch = "guid="
         ainputobject.DependencyPolicies = "name=" & "^14~0"
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.IsRequired = True
         ainputobject.ExclusiveList = "name=" & "-"
@@ -53,7 +53,7 @@ Module IPSecurity_Static_Set_Policy
         ainputobject.Index = 2
         ainputobject.DisplayName = "New Name"
         ainputobject.Switch = "newname="
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -64,7 +64,7 @@ Module IPSecurity_Static_Set_Policy
         ainputobject.Index = 3
         ainputobject.DisplayName = "Description"
         ainputobject.Switch = "description="
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -75,7 +75,7 @@ Module IPSecurity_Static_Set_Policy
         ainputobject.Index = 4
         ainputobject.DisplayName = "MM Perfect Forward Secrecy"
         ainputobject.Switch = "mmpfs="
-        ainputobject.InputControlType = 5
+        ainputobject.InputControlType = InputControlTypeEnum.TextAndComboBox
         ainputobject.AutoQuote = True
         ' Shared yes/no choices, so any change to yesNoCombO_ also changes Assign, Activate
         ' Default Rule and the filter action and rule yes/no fields.
@@ -91,7 +91,7 @@ Module IPSecurity_Static_Set_Policy
         ainputobject.Switch = "qmpermm="
         ' Numeric settings such as this one use the free-text control type 1, the same as the name
         ' fields, and the entry sets no range for them.
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -103,7 +103,7 @@ Module IPSecurity_Static_Set_Policy
         ' The unit is stated only in DisplayName. The switch itself carries no unit.
         ainputobject.DisplayName = "MM Life Time (Minutes)"
         ainputobject.Switch = "mmlifetime="
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -114,7 +114,7 @@ Module IPSecurity_Static_Set_Policy
         ainputobject.Index = 7
         ainputobject.DisplayName = "Activate Default Rule"
         ainputobject.Switch = "activatedefaultrule="
-        ainputobject.InputControlType = 5
+        ainputobject.InputControlType = InputControlTypeEnum.TextAndComboBox
         ainputobject.ComboBoxItems = yesNoCombO_
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -125,7 +125,7 @@ Module IPSecurity_Static_Set_Policy
         ainputobject.Index = 8
         ainputobject.DisplayName = "Polling Interval (Minutes)"
         ainputobject.Switch = "pollinginterval="
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -137,7 +137,7 @@ Module IPSecurity_Static_Set_Policy
         ainputobject.DisplayName = "Assign"
         ' Assign is a yes/no choice, unlike GPO Name below, which is free text.
         ainputobject.Switch = "assign="
-        ainputobject.InputControlType = 5
+        ainputobject.InputControlType = InputControlTypeEnum.TextAndComboBox
         ainputobject.AutoQuote = True
         ainputobject.ComboBoxItems = yesNoCombO_
         ainputobject.ConcatenateTextValueToPrevText = True
@@ -149,7 +149,7 @@ Module IPSecurity_Static_Set_Policy
         ainputobject.Index = 10
         ainputobject.DisplayName = "GPO Name"
         ainputobject.Switch = "gponame="
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -160,7 +160,7 @@ Module IPSecurity_Static_Set_Policy
         ainputobject.Index = 11
         ainputobject.DisplayName = "MM Security Methods"
         ainputobject.Switch = "mmsecmethods="
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -25,7 +25,7 @@ Module IPSecurity_Static_Set_Rule
         ' Rules pair Name with id= rather than guid=. Both sides of the pair, in the dependency
         ' and in ExclusiveList, must use the same switch text.
         ainputobject.DependencyPolicies = "id=" & "^14~0"
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.IsRequired = True
         ainputobject.ExclusiveList = "id=" & "-"
@@ -39,7 +39,7 @@ Module IPSecurity_Static_Set_Rule
         ainputobject.DisplayName = "ID"
         ainputobject.Switch = "id="
         ainputobject.DependencyPolicies = "name=" & "^14~0"
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ExclusiveList = "name=" & "-"
         ainputobject.IsRequired = True
@@ -54,7 +54,7 @@ Module IPSecurity_Static_Set_Rule
         ' Policy is required and is in neither exclusive list, so it is needed whether the rule is
         ' picked by name or by id.
         ainputobject.Switch = "policy="
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.IsRequired = True
         ainputobject.ConcatenateTextValueToPrevText = True
@@ -66,7 +66,7 @@ Module IPSecurity_Static_Set_Rule
         ainputobject.Index = 3
         ainputobject.DisplayName = "New Name"
         ainputobject.Switch = "newname="
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -77,7 +77,7 @@ Module IPSecurity_Static_Set_Rule
         ainputobject.Index = 4
         ainputobject.DisplayName = "Description"
         ainputobject.Switch = "description="
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -88,7 +88,7 @@ Module IPSecurity_Static_Set_Rule
         ainputobject.Index = 5
         ainputobject.DisplayName = "Filter List"
         ainputobject.Switch = "filterlist="
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -99,7 +99,7 @@ Module IPSecurity_Static_Set_Rule
         ainputobject.Index = 6
         ainputobject.DisplayName = "Filter Action"
         ainputobject.Switch = "filteraction="
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -110,7 +110,7 @@ Module IPSecurity_Static_Set_Rule
         ainputobject.Index = 7
         ainputobject.DisplayName = "Tunnel Address"
         ainputobject.Switch = "tunnel="
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -121,7 +121,7 @@ Module IPSecurity_Static_Set_Rule
         ainputobject.Index = 8
         ainputobject.DisplayName = "Connection Type"
         ainputobject.Switch = "conntype="
-        ainputobject.InputControlType = 5
+        ainputobject.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Three fixed connection types, so Count must match the ReDim bound (0 To 2 gives 3). The
         ' Switch values are the lowercase words written after conntype=.
         ReDim ainputobject.ComboBoxItems.Item(0 To 2)
@@ -141,7 +141,7 @@ Module IPSecurity_Static_Set_Rule
         ainputobject.Index = 9
         ainputobject.DisplayName = "Activate"
         ainputobject.Switch = "activate="
-        ainputobject.InputControlType = 5
+        ainputobject.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Shared yes/no choices, so a change to yesNoCombO_ also reaches every yes/no field in
         ' these lists.
         ainputobject.ComboBoxItems = yesNoCombO_
@@ -156,7 +156,7 @@ Module IPSecurity_Static_Set_Rule
         ' Kerberos, preshared key and root certificate are three separate entries, and no
         ' ExclusiveList links them. Any combination of them can be filled in.
         ainputobject.Switch = "kerberos="
-        ainputobject.InputControlType = 5
+        ainputobject.InputControlType = InputControlTypeEnum.TextAndComboBox
         ainputobject.ComboBoxItems = yesNoCombO_
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -168,7 +168,7 @@ Module IPSecurity_Static_Set_Rule
         ainputobject.DisplayName = "Provide Authentication Using Preshared Key"
         ' The preshared key is free text and gets AutoQuote like the other text fields.
         ainputobject.Switch = "psk="
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -179,7 +179,7 @@ Module IPSecurity_Static_Set_Rule
         ainputobject.Index = 12
         ainputobject.DisplayName = "Provide Authentication Using Root Certificate"
         ainputobject.Switch = "rootca="
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

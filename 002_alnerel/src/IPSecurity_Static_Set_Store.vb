@@ -22,7 +22,7 @@ Module IPSecurity_Static_Set_Store
         ainputobject.Index = 0
         ainputobject.DisplayName = "Location"
         ainputobject.Switch = "location="
-        ainputobject.InputControlType = 5
+        ainputobject.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Location is the only required field. Its "domain" Switch value is referred to literally
         ' by the Domain entry below.
         ainputobject.IsRequired = True
@@ -46,7 +46,7 @@ Module IPSecurity_Static_Set_Store
         ' This dependency names location= and the value domain, so it must match the Switch of
         ' choice 2 above. Renaming either one breaks the link.
         ainputobject.DependencyPolicies = "location=domain^14~24"
-        ainputobject.InputControlType = 1
+        ainputobject.InputControlType = InputControlTypeEnum.TextBox
         ainputobject.AutoQuote = True
         ainputobject.ConcatenateTextValueToPrevText = True
         ainputobject.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -23,7 +23,7 @@ Module IPv6_6to4_Dump
             ' This is the console redirection operator, so the chosen file receives the dump
             ' output.
             CI.Switch = "> "
-            CI.InputControlType = 1
+            CI.InputControlType = InputControlTypeEnum.TextBox
             CI.BrowseDialogType = BrowseDialogTypeStruct.FileSave
             CI.AutoQuote = True
             CI.ConcatenateTextValueToPrevText = True

@@ -21,7 +21,7 @@ Module IPv6_IPv6_Set_Address
       .Index = 0
       .DisplayName = "Interface"
       .Switch= "interface="
-      .InputControlType= 1
+      .InputControlType= InputControlTypeEnum.TextBox
       .IsRequired= True
       .AutoQuote= True
       .SharedValuesGroupIndex = 43
@@ -36,7 +36,7 @@ Module IPv6_IPv6_Set_Address
       .Index = 1
       .DisplayName = "IPv6 Address"
       .Switch= "address="
-      .InputControlType= 1
+      .InputControlType= InputControlTypeEnum.TextBox
       .AutoQuote= True
        .ConcatenateTextValueToPrevText = True
       .IsRequired= True
@@ -47,7 +47,7 @@ Module IPv6_IPv6_Set_Address
       .Index = 2
       .DisplayName = "Type"
       .Switch= "type="
-      .InputControlType= 5
+      .InputControlType= InputControlTypeEnum.TextAndComboBox
       .AutoQuote= True
        .ConcatenateTextValueToPrevText = True
       .PermanentBgColor= globalItemGroup_1_BackgroundColoR_
@@ -64,7 +64,7 @@ Module IPv6_IPv6_Set_Address
       .Index = 3
       .DisplayName = "Valid Life Time"
       .Switch= "validlifetime="
-      .InputControlType= 5
+      .InputControlType= InputControlTypeEnum.TextAndComboBox
       ' Upper bound 0 gives one slot, which matches Count = 1. Adding a choice means raising both.
       .ComboBoxItems.Item = New MyComboBoxItemStruct(0) {}
       .ComboBoxItems.Count = 1
@@ -80,7 +80,7 @@ Module IPv6_IPv6_Set_Address
       .Index = 4
       .DisplayName = "Preferred Life Time"
       .Switch= "preferredlifetime="
-      .InputControlType= 5
+      .InputControlType= InputControlTypeEnum.TextAndComboBox
       .ComboBoxItems.Item = New MyComboBoxItemStruct(0) {}
       .ComboBoxItems.Count = 1
       IncrementComboIndex(True, True)
@@ -95,7 +95,7 @@ Module IPv6_IPv6_Set_Address
       .Index = 5
       .DisplayName = "Store"
       .Switch= "store="
-      .InputControlType= 5
+      .InputControlType= InputControlTypeEnum.TextAndComboBox
       .AutoQuote= True
        .ConcatenateTextValueToPrevText = True
       .PermanentBgColor= globalItemGroup_1_BackgroundColoR_

@@ -17,7 +17,7 @@ Module IPv6_IPv6_Set_Compartment
         .DisplayName = "Compartment ID"
         .Switch= "compartment="
         .Index = iNDex_
-        .InputControlType= 1
+        .InputControlType= InputControlTypeEnum.TextBox
         .IsRequired= True
         .ConcatenateTextValueToPrevText= True
         .AutoQuote= True
@@ -34,7 +34,7 @@ Module IPv6_IPv6_Set_Compartment
         .DisplayName = "Default Hop Limit"
         .Switch= "defaultcurhoplimit="
         .Index = iNDex_
-        .InputControlType= 1
+        .InputControlType= InputControlTypeEnum.TextBox
         .ConcatenateTextValueToPrevText= True
         .AutoQuote= True
         .SyntaxPosition = syntaxPos_
@@ -48,7 +48,7 @@ Module IPv6_IPv6_Set_Compartment
         .Index = iNDex_
         .DisplayName = "Store"
         .Switch= "store="
-        .InputControlType= 5
+        .InputControlType= InputControlTypeEnum.TextAndComboBox
         .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         .ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)

@@ -32,7 +32,7 @@ Module IPv6_IPv6_Set_DNSServer
         .Index = iNDex_
         .DisplayName = "Source"
         .Switch= "source="
-        .InputControlType= 5
+        .InputControlType= InputControlTypeEnum.TextAndComboBox
         .IsRequired= True
         ' Upper bound 1 gives two slots, dhcp and static, so Count must stay 2.
         .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
@@ -57,7 +57,7 @@ Module IPv6_IPv6_Set_DNSServer
         ' The string begins with source=, the same text as the Source option's switch. Renaming
         ' that switch means revisiting this string.
         .DependencyPolicies = "source=^14~24"
-        .InputControlType= 5
+        .InputControlType= InputControlTypeEnum.TextAndComboBox
         .IsRequired= True
         ' The only listed choice is none, shown as clearing the DNS server list.
         .ComboBoxItems.Item = New MyComboBoxItemStruct(0) {}
@@ -79,7 +79,7 @@ Module IPv6_IPv6_Set_DNSServer
         ' Register specifies whether to use dynamic DNS registration at this specific interface. Most computers register the connection-specific suffix as an AResource Record at dynamic DNS servers.
         .DisplayName = "Dynamic DNS Registration"
         .Switch= "register="
-        .InputControlType= 5
+        .InputControlType= InputControlTypeEnum.TextAndComboBox
         ' Upper bound 2 gives three slots for none, primary and both. Count must stay 3.
         .ComboBoxItems.Item = New MyComboBoxItemStruct(2) {}
         .ComboBoxItems.Count = 3
@@ -103,7 +103,7 @@ Module IPv6_IPv6_Set_DNSServer
         .Index = iNDex_
         .DisplayName = "Validate"
         .Switch= "validate="
-        .InputControlType= 5
+        .InputControlType= InputControlTypeEnum.TextAndComboBox
         .AutoQuote= True
         ' Takes the shared yesNoCombO_ list rather than building its own choices.
         .ComboBoxItems = yesNoCombO_

@@ -18,7 +18,7 @@ Module IPv6_IPv6_Set_DynPortRange
         .DisplayName = "Protocol"
         .Switch= "protocol="
         .Index = iNDex_
-        .InputControlType= 5
+        .InputControlType= InputControlTypeEnum.TextAndComboBox
         .IsRequired= True
         ' Upper bound 1 gives two slots, tcp and udp. The array length and Count must change
         ' together.
@@ -43,7 +43,7 @@ Module IPv6_IPv6_Set_DynPortRange
         .DisplayName = "Start Port"
         .Switch= "startport="
         .Index = iNDex_
-        .InputControlType= 1
+        .InputControlType= InputControlTypeEnum.TextBox
         .IsRequired= True
         .ConcatenateTextValueToPrevText= True
         .SyntaxPosition = syntaxPos_
@@ -57,7 +57,7 @@ Module IPv6_IPv6_Set_DynPortRange
         .DisplayName = "Number Of Ports"
         .Switch= "numberofports="
         .Index = iNDex_
-        .InputControlType= 1
+        .InputControlType= InputControlTypeEnum.TextBox
         .IsRequired= True
         .ConcatenateTextValueToPrevText= True
         .SyntaxPosition = syntaxPos_
@@ -71,7 +71,7 @@ Module IPv6_IPv6_Set_DynPortRange
         .Index = iNDex_
         .DisplayName = "Store"
         .Switch= "store="
-        .InputControlType= 5
+        .InputControlType= InputControlTypeEnum.TextAndComboBox
         ' Two slots for active and persistent, matching Count = 2.
         .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
         .ComboBoxItems.Count = 2

@@ -19,7 +19,7 @@ Module Initialize_DFSUtil_Client_Property_State_Display_Data
 		currentSyntaxPosition += 1
 		subMcItem.Index = i
 		subMcItem.DisplayName = "DFS Path"
-		subMcItem.InputControlType = 1
+		subMcItem.InputControlType = InputControlTypeEnum.TextBox
 		subMcItem.IsRequired = True
 		subMcItem.AutoQuote = True
 		subMcItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

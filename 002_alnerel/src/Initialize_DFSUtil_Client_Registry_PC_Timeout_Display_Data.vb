@@ -21,7 +21,7 @@ Module Initialize_DFSUtil_Client_Registry_PC_Timeout_Display_Data
 		currentSyntaxPosition += 1
 		subMcItem.Index = i
 		subMcItem.DisplayName = "Client"
-		subMcItem.InputControlType = 1
+		subMcItem.InputControlType = InputControlTypeEnum.TextBox
 		subMcItem.IsRequired = True
 		subMcItem.AutoQuote = True
 		subMcItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

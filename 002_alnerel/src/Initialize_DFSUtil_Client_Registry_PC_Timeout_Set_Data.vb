@@ -19,7 +19,7 @@ Module Initialize_DFSUtil_Client_Registry_PC_Timeout_Set_Data
 		currentSyntaxPosition += 1
 		subMcItem.Index = i
 		subMcItem.DisplayName = "Client"
-		subMcItem.InputControlType = 1
+		subMcItem.InputControlType = InputControlTypeEnum.TextBox
 		subMcItem.IsRequired = True
 		subMcItem.AutoQuote = True
 		subMcItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -34,7 +34,7 @@ Module Initialize_DFSUtil_Client_Registry_PC_Timeout_Set_Data
 		currentSyntaxPosition += 1
 		subMcItem.Index = i
 		subMcItem.DisplayName = "value (minutes)"
-		subMcItem.InputControlType = 1
+		subMcItem.InputControlType = InputControlTypeEnum.TextBox
 		subMcItem.IsRequired = True
 		subMcItem.AutoQuote = True
 		subMcItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

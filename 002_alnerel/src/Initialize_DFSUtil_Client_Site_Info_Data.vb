@@ -19,7 +19,7 @@ Module Initialize_DFSUtil_Client_Site_Info_Data
 		currentSyntaxPosition += 1
 		subMcItem.Index = i
 		subMcItem.DisplayName = "Machine Name/IP Address"
-		subMcItem.InputControlType = 1
+		subMcItem.InputControlType = InputControlTypeEnum.TextBox
 		subMcItem.IsRequired = True
 		subMcItem.AutoQuote = True
 		subMcItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

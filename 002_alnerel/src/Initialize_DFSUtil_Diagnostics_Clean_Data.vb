@@ -19,7 +19,7 @@ Module Initialize_DFSUtil_Diagnostics_Clean_Data
 		currentSyntaxPosition += 1
 		subMcItem.Index = i
 		subMcItem.DisplayName = "\\server\share"
-		subMcItem.InputControlType = 1
+		subMcItem.InputControlType = InputControlTypeEnum.TextBox
 		subMcItem.IsRequired = True
 		subMcItem.AutoQuote = True
 		subMcItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -36,7 +36,7 @@ Module Initialize_DFSUtil_Diagnostics_Clean_Data
 		subMcItem.Index = i
 		subMcItem.DisplayName = "Verbose"
 		subMcItem.Switch = "verbose"
-		subMcItem.InputControlType = 2
+		subMcItem.InputControlType = InputControlTypeEnum.CheckBox
 		subMcItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		subMcItem.SyntaxPosition = currentSyntaxPosition
 		ReDim Preserve SubMc.Item(i)

@@ -24,7 +24,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Set_Data
             With MyCommandItem
                 .Index = ItemIndex
                 .DisplayName = "DFS Path"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -41,7 +41,7 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Set_Data
             With MyCommandItem
                 .Index = ItemIndex
                 .DisplayName = "SDDL String"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -23,7 +23,7 @@ Module Initialize_DFSUtil_Property_SiteCosting_Disable_Data
             With MyCommandItem
                 .Index = ItemIndex
                 .DisplayName = "Root DFS Path"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -22,7 +22,7 @@ Module Initialize_DFSUtil_Property_State_Display_Data
             With MyCommandItem
                 .Index = ItemIndex
                 .DisplayName = "Namespace/Link UNC Path"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -40,7 +40,7 @@ Module Initialize_DFSUtil_Property_State_Display_Data
                 ' whatever InitializeMyCommandItem gave it.
                 .Index = ItemIndex
                 .DisplayName = "UNC path to the share on the target server"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition

@@ -22,7 +22,7 @@ Module Initialize_DFSUtil_Property_TTL_Display_Data
             With MyCommandItem
                 .Index = ItemIndex
                 .DisplayName = "DFS Path"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

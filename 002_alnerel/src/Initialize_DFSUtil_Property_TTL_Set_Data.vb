@@ -23,7 +23,7 @@ Module Initialize_DFSUtil_Property_TTL_Set_Data
             With MyCommandItem
                 .Index = ItemIndex
                 .DisplayName = "DFS Path"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -39,7 +39,7 @@ Module Initialize_DFSUtil_Property_TTL_Set_Data
             With MyCommandItem
                 .Index = ItemIndex
                 .DisplayName = "Value"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

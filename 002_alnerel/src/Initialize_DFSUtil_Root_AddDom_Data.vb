@@ -35,7 +35,7 @@ Module Initialize_DFSUtil_Root_AddDom_Data
             myCommandItemOptionS_.Index = indeX
             myCommandItemOptionS_.DisplayName = "Namespace Version"
             ' Type 5 is the type given ComboBoxItems below.
-            myCommandItemOptionS_.InputControlType = 5
+            myCommandItemOptionS_.InputControlType = InputControlTypeEnum.TextAndComboBox
             myCommandItemOptionS_.AutoQuote = True '3-27-2010
             ' The True, True call comes before any entry is added. Each entry then takes its index
             ' from a False, False call, so entries are numbered in the order they are added.
@@ -54,7 +54,7 @@ Module Initialize_DFSUtil_Root_AddDom_Data
             syntaxPositioN_ += 1
             myCommandItemOptionS_.Index = indeX
             myCommandItemOptionS_.DisplayName = "Comment"
-            myCommandItemOptionS_.InputControlType = 1
+            myCommandItemOptionS_.InputControlType = InputControlTypeEnum.TextBox
             myCommandItemOptionS_.AutoQuote = True
             myCommandItemOptionS_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myCommandItemOptionS_.SyntaxPosition = syntaxPositioN_

@@ -25,7 +25,7 @@ Module Initialize_DFSUtil_Target_Add_Data
             syntaxPositioN_ += 1
             myCommandItemOptionS_.Index = indeX
             myCommandItemOptionS_.DisplayName = "UNC path of link"
-            myCommandItemOptionS_.InputControlType = 1
+            myCommandItemOptionS_.InputControlType = InputControlTypeEnum.TextBox
             myCommandItemOptionS_.IsRequired = True
             myCommandItemOptionS_.AutoQuote = True
             myCommandItemOptionS_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -39,7 +39,7 @@ Module Initialize_DFSUtil_Target_Add_Data
             syntaxPositioN_ += 1
             myCommandItemOptionS_.Index = indeX
             myCommandItemOptionS_.DisplayName = "UNC path to the share on the Target Server (\\Server\SharePath)"
-            myCommandItemOptionS_.InputControlType = 1
+            myCommandItemOptionS_.InputControlType = InputControlTypeEnum.TextBox
             myCommandItemOptionS_.IsRequired = True
             myCommandItemOptionS_.AutoQuote = True
             myCommandItemOptionS_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -55,7 +55,7 @@ Module Initialize_DFSUtil_Target_Add_Data
             myCommandItemOptionS_.DisplayName = "Restore"
             ' Unlike the path fields, Restore carries its own switch word and is not auto-quoted.
             myCommandItemOptionS_.Switch = "restore"
-            myCommandItemOptionS_.InputControlType = 2
+            myCommandItemOptionS_.InputControlType = InputControlTypeEnum.CheckBox
             myCommandItemOptionS_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myCommandItemOptionS_.SyntaxPosition = syntaxPositioN_
             ReDim Preserve .Item(indeX)

@@ -28,7 +28,7 @@ Module Initialize_DFSUtil_Target_Info_Data
             syntaxPositioN_ += 1
             myCommandItemOptionS_.Index = indeX
             myCommandItemOptionS_.DisplayName = "UNC path of DFS link"
-            myCommandItemOptionS_.InputControlType = 1
+            myCommandItemOptionS_.InputControlType = InputControlTypeEnum.TextBox
             myCommandItemOptionS_.AutoQuote = True
             myCommandItemOptionS_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myCommandItemOptionS_.SyntaxPosition = syntaxPositioN_
@@ -43,7 +43,7 @@ Module Initialize_DFSUtil_Target_Info_Data
             syntaxPositioN_ += 1
             myCommandItemOptionS_.Index = indeX
             myCommandItemOptionS_.DisplayName = "UNC path to the share on the Target Server (\\Server\SharePath)"
-            myCommandItemOptionS_.InputControlType = 1
+            myCommandItemOptionS_.InputControlType = InputControlTypeEnum.TextBox
             ' Only the share path is required; the link path field above may be left empty.
             myCommandItemOptionS_.IsRequired = True
             myCommandItemOptionS_.AutoQuote = True

@@ -22,7 +22,7 @@ Module Initialize_DFSUtil_Target_Remove_Data
             syntaxPositioN_ += 1
             myCommandItemOptionS_.Index = indeX
             myCommandItemOptionS_.DisplayName = "DFS Path of link target"
-            myCommandItemOptionS_.InputControlType = 1
+            myCommandItemOptionS_.InputControlType = InputControlTypeEnum.TextBox
             myCommandItemOptionS_.AutoQuote = True
             myCommandItemOptionS_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             myCommandItemOptionS_.SyntaxPosition = syntaxPositioN_
@@ -37,7 +37,7 @@ Module Initialize_DFSUtil_Target_Remove_Data
             syntaxPositioN_ += 1
             myCommandItemOptionS_.Index = indeX
             myCommandItemOptionS_.DisplayName = "UNC path to the share on the Target Server (\\Server\SharePath)"
-            myCommandItemOptionS_.InputControlType = 1
+            myCommandItemOptionS_.InputControlType = InputControlTypeEnum.TextBox
             ' The share path is required; the link target path field above is optional.
             myCommandItemOptionS_.IsRequired = True
             myCommandItemOptionS_.AutoQuote = True

@@ -23,7 +23,7 @@ Friend Module NTDSUtility_ConfigSettings_Connections_ConnToDomain
 
         MyCommand.DisplayName = "DNS domain name"
 
-        MyCommand.InputControlType = 1  ' for textbox
+        MyCommand.InputControlType = InputControlTypeEnum.TextBox  ' for textbox
         MyCommand.IsRequired = True
         MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Uses fixed position 4, unlike the port and snapshot lists that derive it from the global
@@ -59,7 +59,7 @@ Friend Module NTDSUtility_ConfigSettings_Connections_ConnToServer
 
         MyCommand.DisplayName = "Server DNS Name/IP Address"
 
-        MyCommand.InputControlType = 1  ' for textbox
+        MyCommand.InputControlType = InputControlTypeEnum.TextBox  ' for textbox
         MyCommand.IsRequired = True
         MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommand.SyntaxPosition = 4
@@ -92,7 +92,7 @@ Friend Module NTDSUtility_ConfigSettings_Connections_SetCreds
 
         MyCommand.DisplayName = "Domain"
 
-        MyCommand.InputControlType = 1  ' for textbox
+        MyCommand.InputControlType = InputControlTypeEnum.TextBox  ' for textbox
         MyCommand.IsRequired = True
         MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommand.SyntaxPosition = 3
@@ -103,7 +103,7 @@ Friend Module NTDSUtility_ConfigSettings_Connections_SetCreds
         NewCommand.DisplayName = "User"
         ' Besides typing, the user field offers a user browse dialog.
         NewCommand.BrowseDialogType = BrowseDialogTypeStruct.Users
-        NewCommand.InputControlType = 1 ' for textbox
+        NewCommand.InputControlType = InputControlTypeEnum.TextBox ' for textbox
         NewCommand.IsRequired = True
         NewCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         NewCommand.SyntaxPosition = 4
@@ -115,7 +115,7 @@ Friend Module NTDSUtility_ConfigSettings_Connections_SetCreds
         pwd.DisplayName = "Password"
         ' Marks this field as a password entry.
         pwd.IsPassword = True
-        pwd.InputControlType = 1 ' for textbox
+        pwd.InputControlType = InputControlTypeEnum.TextBox ' for textbox
         pwd.IsRequired = True
         pwd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         pwd.SyntaxPosition = 5
@@ -152,7 +152,7 @@ Friend Module NTDSUtility_ConfigSettings_Set
 
         MyCommand.DisplayName = "Configurable Setting"
 
-        MyCommand.InputControlType = 1  ' for textbox
+        MyCommand.InputControlType = InputControlTypeEnum.TextBox  ' for textbox
         MyCommand.IsRequired = True
         MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommand.SyntaxPosition = 3
@@ -164,7 +164,7 @@ Friend Module NTDSUtility_ConfigSettings_Set
         ' The value carries "to" as its Switch, so the keyword belongs to position 4, after the
         ' setting name.
         NewCommand.Switch = "to"
-        NewCommand.InputControlType = 1 ' for textbox
+        NewCommand.InputControlType = InputControlTypeEnum.TextBox ' for textbox
         NewCommand.IsRequired = True
         NewCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         NewCommand.SyntaxPosition = 4

@@ -23,7 +23,7 @@ Friend Module NTDSUtility_DomainMgmt_AddNCReplica
 
         MyCommand.DisplayName = "Application directory partition DN"
 
-        MyCommand.InputControlType = 1  ' for textbox
+        MyCommand.InputControlType = InputControlTypeEnum.TextBox  ' for textbox
         MyCommand.IsRequired = True
         MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommand.SyntaxPosition = 3
@@ -32,7 +32,7 @@ Friend Module NTDSUtility_DomainMgmt_AddNCReplica
         Dim NewCommand As New MyCommandItem
         NewCommand.Index = 1
         NewCommand.DisplayName = "DC full DNS name"
-        NewCommand.InputControlType = 1 ' for textbox
+        NewCommand.InputControlType = InputControlTypeEnum.TextBox ' for textbox
         NewCommand.IsRequired = True
         NewCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         NewCommand.SyntaxPosition = 4
@@ -67,7 +67,7 @@ Friend Module NTDSUtility_DomainMgmt_CreateNC
 
         MyCommand.DisplayName = "Application Directory Partition DN"
 
-        MyCommand.InputControlType = 1  ' for textbox
+        MyCommand.InputControlType = InputControlTypeEnum.TextBox  ' for textbox
         MyCommand.IsRequired = True
         MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyCommand.SyntaxPosition = 3
@@ -76,7 +76,7 @@ Friend Module NTDSUtility_DomainMgmt_CreateNC
         Dim NewCommand As New MyCommandItem
         NewCommand.Index = 1
         NewCommand.DisplayName = "DC DNS Name"
-        NewCommand.InputControlType = 1 ' for textbox
+        NewCommand.InputControlType = InputControlTypeEnum.TextBox ' for textbox
         NewCommand.IsRequired = True
         NewCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         NewCommand.SyntaxPosition = 4

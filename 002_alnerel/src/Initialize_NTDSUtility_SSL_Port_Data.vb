@@ -24,7 +24,7 @@ Friend Module Initialize_NTDSUtility_SSL_Port_Data
 
         MyCommand.Index = itemIndex
         MyCommand.DisplayName = "Port"
-        MyCommand.InputControlType = 1  ' for textbox
+        MyCommand.InputControlType = InputControlTypeEnum.TextBox  ' for textbox
         MyCommand.IsRequired = True
         MyCommand.AutoQuote = True
         MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

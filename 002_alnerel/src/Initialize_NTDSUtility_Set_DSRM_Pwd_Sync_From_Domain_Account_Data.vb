@@ -26,7 +26,7 @@ Friend Module Initialize_NTDSUtility_Set_DSRM_Pwd_Sync_From_Domain_Account_Data
 
         NewCommand.Index = itemIndex
         NewCommand.DisplayName = "Account"
-        NewCommand.InputControlType = 1
+        NewCommand.InputControlType = InputControlTypeEnum.TextBox
         NewCommand.BrowseDialogType = BrowseDialogTypeStruct.Users
         NewCommand.IsRequired = True
         NewCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -185,7 +185,7 @@ Friend Module Initialize_NTDSUtility_Snapshots_Delete_Data
 
         NewCommand.Index = itemIndex
         NewCommand.DisplayName = "Index/GUID"
-        NewCommand.InputControlType = 1 ' for textbox
+        NewCommand.InputControlType = InputControlTypeEnum.TextBox ' for textbox
         NewCommand.IsRequired = True
         NewCommand.AutoQuote = True
         NewCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

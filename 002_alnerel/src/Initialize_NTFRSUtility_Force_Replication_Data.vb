@@ -34,7 +34,7 @@ Dim sItem As MyCommandItem
             sItem.Index = lindx
             sItem.DisplayName = "Computer"
             ' This item has no Switch, so only the typed computer name goes at this position.
-            sItem.InputControlType = 1
+            sItem.InputControlType = InputControlTypeEnum.TextBox
             sItem.AutoQuote = True
             sItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             sItem.SyntaxPosition = sintx
@@ -50,7 +50,7 @@ Dim sItem As MyCommandItem
             sItem.DisplayName = "Replica set name"
             'the following switch is the only one that is passed to cmd.exe
             sItem.Switch = "/r"
-            sItem.InputControlType = 1
+            sItem.InputControlType = InputControlTypeEnum.TextBox
             ' Replica set name and partner name are required, but the computer name is not.
             sItem.IsRequired = True
             sItem.AutoQuote = True
@@ -68,7 +68,7 @@ Dim sItem As MyCommandItem
             sItem.DisplayName = "Inbound partner DNS name"
             'the following switch is the only one that is passed to cmd.exe
             sItem.Switch = "/p"
-            sItem.InputControlType = 1
+            sItem.InputControlType = InputControlTypeEnum.TextBox
             sItem.IsRequired = True
             sItem.AutoQuote = True
             sItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

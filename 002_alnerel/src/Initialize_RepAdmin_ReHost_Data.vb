@@ -32,7 +32,7 @@ Module Initialize_RepAdmin_ReHost_Data
             NewCmdItem.DisplayName = "DSA"
             NewCmdItem.AutoQuote = True
             NewCmdItem.IsRequired = True
-            NewCmdItem.InputControlType = 1 '1 - Textbox
+            NewCmdItem.InputControlType = InputControlTypeEnum.TextBox '1 - Textbox
             NewCmdItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             NewCmdItem.SyntaxPosition = iSyntaxPosition
             ' This grows the array by one and keeps the earlier items. Index and slot must stay in
@@ -47,7 +47,7 @@ Module Initialize_RepAdmin_ReHost_Data
             NewCmdItem.Index = iIndex
             NewCmdItem.DisplayName = "Naming context"
             NewCmdItem.IsRequired = True
-            NewCmdItem.InputControlType = 1 '1 - Textbox
+            NewCmdItem.InputControlType = InputControlTypeEnum.TextBox '1 - Textbox
             NewCmdItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             NewCmdItem.SyntaxPosition = iSyntaxPosition
             ReDim Preserve .Item(iIndex)
@@ -59,7 +59,7 @@ Module Initialize_RepAdmin_ReHost_Data
             iSyntaxPosition += 1
             NewCmdItem.Index = iIndex
             NewCmdItem.DisplayName = "Good source DSA address"
-            NewCmdItem.InputControlType = 1 '1 - Textbox
+            NewCmdItem.InputControlType = InputControlTypeEnum.TextBox '1 - Textbox
             NewCmdItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             NewCmdItem.SyntaxPosition = iSyntaxPosition
             ReDim Preserve .Item(iIndex)
@@ -72,7 +72,7 @@ Module Initialize_RepAdmin_ReHost_Data
             NewCmdItem.Index = iIndex
             NewCmdItem.DisplayName = "Application"
             NewCmdItem.Switch = "/application"
-            NewCmdItem.InputControlType = 2 '2 - Checkbox only - no edit box
+            NewCmdItem.InputControlType = InputControlTypeEnum.CheckBox '2 - Checkbox only - no edit box
             NewCmdItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             NewCmdItem.SyntaxPosition = iSyntaxPosition
             ReDim Preserve .Item(iIndex)
@@ -87,7 +87,7 @@ Module Initialize_RepAdmin_ReHost_Data
             ' The switch ends in a colon and the value is joined to it, in the same way as the /u:
             ' and /pw: items below.
             NewCmdItem.Switch = "/homeserver:"
-            NewCmdItem.InputControlType = 6 '6 - Optional DC textbox for LDAP command
+            NewCmdItem.InputControlType = InputControlTypeEnum.TextAndCheckBox '6 - Optional DC textbox for LDAP command
             NewCmdItem.ConcatenateTextValueToPrevText = True
             NewCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             NewCmdItem.SyntaxPosition = iSyntaxPosition
@@ -106,7 +106,7 @@ Module Initialize_RepAdmin_ReHost_Data
             ' so keep the two matched.
             NewCmdItem.SharedValuesGroupIndex = 5
             NewCmdItem.ConcatenateTextValueToPrevText = True
-            NewCmdItem.InputControlType = 1 '1 - Textbox
+            NewCmdItem.InputControlType = InputControlTypeEnum.TextBox '1 - Textbox
             NewCmdItem.BrowseDialogType = BrowseDialogTypeStruct.Users
             NewCmdItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             NewCmdItem.SyntaxPosition = iSyntaxPosition
@@ -125,7 +125,7 @@ Module Initialize_RepAdmin_ReHost_Data
             NewCmdItem.SharedValuesGroupIndex = 6
             NewCmdItem.IsRequired = True
             NewCmdItem.ConcatenateTextValueToPrevText = True
-            NewCmdItem.InputControlType = 1 '1 - Textbox
+            NewCmdItem.InputControlType = InputControlTypeEnum.TextBox '1 - Textbox
             NewCmdItem.IsPassword = True
             NewCmdItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             NewCmdItem.SyntaxPosition = iSyntaxPosition
@@ -139,7 +139,7 @@ Module Initialize_RepAdmin_ReHost_Data
             NewCmdItem.Index = iIndex
             NewCmdItem.DisplayName = "Retry failed DC binding"
             NewCmdItem.Switch = "/retry"
-            NewCmdItem.InputControlType = 2 '2 - Checkbox only - no edit box
+            NewCmdItem.InputControlType = InputControlTypeEnum.CheckBox '2 - Checkbox only - no edit box
             NewCmdItem.SharedValuesGroupIndex = 74
             NewCmdItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             NewCmdItem.SyntaxPosition = iSyntaxPosition

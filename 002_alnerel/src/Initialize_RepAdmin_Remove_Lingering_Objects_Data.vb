@@ -26,7 +26,7 @@ Module Initialize_RepAdmin_Remove_Lingering_Objects_Data
             iSyntaxPosition += 1
             NewCmdItem.Index = iIndex
             NewCmdItem.DisplayName = "Destination DSA_List"
-            NewCmdItem.InputControlType = 5 '5 - List of values\DSAs with \ without edit textboxes
+            NewCmdItem.InputControlType = InputControlTypeEnum.TextAndComboBox '5 - List of values\DSAs with \ without edit textboxes
             NewCmdItem.IsRequired = True
             NewCmdItem.AutoQuote = True
             ' This is called once, with arguments different from those in the per-entry calls. It
@@ -71,7 +71,7 @@ Module Initialize_RepAdmin_Remove_Lingering_Objects_Data
             ' "site:" must match the site entry's prefix in the combo list above exactly. This
             ' item is also marked required and is joined to the preceding text.
             NewCmdItem.DependencyPolicies = "site:^1~2"
-            NewCmdItem.InputControlType = 1 '1 - Textbox
+            NewCmdItem.InputControlType = InputControlTypeEnum.TextBox '1 - Textbox
             NewCmdItem.AutoQuote = True
             NewCmdItem.IsRequired = True
             NewCmdItem.ConcatenateTextValueToPrevText = True
@@ -89,7 +89,7 @@ Module Initialize_RepAdmin_Remove_Lingering_Objects_Data
             ' This lists all three NC prefixes from the combo list. Each entry is separated by a
             ' comma and carries the same ^1~2 suffix.
             NewCmdItem.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-            NewCmdItem.InputControlType = 1 '1 - Textbox
+            NewCmdItem.InputControlType = InputControlTypeEnum.TextBox '1 - Textbox
             NewCmdItem.AutoQuote = True
             NewCmdItem.IsRequired = True
             NewCmdItem.ConcatenateTextValueToPrevText = True
@@ -107,7 +107,7 @@ Module Initialize_RepAdmin_Remove_Lingering_Objects_Data
             ' Each entry must match a combo prefix exactly. This list covers four of the six FSMO
             ' choices: fsmo_dnm and fsmo_schema are not in it.
             NewCmdItem.DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-            NewCmdItem.InputControlType = 1 '1 - Textbox
+            NewCmdItem.InputControlType = InputControlTypeEnum.TextBox '1 - Textbox
             NewCmdItem.AutoQuote = True
             NewCmdItem.ConcatenateTextValueToPrevText = True
             NewCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -123,7 +123,7 @@ Module Initialize_RepAdmin_Remove_Lingering_Objects_Data
             NewCmdItem.DisplayName = "Source DSA GUID"
             NewCmdItem.AutoQuote = True
             NewCmdItem.IsRequired = True
-            NewCmdItem.InputControlType = 1 '1 - Textbox
+            NewCmdItem.InputControlType = InputControlTypeEnum.TextBox '1 - Textbox
             NewCmdItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             NewCmdItem.SyntaxPosition = iSyntaxPosition
             ReDim Preserve .Item(iIndex)
@@ -137,7 +137,7 @@ Module Initialize_RepAdmin_Remove_Lingering_Objects_Data
             NewCmdItem.DisplayName = "Naming context"
             NewCmdItem.AutoQuote = True
             NewCmdItem.IsRequired = True
-            NewCmdItem.InputControlType = 1 '1 - Textbox
+            NewCmdItem.InputControlType = InputControlTypeEnum.TextBox '1 - Textbox
             NewCmdItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             NewCmdItem.SyntaxPosition = iSyntaxPosition
             ReDim Preserve .Item(iIndex)
@@ -150,7 +150,7 @@ Module Initialize_RepAdmin_Remove_Lingering_Objects_Data
             NewCmdItem.Index = iIndex
             NewCmdItem.DisplayName = "Advisory mode"
             NewCmdItem.Switch = "/advisory_mode"
-            NewCmdItem.InputControlType = 2 '2 - Checkbox only - no edit box
+            NewCmdItem.InputControlType = InputControlTypeEnum.CheckBox '2 - Checkbox only - no edit box
             NewCmdItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             NewCmdItem.SyntaxPosition = iSyntaxPosition
             ReDim Preserve .Item(iIndex)
@@ -163,7 +163,7 @@ Module Initialize_RepAdmin_Remove_Lingering_Objects_Data
             NewCmdItem.Index = iIndex
             NewCmdItem.DisplayName = "Home server DNS name"
             NewCmdItem.Switch = "/homeserver:"
-            NewCmdItem.InputControlType = 6 '6 - Optional DC textbox for LDAP command
+            NewCmdItem.InputControlType = InputControlTypeEnum.TextAndCheckBox '6 - Optional DC textbox for LDAP command
             NewCmdItem.ConcatenateTextValueToPrevText = True
             NewCmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             NewCmdItem.SyntaxPosition = iSyntaxPosition
@@ -181,7 +181,7 @@ Module Initialize_RepAdmin_Remove_Lingering_Objects_Data
             ' This uses the same group index as the Domain\User item in the re-host list.
             NewCmdItem.SharedValuesGroupIndex = 5
             NewCmdItem.ConcatenateTextValueToPrevText = True
-            NewCmdItem.InputControlType = 1 '1 - Textbox
+            NewCmdItem.InputControlType = InputControlTypeEnum.TextBox '1 - Textbox
             NewCmdItem.BrowseDialogType = BrowseDialogTypeStruct.Users
             NewCmdItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             NewCmdItem.SyntaxPosition = iSyntaxPosition
@@ -200,7 +200,7 @@ Module Initialize_RepAdmin_Remove_Lingering_Objects_Data
             NewCmdItem.SharedValuesGroupIndex = 6
             NewCmdItem.IsRequired = True
             NewCmdItem.ConcatenateTextValueToPrevText = True
-            NewCmdItem.InputControlType = 1 '1 - Textbox
+            NewCmdItem.InputControlType = InputControlTypeEnum.TextBox '1 - Textbox
             NewCmdItem.IsPassword = True
             NewCmdItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             NewCmdItem.SyntaxPosition = iSyntaxPosition
@@ -214,7 +214,7 @@ Module Initialize_RepAdmin_Remove_Lingering_Objects_Data
             NewCmdItem.Index = iIndex
             NewCmdItem.DisplayName = "Retry failed DC binding"
             NewCmdItem.Switch = "/retry"
-            NewCmdItem.InputControlType = 2 '2 - Checkbox only - no edit box
+            NewCmdItem.InputControlType = InputControlTypeEnum.CheckBox '2 - Checkbox only - no edit box
             ' This uses the same group index as the retry item in the re-host list.
             NewCmdItem.SharedValuesGroupIndex = 74
             NewCmdItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_

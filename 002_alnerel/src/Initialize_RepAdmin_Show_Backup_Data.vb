@@ -28,7 +28,7 @@ Module Initialize_RepAdmin_Show_Backup_Data
         With tmpCommandItem
             .Index = tmpCounter
             .DisplayName = "DSA_List"
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .IsRequired = True
             .AutoQuote = True
             IncrementComboIndex(True, True)
@@ -64,7 +64,7 @@ Module Initialize_RepAdmin_Show_Backup_Data
             .DisplayName = "Site name"
             ' The token before "^" matches the "site:" combo value of DSA_List.
             .DependencyPolicies = "site:^1~2"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -82,7 +82,7 @@ Module Initialize_RepAdmin_Show_Backup_Data
             .DisplayName = "NC"
             ' One comma-separated token for each NC choice of DSA_List: nc:, pnc: and mnc:.
             .DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -101,7 +101,7 @@ Module Initialize_RepAdmin_Show_Backup_Data
             ' does not set IsRequired.
             .DisplayName = "FSMO DN/RDN"
             .DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -117,7 +117,7 @@ Module Initialize_RepAdmin_Show_Backup_Data
             .Index = tmpCounter
             .DisplayName = "Home server DNS name"
             .Switch = "/homeserver:"
-            .InputControlType = 6
+            .InputControlType = InputControlTypeEnum.TextAndCheckBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = tmpSyntaxPosition
@@ -135,7 +135,7 @@ Module Initialize_RepAdmin_Show_Backup_Data
             .AutoQuote = True
             .SharedValuesGroupIndex = 5
             .ConcatenateTextValueToPrevText = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.Users
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = tmpSyntaxPosition
@@ -155,7 +155,7 @@ Module Initialize_RepAdmin_Show_Backup_Data
             .SharedValuesGroupIndex = 6
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = tmpSyntaxPosition
@@ -170,7 +170,7 @@ Module Initialize_RepAdmin_Show_Backup_Data
             .Index = tmpCounter
             .DisplayName = "Retry failed DC binding"
             .Switch = "/retry"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .SharedValuesGroupIndex = 74
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = tmpSyntaxPosition

@@ -28,7 +28,7 @@ Module Initialize_RepAdmin_Show_SCP_Data
             .DisplayName = "DSA_List"
             ' IsRequired is not set on this DSA_List entry, while the show-backup DSA_List sets it
             ' to True.
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
             IncrementComboIndex(True, True)
             ' These values are the tokens that later DependencyPolicies strings name, so a renamed
@@ -61,7 +61,7 @@ Module Initialize_RepAdmin_Show_SCP_Data
             .DisplayName = "Site name"
             ' "site:" matches the second DSA_List combo value.
             .DependencyPolicies = "site:^1~2"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -79,7 +79,7 @@ Module Initialize_RepAdmin_Show_SCP_Data
             .DisplayName = "NC"
             ' One comma-separated token for each NC choice: nc:, pnc: and mnc:.
             .DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -98,7 +98,7 @@ Module Initialize_RepAdmin_Show_SCP_Data
             ' Lists four of the FSMO values of DSA_List. This entry does not set IsRequired,
             ' unlike Site name and NC.
             .DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -114,7 +114,7 @@ Module Initialize_RepAdmin_Show_SCP_Data
             .Index = tmpCounter
             .DisplayName = "Home server DNS name"
             .Switch = "/homeserver:"
-            .InputControlType = 6
+            .InputControlType = InputControlTypeEnum.TextAndCheckBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = tmpSyntaxPosition
@@ -132,7 +132,7 @@ Module Initialize_RepAdmin_Show_SCP_Data
             .AutoQuote = True
             .SharedValuesGroupIndex = 5
             .ConcatenateTextValueToPrevText = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.Users
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = tmpSyntaxPosition
@@ -152,7 +152,7 @@ Module Initialize_RepAdmin_Show_SCP_Data
             .SharedValuesGroupIndex = 6
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = tmpSyntaxPosition
@@ -167,7 +167,7 @@ Module Initialize_RepAdmin_Show_SCP_Data
             .Index = tmpCounter
             .DisplayName = "Retry failed DC binding"
             .Switch = "/retry"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .SharedValuesGroupIndex = 74
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = tmpSyntaxPosition

@@ -28,7 +28,7 @@ Module Initialize_RepAdmin_Site_Options_Data
             Item = InitializeMyCommandItem()
             ItemIndex += 1 : syntaxPosition += 1 : Item.Index = ItemIndex
             Item.DisplayName = "DSA"
-            Item.InputControlType = 1
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.AutoQuote = True
             Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             Item.SyntaxPosition = syntaxPosition
@@ -40,7 +40,7 @@ Module Initialize_RepAdmin_Site_Options_Data
             Item = InitializeMyCommandItem()
             ItemIndex += 1 : syntaxPosition += 1 : Item.Index = ItemIndex
             Item.DisplayName = "Site" : Item.Switch = "/site:"
-            Item.InputControlType = 1
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.AutoQuote = True
             Item.ConcatenateTextValueToPrevText = True
             Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -51,7 +51,7 @@ Module Initialize_RepAdmin_Site_Options_Data
             Item = InitializeMyCommandItem()
             ItemIndex += 1 : syntaxPosition += 1 : Item.Index = ItemIndex
             Item.DisplayName = "Option"
-            Item.InputControlType = 5
+            Item.InputControlType = InputControlTypeEnum.TextAndComboBox
             Item.AutoQuote = True
 
             ' Entry indices come from IncrementComboIndex in call order, so reordering these lines
@@ -95,7 +95,7 @@ Module Initialize_RepAdmin_Site_Options_Data
             Item = InitializeMyCommandItem()
             ItemIndex += 1 : syntaxPosition += 1 : Item.Index = ItemIndex
             Item.DisplayName = "Home server DNS name" : Item.Switch = "/homeserver:"
-            Item.InputControlType = 6
+            Item.InputControlType = InputControlTypeEnum.TextAndCheckBox
             Item.ConcatenateTextValueToPrevText = True
             Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             Item.SyntaxPosition = syntaxPosition
@@ -110,7 +110,7 @@ Module Initialize_RepAdmin_Site_Options_Data
             ' other RepAdmin command files, so changing a number here alone would split them.
             Item.SharedValuesGroupIndex = 5
             Item.ConcatenateTextValueToPrevText = True
-            Item.InputControlType = 1
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.BrowseDialogType = BrowseDialogTypeStruct.Users
             Item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             Item.SyntaxPosition = syntaxPosition
@@ -125,7 +125,7 @@ Module Initialize_RepAdmin_Site_Options_Data
             Item.SharedValuesGroupIndex = 6
             Item.IsRequired = True
             Item.ConcatenateTextValueToPrevText = True
-            Item.InputControlType = 1
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.IsPassword = True
             Item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             Item.SyntaxPosition = syntaxPosition
@@ -135,7 +135,7 @@ Module Initialize_RepAdmin_Site_Options_Data
             Item = InitializeMyCommandItem()
             ItemIndex += 1 : syntaxPosition += 1 : Item.Index = ItemIndex
             Item.DisplayName = "Retry failed DC binding" : Item.Switch = "/retry"
-            Item.InputControlType = 2
+            Item.InputControlType = InputControlTypeEnum.CheckBox
             Item.SharedValuesGroupIndex = 74
             Item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             Item.SyntaxPosition = syntaxPosition

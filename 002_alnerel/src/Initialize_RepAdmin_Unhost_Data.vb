@@ -22,7 +22,7 @@ Module Initialize_RepAdmin_Unhost_Data
             ' This is the only field without a switch, so its place as the first entry is what
             ' puts the naming context first on the command line.
             Item.AutoQuote = True : Item.IsRequired = True
-            Item.InputControlType = 1
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             Item.SyntaxPosition = syntaxPosition
             ReDim Preserve .Item(ItemIndex)
@@ -31,7 +31,7 @@ Module Initialize_RepAdmin_Unhost_Data
             Item = InitializeMyCommandItem()
             ItemIndex += 1 : syntaxPosition += 1 : Item.Index = ItemIndex
             Item.DisplayName = "Home server DNS name" : Item.Switch = "/homeserver:"
-            Item.InputControlType = 6
+            Item.InputControlType = InputControlTypeEnum.TextAndCheckBox
             ' As with the user and password fields, this is set on a switch ending in a colon,
             ' while /retry, which takes no value, leaves it unset.
             Item.ConcatenateTextValueToPrevText = True
@@ -46,7 +46,7 @@ Module Initialize_RepAdmin_Unhost_Data
             Item.AutoQuote = True
             Item.SharedValuesGroupIndex = 5
             Item.ConcatenateTextValueToPrevText = True
-            Item.InputControlType = 1
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.BrowseDialogType = BrowseDialogTypeStruct.Users
             Item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             Item.SyntaxPosition = syntaxPosition
@@ -59,7 +59,7 @@ Module Initialize_RepAdmin_Unhost_Data
             Item.SharedValuesGroupIndex = 6
             Item.IsRequired = True
             Item.ConcatenateTextValueToPrevText = True
-            Item.InputControlType = 1
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.IsPassword = True
             Item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             Item.SyntaxPosition = syntaxPosition
@@ -69,7 +69,7 @@ Module Initialize_RepAdmin_Unhost_Data
             Item = InitializeMyCommandItem()
             ItemIndex += 1 : syntaxPosition += 1 : Item.Index = ItemIndex
             Item.DisplayName = "Retry failed DC binding" : Item.Switch = "/retry"
-            Item.InputControlType = 2
+            Item.InputControlType = InputControlTypeEnum.CheckBox
             Item.SharedValuesGroupIndex = 74
             Item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             Item.SyntaxPosition = syntaxPosition

@@ -23,7 +23,7 @@ Module Initialize_RepAdmin_Update_Repsto_Data
             ItemIndex += 1 : syntaxPosition += 1 : Item.Index = ItemIndex
             Item.DisplayName = "Naming context"
             Item.AutoQuote = True : Item.IsRequired = True
-            Item.InputControlType = 1
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             Item.SyntaxPosition = syntaxPosition
             ReDim Preserve .Item(ItemIndex)
@@ -33,7 +33,7 @@ Module Initialize_RepAdmin_Update_Repsto_Data
             ItemIndex += 1 : syntaxPosition += 1 : Item.Index = ItemIndex
             Item.DisplayName = "DSA"
             Item.AutoQuote = True : Item.IsRequired = True
-            Item.InputControlType = 1
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             Item.SyntaxPosition = syntaxPosition
             ReDim Preserve .Item(ItemIndex)
@@ -43,7 +43,7 @@ Module Initialize_RepAdmin_Update_Repsto_Data
             ItemIndex += 1 : syntaxPosition += 1 : Item.Index = ItemIndex
             Item.DisplayName = "Reps-to DSA"
             Item.AutoQuote = True : Item.IsRequired = True
-            Item.InputControlType = 1
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             Item.SyntaxPosition = syntaxPosition
             ReDim Preserve .Item(ItemIndex)
@@ -53,7 +53,7 @@ Module Initialize_RepAdmin_Update_Repsto_Data
             ItemIndex += 1 : syntaxPosition += 1 : Item.Index = ItemIndex
             Item.DisplayName = "Reps-to DSA GUID"
             Item.AutoQuote = True : Item.IsRequired = True
-            Item.InputControlType = 1
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             Item.SyntaxPosition = syntaxPosition
             ReDim Preserve .Item(ItemIndex)
@@ -64,7 +64,7 @@ Module Initialize_RepAdmin_Update_Repsto_Data
             ' A switch with no colon and no value; like /retry it is added without
             ' ConcatenateTextValueToPrevText.
             Item.DisplayName = "Sel secrets" : Item.Switch = "/selsecrets"
-            Item.InputControlType = 2
+            Item.InputControlType = InputControlTypeEnum.CheckBox
             Item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             Item.SyntaxPosition = syntaxPosition
             ReDim Preserve .Item(ItemIndex)
@@ -73,7 +73,7 @@ Module Initialize_RepAdmin_Update_Repsto_Data
             Item = InitializeMyCommandItem()
             ItemIndex += 1 : syntaxPosition += 1 : Item.Index = ItemIndex
             Item.DisplayName = "Home server DNS name" : Item.Switch = "/homeserver:"
-            Item.InputControlType = 6
+            Item.InputControlType = InputControlTypeEnum.TextAndCheckBox
             Item.ConcatenateTextValueToPrevText = True
             Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             Item.SyntaxPosition = syntaxPosition
@@ -86,7 +86,7 @@ Module Initialize_RepAdmin_Update_Repsto_Data
             Item.AutoQuote = True
             Item.SharedValuesGroupIndex = 5
             Item.ConcatenateTextValueToPrevText = True
-            Item.InputControlType = 1
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.BrowseDialogType = BrowseDialogTypeStruct.Users
             Item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             Item.SyntaxPosition = syntaxPosition
@@ -101,7 +101,7 @@ Module Initialize_RepAdmin_Update_Repsto_Data
             Item.SharedValuesGroupIndex = 6
             Item.IsRequired = True
             Item.ConcatenateTextValueToPrevText = True
-            Item.InputControlType = 1
+            Item.InputControlType = InputControlTypeEnum.TextBox
             Item.IsPassword = True
             Item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             Item.SyntaxPosition = syntaxPosition
@@ -111,7 +111,7 @@ Module Initialize_RepAdmin_Update_Repsto_Data
             Item = InitializeMyCommandItem()
             ItemIndex += 1 : syntaxPosition += 1 : Item.Index = ItemIndex
             Item.DisplayName = "Retry failed DC binding" : Item.Switch = "/retry"
-            Item.InputControlType = 2
+            Item.InputControlType = InputControlTypeEnum.CheckBox
             ' Shares group 74 with the retry field of the other RepAdmin commands, just as the
             ' user and password fields share 5 and 6.
             Item.SharedValuesGroupIndex = 74

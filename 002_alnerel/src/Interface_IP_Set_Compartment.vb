@@ -54,7 +54,7 @@ Module Interface_IP_Set_Compartment
             tempItem.Index = arrItemCount
             tempItem.DisplayName = "Store"
             tempItem.Switch = "store="
-            tempItem.InputControlType = 5
+            tempItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' An upper bound of 1 gives two slots, and Count must match that length.
             tempItem.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
             tempItem.ComboBoxItems.Count = 2

@@ -28,7 +28,7 @@ Module Interface_IPv6_Delete_PotentialRouter
             CI.Index = I
             CI.DisplayName = "IPv6 Address"
             CI.Switch = "address="
-            CI.InputControlType = 1
+            CI.InputControlType = InputControlTypeEnum.TextBox
             CI.ConcatenateTextValueToPrevText = True
             CI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             CI.SyntaxPosition = syntaxPosition

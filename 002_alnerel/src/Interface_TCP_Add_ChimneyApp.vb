@@ -20,7 +20,7 @@ Module Interface_TCP_Add_ChimneyApp
         anItem.Index = itmIdx
         anItem.DisplayName = "State"
         anItem.Switch = "state="
-        anItem.InputControlType = 5
+        anItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         anItem.IsRequired = True
         ' Two slots, with Count set by hand. The four index calls below must stay within slots 0
         ' and 1, so adding a choice means raising both.
@@ -44,7 +44,7 @@ Module Interface_TCP_Add_ChimneyApp
         anItem.DisplayName = "Application"
         anItem.Switch = "application="
         '----------------------------
-        anItem.InputControlType = 1
+        anItem.InputControlType = InputControlTypeEnum.TextBox
         anItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         '----------------------------
         anItem.IsRequired = True

@@ -19,7 +19,7 @@ Module Interface_TCP_Add_ChimneyPort
         anItem.Index = itmIdx
         anItem.DisplayName = "State"
         anItem.Switch = "state="
-        anItem.InputControlType = 5
+        anItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         anItem.IsRequired = True
         ' Two slots, with Count set by hand. The four index calls below must stay within slots 0
         ' and 1, so adding a choice means raising both.
@@ -41,7 +41,7 @@ Module Interface_TCP_Add_ChimneyPort
         anItem.DisplayName = "Local Port"
         anItem.Switch = "localport="
         ' Combo with a single preset, the wildcard *, so choosing it writes localport=*.
-        anItem.InputControlType = 5
+        anItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         anItem.IsRequired = True
         ' One slot and Count 1 match the single DisplayName and Switch pair below. A second preset
         ' needs both raised.
@@ -60,7 +60,7 @@ Module Interface_TCP_Add_ChimneyPort
         anItem.Index = itmIdx
         anItem.DisplayName = "Remote Port"
         anItem.Switch = "remoteport="
-        anItem.InputControlType = 5
+        anItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         anItem.IsRequired = True
         ' Same shape as Local Port: one slot and one preset, written as remoteport=*.
         ReDim anItem.ComboBoxItems.Item(0) : anItem.ComboBoxItems.Count = 1

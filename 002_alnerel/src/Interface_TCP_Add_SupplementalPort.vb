@@ -19,7 +19,7 @@ Module Interface_TCP_Add_SupplementalPort
         anItem.Index = itmIdx
         anItem.DisplayName = "template"
         anItem.Switch = "template="
-        anItem.InputControlType = 5 'COMBO
+        anItem.InputControlType = InputControlTypeEnum.TextAndComboBox 'COMBO
         anItem.IsRequired = True
         anItem.AutoQuote = True
         ' Unlike the port lists, nothing here sizes ComboBoxItems or sets its Count. The five
@@ -42,7 +42,7 @@ Module Interface_TCP_Add_SupplementalPort
         anItem.Index = itmIdx
         anItem.DisplayName = "Local Port"
         anItem.Switch = "localport="
-        anItem.InputControlType = 5
+        anItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         anItem.IsRequired = True
         ' One slot and Count 1 match the single pair below. The only preset is the wildcard *,
         ' written as localport=*.
@@ -61,7 +61,7 @@ Module Interface_TCP_Add_SupplementalPort
         anItem.Index = itmIdx
         anItem.DisplayName = "Remote Port"
         anItem.Switch = "remoteport="
-        anItem.InputControlType = 5
+        anItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         anItem.IsRequired = True
         ' Same shape for the remote side, giving remoteport=*.
         ReDim anItem.ComboBoxItems.Item(0) : anItem.ComboBoxItems.Count = 1

@@ -17,7 +17,7 @@ Module Interface_TCP_Add_SupplementalSubnet
         anItem.Index = itmIdx
         anItem.DisplayName = "template"
         anItem.Switch = "template="
-        anItem.InputControlType = 5 'COMBO
+        anItem.InputControlType = InputControlTypeEnum.TextAndComboBox 'COMBO
         anItem.IsRequired = True
         anItem.AutoQuote = True
         ' The five template choices come only through SetComboBoxData. Nothing here sizes
@@ -39,7 +39,7 @@ Module Interface_TCP_Add_SupplementalSubnet
         anItem.Index = itmIdx
         anItem.DisplayName = "family"
         anItem.Switch = "family="
-        anItem.InputControlType = 5
+        anItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         anItem.IsRequired = True
         anItem.AutoQuote = True
         ' Two choices. Their Switch values, ipv4 and ipv6, are what follows family= on the command
@@ -61,7 +61,7 @@ Module Interface_TCP_Add_SupplementalSubnet
         anItem.Switch = "address="
         ' Typed entry with no browse dialog, unlike Application. The value is joined straight
         ' after address=.
-        anItem.InputControlType = 1
+        anItem.InputControlType = InputControlTypeEnum.TextBox
         anItem.IsRequired = True
         anItem.AutoQuote = True
         anItem.ConcatenateTextValueToPrevText = True

@@ -18,7 +18,7 @@ Module Interface_TCP_Delete_ChimneyApp
         anItem.DisplayName = "Application"
         anItem.Switch = "application="
 
-        anItem.InputControlType = 1
+        anItem.InputControlType = InputControlTypeEnum.TextBox
         anItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         anItem.IsRequired = True
         anItem.AutoQuote = True

@@ -16,7 +16,7 @@ Module Interface_TCP_Delete_ChimneyPort
         anItem.Index = itmIdx
         anItem.DisplayName = "Local Port"
         anItem.Switch = "localport="
-        anItem.InputControlType = 5
+        anItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         
         anItem.IsRequired = True
         ' One slot and Count 1 match the single pair below. The only preset is *, written as
@@ -36,7 +36,7 @@ Module Interface_TCP_Delete_ChimneyPort
         anItem.Index = itmIdx
         anItem.DisplayName = "Remote Port"
         anItem.Switch = "remoteport="
-        anItem.InputControlType = 5
+        anItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         anItem.IsRequired = True
         ' Same shape for the remote side, giving remoteport=*. Adding a preset means raising the
         ' ReDim bound and Count together.

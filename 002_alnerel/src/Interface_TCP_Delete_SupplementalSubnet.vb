@@ -16,7 +16,7 @@ Module Interface_TCP_Delete_SupplementalSubnet
         anItem.Index = itmIdx
         anItem.DisplayName = "family"
         anItem.Switch = "family="
-        anItem.InputControlType = 5
+        anItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         anItem.IsRequired = True
         anItem.AutoQuote = True
         ' Only two choices, added through SetComboBoxData. Their Switch values, ipv4 and ipv6,
@@ -37,7 +37,7 @@ Module Interface_TCP_Delete_SupplementalSubnet
         anItem.DisplayName = "Address"
         anItem.Switch = "address="
         ' Typed entry with no browse dialog. AutoQuote is on, as in the add form.
-        anItem.InputControlType = 1
+        anItem.InputControlType = InputControlTypeEnum.TextBox
         anItem.IsRequired = True
         anItem.AutoQuote = True
         anItem.ConcatenateTextValueToPrevText = True

@@ -26,7 +26,7 @@ Module KTMUtility
         ' listed below, so a change to either must be made in both places.
         tmItem1.GUID = "0002-000001"
         tmItem1.ForceTextValueColorToSwitchColor = True
-        tmItem1.InputControlType = 5
+        tmItem1.InputControlType = InputControlTypeEnum.TextAndComboBox
         tmItem1.IsRequired = True
         ' Called once before the list. Each entry below takes its index from the next call
         ' with False, False.
@@ -53,7 +53,7 @@ Module KTMUtility
         tmItem2.Index = l
         tmItem2.DisplayName = "{ Tm Guid }"
         tmItem2.DependencyPolicies = "list transactions{0002-000001}^14~2,resolve complete{0002-000001}^13~2"
-        tmItem2.InputControlType = 1
+        tmItem2.InputControlType = InputControlTypeEnum.TextBox
         tmItem2.AutoQuote = True
         tmItem2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmItem2.SyntaxPosition = tempSyntaxPosition
@@ -67,7 +67,7 @@ Module KTMUtility
         tmItem3.Index = l
         tmItem3.DisplayName = "{ Rm Guid }"
         tmItem3.DependencyPolicies = "resolve complete{0002-000001}^13~2"
-        tmItem3.InputControlType = 1
+        tmItem3.InputControlType = InputControlTypeEnum.TextBox
         tmItem3.AutoQuote = True
         tmItem3.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmItem3.SyntaxPosition = tempSyntaxPosition
@@ -81,7 +81,7 @@ Module KTMUtility
         tmItem4.Index = l
         tmItem4.DisplayName = "{ En Guid }"
         tmItem4.DependencyPolicies = "resolve complete{0002-000001}^13~2"
-        tmItem4.InputControlType = 1
+        tmItem4.InputControlType = InputControlTypeEnum.TextBox
         tmItem4.AutoQuote = True
         tmItem4.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmItem4.SyntaxPosition = tempSyntaxPosition
@@ -97,7 +97,7 @@ Module KTMUtility
         ' Required, and its policy names the four commands that take a transaction GUID:
         ' resolve and force, each with commit and rollback.
         tmItem5.DependencyPolicies = "force commit{0002-000001}^1~2,force rollback{0002-000001}^1~2,resolve commit{0002-000001}^1~2,resolve rollback{0002-000001}^1~2"
-        tmItem5.InputControlType = 1
+        tmItem5.InputControlType = InputControlTypeEnum.TextBox
         tmItem5.IsRequired = True
         tmItem5.AutoQuote = True
         tmItem5.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

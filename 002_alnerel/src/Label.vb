@@ -26,7 +26,7 @@ Function InitializeLabelData() As MyCommandItemCollection
             ' lists.
             c_Item.ExclusiveList = "/mp-volume-"
             c_Item.BrowseDialogType = BrowseDialogTypeStruct.Folder
-            c_Item.InputControlType = 1
+            c_Item.InputControlType = InputControlTypeEnum.TextBox
             c_Item.PermanentBgColor =globalItemGroup_1_BackgroundColoR_
             c_Item.SyntaxPosition = c_si
             ReDim Preserve .Item(c_i)
@@ -39,7 +39,7 @@ Function InitializeLabelData() As MyCommandItemCollection
             c_Item.DependencyPolicies = _
                 "Drive^14~24"
             c_Item.BrowseDialogType = BrowseDialogTypeStruct.Folder
-            c_Item.InputControlType = 1
+            c_Item.InputControlType = InputControlTypeEnum.TextBox
             ' Only this Label joins its text to the preceding Drive value. The second Label does
             ' not.
             c_Item.ConcatenateTextValueToPrevText = True
@@ -54,7 +54,7 @@ Function InitializeLabelData() As MyCommandItemCollection
             c_Item.DisplayName = "Treat As Mount Point Or Volume Name"
             c_Item.Switch = "/mp"
             c_Item.ExclusiveList = "-Drive-"
-            c_Item.InputControlType = 2
+            c_Item.InputControlType = InputControlTypeEnum.CheckBox
             c_Item.PermanentBgColor =globalItemGroup_1_BackgroundColoR_
             c_Item.SyntaxPosition = c_si
             ReDim Preserve .Item(c_i)
@@ -66,7 +66,7 @@ Function InitializeLabelData() As MyCommandItemCollection
             c_Item.DisplayName = "Volume"
             c_Item.ExclusiveList = "-Drive-"
             c_Item.BrowseDialogType = BrowseDialogTypeStruct.Folder
-            c_Item.InputControlType = 1
+            c_Item.InputControlType = InputControlTypeEnum.TextBox
             c_Item.AutoQuote = True
             c_Item.PermanentBgColor =globalItemGroup_1_BackgroundColoR_
             c_Item.SyntaxPosition = c_si
@@ -80,7 +80,7 @@ Function InitializeLabelData() As MyCommandItemCollection
             c_Item.DependencyPolicies = _
                 "Volume^14~24,/mp^14~24"
             c_Item.BrowseDialogType = BrowseDialogTypeStruct.Folder
-            c_Item.InputControlType = 1
+            c_Item.InputControlType = InputControlTypeEnum.TextBox
             c_Item.PermanentBgColor =globalItemGroup_1_BackgroundColoR_
             c_Item.SyntaxPosition = c_si
             ReDim Preserve .Item(c_i)

@@ -25,7 +25,7 @@ Module LodCounter
             ' updating these strings.
             NewItem.DependencyPolicies = "Operation^14~13"
             NewItem.ExclusiveList = "-Operation-"
-            NewItem.InputControlType = 1
+            NewItem.InputControlType = InputControlTypeEnum.TextBox
             NewItem.AutoQuote = True
             NewItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             NewItem.SyntaxPosition = SyntaxPosition
@@ -39,7 +39,7 @@ Module LodCounter
             NewItem.DisplayName = "Operation"
             NewItem.DependencyPolicies = "INI File Name^14~13"
             NewItem.ExclusiveList = "-INI File Name-"
-            NewItem.InputControlType = 5
+            NewItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Count and the ReDim upper bound must agree: 9 entries means Item(8).
             NewItem.ComboBoxItems.Count = 9
             ReDim NewItem.ComboBoxItems.Item(8)
@@ -78,7 +78,7 @@ Module LodCounter
             ' exactly. Only /s: and /r: take a backup file, so the bare /r is not listed.
             NewItem.DependencyPolicies = "/s:^13~24,/r:^13~24"
             NewItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileOpen
-            NewItem.InputControlType = 1
+            NewItem.InputControlType = InputControlTypeEnum.TextBox
             NewItem.AutoQuote = True
             ' Joined to the previous text so a file chosen with /s: or /r: follows the colon
             ' directly.
@@ -96,7 +96,7 @@ Module LodCounter
             ' Applies to /t:, /e:, /d: and /q:, but not to the bare /q, which queries all
             ' services.
             NewItem.DependencyPolicies = "/t:^13~24,/e:^13~24,/d:^13~24,/q:^13~24"
-            NewItem.InputControlType = 1
+            NewItem.InputControlType = InputControlTypeEnum.TextBox
             NewItem.AutoQuote = True
             NewItem.ConcatenateTextValueToPrevText = True
             NewItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -111,7 +111,7 @@ Module LodCounter
             NewItem.DisplayName = "Counter Manifest"
             ' Only /m:, which installs a provider definition XML, takes a manifest.
             NewItem.DependencyPolicies = "/m:^13~24"
-            NewItem.InputControlType = 1
+            NewItem.InputControlType = InputControlTypeEnum.TextBox
             NewItem.AutoQuote = True
             NewItem.ConcatenateTextValueToPrevText = True
             NewItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_

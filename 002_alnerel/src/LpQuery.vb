@@ -45,7 +45,7 @@ Module LpQuery
             ' The print list gives its server entry the same group 54. Keep both numbers equal if
             ' either changes.
             newitem_.SharedValuesGroupIndex = 54 '<---
-            newitem_.InputControlType = 1
+            newitem_.InputControlType = InputControlTypeEnum.TextBox
             newitem_.IsRequired = True
             newitem_.AutoQuote = True
             newitem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -68,7 +68,7 @@ Module LpQuery
             newitem_.Index = newItemIndex_
             newitem_.DisplayName = "Printer Name"
             newitem_.Switch = "-P"
-            newitem_.InputControlType = 1
+            newitem_.InputControlType = InputControlTypeEnum.TextBox
             newitem_.IsRequired = True
             newitem_.AutoQuote = True
             newitem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -88,7 +88,7 @@ Module LpQuery
             newitem_.Index = newItemIndex_
             newitem_.DisplayName = "display details "
             newitem_.Switch = "-l"
-            newitem_.InputControlType = 2
+            newitem_.InputControlType = InputControlTypeEnum.CheckBox
             newitem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             newitem_.SyntaxPosition = objectSyntaxPosition_
 

@@ -41,7 +41,7 @@ Module Lpr
             ' This is the same group 54 as the server entry in the query list. Keep the two in
             ' step.
             newitem_.SharedValuesGroupIndex = 54 '<---
-            newitem_.InputControlType = 1
+            newitem_.InputControlType = InputControlTypeEnum.TextBox
             newitem_.IsRequired = True
             newitem_.AutoQuote = True
             newitem_.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -61,7 +61,7 @@ Module Lpr
             newitem_.Index = newItemIndex_
             newitem_.DisplayName = "Printer Name"
             newitem_.Switch = "-P"
-            newitem_.InputControlType = 1
+            newitem_.InputControlType = InputControlTypeEnum.TextBox
             newitem_.IsRequired = True
             newitem_.AutoQuote = True
             newitem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -81,7 +81,7 @@ Module Lpr
             newitem_.Index = newItemIndex_
             newitem_.DisplayName = " content to print on the banner page of print job"
             newitem_.Switch = "-C"
-            newitem_.InputControlType = 1
+            newitem_.InputControlType = InputControlTypeEnum.TextBox
             newitem_.AutoQuote = True
             newitem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             newitem_.SyntaxPosition = objectSyntaxPosition_
@@ -100,7 +100,7 @@ Module Lpr
             newitem_.Index = newItemIndex_
             newitem_.DisplayName = "Job Name"
             newitem_.Switch = "-J"
-            newitem_.InputControlType = 1
+            newitem_.InputControlType = InputControlTypeEnum.TextBox
             newitem_.AutoQuote = True
             newitem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             newitem_.SyntaxPosition = objectSyntaxPosition_
@@ -122,7 +122,7 @@ Module Lpr
             ' No Switch is set on this entry. The chosen combo entry supplies "-o" or "-o l"
             ' itself, and its text takes the switch colour.
             newitem_.ForceTextValueColorToSwitchColor = True
-            newitem_.InputControlType = 5
+            newitem_.InputControlType = InputControlTypeEnum.TextAndComboBox
             newitem_.AutoQuote = True
 
             ' Called with True, True once before the entries, then with False, False for each
@@ -150,7 +150,7 @@ Module Lpr
             newitem_.Index = newItemIndex_
             newitem_.DisplayName = "send data file before control file"
             newitem_.Switch = "-d"
-            newitem_.InputControlType = 2
+            newitem_.InputControlType = InputControlTypeEnum.CheckBox
 
             newitem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             newitem_.SyntaxPosition = objectSyntaxPosition_
@@ -169,7 +169,7 @@ Module Lpr
             newitem_.Index = newItemIndex_
             newitem_.DisplayName = "make command compatible with Sun Microsystems operating system (SunOS)"
             newitem_.Switch = "-x"
-            newitem_.InputControlType = 2
+            newitem_.InputControlType = InputControlTypeEnum.CheckBox
             newitem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             newitem_.SyntaxPosition = objectSyntaxPosition_
 
@@ -188,7 +188,7 @@ Module Lpr
             ' every option. It is required and uses the file-open browse dialog.
             newitem_.Index = newItemIndex_
             newitem_.DisplayName = "name of file to be printed"
-            newitem_.InputControlType = 1
+            newitem_.InputControlType = InputControlTypeEnum.TextBox
             newitem_.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             newitem_.IsRequired = True
             newitem_.AutoQuote = True

@@ -24,7 +24,7 @@ Module Mode_CodePageConfig
         ' Names the status item's switch with a trailing "-". The status item names this
         ' item's switch the same way, so renaming either switch means editing both lists.
         modeCodePageConfigItem1.ExclusiveList = "/status-"
-        modeCodePageConfigItem1.InputControlType = 5
+        modeCodePageConfigItem1.InputControlType = InputControlTypeEnum.TextAndComboBox
         modeCodePageConfigItem1.AutoQuote = True
         ' Called once before the entries. Each entry takes its index from the next call with
         ' False, False.
@@ -54,7 +54,7 @@ Module Mode_CodePageConfig
         modeCodePageConfigItem2.DisplayName = "Display numbers of current code pages"
         modeCodePageConfigItem2.Switch = "/status"
         modeCodePageConfigItem2.ExclusiveList = "select=-"
-        modeCodePageConfigItem2.InputControlType = 2
+        modeCodePageConfigItem2.InputControlType = InputControlTypeEnum.CheckBox
         modeCodePageConfigItem2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         modeCodePageConfigItem2.SyntaxPosition = tempSyntaxPosition
 

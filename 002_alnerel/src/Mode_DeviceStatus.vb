@@ -20,7 +20,7 @@ Module Mode_DeviceStatus
         tempSyntaxPosition += 1
         modeDeviceStatusItem1.Index = l
         modeDeviceStatusItem1.DisplayName = "device"
-        modeDeviceStatusItem1.InputControlType = 1
+        modeDeviceStatusItem1.InputControlType = InputControlTypeEnum.TextBox
         modeDeviceStatusItem1.AutoQuote = True
         modeDeviceStatusItem1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         modeDeviceStatusItem1.SyntaxPosition = tempSyntaxPosition
@@ -34,7 +34,7 @@ Module Mode_DeviceStatus
         modeDeviceStatusItem2.Index = l
         modeDeviceStatusItem2.DisplayName = "show status of redirected parallel printers"
         modeDeviceStatusItem2.Switch = "/status"
-        modeDeviceStatusItem2.InputControlType = 2
+        modeDeviceStatusItem2.InputControlType = InputControlTypeEnum.CheckBox
         modeDeviceStatusItem2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         modeDeviceStatusItem2.SyntaxPosition = tempSyntaxPosition
 

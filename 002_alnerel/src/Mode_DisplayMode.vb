@@ -21,7 +21,7 @@ Module Mode_DisplayMode
         modeDisplayModeItem1.Index = l
         modeDisplayModeItem1.DisplayName = "number of columns in the command prompt screen buffer"
         modeDisplayModeItem1.Switch = "cols="
-        modeDisplayModeItem1.InputControlType = 1
+        modeDisplayModeItem1.InputControlType = InputControlTypeEnum.TextBox
         modeDisplayModeItem1.AutoQuote = True
         modeDisplayModeItem1.ConcatenateTextValueToPrevText = True
         modeDisplayModeItem1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -36,7 +36,7 @@ Module Mode_DisplayMode
         modeDisplayModeItem2.Index = l
         modeDisplayModeItem2.DisplayName = "number of lines in the command prompt screen buffer"
         modeDisplayModeItem2.Switch = "lines="
-        modeDisplayModeItem2.InputControlType = 1
+        modeDisplayModeItem2.InputControlType = InputControlTypeEnum.TextBox
         modeDisplayModeItem2.AutoQuote = True
         modeDisplayModeItem2.ConcatenateTextValueToPrevText = True
         modeDisplayModeItem2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

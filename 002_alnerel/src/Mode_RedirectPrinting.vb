@@ -23,7 +23,7 @@ Module Mode_RedirectPrinting
         ' Only the serial item after this one also sets ConcatenateSwitchToPrevText, so keep
         ' the two in this order next to this ":=" text.
         modeRedirectPrintingItem1.TextValueAppendage = ":="
-        modeRedirectPrintingItem1.InputControlType = 1
+        modeRedirectPrintingItem1.InputControlType = InputControlTypeEnum.TextBox
         modeRedirectPrintingItem1.IsRequired = True
         modeRedirectPrintingItem1.AutoQuote = True
         modeRedirectPrintingItem1.ConcatenateTextValueToPrevText = True
@@ -39,7 +39,7 @@ Module Mode_RedirectPrinting
         modeRedirectPrintingItem2.Index = l
         modeRedirectPrintingItem2.DisplayName = "serial port number"
         modeRedirectPrintingItem2.Switch = "com"
-        modeRedirectPrintingItem2.InputControlType = 1
+        modeRedirectPrintingItem2.InputControlType = InputControlTypeEnum.TextBox
         modeRedirectPrintingItem2.IsRequired = True
         modeRedirectPrintingItem2.AutoQuote = True
         modeRedirectPrintingItem2.ConcatenateTextValueToPrevText = True

@@ -23,7 +23,7 @@ Module Mode_SerialPortConfig
         modeSerialPortConfigItem1.Switch = "com"
         ' This is the only item here with a TextValueAppendage and the only required one.
         modeSerialPortConfigItem1.TextValueAppendage = ":"
-        modeSerialPortConfigItem1.InputControlType = 1
+        modeSerialPortConfigItem1.InputControlType = InputControlTypeEnum.TextBox
         modeSerialPortConfigItem1.IsRequired = True
         modeSerialPortConfigItem1.AutoQuote = True
         ' Set on all twelve items in this builder.
@@ -45,7 +45,7 @@ Module Mode_SerialPortConfig
         modeSerialPortConfigItem2.DisplayName = "baud rate (bits per second)"
         modeSerialPortConfigItem2.Switch = "baud="
         ' Type 5 is used on every item here that has combo entries. The free-text items use 1.
-        modeSerialPortConfigItem2.InputControlType = 5
+        modeSerialPortConfigItem2.InputControlType = InputControlTypeEnum.TextAndComboBox
         modeSerialPortConfigItem2.AutoQuote = True
         ' Called once before this list's entries, as before every list built with
         ' SetComboBoxData. Items that take onOffCombO_ skip it.
@@ -74,7 +74,7 @@ Module Mode_SerialPortConfig
         modeSerialPortConfigItem3.Index = l
         modeSerialPortConfigItem3.DisplayName = "parity"
         modeSerialPortConfigItem3.Switch = "parity="
-        modeSerialPortConfigItem3.InputControlType = 5
+        modeSerialPortConfigItem3.InputControlType = InputControlTypeEnum.TextAndComboBox
         modeSerialPortConfigItem3.AutoQuote = True
         IncrementComboIndex(True, True)
         ' Values are single letters, for example "n" for none.
@@ -97,7 +97,7 @@ Module Mode_SerialPortConfig
         ' Like stop= below, this is free text with no list. No range limits the input here.
         modeSerialPortConfigItem4.DisplayName = "data bits in a character"
         modeSerialPortConfigItem4.Switch = "data="
-        modeSerialPortConfigItem4.InputControlType = 1
+        modeSerialPortConfigItem4.InputControlType = InputControlTypeEnum.TextBox
         modeSerialPortConfigItem4.AutoQuote = True
         modeSerialPortConfigItem4.ConcatenateTextValueToPrevText = True
         modeSerialPortConfigItem4.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -112,7 +112,7 @@ Module Mode_SerialPortConfig
         modeSerialPortConfigItem5.Index = l
         modeSerialPortConfigItem5.DisplayName = "stop bits that define the end of a character"
         modeSerialPortConfigItem5.Switch = "stop="
-        modeSerialPortConfigItem5.InputControlType = 1
+        modeSerialPortConfigItem5.InputControlType = InputControlTypeEnum.TextBox
         modeSerialPortConfigItem5.AutoQuote = True
         modeSerialPortConfigItem5.ConcatenateTextValueToPrevText = True
         modeSerialPortConfigItem5.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -127,7 +127,7 @@ Module Mode_SerialPortConfig
         modeSerialPortConfigItem6.Index = l
         modeSerialPortConfigItem6.DisplayName = "time-out processing"
         modeSerialPortConfigItem6.Switch = "to="
-        modeSerialPortConfigItem6.InputControlType = 5
+        modeSerialPortConfigItem6.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Assigns the shared onOffCombO_ list instead of building one, and leaves AutoQuote
         ' unset, unlike the items with their own lists. The same holds for xon=, odsr=, octs=
         ' and idsr=.
@@ -145,7 +145,7 @@ Module Mode_SerialPortConfig
         modeSerialPortConfigItem7.Index = l
         modeSerialPortConfigItem7.DisplayName = "xon/xoff protocol for data-flow control "
         modeSerialPortConfigItem7.Switch = "xon="
-        modeSerialPortConfigItem7.InputControlType = 5
+        modeSerialPortConfigItem7.InputControlType = InputControlTypeEnum.TextAndComboBox
         modeSerialPortConfigItem7.ComboBoxItems = onOffCombO_
         modeSerialPortConfigItem7.ConcatenateTextValueToPrevText = True
         modeSerialPortConfigItem7.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -160,7 +160,7 @@ Module Mode_SerialPortConfig
         modeSerialPortConfigItem8.Index = l
         modeSerialPortConfigItem8.DisplayName = "Data Set Ready (DSR) circuit output hand shaking "
         modeSerialPortConfigItem8.Switch = "odsr="
-        modeSerialPortConfigItem8.InputControlType = 5
+        modeSerialPortConfigItem8.InputControlType = InputControlTypeEnum.TextAndComboBox
         modeSerialPortConfigItem8.ComboBoxItems = onOffCombO_
         modeSerialPortConfigItem8.ConcatenateTextValueToPrevText = True
         modeSerialPortConfigItem8.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -175,7 +175,7 @@ Module Mode_SerialPortConfig
         modeSerialPortConfigItem9.Index = l
         modeSerialPortConfigItem9.DisplayName = "Clear To Send (CTS) circuit output hand shaking"
         modeSerialPortConfigItem9.Switch = "octs="
-        modeSerialPortConfigItem9.InputControlType = 5
+        modeSerialPortConfigItem9.InputControlType = InputControlTypeEnum.TextAndComboBox
         modeSerialPortConfigItem9.ComboBoxItems = onOffCombO_
         modeSerialPortConfigItem9.ConcatenateTextValueToPrevText = True
         modeSerialPortConfigItem9.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -190,7 +190,7 @@ Module Mode_SerialPortConfig
         modeSerialPortConfigItem10.Index = l
         modeSerialPortConfigItem10.DisplayName = "Data Terminal Ready (DTR) circuit"
         modeSerialPortConfigItem10.Switch = "dtr="
-        modeSerialPortConfigItem10.InputControlType = 5
+        modeSerialPortConfigItem10.InputControlType = InputControlTypeEnum.TextAndComboBox
         modeSerialPortConfigItem10.AutoQuote = True
         ' Builds its own list with on, off and "hs". rts= below adds "tg" as a fourth value.
         ' Both set AutoQuote, unlike the items that use onOffCombO_.
@@ -211,7 +211,7 @@ Module Mode_SerialPortConfig
         modeSerialPortConfigItem11.Index = l
         modeSerialPortConfigItem11.DisplayName = "Request To Send (RTS) circuit "
         modeSerialPortConfigItem11.Switch = "rts="
-        modeSerialPortConfigItem11.InputControlType = 5
+        modeSerialPortConfigItem11.InputControlType = InputControlTypeEnum.TextAndComboBox
         modeSerialPortConfigItem11.AutoQuote = True
         IncrementComboIndex(True, True)
         SetComboBoxData(modeSerialPortConfigItem11.ComboBoxItems, "on", "on", IncrementComboIndex(False, False))
@@ -231,7 +231,7 @@ Module Mode_SerialPortConfig
         modeSerialPortConfigItem12.Index = l
         modeSerialPortConfigItem12.DisplayName = "DSR circuit sensitivity"
         modeSerialPortConfigItem12.Switch = "idsr="
-        modeSerialPortConfigItem12.InputControlType = 5
+        modeSerialPortConfigItem12.InputControlType = InputControlTypeEnum.TextAndComboBox
         modeSerialPortConfigItem12.ComboBoxItems = onOffCombO_
         modeSerialPortConfigItem12.ConcatenateTextValueToPrevText = True
         modeSerialPortConfigItem12.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -47,7 +47,7 @@ Module BitsAdmin_Info
         myCommandItem.Index = currentIndex
         myCommandItem.DisplayName = "Verbose"
         myCommandItem.Switch = "/verbose"
-        myCommandItem.InputControlType = 2
+        myCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCommandItem.SyntaxPosition = currenctSyntaxPosition
 

@@ -39,7 +39,7 @@ Module BitsAdmin_List
         myCommandItem.DisplayName = "All Users"
         myCommandItem.Switch = "/allusers"
         ' Same input type as /verbose.
-        myCommandItem.InputControlType = 2
+        myCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCommandItem.SyntaxPosition = currenctSyntaxPosition
 
@@ -56,7 +56,7 @@ Module BitsAdmin_List
         myCommandItem.Index = currentIndex
         myCommandItem.DisplayName = "Verbose"
         myCommandItem.Switch = "/verbose"
-        myCommandItem.InputControlType = 2
+        myCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCommandItem.SyntaxPosition = currenctSyntaxPosition
 

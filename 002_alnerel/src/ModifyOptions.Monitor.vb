@@ -38,7 +38,7 @@ Module BitsAdmin_Monitor
         myCommandItem.Index = currentIndex
         myCommandItem.DisplayName = "All Users"
         myCommandItem.Switch = "/allusers"
-        myCommandItem.InputControlType = 2
+        myCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCommandItem.SyntaxPosition = currenctSyntaxPosition
 
@@ -57,7 +57,7 @@ Module BitsAdmin_Monitor
         myCommandItem.Index = currentIndex
         myCommandItem.DisplayName = "Refresh Rate"
         myCommandItem.Switch = "/refresh"
-        myCommandItem.InputControlType = 1
+        myCommandItem.InputControlType = InputControlTypeEnum.TextBox
         myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCommandItem.SyntaxPosition = currenctSyntaxPosition
 

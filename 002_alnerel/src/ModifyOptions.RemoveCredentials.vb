@@ -64,7 +64,7 @@ Module BitsAdmin_RemoveCredentials
         myCommandItem.ComboBoxItems.Count = 2
 
         myCommandItem.IsRequired = True
-        myCommandItem.InputControlType = 5
+        myCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCommandItem.SyntaxPosition = currenctSyntaxPosition
 
@@ -99,7 +99,7 @@ Module BitsAdmin_RemoveCredentials
 
         ' Both Target and Scheme are required, each with a fixed list.
         myCommandItem.IsRequired = True
-        myCommandItem.InputControlType = 5
+        myCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         myCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myCommandItem.SyntaxPosition = currenctSyntaxPosition
 

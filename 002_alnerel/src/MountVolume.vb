@@ -29,7 +29,7 @@ Function InitializeMountVolumeData() As MyCommandItemCollection
             c_Item.DependencyPolicies = "/r^14~0,/n^14~0,/e^14~0"
             c_Item.BrowseDialogType = BrowseDialogTypeStruct.Folder
             c_Item.IsRequired = True
-            c_Item.InputControlType =1
+            c_Item.InputControlType =InputControlTypeEnum.TextBox
             c_Item.PermanentBgColor =globalItemGroup_1_BackgroundColoR_
             c_Item.SyntaxPosition = c_si
             ReDim Preserve .Item(c_i)
@@ -42,7 +42,7 @@ Function InitializeMountVolumeData() As MyCommandItemCollection
             c_Item.Index = c_i
             c_Item.DisplayName = "Volume Name"
             c_Item.ExclusiveList = "/d-/l-/p-/r-/n-/e-"
-            c_Item.InputControlType =1
+            c_Item.InputControlType =InputControlTypeEnum.TextBox
             c_Item.PermanentBgColor =globalItemGroup_1_BackgroundColoR_
             c_Item.SyntaxPosition = c_si
             ReDim Preserve .Item(c_i)
@@ -57,7 +57,7 @@ Function InitializeMountVolumeData() As MyCommandItemCollection
             ' /d, /l and /p exclude each other and Volume Name, but they still allow [Drive:]Path.
             c_Item.ExclusiveList = "/l-/p-/r-/n-/e-" & _
                     "Volume Name-"
-            c_Item.InputControlType =2
+            c_Item.InputControlType =InputControlTypeEnum.CheckBox
             c_Item.PermanentBgColor =globalItemGroup_1_BackgroundColoR_
             c_Item.SyntaxPosition = c_si
             ReDim Preserve .Item(c_i)
@@ -70,7 +70,7 @@ Function InitializeMountVolumeData() As MyCommandItemCollection
                     "Directory"
             c_Item.Switch = "/l"
             c_Item.ExclusiveList = "/d-/p-/r-/n-/e-Volume Name-"
-            c_Item.InputControlType =2
+            c_Item.InputControlType =InputControlTypeEnum.CheckBox
             c_Item.PermanentBgColor =globalItemGroup_1_BackgroundColoR_
             c_Item.SyntaxPosition = c_si
             ReDim Preserve .Item(c_i)
@@ -83,7 +83,7 @@ Function InitializeMountVolumeData() As MyCommandItemCollection
                     "Dismount And Make Non Mountable"
             c_Item.Switch = "/p"
             c_Item.ExclusiveList = "/d-/l-/r-/n-/e-Volume Name-"
-            c_Item.InputControlType =2
+            c_Item.InputControlType =InputControlTypeEnum.CheckBox
             c_Item.PermanentBgColor =globalItemGroup_1_BackgroundColoR_
             c_Item.SyntaxPosition = c_si
             ReDim Preserve .Item(c_i)
@@ -98,7 +98,7 @@ Function InitializeMountVolumeData() As MyCommandItemCollection
             ' /r, /n and /e also exclude [Drive:]Path, so each of them stands alone.
             c_Item.ExclusiveList = "/d-/l-/p-/n-/e-Volume Name-" & _
                     "[Drive:]Path-"
-            c_Item.InputControlType =2
+            c_Item.InputControlType =InputControlTypeEnum.CheckBox
             c_Item.PermanentBgColor =globalItemGroup_1_BackgroundColoR_
             c_Item.SyntaxPosition = c_si
             ReDim Preserve .Item(c_i)
@@ -112,7 +112,7 @@ Function InitializeMountVolumeData() As MyCommandItemCollection
             c_Item.Switch = "/n"
             c_Item.ExclusiveList = "/d-/l-/p-/r-/e-Volume Name-" & _
                     "[Drive:]Path-"
-            c_Item.InputControlType =2
+            c_Item.InputControlType =InputControlTypeEnum.CheckBox
             c_Item.PermanentBgColor =globalItemGroup_1_BackgroundColoR_
             c_Item.SyntaxPosition = c_si
             ReDim Preserve .Item(c_i)
@@ -126,7 +126,7 @@ Function InitializeMountVolumeData() As MyCommandItemCollection
             c_Item.Switch = "/e"
             c_Item.ExclusiveList = "/d-/l-/p-/r-/n-Volume Name-" & _
                     "[Drive:]Path-"
-            c_Item.InputControlType =2
+            c_Item.InputControlType =InputControlTypeEnum.CheckBox
             c_Item.PermanentBgColor =globalItemGroup_1_BackgroundColoR_
             c_Item.SyntaxPosition = c_si
             ReDim Preserve .Item(c_i)

@@ -33,7 +33,7 @@ Friend Module Mstsc_Edit
             currentMyCommandItem.Index = arrayItemIndex
             currentMyCommandItem.DisplayName = "Connection File"
 
-            currentMyCommandItem.InputControlType = 1
+            currentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
 
             currentMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen 'when textbox button is clicked

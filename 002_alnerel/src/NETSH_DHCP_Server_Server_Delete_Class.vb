@@ -19,7 +19,7 @@ Module NETSH_DHCP_Server_Server_Delete_Class
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Uses the same value group 9 as the server fields of dump, export and import.
             .SharedValuesGroupIndex = 9
             .AutoQuote = True
@@ -30,7 +30,7 @@ Module NETSH_DHCP_Server_Server_Delete_Class
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0).SubCommandsCollection.Item(1)
             .Index = 1
             .DisplayName = "Name"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Name is the only required item; the target server may be left empty.
             .IsRequired = True
             .AutoQuote = True

@@ -24,7 +24,7 @@ Module NETSH_DHCP_Server_Server_Delete_MScope
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(1).SubCommandsCollection.Item(2).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Uses the same group index, 9, as the Target server item in the delete-dnscredentials
             ' set.
             .SharedValuesGroupIndex = 9
@@ -40,7 +40,7 @@ Module NETSH_DHCP_Server_Server_Delete_MScope
             .AutoQuote = True
             ' Only the name is required; the target server is not.
             .IsRequired = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 7
         End With

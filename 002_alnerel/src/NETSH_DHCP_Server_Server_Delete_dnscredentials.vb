@@ -25,7 +25,7 @@ Module NETSH_DHCP_Server_Server_Delete_dnscredentials
         With NetCommandsVirtualListviewTrEE_.Item(parentIndeX_).SubCommandsCollection.Item(2).SubCommandsCollection.Item(2).SubCommandsCollection.Item(1).SubCommandsCollection.Item(1).SubCommandsCollection.Item(0)
             .Index = 0
             .DisplayName = "Target server"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Uses the same group index, 9, as the Target server item in the delete-mscope set.
             .SharedValuesGroupIndex = 9
             .AutoQuote = True
@@ -40,7 +40,7 @@ Module NETSH_DHCP_Server_Server_Delete_dnscredentials
             .DisplayName = "DHCP Force Flag"
             .AutoQuote = True
             ' Type 5 is paired with the ComboBoxItems list filled below.
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .ComboBoxItems.Count = 2
             ' Upper bound 1 gives two slots, matching Count 2. Without Preserve, any earlier combo
             ' entries are dropped.

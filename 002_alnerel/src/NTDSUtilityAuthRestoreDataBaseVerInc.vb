@@ -16,7 +16,7 @@ Module NTDSUtilityAuthRestoreDataBaseVerInc
 			With .Item(lngItemsCount)
 				.Index = lngItemsCount
 				.DisplayName = "Version increment multiplier"
-				.InputControlType = 1
+				.InputControlType = InputControlTypeEnum.TextBox
 				.IsRequired = True
 				.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 				' A literal position, independent of globalNextSyntaxPosition_, which this form leaves

@@ -15,7 +15,7 @@ Module NTDSUtilityAuthRestoreSubtree
 			With .Item(lngItemsCount)
 				.Index = lngItemsCount
 				.DisplayName = "Fully Distinguished Object Name"
-				.InputControlType = 1
+				.InputControlType = InputControlTypeEnum.TextBox
 				.IsRequired = True
 				.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 				' Fixed at 4, not taken from the shared position. This form never changes

@@ -15,7 +15,7 @@ Module NTDSUtilityAuthRestoreSubtreeVerInc
 			With .Item(lngItemsCount)
 				.Index = lngItemsCount
 				.DisplayName = "Fully Distinguished Object Name"
-				.InputControlType = 1
+				.InputControlType = InputControlTypeEnum.TextBox
 				.IsRequired = True
 				.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 				' Position 3 places the name ahead of the multiplier at 4.
@@ -32,7 +32,7 @@ Module NTDSUtilityAuthRestoreSubtreeVerInc
 				' The verinc word arrives with this value because the parent's Switch is only
 				' "Restore subtree".
 				.Switch = "verinc"
-				.InputControlType = 1
+				.InputControlType = InputControlTypeEnum.TextBox
 				.IsRequired = True
 				.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 				.SyntaxPosition = 4

@@ -38,7 +38,7 @@ Module NetDiagnostics
 		mi.DisplayName = "Quiet Output (errors only)"
 		mi.Switch = "/q"
 		
-		mi.InputControlType = 2
+		mi.InputControlType = InputControlTypeEnum.CheckBox
 		mi.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		mi.SyntaxPosition = sX
 		mic.Item(iX) = mi
@@ -55,7 +55,7 @@ Module NetDiagnostics
 		mi.DisplayName = "Verbose Output"
 		mi.Switch = "/v"
 		
-		mi.InputControlType = 2
+		mi.InputControlType = InputControlTypeEnum.CheckBox
 		mi.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		mi.SyntaxPosition = sX
 		mic.Item(iX) = mi
@@ -72,7 +72,7 @@ Module NetDiagnostics
 		mi.DisplayName = "Log Output To NetDiag.log"
 		mi.Switch = "/l"
 		
-		mi.InputControlType = 2
+		mi.InputControlType = InputControlTypeEnum.CheckBox
 		mi.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		mi.SyntaxPosition = sX
 		mic.Item(iX) = mi
@@ -89,7 +89,7 @@ Module NetDiagnostics
 		mi.DisplayName = "Even More Verbose"
 		mi.Switch = "/debug"
 		
-		mi.InputControlType = 2
+		mi.InputControlType = InputControlTypeEnum.CheckBox
 		mi.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		mi.SyntaxPosition = sX
 		mic.Item(iX) = mi
@@ -108,7 +108,7 @@ Module NetDiagnostics
 		mi.ConcatenateTextValueToPrevText = True
 		
 		' /d: takes a typed value, while the plain switches around it use InputControlType 2.
-		mi.InputControlType = 1
+		mi.InputControlType = InputControlTypeEnum.TextBox
 		mi.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		mi.SyntaxPosition = sX
 		mic.Item(iX) = mi
@@ -125,7 +125,7 @@ Module NetDiagnostics
 		mi.DisplayName = "Fix"
 		mi.Switch = "/fix"
 		
-		mi.InputControlType = 2
+		mi.InputControlType = InputControlTypeEnum.CheckBox
 		mi.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		mi.SyntaxPosition = sX
 		mic.Item(iX) = mi
@@ -144,7 +144,7 @@ Module NetDiagnostics
 		mi.DisplayName = "Enumerate DC Machine Accounts"
 		mi.Switch = "/DcAccountEnum"
 		
-		mi.InputControlType = 2
+		mi.InputControlType = InputControlTypeEnum.CheckBox
 		mi.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		mi.SyntaxPosition = sX
 		mic.Item(iX) = mi
@@ -216,7 +216,7 @@ Module NetDiagnostics
 		
 		mi.ConcatenateTextValueToPrevText = True
 		
-		mi.InputControlType = 5
+		mi.InputControlType = InputControlTypeEnum.TextAndComboBox
 		' The group 2 colour sets /test: and /skip: apart from the plain switches.
 		mi.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 		mi.SyntaxPosition = sX
@@ -285,7 +285,7 @@ Module NetDiagnostics
 		
 		mi.ConcatenateTextValueToPrevText = True
 		
-		mi.InputControlType = 5
+		mi.InputControlType = InputControlTypeEnum.TextAndComboBox
 		mi.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 		mi.SyntaxPosition = sX
 		mic.Item(iX) = mi

@@ -74,7 +74,7 @@ Module NetDom_Add
         ' Server and DC each list /ou:, and OU lists both of them.
         TempCMD.ExclusiveList = "/ou:-"
         ' Type 1 is used here with switches that end in ":" and take a typed value.
-        TempCMD.InputControlType = 1
+        TempCMD.InputControlType = InputControlTypeEnum.TextBox
         TempCMD.ConcatenateTextValueToPrevText = True
         TempCMD.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempCMD.SyntaxPosition = SyntaxPrecedencePos
@@ -89,7 +89,7 @@ Module NetDom_Add
         TempCMD.DisplayName = "OU"
         TempCMD.Switch = "/ou:"
         TempCMD.ExclusiveList = "/server:-/dc-"
-        TempCMD.InputControlType = 1
+        TempCMD.InputControlType = InputControlTypeEnum.TextBox
         ' OU paths can contain spaces and commas, so this entry is marked for quoting, unlike
         ' /server:.
         TempCMD.AutoQuote = True
@@ -107,7 +107,7 @@ Module NetDom_Add
         TempCMD.Switch = "/DC"
         TempCMD.ExclusiveList = "/ou:-"
         ' Type 2 is used with bare flag switches that take no value.
-        TempCMD.InputControlType = 2
+        TempCMD.InputControlType = InputControlTypeEnum.CheckBox
         TempCMD.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempCMD.SyntaxPosition = SyntaxPrecedencePos
         ReDim Preserve DATACOLLECTION.Item(CMDIDX)
@@ -119,7 +119,7 @@ Module NetDom_Add
         TempCMD.Index = CMDIDX
         TempCMD.DisplayName = "Use secure credentials popup"
         TempCMD.Switch = "/securepasswordprompt"
-        TempCMD.InputControlType = 2
+        TempCMD.InputControlType = InputControlTypeEnum.CheckBox
         TempCMD.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempCMD.SyntaxPosition = SyntaxPrecedencePos
         ReDim Preserve DATACOLLECTION.Item(CMDIDX)

@@ -76,7 +76,7 @@ Module NetDom_ComputerName
         TempCMD.DisplayName = "Use secure credentials popup"
         TempCMD.Switch = "/securepasswordprompt"
         ' A bare flag with no value, like the other type 2 entries.
-        TempCMD.InputControlType = 2
+        TempCMD.InputControlType = InputControlTypeEnum.CheckBox
         TempCMD.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempCMD.SyntaxPosition = SyntaxPrecedencePos
         ReDim Preserve DATACOLLECTION.Item(CMDIDX)
@@ -96,7 +96,7 @@ Module NetDom_ComputerName
         ' adding it to all five lists and giving it the other five.
         TempCMD.ExclusiveList = "/remove:-/MakePrimary:-/Enumerate-/verify-"
         TempCMD.IsRequired = True
-        TempCMD.InputControlType = 1
+        TempCMD.InputControlType = InputControlTypeEnum.TextBox
         ' The name is typed after the switch, which already ends in ":".
         TempCMD.ConcatenateTextValueToPrevText = True
         TempCMD.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -113,7 +113,7 @@ Module NetDom_ComputerName
         ' Lists the other four actions; keep this in step with the other four lists.
         TempCMD.ExclusiveList = "/add:-/MakePrimary:-/Enumerate-/verify-"
         TempCMD.IsRequired = True
-        TempCMD.InputControlType = 1
+        TempCMD.InputControlType = InputControlTypeEnum.TextBox
         TempCMD.ConcatenateTextValueToPrevText = True
         TempCMD.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempCMD.SyntaxPosition = SyntaxPrecedencePos
@@ -130,7 +130,7 @@ Module NetDom_ComputerName
         ' switch itself is "/makeprimary:".
         TempCMD.ExclusiveList = "/add:-/remove:-/Enumerate-/verify-"
         TempCMD.IsRequired = True
-        TempCMD.InputControlType = 1
+        TempCMD.InputControlType = InputControlTypeEnum.TextBox
         TempCMD.ConcatenateTextValueToPrevText = True
         TempCMD.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempCMD.SyntaxPosition = SyntaxPrecedencePos
@@ -149,7 +149,7 @@ Module NetDom_ComputerName
         ' The ":" separator is kept apart from "/enumerate", because the switch may also be given
         ' with no list value at all.
         TempCMD.ComboboxOnlySwitch = ":"
-        TempCMD.InputControlType = 3
+        TempCMD.InputControlType = InputControlTypeEnum.CheckBoxAndCombobox
 
         ' The count and the array bound must agree: a count of 3 matches an upper bound of 2,
         ' giving slots 0 to 2.
@@ -180,7 +180,7 @@ Module NetDom_ComputerName
         ' Lists the other four actions; /verify takes no value.
         TempCMD.ExclusiveList = "/add:-/remove:-/Enumerate-/makeprimary:-"
         TempCMD.IsRequired = True
-        TempCMD.InputControlType = 2
+        TempCMD.InputControlType = InputControlTypeEnum.CheckBox
         TempCMD.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempCMD.SyntaxPosition = SyntaxPrecedencePos
         ReDim Preserve DATACOLLECTION.Item(CMDIDX)

@@ -54,7 +54,7 @@ Module NetDom_Join
         TempCMD.Index = CMDIDX
         TempCMD.DisplayName = "OU"
         TempCMD.Switch = "/ou:"
-        TempCMD.InputControlType = 1
+        TempCMD.InputControlType = InputControlTypeEnum.TextBox
         TempCMD.AutoQuote = True
         TempCMD.ConcatenateTextValueToPrevText = True
         ' Unlike the Add list, the OU entry here has no exclusions and uses the group 3 colour.
@@ -108,7 +108,7 @@ Module NetDom_Join
         ' Marked as a password and quoted. It shares the group 2 colour with /readonly, grouping
         ' the two switches for a pre-created account.
         TempCMD.Switch = "/passwordM:"
-        TempCMD.InputControlType = 1
+        TempCMD.InputControlType = InputControlTypeEnum.TextBox
         TempCMD.IsPassword = True
         TempCMD.AutoQuote = True
         TempCMD.ConcatenateTextValueToPrevText = True
@@ -123,7 +123,7 @@ Module NetDom_Join
         TempCMD.Index = CMDIDX
         TempCMD.DisplayName = "Read only"
         TempCMD.Switch = "/readonly"
-        TempCMD.InputControlType = 2
+        TempCMD.InputControlType = InputControlTypeEnum.CheckBox
         TempCMD.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         TempCMD.SyntaxPosition = SyntaxPrecedencePos
         ReDim Preserve DATACOLLECTION.Item(CMDIDX)
@@ -138,7 +138,7 @@ Module NetDom_Join
         ' The ":" is kept separate so /reboot can be given alone or with a typed value after it.
         TempCMD.TextboxOnlySwitch = ":"
         ' Type 6 is used only by this entry in these lists.
-        TempCMD.InputControlType = 6
+        TempCMD.InputControlType = InputControlTypeEnum.TextAndCheckBox
         TempCMD.ConcatenateTextValueToPrevText = True
         TempCMD.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempCMD.SyntaxPosition = SyntaxPrecedencePos
@@ -152,7 +152,7 @@ Module NetDom_Join
         TempCMD.Index = CMDIDX
         TempCMD.DisplayName = "Use secure credentials popup"
         TempCMD.Switch = "/securepasswordprompt"
-        TempCMD.InputControlType = 2
+        TempCMD.InputControlType = InputControlTypeEnum.CheckBox
         TempCMD.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempCMD.SyntaxPosition = SyntaxPrecedencePos
         ReDim Preserve DATACOLLECTION.Item(CMDIDX)

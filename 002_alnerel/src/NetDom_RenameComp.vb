@@ -49,7 +49,7 @@ Module NetDom_RenameComp
             MyCommandItem.DisplayName = "New Name"
             MyCommandItem.Switch = "/newname:"
             MyCommandItem.IsRequired = True
-            MyCommandItem.InputControlType = 1
+            MyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             MyCommandItem.AutoQuote = True
             MyCommandItem.ConcatenateTextValueToPrevText = True
             MyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -106,7 +106,7 @@ Module NetDom_RenameComp
             MyCommandItem.Index = index
             MyCommandItem.DisplayName = "Force"
             MyCommandItem.Switch = "/force"
-            MyCommandItem.InputControlType = 2
+            MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
             MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
             MyCommandItem.SyntaxPosition = syntaxPos
@@ -128,7 +128,7 @@ Module NetDom_RenameComp
             MyCommandItem.DisplayName = "Re-Boot"
             MyCommandItem.Switch = "/reboot"
             MyCommandItem.TextboxOnlySwitch = ":"
-            MyCommandItem.InputControlType = 6
+            MyCommandItem.InputControlType = InputControlTypeEnum.TextAndCheckBox
             MyCommandItem.ConcatenateTextValueToPrevText = True
             MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -147,7 +147,7 @@ Module NetDom_RenameComp
             MyCommandItem.Index = index
             MyCommandItem.DisplayName = "Use secure credentials popup"
             MyCommandItem.Switch = "/securepasswordprompt"
-            MyCommandItem.InputControlType = 2
+            MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
             MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
             MyCommandItem.SyntaxPosition = syntaxPos

@@ -54,7 +54,7 @@ Module NetDom_Reset
             MyCommandItem.Index = index
             MyCommandItem.DisplayName = "Server"
             MyCommandItem.Switch = "/server:"
-            MyCommandItem.InputControlType = 1
+            MyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             MyCommandItem.AutoQuote = True
             MyCommandItem.ConcatenateTextValueToPrevText = True
             MyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -95,7 +95,7 @@ Module NetDom_Reset
             MyCommandItem.Index = index
             MyCommandItem.DisplayName = "Use secure credentials popup"
             MyCommandItem.Switch = "/securepasswordprompt"
-            MyCommandItem.InputControlType = 2
+            MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
             MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
             MyCommandItem.SyntaxPosition = syntaxPos

@@ -30,7 +30,7 @@ Module NetDom_ResetPassword
         MyCommandItem.Switch = "/server:"
         MyCommandItem.ExclusiveList = "/ou:-"
         MyCommandItem.IsRequired = True
-        MyCommandItem.InputControlType = 1
+        MyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         MyCommandItem.ConcatenateTextValueToPrevText = True
         MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
@@ -78,7 +78,7 @@ Module NetDom_ResetPassword
             MyCommandItem.Index = index
             MyCommandItem.DisplayName = "Use secure credentials popup"
             MyCommandItem.Switch = "/securepasswordprompt"
-            MyCommandItem.InputControlType = 2
+            MyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
             MyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
             MyCommandItem.SyntaxPosition = syntaxPos

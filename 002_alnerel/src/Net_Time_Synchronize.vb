@@ -20,7 +20,7 @@ Module Net_Time_Synchronize
             With .Item(0)
                 .Index = 0
                 .DisplayName = "Computer Name"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' Each ExclusiveList entry ends with "-"; options that have no Switch, such as
                 ' Computer Name, are listed by their DisplayName.
@@ -35,7 +35,7 @@ Module Net_Time_Synchronize
                 .Switch = "/domain"
                 .TextboxOnlySwitch = ":"
                 .ExclusiveList = "/rtsdomain-Computer Name-"
-                .InputControlType = 6
+                .InputControlType = InputControlTypeEnum.TextAndCheckBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -49,7 +49,7 @@ Module Net_Time_Synchronize
                 .TextboxOnlySwitch = ":"
                 ' RTS Domain cannot be combined with /domain or with a computer name.
                 .ExclusiveList = "/domain-Computer Name-"
-                .InputControlType = 6
+                .InputControlType = InputControlTypeEnum.TextAndCheckBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -60,7 +60,7 @@ Module Net_Time_Synchronize
                 .Index = 3
                 .DisplayName = "Set"
                 .Switch = "/set"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 7
             End With

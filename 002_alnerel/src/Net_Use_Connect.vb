@@ -18,7 +18,7 @@ Module Net_Use_Connect
             With .Item(0)
                 .Index = 0
                 .DisplayName = "Device Name"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
@@ -27,7 +27,7 @@ Module Net_Use_Connect
             With .Item(1)
                 .Index = 1
                 .DisplayName = "Computer Name\Share\Volume"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' The share path and the HTTP server exclude each other; neither has a Switch, so
                 ' each names the other by DisplayName.
@@ -40,7 +40,7 @@ Module Net_Use_Connect
                 .Index = 2
                 .DisplayName = "HTTP Server"
                 .ExclusiveList = "-Computer Name\Share\Volume-"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6
@@ -50,7 +50,7 @@ Module Net_Use_Connect
                 .Index = 3
                 .DisplayName = "Password"
                 .IsPassword = True
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 7
@@ -63,7 +63,7 @@ Module Net_Use_Connect
                 ' TextboxOnlySwitch.
                 .Switch = "/user:"
                 .BrowseDialogType = BrowseDialogTypeStruct.Users
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -75,7 +75,7 @@ Module Net_Use_Connect
                 .Index = 5
                 .DisplayName = "Save Credentials"
                 .Switch = "/savecred"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' Listed before Smart Card, but position 10 places it after Smart Card (9); list
                 ' order and command-line order differ.
@@ -87,7 +87,7 @@ Module Net_Use_Connect
                 .Index = 6
                 .DisplayName = "Smart Card"
                 .Switch = "/smartcard"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 9
             End With
@@ -100,7 +100,7 @@ Module Net_Use_Connect
                 ' Delete and Persistent exclude each other; "/persistent:" must match item 8's
                 ' Switch exactly, colon included.
                 .ExclusiveList = "/persistent:-"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 11
             End With
@@ -111,7 +111,7 @@ Module Net_Use_Connect
                 .DisplayName = "Persistent"
                 .Switch = "/persistent:"
                 .ExclusiveList = "/delete-"
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 ' Takes its choices from the shared yes/no list also used by net user.
                 .ComboBoxItems = Declarations.yesNoCombO_
                 .ConcatenateTextValueToPrevText = True

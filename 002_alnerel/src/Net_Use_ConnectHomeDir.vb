@@ -18,7 +18,7 @@ Module Net_Use_ConnectHomeDir
             With .Item(0)
                 .Index = 0
                 .DisplayName = "Device Name"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' Device Name is the only option marked required in this list.
                 .IsRequired = True
@@ -31,7 +31,7 @@ Module Net_Use_ConnectHomeDir
                 .DisplayName = "Home Directory"
                 ' /home takes no value; the password follows at position 6.
                 .Switch = "/home"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 5
             End With
@@ -40,7 +40,7 @@ Module Net_Use_ConnectHomeDir
                 .Index = 2
                 .DisplayName = "Password"
                 .IsPassword = True
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6

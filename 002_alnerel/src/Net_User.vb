@@ -25,7 +25,7 @@ Module Net_User
                 With .Item(0)
                     .Index = 0
                     .DisplayName = "User Name"
-                    .InputControlType = 1
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .BrowseDialogType = BrowseDialogTypeStruct.Users
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -36,7 +36,7 @@ Module Net_User
                     .Index = 1
                     .DisplayName = "Password"
                     .IsPassword = True
-                    .InputControlType = 1
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     .SyntaxPosition = 5
@@ -48,7 +48,7 @@ Module Net_User
                     .Switch = "/add"
                     ' Add and Delete exclude each other; each names the other's exact Switch.
                     .ExclusiveList = "/delete-"
-                    .InputControlType = 2
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     .SyntaxPosition = 6
                 End With
@@ -58,7 +58,7 @@ Module Net_User
                     .DisplayName = "Delete"
                     .Switch = "/delete"
                     .ExclusiveList = "/add-"
-                    .InputControlType = 2
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                     .SyntaxPosition = 7
                 End With
@@ -67,7 +67,7 @@ Module Net_User
                     .Index = 4
                     .DisplayName = "Domain"
                     .Switch = "/domain"
-                    .InputControlType = 2
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     ' Domain takes the group 2 colour, setting it apart from the group 3 account
                     ' properties that follow.
                     .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -78,7 +78,7 @@ Module Net_User
                     .Index = 5
                     .DisplayName = "Active"
                     .Switch = "/active:"
-                    .InputControlType = 5
+                    .InputControlType = InputControlTypeEnum.TextAndComboBox
                     ' Active, Password Change, Password Required and Logon Password Change all
                     ' share Declarations.yesNoCombO_.
                     .ComboBoxItems = Declarations.yesNoCombO_
@@ -93,7 +93,7 @@ Module Net_User
                     .Index = 6
                     .DisplayName = "Comment"
                     .Switch = "/comment:"
-                    .InputControlType = 1
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -104,7 +104,7 @@ Module Net_User
                     .Index = 7
                     .DisplayName = "Country Code"
                     .Switch = "/countrycode:"
-                    .InputControlType = 1
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -115,7 +115,7 @@ Module Net_User
                     .Index = 8
                     .DisplayName = "Expires"
                     .Switch = "/expires:"
-                    .InputControlType = 1
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -126,7 +126,7 @@ Module Net_User
                     .Index = 9
                     .DisplayName = "Full Name"
                     .Switch = "/fullname:"
-                    .InputControlType = 1
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -138,7 +138,7 @@ Module Net_User
                     .DisplayName = "Home Directory"
                     .Switch = "/homedir:"
                     .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                    .InputControlType = 1
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -149,7 +149,7 @@ Module Net_User
                     .Index = 11
                     .DisplayName = "Password Change"
                     .Switch = "/passwordchg:"
-                    .InputControlType = 5
+                    .InputControlType = InputControlTypeEnum.TextAndComboBox
                     .ComboBoxItems = Declarations.yesNoCombO_
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -160,7 +160,7 @@ Module Net_User
                     .Index = 12
                     .DisplayName = "Password Required"
                     .Switch = "/passwordreq:"
-                    .InputControlType = 5
+                    .InputControlType = InputControlTypeEnum.TextAndComboBox
                     .ComboBoxItems = Declarations.yesNoCombO_
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -171,7 +171,7 @@ Module Net_User
                     .Index = 13
                     .DisplayName = "Logon Password Change"
                     .Switch = "/logonpasswordchg:"
-                    .InputControlType = 5
+                    .InputControlType = InputControlTypeEnum.TextAndComboBox
                     .ComboBoxItems = Declarations.yesNoCombO_
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -187,7 +187,7 @@ Module Net_User
                     .Switch = "/profilepath"
                     .BrowseDialogType = BrowseDialogTypeStruct.Folder
                     .TextboxOnlySwitch = ":"
-                    .InputControlType = 6
+                    .InputControlType = InputControlTypeEnum.TextAndCheckBox
                     .AutoQuote = True
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -199,7 +199,7 @@ Module Net_User
                     .DisplayName = "Script Path"
                     .Switch = "/scriptpath:"
                     .BrowseDialogType = BrowseDialogTypeStruct.Folder
-                    .InputControlType = 1
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -210,7 +210,7 @@ Module Net_User
                     .Index = 16
                     .DisplayName = "Times"
                     .Switch = "/times:"
-                    .InputControlType = 1
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -221,7 +221,7 @@ Module Net_User
                     .Index = 17
                     .DisplayName = "User Comment"
                     .Switch = "/usercomment:"
-                    .InputControlType = 1
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -234,7 +234,7 @@ Module Net_User
                     .Index = 18
                     .DisplayName = "Workstations"
                     .Switch = "/workstations:"
-                    .InputControlType = 1
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .AutoQuote = True
                     .ConcatenateTextValueToPrevText = True
                     .PermanentBgColor = globalItemGroup_3_BackgroundColoR_

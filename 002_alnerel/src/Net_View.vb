@@ -21,7 +21,7 @@ Module Net_View
                 .DisplayName = "Network Netware"
                 ' The network type is fixed inside the switch, so this option takes no value.
                 .Switch = "/network:nw"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
             End With
@@ -29,7 +29,7 @@ Module Net_View
             With .Item(1)
                 .Index = 1
                 .DisplayName = "Computer Name"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 5
@@ -42,7 +42,7 @@ Module Net_View
                 .TextboxOnlySwitch = ":"
                 ' Domain, Cache and All exclude one another; each lists the other two switches.
                 .ExclusiveList = "/cache-/all-"
-                .InputControlType = 6
+                .InputControlType = InputControlTypeEnum.TextAndCheckBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 ' Domain takes the group 2 colour, between the group 1 target options and the
@@ -56,7 +56,7 @@ Module Net_View
                 .DisplayName = "Cache"
                 .Switch = "/cache"
                 .ExclusiveList = "/domain-/all-"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = 7
             End With
@@ -66,7 +66,7 @@ Module Net_View
                 .DisplayName = "Display all shares"
                 .Switch = "/all"
                 .ExclusiveList = "/domain-/cache-"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxPosition = 8
             End With

@@ -38,7 +38,7 @@ Module IPv6_IPv6_Delete_DNS
             .Index = indeX_
             .DisplayName = "IPv6 Address"
             .Switch = "address="
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' One slot for the single "all" choice, which matches Count = 1.
             ReDim .ComboBoxItems.Item(0)
             .ComboBoxItems.Count = 1
@@ -62,7 +62,7 @@ Module IPv6_IPv6_Delete_DNS
             .Index = indeX_
             .DisplayName = "Validate"
             .Switch = "validate="
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
             .ComboBoxItems = yesNoCombO_
             .ConcatenateTextValueToPrevText = True

@@ -23,7 +23,7 @@ Module IPv6_IPv6_Delete_Interface
             .Index = 0
             .DisplayName = "Interface"
             .Switch = "interface="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.NicName
             ' Uses value group 43, the same group as the interface item of the delete-route
             ' command.
@@ -41,7 +41,7 @@ Module IPv6_IPv6_Delete_Interface
             .Index = 1
             .DisplayName = "Store"
             .Switch = "store="
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

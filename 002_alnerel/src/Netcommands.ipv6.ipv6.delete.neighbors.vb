@@ -40,7 +40,7 @@ Module IPv6_IPv6_Delete_Neighbors
             .Index = indeX_
             .DisplayName = "IPv6 Address"
             .Switch = "address="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .AutoQuote = True
             .SyntaxPosition = syntaxposition_
@@ -56,7 +56,7 @@ Module IPv6_IPv6_Delete_Neighbors
             .Index = indeX_
             .DisplayName = "Sub-interface LUID"
             .Switch = "subinterface="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .AutoQuote = True
             .SyntaxPosition = syntaxposition_
@@ -72,7 +72,7 @@ Module IPv6_IPv6_Delete_Neighbors
             .DisplayName = "store"
             .Switch = "store="
             .Index = indeX_
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' IncrementComboIndex is called once with True, True before any choices are added.
             ' Each choice then takes its position from IncrementComboIndex(False, False), so this
             ' call must stay first.

@@ -20,7 +20,7 @@ Module IPv6_IPv6_Delete_PrefixPolicy
             .Index = 0
             .DisplayName = "Prefix"
             .Switch = "prefix="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' The prefix is the only required option in this command. Store and help are optional.
             .IsRequired = True
@@ -35,7 +35,7 @@ Module IPv6_IPv6_Delete_PrefixPolicy
             .Index = 1
             .DisplayName = "Store"
             .Switch = "store="
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -20,7 +20,7 @@ Module IPv6_IPv6_Delete_Route
             .Index = 0
             .DisplayName = "Prefix"
             .Switch = "prefix="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' Prefix and interface are both marked required. Next hop and store are not.
             .IsRequired = True
@@ -36,7 +36,7 @@ Module IPv6_IPv6_Delete_Route
             .Index = 1
             .DisplayName = "Interface"
             .Switch = "interface="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             ' Same value group 43 as the interface item of the delete-interface command.
             .SharedValuesGroupIndex = 43
@@ -53,7 +53,7 @@ Module IPv6_IPv6_Delete_Route
             .Index = 2
             .DisplayName = "Next Hop"
             .Switch = "nexthop="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -66,7 +66,7 @@ Module IPv6_IPv6_Delete_Route
             .Index = 3
             .DisplayName = "Store"
             .Switch = "store="
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -30,7 +30,7 @@ Module RemoteAccess_AAAA_Show_AuthServer
         ma.DisplayName = "Name"
         ma.Switch = "name="
         ma.Index = 0
-        ma.InputControlType = 1
+        ma.InputControlType = InputControlTypeEnum.TextBox
         ma.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ma.AutoQuote = True
         ma.ConcatenateTextValueToPrevText = True
@@ -210,7 +210,7 @@ Module RemoteAccess_AppleTalk_Set_Access
         ma.Index = 0
         ma.DisplayName = "Mode"
         ma.Switch = "mode="
-        ma.InputControlType = 5
+        ma.InputControlType = InputControlTypeEnum.TextAndComboBox
         ma.AutoQuote = True
         ' Count 2 matches the two-slot array allocated next. Each entry pairs the text shown
         ' with the switch value placed in the command.
@@ -258,7 +258,7 @@ Module RemoteAccess_AppleTalk_Set_Negotiation
         ma.Index = 0
         ma.DisplayName = "Mode"
         ma.Switch = "mode="
-        ma.InputControlType = 5
+        ma.InputControlType = InputControlTypeEnum.TextAndComboBox
         ma.AutoQuote = True
         ma.ComboBoxItems.Count = 2
         ma.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
@@ -499,7 +499,7 @@ Module RemoteAccess_DemandDial_Add_Interface
         ' Name is the only item here with a SharedValuesGroupIndex. Changing the number
         ' changes which other items it is grouped with.
         ma.SharedValuesGroupIndex = 49
-        ma.InputControlType = 1
+        ma.InputControlType = InputControlTypeEnum.TextBox
         ma.IsRequired = True
         ma.AutoQuote = True
         ma.ConcatenateTextValueToPrevText = True
@@ -515,7 +515,7 @@ Module RemoteAccess_DemandDial_Add_Interface
         ma.Index = i
         ma.DisplayName = "Type"
         ma.Switch = "type="
-        ma.InputControlType = 5
+        ma.InputControlType = InputControlTypeEnum.TextAndComboBox
         ma.IsRequired = True
         ' The call with True, True comes once before the list, then each entry takes its index
         ' from a call with False, False. Keep that order when adding choices, or the indexes
@@ -540,7 +540,7 @@ Module RemoteAccess_DemandDial_Add_Interface
         ' The leading "type=vpn" spells out the Type switch followed by its vpn choice. Keep
         ' it in step if either of those is renamed.
         ma.DependencyPolicies = "type=vpn^14~24"
-        ma.InputControlType = 1
+        ma.InputControlType = InputControlTypeEnum.TextBox
         ma.IsRequired = True
         ma.AutoQuote = True
         ma.ConcatenateTextValueToPrevText = True
@@ -559,7 +559,7 @@ Module RemoteAccess_DemandDial_Add_Interface
         ' Same condition as the host item, so the device choice and the host field are tied to
         ' the same Type choice.
         ma.DependencyPolicies = "type=vpn^14~24"
-        ma.InputControlType = 5
+        ma.InputControlType = InputControlTypeEnum.TextAndComboBox
         ma.IsRequired = True
         IncrementComboIndex(True, True)
         SetComboBoxData(ma.ComboBoxItems, "Automatic", "auto", IncrementComboIndex(False, False))
@@ -579,7 +579,7 @@ Module RemoteAccess_DemandDial_Add_Interface
         ma.Index = i
         ma.DisplayName = "Dialout User (Domain\user name)"
         ma.Switch = "user="
-        ma.InputControlType = 1
+        ma.InputControlType = InputControlTypeEnum.TextBox
         ma.IsRequired = True
         ma.AutoQuote = True
         ma.ConcatenateTextValueToPrevText = True
@@ -598,7 +598,7 @@ Module RemoteAccess_DemandDial_Add_Interface
         ' that switch must be reflected here.
         ma.DependencyPolicies = "user=^13~24"
         ma.IsPassword = True
-        ma.InputControlType = 1
+        ma.InputControlType = InputControlTypeEnum.TextBox
         ma.IsRequired = True
         ma.AutoQuote = True
         ma.ConcatenateTextValueToPrevText = True
@@ -710,7 +710,7 @@ Module RemoteAccess_DemandDial_Delete_Interface
         ma.DisplayName = "Name"
         ma.Switch = "name="
 
-        ma.InputControlType = 1
+        ma.InputControlType = InputControlTypeEnum.TextBox
         ma.IsRequired = True
         ma.AutoQuote = True
         ma.ConcatenateTextValueToPrevText = True

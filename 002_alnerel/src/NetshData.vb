@@ -159,7 +159,7 @@ Module RemoteAccess_AAAA_Add_AcctServer
          currItem.DisplayName = "Name"
          currItem.Switch = "name="
          currItem.Index = 0
-         currItem.InputControlType = 1
+         currItem.InputControlType = InputControlTypeEnum.TextBox
          currItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
          currItem.AutoQuote = True
          ' Name is the only parameter marked required here. The others carry no IsRequired
@@ -174,7 +174,7 @@ Module RemoteAccess_AAAA_Add_AcctServer
          currItem.DisplayName = "Shared Secret"
          currItem.Switch = "secret="
          currItem.Index = 1
-         currItem.InputControlType = 1
+         currItem.InputControlType = InputControlTypeEnum.TextBox
          currItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
          currItem.ConcatenateTextValueToPrevText = True
          currItem.AutoQuote = True
@@ -186,7 +186,7 @@ Module RemoteAccess_AAAA_Add_AcctServer
          currItem.DisplayName = "Initial Score"
          currItem.Switch = "init-score="
          currItem.Index = 2
-         currItem.InputControlType = 1
+         currItem.InputControlType = InputControlTypeEnum.TextBox
          currItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
          currItem.ConcatenateTextValueToPrevText = True
          currItem.AutoQuote = True
@@ -198,7 +198,7 @@ Module RemoteAccess_AAAA_Add_AcctServer
          currItem.DisplayName = "Port"
          currItem.Switch = "port="
          currItem.Index = 3
-         currItem.InputControlType = 1
+         currItem.InputControlType = InputControlTypeEnum.TextBox
          currItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
          currItem.ConcatenateTextValueToPrevText = True
          currItem.AutoQuote = True
@@ -210,7 +210,7 @@ Module RemoteAccess_AAAA_Add_AcctServer
          currItem.DisplayName = "Timeout"
          currItem.Switch = "timeout="
          currItem.Index = 4
-         currItem.InputControlType = 1
+         currItem.InputControlType = InputControlTypeEnum.TextBox
          currItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
          currItem.ConcatenateTextValueToPrevText = True
          currItem.AutoQuote = True
@@ -222,7 +222,7 @@ Module RemoteAccess_AAAA_Add_AcctServer
          currItem.Index = 5
          currItem.DisplayName = "Messages"
          currItem.Switch = "messages="
-         currItem.InputControlType = 5
+         currItem.InputControlType = InputControlTypeEnum.TextAndComboBox
          currItem.AutoQuote = True
          ' Messages is filled from the shared enabled/disabled list instead of free text, together
          ' with input type 5.

@@ -112,7 +112,7 @@ Module P2P_PNRP_Peer_TraceRoute
          currItem.DisplayName = "Peer Name"
          currItem.Switch = "peername="
          currItem.SharedValuesGroupIndex = 48
-         currItem.InputControlType = 1
+         currItem.InputControlType = InputControlTypeEnum.TextBox
          ' Both the peer name and the cloud name are marked required here.
          currItem.IsRequired = True
          currItem.AutoQuote = True
@@ -131,7 +131,7 @@ Module P2P_PNRP_Peer_TraceRoute
          currItem.DisplayName = "Cloud Name"
          currItem.Switch = "cloud="
          currItem.SharedValuesGroupIndex = 47
-         currItem.InputControlType = 1
+         currItem.InputControlType = InputControlTypeEnum.TextBox
          currItem.IsRequired = True
          currItem.AutoQuote = True
          currItem.ConcatenateTextValueToPrevText = True

@@ -21,7 +21,7 @@ Module Netsh_AAAA_Dump
 		mi.Index = 0
 		mi.DisplayName = "Output To File"
 		mi.Switch = "> "
-		mi.InputControlType = 1
+		mi.InputControlType = InputControlTypeEnum.TextBox
 		mi.BrowseDialogType = BrowseDialogTypeStruct.FileSave
 		mi.AutoQuote = True
 		mi.ConcatenateTextValueToPrevText = True

@@ -32,7 +32,7 @@ Module Netsh_AAAA_Set_Config
 			.DisplayName = "Data Block File"
 			.Index = 0
 			.Switch = "blob="
-			.InputControlType = 1
+			.InputControlType = InputControlTypeEnum.TextBox
 			.BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileOpen
 			' Of the three Config options, only this one is marked required.
 			.IsRequired = True
@@ -50,7 +50,7 @@ Module Netsh_AAAA_Set_Config
 			.Switch = "type="
 			.Index = 1
 			' InputControlType 5 is used here together with the ComboBoxItems list filled below.
-			.InputControlType = 5
+			.InputControlType = InputControlTypeEnum.TextAndComboBox
 			.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 			.ConcatenateTextValueToPrevText = True
 			.SyntaxPosition = 5

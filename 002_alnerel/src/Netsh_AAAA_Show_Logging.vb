@@ -20,7 +20,7 @@ Module Netsh_AAAA_Show_Logging
 		mi.Index = 0
 		mi.DisplayName = "Output To File"
 		mi.Switch = "> "
-		mi.InputControlType = 1
+		mi.InputControlType = InputControlTypeEnum.TextBox
 		mi.BrowseDialogType = BrowseDialogTypeStruct.FileSave
 		mi.AutoQuote = True
 		mi.ConcatenateTextValueToPrevText = True

@@ -29,7 +29,7 @@ Module Netsh_DHCP_MScope
             With hitem10O
                 .Index = itemIndex_
                 .DisplayName = "Name"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_

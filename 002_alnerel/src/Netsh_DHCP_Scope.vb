@@ -29,7 +29,7 @@ Module Netsh_DHCP_Scope
             With hitem10O
                 .Index = itemIndex_
                 .DisplayName = "IP address"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_

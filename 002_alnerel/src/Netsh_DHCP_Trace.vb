@@ -25,7 +25,7 @@ Module Netsh_DHCP_Trace
 
             tItem.Index = k
             tItem.DisplayName = "Enable/Disable"
-            tItem.InputControlType = 5
+            tItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             tItem.IsRequired = True
 
             Dim iText As String

@@ -30,7 +30,7 @@ Module Netsh_DHCP_V4_Add_Class
             tItem.DisplayName = "target server"
             ' Group 9 is the same group the target server field uses in every add command here.
             tItem.SharedValuesGroupIndex = 9
-            tItem.InputControlType = 1
+            tItem.InputControlType = InputControlTypeEnum.TextBox
             tItem.AutoQuote = True
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Fixed at 4, ahead of the positions the other fields take, whatever SynPos holds.
@@ -44,7 +44,7 @@ Module Netsh_DHCP_V4_Add_Class
 
             tItem.Index = k
             tItem.DisplayName = "name"
-            tItem.InputControlType = 1
+            tItem.InputControlType = InputControlTypeEnum.TextBox
             tItem.IsRequired = True
             tItem.AutoQuote = True
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -58,7 +58,7 @@ Module Netsh_DHCP_V4_Add_Class
 
             tItem.Index = k
             tItem.DisplayName = "Comment"
-            tItem.InputControlType = 1
+            tItem.InputControlType = InputControlTypeEnum.TextBox
             tItem.IsRequired = True
             tItem.AutoQuote = True
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -72,7 +72,7 @@ Module Netsh_DHCP_V4_Add_Class
 
             tItem.Index = k
             tItem.DisplayName = "data"
-            tItem.InputControlType = 1
+            tItem.InputControlType = InputControlTypeEnum.TextBox
             tItem.IsRequired = True
             tItem.AutoQuote = True
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -86,7 +86,7 @@ Module Netsh_DHCP_V4_Add_Class
 
             tItem.Index = k
             tItem.DisplayName = "Is vendor"
-            tItem.InputControlType = 5
+            tItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             tItem.AutoQuote = True
 
             IncrementComboIndex(True, True)
@@ -114,7 +114,7 @@ Module Netsh_DHCP_V4_Add_Class
             ' Uses control type 2 with switch "b" and no AutoQuote, unlike the quoted text and
             ' choice fields.
             tItem.Switch = "b"
-            tItem.InputControlType = 2
+            tItem.InputControlType = InputControlTypeEnum.CheckBox
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tItem.SyntaxPosition = SynPos
 

@@ -28,7 +28,7 @@ Module Netsh_DHCP_V4_Add_Filter
             tItem.Index = k
             tItem.DisplayName = "target server"
             tItem.SharedValuesGroupIndex = 9
-            tItem.InputControlType = 1
+            tItem.InputControlType = InputControlTypeEnum.TextBox
             tItem.AutoQuote = True
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Fixed at 4, independent of SynPos. Changing it moves where the server appears in the
@@ -43,7 +43,7 @@ Module Netsh_DHCP_V4_Add_Filter
 
             tItem.Index = k
             tItem.DisplayName = "Allow/deny"
-            tItem.InputControlType = 5
+            tItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             tItem.IsRequired = True
             tItem.AutoQuote = True
 
@@ -69,7 +69,7 @@ Module Netsh_DHCP_V4_Add_Filter
             ' One text field takes either a full address or a pattern. No format check is done
             ' here.
             tItem.DisplayName = "MAC address/MAC address pattern"
-            tItem.InputControlType = 1
+            tItem.InputControlType = InputControlTypeEnum.TextBox
             tItem.IsRequired = True
             tItem.AutoQuote = True
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -84,7 +84,7 @@ Module Netsh_DHCP_V4_Add_Filter
             tItem.Index = k
             ' Comment is the only text field in this command without IsRequired.
             tItem.DisplayName = "Comment"
-            tItem.InputControlType = 1
+            tItem.InputControlType = InputControlTypeEnum.TextBox
             tItem.AutoQuote = True
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tItem.SyntaxPosition = SynPos

@@ -28,7 +28,7 @@ Module Netsh_DHCP_V4_Add_FilterExemption
             tItem.Index = k
             tItem.DisplayName = "target server"
             tItem.SharedValuesGroupIndex = 9
-            tItem.InputControlType = 1
+            tItem.InputControlType = InputControlTypeEnum.TextBox
             tItem.AutoQuote = True
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tItem.SyntaxPosition = 4
@@ -42,7 +42,7 @@ Module Netsh_DHCP_V4_Add_FilterExemption
             tItem.Index = k
             tItem.DisplayName = "hardware type"
             ' Hardware type is free text. Its value is not checked or limited here.
-            tItem.InputControlType = 1
+            tItem.InputControlType = InputControlTypeEnum.TextBox
             tItem.IsRequired = True
             tItem.AutoQuote = True
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -28,7 +28,7 @@ Module Netsh_DHCP_V4_Add_MScope
             tItem.Index = k
             tItem.DisplayName = "target server"
             tItem.SharedValuesGroupIndex = 9
-            tItem.InputControlType = 1
+            tItem.InputControlType = InputControlTypeEnum.TextBox
             tItem.AutoQuote = True
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tItem.SyntaxPosition = 4
@@ -41,7 +41,7 @@ Module Netsh_DHCP_V4_Add_MScope
 
             tItem.Index = k
             tItem.DisplayName = "name"
-            tItem.InputControlType = 1
+            tItem.InputControlType = InputControlTypeEnum.TextBox
             tItem.IsRequired = True
             tItem.AutoQuote = True
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -55,7 +55,7 @@ Module Netsh_DHCP_V4_Add_MScope
 
             tItem.Index = k
             tItem.DisplayName = "Comment"
-            tItem.InputControlType = 1
+            tItem.InputControlType = InputControlTypeEnum.TextBox
             tItem.AutoQuote = True
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tItem.SyntaxPosition = SynPos
@@ -69,7 +69,7 @@ Module Netsh_DHCP_V4_Add_MScope
             tItem.Index = k
             tItem.DisplayName = "Time to live"
             ' Time to live is entered as quoted free text. No numeric range is checked here.
-            tItem.InputControlType = 1
+            tItem.InputControlType = InputControlTypeEnum.TextBox
             tItem.AutoQuote = True
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tItem.SyntaxPosition = SynPos

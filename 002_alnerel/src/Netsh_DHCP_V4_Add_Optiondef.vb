@@ -28,7 +28,7 @@ Module Netsh_DHCP_V4_Add_Optiondef
             tItem.Index = k
             tItem.DisplayName = "target server"
             tItem.SharedValuesGroupIndex = 9
-            tItem.InputControlType = 1
+            tItem.InputControlType = InputControlTypeEnum.TextBox
             tItem.AutoQuote = True
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tItem.SyntaxPosition = 4
@@ -41,7 +41,7 @@ Module Netsh_DHCP_V4_Add_Optiondef
 
             tItem.Index = k
             tItem.DisplayName = "code"
-            tItem.InputControlType = 1
+            tItem.InputControlType = InputControlTypeEnum.TextBox
             tItem.IsRequired = True
             tItem.AutoQuote = True
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -55,7 +55,7 @@ Module Netsh_DHCP_V4_Add_Optiondef
 
             tItem.Index = k
             tItem.DisplayName = "name"
-            tItem.InputControlType = 1
+            tItem.InputControlType = InputControlTypeEnum.TextBox
             tItem.IsRequired = True
             tItem.AutoQuote = True
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -71,7 +71,7 @@ Module Netsh_DHCP_V4_Add_Optiondef
             tItem.DisplayName = "data type"
             ' The choice offers five fixed types. Each Switch value is the lowercase form of the
             ' displayed name.
-            tItem.InputControlType = 5
+            tItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             tItem.IsRequired = True
             tItem.AutoQuote = True
 
@@ -107,7 +107,7 @@ Module Netsh_DHCP_V4_Add_Optiondef
 
             tItem.Index = k
             tItem.DisplayName = "Is array"
-            tItem.InputControlType = 5
+            tItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             tItem.IsRequired = True
             tItem.AutoQuote = True
 
@@ -136,7 +136,7 @@ Module Netsh_DHCP_V4_Add_Optiondef
             ' The switch ends in "=" and ConcatenateTextValueToPrevText is set, unlike the
             ' positional fields before it. The value is quoted as well.
             tItem.Switch = "vendor="
-            tItem.InputControlType = 1
+            tItem.InputControlType = InputControlTypeEnum.TextBox
             tItem.AutoQuote = True
             tItem.ConcatenateTextValueToPrevText = True
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -153,7 +153,7 @@ Module Netsh_DHCP_V4_Add_Optiondef
             ' Uses the same named form as vendor. Neither field is required, so either can be left
             ' out on its own.
             tItem.Switch = "comment="
-            tItem.InputControlType = 1
+            tItem.InputControlType = InputControlTypeEnum.TextBox
             tItem.AutoQuote = True
             tItem.ConcatenateTextValueToPrevText = True
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -169,7 +169,7 @@ Module Netsh_DHCP_V4_Add_Optiondef
             ' Default value is free text. Nothing here checks it against the chosen data type or
             ' array flag.
             tItem.DisplayName = "default value"
-            tItem.InputControlType = 1
+            tItem.InputControlType = InputControlTypeEnum.TextBox
             tItem.AutoQuote = True
             tItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tItem.SyntaxPosition = SynPos

@@ -27,7 +27,7 @@ Module Netsh_DHCP_V4_Add_Scope
             ' Every target server item in these loaders uses group 9; keep the same number so they
             ' stay in one shared group.
             .SharedValuesGroupIndex = 9
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' Fixed at 4 instead of the running counter, yet the counter still moved to 7 above,
@@ -44,7 +44,7 @@ Module Netsh_DHCP_V4_Add_Scope
         With Item
             .Index = i
             .DisplayName = "address"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -60,7 +60,7 @@ Module Netsh_DHCP_V4_Add_Scope
         With Item
             .Index = i
             .DisplayName = "subnet mask"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -76,7 +76,7 @@ Module Netsh_DHCP_V4_Add_Scope
         With Item
             .Index = i
             .DisplayName = "name"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -92,7 +92,7 @@ Module Netsh_DHCP_V4_Add_Scope
         With Item
             .Index = i
             .DisplayName = "comment"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = SyntaxPosition

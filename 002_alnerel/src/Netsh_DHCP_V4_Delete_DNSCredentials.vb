@@ -21,7 +21,7 @@ Module Netsh_DHCP_V4_Delete_DNSCredentials
             .Index = i
             .DisplayName = "target server"
             .SharedValuesGroupIndex = 9
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
@@ -36,7 +36,7 @@ Module Netsh_DHCP_V4_Delete_DNSCredentials
         With Item
             .Index = i
             .DisplayName = "DHCP force flag"
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .IsRequired = True
             .AutoQuote = True
             ' Keep this call ahead of the SetComboBoxData calls; each entry below takes its index

@@ -21,7 +21,7 @@ Module Netsh_DHCP_V4_Delete_Filter
             .Index = i
             .DisplayName = "target server"
             .SharedValuesGroupIndex = 9
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
@@ -36,7 +36,7 @@ Module Netsh_DHCP_V4_Delete_Filter
         With Item
             .Index = i
             .DisplayName = "MAC address/MAC address pattern"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -21,7 +21,7 @@ Module Netsh_DHCP_V4_Delete_Optiondef
             .Index = i
             .DisplayName = "target server"
             .SharedValuesGroupIndex = 9
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
@@ -36,7 +36,7 @@ Module Netsh_DHCP_V4_Delete_Optiondef
         With Item
             .Index = i
             .DisplayName = "code"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -53,7 +53,7 @@ Module Netsh_DHCP_V4_Delete_Optiondef
             .Index = i
             .DisplayName = "vendor name"
             .Switch = "vendor="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' Flagged to join the previous item's text, with "vendor=" as its switch, so its place
             ' straight after code matters when reordering.

@@ -22,7 +22,7 @@ Module Netsh_DHCP_V4_Delete_Optionvalue
             .Index = i
             .DisplayName = "target server"
             .SharedValuesGroupIndex = 9
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
@@ -37,7 +37,7 @@ Module Netsh_DHCP_V4_Delete_Optionvalue
         With Item
             .Index = i
             .DisplayName = "code"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -54,7 +54,7 @@ Module Netsh_DHCP_V4_Delete_Optionvalue
             .Index = i
             .DisplayName = "vendor class"
             .Switch = "vendor="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' Both class items are flagged to join the previous text; reordering them, or putting
             ' another item between code and them, changes what each one joins.
@@ -73,7 +73,7 @@ Module Netsh_DHCP_V4_Delete_Optionvalue
             .Index = i
             .DisplayName = "user class"
             .Switch = "user="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -20,7 +20,7 @@ Module Netsh_DHCP_V4_Delete_Scope
             .Index = i
             .DisplayName = "target server"
             .SharedValuesGroupIndex = 9
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = 4
@@ -35,7 +35,7 @@ Module Netsh_DHCP_V4_Delete_Scope
         With Item
             .Index = i
             .DisplayName = "address"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -51,7 +51,7 @@ Module Netsh_DHCP_V4_Delete_Scope
         With Item
             .Index = i
             .DisplayName = "force flag"
-            .InputControlType = 5 'COMBOBOX
+            .InputControlType = InputControlTypeEnum.TextAndComboBox 'COMBOBOX
             .IsRequired = True
             .AutoQuote = True
             ' Keep this call ahead of the SetComboBoxData calls; the entries take their indexes

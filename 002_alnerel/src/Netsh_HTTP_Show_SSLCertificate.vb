@@ -15,7 +15,7 @@ Module Netsh_HTTP_Show_SSLCertificate
     mi.DisplayName = "IP Address:Port"
     mi.Switch = "ipport="
     ' This field has no ComboBoxItems, so the value is typed and follows "ipport=" directly.
-    mi.InputControlType = 1
+    mi.InputControlType = InputControlTypeEnum.TextBox
     mi.ConcatenateTextValueToPrevText = True
     mi.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     mi.SyntaxPosition = synPos

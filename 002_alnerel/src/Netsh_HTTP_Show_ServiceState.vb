@@ -19,7 +19,7 @@ Module Netsh_HTTP_Show_ServiceState
     mi.Index = i
     mi.DisplayName = "View"
     mi.Switch = "view="
-    mi.InputControlType = 5
+    mi.InputControlType = InputControlTypeEnum.TextAndComboBox
     ' The bound 0 To 1 and Count = 2 must change together with the number of DisplayName/Switch
     ' pairs filled below.
     ReDim mi.ComboBoxItems.Item(0 To 1)
@@ -44,7 +44,7 @@ Module Netsh_HTTP_Show_ServiceState
     mi.Index = i
     mi.DisplayName = "Verbose Output"
     mi.Switch = "verbose="
-    mi.InputControlType = 5
+    mi.InputControlType = InputControlTypeEnum.TextAndComboBox
     ReDim mi.ComboBoxItems.Item(0 To 1)
     mi.ComboBoxItems.Count = 2
     IncrementComboIndex(True, True)

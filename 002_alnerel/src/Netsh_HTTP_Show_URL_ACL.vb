@@ -15,7 +15,7 @@ Module Netsh_HTTP_Show_URL_ACL
     ' The typed value follows "url=" directly. The field is at syntax position 5 and Help at 6.
     mi.DisplayName = "Fully Qualified URL"
     mi.Switch = "url="
-    mi.InputControlType = 1
+    mi.InputControlType = InputControlTypeEnum.TextBox
     mi.ConcatenateTextValueToPrevText = True
     mi.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     mi.SyntaxPosition = synPos

@@ -30,7 +30,7 @@ Module Netsh_Interface_6To4_Set_Interface
     mi.Index = i
     mi.DisplayName = "Act As Router"
     mi.Switch = "routing="
-    mi.InputControlType = 5
+    mi.InputControlType = InputControlTypeEnum.TextAndComboBox
 
     ' Three choices, so the bound is 0 To 2 and Count is 3.
     ReDim mi.ComboBoxItems.Item(0 To 2)

@@ -25,7 +25,7 @@ Module Netsh_Interface_6To4_Set_Relay
     'being required itself, it also requires the interval parameter
     mi.DependencyPolicies = "state=^14~0,interval=^14~0"
 
-    mi.InputControlType = 5
+    mi.InputControlType = InputControlTypeEnum.TextAndComboBox
     mi.IsRequired = True
 
     ' A single choice, so the bound is 0 To 0 and Count is 1.
@@ -54,7 +54,7 @@ Module Netsh_Interface_6To4_Set_Relay
     mi.Switch = "state="
     'being required itself, it also requires the interval parameter
     mi.DependencyPolicies = "name=^14~0,interval=^14~0"
-    mi.InputControlType = 5
+    mi.InputControlType = InputControlTypeEnum.TextAndComboBox
     mi.IsRequired = True
     ReDim mi.ComboBoxItems.Item(0 To 3)
     mi.ComboBoxItems.Count = 4
@@ -86,7 +86,7 @@ Module Netsh_Interface_6To4_Set_Relay
     mi.DependencyPolicies = "state=^14~0,name=^14~0"
 
     ' The interval is typed and has no choice list. The display name gives the unit as minutes.
-    mi.InputControlType = 1
+    mi.InputControlType = InputControlTypeEnum.TextBox
     mi.IsRequired = True
 
     mi.ConcatenateTextValueToPrevText = True

@@ -22,7 +22,7 @@ Module Netsh_Interface_6To4_Set_Routing
     mi.Switch = "routing="
     mi.DependencyPolicies = "sitelocals=^14~0"
 
-    mi.InputControlType = 5
+    mi.InputControlType = InputControlTypeEnum.TextAndComboBox
     mi.IsRequired = True
 
     ' Four choices including Default, so the bound is 0 To 3 and Count is 4.
@@ -56,7 +56,7 @@ Module Netsh_Interface_6To4_Set_Routing
     mi.DependencyPolicies = "routing=^14~0"
 
 
-    mi.InputControlType = 5
+    mi.InputControlType = InputControlTypeEnum.TextAndComboBox
     mi.IsRequired = True
     ' Three choices, because sitelocals offers no Automatic.
     ReDim mi.ComboBoxItems.Item(0 To 2)

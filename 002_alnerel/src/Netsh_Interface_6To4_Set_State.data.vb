@@ -32,7 +32,7 @@ Module Netsh_Interface_6To4_Set_State
         ' This string contains the undoonstop= switch of the next item, and that item's string
         ' contains state=. Renaming either Switch means editing both policy strings.
         cmdItem.DependencyPolicies = "undoonstop=^14~0"
-        cmdItem.InputControlType = 5 ' ChoiceBox type
+        cmdItem.InputControlType = InputControlTypeEnum.TextAndComboBox ' ChoiceBox type
         cmdItem.IsRequired = True
 
         'Initialize Choice box Data
@@ -67,7 +67,7 @@ Module Netsh_Interface_6To4_Set_State
         cmdItem.DisplayName = "Disable On Service Stop"
         cmdItem.Switch = "undoonstop="
         cmdItem.DependencyPolicies = "state=^14~0"
-        cmdItem.InputControlType = 5 ' ChoiceBox type
+        cmdItem.InputControlType = InputControlTypeEnum.TextAndComboBox ' ChoiceBox type
         cmdItem.IsRequired = True
 
         'Initialize Choice box Data

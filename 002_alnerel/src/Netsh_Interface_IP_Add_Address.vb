@@ -43,7 +43,7 @@ Module Netsh_Interface_IP_Add_Address
             syntaxPos = syntaxPos + 1
             tempItem.DisplayName = "IP Address"
             tempItem.Index = arrItemCount
-            tempItem.InputControlType = 1
+            tempItem.InputControlType = InputControlTypeEnum.TextBox
             ' This is the only entry in this list marked required. The mask, gateway and the rest
             ' are optional.
             tempItem.IsRequired = True
@@ -60,7 +60,7 @@ Module Netsh_Interface_IP_Add_Address
             syntaxPos = syntaxPos + 1
             tempItem.DisplayName = "Subnet Mask"
             tempItem.Index = arrItemCount
-            tempItem.InputControlType = 1
+            tempItem.InputControlType = InputControlTypeEnum.TextBox
             tempItem.ConcatenateTextValueToPrevText = True
             tempItem.AutoQuote = True
             tempItem.Switch = "mask="
@@ -75,7 +75,7 @@ Module Netsh_Interface_IP_Add_Address
             tempItem.Index = arrItemCount
             tempItem.DisplayName = "Type"
             tempItem.Switch = "type="
-            tempItem.InputControlType = 5
+            tempItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' An upper bound of 1 gives two slots, and Count has to match the array length. Adding
             ' a third choice means raising both.
             tempItem.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
@@ -96,7 +96,7 @@ Module Netsh_Interface_IP_Add_Address
             syntaxPos = syntaxPos + 1
             tempItem.DisplayName = "Default Gateway"
             tempItem.Index = arrItemCount
-            tempItem.InputControlType = 1
+            tempItem.InputControlType = InputControlTypeEnum.TextBox
             tempItem.ConcatenateTextValueToPrevText = True
             tempItem.AutoQuote = True
             tempItem.Switch = "gateway="
@@ -111,7 +111,7 @@ Module Netsh_Interface_IP_Add_Address
             syntaxPos = syntaxPos + 1
             tempItem.DisplayName = "Gateway Metric"
             tempItem.Index = arrItemCount
-            tempItem.InputControlType = 1
+            tempItem.InputControlType = InputControlTypeEnum.TextBox
             tempItem.ConcatenateTextValueToPrevText = True
             tempItem.AutoQuote = True
             tempItem.Switch = "gwmetric="
@@ -165,7 +165,7 @@ Module Netsh_Interface_IP_Add_Address
             tempItem.Index = arrItemCount
             tempItem.DisplayName = "LUID of Sub-Interface"
             tempItem.Switch = "subinterface="
-            tempItem.InputControlType = 1
+            tempItem.InputControlType = InputControlTypeEnum.TextBox
             tempItem.ConcatenateTextValueToPrevText = True
             tempItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tempItem.SyntaxPosition = syntaxPos
@@ -178,7 +178,7 @@ Module Netsh_Interface_IP_Add_Address
             tempItem.Index = arrItemCount
             tempItem.DisplayName = "Store"
             tempItem.Switch = "store="
-            tempItem.InputControlType = 5
+            tempItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             tempItem.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
             tempItem.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)
@@ -198,7 +198,7 @@ Module Netsh_Interface_IP_Add_Address
             tempItem.Index = arrItemCount
             tempItem.DisplayName = "skip as source"
             tempItem.Switch = "skipassource="
-            tempItem.InputControlType = 5
+            tempItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             tempItem.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
             tempItem.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)

@@ -54,7 +54,7 @@ Module Netsh_Interface_IP_Add_Route
             tempItem.Index = arrItemCount
             tempItem.DisplayName = "Next Hop"
             tempItem.Switch = "nexthop="
-            tempItem.InputControlType = 1
+            tempItem.InputControlType = InputControlTypeEnum.TextBox
             tempItem.ConcatenateTextValueToPrevText = True
             tempItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tempItem.SyntaxPosition = syntaxPos
@@ -68,7 +68,7 @@ Module Netsh_Interface_IP_Add_Route
             tempItem.Index = arrItemCount
             tempItem.DisplayName = "Site Prefix Length"
             tempItem.Switch = "siteprefixlength="
-            tempItem.InputControlType = 1
+            tempItem.InputControlType = InputControlTypeEnum.TextBox
             tempItem.ConcatenateTextValueToPrevText = True
             tempItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tempItem.SyntaxPosition = syntaxPos
@@ -81,7 +81,7 @@ Module Netsh_Interface_IP_Add_Route
             tempItem.Index = arrItemCount
             tempItem.DisplayName = "Metric"
             tempItem.Switch = "metric="
-            tempItem.InputControlType = 1
+            tempItem.InputControlType = InputControlTypeEnum.TextBox
             tempItem.ConcatenateTextValueToPrevText = True
             tempItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tempItem.SyntaxPosition = syntaxPos
@@ -94,7 +94,7 @@ Module Netsh_Interface_IP_Add_Route
             tempItem.Index = arrItemCount
             tempItem.DisplayName = "publish"
             tempItem.Switch = "publish="
-            tempItem.InputControlType = 5
+            tempItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' These three choices go only through SetComboBoxData. This function neither sizes the
             ' array nor sets Count for them, unlike the other choice lists here.
             IncrementComboIndex(True, True)
@@ -152,7 +152,7 @@ Module Netsh_Interface_IP_Add_Route
             tempItem.Index = arrItemCount
             tempItem.DisplayName = "Store"
             tempItem.Switch = "store="
-            tempItem.InputControlType = 5
+            tempItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' An upper bound of 1 gives two slots, and Count has to equal that length.
             tempItem.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
             tempItem.ComboBoxItems.Count = 2

@@ -23,7 +23,7 @@ Module Netsh_Interface_IP_Delete_ExcludedPortRange
         ' Protocol, start port and number of ports are all marked required. Store is the only
         ' optional value.
         ItemIndex += 1 : ItemDisplayPosition += 1 : CommandItem.Index = ItemIndex : CommandItem.DisplayName = "protocol"
-        CommandItem.Switch = "protocol=" : CommandItem.InputControlType = 5 : CommandItem.IsRequired = True : CommandItem.AutoQuote = True
+        CommandItem.Switch = "protocol=" : CommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox : CommandItem.IsRequired = True : CommandItem.AutoQuote = True
         IncrementComboIndex(INITIALIZE_COMBO_INDEX)
         SetComboBoxData(CommandItem.ComboBoxItems, "TCP", "tcp", IncrementComboIndex(False, False))
         SetComboBoxData(CommandItem.ComboBoxItems, "UDP", "udp", IncrementComboIndex(False, False))
@@ -37,7 +37,7 @@ Module Netsh_Interface_IP_Delete_ExcludedPortRange
         ' Start port and number of ports use the same control type, required flag and quoting.
         ' Keep them aligned when changing either.
         CommandItem.DisplayName = "start port" : CommandItem.Switch = "startport=" : CommandItem.Index = ItemIndex
-        CommandItem.InputControlType = 1 : CommandItem.IsRequired = True
+        CommandItem.InputControlType = InputControlTypeEnum.TextBox : CommandItem.IsRequired = True
         CommandItem.ConcatenateTextValueToPrevText = True : CommandItem.AutoQuote = True
         CommandItem.SyntaxPosition = ItemDisplayPosition : CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ReDim Preserve InitializeNetshInterfaceIPDeleteExcludedPortRangeData.Item(ItemIndex)
@@ -46,7 +46,7 @@ Module Netsh_Interface_IP_Delete_ExcludedPortRange
         CommandItem = InitializeMyCommandItem()
         ItemIndex += 1 : ItemDisplayPosition += 1
         CommandItem.DisplayName = "number of ports" : CommandItem.Switch = "numberofports=" : CommandItem.Index = ItemIndex
-        CommandItem.InputControlType = 1 : CommandItem.IsRequired = True
+        CommandItem.InputControlType = InputControlTypeEnum.TextBox : CommandItem.IsRequired = True
         CommandItem.ConcatenateTextValueToPrevText = True : CommandItem.AutoQuote = True
         CommandItem.SyntaxPosition = ItemDisplayPosition : CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ReDim Preserve InitializeNetshInterfaceIPDeleteExcludedPortRangeData.Item(ItemIndex)

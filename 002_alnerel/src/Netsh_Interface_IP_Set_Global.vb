@@ -40,7 +40,7 @@ Module Netsh_Interface_IP_Set_Global
             .Index = index
             ' Unlike the other text fields, this uses the literal 1. It will not follow
             ' InputContolTypeEnum if the enum's members are renumbered.
-            .InputControlType = 1 'textbox control type
+            .InputControlType = InputControlTypeEnum.TextBox 'textbox control type
             .ConcatenateTextValueToPrevText = True
             .SyntaxPosition = Position
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

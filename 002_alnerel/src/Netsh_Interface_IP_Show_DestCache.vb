@@ -28,7 +28,7 @@ Module Netsh_Interface_IP_Show_DestCache
         ' Group 43 is the number every interface-name item in these show builders uses; keep
         ' them equal.
         tmpMyCommandItem.SharedValuesGroupIndex = 43
-        tmpMyCommandItem.InputControlType = 1
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
         ' Interface names can contain spaces, so the value is marked for quoting.
         tmpMyCommandItem.AutoQuote = True
@@ -46,7 +46,7 @@ Module Netsh_Interface_IP_Show_DestCache
         tmpMyCommandItem.DisplayName = "Destination Address"
         tmpMyCommandItem.Switch = "address="
         tmpMyCommandItem.Index = tmpMyCommandItemIndex
-        tmpMyCommandItem.InputControlType = 1
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.ConcatenateTextValueToPrevText = True
         tmpMyCommandItem.AutoQuote = True
         tmpMyCommandItem.SyntaxPosition = tmpSyntaxPosition
@@ -61,7 +61,7 @@ Module Netsh_Interface_IP_Show_DestCache
         tmpMyCommandItem.DisplayName = "Level Of Display"
         tmpMyCommandItem.Switch = "level="
         tmpMyCommandItem.SharedValuesGroupIndex = 44
-        tmpMyCommandItem.InputControlType = 5
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Upper bound 1 gives slots 0 and 1, and Count must stay 2 to match. Adding a choice
         ' means raising both.
         ReDim tmpMyCommandItem.ComboBoxItems.Item(1)

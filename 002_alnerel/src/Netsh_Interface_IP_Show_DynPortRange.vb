@@ -22,7 +22,7 @@ Module Netsh_Interface_IP_Show_DynPortRange
         tmpMyCommandItem.DisplayName = "Protocol"
         tmpMyCommandItem.Switch = "protocol="
         tmpMyCommandItem.Index = tmpMyCommandItemIndex
-        tmpMyCommandItem.InputControlType = 5
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Protocol is the only option in this list marked required.
         tmpMyCommandItem.IsRequired = True
         ' Two slots, 0 and 1, with Count 2 to match. TCP fills the first and UDP the second.
@@ -46,7 +46,7 @@ Module Netsh_Interface_IP_Show_DynPortRange
         tmpMyCommandItem.Index = tmpMyCommandItemIndex
         tmpMyCommandItem.DisplayName = "Store"
         tmpMyCommandItem.Switch = "store="
-        tmpMyCommandItem.InputControlType = 5
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ReDim tmpMyCommandItem.ComboBoxItems.Item(1)
         tmpMyCommandItem.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)

@@ -22,7 +22,7 @@ Module Netsh_Interface_IP_Show_Global
         tmpMyCommandItem.Index = tmpMyCommandItemIndex
         tmpMyCommandItem.DisplayName = "Store"
         tmpMyCommandItem.Switch = "store="
-        tmpMyCommandItem.InputControlType = 5
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Slots 0 and 1 with Count 2, and the "active" default comes first.
         ReDim tmpMyCommandItem.ComboBoxItems.Item(1)
         tmpMyCommandItem.ComboBoxItems.Count = 2

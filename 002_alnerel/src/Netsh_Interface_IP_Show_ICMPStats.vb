@@ -24,7 +24,7 @@ Module Netsh_Interface_IP_Show_ICMPStats
         tmpMyCommandItem.Switch = "rr="
         ' Unlike the refresh rate in the interfaces list, this value is not marked for
         ' quoting.
-        tmpMyCommandItem.InputControlType = 1
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.ConcatenateTextValueToPrevText = True
         tmpMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpMyCommandItem.SyntaxPosition = tmpSyntaxPosition

@@ -25,7 +25,7 @@ Module Netsh_Interface_IP_Show_IPAddresses
         ' items elsewhere use.
         tmpMyCommandItem.Switch = "interface="
         tmpMyCommandItem.SharedValuesGroupIndex = 43
-        tmpMyCommandItem.InputControlType = 1
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
         ' Interface names can contain spaces, so the value is marked for quoting.
         tmpMyCommandItem.AutoQuote = True
@@ -43,7 +43,7 @@ Module Netsh_Interface_IP_Show_IPAddresses
         tmpMyCommandItem.Switch = "level="
         ' Group 44 matches the display-level items in the other show builders.
         tmpMyCommandItem.SharedValuesGroupIndex = 44
-        tmpMyCommandItem.InputControlType = 5
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Slots 0 and 1 with Count 2; both must change together.
         ReDim tmpMyCommandItem.ComboBoxItems.Item(1)
         tmpMyCommandItem.ComboBoxItems.Count = 2
@@ -64,7 +64,7 @@ Module Netsh_Interface_IP_Show_IPAddresses
         tmpMyCommandItem.Index = tmpMyCommandItemIndex
         tmpMyCommandItem.DisplayName = "Store"
         tmpMyCommandItem.Switch = "store="
-        tmpMyCommandItem.InputControlType = 5
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ReDim tmpMyCommandItem.ComboBoxItems.Item(1)
         tmpMyCommandItem.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)

@@ -26,7 +26,7 @@ Module Netsh_Interface_IP_Show_Interfaces
         tmpMyCommandItem.Switch = "interface="
         ' Group 43 is shared with the interface-name items in the other show builders.
         tmpMyCommandItem.SharedValuesGroupIndex = 43
-        tmpMyCommandItem.InputControlType = 1
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
         ' Interface names can contain spaces, so the value is marked for quoting.
         tmpMyCommandItem.AutoQuote = True
@@ -43,7 +43,7 @@ Module Netsh_Interface_IP_Show_Interfaces
         tmpMyCommandItem.DisplayName = "Refresh Rate (Seconds)"
         tmpMyCommandItem.Switch = "rr="
         tmpMyCommandItem.Index = tmpMyCommandItemIndex
-        tmpMyCommandItem.InputControlType = 1
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.ConcatenateTextValueToPrevText = True
         tmpMyCommandItem.AutoQuote = True
         tmpMyCommandItem.SyntaxPosition = tmpSyntaxPosition
@@ -59,7 +59,7 @@ Module Netsh_Interface_IP_Show_Interfaces
         tmpMyCommandItem.Switch = "level="
         ' Group 44 is shared with the display-level items in the other show builders.
         tmpMyCommandItem.SharedValuesGroupIndex = 44
-        tmpMyCommandItem.InputControlType = 5
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Slots 0 and 1 with Count 2; adding a choice means raising both together.
         ReDim tmpMyCommandItem.ComboBoxItems.Item(1)
         tmpMyCommandItem.ComboBoxItems.Count = 2
@@ -81,7 +81,7 @@ Module Netsh_Interface_IP_Show_Interfaces
         tmpMyCommandItem.Index = tmpMyCommandItemIndex
         tmpMyCommandItem.DisplayName = "Store"
         tmpMyCommandItem.Switch = "store="
-        tmpMyCommandItem.InputControlType = 5
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ReDim tmpMyCommandItem.ComboBoxItems.Item(1)
         tmpMyCommandItem.ComboBoxItems.Count = 2
         IncrementComboIndex(True, True)

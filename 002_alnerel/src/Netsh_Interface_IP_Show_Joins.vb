@@ -24,7 +24,7 @@ Module Netsh_Interface_IP_Show_Joins
         tmpMyCommandItem.Switch = "interface="
         ' Group 43 is shared with the other interface-name items.
         tmpMyCommandItem.SharedValuesGroupIndex = 43
-        tmpMyCommandItem.InputControlType = 1
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         tmpMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
         ' Interface names can contain spaces, so the value is marked for quoting.
         tmpMyCommandItem.AutoQuote = True
@@ -41,7 +41,7 @@ Module Netsh_Interface_IP_Show_Joins
         tmpMyCommandItem.DisplayName = "Level Of Display"
         tmpMyCommandItem.Switch = "level="
         tmpMyCommandItem.SharedValuesGroupIndex = 44
-        tmpMyCommandItem.InputControlType = 5
+        tmpMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Slots 0 and 1 with Count 2 to match.
         ReDim tmpMyCommandItem.ComboBoxItems.Item(1)
         tmpMyCommandItem.ComboBoxItems.Count = 2

@@ -27,7 +27,7 @@ Module Netsh_Interface_IP_Show_Neighbors
             CI.Switch = "interface="
             ' Group 43 is also used by the Interface Name item of the subinterfaces command.
             CI.SharedValuesGroupIndex = 43
-            CI.InputControlType = 1
+            CI.InputControlType = InputControlTypeEnum.TextBox
             CI.BrowseDialogType = BrowseDialogTypeStruct.NicName
             ' Here the interface is optional, as in the subinterfaces command.
             CI.IsRequired = False
@@ -43,7 +43,7 @@ Module Netsh_Interface_IP_Show_Neighbors
             CI.Index = I
             CI.DisplayName = "Address Of Neighbor"
             CI.Switch = "address="
-            CI.InputControlType = 1
+            CI.InputControlType = InputControlTypeEnum.TextBox
             CI.ConcatenateTextValueToPrevText = True
             CI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             CI.SyntaxPosition = syntaxPosition
@@ -54,7 +54,7 @@ Module Netsh_Interface_IP_Show_Neighbors
             CI.Index = I
             CI.DisplayName = "LUID of Sub-interface"
             CI.Switch = "subinterface="
-            CI.InputControlType = 1
+            CI.InputControlType = InputControlTypeEnum.TextBox
             CI.ConcatenateTextValueToPrevText = True
             CI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             CI.SyntaxPosition = syntaxPosition
@@ -67,7 +67,7 @@ Module Netsh_Interface_IP_Show_Neighbors
             CI.Switch = "level="
             ' Group 44 is also used by the Level items of the route and subinterfaces commands.
             CI.SharedValuesGroupIndex = 44
-            CI.InputControlType = 5
+            CI.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Two slots, indices 0 and 1, matching Count = 2. Adding a choice means raising both
             ' together, and every IncrementComboIndex call below must stay within these slots.
             ReDim CI.ComboBoxItems.Item(1)
@@ -87,7 +87,7 @@ Module Netsh_Interface_IP_Show_Neighbors
             CI.Index = I
             CI.DisplayName = "Store"
             CI.Switch = "store="
-            CI.InputControlType = 5
+            CI.InputControlType = InputControlTypeEnum.TextAndComboBox
             ReDim CI.ComboBoxItems.Item(1)
             CI.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)

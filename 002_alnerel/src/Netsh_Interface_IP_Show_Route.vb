@@ -23,7 +23,7 @@ Module Netsh_Interface_IP_Show_Route
             CI.Switch = "level="
             ' Same group index as the Level items of the neighbors and subinterfaces commands.
             CI.SharedValuesGroupIndex = 44
-            CI.InputControlType = 5
+            CI.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Exactly two choice slots. A third choice needs ReDim Item(2) and Count = 3.
             ReDim CI.ComboBoxItems.Item(1)
             CI.ComboBoxItems.Count = 2
@@ -43,7 +43,7 @@ Module Netsh_Interface_IP_Show_Route
             CI.Index = I
             CI.DisplayName = "Store"
             CI.Switch = "store="
-            CI.InputControlType = 5
+            CI.InputControlType = InputControlTypeEnum.TextAndComboBox
             ReDim CI.ComboBoxItems.Item(1)
             CI.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)

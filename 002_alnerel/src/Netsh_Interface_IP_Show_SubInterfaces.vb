@@ -36,7 +36,7 @@ Module Netsh_Interface_IP_Show_SubInterfaces
             CI.Switch = "interface="
             ' Group 43 is shared with the Interface Name item of the neighbors command.
             CI.SharedValuesGroupIndex = 43
-            CI.InputControlType = 1
+            CI.InputControlType = InputControlTypeEnum.TextBox
             CI.BrowseDialogType = BrowseDialogTypeStruct.NicName
             ' The interface is not marked required, which matches the optional brackets in the
             ' syntax line.
@@ -51,7 +51,7 @@ Module Netsh_Interface_IP_Show_SubInterfaces
             CI.Index = I
             CI.DisplayName = "LUID of Sub-interface"
             CI.Switch = "subinterface="
-            CI.InputControlType = 1
+            CI.InputControlType = InputControlTypeEnum.TextBox
             CI.ConcatenateTextValueToPrevText = True
             CI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             CI.SyntaxPosition = syntaxPosition
@@ -63,7 +63,7 @@ Module Netsh_Interface_IP_Show_SubInterfaces
             CI.DisplayName = "Level Of Display"
             CI.Switch = "level="
             CI.SharedValuesGroupIndex = 44
-            CI.InputControlType = 5
+            CI.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Two slots, indices 0 and 1, with Count = 2. Both must change together if a choice is
             ' added.
             ReDim CI.ComboBoxItems.Item(1)
@@ -86,7 +86,7 @@ Module Netsh_Interface_IP_Show_SubInterfaces
             CI.Index = I
             CI.DisplayName = "Store"
             CI.Switch = "store="
-            CI.InputControlType = 5
+            CI.InputControlType = InputControlTypeEnum.TextAndComboBox
             ReDim CI.ComboBoxItems.Item(1)
             CI.ComboBoxItems.Count = 2
             IncrementComboIndex(True, True)

@@ -24,7 +24,7 @@ Module Netsh_Interface_IP_Show_TCPConn
             CI.DisplayName = "Local IP Address"
             CI.Switch = "localaddress="
             ' Every option in this list is a free text field; none has combo box choices.
-            CI.InputControlType = 1
+            CI.InputControlType = InputControlTypeEnum.TextBox
             CI.ConcatenateTextValueToPrevText = True
             CI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             CI.SyntaxPosition = syntaxPosition
@@ -36,7 +36,7 @@ Module Netsh_Interface_IP_Show_TCPConn
             CI.Index = I
             CI.DisplayName = "Local Port"
             CI.Switch = "localport="
-            CI.InputControlType = 1
+            CI.InputControlType = InputControlTypeEnum.TextBox
             CI.ConcatenateTextValueToPrevText = True
             CI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             CI.SyntaxPosition = syntaxPosition
@@ -47,7 +47,7 @@ Module Netsh_Interface_IP_Show_TCPConn
             CI.Index = I
             CI.DisplayName = "Remote IP Address"
             CI.Switch = "remoteaddress="
-            CI.InputControlType = 1
+            CI.InputControlType = InputControlTypeEnum.TextBox
             CI.ConcatenateTextValueToPrevText = True
             CI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             CI.SyntaxPosition = syntaxPosition
@@ -58,7 +58,7 @@ Module Netsh_Interface_IP_Show_TCPConn
             CI.Index = I
             CI.DisplayName = "Remote Port"
             CI.Switch = "remoteport="
-            CI.InputControlType = 1
+            CI.InputControlType = InputControlTypeEnum.TextBox
             CI.ConcatenateTextValueToPrevText = True
             CI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             CI.SyntaxPosition = syntaxPosition
@@ -69,7 +69,7 @@ Module Netsh_Interface_IP_Show_TCPConn
             CI.Index = I
             CI.DisplayName = "Refresh Rate"
             CI.Switch = "rr="
-            CI.InputControlType = 1
+            CI.InputControlType = InputControlTypeEnum.TextBox
             CI.ConcatenateTextValueToPrevText = True
             CI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             CI.SyntaxPosition = syntaxPosition

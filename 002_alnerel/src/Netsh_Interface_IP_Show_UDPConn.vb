@@ -21,7 +21,7 @@ Module Netsh_Interface_IP_Show_UDPConn
             CI.Index = I
             CI.DisplayName = "Local IP Address"
             CI.Switch = "localaddress="
-            CI.InputControlType = 1
+            CI.InputControlType = InputControlTypeEnum.TextBox
             CI.ConcatenateTextValueToPrevText = True
             CI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             CI.SyntaxPosition = syntaxPosition
@@ -33,7 +33,7 @@ Module Netsh_Interface_IP_Show_UDPConn
             CI.Index = I
             CI.DisplayName = "Local Port"
             CI.Switch = "localport="
-            CI.InputControlType = 1
+            CI.InputControlType = InputControlTypeEnum.TextBox
             CI.ConcatenateTextValueToPrevText = True
             CI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             CI.SyntaxPosition = syntaxPosition
@@ -44,7 +44,7 @@ Module Netsh_Interface_IP_Show_UDPConn
             CI.Index = I
             CI.DisplayName = "Refresh Rate"
             CI.Switch = "rr="
-            CI.InputControlType = 1
+            CI.InputControlType = InputControlTypeEnum.TextBox
             CI.ConcatenateTextValueToPrevText = True
             CI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             CI.SyntaxPosition = syntaxPosition

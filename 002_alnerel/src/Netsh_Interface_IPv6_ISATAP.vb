@@ -18,7 +18,7 @@ Module IPv6_ISATAP_Dump
                 ' The chosen file path follows the redirect switch and is quoted, so a path with
                 ' spaces stays one argument.
                 .Switch = "> "
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileSave
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
@@ -59,7 +59,7 @@ Module IPv6_ISATAP_Set_Router
                 .Index = 0
                 .DisplayName = "Name"
                 .Switch = "name="
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 ' Only slot 0 exists, so both IncrementComboIndex calls below must land on index
                 ' 0, or the assignment goes out of range.
@@ -81,7 +81,7 @@ Module IPv6_ISATAP_Set_Router
                 .Index = 1
                 .DisplayName = "State"
                 .Switch = "state="
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = Declarations.GlobalItemGroup_1_BackgroundColoR_
@@ -108,7 +108,7 @@ Module IPv6_ISATAP_Set_Router
                 .Index = 2
                 .DisplayName = "Interval"
                 .Switch = "interval="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = Declarations.GlobalItemGroup_1_BackgroundColoR_
@@ -146,7 +146,7 @@ Module IPv6_ISATAP_Set_State
                 .Index = 0
                 .DisplayName = "State"
                 .Switch = "state="
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 ' State is the only required switch in this file. Every Router switch may be left
                 ' out.
                 .IsRequired = True

@@ -156,7 +156,7 @@ Module IPv6_Show_ExcludedPortRnage
             .Index = ndx
             .DisplayName = "protocol"
             .Switch = "protocol="
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .IsRequired = True
             .AutoQuote = True
             IncrementComboIndex(True, True)
@@ -178,7 +178,7 @@ Module IPv6_Show_ExcludedPortRnage
             .Index = ndx
             .DisplayName = "Store"
             .Switch = "store="
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Upper bound 1 creates two combo slots, matching Count = 2 on the next line.
             .ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
             .ComboBoxItems.Count = 2

@@ -23,7 +23,7 @@ Module P2P_Collaboration_Contact_Delete
         x.Index = i
         ' No Switch is set, so this field adds only its own text at its position.
         x.DisplayName = "Peer Name"
-        x.InputControlType = 1
+        x.InputControlType = InputControlTypeEnum.TextBox
         x.IsRequired = True
         x.AutoQuote = True
         x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

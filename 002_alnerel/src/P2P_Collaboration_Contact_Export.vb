@@ -20,7 +20,7 @@ Module P2P_Collaboration_Contact_Export
         x.Index = i
         x.DisplayName = "File Name"
         x.Switch = "filename="
-        x.InputControlType = 1
+        x.InputControlType = InputControlTypeEnum.TextBox
         ' FileSave lets the user pick a path that need not exist yet, which an export target
         ' needs; Import uses FileOpen for the same switch.
         x.BrowseDialogType = BrowseDialogTypeStruct.FileSave

@@ -22,7 +22,7 @@ Module P2P_Collaboration_Contact_Import
         x.Index = i
         x.DisplayName = "File Name"
         x.Switch = "filename="
-        x.InputControlType = 1
+        x.InputControlType = InputControlTypeEnum.TextBox
         ' FileOpen, unlike Export's FileSave, since the file to import has to exist already.
         x.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         x.IsRequired = True

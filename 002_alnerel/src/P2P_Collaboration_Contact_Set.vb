@@ -23,7 +23,7 @@ Module P2P_Collaboration_Contact_Set
         x.DisplayName = "Peer Name"
         ' The peer name goes after id= here, unlike Delete, where the peer name has no switch.
         x.Switch = "id="
-        x.InputControlType = 1
+        x.InputControlType = InputControlTypeEnum.TextBox
         x.AutoQuote = True
         x.ConcatenateTextValueToPrevText = True
         x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -37,7 +37,7 @@ Module P2P_Collaboration_Contact_Set
         x.Index = i
         x.DisplayName = "Friendly Name"
         x.Switch = "friendlyname="
-        x.InputControlType = 1
+        x.InputControlType = InputControlTypeEnum.TextBox
         x.AutoQuote = True
         x.ConcatenateTextValueToPrevText = True
         x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -53,7 +53,7 @@ Module P2P_Collaboration_Contact_Set
         x.Switch = "watch="
         ' Type 5 goes with the ComboBoxItems list filled below, while type 1 fields take typed
         ' text.
-        x.InputControlType = 5
+        x.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Bound 1 makes two slots, 0 and 1, and Count must equal the number of slots, so a third
         ' choice needs Item(2) and Count = 3.
         ReDim x.ComboBoxItems.Item(1)
@@ -77,7 +77,7 @@ Module P2P_Collaboration_Contact_Set
         x.Index = i
         x.DisplayName = "Watch Perm"
         x.Switch = "watchperm="
-        x.InputControlType = 5
+        x.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Same two-slot list as Watch, so keep the ReDim bound and Count matched when adding
         ' choices.
         ReDim x.ComboBoxItems.Item(1)

@@ -22,7 +22,7 @@ Module P2P_Collaboration_Contact_Show_XMLFile
         x.Index = i
         x.DisplayName = "File Name"
         x.Switch = "filename="
-        x.InputControlType = 1
+        x.InputControlType = InputControlTypeEnum.TextBox
         x.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         x.IsRequired = True
         x.AutoQuote = True

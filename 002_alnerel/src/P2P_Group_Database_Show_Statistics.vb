@@ -24,7 +24,7 @@ Module P2P_Group_Database_Show_Statistics
         x.Index = i
         x.DisplayName = "Identity (P2P ID)"
         x.SharedValuesGroupIndex = 45
-        x.InputControlType = 1
+        x.InputControlType = InputControlTypeEnum.TextBox
         x.IsRequired = True
         x.AutoQuote = True
         x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -38,7 +38,7 @@ Module P2P_Group_Database_Show_Statistics
         x.Index = i
         x.DisplayName = "Group (P2P ID)"
         x.SharedValuesGroupIndex = 46
-        x.InputControlType = 1
+        x.InputControlType = InputControlTypeEnum.TextBox
         x.IsRequired = True
         x.AutoQuote = True
         x.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

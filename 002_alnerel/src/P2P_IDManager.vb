@@ -42,7 +42,7 @@ Module P2P_IDManager_Delete_Identity
         ' The same group number 45 is given to the identity entry in the show groups and show
         ' identities menus. Change all three together.
         NewItem.SharedValuesGroupIndex = 45
-        NewItem.InputControlType = 5
+        NewItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         NewItem.IsRequired = True
         ' AutoQuote is set on the free-form identity and cloud names only; the mode and seed
         ' entries leave it unset.
@@ -78,7 +78,7 @@ Module P2P_IDManager_Delete_Identity
         ' A bare switch with no trailing "=", so unlike the value entries it does not set
         ' ConcatenateTextValueToPrevText.
         NewItem.Switch = "quiet"
-        NewItem.InputControlType = 2
+        NewItem.InputControlType = InputControlTypeEnum.CheckBox
         NewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         NewItem.SyntaxPosition = ItemSyntaxPosition
         With InitializeNetshP2PIDManagerDeleteIdentityData
@@ -238,7 +238,7 @@ Module P2P_IDManager_Show_Groups
         ' The same group 45 as the identity entry of the delete identity and show identities
         ' menus.
         NewItem.SharedValuesGroupIndex = 45
-        NewItem.InputControlType = 5
+        NewItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         NewItem.IsRequired = True
         NewItem.AutoQuote = True
         '
@@ -265,7 +265,7 @@ Module P2P_IDManager_Show_Groups
         ' A bare switch like quiet: no "=" and no ConcatenateTextValueToPrevText.
         NewItem.DisplayName = "Expired"
         NewItem.Switch = "expired"
-        NewItem.InputControlType = 2
+        NewItem.InputControlType = InputControlTypeEnum.CheckBox
         NewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         NewItem.SyntaxPosition = ItemSyntaxPosition
         With InitializeNetshP2PIDManagerShowGroupsData
@@ -335,7 +335,7 @@ Module P2P_IDManager_Show_Identities
         NewItem.Index = NewItemIndex
         NewItem.DisplayName = "Identity (P2P ID)"
         NewItem.SharedValuesGroupIndex = 45
-        NewItem.InputControlType = 5
+        NewItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         NewItem.IsRequired = True
         NewItem.AutoQuote = True
         '

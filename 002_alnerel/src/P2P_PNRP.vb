@@ -31,7 +31,7 @@ Module P2P_PNRP_Cloud_Flush
         ' Group 47 is shared by the cloud name entry in the flush, mode and seed menus. Change all
         ' three together.
         NewItem.SharedValuesGroupIndex = 47
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.IsRequired = True
         NewItem.AutoQuote = True
         NewItem.ConcatenateTextValueToPrevText = True
@@ -106,7 +106,7 @@ Module P2P_PNRP_Cloud_Set_PNRPMode
         NewItem.Switch = "mode="
         ' Of the value entries here, mode is the only one without IsRequired, AutoQuote or a
         ' shared group. It offers preset tokens only.
-        NewItem.InputControlType = 5
+        NewItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         '
         ' Define the items of the associated ComboBox
         ' 
@@ -137,7 +137,7 @@ Module P2P_PNRP_Cloud_Set_PNRPMode
         NewItem.Switch = "cloud="
         ' The same group 47 as the cloud name in the flush and seed menus.
         NewItem.SharedValuesGroupIndex = 47
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.IsRequired = True
         NewItem.AutoQuote = True
         NewItem.ConcatenateTextValueToPrevText = True
@@ -212,7 +212,7 @@ Module P2P_PNRP_Cloud_Set_Seed
         NewItem.Switch = "seed="
         ' Unlike mode, this entry is required. Its only preset is the "default" token, added
         ' below.
-        NewItem.InputControlType = 5
+        NewItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         NewItem.IsRequired = True
         '
         ' Define the items of the associated ComboBox
@@ -239,7 +239,7 @@ Module P2P_PNRP_Cloud_Set_Seed
         NewItem.DisplayName = "Cloud Name"
         NewItem.Switch = "cloud="
         NewItem.SharedValuesGroupIndex = 47
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.IsRequired = True
         NewItem.AutoQuote = True
         NewItem.ConcatenateTextValueToPrevText = True

@@ -19,7 +19,7 @@ Module PathPing
         aMyCommandItem.Index = 1
         aMyCommandItem.DisplayName = "Do Not Resolve Addresses To Host Names"
         aMyCommandItem.Switch = "-n"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Over positions 2 to 13 the switches go out as -g, -h, -i, -n, -p, -q, -w, -P, -R, -T,
         ' -4, -6. The target follows at 14 and help at 15.
@@ -31,7 +31,7 @@ Module PathPing
         aMyCommandItem.Index = 2
         aMyCommandItem.DisplayName = "Maximum Hops"
         aMyCommandItem.Switch = "-h"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 3
@@ -42,7 +42,7 @@ Module PathPing
         aMyCommandItem.Index = 3
         aMyCommandItem.DisplayName = "Loose Source Route Along Host List"
         aMyCommandItem.Switch = "-g"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 2
@@ -52,7 +52,7 @@ Module PathPing
         aMyCommandItem.Index = 4
         aMyCommandItem.DisplayName = "Ping Wait Period"
         aMyCommandItem.Switch = "-p"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 6
 
@@ -62,7 +62,7 @@ Module PathPing
         aMyCommandItem.Index = 5
         aMyCommandItem.DisplayName = "Number Of Queries Per Hop"
         aMyCommandItem.Switch = "-q"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 7
 
@@ -72,7 +72,7 @@ Module PathPing
         aMyCommandItem.Index = 6
         aMyCommandItem.DisplayName = "Reply Wait Timeout"
         aMyCommandItem.Switch = "-w"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 8
 
@@ -82,7 +82,7 @@ Module PathPing
         aMyCommandItem.Index = 7
         aMyCommandItem.DisplayName = "Source IP Address"
         aMyCommandItem.Switch = "-i"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 4
@@ -93,7 +93,7 @@ Module PathPing
         aMyCommandItem.Index = 8
         aMyCommandItem.DisplayName = "Force IPv4"
         aMyCommandItem.Switch = "-4"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.AutoQuote = True
         ' -4 and -6 share group 2 colouring, and -P, -R and -T share group 3. The remaining
         ' switches use group 1, so related switches show in one colour.
@@ -106,7 +106,7 @@ Module PathPing
         aMyCommandItem.Index = 9
         aMyCommandItem.DisplayName = "Force IPv6"
         aMyCommandItem.Switch = "-6"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 13
@@ -117,7 +117,7 @@ Module PathPing
         aMyCommandItem.Index = 10
         aMyCommandItem.DisplayName = "Test RSVP Path Connectivity"
         aMyCommandItem.Switch = "-P"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 9
 
@@ -127,7 +127,7 @@ Module PathPing
         aMyCommandItem.Index = 11
         aMyCommandItem.DisplayName = "Test Hops For RSVP Awareness"
         aMyCommandItem.Switch = "-R"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 10
 
@@ -137,7 +137,7 @@ Module PathPing
         aMyCommandItem.Index = 12
         aMyCommandItem.DisplayName = "Test Hops Connectivity With L2 Priority Tags"
         aMyCommandItem.Switch = "-T"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 11
 
@@ -148,7 +148,7 @@ Module PathPing
         aMyCommandItem = New MyCommandItem 'MANDATORY PARAMETERS
         aMyCommandItem.Index = 0
         aMyCommandItem.DisplayName = "Target Name"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.IsRequired = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_6_BackgroundColoR_

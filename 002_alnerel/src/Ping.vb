@@ -20,7 +20,7 @@ Module Ping
         aMyCommandItem.Index = 1
         aMyCommandItem.DisplayName = "Continuous Pinging"
         aMyCommandItem.Switch = "-t"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Every switch's position is its slot plus one; for example, -w in slot 12 goes out at 13.
         ' Inserting a switch in the middle means shifting every later position, including those of
@@ -33,7 +33,7 @@ Module Ping
         aMyCommandItem.Index = 2
         aMyCommandItem.DisplayName = "Resolve Addresses To Hosts"
         aMyCommandItem.Switch = "-a"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 3
 
@@ -43,7 +43,7 @@ Module Ping
         aMyCommandItem.Index = 3
         aMyCommandItem.DisplayName = "Nunber Of Echo Requests"
         aMyCommandItem.Switch = "-n"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 4
@@ -54,7 +54,7 @@ Module Ping
         aMyCommandItem.Index = 4
         aMyCommandItem.DisplayName = "Send Buffer Size"
         aMyCommandItem.Switch = "-l"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 5
 
@@ -64,7 +64,7 @@ Module Ping
         aMyCommandItem.Index = 5
         aMyCommandItem.DisplayName = "Dont Fragment Flag In Packet"
         aMyCommandItem.Switch = "-f"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 6
 
@@ -74,7 +74,7 @@ Module Ping
         aMyCommandItem.Index = 6
         aMyCommandItem.DisplayName = "time to live"
         aMyCommandItem.Switch = "-i"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 7
 
@@ -84,7 +84,7 @@ Module Ping
         aMyCommandItem.Index = 7
         aMyCommandItem.DisplayName = "Type Of Service"
         aMyCommandItem.Switch = "-v"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 8
@@ -95,7 +95,7 @@ Module Ping
         aMyCommandItem.Index = 8
         aMyCommandItem.DisplayName = "Record Route For Count Hops"
         aMyCommandItem.Switch = "-r"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ' -r and -s use group 2 colouring, and -j, -k and -w use group 3. -R, -S, -4 and -6 return
         ' to group 1 even though they come later.
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -107,7 +107,7 @@ Module Ping
         aMyCommandItem.Index = 9
         aMyCommandItem.DisplayName = "Time Stamp For Count Hops"
         aMyCommandItem.Switch = "-s"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 10
@@ -121,7 +121,7 @@ Module Ping
         ' -j and -k exclude each other, and each ExclusiveList names the other switch in the "-k-"
         ' form. Keep both sides in step when either switch changes.
         aMyCommandItem.ExclusiveList = "-k-"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 11
 
@@ -132,7 +132,7 @@ Module Ping
         aMyCommandItem.DisplayName = "Strict Source Route Along Host List"
         aMyCommandItem.Switch = "-k"
         aMyCommandItem.ExclusiveList = "-j-"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 12
 
@@ -142,7 +142,7 @@ Module Ping
         aMyCommandItem.Index = 12
         aMyCommandItem.DisplayName = "Reply Wait Timeout"
         aMyCommandItem.Switch = "-w"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 13
 
@@ -152,7 +152,7 @@ Module Ping
         aMyCommandItem.Index = 13
         aMyCommandItem.DisplayName = "Trace Round Trip Path"
         aMyCommandItem.Switch = "-R"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 14
@@ -163,7 +163,7 @@ Module Ping
         aMyCommandItem.Index = 14
         aMyCommandItem.DisplayName = "Source Address"
         aMyCommandItem.Switch = "-S"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 15
@@ -174,7 +174,7 @@ Module Ping
         aMyCommandItem.Index = 15
         aMyCommandItem.DisplayName = "Force IPv4"
         aMyCommandItem.Switch = "-4"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 16
@@ -185,7 +185,7 @@ Module Ping
         aMyCommandItem.Index = 16
         aMyCommandItem.DisplayName = "Force IPv6"
         aMyCommandItem.Switch = "-6"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = 17
@@ -197,7 +197,7 @@ Module Ping
         aMyCommandItem = New MyCommandItem 'MANDATORY PARAMETERS
         aMyCommandItem.Index = 0
         aMyCommandItem.DisplayName = "Target Name"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.IsRequired = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_6_BackgroundColoR_

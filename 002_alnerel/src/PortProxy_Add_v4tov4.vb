@@ -36,7 +36,7 @@ Module PortProxy_Add_v4tov4
 				.Index = 0
 				.DisplayName = "Listen Port"
 				.Switch = "listenport="
-				.InputControlType = 1
+				.InputControlType = InputControlTypeEnum.TextBox
 				.AutoQuote = True
 				' Only listen port and connect address are marked required. The other three
 				' parameters leave IsRequired unset.
@@ -49,7 +49,7 @@ Module PortProxy_Add_v4tov4
 				.Index = 1
 				.DisplayName = "Connect Address"
 				.Switch = "connectaddress="
-				.InputControlType = 1
+				.InputControlType = InputControlTypeEnum.TextBox
 				.IsRequired = True
 				.AutoQuote = True
 				.ConcatenateTextValueToPrevText = True
@@ -60,7 +60,7 @@ Module PortProxy_Add_v4tov4
 				.Index = 2
 				.DisplayName = "Connect Port"
 				.Switch = "connectport="
-				.InputControlType = 1
+				.InputControlType = InputControlTypeEnum.TextBox
 				.AutoQuote = True
 				.ConcatenateTextValueToPrevText = True
 				.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -70,7 +70,7 @@ Module PortProxy_Add_v4tov4
 				.Index = 3
 				.DisplayName = "Listen Address"
 				.Switch = "listenaddress="
-				.InputControlType = 1
+				.InputControlType = InputControlTypeEnum.TextBox
 				.AutoQuote = True
 				.ConcatenateTextValueToPrevText = True
 				.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -82,7 +82,7 @@ Module PortProxy_Add_v4tov4
 				.Switch = "protocol="
 				' Preset to tcp. This is the only parameter here given a starting TextValue.
 				.TextValue = "tcp"
-				.InputControlType = 1
+				.InputControlType = InputControlTypeEnum.TextBox
 				.AutoQuote = True
 				.ConcatenateTextValueToPrevText = True
 				.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -40,7 +40,7 @@ Module PortProxy_Delete_v6tov4
             ' The trailing '=' lets the typed value join the switch as one netsh token, for
             ' example listenport=8080.
             .Switch = "listenport="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' Only the listen port is required. The listen address and protocol may be left out.
             .IsRequired = True
@@ -56,7 +56,7 @@ Module PortProxy_Delete_v6tov4
             .Index = 1
             .DisplayName = "Listen Address"
             .Switch = "listenaddress="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -70,7 +70,7 @@ Module PortProxy_Delete_v6tov4
             .Switch = "protocol="
             ' Starts as tcp, so the protocol is filled in unless the user changes it.
             .TextValue = "tcp"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -27,7 +27,7 @@ Module PortProxy_Dump
             ' '> ' is shell redirection, so the dump output goes to the chosen file instead of the
             ' console.
             .Switch = "> "
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.FileSave
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True

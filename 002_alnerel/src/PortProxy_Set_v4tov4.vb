@@ -30,7 +30,7 @@ Module PortProxy_Set_v4tov4
             .DisplayName = "Listen Port"
             ' netsh takes the value right after the equals sign, as in listenport=8080.
             .Switch = "listenport="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' Listen port and connect address are the two entries marked required in this set.
             .IsRequired = True
@@ -49,7 +49,7 @@ Module PortProxy_Set_v4tov4
             .Index = ItemIndex_
             .DisplayName = "Connect Address"
             .Switch = "connectaddress="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
 
@@ -65,7 +65,7 @@ Module PortProxy_Set_v4tov4
             .Index = ItemIndex_
             .DisplayName = "Connect Port"
             .Switch = "connectport="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
 
             .ConcatenateTextValueToPrevText = True
@@ -80,7 +80,7 @@ Module PortProxy_Set_v4tov4
             .Index = ItemIndex_
             .DisplayName = "Listen Address"
             .Switch = "listenaddress="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
 
             .ConcatenateTextValueToPrevText = True
@@ -97,7 +97,7 @@ Module PortProxy_Set_v4tov4
             .Switch = "protocol="
             ' Protocol is the only entry with a preset value, so tcp is filled in unless changed.
             .TextValue = "tcp"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
 
             .ConcatenateTextValueToPrevText = True

@@ -32,7 +32,7 @@ Module PortProxy_Set_v4tov6
             ' The value follows the equals sign directly in netsh syntax, for example
             ' listenport=8080.
             .Switch = "listenport="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' Only the listen port entry is marked required in this set.
             .IsRequired = True
@@ -50,7 +50,7 @@ Module PortProxy_Set_v4tov6
             .Index = ItemIndex_
             .DisplayName = "Connect Address"
             .Switch = "connectaddress="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
 
             .ConcatenateTextValueToPrevText = True
@@ -65,7 +65,7 @@ Module PortProxy_Set_v4tov6
             .Index = ItemIndex_
             .DisplayName = "Connect Port"
             .Switch = "connectport="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
 
             .ConcatenateTextValueToPrevText = True
@@ -80,7 +80,7 @@ Module PortProxy_Set_v4tov6
             .Index = ItemIndex_
             .DisplayName = "Listen Address"
             .Switch = "listenaddress="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
 
             .ConcatenateTextValueToPrevText = True
@@ -97,7 +97,7 @@ Module PortProxy_Set_v4tov6
             .Switch = "protocol="
             ' Protocol alone carries a preset value, so tcp is used unless it is edited.
             .TextValue = "tcp"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
 
             .ConcatenateTextValueToPrevText = True

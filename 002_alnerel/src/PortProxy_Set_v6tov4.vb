@@ -30,7 +30,7 @@ Module PortProxy_Set_v6tov4
             .DisplayName = "Listen Port"
             ' In netsh syntax the value comes right after the equals sign, as in listenport=8080.
             .Switch = "listenport="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' In this set, listen port is the only entry marked required.
             .IsRequired = True
@@ -48,7 +48,7 @@ Module PortProxy_Set_v6tov4
             .Index = ItemIndex_
             .DisplayName = "Connect Address"
             .Switch = "connectaddress="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
 
             .ConcatenateTextValueToPrevText = True
@@ -63,7 +63,7 @@ Module PortProxy_Set_v6tov4
             .Index = ItemIndex_
             .DisplayName = "Connect Port"
             .Switch = "connectport="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
 
             .ConcatenateTextValueToPrevText = True
@@ -78,7 +78,7 @@ Module PortProxy_Set_v6tov4
             .Index = ItemIndex_
             .DisplayName = "Listen Address"
             .Switch = "listenaddress="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
 
             .ConcatenateTextValueToPrevText = True
@@ -95,7 +95,7 @@ Module PortProxy_Set_v6tov4
             .Switch = "protocol="
             ' Only protocol comes with a preset value, so it holds tcp until changed.
             .TextValue = "tcp"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
 
             .ConcatenateTextValueToPrevText = True

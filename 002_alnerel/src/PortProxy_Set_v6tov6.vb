@@ -30,7 +30,7 @@ Module PortProxy_Set_v6tov6
             .DisplayName = "Listen Port"
             ' netsh reads the value placed directly after the equals sign, as in listenport=8080.
             .Switch = "listenport="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             ' This set marks two entries required: listen port and connect address.
             .IsRequired = True
@@ -48,7 +48,7 @@ Module PortProxy_Set_v6tov6
             .Index = ItemIndex_
             .DisplayName = "Connect Address"
             .Switch = "connectaddress="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
 
@@ -64,7 +64,7 @@ Module PortProxy_Set_v6tov6
             .Index = ItemIndex_
             .DisplayName = "Connect Port"
             .Switch = "connectport="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
 
             .ConcatenateTextValueToPrevText = True
@@ -79,7 +79,7 @@ Module PortProxy_Set_v6tov6
             .Index = ItemIndex_
             .DisplayName = "Listen Address"
             .Switch = "listenaddress="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
 
             .ConcatenateTextValueToPrevText = True
@@ -96,7 +96,7 @@ Module PortProxy_Set_v6tov6
             .Switch = "protocol="
             ' Protocol is the one entry with a preset value, so tcp applies unless edited.
             .TextValue = "tcp"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
 
             .ConcatenateTextValueToPrevText = True

@@ -26,7 +26,7 @@ Module PortQuery
             aMyCommandItem.Index = anIndex
             aMyCommandItem.DisplayName = "server IP / server name"
             aMyCommandItem.Switch = "-n"
-            aMyCommandItem.InputControlType = 1
+            aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             ' The server is the only required item here, and unlike the ping targets it also
             ' carries a switch, -n.
             aMyCommandItem.IsRequired = True
@@ -46,7 +46,7 @@ Module PortQuery
             aMyCommandItem.Index = anIndex
             aMyCommandItem.DisplayName = "protocol"
             aMyCommandItem.Switch = "-p"
-            aMyCommandItem.InputControlType = 5
+            aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' This call runs before each list's entries, and the next calls run once per entry.
             ' The entries take their indexes in the order written, so moving a SetComboBoxData
             ' line moves its index.
@@ -70,7 +70,7 @@ Module PortQuery
             ' This item sets no Switch; its combo values are the switches -e, -r and -o
             ' themselves.
             aMyCommandItem.ForceTextValueColorToSwitchColor = True
-            aMyCommandItem.InputControlType = 5
+            aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             IncrementComboIndex(True, True)
             SetComboBoxData(aMyCommandItem.ComboBoxItems, "single port (1-65535)", "-e", IncrementComboIndex(False, False))
             SetComboBoxData(aMyCommandItem.ComboBoxItems, "range of ports (start:end)", "-r", IncrementComboIndex(False, False))
@@ -91,7 +91,7 @@ Module PortQuery
             ' This policy refers to the end point type item by name, so renaming that item bears
             ' on this dependency.
             aMyCommandItem.DependencyPolicies = "End point Type^13~24"
-            aMyCommandItem.InputControlType = 1
+            aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             aMyCommandItem.AutoQuote = True
             aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             aMyCommandItem.SyntaxPosition = currentSyntaxPosition
@@ -106,7 +106,7 @@ Module PortQuery
             aMyCommandItem.Index = anIndex
             aMyCommandItem.DisplayName = "log file name"
             aMyCommandItem.Switch = "-l"
-            aMyCommandItem.InputControlType = 1
+            aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             aMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
             aMyCommandItem.AutoQuote = True
             aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -122,7 +122,7 @@ Module PortQuery
             aMyCommandItem.Index = anIndex
             aMyCommandItem.DisplayName = "slow link delay"
             aMyCommandItem.Switch = "-s"
-            aMyCommandItem.InputControlType = 2
+            aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
             aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             aMyCommandItem.SyntaxPosition = currentSyntaxPosition
 
@@ -136,7 +136,7 @@ Module PortQuery
             aMyCommandItem.Index = anIndex
             aMyCommandItem.DisplayName = "by-pass default IP address-to- name lookup"
             aMyCommandItem.Switch = "-i"
-            aMyCommandItem.InputControlType = 2
+            aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
             aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             aMyCommandItem.SyntaxPosition = currentSyntaxPosition
 
@@ -150,7 +150,7 @@ Module PortQuery
             aMyCommandItem.Index = anIndex
             aMyCommandItem.DisplayName = "quiet operation/ run without output"
             aMyCommandItem.Switch = "-q"
-            aMyCommandItem.InputControlType = 2
+            aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
             aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             aMyCommandItem.SyntaxPosition = currentSyntaxPosition
 

@@ -21,7 +21,7 @@ Module PowerConfig_BatteryAlarm
             ' Required. Every other option depends on it through its DisplayName "Battery Alarm
             ' Level", so renaming it means updating all seven DependencyPolicies strings below.
             NewItem.IsRequired = True
-            NewItem.InputControlType = 5
+            NewItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Count 2 matches ReDim Item(1). Both must change together when a level is added.
             NewItem.ComboBoxItems.Count = 2
             ReDim NewItem.ComboBoxItems.Item(1)
@@ -43,7 +43,7 @@ Module PowerConfig_BatteryAlarm
             ' does not use Declarations.onOffCombO_.
             NewItem.Switch = "-activate"
             NewItem.DependencyPolicies = "Battery Alarm Level^14~24"
-            NewItem.InputControlType = 5
+            NewItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             NewItem.ComboBoxItems.Count = 2
             ReDim NewItem.ComboBoxItems.Item(1)
             NewItem.ComboBoxItems.Item(0).DisplayName = "Yes"
@@ -64,7 +64,7 @@ Module PowerConfig_BatteryAlarm
             NewItem.DependencyPolicies = "Battery Alarm Level^14~24"
             ' InputControlType 5 goes with every item that has ComboBoxItems. Type 1 is used for
             ' free input such as this percentage.
-            NewItem.InputControlType = 1
+            NewItem.InputControlType = InputControlTypeEnum.TextBox
             NewItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             NewItem.SyntaxPosition = SyntaxPosition
             ReDim Preserve .Item(Counter)
@@ -80,7 +80,7 @@ Module PowerConfig_BatteryAlarm
             ' Uses the shared on/off list from Declarations. Audible Notification, Force Standby
             ' Or Shutdown and Run Program use the same list.
             NewItem.ComboBoxItems = Declarations.onOffCombO_
-            NewItem.InputControlType = 5
+            NewItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             NewItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             NewItem.SyntaxPosition = SyntaxPosition
             ReDim Preserve .Item(Counter)
@@ -94,7 +94,7 @@ Module PowerConfig_BatteryAlarm
             NewItem.Switch = "-sound"
             NewItem.DependencyPolicies = "Battery Alarm Level^14~24"
             NewItem.ComboBoxItems = Declarations.onOffCombO_
-            NewItem.InputControlType = 5
+            NewItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             NewItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             NewItem.SyntaxPosition = SyntaxPosition
             ReDim Preserve .Item(Counter)
@@ -107,7 +107,7 @@ Module PowerConfig_BatteryAlarm
             NewItem.DisplayName = "Alarm Action"
             NewItem.Switch = "-action"
             NewItem.DependencyPolicies = "Battery Alarm Level^14~24"
-            NewItem.InputControlType = 5
+            NewItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Count 4 matches ReDim Item(3). Add a new action to both.
             NewItem.ComboBoxItems.Count = 4
             ReDim NewItem.ComboBoxItems.Item(3)
@@ -133,7 +133,7 @@ Module PowerConfig_BatteryAlarm
             NewItem.Switch = "-forceaction"
             NewItem.DependencyPolicies = "Battery Alarm Level^14~24"
             NewItem.ComboBoxItems = Declarations.onOffCombO_
-            NewItem.InputControlType = 5
+            NewItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             NewItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             NewItem.SyntaxPosition = SyntaxPosition
             ReDim Preserve .Item(Counter)
@@ -147,7 +147,7 @@ Module PowerConfig_BatteryAlarm
             NewItem.Switch = "-program"
             NewItem.DependencyPolicies = "Battery Alarm Level^14~24"
             NewItem.ComboBoxItems = Declarations.onOffCombO_
-            NewItem.InputControlType = 5
+            NewItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             NewItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             NewItem.SyntaxPosition = SyntaxPosition
             ReDim Preserve .Item(Counter)

@@ -36,7 +36,7 @@ Friend Module Query_Process
             ' list holds this DisplayName in turn, so the two must be renamed together.
             currentMyCommandItem.ExclusiveList = "/id:-"
 
-            currentMyCommandItem.InputControlType = 5
+            currentMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
             currentMyCommandItem.AutoQuote = True
 
 
@@ -67,7 +67,7 @@ Friend Module Query_Process
             currentMyCommandItem.Switch = "/id:"
             currentMyCommandItem.ExclusiveList = "-Process ID/User Name/Session Name/Program Name-"
 
-            currentMyCommandItem.InputControlType = 1
+            currentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
             currentMyCommandItem.AutoQuote = True
             ' Set on every option here whose switch ends in a colon.
@@ -92,7 +92,7 @@ Friend Module Query_Process
             currentMyCommandItem.DisplayName = "terminal server"
             currentMyCommandItem.Switch = "/server:"
 
-            currentMyCommandItem.InputControlType = 1
+            currentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
             currentMyCommandItem.AutoQuote = True
             currentMyCommandItem.ConcatenateTextValueToPrevText = True

@@ -33,7 +33,7 @@ Friend Module Query_Session
             currentMyCommandItem.Index = arrayItemIndex
             currentMyCommandItem.DisplayName = "Session Name/User Name/Session ID"
 
-            currentMyCommandItem.InputControlType = 1
+            currentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
 
             currentMyCommandItem.AutoQuote = True
@@ -56,7 +56,7 @@ Friend Module Query_Session
             currentMyCommandItem.DisplayName = "terminal server"
             currentMyCommandItem.Switch = "/server:"
 
-            currentMyCommandItem.InputControlType = 1
+            currentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
             currentMyCommandItem.AutoQuote = True
             ' Set on every option here whose switch ends in a colon.
@@ -84,7 +84,7 @@ Friend Module Query_Session
 
             ' InputControlType 2 is used in these lists only for switches that take no value, and
             ' none of those sets AutoQuote.
-            currentMyCommandItem.InputControlType = 2
+            currentMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
 
 
             currentMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -104,7 +104,7 @@ Friend Module Query_Session
             currentMyCommandItem.Switch = "/flow"
 
 
-            currentMyCommandItem.InputControlType = 2
+            currentMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
 
 
             currentMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -127,7 +127,7 @@ Friend Module Query_Session
             currentMyCommandItem.Switch = "/connect"
 
 
-            currentMyCommandItem.InputControlType = 2
+            currentMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
 
 
             currentMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -147,7 +147,7 @@ Friend Module Query_Session
             currentMyCommandItem.DisplayName = "Display current counter information"
             currentMyCommandItem.Switch = "/counter"
 
-            currentMyCommandItem.InputControlType = 2
+            currentMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
 
             currentMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             currentMyCommandItem.SyntaxPosition = itemSyntaxPos 'last number must always be written in syntax positions

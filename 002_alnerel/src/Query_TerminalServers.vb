@@ -36,7 +36,7 @@ Friend Module Query_TerminalServers
             currentMyCommandItem.DisplayName = "Server Name"
 
 
-            currentMyCommandItem.InputControlType = 1
+            currentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
 
             currentMyCommandItem.AutoQuote = True
@@ -59,7 +59,7 @@ Friend Module Query_TerminalServers
             currentMyCommandItem.DisplayName = "domain"
             currentMyCommandItem.Switch = "/domain:"
 
-            currentMyCommandItem.InputControlType = 1
+            currentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
             currentMyCommandItem.AutoQuote = True
             ' Set on every option here whose switch ends in a colon.
@@ -87,7 +87,7 @@ Friend Module Query_TerminalServers
 
 
             ' Type 2 is used here only for switches that take no value.
-            currentMyCommandItem.InputControlType = 2
+            currentMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
 
 
             currentMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -107,7 +107,7 @@ Friend Module Query_TerminalServers
             currentMyCommandItem.DisplayName = "Prevent pauses after displaying information screens"
             currentMyCommandItem.Switch = "/continue"
 
-            currentMyCommandItem.InputControlType = 2
+            currentMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
 
             currentMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             currentMyCommandItem.SyntaxPosition = itemSyntaxPos 'last number must always be written in syntax positions

@@ -31,7 +31,7 @@ Friend Module Query_User
             currentMyCommandItem.Index = arrayItemIndex
             currentMyCommandItem.DisplayName = "User Name/Session Name/Session ID"
 
-            currentMyCommandItem.InputControlType = 1
+            currentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
             ' This is the only list here that offers the Users browse type. Mstsc_Edit uses
             ' FileOpen instead.
@@ -56,7 +56,7 @@ Friend Module Query_User
             currentMyCommandItem.DisplayName = "terminal server"
             currentMyCommandItem.Switch = "/server:"
 
-            currentMyCommandItem.InputControlType = 1
+            currentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
             currentMyCommandItem.AutoQuote = True
             ' Set on every option here whose switch ends in a colon.

@@ -16,7 +16,7 @@ Module RPC_Add_Subnet
         Dim subnet_id_item As MyCommandItem
         subnet_id_item.Index = 0
         subnet_id_item.DisplayName = "Subnet(s)"
-        subnet_id_item.InputControlType = 1
+        subnet_id_item.InputControlType = InputControlTypeEnum.TextBox
         subnet_id_item.IsRequired = True
         subnet_id_item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' The subnet value carries no switch text, only position 5. Help follows it at 6.

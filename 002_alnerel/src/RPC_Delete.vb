@@ -16,7 +16,7 @@ Module RPC_Delete
         Dim subnet_id_item As MyCommandItem
         subnet_id_item.Index = 0
         subnet_id_item.DisplayName = "Subnet(s)"
-        subnet_id_item.InputControlType = 1
+        subnet_id_item.InputControlType = InputControlTypeEnum.TextBox
         subnet_id_item.IsRequired = True
         subnet_id_item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ' Positions here are one lower than in the add-subnet level: subnet at 4, Help at 5.

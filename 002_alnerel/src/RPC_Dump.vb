@@ -19,7 +19,7 @@ Module RPC_Dump
         ' The switch is the shell output-redirection operator plus a space, so the command ends in
         ' > followed by the path picked in the save-file dialog.
         filename2.Switch = "> "
-        filename2.InputControlType = 1
+        filename2.InputControlType = InputControlTypeEnum.TextBox
         filename2.BrowseDialogType = BrowseDialogTypeStruct.FileSave
         filename2.AutoQuote = True
         filename2.ConcatenateTextValueToPrevText = True

@@ -41,7 +41,7 @@ Module RPC_Filter_Add_Condition
         rule.Index = counter
         rule.DisplayName = "field"
         rule.Switch = "field="
-        rule.InputControlType = 1
+        rule.InputControlType = InputControlTypeEnum.TextBox
         rule.IsRequired = True
         rule.AutoQuote = True
         rule.ConcatenateTextValueToPrevText = True
@@ -57,7 +57,7 @@ Module RPC_Filter_Add_Condition
         rule.Index = counter
         rule.DisplayName = "match type"
         rule.Switch = "matchtype="
-        rule.InputControlType = 5
+        rule.InputControlType = InputControlTypeEnum.TextAndComboBox
         rule.IsRequired = True
         rule.AutoQuote = True
 
@@ -89,7 +89,7 @@ Module RPC_Filter_Add_Condition
         rule.Index = counter
         rule.DisplayName = "data"
         rule.Switch = "data="
-        rule.InputControlType = 1
+        rule.InputControlType = InputControlTypeEnum.TextBox
         ' Data is the only entry at this level not marked required.
         rule.AutoQuote = True
         rule.ConcatenateTextValueToPrevText = True

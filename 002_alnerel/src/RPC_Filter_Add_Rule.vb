@@ -66,7 +66,7 @@ Module RPC_Filter_Add_Rule
         rule.Index = counter
         rule.DisplayName = "Layer Tag"
         rule.Switch = "layer="
-        rule.InputControlType = 5
+        rule.InputControlType = InputControlTypeEnum.TextAndComboBox
         rule.IsRequired = True
         rule.AutoQuote = True
 
@@ -95,7 +95,7 @@ Module RPC_Filter_Add_Rule
         rule.Index = counter
         rule.DisplayName = "Action Type"
         rule.Switch = "actiontype="
-        rule.InputControlType = 5
+        rule.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Only layer and action type are required. Filter key, persistence and audit may be left
         ' out.
         rule.IsRequired = True
@@ -121,7 +121,7 @@ Module RPC_Filter_Add_Rule
         rule.DisplayName = "Filter Key"
         rule.Switch = "filterkey="
         ' Filter key is typed, not chosen. The RULES list gives its value as a GUID.
-        rule.InputControlType = 1
+        rule.InputControlType = InputControlTypeEnum.TextBox
         rule.AutoQuote = True
         rule.ConcatenateTextValueToPrevText = True
         rule.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -136,7 +136,7 @@ Module RPC_Filter_Add_Rule
         rule.Index = counter
         rule.DisplayName = "Persistence"
         rule.Switch = "persistence="
-        rule.InputControlType = 5
+        rule.InputControlType = InputControlTypeEnum.TextAndComboBox
         rule.AutoQuote = True
 
 
@@ -158,7 +158,7 @@ Module RPC_Filter_Add_Rule
         rule.Index = counter
         rule.DisplayName = "Audit Mode"
         rule.Switch = "audit="
-        rule.InputControlType = 5
+        rule.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Audit reuses the shared enabledDisabledCombo_ list (enable | disable in the RULES list)
         ' instead of building its own, so no IncrementComboIndex call is made here.
         rule.ComboBoxItems = enabledDisabledCombo_

@@ -32,7 +32,7 @@ Module RPC_Filter_Delete_Filter
         rule.Index = counter
         rule.DisplayName = "Filter Key"
         rule.Switch = "filterkey="
-        rule.InputControlType = 5
+        rule.InputControlType = InputControlTypeEnum.TextAndComboBox
         rule.IsRequired = True
 
 

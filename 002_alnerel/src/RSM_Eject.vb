@@ -35,7 +35,7 @@ Module RSM_Eject
         ' dependent library IDs, the action, the operation ID and the GUID-only checkbox carry
         ' ExemptFromExclusiveToAll instead.
         localMyCommandItem.ExclusiveToAll = True
-        localMyCommandItem.InputControlType = 1 'text
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox 'text
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = localSyntaxPosition
@@ -55,7 +55,7 @@ Module RSM_Eject
         localMyCommandItem.DisplayName = "Physical Media ID (GUID)"
         localMyCommandItem.ExclusiveToAll = True
         localMyCommandItem.Switch = "/pg"
-        localMyCommandItem.InputControlType = 1 'text
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox 'text
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = localSyntaxPosition
@@ -73,7 +73,7 @@ Module RSM_Eject
         localMyCommandItem.DisplayName = "Slot ID (Friendly Name)"
         localMyCommandItem.ExclusiveToAll = True
         localMyCommandItem.Switch = "/sf"
-        localMyCommandItem.InputControlType = 1 'text
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox 'text
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         ' The group 4 colour ties the two slot IDs to the two library IDs that follow and depend
         ' on them.
@@ -93,7 +93,7 @@ Module RSM_Eject
         localMyCommandItem.DisplayName = "Slot ID (GUID)"
         localMyCommandItem.Switch = "/sg"
         localMyCommandItem.ExclusiveToAll = True
-        localMyCommandItem.InputControlType = 1 'text
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox 'text
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         localMyCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = localSyntaxPosition
@@ -115,7 +115,7 @@ Module RSM_Eject
 
         localMyCommandItem.Switch = "/lf"
         localMyCommandItem.ExemptFromExclusiveToAll = True
-        localMyCommandItem.InputControlType = 1 'text
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox 'text
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         localMyCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = localSyntaxPosition
@@ -134,7 +134,7 @@ Module RSM_Eject
         localMyCommandItem.DependencyPolicies = "/sg^14~24,/sf^14~24"
         localMyCommandItem.Switch = "/lg"
         localMyCommandItem.ExemptFromExclusiveToAll = True
-        localMyCommandItem.InputControlType = 1 'text
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox 'text
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         localMyCommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = localSyntaxPosition
@@ -152,7 +152,7 @@ Module RSM_Eject
         localMyCommandItem.DisplayName = "Drive ID (Friendly Name)"
         localMyCommandItem.ExclusiveToAll = True
         localMyCommandItem.Switch = "/df"
-        localMyCommandItem.InputControlType = 1 'text
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox 'text
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         ' The drive IDs switch to the group 2 colour, which the two drive-dependent library IDs,
         ' Actions, the operation ID and the checkbox below also use.
@@ -172,7 +172,7 @@ Module RSM_Eject
         localMyCommandItem.DisplayName = "Drive ID (GUID)"
         localMyCommandItem.Switch = "/dg"
         localMyCommandItem.ExclusiveToAll = True
-        localMyCommandItem.InputControlType = 1 'text
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox 'text
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         localMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = localSyntaxPosition
@@ -193,7 +193,7 @@ Module RSM_Eject
         localMyCommandItem.DependencyPolicies = "/dg^14~24,/df^14~24"
         localMyCommandItem.Switch = "/lf"
         localMyCommandItem.ExemptFromExclusiveToAll = True
-        localMyCommandItem.InputControlType = 1 'text
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox 'text
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         localMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = localSyntaxPosition
@@ -212,7 +212,7 @@ Module RSM_Eject
         localMyCommandItem.DependencyPolicies = "/dg^14~24,/df^14~24"
         localMyCommandItem.Switch = "/lg"
         localMyCommandItem.ExemptFromExclusiveToAll = True
-        localMyCommandItem.InputControlType = 1 'text
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox 'text
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         localMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = localSyntaxPosition
@@ -232,7 +232,7 @@ Module RSM_Eject
         localMyCommandItem.DisplayName = "Stand-alone Library ID (Friendly Name)"
         localMyCommandItem.ExclusiveToAll = True
         localMyCommandItem.Switch = "/lf"
-        localMyCommandItem.InputControlType = 1 'text
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox 'text
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         localMyCommandItem.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = localSyntaxPosition
@@ -250,7 +250,7 @@ Module RSM_Eject
         localMyCommandItem.DisplayName = "Stand-alone Library ID (GUID)"
         localMyCommandItem.Switch = "/lg"
         localMyCommandItem.ExclusiveToAll = True
-        localMyCommandItem.InputControlType = 1 'text
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox 'text
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         localMyCommandItem.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = localSyntaxPosition
@@ -268,7 +268,7 @@ Module RSM_Eject
         localMyCommandItem.DisplayName = "Actions"
         localMyCommandItem.ExemptFromExclusiveToAll = True
         localMyCommandItem.Switch = "/a"
-        localMyCommandItem.InputControlType = 5 'combobox
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox 'combobox
         ' Upper bound 2 gives three elements, 0 to 2, so Count is written as 2 + 1. Adding a
         ' choice means raising both numbers.
         localMyCommandItem.ComboBoxItems.Item = New MyComboBoxItemStruct(2) {}
@@ -296,7 +296,7 @@ Module RSM_Eject
         localMyCommandItem.DisplayName = "Eject Operation ID"
         localMyCommandItem.Switch = "/o"
         localMyCommandItem.ExemptFromExclusiveToAll = True
-        localMyCommandItem.InputControlType = 1 'text
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox 'text
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         localMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = localSyntaxPosition
@@ -314,7 +314,7 @@ Module RSM_Eject
         localMyCommandItem.DisplayName = "Display Only Eject Operation GUIDs"
         localMyCommandItem.Switch = "/b"
         localMyCommandItem.ExemptFromExclusiveToAll = True
-        localMyCommandItem.InputControlType = 2 'checkbox
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox 'checkbox
         localMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = localSyntaxPosition
 

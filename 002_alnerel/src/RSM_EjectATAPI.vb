@@ -26,7 +26,7 @@ Module RSM_EjectATAPI
         localMyCommandItem.DisplayName = "ATAPI Changer Number"
         localMyCommandItem.Switch = "/n"
         localMyCommandItem.IsRequired = True
-        localMyCommandItem.InputControlType = 1 'text
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox 'text
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = localSyntaxPosition

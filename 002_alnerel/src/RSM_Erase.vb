@@ -29,7 +29,7 @@ Module RSM_Erase
         ' switch means updating both ExclusiveList strings.
         localMyCommandItem.ExclusiveList = "/pg-"
         localMyCommandItem.IsRequired = True
-        localMyCommandItem.InputControlType = 1 'text
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox 'text
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = localSyntaxPosition
@@ -48,7 +48,7 @@ Module RSM_Erase
         localMyCommandItem.ExclusiveList = "/pf-"
         localMyCommandItem.Switch = "/pg"
         localMyCommandItem.IsRequired = True
-        localMyCommandItem.InputControlType = 1 'text
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox 'text
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         localMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = localSyntaxPosition
@@ -67,7 +67,7 @@ Module RSM_Erase
         ' milliseconds.
         localMyCommandItem.DisplayName = "Timeout (milliseconds)"
         localMyCommandItem.Switch = "/t"
-        localMyCommandItem.InputControlType = 1 'text
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextBox 'text
         localMyCommandItem.ConcatenateTextValueToPrevText = True
         localMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = localSyntaxPosition
@@ -84,7 +84,7 @@ Module RSM_Erase
         localMyCommandItem.Index = localCounter
         localMyCommandItem.DisplayName = "Priority"
         localMyCommandItem.Switch = "/r"
-        localMyCommandItem.InputControlType = 5 'combobox
+        localMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox 'combobox
         ' Upper bound 4 gives five elements, one per priority from Highest to Lowest, so Count is
         ' 4 + 1. The array size and Count must change together.
         localMyCommandItem.ComboBoxItems.Item = New MyComboBoxItemStruct(4) {}
@@ -115,7 +115,7 @@ Module RSM_Erase
         localMyCommandItem.Index = localCounter
         localMyCommandItem.DisplayName = "Display Only GUIDs"
         localMyCommandItem.Switch = "/b"
-        localMyCommandItem.InputControlType = 2 'checkbox
+        localMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox 'checkbox
         localMyCommandItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         localMyCommandItem.SyntaxPosition = localSyntaxPosition
 

@@ -34,7 +34,7 @@ Friend Module RSM_FreeMedia
             .DisplayName = "Physical Media ID (Friendly Name)"
             .Switch = "/pf"
             .ExclusiveToAll = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -50,7 +50,7 @@ Friend Module RSM_FreeMedia
             .DisplayName = "Physical Media ID (GUID)"
             .ExclusiveToAll = True
             .Switch = "/pg"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -67,7 +67,7 @@ Friend Module RSM_FreeMedia
             .DisplayName = "Slot ID (FriendlyName)"
             .ExclusiveToAll = True
             .Switch = "/sf"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             ' Slot rows share the group 4 colour with the two library rows whose policies name the
             ' slot switches. Drive rows share group 2 with the library rows whose policies name
@@ -86,7 +86,7 @@ Friend Module RSM_FreeMedia
             .DisplayName = "Slot ID (GUID)"
             .Switch = "/sg"
             .ExclusiveToAll = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -109,7 +109,7 @@ Friend Module RSM_FreeMedia
             ' suffix. The GUID row below repeats it exactly.
             .DependencyPolicies = "/sg^14~24,/sf^14~24"
             .Switch = "/lf"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -126,7 +126,7 @@ Friend Module RSM_FreeMedia
             .DependencyPolicies = "/sg^14~24,/sf^14~24"
             .Switch = "/lg"
             .ExemptFromExclusiveToAll = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -143,7 +143,7 @@ Friend Module RSM_FreeMedia
             .DisplayName = "Drive ID (Friendly Name)"
             .ExclusiveToAll = True
             .Switch = "/df"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -159,7 +159,7 @@ Friend Module RSM_FreeMedia
             .DisplayName = "Drive ID (GUID)"
             .Switch = "/dg"
             .ExclusiveToAll = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -179,7 +179,7 @@ Friend Module RSM_FreeMedia
             ' switches instead.
             .DependencyPolicies = "/dg^14~24,/df^14~24"
             .Switch = "/lf"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -196,7 +196,7 @@ Friend Module RSM_FreeMedia
             .DependencyPolicies = "/dg^14~24,/df^14~24"
             .Switch = "/lg"
             .ExemptFromExclusiveToAll = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -215,7 +215,7 @@ Friend Module RSM_FreeMedia
             ' dependency policy.
             .ExclusiveToAll = True
             .Switch = "/lf"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_5_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -232,7 +232,7 @@ Friend Module RSM_FreeMedia
             .DisplayName = "Stand-alone Library ID (GUID)"
             .Switch = "/lg"
             .ExclusiveToAll = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_5_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -251,7 +251,7 @@ Friend Module RSM_FreeMedia
             .ExemptFromExclusiveToAll = True
             ' This row uses input type 2, unlike the type 1 text rows.
             ' ConcatenateTextValueToPrevText is left at the initializer's value.
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
             ReDim Preserve o_MyCommandItemCollection.Item(itemIdx)

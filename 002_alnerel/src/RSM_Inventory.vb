@@ -35,7 +35,7 @@ Friend Module RSM_Inventory
             .Switch = "/lf"
             .ExclusiveList = "/lg-"
             .IsRequired = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -54,7 +54,7 @@ Friend Module RSM_Inventory
             .ExclusiveList = "/lf-"
             .Switch = "/lg"
             .IsRequired = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -70,7 +70,7 @@ Friend Module RSM_Inventory
             .Index = itemIdx
             .DisplayName = "Action"
             .Switch = "/a"
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' A ReDim to upper bound 4 gives five elements, and Count must be kept at 5 to match.
             ReDim .ComboBoxItems.Item(4)
             .ComboBoxItems.Count = 5

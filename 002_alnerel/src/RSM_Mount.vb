@@ -36,7 +36,7 @@ Friend Module RSM_Mount
             .ExclusiveList = "/lg-/pf-/pg-/sf-/sg-/cf-/cg-/df-/dg-"
             ' None of the identifier rows sets IsRequired, unlike the library rows in the
             ' inventory table.
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -53,7 +53,7 @@ Friend Module RSM_Mount
             .DisplayName = "Logical Media ID (GUID)"
             .Switch = "/lg"
             .ExclusiveList = "/lf-/pf-/pg-/sf-/sg-/cf-/cg-/df-/dg-"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -69,7 +69,7 @@ Friend Module RSM_Mount
             .DisplayName = "Partition ID (FriendlyName)"
             .Switch = "/pf"
             .ExclusiveList = "/pg-/lf-/lg-/sf-/sg-/cf-/cg-/df-/dg-"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             ' Partition rows use the group 5 colour, which keeps them apart from the group 1
             ' logical media rows they exclude.
@@ -87,7 +87,7 @@ Friend Module RSM_Mount
             .DisplayName = "Partition ID (GUID)"
             .Switch = "/pg"
             .ExclusiveList = "/pf-/lf-/lg-/sf-/sg-/cf-/cg-/df-/dg-"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_5_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -107,7 +107,7 @@ Friend Module RSM_Mount
             ' media and partition switches. One slot, one changer and one drive switch can
             ' therefore appear together.
             .ExclusiveList = "/sg-/pf-/pg-/lf-/lg-"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -123,7 +123,7 @@ Friend Module RSM_Mount
             .DisplayName = "Slot ID (GUID)"
             .Switch = "/sg"
             .ExclusiveList = "/sf-/pf-/pg-/lf-/lg-"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -140,7 +140,7 @@ Friend Module RSM_Mount
             .DisplayName = "Changer ID (Friendly Name)"
             .Switch = "/cf"
             .ExclusiveList = "/cg-/pf-/pg-/lf-/lg-"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -156,7 +156,7 @@ Friend Module RSM_Mount
             .DisplayName = "Changer ID (GUID)"
             .Switch = "/cg"
             .ExclusiveList = "/cf-/pf-/pg-/lf-/lg-"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -176,7 +176,7 @@ Friend Module RSM_Mount
             .DependencyPolicies = "/odrive^13~0"
             .Switch = "/df"
             .ExclusiveList = "/dg-/pf-/pg-/lf-/lg-"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -193,7 +193,7 @@ Friend Module RSM_Mount
             .DependencyPolicies = "/odrive^13~0"
             .Switch = "/dg"
             .ExclusiveList = "/df-/pf-/pg-/lf-/lg-"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = sytaxPosition
@@ -209,7 +209,7 @@ Friend Module RSM_Mount
             .Index = itemIdx
             .DisplayName = "Options"
             .Switch = "/o"
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' There are five choices with upper bound 4, and Count must follow the ReDim.
             ReDim .ComboBoxItems.Item(4)
             .ComboBoxItems.Count = 5
@@ -239,7 +239,7 @@ Friend Module RSM_Mount
             .Index = itemIdx
             .DisplayName = "Priority"
             .Switch = "/r"
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' The priority choices are listed from highest to lowest, and each switch value is the
             ' lower-case form of its label.
             ReDim .ComboBoxItems.Item(4)
@@ -268,7 +268,7 @@ Friend Module RSM_Mount
             .Index = itemIdx
             .DisplayName = "Timeout (milliseconds)"
             .Switch = "/t"
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' This row has a single choice, with upper bound 0 and Count 1.
             ReDim .ComboBoxItems.Item(0)
             .ComboBoxItems.Count = 1

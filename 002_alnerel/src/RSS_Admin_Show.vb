@@ -28,7 +28,7 @@ Module RSS_Admin_Show
         ' Same option as Set's "/recalllimit:", but with no colon because no value is supplied
         ' here.
         m.Switch = "/recalllimit"
-        m.InputControlType = 2
+        m.InputControlType = InputControlTypeEnum.CheckBox
         '~~
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         '~~
@@ -51,7 +51,7 @@ Module RSS_Admin_Show
         m.Index = i
         m.DisplayName = "Media Copies"
         m.Switch = "/mediacopies"
-        m.InputControlType = 2
+        m.InputControlType = InputControlTypeEnum.CheckBox
         '~~
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         '~~
@@ -74,7 +74,7 @@ Module RSS_Admin_Show
         m.Index = i
         m.DisplayName = "Schedule"
         m.Switch = "/schedule"
-        m.InputControlType = 2
+        m.InputControlType = InputControlTypeEnum.CheckBox
         '~~
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         '~~
@@ -98,7 +98,7 @@ Module RSS_Admin_Show
         m.Index = i
         m.DisplayName = "General Information"
         m.Switch = "/general"
-        m.InputControlType = 2
+        m.InputControlType = InputControlTypeEnum.CheckBox
         '~~
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         '~~
@@ -121,7 +121,7 @@ Module RSS_Admin_Show
         m.Index = i
         m.DisplayName = "Manageable Volumes"
         m.Switch = "/manageables"
-        m.InputControlType = 2
+        m.InputControlType = InputControlTypeEnum.CheckBox
         '~~
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         '~~
@@ -144,7 +144,7 @@ Module RSS_Admin_Show
         m.Index = i
         m.DisplayName = "Managed Volumes"
         m.Switch = "/managed"
-        m.InputControlType = 2
+        m.InputControlType = InputControlTypeEnum.CheckBox
         '~~
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         '~~
@@ -167,7 +167,7 @@ Module RSS_Admin_Show
         m.Index = i
         m.DisplayName = "Currently Allocated Media"
         m.Switch = "/media"
-        m.InputControlType = 2
+        m.InputControlType = InputControlTypeEnum.CheckBox
         '~~
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         '~~
@@ -190,7 +190,7 @@ Module RSS_Admin_Show
         m.Index = i
         m.DisplayName = "Concurrency"
         m.Switch = "/concurrency"
-        m.InputControlType = 2
+        m.InputControlType = InputControlTypeEnum.CheckBox
         '~~
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         '~~
@@ -213,7 +213,7 @@ Module RSS_Admin_Show
         m.Index = i
         m.DisplayName = "Admin Exempt"
         m.Switch = "/adminexempt"
-        m.InputControlType = 2
+        m.InputControlType = InputControlTypeEnum.CheckBox
         '~~
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         '~~

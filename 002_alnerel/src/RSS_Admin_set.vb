@@ -25,7 +25,7 @@ Module RSS_Admin_Set
         m.Index = i
         m.DisplayName = "Recall Limit"
         m.Switch = "/recalllimit:"
-        m.InputControlType = 1
+        m.InputControlType = InputControlTypeEnum.TextBox
         ' The switch text ends in ':', so the entered value belongs directly after it with no
         ' space.
         m.ConcatenateTextValueToPrevText = True
@@ -53,7 +53,7 @@ Module RSS_Admin_Set
         m.Index = i
         m.DisplayName = "Media Copies"
         m.Switch = "/mediacopies:"
-        m.InputControlType = 1
+        m.InputControlType = InputControlTypeEnum.TextBox
         m.ConcatenateTextValueToPrevText = True
         '~~
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -78,7 +78,7 @@ Module RSS_Admin_Set
         m.Index = i
         m.DisplayName = "Schedule"
         m.Switch = "/schedule:"
-        m.InputControlType = 5
+        m.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Upper bound 2 gives three slots, so Count must be 3. Change both together.
         ReDim m.ComboBoxItems.Item(2)
         m.ComboBoxItems.Count = 3
@@ -114,7 +114,7 @@ Module RSS_Admin_Set
         m.Index = i
         m.DisplayName = "Concurrency"
         m.Switch = "/concurrency:"
-        m.InputControlType = 1
+        m.InputControlType = InputControlTypeEnum.TextBox
         m.ConcatenateTextValueToPrevText = True
         '~~
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -141,7 +141,7 @@ Module RSS_Admin_Set
         m.Index = i
         m.DisplayName = "Admin Exempt"
         m.Switch = "/adminexempt:"
-        m.InputControlType = 5
+        m.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Upper bound 1 gives two slots, so Count is 2.
         ReDim m.ComboBoxItems.Item(1)
         m.ComboBoxItems.Count = 2

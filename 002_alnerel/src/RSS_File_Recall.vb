@@ -26,7 +26,7 @@ Module RSS_File_Recall
         ' text come from a browse dialog.
         m.DisplayName = "File Spec(s)"
         m.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        m.InputControlType = 1
+        m.InputControlType = InputControlTypeEnum.TextBox
         '~~
         m.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         '~~

@@ -29,7 +29,7 @@ Dim sItem As MyCommandItem
             sintx += 1
             sItem.Index = lindx
             sItem.DisplayName = "container distinguished name"
-            sItem.InputControlType = 1
+            sItem.InputControlType = InputControlTypeEnum.TextBox
             sItem.IsRequired = True
             sItem.AutoQuote = True
             sItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

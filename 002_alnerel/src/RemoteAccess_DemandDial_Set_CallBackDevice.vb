@@ -24,7 +24,7 @@ Module RemoteAccess_DemandDial_Set_CallBackDevice
         item.Index = itemIndex
         item.DisplayName = "Name"
         item.Switch = "name="
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True
@@ -39,7 +39,7 @@ Module RemoteAccess_DemandDial_Set_CallBackDevice
         item.Index = itemIndex
         item.DisplayName = "Phone Number"
         item.Switch = "number="
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True

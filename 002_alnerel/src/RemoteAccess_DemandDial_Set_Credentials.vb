@@ -24,7 +24,7 @@ Module RemoteAccess_DemandDial_Set_Credentials
         ' Group 49 is also set on the name field of the interface, PPP options and security
         ' options commands. Keep the same number so they stay in one group.
         item.SharedValuesGroupIndex = 49
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True
@@ -41,7 +41,7 @@ Module RemoteAccess_DemandDial_Set_Credentials
         ' separate domain field.
         item.DisplayName = "User (Domain\User Name)"
         item.Switch = "user="
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True
@@ -59,7 +59,7 @@ Module RemoteAccess_DemandDial_Set_Credentials
         ' Marked as a password field, but it is still required and quoted like the fields before
         ' it.
         item.IsPassword = True
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True

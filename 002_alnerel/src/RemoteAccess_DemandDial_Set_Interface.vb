@@ -27,7 +27,7 @@ Module RemoteAccess_DemandDial_Set_Interface
         ' Same group 49 as the interface name in the credentials, PPP options and security options
         ' commands.
         item.SharedValuesGroupIndex = 49
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True
@@ -42,7 +42,7 @@ Module RemoteAccess_DemandDial_Set_Interface
         item.Index = itemIndex
         item.DisplayName = "Remote Computer Host Name/IP"
         item.Switch = "host="
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True
@@ -57,7 +57,7 @@ Module RemoteAccess_DemandDial_Set_Interface
         item.Index = itemIndex
         item.DisplayName = "VPN Device"
         item.Switch = "device="
-        item.InputControlType = 5
+        item.InputControlType = InputControlTypeEnum.TextAndComboBox
         item.IsRequired = True
         ' The (True, True) call comes before the first entry. Each entry then takes its index from
         ' its own (False, False) call, made in the order listed.
@@ -79,7 +79,7 @@ Module RemoteAccess_DemandDial_Set_Interface
         item.Index = itemIndex
         item.DisplayName = "Connection Type"
         item.Switch = "conntype="
-        item.InputControlType = 5
+        item.InputControlType = InputControlTypeEnum.TextAndComboBox
         item.IsRequired = True
         IncrementComboIndex(True, True)
         SetComboBoxData(item.ComboBoxItems, "Persistent", "persistent", IncrementComboIndex(False, False))
@@ -99,7 +99,7 @@ Module RemoteAccess_DemandDial_Set_Interface
         item.Switch = "idletime="
         ' Idle time and both redial values are plain text fields. No number or range check is made
         ' here.
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True
@@ -114,7 +114,7 @@ Module RemoteAccess_DemandDial_Set_Interface
         item.Index = itemIndex
         item.DisplayName = "Redial Attempts"
         item.Switch = "redialatt="
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True
@@ -129,7 +129,7 @@ Module RemoteAccess_DemandDial_Set_Interface
         item.Index = itemIndex
         item.DisplayName = "Redial Interval (Seconds)"
         item.Switch = "redialinterval="
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True
@@ -144,7 +144,7 @@ Module RemoteAccess_DemandDial_Set_Interface
         item.Index = itemIndex
         item.DisplayName = "Call back"
         item.Switch = "callback="
-        item.InputControlType = 5
+        item.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Takes the shared enabled/disabled list instead of building one, unlike device and
         ' conntype above.
         item.ComboBoxItems = enabledDisabledCombo_
@@ -163,7 +163,7 @@ Module RemoteAccess_DemandDial_Set_Interface
         item.DisplayName = "Dial-Out Restrictions"
         item.Switch = "restrictions="
         ' IsRequired is not set here, so this field may be left empty, unlike the rest.
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

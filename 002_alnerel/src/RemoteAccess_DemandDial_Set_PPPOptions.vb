@@ -23,7 +23,7 @@ Module RemoteAccess_DemandDial_Set_PPPOptions
         item.Switch = "name="
         ' Group 49, matching the interface name fields of the other set commands.
         item.SharedValuesGroupIndex = 49
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True
@@ -38,7 +38,7 @@ Module RemoteAccess_DemandDial_Set_PPPOptions
         item.Index = itemIndex
         item.DisplayName = "LCP Extensions"
         item.Switch = "lcp="
-        item.InputControlType = 5
+        item.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' All three switches assign the same enabledDisabledCombo_ list, so its entries decide the
         ' choices each one offers.
         item.ComboBoxItems = enabledDisabledCombo_
@@ -56,7 +56,7 @@ Module RemoteAccess_DemandDial_Set_PPPOptions
         item.Index = itemIndex
         item.DisplayName = "Software Compression"
         item.Switch = "swc="
-        item.InputControlType = 5
+        item.InputControlType = InputControlTypeEnum.TextAndComboBox
         item.ComboBoxItems = enabledDisabledCombo_
         item.IsRequired = True
         item.AutoQuote = True
@@ -73,7 +73,7 @@ Module RemoteAccess_DemandDial_Set_PPPOptions
         ' The label names multi-link negotiation, but the switch text is only multi=.
         item.DisplayName = "Negotiate Multi-Link For Single Connection"
         item.Switch = "multi="
-        item.InputControlType = 5
+        item.InputControlType = InputControlTypeEnum.TextAndComboBox
         item.ComboBoxItems = enabledDisabledCombo_
         item.IsRequired = True
         item.AutoQuote = True

@@ -23,7 +23,7 @@ Module RemoteAccess_DemandDial_Set_SecurityOptions
         item.Switch = "name="
         ' Group 49, matching the interface name fields of the other set commands.
         item.SharedValuesGroupIndex = 49
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True
@@ -38,7 +38,7 @@ Module RemoteAccess_DemandDial_Set_SecurityOptions
         item.Index = itemIndex
         item.DisplayName = "encryption"
         item.Switch = "encryption="
-        item.InputControlType = 5
+        item.InputControlType = InputControlTypeEnum.TextAndComboBox
         item.IsRequired = True
         ' Same list numbering as elsewhere: one (True, True) call first, then one (False, False)
         ' call per entry in the order listed.
@@ -62,7 +62,7 @@ Module RemoteAccess_DemandDial_Set_SecurityOptions
         item.Index = itemIndex
         item.DisplayName = "PAP Authentication"
         item.Switch = "pap="
-        item.InputControlType = 5
+        item.InputControlType = InputControlTypeEnum.TextAndComboBox
         item.ComboBoxItems = enabledDisabledCombo_
         item.IsRequired = True
         item.AutoQuote = True
@@ -78,7 +78,7 @@ Module RemoteAccess_DemandDial_Set_SecurityOptions
         item.Index = itemIndex
         item.DisplayName = "CHAP Authentication"
         item.Switch = "chap="
-        item.InputControlType = 5
+        item.InputControlType = InputControlTypeEnum.TextAndComboBox
         item.ComboBoxItems = enabledDisabledCombo_
         item.IsRequired = True
         item.AutoQuote = True
@@ -94,7 +94,7 @@ Module RemoteAccess_DemandDial_Set_SecurityOptions
         item.Index = itemIndex
         item.DisplayName = "MS-CHAP v2 Authentication"
         item.Switch = "mschapv2="
-        item.InputControlType = 5
+        item.InputControlType = InputControlTypeEnum.TextAndComboBox
         item.ComboBoxItems = enabledDisabledCombo_
         item.IsRequired = True
         item.AutoQuote = True
@@ -110,7 +110,7 @@ Module RemoteAccess_DemandDial_Set_SecurityOptions
         item.Index = itemIndex
         item.DisplayName = "Use Pre-Shared Keys"
         item.Switch = "psk="
-        item.InputControlType = 5
+        item.InputControlType = InputControlTypeEnum.TextAndComboBox
         item.ComboBoxItems = enabledDisabledCombo_
         item.IsRequired = True
         ' AutoQuote is not set here, while pap, chap and mschapv2 set it with the same list.
@@ -127,7 +127,7 @@ Module RemoteAccess_DemandDial_Set_SecurityOptions
         item.DisplayName = "Pre-Shared Key"
         item.Switch = "secret="
         ' The key goes in as quoted text under secret=, separate from the psk switch above.
-        item.InputControlType = 1
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.IsRequired = True
         item.AutoQuote = True
         item.ConcatenateTextValueToPrevText = True

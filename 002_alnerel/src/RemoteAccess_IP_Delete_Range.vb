@@ -27,7 +27,7 @@ Friend Module RemoteAccess_IP_Delete_Range
             .Item(0).DisplayName = "From"
             .Item(0).Switch = "from="
             ' From and To are both typed values, each required and joined to its own switch.
-            .Item(0).InputControlType = 1  ' ## RA_IP_Delete_Range ##
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox  ' ## RA_IP_Delete_Range ##
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             .Item(0).ConcatenateTextValueToPrevText = True
@@ -37,7 +37,7 @@ Friend Module RemoteAccess_IP_Delete_Range
             .Item(1).Index = 1
             .Item(1).DisplayName = "To"
             .Item(1).Switch = "to="
-            .Item(1).InputControlType = 1  ' ## RA_IP_Delete_Range ##
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox  ' ## RA_IP_Delete_Range ##
             .Item(1).AutoQuote = True
             .Item(1).IsRequired = True
             .Item(1).ConcatenateTextValueToPrevText = True

@@ -24,7 +24,7 @@ Friend Module RemoteAccess_IP_Set_Access
             .Item(0).Index = 0
             .Item(0).DisplayName = "Mode"
             .Item(0).Switch = "mode="
-            .Item(0).InputControlType = 5  ' ## RA_IP_Set_Access ##
+            .Item(0).InputControlType = InputControlTypeEnum.TextAndComboBox  ' ## RA_IP_Set_Access ##
             .Item(0).AutoQuote = True
             ' Count 2 must match the 0 To 1 array of choices. Each choice's Switch holds the netsh
             ' keyword, and DisplayName is only the label shown in the list.

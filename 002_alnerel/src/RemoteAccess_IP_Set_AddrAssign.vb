@@ -24,7 +24,7 @@ Friend Module RemoteAccess_IP_Set_AddrAssign
             .Item(0).DisplayName = "Method"
             .Item(0).Switch = "method="
             ' Every item in these files that has ComboBoxItems uses InputControlType 5.
-            .Item(0).InputControlType = 5  ' ## RA_IP_Set_AddrAssign ##
+            .Item(0).InputControlType = InputControlTypeEnum.TextAndComboBox  ' ## RA_IP_Set_AddrAssign ##
             .Item(0).AutoQuote = True
             ' The choice Count 2 and the 0 To 1 array change together, so adding a method means
             ' growing both.

@@ -23,7 +23,7 @@ Friend Module RemoteAccess_IP_Set_AddrRequest
             .Item(0).Index = 0
             .Item(0).DisplayName = "Mode"
             .Item(0).Switch = "mode="
-            .Item(0).InputControlType = 5  ' ## RA_IP_Set_AddrRequest ##
+            .Item(0).InputControlType = InputControlTypeEnum.TextAndComboBox  ' ## RA_IP_Set_AddrRequest ##
             .Item(0).AutoQuote = True
             ' The choice Count 2 and the 0 To 1 array change together. The Switch strings are the
             ' keywords, and DisplayName is only the label.

@@ -23,7 +23,7 @@ Friend Module RemoteAccess_IP_Set_BroadcastNameResolution
             .Item(0).Index = 0
             .Item(0).DisplayName = "Mode"
             .Item(0).Switch = "mode="
-            .Item(0).InputControlType = 5  ' ## RA_IP_Set_BroadcastNameResolution ##
+            .Item(0).InputControlType = InputControlTypeEnum.TextAndComboBox  ' ## RA_IP_Set_BroadcastNameResolution ##
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             ' The choices come from enabledDisabledCombo_ rather than a list built here. There is

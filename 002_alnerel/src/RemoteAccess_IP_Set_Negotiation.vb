@@ -23,7 +23,7 @@ Friend Module RemoteAccess_IP_Set_Negotiation
             .Item(0).Index = 0
             .Item(0).DisplayName = "Mode"
             .Item(0).Switch = "mode="
-            .Item(0).InputControlType = 5  ' ## RA_IP_Set_Negotiation ##
+            .Item(0).InputControlType = InputControlTypeEnum.TextAndComboBox  ' ## RA_IP_Set_Negotiation ##
             .Item(0).AutoQuote = True
             ' Count 2 must match the 0 To 1 array. This is the same allow/deny pair as addrreq but
             ' is built separately, so editing one leaves the other unchanged.

@@ -30,7 +30,7 @@ Friend Module RemoteAccess_IP_Set_PreferredAdapter
                 .Index = Item_Index
                 .DisplayName = "Interface Name"
                 .Switch = "name="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' The browse dialog offers NIC names for the interface. name= is not marked
                 ' required.
                 .BrowseDialogType = Declarations.BrowseDialogTypeStruct.NicName

@@ -29,7 +29,7 @@ Friend Module RemoteAccess_IPv6_Set_Access
                 .Index = Item_Index
                 .DisplayName = "Mode"
                 .Switch = "mode="
-                .InputControlType = 5  ' ## RA_IP_Set_Access ##
+                .InputControlType = InputControlTypeEnum.TextAndComboBox  ' ## RA_IP_Set_Access ##
                 .IsRequired = True
                 ' ## RA_IP_Set_Access ##
                 Declarations.IncrementComboIndex(True, True)

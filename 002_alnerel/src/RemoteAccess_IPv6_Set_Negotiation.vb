@@ -28,7 +28,7 @@ Friend Module RemoteAccess_IPv6_Set_Negotiation
                 .Index = Item_Index
                 .DisplayName = "Mode"
                 .Switch = "mode="
-                .InputControlType = 5  ' ## RA_IP_Set_Negotiation ##
+                .InputControlType = InputControlTypeEnum.TextAndComboBox  ' ## RA_IP_Set_Negotiation ##
                 .IsRequired = True
                 ' ## RA_IP_Set_Negotiation ##
                 Declarations.IncrementComboIndex(True, True)

@@ -30,7 +30,7 @@ Friend Module RemoteAccess_IPv6_Set_Prefix
                 .Switch = "prefix="
                 ' This item has no ComboBoxItems, so it uses InputControlType 1 like the other
                 ' typed values. AutoQuote is not set.
-                .InputControlType = 1  ' ## RA_IPv6_Set_Prefix ##
+                .InputControlType = InputControlTypeEnum.TextBox  ' ## RA_IPv6_Set_Prefix ##
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -26,7 +26,7 @@ Module RemoteAccess_RemoteAccess_Set_Type
         MyNewUnitCommand.index = LocalIndex
         MyNewUnitCommand.DisplayName = "IPv4 Router Type"
         MyNewUnitCommand.Switch = "ipv4rtrtype="
-        MyNewUnitCommand.InputControlType = 5
+        MyNewUnitCommand.InputControlType = InputControlTypeEnum.TextAndComboBox
         MyNewUnitCommand.IsRequired = True
         ' Each combo list opens with this True, True call. Its entries then take their index
         ' argument from the False, False calls, evaluated in the order listed.
@@ -50,7 +50,7 @@ Module RemoteAccess_RemoteAccess_Set_Type
         MyNewUnitCommand.index = LocalIndex
         MyNewUnitCommand.DisplayName = "IPv6 Router Type"
         MyNewUnitCommand.Switch = "ipv6rtrtype="
-        MyNewUnitCommand.InputControlType = 5
+        MyNewUnitCommand.InputControlType = InputControlTypeEnum.TextAndComboBox
         MyNewUnitCommand.IsRequired = True
         IncrementComboIndex(True, True)
         SetComboBoxData(MyNewUnitCommand.ComboBoxItems, "Computer is a LAN-only router and does not require Demand Dial/VPN connections", "lanonly", IncrementComboIndex(False, False))
@@ -70,7 +70,7 @@ Module RemoteAccess_RemoteAccess_Set_Type
         MyNewUnitCommand.index = LocalIndex
         MyNewUnitCommand.DisplayName = "Remote Access Server Type"
         MyNewUnitCommand.Switch = "rastype="
-        MyNewUnitCommand.InputControlType = 5
+        MyNewUnitCommand.InputControlType = InputControlTypeEnum.TextAndComboBox
         MyNewUnitCommand.IsRequired = True
         IncrementComboIndex(True, True)
         SetComboBoxData(MyNewUnitCommand.ComboBoxItems, "IPv4", "ipv4", IncrementComboIndex(False, False))

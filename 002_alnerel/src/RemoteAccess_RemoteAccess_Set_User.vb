@@ -19,7 +19,7 @@ Module RemoteAccess_RemoteAccess_Set_User
             .Index = 0
             .DisplayName = "Name"
             .Switch = "name="
-            .InputControlType = 1  ' ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox  ' ControlType.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -33,7 +33,7 @@ Module RemoteAccess_RemoteAccess_Set_User
             .Index = 1
             .DisplayName = "Dial In"
             .Switch = "dialin="
-            .InputControlType = 5  ' ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox  ' ControlType.ComboBox
             .AutoQuote = True
             ' Count is set before the ReDim because the array bound is derived from it. Entries 0
             ' to 2 are then filled directly by index rather than through SetComboBoxData.
@@ -57,7 +57,7 @@ Module RemoteAccess_RemoteAccess_Set_User
             .Index = 2
             .DisplayName = "Call Back Policy"
             .Switch = "cbpolicy="
-            .InputControlType = 5  ' ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox  ' ControlType.ComboBox
             .AutoQuote = True
             .IsRequired = True
             .ComboBoxItems.Count = 3
@@ -80,7 +80,7 @@ Module RemoteAccess_RemoteAccess_Set_User
             .Index = 3
             .DisplayName = "Call Back Number"
             .Switch = "cbnumber="
-            .InputControlType = 1  ' ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox  ' ControlType.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

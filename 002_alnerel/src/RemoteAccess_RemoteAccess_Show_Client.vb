@@ -21,7 +21,7 @@ Module RemoteAccess_RemoteAccess_Show_Client
         MyNewUnitCommand.index = LocalIndex
         MyNewUnitCommand.DisplayName = "Client Name"
         MyNewUnitCommand.Switch = "name="
-        MyNewUnitCommand.InputControlType = 5  ' ControlType.ComboBox
+        MyNewUnitCommand.InputControlType = InputControlTypeEnum.TextAndComboBox  ' ControlType.ComboBox
         IncrementComboIndex(True, True)
         ' The list holds a single entry, the "*" wildcard, and the option is not required.
         SetComboBoxData(MyNewUnitCommand.ComboBoxItems, "All Clients", "*", IncrementComboIndex(False, False))

@@ -22,7 +22,7 @@ Module RemoteAccess_RemoteAccess_Show_PortStatus
         MyNewUnitCommand.DisplayName = "Port Name"
         MyNewUnitCommand.Switch = "name="
         ' Plain text box with no AutoQuote, unlike the text boxes in the fixed-size lists.
-        MyNewUnitCommand.InputControlType = 1  ' ControlType.TextBox
+        MyNewUnitCommand.InputControlType = InputControlTypeEnum.TextBox  ' ControlType.TextBox
         MyNewUnitCommand.ConcatenateTextValueToPrevText = True
         MyNewUnitCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyNewUnitCommand.SyntaxPosition = LocalSyntaxPosition
@@ -36,7 +36,7 @@ Module RemoteAccess_RemoteAccess_Show_PortStatus
         MyNewUnitCommand.index = LocalIndex
         MyNewUnitCommand.DisplayName = "Display Ports In This State"
         MyNewUnitCommand.Switch = "state="
-        MyNewUnitCommand.InputControlType = 5  ' ControlType.ComboBox
+        MyNewUnitCommand.InputControlType = InputControlTypeEnum.TextAndComboBox  ' ControlType.ComboBox
         ' Starts the combo list for this option. The seven states take their index argument from
         ' the False, False calls in the order listed.
         IncrementComboIndex(True, True)

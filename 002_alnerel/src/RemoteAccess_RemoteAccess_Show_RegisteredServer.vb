@@ -19,7 +19,7 @@ Module RemoteAccess_RemoteAccess_Show_RegisteredServer
             .Index = 0
             .DisplayName = "Domain"
             .Switch = "domain="
-            .InputControlType = 1  ' ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox  ' ControlType.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -32,7 +32,7 @@ Module RemoteAccess_RemoteAccess_Show_RegisteredServer
             .Index = 1
             .DisplayName = "Server"
             .Switch = "server="
-            .InputControlType = 1  ' ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox  ' ControlType.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

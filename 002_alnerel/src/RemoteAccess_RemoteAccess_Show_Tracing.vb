@@ -18,7 +18,7 @@ Module RemoteAccess_RemoteAccess_Show_Tracing
             .Index = 0
             .DisplayName = "Component"
             .Switch = "component="
-            .InputControlType = 1  ' ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox  ' ControlType.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -17,7 +17,7 @@ Module RemoteAccess_RemoteAccess_Show_User
             .Index = 0
             .DisplayName = "Name"
             .Switch = "name="
-            .InputControlType = 1  ' ControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox  ' ControlType.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -30,7 +30,7 @@ Module RemoteAccess_RemoteAccess_Show_User
             .Index = 1
             .DisplayName = "Mode"
             .Switch = "mode="
-            .InputControlType = 5  ' ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox  ' ControlType.ComboBox
             .AutoQuote = True
             ' Count must be set before the ReDim because the bound is derived from it. Both
             ' entries are then filled directly by index.

@@ -26,7 +26,7 @@ Module RemoteAccess_Set_IKEv2Connection
         CurrentMyCommandItem.Index = c
         CurrentMyCommandItem.DisplayName = "idle timeout"
         CurrentMyCommandItem.Switch = "idletimeout="
-        CurrentMyCommandItem.InputControlType = 1
+        CurrentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentMyCommandItem.ConcatenateTextValueToPrevText = True
         CurrentMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -42,7 +42,7 @@ Module RemoteAccess_Set_IKEv2Connection
         CurrentMyCommandItem.Index = c
         CurrentMyCommandItem.DisplayName = "network outage time"
         CurrentMyCommandItem.Switch = "nwoutagetime="
-        CurrentMyCommandItem.InputControlType = 1
+        CurrentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentMyCommandItem.ConcatenateTextValueToPrevText = True
         CurrentMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

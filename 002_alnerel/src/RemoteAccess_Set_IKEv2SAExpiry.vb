@@ -29,7 +29,7 @@ Module RemoteAccess_Set_IKEv2SAExpiry
         CurrentMyCommandItem.Switch = "saexpirytime="
         ' This is free text input. The switch keeps its trailing "=" so the entered value
         ' completes a netsh name=value pair.
-        CurrentMyCommandItem.InputControlType = 1
+        CurrentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentMyCommandItem.ConcatenateTextValueToPrevText = True
         CurrentMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -45,7 +45,7 @@ Module RemoteAccess_Set_IKEv2SAExpiry
         CurrentMyCommandItem.Index = c
         CurrentMyCommandItem.DisplayName = "SA data size limit (MB)"
         CurrentMyCommandItem.Switch = "sadatasizelimit="
-        CurrentMyCommandItem.InputControlType = 1
+        CurrentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentMyCommandItem.ConcatenateTextValueToPrevText = True
         CurrentMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -25,7 +25,7 @@ Module RemoteAccess_Set_SSTP_SSL_Certificate
         CurrentMyCommandItem.Index = c
         CurrentMyCommandItem.DisplayName = "name"
         CurrentMyCommandItem.Switch = "name="
-        CurrentMyCommandItem.InputControlType = 1
+        CurrentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentMyCommandItem.ConcatenateTextValueToPrevText = True
         CurrentMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -41,7 +41,7 @@ Module RemoteAccess_Set_SSTP_SSL_Certificate
         CurrentMyCommandItem.Index = c
         CurrentMyCommandItem.DisplayName = "hash"
         CurrentMyCommandItem.Switch = "hash="
-        CurrentMyCommandItem.InputControlType = 1
+        CurrentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentMyCommandItem.ConcatenateTextValueToPrevText = True
         CurrentMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -27,7 +27,7 @@ Module RemoteAccess_Set_WANPorts
         CurrentMyCommandItem.Index = c
         CurrentMyCommandItem.DisplayName = "device name"
         CurrentMyCommandItem.Switch = "device="
-        CurrentMyCommandItem.InputControlType = 1
+        CurrentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ' Device name is the only parameter marked required in this list.
         CurrentMyCommandItem.IsRequired = True
 
@@ -47,7 +47,7 @@ Module RemoteAccess_Set_WANPorts
         CurrentMyCommandItem.Switch = "rasinonly="
         ' Type 5 is used together with a ComboBoxItems list, while the free text parameters here
         ' use 1. All three enable/disable switches share enabledDisabledCombo_ and set AutoQuote.
-        CurrentMyCommandItem.InputControlType = 5
+        CurrentMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         CurrentMyCommandItem.AutoQuote = True
         CurrentMyCommandItem.ComboBoxItems = enabledDisabledCombo_
         CurrentMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -64,7 +64,7 @@ Module RemoteAccess_Set_WANPorts
         CurrentMyCommandItem.Index = c
         CurrentMyCommandItem.DisplayName = "demand dial in/out"
         CurrentMyCommandItem.Switch = "ddinout="
-        CurrentMyCommandItem.InputControlType = 5
+        CurrentMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         CurrentMyCommandItem.AutoQuote = True
         CurrentMyCommandItem.ComboBoxItems = enabledDisabledCombo_
         CurrentMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -81,7 +81,7 @@ Module RemoteAccess_Set_WANPorts
         CurrentMyCommandItem.Index = c
         CurrentMyCommandItem.DisplayName = "demand dial out only"
         CurrentMyCommandItem.Switch = "ddoutonly="
-        CurrentMyCommandItem.InputControlType = 5
+        CurrentMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         CurrentMyCommandItem.AutoQuote = True
         CurrentMyCommandItem.ComboBoxItems = enabledDisabledCombo_
         CurrentMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -98,7 +98,7 @@ Module RemoteAccess_Set_WANPorts
         CurrentMyCommandItem.Index = c
         CurrentMyCommandItem.DisplayName = "device phone number"
         CurrentMyCommandItem.Switch = "phone="
-        CurrentMyCommandItem.InputControlType = 1
+        CurrentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentMyCommandItem.ConcatenateTextValueToPrevText = True
         CurrentMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -113,7 +113,7 @@ Module RemoteAccess_Set_WANPorts
         CurrentMyCommandItem.Index = c
         CurrentMyCommandItem.DisplayName = "maximum number of ports"
         CurrentMyCommandItem.Switch = "maxports="
-        CurrentMyCommandItem.InputControlType = 1
+        CurrentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentMyCommandItem.ConcatenateTextValueToPrevText = True
         CurrentMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

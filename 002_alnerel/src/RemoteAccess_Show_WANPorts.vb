@@ -25,7 +25,7 @@ Module RemoteAccess_Show_WANPorts
         CurrentMyCommandItem.Index = c
         CurrentMyCommandItem.DisplayName = "device name"
         CurrentMyCommandItem.Switch = "device="
-        CurrentMyCommandItem.InputControlType = 1
+        CurrentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentMyCommandItem.ConcatenateTextValueToPrevText = True
         CurrentMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -129,7 +129,7 @@ Module RepAdmin_Show_Context
             tmpItem.Index = itemCounter
             tmpItem.DisplayName = "Home server DNS name"
             tmpItem.Switch = "/homeserver:"
-            tmpItem.InputControlType = 6
+            tmpItem.InputControlType = InputControlTypeEnum.TextAndCheckBox
             tmpItem.ConcatenateTextValueToPrevText = True
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = syntaxPosition
@@ -176,7 +176,7 @@ Module RepAdmin_Show_Context
             tmpItem.Index = itemCounter
             tmpItem.DisplayName = "Retry failed DC binding"
             tmpItem.Switch = "/retry"
-            tmpItem.InputControlType = 2
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.SharedValuesGroupIndex = 74
             tmpItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             tmpItem.SyntaxPosition = syntaxPosition

@@ -45,7 +45,7 @@ Module RepAdmin_Show_ISM
             tmpItem.Index = itemCounter
             tmpItem.DisplayName = "Home server DNS name"
             tmpItem.Switch = "/homeserver:"
-            tmpItem.InputControlType = 6
+            tmpItem.InputControlType = InputControlTypeEnum.TextAndCheckBox
             tmpItem.ConcatenateTextValueToPrevText = True
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = syntaxPosition
@@ -91,7 +91,7 @@ Module RepAdmin_Show_ISM
             tmpItem.Index = itemCounter
             tmpItem.DisplayName = "Retry failed DC binding"
             tmpItem.Switch = "/retry"
-            tmpItem.InputControlType = 2
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.SharedValuesGroupIndex = 74
             tmpItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             tmpItem.SyntaxPosition = syntaxPosition

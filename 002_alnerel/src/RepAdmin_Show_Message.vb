@@ -30,7 +30,7 @@ Module RepAdmin_Show_Message
             tmpItem.Index = itemCounter
             tmpItem.DisplayName = "NTDS MSG"
             tmpItem.Switch = "/ntdsmsg"
-            tmpItem.InputControlType = 2
+            tmpItem.InputControlType = InputControlTypeEnum.CheckBox
             tmpItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             tmpItem.SyntaxPosition = syntaxPosition
             ReDim Preserve .Item(itemCounter)

@@ -31,7 +31,7 @@ Module RepAdmin_Show_RetInvocIDs
         With cmdItem
             .Index = i
             .DisplayName = "DSA_List"
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
 
             ' Entries are added in the order listed. Values such as "site:" and "nc:" are the keys
@@ -71,7 +71,7 @@ Module RepAdmin_Show_RetInvocIDs
             .DisplayName = "Site name"
             ' Tied to the "site:" choice in the list above.
             .DependencyPolicies = "site:^1~2"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -91,7 +91,7 @@ Module RepAdmin_Show_RetInvocIDs
             ' Names all three NC choices, so this one field serves full, partial and master
             ' copies.
             .DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -111,7 +111,7 @@ Module RepAdmin_Show_RetInvocIDs
             ' Lists four of the six FSMO choices. DNM and Schema are absent, so no DN/RDN field is
             ' tied to them. Unlike site and NC, this field is not marked required.
             .DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
 
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -129,7 +129,7 @@ Module RepAdmin_Show_RetInvocIDs
             .Index = i
             .DisplayName = "Home server DNS name"
             .Switch = "/homeserver:"
-            .InputControlType = 6
+            .InputControlType = InputControlTypeEnum.TextAndCheckBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = MySyntaxId
@@ -148,7 +148,7 @@ Module RepAdmin_Show_RetInvocIDs
             ' The shared value group numbers 5, 6 and 74 are the same in all three query lists.
             .SharedValuesGroupIndex = 5
             .ConcatenateTextValueToPrevText = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.Users
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = MySyntaxId
@@ -169,7 +169,7 @@ Module RepAdmin_Show_RetInvocIDs
             .SharedValuesGroupIndex = 6
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = MySyntaxId
@@ -184,7 +184,7 @@ Module RepAdmin_Show_RetInvocIDs
             .Index = i
             .DisplayName = "Retry failed DC binding"
             .Switch = "/retry"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .SharedValuesGroupIndex = 74
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = MySyntaxId

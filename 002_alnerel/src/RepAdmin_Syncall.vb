@@ -40,7 +40,7 @@ Module RepAdmin_Syncall
         c.Index = i
         c.DisplayName = "DSA"
         c.IsRequired = True
-        c.InputControlType = 1                      'default
+        c.InputControlType = InputControlTypeEnum.TextBox                      'default
         c.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         c.SyntaxPosition = ii
         ' ReDim Preserve grows the array by one slot and keeps the earlier items. c.Index must
@@ -53,7 +53,7 @@ Module RepAdmin_Syncall
         ii += 1
         c.Index = i
         c.DisplayName = "Naming Context"
-        c.InputControlType = 1                      'default
+        c.InputControlType = InputControlTypeEnum.TextBox                      'default
         c.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         c.SyntaxPosition = ii
         ReDim Preserve InitializeRepAdminSyncallData.Item(i)
@@ -68,7 +68,7 @@ Module RepAdmin_Syncall
         ' and /Q, /s and /S. Any lookup or comparison on Switch that ignores case would merge
         ' these pairs.
         c.Switch = "/a"
-        c.InputControlType = 2                      'checkbox
+        c.InputControlType = InputControlTypeEnum.CheckBox                      'checkbox
         c.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         c.SyntaxPosition = ii
         ReDim Preserve InitializeRepAdminSyncallData.Item(i)
@@ -80,7 +80,7 @@ Module RepAdmin_Syncall
         c.Index = i
         c.DisplayName = "Sync all naming contexts held on home server"
         c.Switch = "/A"
-        c.InputControlType = 2                      'checkbox
+        c.InputControlType = InputControlTypeEnum.CheckBox                      'checkbox
         c.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         c.SyntaxPosition = ii
         ReDim Preserve InitializeRepAdminSyncallData.Item(i)
@@ -92,7 +92,7 @@ Module RepAdmin_Syncall
         c.Index = i
         c.DisplayName = "Identify servers by distinguished name in messages"
         c.Switch = "/d"
-        c.InputControlType = 2                      'checkbox
+        c.InputControlType = InputControlTypeEnum.CheckBox                      'checkbox
         c.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         c.SyntaxPosition = ii
         ReDim Preserve InitializeRepAdminSyncallData.Item(i)
@@ -104,7 +104,7 @@ Module RepAdmin_Syncall
         c.Index = i
         c.DisplayName = "Enterprise/cross sites"
         c.Switch = "/e"
-        c.InputControlType = 2                      'checkbox
+        c.InputControlType = InputControlTypeEnum.CheckBox                      'checkbox
         c.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         c.SyntaxPosition = ii
         ReDim Preserve InitializeRepAdminSyncallData.Item(i)
@@ -116,7 +116,7 @@ Module RepAdmin_Syncall
         c.Index = i
         c.DisplayName = "Print help screen"
         c.Switch = "/h"
-        c.InputControlType = 2                      'checkbox
+        c.InputControlType = InputControlTypeEnum.CheckBox                      'checkbox
         c.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         c.SyntaxPosition = ii
         ReDim Preserve InitializeRepAdminSyncallData.Item(i)
@@ -128,7 +128,7 @@ Module RepAdmin_Syncall
         c.Index = i
         c.DisplayName = "Iterate indefinitely"
         c.Switch = "/i"
-        c.InputControlType = 2                      'checkbox
+        c.InputControlType = InputControlTypeEnum.CheckBox                      'checkbox
         c.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         c.SyntaxPosition = ii
         ReDim Preserve InitializeRepAdminSyncallData.Item(i)
@@ -140,7 +140,7 @@ Module RepAdmin_Syncall
         c.Index = i
         c.DisplayName = "Perform showreps instead of syncing"
         c.Switch = "/I"
-        c.InputControlType = 2                      'checkbox
+        c.InputControlType = InputControlTypeEnum.CheckBox                      'checkbox
         c.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         c.SyntaxPosition = ii
         ReDim Preserve InitializeRepAdminSyncallData.Item(i)
@@ -152,7 +152,7 @@ Module RepAdmin_Syncall
         c.Index = i
         c.DisplayName = "Synchronize adjacent servers only"
         c.Switch = "/j"
-        c.InputControlType = 2                      'checkbox
+        c.InputControlType = InputControlTypeEnum.CheckBox                      'checkbox
         c.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         c.SyntaxPosition = ii
         ReDim Preserve InitializeRepAdminSyncallData.Item(i)
@@ -164,7 +164,7 @@ Module RepAdmin_Syncall
         c.Index = i
         c.DisplayName = "Pause for possible user abort after every message"
         c.Switch = "/p"
-        c.InputControlType = 2                      'checkbox
+        c.InputControlType = InputControlTypeEnum.CheckBox                      'checkbox
         c.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         c.SyntaxPosition = ii
         ReDim Preserve InitializeRepAdminSyncallData.Item(i)
@@ -176,7 +176,7 @@ Module RepAdmin_Syncall
         c.Index = i
         c.DisplayName = "Push changes outward from home server"
         c.Switch = "/P"
-        c.InputControlType = 2                      'checkbox
+        c.InputControlType = InputControlTypeEnum.CheckBox                      'checkbox
         c.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         c.SyntaxPosition = ii
         ReDim Preserve InitializeRepAdminSyncallData.Item(i)
@@ -188,7 +188,7 @@ Module RepAdmin_Syncall
         c.Index = i
         c.DisplayName = "Run in quiet mode"
         c.Switch = "/q"
-        c.InputControlType = 2                      'checkbox
+        c.InputControlType = InputControlTypeEnum.CheckBox                      'checkbox
         c.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         c.SyntaxPosition = ii
         ReDim Preserve InitializeRepAdminSyncallData.Item(i)
@@ -200,7 +200,7 @@ Module RepAdmin_Syncall
         c.Index = i
         c.DisplayName = "Report fatal errors only"
         c.Switch = "/Q"
-        c.InputControlType = 2                      'checkbox
+        c.InputControlType = InputControlTypeEnum.CheckBox                      'checkbox
         c.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         c.SyntaxPosition = ii
         ReDim Preserve InitializeRepAdminSyncallData.Item(i)
@@ -212,7 +212,7 @@ Module RepAdmin_Syncall
         c.Index = i
         c.DisplayName = "Do not synchronize"
         c.Switch = "/s"
-        c.InputControlType = 2                      'checkbox
+        c.InputControlType = InputControlTypeEnum.CheckBox                      'checkbox
         c.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         c.SyntaxPosition = ii
         ReDim Preserve InitializeRepAdminSyncallData.Item(i)
@@ -224,7 +224,7 @@ Module RepAdmin_Syncall
         c.Index = i
         c.DisplayName = "Skip initial server response check"
         c.Switch = "/S"
-        c.InputControlType = 2                      'checkbox
+        c.InputControlType = InputControlTypeEnum.CheckBox                      'checkbox
         c.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         c.SyntaxPosition = ii
         ReDim Preserve InitializeRepAdminSyncallData.Item(i)
@@ -238,7 +238,7 @@ Module RepAdmin_Syncall
         c.Switch = "/homeserver:"
         ' Unlike the user item below, this one sets no AutoQuote, and its input type is the browse
         ' kind without quotes.
-        c.InputControlType = 6                      'browse without quotes
+        c.InputControlType = InputControlTypeEnum.TextAndCheckBox                      'browse without quotes
         c.ConcatenateTextValueToPrevText = True
         c.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         c.SyntaxPosition = ii
@@ -257,7 +257,7 @@ Module RepAdmin_Syncall
         ' commands. Keep the numbers in step.
         c.SharedValuesGroupIndex = 5            'to allow the value of a shared values group to appear under multiple items (assigned different command-line switches)
         c.ConcatenateTextValueToPrevText = True
-        c.InputControlType = 1                      'default
+        c.InputControlType = InputControlTypeEnum.TextBox                      'default
         c.BrowseDialogType = Declarations.BrowseDialogTypeStruct.Users
         c.PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
         c.SyntaxPosition = ii
@@ -276,7 +276,7 @@ Module RepAdmin_Syncall
         c.SharedValuesGroupIndex = 6            'to allow the value of a shared values group to appear under multiple items (assigned different command-line switches)
         c.IsRequired = True
         c.ConcatenateTextValueToPrevText = True
-        c.InputControlType = 1                      'default
+        c.InputControlType = InputControlTypeEnum.TextBox                      'default
         c.IsPassword = True
         c.PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
         c.SyntaxPosition = ii
@@ -289,7 +289,7 @@ Module RepAdmin_Syncall
         c.Index = i
         c.DisplayName = "Retry failed DC binding"
         c.Switch = "/retry"
-        c.InputControlType = 2                      'checkbox
+        c.InputControlType = InputControlTypeEnum.CheckBox                      'checkbox
         c.SharedValuesGroupIndex = 74            'to allow the value of a shared values group to appear under multiple items (assigned different command-line switches)
         c.PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
         c.SyntaxPosition = ii

@@ -34,7 +34,7 @@ Module RepAdmin_ViewList
         ii += 1
         c.Index = i
         c.DisplayName = "DSA_List"
-        c.InputControlType = 5                      'ComboBox
+        c.InputControlType = InputControlTypeEnum.TextAndComboBox                      'ComboBox
         c.AutoQuote = True
         ' Called once before the entries. Each SetComboBoxData below then takes the result of its
         ' own IncrementComboIndex(False, False) call, evaluated in source order. Moving an entry
@@ -69,7 +69,7 @@ Module RepAdmin_ViewList
         ' Ties this item to the "site:" combo value above. The string must match that value
         ' exactly.
         c.DependencyPolicies = "site:^1~2"
-        c.InputControlType = 1                      'default
+        c.InputControlType = InputControlTypeEnum.TextBox                      'default
         c.AutoQuote = True
         c.IsRequired = True
         c.ConcatenateTextValueToPrevText = True
@@ -86,7 +86,7 @@ Module RepAdmin_ViewList
         ' Names the three combo values that take a naming context. Renaming nc:, pnc: or mnc:
         ' above needs the same change here.
         c.DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-        c.InputControlType = 1                      'default
+        c.InputControlType = InputControlTypeEnum.TextBox                      'default
         c.AutoQuote = True
         c.IsRequired = True
         c.ConcatenateTextValueToPrevText = True
@@ -103,7 +103,7 @@ Module RepAdmin_ViewList
         ' Names four of the fsmo_ combo values. fsmo_dnm: and fsmo_schema: are not among them, so
         ' this policy does not refer to those two choices.
         c.DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-        c.InputControlType = 1                      'default
+        c.InputControlType = InputControlTypeEnum.TextBox                      'default
         c.AutoQuote = True
         c.ConcatenateTextValueToPrevText = True
         c.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -117,7 +117,7 @@ Module RepAdmin_ViewList
         c.Index = i
         c.DisplayName = "Obj list"
         c.AutoQuote = True
-        c.InputControlType = 1                      'default
+        c.InputControlType = InputControlTypeEnum.TextBox                      'default
         c.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
         c.SyntaxPosition = ii
         ReDim Preserve InitializeRepAdminViewListData.Item(i)
@@ -129,7 +129,7 @@ Module RepAdmin_ViewList
         c.Index = i
         c.DisplayName = "Home server DNS name"
         c.Switch = "/homeserver:"
-        c.InputControlType = 6                      'browse without quotes
+        c.InputControlType = InputControlTypeEnum.TextAndCheckBox                      'browse without quotes
         c.ConcatenateTextValueToPrevText = True
         c.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         c.SyntaxPosition = ii
@@ -147,7 +147,7 @@ Module RepAdmin_ViewList
         ' values stay shared between the commands.
         c.SharedValuesGroupIndex = 5            'to allow the value of a shared values group to appear under multiple items (assigned different command-line switches)
         c.ConcatenateTextValueToPrevText = True
-        c.InputControlType = 1                      'default
+        c.InputControlType = InputControlTypeEnum.TextBox                      'default
         c.BrowseDialogType = Declarations.BrowseDialogTypeStruct.Users
         c.PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
         c.SyntaxPosition = ii
@@ -165,7 +165,7 @@ Module RepAdmin_ViewList
         c.SharedValuesGroupIndex = 6            'to allow the value of a shared values group to appear under multiple items (assigned different command-line switches)
         c.IsRequired = True
         c.ConcatenateTextValueToPrevText = True
-        c.InputControlType = 1                      'default
+        c.InputControlType = InputControlTypeEnum.TextBox                      'default
         c.IsPassword = True
         c.PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
         c.SyntaxPosition = ii
@@ -178,7 +178,7 @@ Module RepAdmin_ViewList
         c.Index = i
         c.DisplayName = "Retry failed DC binding"
         c.Switch = "/retry"
-        c.InputControlType = 2                      'checkbox
+        c.InputControlType = InputControlTypeEnum.CheckBox                      'checkbox
         c.SharedValuesGroupIndex = 74            'to allow the value of a shared values group to appear under multiple items (assigned different command-line switches)
         c.PermanentBgColor = Declarations.globalItemGroup_3_BackgroundColoR_
         c.SyntaxPosition = ii

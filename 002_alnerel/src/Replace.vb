@@ -34,7 +34,7 @@ Module Replace
         Item.IsRequired = True
         Item.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         ' Set the control type
-        Item.InputControlType = 1
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Position
@@ -45,7 +45,7 @@ Module Replace
         Index = Index + 1 : Position = Position + 1 : Item.Index = Index
         Item.DisplayName = "Destination"
         Item.BrowseDialogType = BrowseDialogTypeStruct.Folder
-        Item.InputControlType = 1
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.AutoQuote = True
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Position
@@ -60,7 +60,7 @@ Module Replace
         ' Exclusions are listed on both sides: /a excludes /s and /u, and /s and /u each exclude
         ' /a in turn.
         Item.ExclusiveList = "/s-/u-"
-        Item.InputControlType = 2
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Position
         ReDim Preserve ReplaceData.Item(Index) : ReplaceData.Item(Index) = Item
@@ -70,7 +70,7 @@ Module Replace
         Index = Index + 1 : Position = Position + 1 : Item.Index = Index
         Item.DisplayName = "Prompt For Confirmation"
         Item.Switch = "/p"
-        Item.InputControlType = 2
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Position
         ReDim Preserve ReplaceData.Item(Index) : ReplaceData.Item(Index) = Item
@@ -79,7 +79,7 @@ Module Replace
         Index = Index + 1 : Position = Position + 1 : Item.Index = Index
         Item.DisplayName = "Replace Read-Only And Unprotected Files"
         Item.Switch = "/r"
-        Item.InputControlType = 2
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Position
         ReDim Preserve ReplaceData.Item(Index) : ReplaceData.Item(Index) = Item
@@ -89,7 +89,7 @@ Module Replace
         Item.DisplayName = "Replace Files In All Sub-directories"
         Item.Switch = "/s"
         Item.ExclusiveList = "/a-"
-        Item.InputControlType = 2
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Position
         ReDim Preserve ReplaceData.Item(Index) : ReplaceData.Item(Index) = Item
@@ -98,7 +98,7 @@ Module Replace
         Index = Index + 1 : Position = Position + 1 : Item.Index = Index
         Item.DisplayName = "Wait For Disk Insertion"
         Item.Switch = "/w"
-        Item.InputControlType = 2
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Position
         ReDim Preserve ReplaceData.Item(Index) : ReplaceData.Item(Index) = Item
@@ -108,7 +108,7 @@ Module Replace
         Item.DisplayName = "Replace/Update Only Files Older Than Source Files"
         Item.Switch = "/u"
         Item.ExclusiveList = "/a-"
-        Item.InputControlType = 2
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Item.SyntaxPosition = Position
         ReDim Preserve ReplaceData.Item(Index) : ReplaceData.Item(Index) = Item

@@ -30,7 +30,7 @@ Friend Module Reset_Session
             currentMyCommandItem.Index = arrayItemIndex
             currentMyCommandItem.DisplayName = "Session ID/Session Name"
 
-            currentMyCommandItem.InputControlType = 1
+            currentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
             ' IsRequired is set only here and on the .rdp file of mstsc /edit, across all these
             ' lists.
@@ -57,7 +57,7 @@ Friend Module Reset_Session
             currentMyCommandItem.DisplayName = "terminal server"
             currentMyCommandItem.Switch = "/server:"
 
-            currentMyCommandItem.InputControlType = 1
+            currentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
             currentMyCommandItem.AutoQuote = True
             ' Set on every option here whose switch ends in a colon.
             currentMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -81,7 +81,7 @@ Friend Module Reset_Session
             currentMyCommandItem.DisplayName = "Display information about actions being performed"
             currentMyCommandItem.Switch = "/v"
             ' Type 2 is used here only for switches that take no value.
-            currentMyCommandItem.InputControlType = 2
+            currentMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
 
 
             currentMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -22,7 +22,7 @@ Module RoutingIPX_NetBIOS_Add_NetBiosName
                 .DisplayName = "Interface Name"
                 ' Group 43 is shared by every interface name item.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .IsRequired = True
@@ -35,7 +35,7 @@ Module RoutingIPX_NetBIOS_Add_NetBiosName
             With item2
                 .Index = 1  'the index number does not specify columns, but rather it acts as a unique identifier
                 .DisplayName = "NetBIOS name"
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -50,7 +50,7 @@ Module RoutingIPX_NetBIOS_Add_NetBiosName
                 ' sets it apart from the required pair. Being bare, it relies on position 9 to
                 ' follow the name at 8.
                 .DisplayName = "NetBIOS Name Type"
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxPosition = 9

@@ -30,7 +30,7 @@ Module Routing_IPX_Add_Filter
         NameItem.DisplayName = "Interface Name"
         NameItem.SharedValuesGroupIndex = 43
         NameItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
-        NameItem.InputControlType = 1
+        NameItem.InputControlType = InputControlTypeEnum.TextBox
         NameItem.AutoQuote = True
         NameItem.IsRequired = True
         NameItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -43,7 +43,7 @@ Module Routing_IPX_Add_Filter
         ModeItem = New MyCommandItem
         ModeItem.Index = 1
         ModeItem.DisplayName = "Mode"
-        ModeItem.InputControlType = 5
+        ModeItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ModeItem.AutoQuote = True
         ModeItem.IsRequired = True
         ' Count 2 and upper bound 1 must agree, in the same way as for the item array.
@@ -63,7 +63,7 @@ Module Routing_IPX_Add_Filter
         tempmyItem_1.Index = 2
         tempmyItem_1.DisplayName = "Source Net Mask"
         tempmyItem_1.Switch = "SRCNET="
-        tempmyItem_1.InputControlType = 1
+        tempmyItem_1.InputControlType = InputControlTypeEnum.TextBox
         tempmyItem_1.AutoQuote = True
         tempmyItem_1.ConcatenateTextValueToPrevText = True
         ' Source fields use group 2, destination fields group 3, and the rest group 1. According
@@ -77,7 +77,7 @@ Module Routing_IPX_Add_Filter
         tempmyItem_2.Index = 3
         tempmyItem_2.DisplayName = "Source Node"
         tempmyItem_2.Switch = "SRCNODE="
-        tempmyItem_2.InputControlType = 1
+        tempmyItem_2.InputControlType = InputControlTypeEnum.TextBox
         tempmyItem_2.AutoQuote = True
         tempmyItem_2.ConcatenateTextValueToPrevText = True
         tempmyItem_2.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -89,7 +89,7 @@ Module Routing_IPX_Add_Filter
         tempmyItem_3.Index = 4
         tempmyItem_3.DisplayName = "Source Socket"
         tempmyItem_3.Switch = "SRCSOCKET="
-        tempmyItem_3.InputControlType = 1
+        tempmyItem_3.InputControlType = InputControlTypeEnum.TextBox
         tempmyItem_3.AutoQuote = True
         tempmyItem_3.ConcatenateTextValueToPrevText = True
         tempmyItem_3.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -101,7 +101,7 @@ Module Routing_IPX_Add_Filter
         tempmyItem_4.Index = 5
         tempmyItem_4.DisplayName = "Destination Network Mask"
         tempmyItem_4.Switch = "DSTNET="
-        tempmyItem_4.InputControlType = 1
+        tempmyItem_4.InputControlType = InputControlTypeEnum.TextBox
         tempmyItem_4.AutoQuote = True
         tempmyItem_4.ConcatenateTextValueToPrevText = True
         tempmyItem_4.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -113,7 +113,7 @@ Module Routing_IPX_Add_Filter
         tempmyItem_5.Index = 6
         tempmyItem_5.DisplayName = "Destination Node"
         tempmyItem_5.Switch = "DSTNODE="
-        tempmyItem_5.InputControlType = 1
+        tempmyItem_5.InputControlType = InputControlTypeEnum.TextBox
         tempmyItem_5.AutoQuote = True
         tempmyItem_5.ConcatenateTextValueToPrevText = True
         tempmyItem_5.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -125,7 +125,7 @@ Module Routing_IPX_Add_Filter
         tempmyItem_6.Index = 7
         tempmyItem_6.DisplayName = "Destination Socket"
         tempmyItem_6.Switch = "DSTSOCKET="
-        tempmyItem_6.InputControlType = 1
+        tempmyItem_6.InputControlType = InputControlTypeEnum.TextBox
         tempmyItem_6.AutoQuote = True
         tempmyItem_6.ConcatenateTextValueToPrevText = True
         tempmyItem_6.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -137,7 +137,7 @@ Module Routing_IPX_Add_Filter
         tempmyItem_8.Index = 8
         tempmyItem_8.DisplayName = "Packet Type"
         tempmyItem_8.Switch = "PKTTYPE="
-        tempmyItem_8.InputControlType = 1
+        tempmyItem_8.InputControlType = InputControlTypeEnum.TextBox
         tempmyItem_8.AutoQuote = True
         tempmyItem_8.ConcatenateTextValueToPrevText = True
         tempmyItem_8.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -150,7 +150,7 @@ Module Routing_IPX_Add_Filter
         tempmyItem_9.DisplayName = "Log"
         tempmyItem_9.Switch = "LOG"
         ' This is the only field with InputControlType 2, and its Switch has no "=".
-        tempmyItem_9.InputControlType = 2
+        tempmyItem_9.InputControlType = InputControlTypeEnum.CheckBox
         tempmyItem_9.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempmyItem_9.SyntaxPosition = 16
         NetshRoutingIPXAddFilterData.Item(9) = tempmyItem_9

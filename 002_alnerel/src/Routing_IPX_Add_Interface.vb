@@ -23,7 +23,7 @@ Module Routing_IPX_Add_Interface
         NameItem.Index = 0
         NameItem.DisplayName = "Interface Name"
         NameItem.SharedValuesGroupIndex = 43
-        NameItem.InputControlType = 1
+        NameItem.InputControlType = InputControlTypeEnum.TextBox
         NameItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
         NameItem.AutoQuote = True
         NameItem.IsRequired = True

@@ -28,7 +28,7 @@ Module Routing_IPX_Add_Static_Route
                 ' Every interface name item in these menus uses group 43. Keep the same number so
                 ' they all stay in one shared group.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .IsRequired = True
@@ -43,7 +43,7 @@ Module Routing_IPX_Add_Static_Route
                 ' This item has no Switch, so its value is written bare. Only its SyntaxPosition
                 ' of 8, after the interface name at 7, places it in the command.
                 .DisplayName = "Network"
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -61,7 +61,7 @@ Module Routing_IPX_Add_Static_Route
                 ' The switch already ends in "=", so the typed value has to follow it directly
                 ' with no space between.
                 .Switch = "NEXTHOPMACADDRESS="
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -75,7 +75,7 @@ Module Routing_IPX_Add_Static_Route
                 .Index = 3  'the index number does not specify columns, but rather it acts as a unique identifier
                 .DisplayName = "Ticks"      'defining the group name as the display name will give the control a nice title
                 .Switch = "TICKS="
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -89,7 +89,7 @@ Module Routing_IPX_Add_Static_Route
                 .Index = 4  'the index number does not specify columns, but rather it acts as a unique identifier
                 .DisplayName = "Hops"      'defining the group name as the display name will give the control a nice title
                 .Switch = "HOPS="
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True

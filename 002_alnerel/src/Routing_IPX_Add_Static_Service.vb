@@ -25,7 +25,7 @@ Module Routing_IPX_Add_Static_Service
                 ' Group 43 is the same group that every interface name item uses. Keep it matching
                 ' the others.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .IsRequired = True
@@ -41,7 +41,7 @@ Module Routing_IPX_Add_Static_Service
                 ' alone. Keep type at 8 before name at 9, or the two values trade places in the
                 ' command.
                 .DisplayName = "Service Type"
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -53,7 +53,7 @@ Module Routing_IPX_Add_Static_Service
             With item3
                 .Index = 2  'the index number does not specify columns, but rather it acts as a unique identifier
                 .DisplayName = "Service Name"
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -68,7 +68,7 @@ Module Routing_IPX_Add_Static_Service
                 ' Unlike the three values above, Network is not marked required and carries its
                 ' own NETWORK= key.
                 .Switch = "NETWORK="
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -84,7 +84,7 @@ Module Routing_IPX_Add_Static_Service
                 .Index = 4  'the index number does not specify columns, but rather it acts as a unique identifier
                 .DisplayName = "Node"
                 .Switch = "NODE="
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -97,7 +97,7 @@ Module Routing_IPX_Add_Static_Service
                 .Index = 5  'the index number does not specify columns, but rather it acts as a unique identifier
                 .DisplayName = "Socket"
                 .Switch = "SOCKET="
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -111,7 +111,7 @@ Module Routing_IPX_Add_Static_Service
                 .Index = 6  'the index number does not specify columns, but rather it acts as a unique identifier
                 .DisplayName = "Hops"
                 .Switch = "HOPS="
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_

@@ -23,7 +23,7 @@ Module Routing_IPX_Delete_Filter
                 .DisplayName = "Interface Name"
                 ' Group 43 is shared by every interface name item. Keep it the same here.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 'assign one or more browse dialog type to the param(s)
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
@@ -39,7 +39,7 @@ Module Routing_IPX_Delete_Filter
                 .DisplayName = "Mode"
                 ' Type 5 is a combobox, so the mode is picked from the list below rather than
                 ' typed.
-                .InputControlType = 5   'combobox
+                .InputControlType = InputControlTypeEnum.TextAndComboBox   'combobox
                 .AutoQuote = True
                 .IsRequired = True
                 'add the combobox items manually
@@ -67,7 +67,7 @@ Module Routing_IPX_Delete_Filter
                 ' The three source switches share group 2 colour so they read as one set. None of
                 ' the switches from here on is marked required.
                 .Switch = "SRCNET="
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -80,7 +80,7 @@ Module Routing_IPX_Delete_Filter
                 .Index = 3  'the index number does not specify columns, but rather it acts as a unique identifier
                 .DisplayName = "Source Node"
                 .Switch = "SRCNODE="
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -93,7 +93,7 @@ Module Routing_IPX_Delete_Filter
                 .Index = 4  'the index number does not specify columns, but rather it acts as a unique identifier
                 .DisplayName = "Source Socket"
                 .Switch = "SRCSOCKET="
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -109,7 +109,7 @@ Module Routing_IPX_Delete_Filter
                 .Index = 5  'the index number does not specify columns, but rather it acts as a unique identifier
                 .DisplayName = "Destination Network Mask"
                 .Switch = "DSTNET="
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 ' The destination switches take group 3, which sets them apart from the source
@@ -124,7 +124,7 @@ Module Routing_IPX_Delete_Filter
                 .Index = 6  'the index number does not specify columns, but rather it acts as a unique identifier
                 .DisplayName = "Destination Node"
                 .Switch = "DSTNODE="
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -137,7 +137,7 @@ Module Routing_IPX_Delete_Filter
                 .Index = 7  'the index number does not specify columns, but rather it acts as a unique identifier
                 .DisplayName = "Destination Socket"
                 .Switch = "DSTSOCKET="
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -153,7 +153,7 @@ Module Routing_IPX_Delete_Filter
                 .Index = 8  'the index number does not specify columns, but rather it acts as a unique identifier
                 .DisplayName = "Packet Type"
                 .Switch = "PKTTYPE="
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 ' Packet type goes back to group 1 colour, the same as interface and mode.

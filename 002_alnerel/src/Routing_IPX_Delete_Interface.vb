@@ -22,7 +22,7 @@ Module Routing_IPX_Delete_Interface
                 .DisplayName = "Interface Name"
                 ' Group 43 is shared by every interface name item.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .IsRequired = True

@@ -22,7 +22,7 @@ Module Routing_IPX_Delete_StaticRoute
                 .DisplayName = "Interface Name"
                 ' Group 43 is shared by every interface name item.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .IsRequired = True
@@ -37,7 +37,7 @@ Module Routing_IPX_Delete_StaticRoute
                 ' This item has no Switch, so position 8 alone places the network after the
                 ' interface name.
                 .DisplayName = "Network"
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -23,7 +23,7 @@ Module Routing_IPX_Delete_StaticService
                 .DisplayName = "Interface Name"
                 ' Group 43 is shared by every interface name item.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .IsRequired = True
@@ -37,7 +37,7 @@ Module Routing_IPX_Delete_StaticService
                 .Index = 1  'the index number does not specify columns, but rather it acts as a unique identifier
                 ' This is a bare value placed by position. Type at 8 must stay ahead of name at 9.
                 .DisplayName = "Service Type"
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -49,7 +49,7 @@ Module Routing_IPX_Delete_StaticService
             With item3
                 .Index = 2  'the index number does not specify columns, but rather it acts as a unique identifier
                 .DisplayName = "Service Name"
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

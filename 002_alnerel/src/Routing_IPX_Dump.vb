@@ -24,7 +24,7 @@ Module Routing_IPX_Dump
                 ' the path, which the save dialog fills in. The item is not marked required, so
                 ' the command can be built with no file.
                 .Switch = "> "
-                .InputControlType = 1   'textbox
+                .InputControlType = InputControlTypeEnum.TextBox   'textbox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True

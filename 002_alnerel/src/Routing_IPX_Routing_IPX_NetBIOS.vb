@@ -130,7 +130,7 @@ Module Routing_IPX_NetBIOS_Delete_NetBiosName
                 .DisplayName = "Interface Name"
                 .SharedValuesGroupIndex = 43
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -142,7 +142,7 @@ Module Routing_IPX_NetBIOS_Delete_NetBiosName
             With .Item(1)
                 .Index = 1
                 .DisplayName = "NetBIOS name"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -156,7 +156,7 @@ Module Routing_IPX_NetBIOS_Delete_NetBiosName
                 .DisplayName = "NetBIOS Name Type"
                 ' No ComboBoxItems are set on this field, so the codes listed below are not
                 ' offered as choices here.
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 
@@ -243,7 +243,7 @@ Module Routing_IPX_NetBIOS_Dump
                 ' The trailing space stays in the switch. The quoted path is joined after it, e.g.
                 ' > "C:\nb.txt".
                 .Switch = "> "
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
@@ -289,7 +289,7 @@ Module Routing_IPX_NetBIOS_Set_Interface
                 .Index = 0
                 .DisplayName = "Interface Name"
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .IsRequired = True
@@ -304,7 +304,7 @@ Module Routing_IPX_NetBIOS_Set_Interface
                 ' The switch ends in "=" and ConcatenateTextValueToPrevText is set, so the chosen
                 ' value is joined straight onto it.
                 .Switch = "BCASTACCEPT="
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 ' Takes the shared enabledDisabledCombo_ list instead of building its own entries.
                 .ComboBoxItems = enabledDisabledCombo_
@@ -322,7 +322,7 @@ Module Routing_IPX_NetBIOS_Set_Interface
                 ' The joined result reads e.g. BCASTDELIVER=STATICONLY, with no space before the
                 ' value.
                 .Switch = "BCASTDELIVER="
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 ' Builds its own four-entry list because it offers STATICONLY and ONLYWHENUP on
                 ' top of ENABLED and DISABLED. Count 4 pairs with ReDim Item(3).
                 .ComboBoxItems.Count = 4
@@ -410,7 +410,7 @@ Module Routing_IPX_NetBIOS_Show_Interface
                 .Index = 0
                 .DisplayName = "Interface Name"
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -456,7 +456,7 @@ Module Routing_IPX_NetBIOS_Show_NetBIOSName
                 .DisplayName = "Interface Name"
                 .SharedValuesGroupIndex = 43
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -65,7 +65,7 @@ Module Routing_IPX_RIP_Add_Filter
                 ' Group 43 is used by every interface-name field in these files. A different
                 ' number here would set this field apart from the others.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .IsRequired = True
@@ -81,7 +81,7 @@ Module Routing_IPX_RIP_Add_Filter
 
                 ' Type 5 is used on every item here that fills ComboBoxItems. ComboBoxItems.Count
                 ' must be the ReDim bound plus one, so Item(1) needs Count 2.
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ComboBoxItems.Count = 2
@@ -104,7 +104,7 @@ Module Routing_IPX_RIP_Add_Filter
 
                 ' Network and Mask are plain text with no browse dialog and no choices, so nothing
                 ' in this list checks their format.
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 
@@ -116,7 +116,7 @@ Module Routing_IPX_RIP_Add_Filter
             With .Item(3)
                 .Index = 3
                 .DisplayName = "Mask"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 
@@ -200,7 +200,7 @@ Module Routing_IPX_RIP_Delete_Filter
                 .Index = 0
                 .DisplayName = "Interface Name"
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .IsRequired = True
@@ -214,7 +214,7 @@ Module Routing_IPX_RIP_Delete_Filter
                 .Index = 1
                 .DisplayName = "Mode"
 
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ComboBoxItems.Count = 2
@@ -232,7 +232,7 @@ Module Routing_IPX_RIP_Delete_Filter
             With .Item(2)
                 .Index = 2
                 .DisplayName = "Network"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 
@@ -244,7 +244,7 @@ Module Routing_IPX_RIP_Delete_Filter
             With .Item(3)
                 .Index = 3
                 .DisplayName = "Mask"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 
@@ -293,7 +293,7 @@ Module Routing_IPX_RIP_Dump
                 ' ConcatenateTextValueToPrevText and AutoQuote the path follows it, e.g. >
                 ' "C:\rip.txt".
                 .Switch = "> "
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' IsRequired is not set, so the dump can be built with no output file.
                 .BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 .AutoQuote = True
@@ -377,7 +377,7 @@ Module Routing_IPX_RIP_Set_Filter
                 .DisplayName = "Interface Name"
                 .SharedValuesGroupIndex = 43
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -390,7 +390,7 @@ Module Routing_IPX_RIP_Set_Filter
             With .Item(1)
                 .Index = 1
                 .DisplayName = "Mode"
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ComboBoxItems.Count = 2
@@ -411,7 +411,7 @@ Module Routing_IPX_RIP_Set_Filter
                 .DisplayName = "Action"
 
                 ' Action writes DENY or PERMIT. The shown text is only for the list.
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .ComboBoxItems.Count = 2
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Item(0).DisplayName = "Deny"

@@ -19,7 +19,7 @@ Module Routing_IPX_Set_Interface
                 ' Every Interface Name item in these menus uses shared values group 43. Change
                 ' it in all of them together so they keep pointing at the same group.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 ' The interface name has no switch and is required. It must stay at position
@@ -38,7 +38,7 @@ Module Routing_IPX_Set_Interface
                 ' chosen value is joined to the switch text. The first choice gives
                 ' ADMSTATE=ENABLED.
                 .Switch = "ADMSTATE="
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .ComboBoxItems.Count = 2
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Item(0).DisplayName = "Enabled"
@@ -58,7 +58,7 @@ Module Routing_IPX_Set_Interface
                 .Index = 2
                 .DisplayName = "WAN Protocol"
                 .Switch = "WANPROTOCOL="
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 ' Two choices, so ReDim uses upper bound 1. Display text and switch text are
                 ' the same for both.
                 .ComboBoxItems.Count = 2

@@ -20,7 +20,7 @@ Module Routing_IPX_Set_StaticRoute
                 .DisplayName = "Interface Name"
                 ' This is the same group 43 used by every other Interface Name item.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .IsRequired = True
@@ -35,7 +35,7 @@ Module Routing_IPX_Set_StaticRoute
                 ' Network has no switch, so only its value is placed, at position 8 right
                 ' after the interface name.
                 .DisplayName = "Network"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -48,7 +48,7 @@ Module Routing_IPX_Set_StaticRoute
                 .Index = 2
                 .DisplayName = "Next Hop MAC Address"
                 .Switch = "NEXTHOPMACADDRESS="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -61,7 +61,7 @@ Module Routing_IPX_Set_StaticRoute
                 .Index = 3
                 .DisplayName = "Ticks"
                 .Switch = "TICKS="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -76,7 +76,7 @@ Module Routing_IPX_Set_StaticRoute
                 ' Like the other "=" switches, the value is joined to the switch text. A value
                 ' of 2 gives HOPS=2.
                 .Switch = "HOPS="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_

@@ -23,7 +23,7 @@ Module Routing_IPX_Set_StaticService
                 .DisplayName = "Interface Name"
                 ' Keep group 43 in step with the other Interface Name items.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .IsRequired = True
@@ -38,7 +38,7 @@ Module Routing_IPX_Set_StaticService
                 .DisplayName = "Service Type"
                 ' Service type has no switch. Its value alone fills position 8, between the
                 ' interface name and the service name.
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -50,7 +50,7 @@ Module Routing_IPX_Set_StaticService
             With _CommandItem
                 .Index = 2
                 .DisplayName = "Service Name"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -65,7 +65,7 @@ Module Routing_IPX_Set_StaticService
                 ' From here on, each value is joined to its "=" switch text. For example, a
                 ' hop count of 3 gives HOPS=3.
                 .Switch = "NETWORK="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -78,7 +78,7 @@ Module Routing_IPX_Set_StaticService
                 .Index = 4
                 .DisplayName = "Node"
                 .Switch = "NODE="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -91,7 +91,7 @@ Module Routing_IPX_Set_StaticService
                 .Index = 5
                 .DisplayName = "Socket"
                 .Switch = "SOCKET="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -104,7 +104,7 @@ Module Routing_IPX_Set_StaticService
                 .Index = 6
                 .DisplayName = "Hops"
                 .Switch = "HOPS="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_

@@ -20,7 +20,7 @@ Module Routing_IPX_Show_Filter
                 ' This uses the same shared values group 43 and NIC browse dialog as every
                 ' other Interface Name item.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .IsRequired = True

@@ -47,7 +47,7 @@ Module Routing_IPX_Show_Interface
                 ' Keep group 43 in step with the other Interface Name items so they all use
                 ' one value group.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

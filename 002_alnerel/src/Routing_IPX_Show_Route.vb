@@ -18,7 +18,7 @@ Module Routing_IPX_Show_Route
                 .DisplayName = "Network"
                 ' Type 1 is used for every item in these files that takes a typed value. Type
                 ' 5 is used only for the fixed-choice lists.
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 7

@@ -17,7 +17,7 @@ Module Routing_IPX_Show_Service
             With _CommandItem
                 .Index = 0
                 .DisplayName = "Service Type"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 7
@@ -28,7 +28,7 @@ Module Routing_IPX_Show_Service
             With _CommandItem
                 .Index = 1
                 .DisplayName = "Service Name"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' Service name must stay at 8, after service type at 7. Swapping the two

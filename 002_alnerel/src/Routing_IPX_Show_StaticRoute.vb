@@ -19,7 +19,7 @@ Module Routing_IPX_Show_StaticRoute
                 .DisplayName = "Interface Name"
                 ' Keep group 43 in step with the other Interface Name items.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .IsRequired = True
@@ -34,7 +34,7 @@ Module Routing_IPX_Show_StaticRoute
                 ' Network has no switch, so only its value is placed, after the interface
                 ' name.
                 .DisplayName = "Network"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 8

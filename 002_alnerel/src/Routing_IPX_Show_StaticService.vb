@@ -22,7 +22,7 @@ Module Routing_IPX_Show_StaticService
                 ' The same NIC browse dialog and shared group 43 are used here as in the other
                 ' Interface Name items.
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -34,7 +34,7 @@ Module Routing_IPX_Show_StaticService
             With _CommandItem
                 .Index = 1
                 .DisplayName = "Service Type"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 8
@@ -45,7 +45,7 @@ Module Routing_IPX_Show_StaticService
             With _CommandItem
                 .Index = 2
                 .DisplayName = "Service Name"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 9

@@ -21,7 +21,7 @@ Module Routing_IPX_Update
                 .Switch = "name="
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True

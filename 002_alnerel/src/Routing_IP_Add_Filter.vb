@@ -30,7 +30,7 @@ Module Routing_IP_Add_Filter
         ThisCommandItem.SharedValuesGroupIndex = 43
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ThisCommandItem.BrowseDialogType = alnerel.Declarations.BrowseDialogTypeStruct.NicName
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.IsRequired = True
         ' Items with the same background color form one visual group. Interface and filter type
@@ -43,7 +43,7 @@ Module Routing_IP_Add_Filter
         ThisCommandItem.Index = 1
         ThisCommandItem.DisplayName = "Filter Type"
         ThisCommandItem.Switch = "filtertype="
-        ThisCommandItem.InputControlType = 5
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' The bound 2 gives three choices, matching Count = 3. Each choice pairs a label such as
         ' "Input" with its Switch value INPUT.
         ReDim ThisCommandItem.ComboBoxItems.Item(2)
@@ -64,7 +64,7 @@ Module Routing_IP_Add_Filter
         ThisCommandItem.Index = 2
         ThisCommandItem.DisplayName = "Source Address"
         ThisCommandItem.Switch = "srcaddr="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ThisCommandItem.IsRequired = True
@@ -76,7 +76,7 @@ Module Routing_IP_Add_Filter
         ThisCommandItem.Index = 3
         ThisCommandItem.DisplayName = "Source Mask"
         ThisCommandItem.Switch = "srcmask="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ThisCommandItem.IsRequired = True
@@ -88,7 +88,7 @@ Module Routing_IP_Add_Filter
         ThisCommandItem.Index = 4
         ThisCommandItem.DisplayName = "Destination Address"
         ThisCommandItem.Switch = "dstaddr="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ThisCommandItem.IsRequired = True
@@ -100,7 +100,7 @@ Module Routing_IP_Add_Filter
         ThisCommandItem.Index = 5
         ThisCommandItem.DisplayName = "Destination Mask"
         ThisCommandItem.Switch = "dstmask="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ThisCommandItem.IsRequired = True
@@ -112,7 +112,7 @@ Module Routing_IP_Add_Filter
         ThisCommandItem.Index = 6
         ThisCommandItem.DisplayName = "Protocol"
         ThisCommandItem.Switch = "proto="
-        ThisCommandItem.InputControlType = 5
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' The bound 4 gives five protocol choices, matching Count = 5.
         ReDim ThisCommandItem.ComboBoxItems.Item(4)
         ThisCommandItem.ComboBoxItems.Count = 5
@@ -138,7 +138,7 @@ Module Routing_IP_Add_Filter
         ThisCommandItem.Switch = "srcport="
         ' From here on IsRequired is not set, so source port, destination port, type and code are
         ' the optional options of this list.
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ThisCommandItem.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
@@ -149,7 +149,7 @@ Module Routing_IP_Add_Filter
         ThisCommandItem.Index = 8
         ThisCommandItem.DisplayName = "Destination Port"
         ThisCommandItem.Switch = "dstport="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ThisCommandItem.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
@@ -160,7 +160,7 @@ Module Routing_IP_Add_Filter
         ThisCommandItem.Index = 9
         ThisCommandItem.DisplayName = "Type"
         ThisCommandItem.Switch = "type="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ThisCommandItem.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_
@@ -171,7 +171,7 @@ Module Routing_IP_Add_Filter
         ThisCommandItem.Index = 10
         ThisCommandItem.DisplayName = "Code"
         ThisCommandItem.Switch = "code="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ThisCommandItem.PermanentBgColor = Declarations.globalItemGroup_4_BackgroundColoR_

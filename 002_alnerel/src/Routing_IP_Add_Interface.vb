@@ -24,7 +24,7 @@ Module Routing_IP_Add_Interface
         ThisCommandItem.SharedValuesGroupIndex = 43
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ThisCommandItem.BrowseDialogType = alnerel.Declarations.BrowseDialogTypeStruct.NicName
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.IsRequired = True
         ThisCommandItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -35,7 +35,7 @@ Module Routing_IP_Add_Interface
         ThisCommandItem.Index = 1
         ThisCommandItem.DisplayName = "State"
         ThisCommandItem.Switch = "state="
-        ThisCommandItem.InputControlType = 5
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' The choices come from the shared enable/disable list in Declarations rather than being
         ' built here, so edits to that list show up in this item as well.
         ThisCommandItem.ComboBoxItems = Declarations.enableDisableCombo_

@@ -22,7 +22,7 @@ Module Routing_IP_Add_MulticastScope
         ThisCommandItem.DisplayName = "Group Address"
         ThisCommandItem.Switch = "grpaddr="
         ThisCommandItem.ConcatenateTextValueToPrevText = True
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.IsRequired = True
         ThisCommandItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -33,7 +33,7 @@ Module Routing_IP_Add_MulticastScope
         ThisCommandItem.Index = 1
         ThisCommandItem.DisplayName = "Group Mask"
         ThisCommandItem.Switch = "grpmask="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ThisCommandItem.IsRequired = True
@@ -45,7 +45,7 @@ Module Routing_IP_Add_MulticastScope
         ThisCommandItem.Index = 2
         ThisCommandItem.DisplayName = "Scope Name"
         ThisCommandItem.Switch = "scopename="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.IsRequired = True
         ThisCommandItem.ConcatenateTextValueToPrevText = True

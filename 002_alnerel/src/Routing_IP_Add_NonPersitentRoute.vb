@@ -21,7 +21,7 @@ Module Routing_IP_Add_NonPersitentRoute
         ThisCommandItem.Index = 0
         ThisCommandItem.DisplayName = "Destination Address"
         ThisCommandItem.Switch = "dest="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ThisCommandItem.IsRequired = True
@@ -33,7 +33,7 @@ Module Routing_IP_Add_NonPersitentRoute
         ThisCommandItem.Index = 1
         ThisCommandItem.DisplayName = "Destination Mask"
         ThisCommandItem.Switch = "mask="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ThisCommandItem.IsRequired = True
@@ -51,7 +51,7 @@ Module Routing_IP_Add_NonPersitentRoute
         ThisCommandItem.SharedValuesGroupIndex = 43
         ThisCommandItem.BrowseDialogType = alnerel.Declarations.BrowseDialogTypeStruct.NicName
         ThisCommandItem.ConcatenateTextValueToPrevText = True
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         ThisCommandItem.SyntaxPosition = 8
@@ -61,7 +61,7 @@ Module Routing_IP_Add_NonPersitentRoute
         ThisCommandItem.Index = 3
         ThisCommandItem.DisplayName = "Next Hop"
         ThisCommandItem.Switch = "nhop="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ' Color group 2 holds next hop, preference, metric and view, separating the optional route
         ' settings from the destination and interface.
@@ -73,7 +73,7 @@ Module Routing_IP_Add_NonPersitentRoute
         ThisCommandItem.Index = 4
         ThisCommandItem.DisplayName = "Preference"
         ThisCommandItem.Switch = "preference="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ThisCommandItem.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
@@ -84,7 +84,7 @@ Module Routing_IP_Add_NonPersitentRoute
         ThisCommandItem.Index = 5
         ThisCommandItem.DisplayName = "Metric"
         ThisCommandItem.Switch = "metric="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ThisCommandItem.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
@@ -95,7 +95,7 @@ Module Routing_IP_Add_NonPersitentRoute
         ThisCommandItem.Index = 6
         ThisCommandItem.DisplayName = "View"
         ThisCommandItem.Switch = "view="
-        ThisCommandItem.InputControlType = 5
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' The bound 2 gives three view choices, matching Count = 3. These Switch values are
         ' lowercase, unlike the uppercase ones in the filter list.
         ReDim ThisCommandItem.ComboBoxItems.Item(2)

@@ -20,7 +20,7 @@ Module Routing_IP_Add_PersistentRoute
         ThisCommandItem.Index = 0
         ThisCommandItem.DisplayName = "Destination Address"
         ThisCommandItem.Switch = "dest="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ThisCommandItem.IsRequired = True
@@ -32,7 +32,7 @@ Module Routing_IP_Add_PersistentRoute
         ThisCommandItem.Index = 1
         ThisCommandItem.DisplayName = "Destination Mask"
         ThisCommandItem.Switch = "mask="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ThisCommandItem.IsRequired = True
@@ -49,7 +49,7 @@ Module Routing_IP_Add_PersistentRoute
         ThisCommandItem.SharedValuesGroupIndex = 43
         ThisCommandItem.BrowseDialogType = alnerel.Declarations.BrowseDialogTypeStruct.NicName
         ThisCommandItem.ConcatenateTextValueToPrevText = True
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.IsRequired = True
         ThisCommandItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -60,7 +60,7 @@ Module Routing_IP_Add_PersistentRoute
         ThisCommandItem.Index = 3
         ThisCommandItem.DisplayName = "Next Hop"
         ThisCommandItem.Switch = "nhop="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ' Next hop opens color group 2, together with protocol, preference, metric and view.
         ThisCommandItem.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
@@ -71,7 +71,7 @@ Module Routing_IP_Add_PersistentRoute
         ThisCommandItem.Index = 4
         ThisCommandItem.DisplayName = "Protocol"
         ThisCommandItem.Switch = "proto="
-        ThisCommandItem.InputControlType = 5
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' The bound 1 gives two protocol choices, matching Count = 2. The second choice shows a
         ' long label but its Switch is nondod.
         ReDim ThisCommandItem.ComboBoxItems.Item(1)
@@ -89,7 +89,7 @@ Module Routing_IP_Add_PersistentRoute
         ThisCommandItem.Index = 5
         ThisCommandItem.DisplayName = "Preference"
         ThisCommandItem.Switch = "preference="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ThisCommandItem.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
@@ -100,7 +100,7 @@ Module Routing_IP_Add_PersistentRoute
         ThisCommandItem.Index = 6
         ThisCommandItem.DisplayName = "Metric"
         ThisCommandItem.Switch = "metric="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.ConcatenateTextValueToPrevText = True
         ThisCommandItem.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
@@ -111,7 +111,7 @@ Module Routing_IP_Add_PersistentRoute
         ThisCommandItem.Index = 7
         ThisCommandItem.DisplayName = "View"
         ThisCommandItem.Switch = "view="
-        ThisCommandItem.InputControlType = 5
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' These view choices repeat those of the non-persistent route list. Change both together
         ' to keep the two lists alike.
         ReDim ThisCommandItem.ComboBoxItems.Item(2)

@@ -20,7 +20,7 @@ Module Routing_IP_Add_PreferenceForProtocol
         ThisCommandItem.Index = 0
         ThisCommandItem.DisplayName = "Protocol"
         ThisCommandItem.Switch = "proto="
-        ThisCommandItem.InputControlType = 5
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' The bound 6 gives seven choices, matching Count = 7. They are kept in alphabetical order
         ' by DisplayName.
         ReDim ThisCommandItem.ComboBoxItems.Item(6)
@@ -50,7 +50,7 @@ Module Routing_IP_Add_PreferenceForProtocol
         ThisCommandItem.DisplayName = "Preference Level"
         ' The level is free text, and no range is checked here.
         ThisCommandItem.Switch = "preflevel="
-        ThisCommandItem.InputControlType = 1
+        ThisCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ThisCommandItem.AutoQuote = True
         ThisCommandItem.IsRequired = True
         ThisCommandItem.ConcatenateTextValueToPrevText = True

@@ -29,7 +29,7 @@ Module Routing_IP_DHCPRelay_Set_Interface
                 .Switch = "name="
                 ' Group 43 is the same value used by every Interface Name entry in these menus.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 ' Name and relaymode stand outside the optional brackets in the syntax above, so
@@ -47,7 +47,7 @@ Module Routing_IP_DHCPRelay_Set_Interface
                 .Index = 1
                 .DisplayName = "Relay Mode"
                 .Switch = "relaymode="
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 .ComboBoxItems = enableDisableCombo_
                 .IsRequired = True
@@ -63,7 +63,7 @@ Module Routing_IP_DHCPRelay_Set_Interface
                 .Index = 2
                 .DisplayName = "Maximum Hop"
                 .Switch = "maxhop="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -77,7 +77,7 @@ Module Routing_IP_DHCPRelay_Set_Interface
                 .Index = 3
                 .DisplayName = "Minimum Seconds"
                 .Switch = "minsecs="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -23,7 +23,7 @@ Module Routing_IP_DHCPRelay_Show_Global
                 .Index = 0
                 .DisplayName = "Refresh Rate"
                 .Switch = "rr="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' rr is in brackets in the syntax, so IsRequired is left unset.
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True

@@ -26,7 +26,7 @@ Module Routing_IP_DHCPRelay_Show_Interface
                 ' Same group 43 as the other Interface Name entries, including the one under set
                 ' interface.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 ' Name is the only required value here; the help entry needs none.
@@ -43,7 +43,7 @@ Module Routing_IP_DHCPRelay_Show_Interface
                 .Index = 1
                 .DisplayName = "Refresh Rate"
                 .Switch = "rr="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 8

@@ -28,7 +28,7 @@ Module Routing_IP_DHCPRelay_Show_InterfaceBinding
                 ' Unlike the name fields, this number has no browse dialog and no shared value
                 ' group; it is typed as text.
                 .Switch = "index="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -43,7 +43,7 @@ Module Routing_IP_DHCPRelay_Show_InterfaceBinding
                 .Index = 1
                 .DisplayName = "Refresh Rate"
                 .Switch = "rr="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -28,7 +28,7 @@ Module Routing_IP_DHCPRelay_Show_InterfaceConfig
                 ' The index value is typed as plain text, with no browse dialog or shared value
                 ' group as the name fields have.
                 .Switch = "index="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -42,7 +42,7 @@ Module Routing_IP_DHCPRelay_Show_InterfaceConfig
                 .Index = 1
                 .DisplayName = "Refresh Rate"
                 .Switch = "rr="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -28,7 +28,7 @@ Module Routing_IP_DHCPRelay_Show_InterfaceStats
                 ' This number is entered as plain text, without the browse dialog or shared value
                 ' group used by the name fields.
                 .Switch = "index="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -42,7 +42,7 @@ Module Routing_IP_DHCPRelay_Show_InterfaceStats
                 .Index = 1
                 .DisplayName = "Refresh Rate"
                 .Switch = "rr="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

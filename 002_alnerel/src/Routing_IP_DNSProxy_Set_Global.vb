@@ -27,7 +27,7 @@ Module Routing_IP_DNSProxy_Set_Global
                 .Index = 0
                 .DisplayName = "Query Timeout"
                 .Switch = "querytimeout="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 ' Querytimeout is the only value marked required. Its integer is typed as free
                 ' text.
@@ -44,7 +44,7 @@ Module Routing_IP_DNSProxy_Set_Global
                 .Index = 1
                 .DisplayName = "DNS Mode"
                 .Switch = "dnsmode="
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 .ComboBoxItems = enableDisableCombo_
                 .ConcatenateTextValueToPrevText = True
@@ -59,7 +59,7 @@ Module Routing_IP_DNSProxy_Set_Global
                 .Index = 2
                 .DisplayName = "WINS Mode"
                 .Switch = "winsmode="
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 .ComboBoxItems = enableDisableCombo_
                 .ConcatenateTextValueToPrevText = True
@@ -74,7 +74,7 @@ Module Routing_IP_DNSProxy_Set_Global
                 .Index = 3
                 .DisplayName = "Logging level"
                 .Switch = "loglevel="
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 ' Loglevel builds its own four-choice list. Count = 4 must match ReDim
                 ' .ComboBoxItems.Item(3), which gives indices 0 to 3.

@@ -24,7 +24,7 @@ Module Routing_IP_DNSProxy_Set_Interface
                 .Switch = "name="
                 ' Same group 43 as the other Interface Name entries.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .IsRequired = True
@@ -39,7 +39,7 @@ Module Routing_IP_DNSProxy_Set_Interface
                 .Index = 1
                 .DisplayName = "Mode"
                 .Switch = "mode="
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 ' Mode allows a third value, default, so this entry builds its own list of the
                 ' three values in the syntax. Count = 3 matches ReDim .ComboBoxItems.Item(2).

@@ -29,7 +29,7 @@ Module Routing_IP_DNSProxy_Show_Interface
                 ' Group 43 is shared with the Interface Name entries under dhcprelay and under
                 ' dnsproxy set.
                 .SharedValuesGroupIndex = 43
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .IsRequired = True

@@ -26,7 +26,7 @@ Module Routing_IP_NAT_Add_PortMapping
                 .SharedValuesGroupIndex = 43
                 .BrowseDialogType = Declarations.BrowseDialogTypeStruct.NicName
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -41,7 +41,7 @@ Module Routing_IP_NAT_Add_PortMapping
                 .Switch = "proto="
 
                 ' The protocol list holds exactly two choices.
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
                 .IsRequired = True
 
@@ -71,7 +71,7 @@ Module Routing_IP_NAT_Add_PortMapping
                 .DisplayName = "Public IP"
                 .Switch = "publicip="
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 
@@ -86,7 +86,7 @@ Module Routing_IP_NAT_Add_PortMapping
                 .DisplayName = "Public Port"
                 .Switch = "publicport="
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 
@@ -101,7 +101,7 @@ Module Routing_IP_NAT_Add_PortMapping
                 .DisplayName = "Private IP"
                 .Switch = "privateip="
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -115,7 +115,7 @@ Module Routing_IP_NAT_Add_PortMapping
                 .DisplayName = "Private Port"
                 .Switch = "privateport="
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 

@@ -22,7 +22,7 @@ Module Routing_IP_NAT_Delete_AddressMapping
                 .Switch = "name="
                 .SharedValuesGroupIndex = 43
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .BrowseDialogType = Declarations.BrowseDialogTypeStruct.NicName
                 .IsRequired = True
@@ -40,7 +40,7 @@ Module Routing_IP_NAT_Delete_AddressMapping
                 ' lists.
                 .Switch = "public="
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True

@@ -23,7 +23,7 @@ Module Routing_IP_NAT_Delete_AddressRange
                 .Switch = "name="
                 .SharedValuesGroupIndex = 43
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .BrowseDialogType = Declarations.BrowseDialogTypeStruct.NicName
@@ -39,7 +39,7 @@ Module Routing_IP_NAT_Delete_AddressRange
                 .DisplayName = "Start IP"
                 .Switch = "start="
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
 

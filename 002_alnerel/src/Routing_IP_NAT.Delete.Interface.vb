@@ -22,7 +22,7 @@ Module Routing_IP_NAT_Delete_Interface
                 ' Group 43 ties this field to the other Interface Name fields in these lists.
                 .SharedValuesGroupIndex = 43
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .IsRequired = True
                 .BrowseDialogType = Declarations.BrowseDialogTypeStruct.NicName

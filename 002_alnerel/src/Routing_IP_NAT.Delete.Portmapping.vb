@@ -23,7 +23,7 @@ Module Routing_IP_NAT_Delete_PortMapping
                 .Switch = "name="
                 .SharedValuesGroupIndex = 43
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .BrowseDialogType = Declarations.BrowseDialogTypeStruct.NicName
                 .IsRequired = True
@@ -39,7 +39,7 @@ Module Routing_IP_NAT_Delete_PortMapping
                 .Switch = "proto="
 
                 ' Same TCP and UDP list as the add command, but this field is not marked required.
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
 
                 .ComboBoxItems.Count = 2
@@ -64,7 +64,7 @@ Module Routing_IP_NAT_Delete_PortMapping
                 .DisplayName = "Public IP"
                 .Switch = "publicip="
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
 
                 .ConcatenateTextValueToPrevText = True
@@ -78,7 +78,7 @@ Module Routing_IP_NAT_Delete_PortMapping
                 .DisplayName = "Public Port"
                 .Switch = "publicport="
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
 
                 .ConcatenateTextValueToPrevText = True

@@ -17,7 +17,7 @@ Module Routing_IP_NAT_Dump
             .Item(0).Index = 0
             .Item(0).DisplayName = "Output To File"
             .Item(0).Switch = ">"
-            .Item(0).InputControlType = 1
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileSave
             ' AutoQuote applies to the path from the file-save dialog, which may contain spaces.
             .Item(0).AutoQuote = True

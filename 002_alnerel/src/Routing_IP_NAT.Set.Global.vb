@@ -22,7 +22,7 @@ Module Routing_IP_NAT_Set_Global
                 .Switch = "tcptimeoutmins="
 
                 ' The timeout is typed as free text in minutes. No range is enforced in this list.
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
 
@@ -36,7 +36,7 @@ Module Routing_IP_NAT_Set_Global
                 .DisplayName = "UDP Timeout Minutes"
                 .Switch = "udptimeoutmins="
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
 
@@ -49,7 +49,7 @@ Module Routing_IP_NAT_Set_Global
                 .DisplayName = "Logging level"
                 .Switch = "loglevel="
 
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
 
                 ' Four log levels, so Count 4 matches ReDim upper bound 3.

@@ -21,7 +21,7 @@ Module Routing_IP_NAT_Set_Interface
                 .Switch = "name="
                 .SharedValuesGroupIndex = 43
 
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .BrowseDialogType = Declarations.BrowseDialogTypeStruct.NicName
                 .IsRequired = True
@@ -36,7 +36,7 @@ Module Routing_IP_NAT_Set_Interface
                 .DisplayName = "Mode"
                 .Switch = "mode="
 
-                .InputControlType = 5
+                .InputControlType = InputControlTypeEnum.TextAndComboBox
                 .AutoQuote = True
 
                 ' Six modes in slots 0 to 5. Count must stay one more than the ReDim bound.

@@ -17,7 +17,7 @@ Module Routing_IP_NAT_Show_Interface
   '-------------------------------------------------------------------------------
   cmdItem.Index = 0 : cmdItem.DisplayName = "Interface Name" : cmdItem.Switch = "name="
   ' Group 43 is shared by every interface-name field in these files; keep them in step.
-  cmdItem.SharedValuesGroupIndex = 43 : cmdItem.InputControlType = 1 : cmdItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
+  cmdItem.SharedValuesGroupIndex = 43 : cmdItem.InputControlType = InputControlTypeEnum.TextBox : cmdItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
   cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
   cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : cmdItem.SyntaxPosition = 7
   result.Item(0) = cmdItem

@@ -17,26 +17,26 @@ Module Routing_IP_OSPF_Add_Interface
   '-------------------------------------------------------------------------------
   cmdItem.Index = 0 : cmdItem.DisplayName = "Interface Name" : cmdItem.Switch = "name="
   ' Group 43 and the NIC-name browse dialog match the other interface-name fields.
-  cmdItem.SharedValuesGroupIndex = 43 : cmdItem.InputControlType = 1 : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
+  cmdItem.SharedValuesGroupIndex = 43 : cmdItem.InputControlType = InputControlTypeEnum.TextBox : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
   cmdItem.ConcatenateTextValueToPrevText = True
   cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : cmdItem.SyntaxPosition = 7
   result.Item(0) = cmdItem
   '-------------------------------------------------------------------------------
   cmdItem = New MyCommandItem
   cmdItem.Index = 1 : cmdItem.DisplayName = "Area ID" : cmdItem.Switch = "areaid="
-  cmdItem.InputControlType = 1 : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
+  cmdItem.InputControlType = InputControlTypeEnum.TextBox : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
   cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : cmdItem.SyntaxPosition = 8
   result.Item(1) = cmdItem
   '-------------------------------------------------------------------------------
   cmdItem = New MyCommandItem
   cmdItem.Index = 2 : cmdItem.DisplayName = "Address" : cmdItem.Switch = "addr="
-  cmdItem.InputControlType = 1 : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
+  cmdItem.InputControlType = InputControlTypeEnum.TextBox : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
   cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : cmdItem.SyntaxPosition = 9
   result.Item(2) = cmdItem
   '-------------------------------------------------------------------------------
   cmdItem = New MyCommandItem
   cmdItem.Index = 3 : cmdItem.DisplayName = "Subnet Mask" : cmdItem.Switch = "mask="
-  cmdItem.InputControlType = 1 : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
+  cmdItem.InputControlType = InputControlTypeEnum.TextBox : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
   cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : cmdItem.SyntaxPosition = 10
   result.Item(3) = cmdItem
   '-------------------------------------------------------------------------------

@@ -17,27 +17,27 @@ Module Routing_IP_OSPF_Add_Neighbor
   '-------------------------------------------------------------------------------
   cmdItem.Index = 0 : cmdItem.DisplayName = "Interface Name" : cmdItem.Switch = "name="
   ' Same group index and NIC-name browse dialog as the other interface-name fields.
-  cmdItem.SharedValuesGroupIndex = 43 : cmdItem.InputControlType = 1 : cmdItem.AutoQuote = True : cmdItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
+  cmdItem.SharedValuesGroupIndex = 43 : cmdItem.InputControlType = InputControlTypeEnum.TextBox : cmdItem.AutoQuote = True : cmdItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
   cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
   cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : cmdItem.SyntaxPosition = 7
   result.Item(0) = cmdItem
   '-------------------------------------------------------------------------------
   cmdItem = New MyCommandItem
   cmdItem.Index = 1 : cmdItem.DisplayName = "Address" : cmdItem.Switch = "addr="
-  cmdItem.InputControlType = 1 : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
+  cmdItem.InputControlType = InputControlTypeEnum.TextBox : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
   cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : cmdItem.SyntaxPosition = 8
   result.Item(1) = cmdItem
   '-------------------------------------------------------------------------------
   cmdItem = New MyCommandItem
   cmdItem.Index = 2 : cmdItem.DisplayName = "Neighbor Address" : cmdItem.Switch = "nbraddr="
-  cmdItem.InputControlType = 1 : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
+  cmdItem.InputControlType = InputControlTypeEnum.TextBox : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
   cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : cmdItem.SyntaxPosition = 9
   result.Item(2) = cmdItem
   '-------------------------------------------------------------------------------
   cmdItem = New MyCommandItem
   ' Priority is entered as free text like the addresses. No list or range is applied here.
   cmdItem.Index = 3 : cmdItem.DisplayName = "Neighbor Priority" : cmdItem.Switch = "nbrprio="
-  cmdItem.InputControlType = 1 : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
+  cmdItem.InputControlType = InputControlTypeEnum.TextBox : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
   cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : cmdItem.SyntaxPosition = 10
   result.Item(3) = cmdItem
   '-------------------------------------------------------------------------------

@@ -15,7 +15,7 @@ Module Routing_IP_OSPF_Add_ProtoFilter
   '-------------------------------------------------------------------------------
   cmdItem.Index = 0 : cmdItem.DisplayName = "Filter" : cmdItem.Switch = "filter="
   ' Control type 5 is paired here with a list of choices instead of free text.
-  cmdItem.InputControlType = 5 : cmdItem.AutoQuote = True : cmdItem.IsRequired = True
+  cmdItem.InputControlType = InputControlTypeEnum.TextAndComboBox : cmdItem.AutoQuote = True : cmdItem.IsRequired = True
   ' Count 6 and upper bound 5 must agree. Adding a choice means raising both.
   cmdItem.ComboBoxItems.Count = 6 : ReDim cmdItem.ComboBoxItems.Item(5)
   ' DisplayName is what the list shows. Switch is the token written into the command, e.g. picking

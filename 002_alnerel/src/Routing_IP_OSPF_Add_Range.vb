@@ -16,21 +16,21 @@ Module Routing_IP_OSPF_Add_Range
   result.ParentName = "Netsh routing IP OSPF Add Range"
   '-------------------------------------------------------------------------------
   cmdItem.Index = 0 : cmdItem.DisplayName = "Area ID" : cmdItem.Switch = "areaid="
-  cmdItem.InputControlType = 1 : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
+  cmdItem.InputControlType = InputControlTypeEnum.TextBox : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
   cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : cmdItem.SyntaxPosition = 7
   result.Item(0) = cmdItem
   '-------------------------------------------------------------------------------
   cmdItem = New MyCommandItem
   ' The address value follows the range= switch text.
   cmdItem.Index = 1 : cmdItem.DisplayName = "Range IP Address" : cmdItem.Switch = "range="
-  cmdItem.InputControlType = 1 : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
+  cmdItem.InputControlType = InputControlTypeEnum.TextBox : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
   cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : cmdItem.SyntaxPosition = 8
   result.Item(1) = cmdItem
   '-------------------------------------------------------------------------------
   cmdItem = New MyCommandItem
   ' The mask has no switch and no concatenation flag. It is placed by its position alone, as the
   ' next value after the range address.
-  cmdItem.Index = 2 : cmdItem.DisplayName = "Range Mask" : cmdItem.InputControlType = 1 : cmdItem.IsRequired = True
+  cmdItem.Index = 2 : cmdItem.DisplayName = "Range Mask" : cmdItem.InputControlType = InputControlTypeEnum.TextBox : cmdItem.IsRequired = True
   cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : cmdItem.SyntaxPosition = 9
   result.Item(2) = cmdItem
   '-------------------------------------------------------------------------------

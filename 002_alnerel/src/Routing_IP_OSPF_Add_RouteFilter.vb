@@ -15,13 +15,13 @@ Module Routing_IP_OSPF_Add_RouteFilter
   result.ParentName = "Netsh routing IP OSPF Add RouteFilter"
   '-------------------------------------------------------------------------------
   cmdItem.Index = 0 : cmdItem.DisplayName = "FilterIP" : cmdItem.Switch = "filter="
-  cmdItem.InputControlType = 1 : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
+  cmdItem.InputControlType = InputControlTypeEnum.TextBox : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
   cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : cmdItem.SyntaxPosition = 7
   result.Item(0) = cmdItem
   '-------------------------------------------------------------------------------
   cmdItem = New MyCommandItem
   ' The mask has no switch of its own. Its position places it right after the filter= value.
-  cmdItem.Index = 1 : cmdItem.DisplayName = "FilterMask" : cmdItem.InputControlType = 1 : cmdItem.AutoQuote = True : cmdItem.IsRequired = True
+  cmdItem.Index = 1 : cmdItem.DisplayName = "FilterMask" : cmdItem.InputControlType = InputControlTypeEnum.TextBox : cmdItem.AutoQuote = True : cmdItem.IsRequired = True
   cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : cmdItem.SyntaxPosition = 8
   result.Item(1) = cmdItem
   '-------------------------------------------------------------------------------

@@ -17,14 +17,14 @@ Module Routing_IP_OSPF_Add_VirtInterface
   result.ParentName = "Netsh routing IP OSPF Add virtif"
   '-------------------------------------------------------------------------------
   cmdItem.Index = 0 : cmdItem.DisplayName = "Transit Area ID" : cmdItem.Switch = "transareaid="
-  cmdItem.InputControlType = 1 : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
+  cmdItem.InputControlType = InputControlTypeEnum.TextBox : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
   cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : cmdItem.SyntaxPosition = 7
   result.Item(0) = cmdItem
   '-------------------------------------------------------------------------------
   cmdItem = New MyCommandItem
   ' Both IDs are required and quoted, and each is joined to its switch text.
   cmdItem.Index = 1 : cmdItem.DisplayName = "Virtual Neighbor ID" : cmdItem.Switch = "virtnbrid="
-  cmdItem.InputControlType = 1 : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
+  cmdItem.InputControlType = InputControlTypeEnum.TextBox : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
   cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : cmdItem.SyntaxPosition = 8
   result.Item(1) = cmdItem
   '-------------------------------------------------------------------------------

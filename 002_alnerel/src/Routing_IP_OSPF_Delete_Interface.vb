@@ -16,14 +16,14 @@ Module Routing_IP_OSPF_Delete_Interface
   '-------------------------------------------------------------------------------
   cmdItem.Index = 0 : cmdItem.DisplayName = "Interface Name" : cmdItem.Switch = "name="
   ' Group 43 and the NIC-name browse dialog match every other interface-name field.
-  cmdItem.SharedValuesGroupIndex = 43 : cmdItem.InputControlType = 1 : cmdItem.AutoQuote = True : cmdItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
+  cmdItem.SharedValuesGroupIndex = 43 : cmdItem.InputControlType = InputControlTypeEnum.TextBox : cmdItem.AutoQuote = True : cmdItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
   cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
   cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : cmdItem.SyntaxPosition = 7
   result.Item(0) = cmdItem
   '-------------------------------------------------------------------------------
   cmdItem = New MyCommandItem
   cmdItem.Index = 1 : cmdItem.DisplayName = "Address" : cmdItem.Switch = "addr="
-  cmdItem.InputControlType = 1 : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
+  cmdItem.InputControlType = InputControlTypeEnum.TextBox : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
   cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : cmdItem.SyntaxPosition = 8
   result.Item(1) = cmdItem
   '-------------------------------------------------------------------------------
@@ -31,7 +31,7 @@ Module Routing_IP_OSPF_Delete_Interface
   ' The mask is joined to its mask= switch, unlike the bare masks in the range and route filter
   ' lists.
   cmdItem.Index = 2 : cmdItem.DisplayName = "Subnet Mask" : cmdItem.Switch = "mask="
-  cmdItem.InputControlType = 1 : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
+  cmdItem.InputControlType = InputControlTypeEnum.TextBox : cmdItem.AutoQuote = True : cmdItem.IsRequired = True : cmdItem.ConcatenateTextValueToPrevText = True
   cmdItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_ : cmdItem.SyntaxPosition = 9
   result.Item(2) = cmdItem
   '-------------------------------------------------------------------------------

@@ -26,7 +26,7 @@ Module Routing_IP_OSPF_Set_Interface
             ' Shares values group 43 with the interface name in the Show Interface list; keep the
             ' two in step.
             .SharedValuesGroupIndex = 43
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             ' Only name and address are required here; every other option can be left out.
             .IsRequired = True
@@ -43,7 +43,7 @@ Module Routing_IP_OSPF_Set_Interface
             .Index = 1
             .DisplayName = "Address"
             .Switch = "addr="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             ' Required alongside the name, while the mask that follows is optional.
             .IsRequired = True
@@ -58,7 +58,7 @@ Module Routing_IP_OSPF_Set_Interface
             .Index = 2
             .DisplayName = "Subnet Mask"
             .Switch = "mask="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -72,7 +72,7 @@ Module Routing_IP_OSPF_Set_Interface
             .DisplayName = "State"
             .Switch = "state="
             ' Read-only combo, so state takes only the entries of the shared enable/disable list.
-            .InputControlType = 5 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -87,7 +87,7 @@ Module Routing_IP_OSPF_Set_Interface
             .Index = 4
             .DisplayName = "Area ID"
             .Switch = "areaid="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -100,7 +100,7 @@ Module Routing_IP_OSPF_Set_Interface
             .Index = 5
             .DisplayName = "Type"
             .Switch = "type="
-            .InputControlType = 5 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             ' Count 3 and upper bound 2 must agree; adding a fourth type means raising both.
             .ComboBoxItems.Count = 3
@@ -124,7 +124,7 @@ Module Routing_IP_OSPF_Set_Interface
             .Index = 6
             .DisplayName = "Priority"
             .Switch = "prio="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -137,7 +137,7 @@ Module Routing_IP_OSPF_Set_Interface
             .Index = 7
             .DisplayName = "Transit Delay"
             .Switch = "transdelay="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -150,7 +150,7 @@ Module Routing_IP_OSPF_Set_Interface
             .Index = 8
             .DisplayName = "Retrans Interval"
             .Switch = "retrans="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -163,7 +163,7 @@ Module Routing_IP_OSPF_Set_Interface
             .Index = 9
             .DisplayName = "Hello Interval"
             .Switch = "hello="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -177,7 +177,7 @@ Module Routing_IP_OSPF_Set_Interface
             .Index = 10
             .DisplayName = "Dead Interval"
             .Switch = "dead="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -190,7 +190,7 @@ Module Routing_IP_OSPF_Set_Interface
             .Index = 11
             .DisplayName = "Poll Interval"
             .Switch = "poll="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -204,7 +204,7 @@ Module Routing_IP_OSPF_Set_Interface
             .Index = 12
             .DisplayName = "Metric"
             .Switch = "metric="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -217,7 +217,7 @@ Module Routing_IP_OSPF_Set_Interface
             .Index = 13
             .DisplayName = "Password"
             .Switch = "password="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             ' The one password field in this list; it keeps AutoQuote like the plain text fields.
             .IsPassword = True
             .AutoQuote = True
@@ -233,7 +233,7 @@ Module Routing_IP_OSPF_Set_Interface
             .Index = 14
             .DisplayName = "MTU Size"
             .Switch = "mtu="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

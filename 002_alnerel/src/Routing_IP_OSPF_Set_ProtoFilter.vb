@@ -21,7 +21,7 @@ Module Routing_IP_OSPF_Set_ProtoFilter
             .DisplayName = "Action"
             .Switch = "action="
             ' Type 5 is a read-only combo, so only drop or accept can be chosen.
-            .InputControlType = 5 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .IsRequired = True
             ' Count and the ReDim bound must agree: 2 entries means upper bound 1.

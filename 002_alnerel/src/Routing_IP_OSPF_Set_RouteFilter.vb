@@ -24,7 +24,7 @@ Module Routing_IP_OSPF_Set_RouteFilter
             .DisplayName = "Action"
             .Switch = "action="
             ' Type 5 limits the action to the two listed switches.
-            .InputControlType = 5 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextAndComboBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .IsRequired = True
             .ComboBoxItems.Count = 2

@@ -25,7 +25,7 @@ Module Routing_IP_OSPF_Set_VirtInterface
             .Index = 0
             .DisplayName = "Transit Area ID"
             .Switch = "transareaid="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             ' Every field in this list is required, unlike the Set Interface list where only name
             ' and address are.
@@ -43,7 +43,7 @@ Module Routing_IP_OSPF_Set_VirtInterface
             .Index = 1
             .DisplayName = "Virtual Neighbor ID"
             .Switch = "virtnbrid="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -57,7 +57,7 @@ Module Routing_IP_OSPF_Set_VirtInterface
             .Index = 2
             .DisplayName = "Transit Delay"
             .Switch = "transdelay="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -71,7 +71,7 @@ Module Routing_IP_OSPF_Set_VirtInterface
             .Index = 3
             .DisplayName = "Retrans Interval"
             .Switch = "retrans="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -85,7 +85,7 @@ Module Routing_IP_OSPF_Set_VirtInterface
             .Index = 4
             .DisplayName = "Hello Interval"
             .Switch = "hello="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -99,7 +99,7 @@ Module Routing_IP_OSPF_Set_VirtInterface
             .Index = 5
             .DisplayName = "Dead Interval"
             .Switch = "dead="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -113,7 +113,7 @@ Module Routing_IP_OSPF_Set_VirtInterface
             .Index = 6
             .DisplayName = "Password"
             .Switch = "password="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .IsRequired = True
             ' Only this field carries IsPassword; it is still auto-quoted like the other text

@@ -25,7 +25,7 @@ Module Routing_IP_OSPF_Show_Interface
             .SharedValuesGroupIndex = 43
             ' Offers the NIC name browse dialog, as the Set Interface name field does.
             .BrowseDialogType = BrowseDialogTypeStruct.NicName
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True

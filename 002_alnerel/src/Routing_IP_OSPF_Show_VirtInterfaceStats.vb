@@ -26,7 +26,7 @@ Module Routing_IP_OSPF_Show_VirtInterfaceStats
             .Index = 0
             .DisplayName = "Index"
             .Switch = "index="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -39,7 +39,7 @@ Module Routing_IP_OSPF_Show_VirtInterfaceStats
             .Index = 1
             .DisplayName = "Refresh Rate"
             .Switch = "rr="
-            .InputControlType = 1 '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
+            .InputControlType = InputControlTypeEnum.TextBox '1=text box, 2=CheckBox, 3=ComboBox, 4=textarea, 5=readonlycombobox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

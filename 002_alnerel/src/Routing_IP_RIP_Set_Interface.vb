@@ -29,7 +29,7 @@ Module Routing_IP_RIP_Set_Interface
         ' Group index 43 is also given to the interface name fields of show flags and show
         ' interface. If it changes, change all three.
         Initializenetshroutingipripsetinterfacedata.Item(0).SharedValuesGroupIndex = 43
-        Initializenetshroutingipripsetinterfacedata.Item(0).InputControlType = 1
+        Initializenetshroutingipripsetinterfacedata.Item(0).InputControlType = InputControlTypeEnum.TextBox
         Initializenetshroutingipripsetinterfacedata.Item(0).AutoQuote = True
         Initializenetshroutingipripsetinterfacedata.Item(0).BrowseDialogType = BrowseDialogTypeStruct.NicName
         ' Interface name is the only entry in this list marked required.
@@ -44,7 +44,7 @@ Module Routing_IP_RIP_Set_Interface
         Initializenetshroutingipripsetinterfacedata.Item(1).Index = 1
         Initializenetshroutingipripsetinterfacedata.Item(1).DisplayName = "Metric"
         Initializenetshroutingipripsetinterfacedata.Item(1).Switch = "metric="
-        Initializenetshroutingipripsetinterfacedata.Item(1).InputControlType = 1
+        Initializenetshroutingipripsetinterfacedata.Item(1).InputControlType = InputControlTypeEnum.TextBox
         Initializenetshroutingipripsetinterfacedata.Item(1).AutoQuote = True
         Initializenetshroutingipripsetinterfacedata.Item(1).ConcatenateTextValueToPrevText = True
         Initializenetshroutingipripsetinterfacedata.Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -56,7 +56,7 @@ Module Routing_IP_RIP_Set_Interface
         ' Entries with InputControlType 5 are the ones given ComboBoxItems. The item's Switch ends
         ' in "=", and the chosen entry's Switch supplies the text after it, as with "updatemode="
         ' and "periodic".
-        Initializenetshroutingipripsetinterfacedata.Item(2).InputControlType = 5
+        Initializenetshroutingipripsetinterfacedata.Item(2).InputControlType = InputControlTypeEnum.TextAndComboBox
         Initializenetshroutingipripsetinterfacedata.Item(2).AutoQuote = True
         ' Count is the number of choices and the ReDim bound is one less: Count 2, bound 1, items
         ' 0 and 1. The two must stay in step, the same as for the outer list.
@@ -74,7 +74,7 @@ Module Routing_IP_RIP_Set_Interface
         Initializenetshroutingipripsetinterfacedata.Item(3).DisplayName = "Announce"
         Initializenetshroutingipripsetinterfacedata.Item(3).Switch = "announce="
         ' Announce offers rip1compat as its third choice, where accept offers rip1rip2.
-        Initializenetshroutingipripsetinterfacedata.Item(3).InputControlType = 5
+        Initializenetshroutingipripsetinterfacedata.Item(3).InputControlType = InputControlTypeEnum.TextAndComboBox
         Initializenetshroutingipripsetinterfacedata.Item(3).AutoQuote = True
         ' Four choices, so the bound is 3.
         Initializenetshroutingipripsetinterfacedata.Item(3).ComboBoxItems.Count = 4
@@ -96,7 +96,7 @@ Module Routing_IP_RIP_Set_Interface
         Initializenetshroutingipripsetinterfacedata.Item(4).Index = 4
         Initializenetshroutingipripsetinterfacedata.Item(4).DisplayName = "Accept"
         Initializenetshroutingipripsetinterfacedata.Item(4).Switch = "accept="
-        Initializenetshroutingipripsetinterfacedata.Item(4).InputControlType = 5
+        Initializenetshroutingipripsetinterfacedata.Item(4).InputControlType = InputControlTypeEnum.TextAndComboBox
         Initializenetshroutingipripsetinterfacedata.Item(4).AutoQuote = True
         Initializenetshroutingipripsetinterfacedata.Item(4).ComboBoxItems.Count = 4
         ReDim Initializenetshroutingipripsetinterfacedata.Item(4).ComboBoxItems.Item(3)
@@ -115,7 +115,7 @@ Module Routing_IP_RIP_Set_Interface
         Initializenetshroutingipripsetinterfacedata.Item(5).Index = 5
         Initializenetshroutingipripsetinterfacedata.Item(5).DisplayName = "Expire Interval"
         Initializenetshroutingipripsetinterfacedata.Item(5).Switch = "expire="
-        Initializenetshroutingipripsetinterfacedata.Item(5).InputControlType = 1
+        Initializenetshroutingipripsetinterfacedata.Item(5).InputControlType = InputControlTypeEnum.TextBox
         Initializenetshroutingipripsetinterfacedata.Item(5).AutoQuote = True
         Initializenetshroutingipripsetinterfacedata.Item(5).ConcatenateTextValueToPrevText = True
         ' Expire, remove and update intervals share colour group 3.
@@ -125,7 +125,7 @@ Module Routing_IP_RIP_Set_Interface
         Initializenetshroutingipripsetinterfacedata.Item(6).Index = 6
         Initializenetshroutingipripsetinterfacedata.Item(6).DisplayName = "Remove Interval"
         Initializenetshroutingipripsetinterfacedata.Item(6).Switch = "remove="
-        Initializenetshroutingipripsetinterfacedata.Item(6).InputControlType = 1
+        Initializenetshroutingipripsetinterfacedata.Item(6).InputControlType = InputControlTypeEnum.TextBox
         Initializenetshroutingipripsetinterfacedata.Item(6).AutoQuote = True
         Initializenetshroutingipripsetinterfacedata.Item(6).ConcatenateTextValueToPrevText = True
         Initializenetshroutingipripsetinterfacedata.Item(6).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -134,7 +134,7 @@ Module Routing_IP_RIP_Set_Interface
         Initializenetshroutingipripsetinterfacedata.Item(7).Index = 7
         Initializenetshroutingipripsetinterfacedata.Item(7).DisplayName = "Update Interval"
         Initializenetshroutingipripsetinterfacedata.Item(7).Switch = "update="
-        Initializenetshroutingipripsetinterfacedata.Item(7).InputControlType = 1
+        Initializenetshroutingipripsetinterfacedata.Item(7).InputControlType = InputControlTypeEnum.TextBox
         Initializenetshroutingipripsetinterfacedata.Item(7).AutoQuote = True
         Initializenetshroutingipripsetinterfacedata.Item(7).ConcatenateTextValueToPrevText = True
         Initializenetshroutingipripsetinterfacedata.Item(7).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -143,7 +143,7 @@ Module Routing_IP_RIP_Set_Interface
         Initializenetshroutingipripsetinterfacedata.Item(8).Index = 8
         Initializenetshroutingipripsetinterfacedata.Item(8).DisplayName = "Authorization Mode"
         Initializenetshroutingipripsetinterfacedata.Item(8).Switch = "authmode="
-        Initializenetshroutingipripsetinterfacedata.Item(8).InputControlType = 5
+        Initializenetshroutingipripsetinterfacedata.Item(8).InputControlType = InputControlTypeEnum.TextAndComboBox
         Initializenetshroutingipripsetinterfacedata.Item(8).AutoQuote = True
         Initializenetshroutingipripsetinterfacedata.Item(8).ComboBoxItems.Count = 2
         ReDim Initializenetshroutingipripsetinterfacedata.Item(8).ComboBoxItems.Item(1)
@@ -159,7 +159,7 @@ Module Routing_IP_RIP_Set_Interface
         Initializenetshroutingipripsetinterfacedata.Item(9).Index = 9
         Initializenetshroutingipripsetinterfacedata.Item(9).DisplayName = "Tag"
         Initializenetshroutingipripsetinterfacedata.Item(9).Switch = "tag="
-        Initializenetshroutingipripsetinterfacedata.Item(9).InputControlType = 1
+        Initializenetshroutingipripsetinterfacedata.Item(9).InputControlType = InputControlTypeEnum.TextBox
         Initializenetshroutingipripsetinterfacedata.Item(9).AutoQuote = True
         Initializenetshroutingipripsetinterfacedata.Item(9).ConcatenateTextValueToPrevText = True
         Initializenetshroutingipripsetinterfacedata.Item(9).PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -168,7 +168,7 @@ Module Routing_IP_RIP_Set_Interface
         Initializenetshroutingipripsetinterfacedata.Item(10).Index = 10
         Initializenetshroutingipripsetinterfacedata.Item(10).DisplayName = "Unicast"
         Initializenetshroutingipripsetinterfacedata.Item(10).Switch = "unicast="
-        Initializenetshroutingipripsetinterfacedata.Item(10).InputControlType = 5
+        Initializenetshroutingipripsetinterfacedata.Item(10).InputControlType = InputControlTypeEnum.TextAndComboBox
         Initializenetshroutingipripsetinterfacedata.Item(10).AutoQuote = True
         ' Three choices, so the bound is 2.
         Initializenetshroutingipripsetinterfacedata.Item(10).ComboBoxItems.Count = 3
@@ -190,7 +190,7 @@ Module Routing_IP_RIP_Set_Interface
         ' Accept and announce filter modes share the same three choices and colour group 5. Edit
         ' them as a pair.
         Initializenetshroutingipripsetinterfacedata.Item(11).Switch = "accfiltmode="
-        Initializenetshroutingipripsetinterfacedata.Item(11).InputControlType = 5
+        Initializenetshroutingipripsetinterfacedata.Item(11).InputControlType = InputControlTypeEnum.TextAndComboBox
         Initializenetshroutingipripsetinterfacedata.Item(11).AutoQuote = True
         Initializenetshroutingipripsetinterfacedata.Item(11).ComboBoxItems.Count = 3
         ReDim Initializenetshroutingipripsetinterfacedata.Item(11).ComboBoxItems.Item(2)
@@ -207,7 +207,7 @@ Module Routing_IP_RIP_Set_Interface
         Initializenetshroutingipripsetinterfacedata.Item(12).Index = 12
         Initializenetshroutingipripsetinterfacedata.Item(12).DisplayName = "Announce Filter Mode"
         Initializenetshroutingipripsetinterfacedata.Item(12).Switch = "annfiltmode="
-        Initializenetshroutingipripsetinterfacedata.Item(12).InputControlType = 5
+        Initializenetshroutingipripsetinterfacedata.Item(12).InputControlType = InputControlTypeEnum.TextAndComboBox
         Initializenetshroutingipripsetinterfacedata.Item(12).AutoQuote = True
         Initializenetshroutingipripsetinterfacedata.Item(12).ComboBoxItems.Count = 3
         ReDim Initializenetshroutingipripsetinterfacedata.Item(12).ComboBoxItems.Item(2)
@@ -224,7 +224,7 @@ Module Routing_IP_RIP_Set_Interface
         Initializenetshroutingipripsetinterfacedata.Item(13).Index = 13
         Initializenetshroutingipripsetinterfacedata.Item(13).DisplayName = "Password"
         Initializenetshroutingipripsetinterfacedata.Item(13).Switch = "password="
-        Initializenetshroutingipripsetinterfacedata.Item(13).InputControlType = 1
+        Initializenetshroutingipripsetinterfacedata.Item(13).InputControlType = InputControlTypeEnum.TextBox
         Initializenetshroutingipripsetinterfacedata.Item(13).AutoQuote = True
         ' IsPassword is set only on this entry in the list. Like the other text entries, it is
         ' still auto quoted and joined to its switch.

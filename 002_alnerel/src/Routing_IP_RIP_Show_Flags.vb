@@ -20,7 +20,7 @@ Module Routing_IP_RIP_Show_Flags
         ' Change all three together.
         Initializenetshroutingipripshowflagsdata.Item(0).SharedValuesGroupIndex = 43
         Initializenetshroutingipripshowflagsdata.Item(0).BrowseDialogType = BrowseDialogTypeStruct.NicName
-        Initializenetshroutingipripshowflagsdata.Item(0).InputControlType = 1
+        Initializenetshroutingipripshowflagsdata.Item(0).InputControlType = InputControlTypeEnum.TextBox
         Initializenetshroutingipripshowflagsdata.Item(0).AutoQuote = True
         Initializenetshroutingipripshowflagsdata.Item(0).ConcatenateTextValueToPrevText = True
         ' Unlike the set interface list, this interface name is not marked required.

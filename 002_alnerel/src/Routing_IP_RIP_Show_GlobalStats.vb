@@ -16,7 +16,7 @@ Module Routing_IP_RIP_Show_GlobalStats
         Initializenetshroutingipripshowglobalstatsdata.Item(0).DisplayName = "Refresh Rate"
         Initializenetshroutingipripshowglobalstatsdata.Item(0).Switch = "rr="
         ' No ComboBoxItems are given, so the refresh rate is typed in as text after "rr=".
-        Initializenetshroutingipripshowglobalstatsdata.Item(0).InputControlType = 1
+        Initializenetshroutingipripshowglobalstatsdata.Item(0).InputControlType = InputControlTypeEnum.TextBox
         Initializenetshroutingipripshowglobalstatsdata.Item(0).AutoQuote = True
         Initializenetshroutingipripshowglobalstatsdata.Item(0).ConcatenateTextValueToPrevText = True
         Initializenetshroutingipripshowglobalstatsdata.Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -18,7 +18,7 @@ Module Routing_IP_RIP_Show_IFBinding
         Initializenetshroutingipripshowifbindingdata.Item(0).DisplayName = "Index"
         ' Index is a typed text value with no choices.
         Initializenetshroutingipripshowifbindingdata.Item(0).Switch = "index="
-        Initializenetshroutingipripshowifbindingdata.Item(0).InputControlType = 1
+        Initializenetshroutingipripshowifbindingdata.Item(0).InputControlType = InputControlTypeEnum.TextBox
         Initializenetshroutingipripshowifbindingdata.Item(0).AutoQuote = True
         Initializenetshroutingipripshowifbindingdata.Item(0).ConcatenateTextValueToPrevText = True
         Initializenetshroutingipripshowifbindingdata.Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -27,7 +27,7 @@ Module Routing_IP_RIP_Show_IFBinding
         Initializenetshroutingipripshowifbindingdata.Item(1).Index = 1
         Initializenetshroutingipripshowifbindingdata.Item(1).DisplayName = "Refresh Rate"
         Initializenetshroutingipripshowifbindingdata.Item(1).Switch = "rr="
-        Initializenetshroutingipripshowifbindingdata.Item(1).InputControlType = 1
+        Initializenetshroutingipripshowifbindingdata.Item(1).InputControlType = InputControlTypeEnum.TextBox
         Initializenetshroutingipripshowifbindingdata.Item(1).AutoQuote = True
         Initializenetshroutingipripshowifbindingdata.Item(1).ConcatenateTextValueToPrevText = True
         Initializenetshroutingipripshowifbindingdata.Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -16,7 +16,7 @@ Module Routing_IP_RIP_Show_IFStats
         Initializenetshroutingipripshowifstatsdata.Item(0).Index = 0
         Initializenetshroutingipripshowifstatsdata.Item(0).DisplayName = "Index"
         Initializenetshroutingipripshowifstatsdata.Item(0).Switch = "index="
-        Initializenetshroutingipripshowifstatsdata.Item(0).InputControlType = 1
+        Initializenetshroutingipripshowifstatsdata.Item(0).InputControlType = InputControlTypeEnum.TextBox
         Initializenetshroutingipripshowifstatsdata.Item(0).AutoQuote = True
         Initializenetshroutingipripshowifstatsdata.Item(0).ConcatenateTextValueToPrevText = True
         ' Both options share colour group 1. The help entry uses the help colour.
@@ -26,7 +26,7 @@ Module Routing_IP_RIP_Show_IFStats
         Initializenetshroutingipripshowifstatsdata.Item(1).Index = 1
         Initializenetshroutingipripshowifstatsdata.Item(1).DisplayName = "Refresh Rate"
         Initializenetshroutingipripshowifstatsdata.Item(1).Switch = "rr="
-        Initializenetshroutingipripshowifstatsdata.Item(1).InputControlType = 1
+        Initializenetshroutingipripshowifstatsdata.Item(1).InputControlType = InputControlTypeEnum.TextBox
         Initializenetshroutingipripshowifstatsdata.Item(1).AutoQuote = True
         Initializenetshroutingipripshowifstatsdata.Item(1).ConcatenateTextValueToPrevText = True
         Initializenetshroutingipripshowifstatsdata.Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -19,7 +19,7 @@ Module Routing_IP_RIP_Show_Interface
         ' Group index 43 is shared with the other interface name fields. A change here must be
         ' made in all three lists.
         Initializenetshroutingipripshowinterfacedata.Item(0).SharedValuesGroupIndex = 43
-        Initializenetshroutingipripshowinterfacedata.Item(0).InputControlType = 1
+        Initializenetshroutingipripshowinterfacedata.Item(0).InputControlType = InputControlTypeEnum.TextBox
         Initializenetshroutingipripshowinterfacedata.Item(0).AutoQuote = True
         Initializenetshroutingipripshowinterfacedata.Item(0).BrowseDialogType = BrowseDialogTypeStruct.NicName
         Initializenetshroutingipripshowinterfacedata.Item(0).ConcatenateTextValueToPrevText = True

@@ -18,7 +18,7 @@ Module Routing_IP_RIP_Show_Neighbor
         Initializenetshroutingipripshowneighbordata.Item(0).DisplayName = "Index"
         ' "index=" takes typed text. No ComboBoxItems are given for it.
         Initializenetshroutingipripshowneighbordata.Item(0).Switch = "index="
-        Initializenetshroutingipripshowneighbordata.Item(0).InputControlType = 1
+        Initializenetshroutingipripshowneighbordata.Item(0).InputControlType = InputControlTypeEnum.TextBox
         Initializenetshroutingipripshowneighbordata.Item(0).AutoQuote = True
         Initializenetshroutingipripshowneighbordata.Item(0).ConcatenateTextValueToPrevText = True
         Initializenetshroutingipripshowneighbordata.Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -27,7 +27,7 @@ Module Routing_IP_RIP_Show_Neighbor
         Initializenetshroutingipripshowneighbordata.Item(1).Index = 1
         Initializenetshroutingipripshowneighbordata.Item(1).DisplayName = "Refresh Rate"
         Initializenetshroutingipripshowneighbordata.Item(1).Switch = "rr="
-        Initializenetshroutingipripshowneighbordata.Item(1).InputControlType = 1
+        Initializenetshroutingipripshowneighbordata.Item(1).InputControlType = InputControlTypeEnum.TextBox
         Initializenetshroutingipripshowneighbordata.Item(1).AutoQuote = True
         Initializenetshroutingipripshowneighbordata.Item(1).ConcatenateTextValueToPrevText = True
         Initializenetshroutingipripshowneighbordata.Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

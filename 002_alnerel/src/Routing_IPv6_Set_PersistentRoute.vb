@@ -43,7 +43,7 @@ Module Routing_IPv6_Set_PersistentRoute
         MyItemAt0.Index = Cntr
         MyItemAt0.DisplayName = "Destination Address"
         MyItemAt0.Switch = "dest="
-        MyItemAt0.InputControlType = 1
+        MyItemAt0.InputControlType = InputControlTypeEnum.TextBox
         MyItemAt0.IsRequired = True
         MyItemAt0.AutoQuote = True
         MyItemAt0.ConcatenateTextValueToPrevText = True
@@ -62,7 +62,7 @@ Module Routing_IPv6_Set_PersistentRoute
         MyItemAt0.Index = Cntr
         MyItemAt0.DisplayName = "Prefix Length"
         MyItemAt0.Switch = "prefixlength="
-        MyItemAt0.InputControlType = 1
+        MyItemAt0.InputControlType = InputControlTypeEnum.TextBox
         MyItemAt0.IsRequired = True
         MyItemAt0.AutoQuote = True
         MyItemAt0.ConcatenateTextValueToPrevText = True
@@ -81,7 +81,7 @@ Module Routing_IPv6_Set_PersistentRoute
         MyItemAt0.Switch = "name="
         ' Group 43 is set on every interface name field in these lists.
         MyItemAt0.SharedValuesGroupIndex = 43
-        MyItemAt0.InputControlType = 1
+        MyItemAt0.InputControlType = InputControlTypeEnum.TextBox
         MyItemAt0.BrowseDialogType = BrowseDialogTypeStruct.NicName
         MyItemAt0.IsRequired = True
         MyItemAt0.AutoQuote = True
@@ -99,7 +99,7 @@ Module Routing_IPv6_Set_PersistentRoute
         MyItemAt0.Index = Cntr
         MyItemAt0.DisplayName = "Next Hop Address"
         MyItemAt0.Switch = "nhop="
-        MyItemAt0.InputControlType = 1
+        MyItemAt0.InputControlType = InputControlTypeEnum.TextBox
         MyItemAt0.AutoQuote = True
         MyItemAt0.ConcatenateTextValueToPrevText = True
         MyItemAt0.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -117,7 +117,7 @@ Module Routing_IPv6_Set_PersistentRoute
         MyItemAt0.Switch = "proto="
         ' This field has no AutoQuote and no IsRequired, unlike the address fields. Its values
         ' come only from the two combo entries below.
-        MyItemAt0.InputControlType = 5
+        MyItemAt0.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(MyItemAt0.ComboBoxItems, "Trigger Demand-Dial connection (default)", "static", IncrementComboIndex(False, False))
         SetComboBoxData(MyItemAt0.ComboBoxItems, "Do not trigger Demand-Dial connection", "nondod", IncrementComboIndex(False, False))
@@ -135,7 +135,7 @@ Module Routing_IPv6_Set_PersistentRoute
         MyItemAt0.Index = Cntr
         MyItemAt0.DisplayName = "Route Metric"
         MyItemAt0.Switch = "metric="
-        MyItemAt0.InputControlType = 1
+        MyItemAt0.InputControlType = InputControlTypeEnum.TextBox
         MyItemAt0.AutoQuote = True
         MyItemAt0.ConcatenateTextValueToPrevText = True
         MyItemAt0.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

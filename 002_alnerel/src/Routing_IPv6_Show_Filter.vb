@@ -37,7 +37,7 @@ Module Routing_IPv6_Show_Filter
         MyItemAt0.DisplayName = "Interface Name"
         MyItemAt0.Switch = "name="
         MyItemAt0.SharedValuesGroupIndex = 43
-        MyItemAt0.InputControlType = 1
+        MyItemAt0.InputControlType = InputControlTypeEnum.TextBox
         MyItemAt0.BrowseDialogType = BrowseDialogTypeStruct.NicName
         ' The name is required here, while the show persistentroute list leaves the same field
         ' optional.

@@ -38,7 +38,7 @@ Module Routing_IPv6_Show_PersistentRoute
         MyItemAt0.DisplayName = "Interface Name"
         MyItemAt0.Switch = "name="
         MyItemAt0.SharedValuesGroupIndex = 43
-        MyItemAt0.InputControlType = 1
+        MyItemAt0.InputControlType = InputControlTypeEnum.TextBox
         MyItemAt0.BrowseDialogType = BrowseDialogTypeStruct.NicName
         MyItemAt0.AutoQuote = True
         MyItemAt0.ConcatenateTextValueToPrevText = True

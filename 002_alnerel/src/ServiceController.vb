@@ -62,7 +62,7 @@ Module ServiceController_Config
             .SharedValuesGroupIndex = 57
             ' In this file, 1 is used for free-text items and 5 for every item that offers
             ' dropdown entries.
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -82,7 +82,7 @@ Module ServiceController_Config
             .Index = itemIndex
             .DisplayName = "service name"
             .SharedValuesGroupIndex = 58
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -97,7 +97,7 @@ Module ServiceController_Config
             .Index = itemIndex
             .DisplayName = "service type"
             .Switch = "type="
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
 
             ' Called with (True, True) before each dropdown list. Each entry then takes the value
@@ -126,7 +126,7 @@ Module ServiceController_Config
             .Index = itemIndex
             .DisplayName = "service start type"
             .Switch = "start="
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
 
             ' Same pattern as the type list. The (True, True) call comes before the first entry of
@@ -152,7 +152,7 @@ Module ServiceController_Config
             .Index = itemIndex
             .DisplayName = "startup error severity during boot time"
             .Switch = "error="
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
 
             IncrementComboIndex(True, True)
@@ -174,7 +174,7 @@ Module ServiceController_Config
             .Index = itemIndex
             .DisplayName = "path to service binary file"
             .Switch = "binPath="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' The text can be filled from a file-open dialog as well as typed in.
             .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             .AutoQuote = True
@@ -191,7 +191,7 @@ Module ServiceController_Config
             .Index = itemIndex
             .DisplayName = "Load Order Group name"
             .Switch = "group="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -210,7 +210,7 @@ Module ServiceController_Config
             ' No entries are built here; the tag item takes the yesNoCombO_ list as it stands. The
             ' create builder assigns the same list.
             .ComboBoxItems = yesNoCombO_
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -226,7 +226,7 @@ Module ServiceController_Config
             .Index = itemIndex
             .DisplayName = "services or groups that must start before this service"
             .Switch = "depend="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -241,7 +241,7 @@ Module ServiceController_Config
             .Index = itemIndex
             .DisplayName = "account in which service will run / Windows driver object in which driver will run"
             .Switch = "obj="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -256,7 +256,7 @@ Module ServiceController_Config
             .Index = itemIndex
             .DisplayName = "descriptive name for the service"
             .Switch = "displayname="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -272,7 +272,7 @@ Module ServiceController_Config
             .Index = itemIndex
             .DisplayName = "password"
             .Switch = "password="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Marks this as a password field. Like the other switch items, it also carries its
             ' switch text and AutoQuote.
             .IsPassword = True
@@ -353,7 +353,7 @@ Module ServiceController_Control
             .Index = itemIndex
             .DisplayName = "Server Name"
             .SharedValuesGroupIndex = 57
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -371,7 +371,7 @@ Module ServiceController_Control
             .Index = itemIndex
             .DisplayName = "service name"
             .SharedValuesGroupIndex = 58
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Only the control builder marks service name as required. The config and create
             ' builders leave IsRequired unset on it.
             .IsRequired = True
@@ -389,7 +389,7 @@ Module ServiceController_Control
             .Index = itemIndex
             .DisplayName = "control"
 
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' The control code is required here as well.
             .IsRequired = True
             .AutoQuote = True
@@ -476,7 +476,7 @@ Module ServiceController_Create
             .Index = itemIndex
             .DisplayName = "Server Name"
             .SharedValuesGroupIndex = 57
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -493,7 +493,7 @@ Module ServiceController_Create
             .Index = itemIndex
             .DisplayName = "service name"
             .SharedValuesGroupIndex = 58
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -509,7 +509,7 @@ Module ServiceController_Create
             .Index = itemIndex
             .DisplayName = "path to service binary file"
             .Switch = "binPath="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -525,7 +525,7 @@ Module ServiceController_Create
             .Index = itemIndex
             .DisplayName = "service type"
             .Switch = "type="
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
 
             ' The entries for this list are set here, in their own order. The index each entry
@@ -551,7 +551,7 @@ Module ServiceController_Create
             .Index = itemIndex
             .DisplayName = "service start type"
             .Switch = "start="
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
 
             IncrementComboIndex(True, True)
@@ -575,7 +575,7 @@ Module ServiceController_Create
             .Index = itemIndex
             .DisplayName = "startup error severity during boot time"
             .Switch = "error="
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
 
             IncrementComboIndex(True, True)
@@ -597,7 +597,7 @@ Module ServiceController_Create
             .Index = itemIndex
             .DisplayName = "Load Order Group name"
             .Switch = "group="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -615,7 +615,7 @@ Module ServiceController_Create
             .Switch = "tag="
             ' The same yesNoCombO_ list is assigned here as in the config builder.
             .ComboBoxItems = yesNoCombO_
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -631,7 +631,7 @@ Module ServiceController_Create
             .Index = itemIndex
             .DisplayName = "services or groups that must start before this service"
             .Switch = "depend="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -646,7 +646,7 @@ Module ServiceController_Create
             .Index = itemIndex
             .DisplayName = "account in which service will run / Windows driver object in which driver will run"
             .Switch = "obj="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -661,7 +661,7 @@ Module ServiceController_Create
             .Index = itemIndex
             .DisplayName = "descriptive name for the service"
             .Switch = "displayname="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -677,7 +677,7 @@ Module ServiceController_Create
             .Index = itemIndex
             .DisplayName = "password"
             .Switch = "password="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .AutoQuote = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -22,7 +22,7 @@ Module ServiceController_Description
         Scratch.Index = lDispIndex
         Scratch.DisplayName = "Server Name"
         Scratch.SharedValuesGroupIndex = 57
-        Scratch.InputControlType = 1
+        Scratch.InputControlType = InputControlTypeEnum.TextBox
         Scratch.AutoQuote = True
         Scratch.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         Scratch.SyntaxPosition = lSyntaxPosition
@@ -37,7 +37,7 @@ Module ServiceController_Description
         Scratch.Index = lDispIndex
         Scratch.DisplayName = "service name"
         Scratch.SharedValuesGroupIndex = 58
-        Scratch.InputControlType = 1
+        Scratch.InputControlType = InputControlTypeEnum.TextBox
         Scratch.IsRequired = True
         Scratch.AutoQuote = True
         Scratch.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -51,7 +51,7 @@ Module ServiceController_Description
         lSyntaxPosition = lSyntaxPosition + 1
         Scratch.Index = lDispIndex
         Scratch.DisplayName = "Service description"
-        Scratch.InputControlType = 1
+        Scratch.InputControlType = InputControlTypeEnum.TextBox
         Scratch.IsRequired = True
         Scratch.AutoQuote = True
         Scratch.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

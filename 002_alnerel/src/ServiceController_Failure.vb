@@ -20,7 +20,7 @@ Module ServiceController_Failure
         Scratch.Index = lDispIndex
         Scratch.DisplayName = "Server Name"
         Scratch.SharedValuesGroupIndex = 57
-        Scratch.InputControlType = 1
+        Scratch.InputControlType = InputControlTypeEnum.TextBox
         Scratch.AutoQuote = True
         Scratch.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         Scratch.SyntaxPosition = lSyntaxPosition
@@ -35,7 +35,7 @@ Module ServiceController_Failure
         Scratch.Index = lDispIndex
         Scratch.DisplayName = "service name"
         Scratch.SharedValuesGroupIndex = 58
-        Scratch.InputControlType = 1
+        Scratch.InputControlType = InputControlTypeEnum.TextBox
         Scratch.IsRequired = True
         Scratch.AutoQuote = True
         Scratch.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -52,7 +52,7 @@ Module ServiceController_Failure
         ' The switch keeps its trailing "=" because the sc failure options are written in the
         ' name= value form.
         Scratch.Switch = "reset="
-        Scratch.InputControlType = 5
+        Scratch.InputControlType = InputControlTypeEnum.TextAndComboBox
         Scratch.IsRequired = True
         Scratch.AutoQuote = True
         ' Runs before this item's SetComboBoxData call, the same initialize step used for each
@@ -71,7 +71,7 @@ Module ServiceController_Failure
         Scratch.Index = lDispIndex
         Scratch.DisplayName = "Message displayed before rebooting on failure"
         Scratch.Switch = "reboot="
-        Scratch.InputControlType = 1
+        Scratch.InputControlType = InputControlTypeEnum.TextBox
         Scratch.AutoQuote = True
         Scratch.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Scratch.SyntaxPosition = lSyntaxPosition
@@ -85,7 +85,7 @@ Module ServiceController_Failure
         Scratch.Index = lDispIndex
         Scratch.DisplayName = "Command line to be run on failure"
         Scratch.Switch = "command="
-        Scratch.InputControlType = 1
+        Scratch.InputControlType = InputControlTypeEnum.TextBox
         Scratch.AutoQuote = True
         Scratch.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Scratch.SyntaxPosition = lSyntaxPosition
@@ -102,7 +102,7 @@ Module ServiceController_Failure
         ' The policy text begins with the reset= switch of the reset item above, so renaming that
         ' switch means changing this string as well.
         Scratch.DependencyPolicies = "reset=^0~24"
-        Scratch.InputControlType = 1
+        Scratch.InputControlType = InputControlTypeEnum.TextBox
         Scratch.IsRequired = True
         Scratch.AutoQuote = True
         Scratch.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

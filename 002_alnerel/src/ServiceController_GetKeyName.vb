@@ -20,7 +20,7 @@ Module ServiceController_GetKeyName
         Scratch.Index = lDispIndex
         Scratch.DisplayName = "Server Name"
         Scratch.SharedValuesGroupIndex = 57
-        Scratch.InputControlType = 1
+        Scratch.InputControlType = InputControlTypeEnum.TextBox
         Scratch.AutoQuote = True
         Scratch.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         Scratch.SyntaxPosition = lSyntaxPosition
@@ -37,7 +37,7 @@ Module ServiceController_GetKeyName
         ' Uses the same group 58 as the service name field in the other service controller
         ' commands shown here.
         Scratch.SharedValuesGroupIndex = 58
-        Scratch.InputControlType = 1
+        Scratch.InputControlType = InputControlTypeEnum.TextBox
         Scratch.IsRequired = True
         Scratch.AutoQuote = True
         Scratch.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -51,7 +51,7 @@ Module ServiceController_GetKeyName
         lSyntaxPosition = lSyntaxPosition + 1
         Scratch.Index = lDispIndex
         Scratch.DisplayName = "buffer Size (Bytes)"
-        Scratch.InputControlType = 1
+        Scratch.InputControlType = InputControlTypeEnum.TextBox
         Scratch.AutoQuote = True
         Scratch.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         Scratch.SyntaxPosition = lSyntaxPosition

@@ -20,7 +20,7 @@ Module ServiceController_Lock
         Scratch.Index = lDispIndex
         Scratch.DisplayName = "Server Name"
         Scratch.SharedValuesGroupIndex = 57
-        Scratch.InputControlType = 1
+        Scratch.InputControlType = InputControlTypeEnum.TextBox
         Scratch.AutoQuote = True
         Scratch.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         Scratch.SyntaxPosition = lSyntaxPosition

@@ -19,7 +19,7 @@ Module ServiceController_Pause
         Scratch.Index = lDispIndex
         Scratch.DisplayName = "Server Name"
         Scratch.SharedValuesGroupIndex = 57
-        Scratch.InputControlType = 1
+        Scratch.InputControlType = InputControlTypeEnum.TextBox
         Scratch.AutoQuote = True
         Scratch.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         Scratch.SyntaxPosition = lSyntaxPosition
@@ -34,7 +34,7 @@ Module ServiceController_Pause
         Scratch.Index = lDispIndex
         Scratch.DisplayName = "service name"
         Scratch.SharedValuesGroupIndex = 58
-        Scratch.InputControlType = 1
+        Scratch.InputControlType = InputControlTypeEnum.TextBox
         Scratch.IsRequired = True
         Scratch.AutoQuote = True
         Scratch.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -20,7 +20,7 @@ Module ServiceController_Privileges
         Scratch.Index = lDispIndex
         Scratch.DisplayName = "Server Name"
         Scratch.SharedValuesGroupIndex = 57
-        Scratch.InputControlType = 1
+        Scratch.InputControlType = InputControlTypeEnum.TextBox
         Scratch.AutoQuote = True
         Scratch.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         Scratch.SyntaxPosition = lSyntaxPosition
@@ -35,7 +35,7 @@ Module ServiceController_Privileges
         Scratch.Index = lDispIndex
         Scratch.DisplayName = "service name"
         Scratch.SharedValuesGroupIndex = 58
-        Scratch.InputControlType = 1
+        Scratch.InputControlType = InputControlTypeEnum.TextBox
         Scratch.IsRequired = True
         Scratch.AutoQuote = True
         Scratch.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -49,7 +49,7 @@ Module ServiceController_Privileges
         lSyntaxPosition = lSyntaxPosition + 1
         Scratch.Index = lDispIndex
         Scratch.DisplayName = "privileges"
-        Scratch.InputControlType = 1
+        Scratch.InputControlType = InputControlTypeEnum.TextBox
         Scratch.IsRequired = True
         Scratch.AutoQuote = True
         Scratch.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -49,7 +49,7 @@ Public Function InitializeServiceControllerStopData() As MyCommandItemCollection
     MyCommandItem_.Index = currentItemIndex_
     MyCommandItem_.DisplayName = "Server Name"
     MyCommandItem_.SharedValuesGroupIndex = 57
-    MyCommandItem_.InputControlType = 1  '   1 = Textbox
+    MyCommandItem_.InputControlType = InputControlTypeEnum.TextBox  '   1 = Textbox
     MyCommandItem_.AutoQuote = True
 
     ' Server name is the only textbox that uses the group 2 colour and is not marked required. The
@@ -78,7 +78,7 @@ Public Function InitializeServiceControllerStopData() As MyCommandItemCollection
     MyCommandItem_.Index = currentItemIndex_
     MyCommandItem_.DisplayName = "service name"
     MyCommandItem_.SharedValuesGroupIndex = 58
-    MyCommandItem_.InputControlType = 1  '   1 = Textbox
+    MyCommandItem_.InputControlType = InputControlTypeEnum.TextBox  '   1 = Textbox
     MyCommandItem_.IsRequired = True     '   This parameter value is required hence this field is made mandatory
     MyCommandItem_.AutoQuote = True
 
@@ -100,7 +100,7 @@ Public Function InitializeServiceControllerStopData() As MyCommandItemCollection
 
     MyCommandItem_.Index = currentItemIndex_
     MyCommandItem_.DisplayName = "reason flag"
-    MyCommandItem_.InputControlType = 5  '   5 = Combo Box
+    MyCommandItem_.InputControlType = InputControlTypeEnum.TextAndComboBox  '   5 = Combo Box
     MyCommandItem_.IsRequired = True  '   This parameter value is required hence this field is made mandatory
     MyCommandItem_.AutoQuote = True
 
@@ -140,7 +140,7 @@ Public Function InitializeServiceControllerStopData() As MyCommandItemCollection
     ' field means changing this string too. Item 5 points at item 4 the same way, and item 6
     ' points at item 3.
     MyCommandItem_.DependencyPolicies = "reason flag^0~24"
-    MyCommandItem_.InputControlType = 5  '   5 = Combo Box
+    MyCommandItem_.InputControlType = InputControlTypeEnum.TextAndComboBox  '   5 = Combo Box
     MyCommandItem_.IsRequired = True  '   This parameter value is required hence this field is made mandatory
     MyCommandItem_.AutoQuote = True
 
@@ -179,7 +179,7 @@ Public Function InitializeServiceControllerStopData() As MyCommandItemCollection
     MyCommandItem_.DisplayName = "minor reason"
     MyCommandItem_.Switch = ":"
     MyCommandItem_.DependencyPolicies = "major reason^0~24"
-    MyCommandItem_.InputControlType = 5  '   5 = Combo Box
+    MyCommandItem_.InputControlType = InputControlTypeEnum.TextAndComboBox  '   5 = Combo Box
     MyCommandItem_.IsRequired = True  '   This parameter value is required hence this field is made mandatory
     MyCommandItem_.AutoQuote = True
 
@@ -231,7 +231,7 @@ Public Function InitializeServiceControllerStopData() As MyCommandItemCollection
     MyCommandItem_.Index = currentItemIndex_
     MyCommandItem_.DisplayName = "reason Comment"
     MyCommandItem_.DependencyPolicies = "reason flag^0~24"
-    MyCommandItem_.InputControlType = 1  '   1 = Textbox
+    MyCommandItem_.InputControlType = InputControlTypeEnum.TextBox  '   1 = Textbox
     MyCommandItem_.AutoQuote = True
     MyCommandItem_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 

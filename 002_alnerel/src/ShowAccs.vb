@@ -20,7 +20,7 @@ Module ShowAccs
         myItem.FileFilterString = "CSV files(*.csv)|*.csv"
         myItem.IsRequired = True
         myItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
-        myItem.InputControlType = 1
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = syntaxPosition
@@ -35,7 +35,7 @@ Module ShowAccs
         myItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         ' This is the only entry here with input type 6. It pairs the /f switch with a folder
         ' chosen by dialog.
-        myItem.InputControlType = 6
+        myItem.InputControlType = InputControlTypeEnum.TextAndCheckBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = syntaxPosition
@@ -47,7 +47,7 @@ Module ShowAccs
         myItem.Index = i
         myItem.DisplayName = "For Registry"
         myItem.Switch = "/r"
-        myItem.InputControlType = 2
+        myItem.InputControlType = InputControlTypeEnum.CheckBox
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = syntaxPosition
         ReDim Preserve myData.Item(i)
@@ -58,7 +58,7 @@ Module ShowAccs
         myItem.Index = i
         myItem.DisplayName = "For File Shares"
         myItem.Switch = "/s"
-        myItem.InputControlType = 2
+        myItem.InputControlType = InputControlTypeEnum.CheckBox
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = syntaxPosition
         ReDim Preserve myData.Item(i)
@@ -69,7 +69,7 @@ Module ShowAccs
         myItem.Index = i
         myItem.DisplayName = "For Printer Shares"
         myItem.Switch = "/p"
-        myItem.InputControlType = 2
+        myItem.InputControlType = InputControlTypeEnum.CheckBox
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = syntaxPosition
         ReDim Preserve myData.Item(i)
@@ -80,7 +80,7 @@ Module ShowAccs
         myItem.Index = i
         myItem.DisplayName = "For Local Groups"
         myItem.Switch = "/g"
-        myItem.InputControlType = 2
+        myItem.InputControlType = InputControlTypeEnum.CheckBox
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = syntaxPosition
         ReDim Preserve myData.Item(i)
@@ -94,7 +94,7 @@ Module ShowAccs
         myItem.DisplayName = "Generate Map File"
         myItem.Switch = "/m"
         myItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
-        myItem.InputControlType = 1
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = syntaxPosition
@@ -106,7 +106,7 @@ Module ShowAccs
         myItem.Index = i
         myItem.DisplayName = "Omit Built in Groups"
         myItem.Switch = "/nobuiltins"
-        myItem.InputControlType = 2
+        myItem.InputControlType = InputControlTypeEnum.CheckBox
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = syntaxPosition
         ReDim Preserve myData.Item(i)

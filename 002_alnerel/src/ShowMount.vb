@@ -15,7 +15,7 @@ Module ShowMount
         i += 1 : syntaxPosition += 1
         myItem.Index = i
         myItem.DisplayName = "type of display"
-        myItem.InputControlType = 5
+        myItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         myItem.IsRequired = True
         myItem.ForceTextValueColorToSwitchColor = True
         ' This is called with True, True before the entries, and its result is discarded. The
@@ -34,7 +34,7 @@ Module ShowMount
         i += 1 : syntaxPosition += 1
         myItem.Index = i
         myItem.DisplayName = "Server"
-        myItem.InputControlType = 1
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = syntaxPosition

@@ -23,7 +23,7 @@ Module Sort
         myItem.Index = i
         myItem.DisplayName = "Reverse the sort order"
         myItem.Switch = "/r"
-        myItem.InputControlType = 2
+        myItem.InputControlType = InputControlTypeEnum.CheckBox
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = syntaxPosition
         ' Preserve keeps the earlier entries while the array grows to i + 1 slots. Without it they
@@ -36,7 +36,7 @@ Module Sort
         myItem.Index = i
         myItem.DisplayName = "character number to begin each comparison"
         myItem.Switch = "/+"
-        myItem.InputControlType = 1
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         ' The typed value is joined to the preceding text, which fits a switch written as /+ with
         ' its number right after it.
@@ -51,7 +51,7 @@ Module Sort
         myItem.Index = i
         myItem.DisplayName = "main memory limit for sort operation( kilobytes)"
         myItem.Switch = "/m"
-        myItem.InputControlType = 1
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = syntaxPosition
@@ -63,7 +63,7 @@ Module Sort
         myItem.Index = i
         myItem.DisplayName = "Override default system locale"
         myItem.Switch = "/l"
-        myItem.InputControlType = 1
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = syntaxPosition
@@ -75,7 +75,7 @@ Module Sort
         myItem.Index = i
         myItem.DisplayName = "maximum number of characters in a record"
         myItem.Switch = "/rec"
-        myItem.InputControlType = 1
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = syntaxPosition
@@ -87,7 +87,7 @@ Module Sort
         myItem.Index = i
         ' This entry has no switch and is the only required one in this list.
         myItem.DisplayName = "file to be sorted"
-        myItem.InputControlType = 1
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         myItem.IsRequired = True
         myItem.AutoQuote = True
@@ -101,7 +101,7 @@ Module Sort
         myItem.Index = i
         myItem.DisplayName = "temporary working directory"
         myItem.Switch = "/t"
-        myItem.InputControlType = 1
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -114,7 +114,7 @@ Module Sort
         myItem.Index = i
         myItem.DisplayName = "sorted output file"
         myItem.Switch = "/o"
-        myItem.InputControlType = 1
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -37,7 +37,7 @@ Module SysFileChecker
             .Switch = "/scannow"
             ' In these lists InputControlType 2 is given to bare switches and 1 to options that
             ' take a typed value.
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             ' Scan Now alone uses group 1. The other scan settings share group 2, and the verify
             ' and offline options share group 4.
             .PermanentBgColor = alnerel.globalItemGroup_1_BackgroundColoR_
@@ -58,7 +58,7 @@ Module SysFileChecker
             .Index = index_
             .DisplayName = "Scan Once At Next Boot"
             .Switch = "/scanonce"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
         End With
@@ -76,7 +76,7 @@ Module SysFileChecker
             .Index = index_
             .DisplayName = "Scan At Every Boot"
             .Switch = "/scanboot"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
         End With
@@ -94,7 +94,7 @@ Module SysFileChecker
             .Index = index_
             .DisplayName = "Return Scan To Default Setting"
             .Switch = "/revert"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
         End With
@@ -112,7 +112,7 @@ Module SysFileChecker
             .Index = index_
             .DisplayName = "Purge File Cache"
             .Switch = "/purgecache"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
         End With
@@ -132,7 +132,7 @@ Module SysFileChecker
             ' The switch ends in "=" so the value must follow it directly. For example, a size of
             ' 50 gives /cachesize=50.
             .Switch = "/cachesize="
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Joins the typed value onto the switch text with no space between them.
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
@@ -151,7 +151,7 @@ Module SysFileChecker
             .Index = index_
             .DisplayName = "Verify Only"
             .Switch = "/verifyonly"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = alnerel.globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
         End With
@@ -171,7 +171,7 @@ Module SysFileChecker
             ' The file comes from a file-open dialog and is joined to /scanfile= in the same way
             ' as the cache size.
             .BrowseDialogType = alnerel.BrowseDialogTypeStruct.FileOpen
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = alnerel.globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -191,7 +191,7 @@ Module SysFileChecker
             .DisplayName = "Verify File"
             .Switch = "/verifyfile="
             .BrowseDialogType = alnerel.BrowseDialogTypeStruct.FileOpen
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = alnerel.globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -213,7 +213,7 @@ Module SysFileChecker
             ' The offline options take directories, so they use the folder dialog rather than the
             ' file one.
             .BrowseDialogType = alnerel.BrowseDialogTypeStruct.Folder
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = alnerel.globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -233,7 +233,7 @@ Module SysFileChecker
             .DisplayName = "Offline Repair Boot Directory"
             .Switch = "/offbootdir="
             .BrowseDialogType = alnerel.BrowseDialogTypeStruct.Folder
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = alnerel.globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition

@@ -151,7 +151,7 @@ Module TAPIConfig_Remove
                 ' The same shared-values group index is used for the partition name in
                 ' TAPIConfig_RemoveSCP, so both fields use one group. Change both together.
                 .SharedValuesGroupIndex = 51
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 ' The value is joined straight onto the switch, so the colon in "/directory:" ends
@@ -170,7 +170,7 @@ Module TAPIConfig_Remove
                 .Index = element
                 .DisplayName = "domain controller Name"
                 .Switch = "/server:"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -208,7 +208,7 @@ Module TAPIConfig_RemoveSCP
                 .Switch = "/directory:"
                 ' Matches group index 51 in TAPIConfig_Remove. Keep the two in step.
                 .SharedValuesGroupIndex = 51
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
@@ -225,7 +225,7 @@ Module TAPIConfig_RemoveSCP
                 .Index = element
                 .DisplayName = "domain Name"
                 .Switch = "/domain:"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -261,7 +261,7 @@ Module TAPIConfig_Show
                 .Index = element
                 .DisplayName = "domain Name"
                 .Switch = "/domain:"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -278,7 +278,7 @@ Module TAPIConfig_Show
                 .DisplayName = "default only"
                 ' AutoQuote and concatenation are not set, because "/defaultonly" takes no value.
                 .Switch = "/defaultonly"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = myCurrentSyntaxPosit
             End With

@@ -27,7 +27,7 @@ Module Takeown
             .DisplayName = "System"
             .Switch = "/s"
             ' /s takes a typed value (type 1), unlike the bare switches /a, /r and /skipsl.
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
         End With
@@ -46,7 +46,7 @@ Module Takeown
             .Switch = "/u"
             ' The user name is picked from the Users browse dialog.
             .BrowseDialogType = alnerel.BrowseDialogTypeStruct.Users
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
         End With
@@ -66,7 +66,7 @@ Module Takeown
             ' IsPassword marks this typed value as a password. It still uses the same text input
             ' type 1 as the other valued options.
             .IsPassword = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
         End With
@@ -88,7 +88,7 @@ Module Takeown
             .BrowseDialogType = alnerel.BrowseDialogTypeStruct.FileOpen_Folder
             ' This is the only item in this list marked IsRequired.
             .IsRequired = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' AutoQuote is set on the path and on the /d answer, so each typed value is kept as
             ' one argument even if it contains spaces.
             .AutoQuote = True
@@ -108,7 +108,7 @@ Module Takeown
             .Index = index_
             .DisplayName = "Give Ownership To Administrators"
             .Switch = "/a"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
         End With
@@ -125,7 +125,7 @@ Module Takeown
             .Index = index_
             .DisplayName = "Recurse Directory And All Subdirectories"
             .Switch = "/r"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
         End With
@@ -143,7 +143,7 @@ Module Takeown
             .DisplayName = "Default Answer If User Lacks List Folder Permission"
             .Switch = "/d"
             ' /d takes a typed value rather than acting as a bare switch.
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -161,7 +161,7 @@ Module Takeown
             .Index = index_
             .DisplayName = "do not follow symbolic links"
             .Switch = "/skipsl"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
         End With

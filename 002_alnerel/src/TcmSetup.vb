@@ -87,7 +87,7 @@ Module TcmSetup_DisableClient
                 .Index = element
                 .DisplayName = "suppress message boxes"
                 .Switch = "/q"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = myCurrentSyntaxPosit
             End With
@@ -101,7 +101,7 @@ Module TcmSetup_DisableClient
                 .Index = element
                 .DisplayName = "client setup"
                 .Switch = "/c"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 ' /c is required, checked from the start and read-only. It is always in the
                 ' command and cannot be cleared.
                 .IsRequired = True
@@ -121,7 +121,7 @@ Module TcmSetup_DisableClient
                 .Index = element
                 .DisplayName = "clear remote server list"
                 .Switch = "/d"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = myCurrentSyntaxPosit
             End With
@@ -179,7 +179,7 @@ Module TcmSetup_SetupClient
                 .Index = element
                 .DisplayName = "disable automatic server discovery"
                 .Switch = "/r"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = myCurrentSyntaxPosit
             End With
@@ -194,7 +194,7 @@ Module TcmSetup_SetupClient
                 .Index = element
                 .DisplayName = "suppress message boxes"
                 .Switch = "/q"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = myCurrentSyntaxPosit
             End With
@@ -209,7 +209,7 @@ Module TcmSetup_SetupClient
                 .Index = element
                 .DisplayName = "use connection- oriented callbacks"
                 .Switch = "/x"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = myCurrentSyntaxPosit
             End With
@@ -227,7 +227,7 @@ Module TcmSetup_SetupClient
                 ' text and is required. Neither AutoQuote nor concatenation is set, unlike the
                 ' /directory: options.
                 .Switch = "/c"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = myCurrentSyntaxPosit

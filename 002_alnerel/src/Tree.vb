@@ -29,7 +29,7 @@ Module Tree
             ' dialog fills it, and AutoQuote keeps a path with spaces intact.
             .DisplayName = "[Drive:][Path]"
             .BrowseDialogType = alnerel.BrowseDialogTypeStruct.Folder
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -49,7 +49,7 @@ Module Tree
             .DisplayName = "Display FileNames"
             .Switch = "/f"
             ' /f and /a are bare switches with no value (type 2).
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
         End With
@@ -66,7 +66,7 @@ Module Tree
             .Index = index_
             .DisplayName = "Use ASCII Characters"
             .Switch = "/a"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
         End With

@@ -32,7 +32,7 @@ Module Umount
             ' This list uses dash switches, unlike the slash switches in the other lists, and its
             ' help item uses -? to match.
             .Switch = "-f"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = alnerel.globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
         End With
@@ -53,7 +53,7 @@ Module Umount
             ' keyed by their DisplayName in lower case with spaces removed, and -a is keyed by its
             ' switch. Renaming one of these items means changing its key in both other policies.
             .DependencyPolicies = "drivelettertobedisconnected^14~0,networkmountpointtobedisconnected^14~0"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             ' All three linked items are marked IsRequired, and each one's policy refers to the
             ' other two.
             .IsRequired = True
@@ -74,7 +74,7 @@ Module Umount
             ' applied.
             .DisplayName = "drive letter to be disconnected"
             .DependencyPolicies = "-a^14~0,networkmountpointtobedisconnected^14~0"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = alnerel.globalItemGroup_1_BackgroundColoR_
@@ -94,7 +94,7 @@ Module Umount
             ' value.
             .DisplayName = "network mount point to be disconnected"
             .DependencyPolicies = "drivelettertobedisconnected^14~0,-a^14~0"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .PermanentBgColor = alnerel.globalItemGroup_1_BackgroundColoR_

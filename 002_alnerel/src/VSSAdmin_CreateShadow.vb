@@ -27,7 +27,7 @@ Module VSSAdmin_CreateShadow
             MyCommand.Switch = "/for="
             MyCommand.BrowseDialogType = BrowseDialogTypeStruct.Folder
             MyCommand.IsRequired = True
-            MyCommand.InputControlType = 1
+            MyCommand.InputControlType = InputControlTypeEnum.TextBox
             MyCommand.ConcatenateTextValueToPrevText = True
             MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyCommand.SyntaxPosition = LocalSyntaxPosition
@@ -45,7 +45,7 @@ Module VSSAdmin_CreateShadow
             MyCommand.Index = LocalIndex
             MyCommand.DisplayName = "Maximum Retry Minutes"
             MyCommand.Switch = "/autoretry="
-            MyCommand.InputControlType = 1
+            MyCommand.InputControlType = InputControlTypeEnum.TextBox
             MyCommand.ConcatenateTextValueToPrevText = True
             MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyCommand.SyntaxPosition = LocalSyntaxPosition

@@ -26,7 +26,7 @@ Module VSSAdmin_Delete_ShadowStorage
             MyCommand.Switch = "/for="
             MyCommand.BrowseDialogType = BrowseDialogTypeStruct.Folder
             MyCommand.IsRequired = True
-            MyCommand.InputControlType = 1
+            MyCommand.InputControlType = InputControlTypeEnum.TextBox
             MyCommand.ConcatenateTextValueToPrevText = True
             MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyCommand.SyntaxPosition = LocalSyntaxPosition
@@ -43,7 +43,7 @@ Module VSSAdmin_Delete_ShadowStorage
             MyCommand.DisplayName = "On Volume"
             MyCommand.Switch = "/on="
             MyCommand.BrowseDialogType = BrowseDialogTypeStruct.Folder
-            MyCommand.InputControlType = 1
+            MyCommand.InputControlType = InputControlTypeEnum.TextBox
             MyCommand.ConcatenateTextValueToPrevText = True
             MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyCommand.SyntaxPosition = LocalSyntaxPosition
@@ -57,7 +57,7 @@ Module VSSAdmin_Delete_ShadowStorage
             MyCommand.Index = LocalIndex
             MyCommand.DisplayName = "Quiet Mode"
             MyCommand.Switch = "/quiet"
-            MyCommand.InputControlType = 2
+            MyCommand.InputControlType = InputControlTypeEnum.CheckBox
             MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyCommand.SyntaxPosition = LocalSyntaxPosition
 

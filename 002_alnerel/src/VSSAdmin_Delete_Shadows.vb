@@ -22,7 +22,7 @@ Module VSSAdmin_Delete_Shadows
             MyCommand.Index = LocalIndex
             MyCommand.DisplayName = "All"
             MyCommand.Switch = "/all"
-            MyCommand.InputControlType = 2
+            MyCommand.InputControlType = InputControlTypeEnum.CheckBox
             ' All is marked exclusive to every other option. For Volume and Shadow ID also list
             ' /all among their own exclusions.
             MyCommand.ExclusiveToAll = True
@@ -43,7 +43,7 @@ Module VSSAdmin_Delete_Shadows
             MyCommand.ExclusiveList = "/shadow=-/all-"
             MyCommand.Switch = "/for="
             MyCommand.BrowseDialogType = BrowseDialogTypeStruct.Folder
-            MyCommand.InputControlType = 1
+            MyCommand.InputControlType = InputControlTypeEnum.TextBox
             MyCommand.ConcatenateTextValueToPrevText = True
             MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyCommand.SyntaxPosition = LocalSyntaxPosition
@@ -59,7 +59,7 @@ Module VSSAdmin_Delete_Shadows
             ' The policy refers to the /for= switch by the exact Switch text of For Volume.
             MyCommand.DependencyPolicies = "/for=^14~24"
             MyCommand.Switch = "/oldest"
-            MyCommand.InputControlType = 2
+            MyCommand.InputControlType = InputControlTypeEnum.CheckBox
             MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyCommand.SyntaxPosition = LocalSyntaxPosition
 
@@ -74,7 +74,7 @@ Module VSSAdmin_Delete_Shadows
             MyCommand.ExclusiveList = "/for=-/all-"
             MyCommand.Switch = "/shadow="
             MyCommand.BrowseDialogType = BrowseDialogTypeStruct.Folder
-            MyCommand.InputControlType = 1
+            MyCommand.InputControlType = InputControlTypeEnum.TextBox
             MyCommand.ConcatenateTextValueToPrevText = True
             MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyCommand.SyntaxPosition = LocalSyntaxPosition
@@ -91,7 +91,7 @@ Module VSSAdmin_Delete_Shadows
             ' same form as the one on Oldest.
             MyCommand.DependencyPolicies = "/for=^14~24,/shadow=^14~24"
             MyCommand.Switch = "/quiet"
-            MyCommand.InputControlType = 2
+            MyCommand.InputControlType = InputControlTypeEnum.CheckBox
             MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyCommand.SyntaxPosition = LocalSyntaxPosition
 

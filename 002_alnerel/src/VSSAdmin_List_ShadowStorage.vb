@@ -27,7 +27,7 @@ Module VSSAdmin_List_ShadowStorage
             MyCommand.ExclusiveList = "/on=-"
             MyCommand.Switch = "/for="
             MyCommand.BrowseDialogType = BrowseDialogTypeStruct.Folder
-            MyCommand.InputControlType = 1
+            MyCommand.InputControlType = InputControlTypeEnum.TextBox
             MyCommand.ConcatenateTextValueToPrevText = True
             MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyCommand.SyntaxPosition = LocalSyntaxPosition
@@ -42,7 +42,7 @@ Module VSSAdmin_List_ShadowStorage
             MyCommand.DisplayName = "On Volume"
             MyCommand.ExclusiveList = "/for=-"
             MyCommand.Switch = "/on="
-            MyCommand.InputControlType = 1
+            MyCommand.InputControlType = InputControlTypeEnum.TextBox
             MyCommand.ConcatenateTextValueToPrevText = True
             MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyCommand.SyntaxPosition = LocalSyntaxPosition

@@ -25,7 +25,7 @@ Module VSSAdmin_List_Shadows
             MyCommand.BrowseDialogType = BrowseDialogTypeStruct.Folder
             ' InputControlType 1 with concatenation is used for every switch ending in "=". None
             ' of the options here is required.
-            MyCommand.InputControlType = 1
+            MyCommand.InputControlType = InputControlTypeEnum.TextBox
             MyCommand.ConcatenateTextValueToPrevText = True
             MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyCommand.SyntaxPosition = LocalSyntaxPosition
@@ -42,7 +42,7 @@ Module VSSAdmin_List_Shadows
             ' exactly as spelled, followed by "-".
             MyCommand.ExclusiveList = "/set=-"
             MyCommand.Switch = "/shadow="
-            MyCommand.InputControlType = 1
+            MyCommand.InputControlType = InputControlTypeEnum.TextBox
             MyCommand.ConcatenateTextValueToPrevText = True
             MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyCommand.SyntaxPosition = LocalSyntaxPosition
@@ -57,7 +57,7 @@ Module VSSAdmin_List_Shadows
             MyCommand.DisplayName = "Shadow Set ID"
             MyCommand.ExclusiveList = "/shadow=-"
             MyCommand.Switch = "/set="
-            MyCommand.InputControlType = 1
+            MyCommand.InputControlType = InputControlTypeEnum.TextBox
             MyCommand.ConcatenateTextValueToPrevText = True
             MyCommand.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyCommand.SyntaxPosition = LocalSyntaxPosition

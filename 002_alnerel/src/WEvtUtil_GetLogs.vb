@@ -26,7 +26,7 @@ Module WEvtUtil_GetLogs
         CRSyntaxPosition = CRSyntaxPosition + 1
         CommandItem.Index = CRIndex
         CommandItem.DisplayName = "log name"
-        CommandItem.InputControlType = 1
+        CommandItem.InputControlType = InputControlTypeEnum.TextBox
         CommandItem.IsRequired = True
         CommandItem.AutoQuote = True
         CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -43,7 +43,7 @@ Module WEvtUtil_GetLogs
         CommandItem.Index = CRIndex
         CommandItem.DisplayName = "output format"
         CommandItem.Switch = "/format:"
-        CommandItem.InputControlType = 5
+        CommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         CommandItem.AutoQuote = True
         ' Called once before the XML and Text entries, as for every combo in these lists.
         IncrementComboIndex(True, True)
@@ -64,7 +64,7 @@ Module WEvtUtil_GetLogs
         CommandItem.DisplayName = "Remote computer"
         CommandItem.Switch = "/r:"
         CommandItem.SharedValuesGroupIndex = 54
-        CommandItem.InputControlType = 1
+        CommandItem.InputControlType = InputControlTypeEnum.TextBox
         CommandItem.AutoQuote = True
         CommandItem.ConcatenateTextValueToPrevText = True
         CommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -85,7 +85,7 @@ Module WEvtUtil_GetLogs
         ' The group numbers for remote, user, password, authentication and Unicode are the same in
         ' all three lists.
         CommandItem.SharedValuesGroupIndex = 52
-        CommandItem.InputControlType = 1
+        CommandItem.InputControlType = InputControlTypeEnum.TextBox
         CommandItem.AutoQuote = True
         CommandItem.ConcatenateTextValueToPrevText = True
         CommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -102,7 +102,7 @@ Module WEvtUtil_GetLogs
         CommandItem.Switch = "/p:"
         CommandItem.DependencyPolicies = "/u:^14~24"
         CommandItem.SharedValuesGroupIndex = 53
-        CommandItem.InputControlType = 1
+        CommandItem.InputControlType = InputControlTypeEnum.TextBox
         CommandItem.IsPassword = True
         CommandItem.ConcatenateTextValueToPrevText = True
         CommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -119,7 +119,7 @@ Module WEvtUtil_GetLogs
         CommandItem.Switch = "/a:"
         CommandItem.DependencyPolicies = "/r:^14~24"
         CommandItem.SharedValuesGroupIndex = 55
-        CommandItem.InputControlType = 5
+        CommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(CommandItem.ComboBoxItems, "default", "default", IncrementComboIndex(False, False))
         SetComboBoxData(CommandItem.ComboBoxItems, "Negotiate", "negotiate", IncrementComboIndex(False, False))
@@ -139,7 +139,7 @@ Module WEvtUtil_GetLogs
         CommandItem.DisplayName = "Display output in Unicode"
         CommandItem.Switch = "/uni:"
         CommandItem.SharedValuesGroupIndex = 56
-        CommandItem.InputControlType = 5
+        CommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(CommandItem.ComboBoxItems, "true", "true", IncrementComboIndex(False, False))
         SetComboBoxData(CommandItem.ComboBoxItems, "false", "false", IncrementComboIndex(False, False))

@@ -41,7 +41,7 @@ Module WEvtUtil_SetLogs
 			' Policies name other options by their switch text, here /c:. Renaming a switch means
 			' updating every policy string that quotes it.
 			oCurItemData.DependencyPolicies = "/c:^14~0"
-			oCurItemData.InputControlType = 1
+			oCurItemData.InputControlType = InputControlTypeEnum.TextBox
 			' Log name is the only required option and the only one without
 			' ConcatenateTextValueToPrevText.
 			oCurItemData.IsRequired = True
@@ -57,7 +57,7 @@ Module WEvtUtil_SetLogs
 			oCurItemData.Index = itemofSyntaxIndex
 			oCurItemData.DisplayName = "Enable / disable"
 			oCurItemData.Switch = "/e:"
-			oCurItemData.InputControlType = 5
+			oCurItemData.InputControlType = InputControlTypeEnum.TextAndComboBox
 			' Every combo option calls IncrementComboIndex(True, True) once before its choices,
 			' and each choice takes its index from IncrementComboIndex(False, False). Keep that
 			' pairing when adding a combo. Input type 5 appears only on options given a choice
@@ -77,7 +77,7 @@ Module WEvtUtil_SetLogs
 			oCurItemData.Index = itemofSyntaxIndex
 			oCurItemData.DisplayName = "Log isolation mode"
 			oCurItemData.Switch = "/i:"
-			oCurItemData.InputControlType = 5
+			oCurItemData.InputControlType = InputControlTypeEnum.TextAndComboBox
 			IncrementComboIndex(True, True)
 			SetComboBoxData(oCurItemData.ComboBoxItems, "system", "system", IncrementComboIndex(False, False))
 			SetComboBoxData(oCurItemData.ComboBoxItems, "application", "application", IncrementComboIndex(False, False))
@@ -94,7 +94,7 @@ Module WEvtUtil_SetLogs
 			oCurItemData.Index = itemofSyntaxIndex
 			oCurItemData.DisplayName = "log file name"
 			oCurItemData.Switch = "/lfn:"
-			oCurItemData.InputControlType = 1
+			oCurItemData.InputControlType = InputControlTypeEnum.TextBox
 			oCurItemData.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
 			oCurItemData.AutoQuote = True
 			oCurItemData.ConcatenateTextValueToPrevText = True
@@ -109,7 +109,7 @@ Module WEvtUtil_SetLogs
 			oCurItemData.Index = itemofSyntaxIndex
 			oCurItemData.DisplayName = "retention mode"
 			oCurItemData.Switch = "/rt:"
-			oCurItemData.InputControlType = 5
+			oCurItemData.InputControlType = InputControlTypeEnum.TextAndComboBox
 			IncrementComboIndex(True, True)
 			SetComboBoxData(oCurItemData.ComboBoxItems, "true", "true", IncrementComboIndex(False, False))
 			SetComboBoxData(oCurItemData.ComboBoxItems, "false", "false", IncrementComboIndex(False, False))
@@ -125,7 +125,7 @@ Module WEvtUtil_SetLogs
 			oCurItemData.Index = itemofSyntaxIndex
 			oCurItemData.DisplayName = "automatic backup"
 			oCurItemData.Switch = "/ab:"
-			oCurItemData.InputControlType = 5
+			oCurItemData.InputControlType = InputControlTypeEnum.TextAndComboBox
 			IncrementComboIndex(True, True)
 			SetComboBoxData(oCurItemData.ComboBoxItems, "true", "true", IncrementComboIndex(False, False))
 			SetComboBoxData(oCurItemData.ComboBoxItems, "false", "false", IncrementComboIndex(False, False))
@@ -141,7 +141,7 @@ Module WEvtUtil_SetLogs
 			oCurItemData.Index = itemofSyntaxIndex
 			oCurItemData.DisplayName = "Maximum log size (bytes)"
 			oCurItemData.Switch = "/ms:"
-			oCurItemData.InputControlType = 1
+			oCurItemData.InputControlType = InputControlTypeEnum.TextBox
 			oCurItemData.AutoQuote = True
 			oCurItemData.ConcatenateTextValueToPrevText = True
 			oCurItemData.PermanentBgColor = alnerel.globalItemGroup_1_BackgroundColoR_
@@ -155,7 +155,7 @@ Module WEvtUtil_SetLogs
 			oCurItemData.Index = itemofSyntaxIndex
 			oCurItemData.DisplayName = "log Level filter"
 			oCurItemData.Switch = "/l:"
-			oCurItemData.InputControlType = 1
+			oCurItemData.InputControlType = InputControlTypeEnum.TextBox
 			oCurItemData.AutoQuote = True
 			oCurItemData.ConcatenateTextValueToPrevText = True
 			oCurItemData.PermanentBgColor = alnerel.globalItemGroup_1_BackgroundColoR_
@@ -169,7 +169,7 @@ Module WEvtUtil_SetLogs
 			oCurItemData.Index = itemofSyntaxIndex
 			oCurItemData.DisplayName = "Keywords filter"
 			oCurItemData.Switch = "/k:"
-			oCurItemData.InputControlType = 1
+			oCurItemData.InputControlType = InputControlTypeEnum.TextBox
 			oCurItemData.AutoQuote = True
 			oCurItemData.ConcatenateTextValueToPrevText = True
 			oCurItemData.PermanentBgColor = alnerel.globalItemGroup_1_BackgroundColoR_
@@ -186,7 +186,7 @@ Module WEvtUtil_SetLogs
 			' The policy quotes the /i: switch together with its custom choice. Both that switch
 			' and the combo value "custom" above must keep their spelling.
 			oCurItemData.DependencyPolicies = "/i:custom^13~14"
-			oCurItemData.InputControlType = 1
+			oCurItemData.InputControlType = InputControlTypeEnum.TextBox
 			oCurItemData.AutoQuote = True
 			oCurItemData.ConcatenateTextValueToPrevText = True
 			oCurItemData.PermanentBgColor = alnerel.globalItemGroup_1_BackgroundColoR_
@@ -200,7 +200,7 @@ Module WEvtUtil_SetLogs
 			oCurItemData.Index = itemofSyntaxIndex
 			oCurItemData.DisplayName = "config file path"
 			oCurItemData.Switch = "/c:"
-			oCurItemData.InputControlType = 1
+			oCurItemData.InputControlType = InputControlTypeEnum.TextBox
 			oCurItemData.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
 			oCurItemData.AutoQuote = True
 			' Unlike /lfn:, which browses without a filter, this option limits the picker to XML
@@ -221,7 +221,7 @@ Module WEvtUtil_SetLogs
 			' From here on, the options use the group 4 colour and carry a SharedValuesGroupIndex;
 			' no option above does either.
 			oCurItemData.SharedValuesGroupIndex = 54
-			oCurItemData.InputControlType = 1
+			oCurItemData.InputControlType = InputControlTypeEnum.TextBox
 			oCurItemData.AutoQuote = True
 			oCurItemData.ConcatenateTextValueToPrevText = True
 			oCurItemData.PermanentBgColor = alnerel.globalItemGroup_4_BackgroundColoR_
@@ -239,7 +239,7 @@ Module WEvtUtil_SetLogs
 			' policies too.
 			oCurItemData.DependencyPolicies = "/r:^14~24"
 			oCurItemData.SharedValuesGroupIndex = 52
-			oCurItemData.InputControlType = 1
+			oCurItemData.InputControlType = InputControlTypeEnum.TextBox
 			oCurItemData.AutoQuote = True
 			oCurItemData.ConcatenateTextValueToPrevText = True
 			oCurItemData.PermanentBgColor = alnerel.globalItemGroup_4_BackgroundColoR_
@@ -255,7 +255,7 @@ Module WEvtUtil_SetLogs
 			oCurItemData.Switch = "/p:"
 			oCurItemData.DependencyPolicies = "/u:^14~24"
 			oCurItemData.SharedValuesGroupIndex = 53
-			oCurItemData.InputControlType = 1
+			oCurItemData.InputControlType = InputControlTypeEnum.TextBox
 			' The password is the only free-text option without AutoQuote; it is flagged
 			' IsPassword instead.
 			oCurItemData.IsPassword = True
@@ -273,7 +273,7 @@ Module WEvtUtil_SetLogs
 			oCurItemData.Switch = "/a:"
 			oCurItemData.DependencyPolicies = "/r:^14~24"
 			oCurItemData.SharedValuesGroupIndex = 55
-			oCurItemData.InputControlType = 5
+			oCurItemData.InputControlType = InputControlTypeEnum.TextAndComboBox
 			IncrementComboIndex(True, True)
 			SetComboBoxData(oCurItemData.ComboBoxItems, "default", "default", IncrementComboIndex(False, False))
 			' The display text and the second argument differ in case here, while every other
@@ -294,7 +294,7 @@ Module WEvtUtil_SetLogs
 			oCurItemData.DisplayName = "Display output in Unicode"
 			oCurItemData.Switch = "/uni:"
 			oCurItemData.SharedValuesGroupIndex = 56
-			oCurItemData.InputControlType = 5
+			oCurItemData.InputControlType = InputControlTypeEnum.TextAndComboBox
 			IncrementComboIndex(True, True)
 			SetComboBoxData(oCurItemData.ComboBoxItems, "true", "true", IncrementComboIndex(False, False))
 			SetComboBoxData(oCurItemData.ComboBoxItems, "false", "false", IncrementComboIndex(False, False))

@@ -17,7 +17,7 @@ Module WINS_Dump
             ' The file path comes from a save dialog and is flagged to be auto-quoted and
             ' concatenated to the "> " text.
             ii.Switch = "> "
-            ii.InputControlType = 1
+            ii.InputControlType = InputControlTypeEnum.TextBox
             ii.BrowseDialogType = BrowseDialogTypeStruct.FileSave
             ii.AutoQuote = True
             ii.ConcatenateTextValueToPrevText = True

@@ -16,7 +16,7 @@ Module WINS_Server_Add_Filter
             ii.Index = 0
             ii.DisplayName = "ID"
             ii.Switch = "id="
-            ii.InputControlType = 1
+            ii.InputControlType = InputControlTypeEnum.TextBox
             ii.AutoQuote = True
             ii.IsRequired = True
             ii.ConcatenateTextValueToPrevText = True
@@ -32,7 +32,7 @@ Module WINS_Server_Add_Filter
             jj.Switch = "desc="
             jj.AutoQuote = True
             jj.IsRequired = True
-            jj.InputControlType = 1
+            jj.InputControlType = InputControlTypeEnum.TextBox
             jj.ConcatenateTextValueToPrevText = True
             jj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             jj.SyntaxPosition = 7

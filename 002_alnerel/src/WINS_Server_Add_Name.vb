@@ -17,7 +17,7 @@ Module WINS_Server_Add_Name
             ii.Index = 0
             ii.DisplayName = "Computer Name"
             ii.Switch = "name="
-            ii.InputControlType = 1
+            ii.InputControlType = InputControlTypeEnum.TextBox
             ii.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ii.ConcatenateTextValueToPrevText = True
             ii.AutoQuote = True
@@ -31,7 +31,7 @@ Module WINS_Server_Add_Name
             jj.Index = 1
             jj.DisplayName = "End Char"
             jj.Switch = "endchar="
-            jj.InputControlType = 1
+            jj.InputControlType = InputControlTypeEnum.TextBox
             jj.AutoQuote = True
             jj.ConcatenateTextValueToPrevText = True
             jj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -44,7 +44,7 @@ Module WINS_Server_Add_Name
             kk.Index = 2
             kk.DisplayName = "Scope Name"
             kk.Switch = "scope="
-            kk.InputControlType = 1
+            kk.InputControlType = InputControlTypeEnum.TextBox
             kk.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             kk.ConcatenateTextValueToPrevText = True
             kk.AutoQuote = True
@@ -58,7 +58,7 @@ Module WINS_Server_Add_Name
             oo.Switch = "rectype="
             ' Type 5 is the control type paired with a ComboBoxItems list. The list Count must
             ' equal the ReDim bound plus one, here 2 entries with bound 1.
-            oo.InputControlType = 5
+            oo.InputControlType = InputControlTypeEnum.TextAndComboBox
             oo.AutoQuote = True
             oo.ComboBoxItems.Count = 2
             ReDim oo.ComboBoxItems.item(1)
@@ -79,7 +79,7 @@ Module WINS_Server_Add_Name
             pp.Index = 4
             pp.DisplayName = "Group"
             pp.Switch = "group="
-            pp.InputControlType = 5
+            pp.InputControlType = InputControlTypeEnum.TextAndComboBox
             pp.ComboBoxItems.Count = 5
             ' Five groups, with switches 0 to 4 matching their indexes.
             ReDim pp.ComboBoxItems.item(4)
@@ -108,7 +108,7 @@ Module WINS_Server_Add_Name
             qq.Index = 5
             qq.DisplayName = "Node"
             qq.Switch = "node="
-            qq.InputControlType = 5
+            qq.InputControlType = InputControlTypeEnum.TextAndComboBox
             qq.ComboBoxItems.Count = 3
             ReDim qq.ComboBoxItems.item(2)
             qq.ComboBoxItems.item(0).DisplayName = "B Node"
@@ -133,7 +133,7 @@ Module WINS_Server_Add_Name
             ss.DisplayName = "Name Record IP(s)"
             ' Unlike the other text fields here, the IP field has no AutoQuote.
             ss.Switch = "ip="
-            ss.InputControlType = 1
+            ss.InputControlType = InputControlTypeEnum.TextBox
             ss.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ss.ConcatenateTextValueToPrevText = True
             ss.IsRequired = True

@@ -16,7 +16,7 @@ Module WINS_Server_Add_PGServer
             ii.Switch = "servers="
             ' Shares group 50 with the partner server field and the PNG server list.
             ii.SharedValuesGroupIndex = 50
-            ii.InputControlType = 1
+            ii.InputControlType = InputControlTypeEnum.TextBox
             ii.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ii.ConcatenateTextValueToPrevText = True
             ii.IsRequired = True

@@ -17,7 +17,7 @@ Module WINS_Server_Add_Partner
             ' Group index 50 is also set on the Servers fields of Add PGServer and Add PNGServer.
             ' Changing it here separates this field from those.
             ii.SharedValuesGroupIndex = 50
-            ii.InputControlType = 1
+            ii.InputControlType = InputControlTypeEnum.TextBox
             ii.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ii.ConcatenateTextValueToPrevText = True
             ii.AutoQuote = True
@@ -30,7 +30,7 @@ Module WINS_Server_Add_Partner
             jj.Index = 1
             jj.DisplayName = "NetBIOS"
             jj.Switch = "netbios="
-            jj.InputControlType = 1
+            jj.InputControlType = InputControlTypeEnum.TextBox
             jj.AutoQuote = True
             jj.ConcatenateTextValueToPrevText = True
             jj.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -42,7 +42,7 @@ Module WINS_Server_Add_Partner
             oo.Index = 2
             oo.DisplayName = "Partner Type"
             oo.Switch = "type="
-            oo.InputControlType = 5
+            oo.InputControlType = InputControlTypeEnum.TextAndComboBox
             oo.AutoQuote = True
             oo.ComboBoxItems.Count = 3
             ReDim oo.ComboBoxItems.item(2)

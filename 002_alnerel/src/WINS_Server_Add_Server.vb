@@ -16,7 +16,7 @@ Module WINS_Server_Add_Server
             ' Uses the same "server=" switch as Add Partner, but no SharedValuesGroupIndex is set
             ' here.
             ii.Switch = "server="
-            ii.InputControlType = 1
+            ii.InputControlType = InputControlTypeEnum.TextBox
             ii.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ii.ConcatenateTextValueToPrevText = True
             ii.AutoQuote = True

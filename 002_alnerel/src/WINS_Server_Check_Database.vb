@@ -14,7 +14,7 @@ Module WINS_Server_Check_Database
             i.Index = 0
             i.DisplayName = "Check Replicas"
             i.Switch = "all="
-            i.InputControlType = 5
+            i.InputControlType = InputControlTypeEnum.TextAndComboBox
             i.AutoQuote = True
             i.ComboBoxItems.Count = 2
             ReDim i.ComboBoxItems.Item(1)
@@ -37,7 +37,7 @@ Module WINS_Server_Check_Database
             ii.Index = 1
             ii.DisplayName = "Force"
             ii.Switch = "force="
-            ii.InputControlType = 5
+            ii.InputControlType = InputControlTypeEnum.TextAndComboBox
             ii.AutoQuote = True
             ii.ComboBoxItems.Count = 2
             ReDim ii.ComboBoxItems.Item(1)

@@ -19,7 +19,7 @@ Module WINS_Server_Set_NameRecord
             .Item(0).Index = 0
             .Item(0).DisplayName = "Renew"
             .Item(0).Switch = "renew="
-            .Item(0).InputControlType = 1
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).ConcatenateTextValueToPrevText = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -28,7 +28,7 @@ Module WINS_Server_Set_NameRecord
             .Item(1).Index = 1
             .Item(1).DisplayName = "Extinction"
             .Item(1).Switch = "extinction="
-            .Item(1).InputControlType = 1
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).AutoQuote = True
             .Item(1).ConcatenateTextValueToPrevText = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -37,7 +37,7 @@ Module WINS_Server_Set_NameRecord
             .Item(2).Index = 2
             .Item(2).DisplayName = "Extiction Timeout"
             .Item(2).Switch = "extimeout="
-            .Item(2).InputControlType = 1
+            .Item(2).InputControlType = InputControlTypeEnum.TextBox
             .Item(2).AutoQuote = True
             .Item(2).ConcatenateTextValueToPrevText = True
             .Item(2).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -46,7 +46,7 @@ Module WINS_Server_Set_NameRecord
             .Item(3).Index = 3
             .Item(3).DisplayName = "Verification"
             .Item(3).Switch = "verification="
-            .Item(3).InputControlType = 1
+            .Item(3).InputControlType = InputControlTypeEnum.TextBox
             .Item(3).AutoQuote = True
             .Item(3).ConcatenateTextValueToPrevText = True
             .Item(3).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

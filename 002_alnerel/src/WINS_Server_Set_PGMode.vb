@@ -17,7 +17,7 @@ Module WINS_Server_Set_PGMode
             .Item(0).Index = 0
             .Item(0).DisplayName = "Mode"
             .Item(0).Switch = "mode="
-            .Item(0).InputControlType = 5
+            .Item(0).InputControlType = InputControlTypeEnum.TextAndComboBox
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             .Item(0).ComboBoxItems.Count = 2

@@ -21,7 +21,7 @@ Module WINS_Server_Set_PeriodicDBChecking
             .Item(0).Index = 0
             .Item(0).DisplayName = "State"
             .Item(0).Switch = "state="
-            .Item(0).InputControlType = 5
+            .Item(0).InputControlType = InputControlTypeEnum.TextAndComboBox
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             .Item(0).ComboBoxItems.Count = 2
@@ -40,7 +40,7 @@ Module WINS_Server_Set_PeriodicDBChecking
             .Item(1).Index = 1
             .Item(1).DisplayName = "Maximum Records"
             .Item(1).Switch = "maxrec="
-            .Item(1).InputControlType = 1
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).AutoQuote = True
             .Item(1).ConcatenateTextValueToPrevText = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -51,7 +51,7 @@ Module WINS_Server_Set_PeriodicDBChecking
             .Item(2).Switch = "checkagainst="
             ' Like State, this type-5 entry carries a ComboBoxItems list, while the type-1 entries
             ' carry none.
-            .Item(2).InputControlType = 5
+            .Item(2).InputControlType = InputControlTypeEnum.TextAndComboBox
             .Item(2).AutoQuote = True
             .Item(2).ComboBoxItems.Count = 2
             ReDim .Item(2).ComboBoxItems.Item(.Item(2).ComboBoxItems.Count - 1)
@@ -67,7 +67,7 @@ Module WINS_Server_Set_PeriodicDBChecking
             .Item(3).Index = 3
             .Item(3).DisplayName = "Check Every"
             .Item(3).Switch = "checkevery="
-            .Item(3).InputControlType = 1
+            .Item(3).InputControlType = InputControlTypeEnum.TextBox
             .Item(3).AutoQuote = True
             .Item(3).ConcatenateTextValueToPrevText = True
             .Item(3).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -76,7 +76,7 @@ Module WINS_Server_Set_PeriodicDBChecking
             .Item(4).Index = 4
             .Item(4).DisplayName = "Start"
             .Item(4).Switch = "start="
-            .Item(4).InputControlType = 1
+            .Item(4).InputControlType = InputControlTypeEnum.TextBox
             .Item(4).AutoQuote = True
             .Item(4).ConcatenateTextValueToPrevText = True
             .Item(4).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -18,7 +18,7 @@ Module WINS_Server_Set_PullParameters
             .Item(0).Index = 0
             .Item(0).DisplayName = "State"
             .Item(0).Switch = "state="
-            .Item(0).InputControlType = 5
+            .Item(0).InputControlType = InputControlTypeEnum.TextAndComboBox
             .Item(0).AutoQuote = True
             ' Only State is required here. The Start Up list and the timing fields may be left
             ' empty.
@@ -38,7 +38,7 @@ Module WINS_Server_Set_PullParameters
             ' The Switch is spelled "strtup=", and the PushParameters table uses the same
             ' spelling.
             .Item(1).Switch = "strtup="
-            .Item(1).InputControlType = 5
+            .Item(1).InputControlType = InputControlTypeEnum.TextAndComboBox
             .Item(1).AutoQuote = True
             .Item(1).ComboBoxItems.Count = 2
             ReDim .Item(1).ComboBoxItems.Item(.Item(1).ComboBoxItems.Count - 1)
@@ -56,7 +56,7 @@ Module WINS_Server_Set_PullParameters
             .Item(2).Switch = "start="
             ' Start, Interval and Retry are free text with no list, so no value range is checked
             ' in this table.
-            .Item(2).InputControlType = 1
+            .Item(2).InputControlType = InputControlTypeEnum.TextBox
             .Item(2).AutoQuote = True
             .Item(2).ConcatenateTextValueToPrevText = True
             .Item(2).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -66,7 +66,7 @@ Module WINS_Server_Set_PullParameters
             .Item(3).Index = 3
             .Item(3).DisplayName = "Interval"
             .Item(3).Switch = "interval="
-            .Item(3).InputControlType = 1
+            .Item(3).InputControlType = InputControlTypeEnum.TextBox
             .Item(3).AutoQuote = True
             .Item(3).ConcatenateTextValueToPrevText = True
             .Item(3).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -75,7 +75,7 @@ Module WINS_Server_Set_PullParameters
             .Item(4).Index = 4
             .Item(4).DisplayName = "Retry"
             .Item(4).Switch = "retry="
-            .Item(4).InputControlType = 1
+            .Item(4).InputControlType = InputControlTypeEnum.TextBox
             .Item(4).AutoQuote = True
             .Item(4).ConcatenateTextValueToPrevText = True
             .Item(4).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -18,7 +18,7 @@ Module WINS_Server_Set_PullPartnerConfig
             .Item(0).Index = 0
             .Item(0).DisplayName = "State"
             .Item(0).Switch = "state="
-            .Item(0).InputControlType = 5
+            .Item(0).InputControlType = InputControlTypeEnum.TextAndComboBox
             .Item(0).AutoQuote = True
             ' Unlike most State fields in these tables, this one has no IsRequired, so it may be
             ' omitted.
@@ -37,7 +37,7 @@ Module WINS_Server_Set_PullPartnerConfig
             .Item(1).Switch = "server="
             ' The Server field in PushPartnerConfig uses the same SharedValuesGroupIndex, 50.
             .Item(1).SharedValuesGroupIndex = 50
-            .Item(1).InputControlType = 1
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).AutoQuote = True
             ' Server is the only required field, so a partner name or address must be given.
             .Item(1).IsRequired = True
@@ -48,7 +48,7 @@ Module WINS_Server_Set_PullPartnerConfig
             .Item(2).Index = 2
             .Item(2).DisplayName = "Start"
             .Item(2).Switch = "start="
-            .Item(2).InputControlType = 1
+            .Item(2).InputControlType = InputControlTypeEnum.TextBox
             .Item(2).AutoQuote = True
             .Item(2).ConcatenateTextValueToPrevText = True
             .Item(2).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -58,7 +58,7 @@ Module WINS_Server_Set_PullPartnerConfig
             .Item(3).Index = 3
             .Item(3).DisplayName = "Interval"
             .Item(3).Switch = "interval="
-            .Item(3).InputControlType = 1
+            .Item(3).InputControlType = InputControlTypeEnum.TextBox
             .Item(3).AutoQuote = True
             .Item(3).ConcatenateTextValueToPrevText = True
             .Item(3).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

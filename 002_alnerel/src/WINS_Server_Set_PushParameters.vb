@@ -20,7 +20,7 @@ Module WINS_Server_Set_PushParameters
             .Item(0).Index = 0
             .Item(0).DisplayName = "State"
             .Item(0).Switch = "state="
-            .Item(0).InputControlType = 5
+            .Item(0).InputControlType = InputControlTypeEnum.TextAndComboBox
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             .Item(0).ComboBoxItems.Count = 2
@@ -37,7 +37,7 @@ Module WINS_Server_Set_PushParameters
             .Item(1).DisplayName = "Start Up"
             ' This uses the same "strtup=" spelling as PullParameters.
             .Item(1).Switch = "strtup="
-            .Item(1).InputControlType = 5
+            .Item(1).InputControlType = InputControlTypeEnum.TextAndComboBox
             .Item(1).AutoQuote = True
             .Item(1).ComboBoxItems.Count = 2
             ReDim .Item(1).ComboBoxItems.Item(.Item(1).ComboBoxItems.Count - 1)
@@ -52,7 +52,7 @@ Module WINS_Server_Set_PushParameters
             .Item(2).Index = 2
             .Item(2).DisplayName = "Add Change"
             .Item(2).Switch = "addchange="
-            .Item(2).InputControlType = 5
+            .Item(2).InputControlType = InputControlTypeEnum.TextAndComboBox
             .Item(2).AutoQuote = True
             .Item(2).ComboBoxItems.Count = 2
             ReDim .Item(2).ComboBoxItems.Item(.Item(2).ComboBoxItems.Count - 1)
@@ -68,7 +68,7 @@ Module WINS_Server_Set_PushParameters
             .Item(3).Index = 3
             .Item(3).DisplayName = "Update"
             .Item(3).Switch = "update="
-            .Item(3).InputControlType = 1
+            .Item(3).InputControlType = InputControlTypeEnum.TextBox
             .Item(3).AutoQuote = True
             .Item(3).ConcatenateTextValueToPrevText = True
             ' Only this field uses the group-3 background, while every other value field in these

@@ -19,7 +19,7 @@ Module WINS_Server_Set_PushPartnerConfig
             .Item(0).Index = 0
             .Item(0).DisplayName = "State"
             .Item(0).Switch = "state="
-            .Item(0).InputControlType = 5
+            .Item(0).InputControlType = InputControlTypeEnum.TextAndComboBox
             .Item(0).AutoQuote = True
             .Item(0).ComboBoxItems.Count = 2
             ReDim .Item(0).ComboBoxItems.Item(.Item(0).ComboBoxItems.Count - 1)
@@ -37,7 +37,7 @@ Module WINS_Server_Set_PushPartnerConfig
             ' This is the same SharedValuesGroupIndex, 50, as the Server field in
             ' PullPartnerConfig.
             .Item(1).SharedValuesGroupIndex = 50
-            .Item(1).InputControlType = 1
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).AutoQuote = True
             .Item(1).IsRequired = True
             .Item(1).ConcatenateTextValueToPrevText = True
@@ -48,7 +48,7 @@ Module WINS_Server_Set_PushPartnerConfig
             .Item(2).Index = 2
             .Item(2).DisplayName = "Update"
             .Item(2).Switch = "update="
-            .Item(2).InputControlType = 1
+            .Item(2).InputControlType = InputControlTypeEnum.TextBox
             .Item(2).AutoQuote = True
             .Item(2).ConcatenateTextValueToPrevText = True
             .Item(2).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -18,7 +18,7 @@ Module WINS_Server_Set_ReplicateFlag
             .Item(0).Index = 0
             .Item(0).DisplayName = "State"
             .Item(0).Switch = "state="
-            .Item(0).InputControlType = 5
+            .Item(0).InputControlType = InputControlTypeEnum.TextAndComboBox
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
             .Item(0).ComboBoxItems.Count = 2

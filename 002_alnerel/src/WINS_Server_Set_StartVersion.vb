@@ -20,7 +20,7 @@ Module WINS_Server_Set_StartVersion
             .Item(0).Switch = "version="
             ' This is a plain text field with no ComboBoxItems, so the version is taken as typed
             ' with no format check in this table.
-            .Item(0).InputControlType = 1
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).AutoQuote = True
             .Item(0).IsRequired = True
 

@@ -27,7 +27,7 @@ Module WLAN_Set_ProfileParameter
         currentMyCommandItem.Index = currentMyCommandItemIndex
         currentMyCommandItem.DisplayName = "Profile Name"
         currentMyCommandItem.Switch = "name="
-        currentMyCommandItem.InputControlType = 1
+        currentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         currentMyCommandItem.IsRequired = True
 
         currentMyCommandItem.AutoQuote = True
@@ -46,7 +46,7 @@ Module WLAN_Set_ProfileParameter
         currentMyCommandItem.Switch = "interface="
         ' Same shared group, 43, as the interface items in the show lists.
         currentMyCommandItem.SharedValuesGroupIndex = 43
-        currentMyCommandItem.InputControlType = 1
+        currentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         currentMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
         currentMyCommandItem.IsRequired = True
 
@@ -65,7 +65,7 @@ Module WLAN_Set_ProfileParameter
         currentMyCommandItem.Index = currentMyCommandItemIndex
         currentMyCommandItem.DisplayName = "authentication Mode"
         currentMyCommandItem.Switch = "authMode="
-        currentMyCommandItem.InputControlType = 5
+        currentMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Starts the entry numbering for this list, and each option below takes the next value in
         ' line order.
         IncrementComboIndex(True, True)
@@ -91,7 +91,7 @@ Module WLAN_Set_ProfileParameter
         currentMyCommandItem.Index = currentMyCommandItemIndex
         currentMyCommandItem.DisplayName = "Single Sign-On Mode"
         currentMyCommandItem.Switch = "ssoMode="
-        currentMyCommandItem.InputControlType = 5
+        currentMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(currentMyCommandItem.ComboBoxItems, "pre-Logon", "preLogon", IncrementComboIndex(False, False))
         SetComboBoxData(currentMyCommandItem.ComboBoxItems, "post Logon", "postLogon", IncrementComboIndex(False, False))
@@ -112,7 +112,7 @@ Module WLAN_Set_ProfileParameter
         currentMyCommandItem.Index = currentMyCommandItemIndex
         currentMyCommandItem.DisplayName = "maximum Delay"
         currentMyCommandItem.Switch = "maxdelay="
-        currentMyCommandItem.InputControlType = 1
+        currentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
         currentMyCommandItem.AutoQuote = True
         currentMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -130,7 +130,7 @@ Module WLAN_Set_ProfileParameter
         ' The label differs from the switch; allowdialog= is what this item carries.
         currentMyCommandItem.DisplayName = "show pre logon Dialog"
         currentMyCommandItem.Switch = "allowdialog="
-        currentMyCommandItem.InputControlType = 5
+        currentMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(currentMyCommandItem.ComboBoxItems, "yes", "yes", IncrementComboIndex(False, False))
         SetComboBoxData(currentMyCommandItem.ComboBoxItems, "no", "no", IncrementComboIndex(False, False))
@@ -150,7 +150,7 @@ Module WLAN_Set_ProfileParameter
         currentMyCommandItem.Index = currentMyCommandItemIndex
         currentMyCommandItem.DisplayName = "userVLAN"
         currentMyCommandItem.Switch = "uservlan="
-        currentMyCommandItem.InputControlType = 5
+        currentMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(currentMyCommandItem.ComboBoxItems, "yes", "yes", IncrementComboIndex(False, False))
         SetComboBoxData(currentMyCommandItem.ComboBoxItems, "no", "no", IncrementComboIndex(False, False))
@@ -170,7 +170,7 @@ Module WLAN_Set_ProfileParameter
         currentMyCommandItem.Index = currentMyCommandItemIndex
         currentMyCommandItem.DisplayName = "Federal Information Processing Standards Publication mode"
         currentMyCommandItem.Switch = "fips="
-        currentMyCommandItem.InputControlType = 5
+        currentMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(currentMyCommandItem.ComboBoxItems, "yes", "yes", IncrementComboIndex(False, False))
         SetComboBoxData(currentMyCommandItem.ComboBoxItems, "no", "no", IncrementComboIndex(False, False))

@@ -24,7 +24,7 @@ Module WLAN_Set_Tracing
         currentMyCommandItem.Index = currentMyCommandItemIndex
         currentMyCommandItem.DisplayName = "mode"
         currentMyCommandItem.Switch = "mode="
-        currentMyCommandItem.InputControlType = 5
+        currentMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Three options follow, unlike the two-option yes/no lists, so the False, False call runs
         ' three times after this one.
         IncrementComboIndex(True, True)

@@ -31,7 +31,7 @@ Module WLAN_Show_Networks
         ' Every interface item in these modules uses group 43. Keep the same value in any new item
         ' that takes an interface name.
         currentMyCommandItem.SharedValuesGroupIndex = 43
-        currentMyCommandItem.InputControlType = 1
+        currentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         currentMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
 
         currentMyCommandItem.AutoQuote = True
@@ -52,7 +52,7 @@ Module WLAN_Show_Networks
         currentMyCommandItem.Switch = "mode="
         ' Type 5 is used for every item here that gets combo entries, and type 1 for the text
         ' items.
-        currentMyCommandItem.InputControlType = 5
+        currentMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Called with True, True before each list's entries. Each entry then takes the value of
         ' the next False, False call, so reordering these lines changes the index an option
         ' receives.
@@ -117,7 +117,7 @@ Module WLAN_Show_Drivers
         currentMyCommandItem.DisplayName = "interface name"
         currentMyCommandItem.Switch = "interface="
         currentMyCommandItem.SharedValuesGroupIndex = 43
-        currentMyCommandItem.InputControlType = 1
+        currentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         currentMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
 
         currentMyCommandItem.AutoQuote = True
@@ -168,7 +168,7 @@ Module WLAN_Show_Filters
         ' Offers only allow or block, and this list builds no interface item.
         currentMyCommandItem.DisplayName = "permission"
         currentMyCommandItem.Switch = "permission="
-        currentMyCommandItem.InputControlType = 5
+        currentMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(currentMyCommandItem.ComboBoxItems, "allow", "allow", IncrementComboIndex(False, False))
         SetComboBoxData(currentMyCommandItem.ComboBoxItems, "block", "block", IncrementComboIndex(False, False))
@@ -222,7 +222,7 @@ Module WLAN_Show_Profiles
         ' position. Neither item is marked required here, unlike in the profile-parameter list.
         currentMyCommandItem.DisplayName = "Profile Name"
         currentMyCommandItem.Switch = "name="
-        currentMyCommandItem.InputControlType = 1
+        currentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
 
         currentMyCommandItem.AutoQuote = True
         currentMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -239,7 +239,7 @@ Module WLAN_Show_Profiles
         currentMyCommandItem.DisplayName = "interface name"
         currentMyCommandItem.Switch = "interface="
         currentMyCommandItem.SharedValuesGroupIndex = 43
-        currentMyCommandItem.InputControlType = 1
+        currentMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         currentMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.NicName
 
         currentMyCommandItem.AutoQuote = True

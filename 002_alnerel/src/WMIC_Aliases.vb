@@ -45,7 +45,7 @@ Module WMIC_Aliases
       ' when adding a name.
       .ExclusiveList = "-class-path-"
       .ForceTextValueColorToSwitchColor = True
-      .InputControlType = 5
+      .InputControlType = InputControlTypeEnum.TextAndComboBox
       .IsRequired = True
       .IncludeInHelpSyntax = True
       .AutoQuote = True
@@ -158,7 +158,7 @@ Module WMIC_Aliases
       ' lowercase switch text. Keep this spelling consistent with how the Alias item is matched
       ' elsewhere.
       .ExclusiveList = "-Alias-path-"
-      .InputControlType = 1
+      .InputControlType = InputControlTypeEnum.TextBox
       .IncludeInHelpSyntax = True
       .IsRequired = True
       .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -176,7 +176,7 @@ Module WMIC_Aliases
       .Switch = "path"
       .DependencyPolicies = "alias^14~0,class^14~0"
       .ExclusiveList = "-Alias-class-"
-      .InputControlType = 1
+      .InputControlType = InputControlTypeEnum.TextBox
       .IncludeInHelpSyntax = True
       .IsRequired = True
       .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -195,7 +195,7 @@ Module WMIC_Aliases
       ' The WHERE clause depends on the alias and path entries. It belongs to a separate colour
       ' group (group 3) from the target items.
       .DependencyPolicies = "alias^14~24,path^14~24"
-      .InputControlType = 1
+      .InputControlType = InputControlTypeEnum.TextBox
       .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
       .SyntaxPosition = mySyntaxPosition
     End With
@@ -214,7 +214,7 @@ Module WMIC_Aliases
       ' The values below ("assoc", "call", "create" and so on) are the names that later items cite
       ' in their DependencyPolicies. Renaming a value here detaches every option that depends on
       ' it.
-      .InputControlType = 5 : .IncludeInHelpSyntax = True : .ForceTextValueColorToSwitchColor = True
+      .InputControlType = InputControlTypeEnum.TextAndComboBox : .IncludeInHelpSyntax = True : .ForceTextValueColorToSwitchColor = True
       IncrementComboIndex(True, True)
       SetComboBoxData(.ComboBoxItems, "query associators of ", "assoc", IncrementComboIndex())
       SetComboBoxData(.ComboBoxItems, "call/Execute a method", "call", IncrementComboIndex())
@@ -241,7 +241,7 @@ Module WMIC_Aliases
       .Switch = ":"
       ' This option and the three that follow appear only in relation to the "assoc" verb value.
       .DependencyPolicies = "assoc^14~24"
-      .InputControlType = 1 : .BrowseDialogType = BrowseDialogTypeStruct.FileOpen : .AutoQuote = True
+      .InputControlType = InputControlTypeEnum.TextBox : .BrowseDialogType = BrowseDialogTypeStruct.FileOpen : .AutoQuote = True
       .FileFilterString = "XSL files(*.xsl)|*.xsl"
       .ConcatenateTextValueToPrevText = True
       .ConcatenateSwitchToPrevText = True
@@ -260,7 +260,7 @@ Module WMIC_Aliases
       .DisplayName = "result class name"
       .Switch = "/resultclass:"
       .DependencyPolicies = "assoc^14~24"
-      .InputControlType = 1 : .AutoQuote = True
+      .InputControlType = InputControlTypeEnum.TextBox : .AutoQuote = True
       .ConcatenateTextValueToPrevText = True
       .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
       .SyntaxPosition = mySyntaxPosition
@@ -276,7 +276,7 @@ Module WMIC_Aliases
       .DisplayName = "result role name"
       .Switch = "/resultrole:"
       .DependencyPolicies = "assoc^14~24"
-      .InputControlType = 1 : .AutoQuote = True
+      .InputControlType = InputControlTypeEnum.TextBox : .AutoQuote = True
       .ConcatenateTextValueToPrevText = True
       .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
       .SyntaxPosition = mySyntaxPosition
@@ -292,7 +292,7 @@ Module WMIC_Aliases
       .DisplayName = "association class"
       .Switch = "/assocclass:"
       .DependencyPolicies = "assoc^14~24"
-      .InputControlType = 1 : .AutoQuote = True
+      .InputControlType = InputControlTypeEnum.TextBox : .AutoQuote = True
       .ConcatenateTextValueToPrevText = True
       .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
       .SyntaxPosition = mySyntaxPosition
@@ -309,7 +309,7 @@ Module WMIC_Aliases
       ' This uses 13 where the parameter list below uses 14 for the same verb. Keep each number as
       ' it stands when copying a block.
       .DependencyPolicies = "call^13~24"
-      .InputControlType = 1 : .AutoQuote = True
+      .InputControlType = InputControlTypeEnum.TextBox : .AutoQuote = True
       .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
       .SyntaxPosition = mySyntaxPosition
     End With
@@ -323,7 +323,7 @@ Module WMIC_Aliases
       .Index = myIndex
       .DisplayName = "method parameter list"
       .DependencyPolicies = "call^14~24"
-      .InputControlType = 1 : .AutoQuote = True
+      .InputControlType = InputControlTypeEnum.TextBox : .AutoQuote = True
       .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
       .SyntaxPosition = mySyntaxPosition
     End With
@@ -338,7 +338,7 @@ Module WMIC_Aliases
       .DisplayName = "property names & values"
       ' One item serves both the "create" and "set" verbs.
       .DependencyPolicies = "create^13~24,set^13~24"
-      .InputControlType = 1 : .AutoQuote = True
+      .InputControlType = InputControlTypeEnum.TextBox : .AutoQuote = True
       .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
       .SyntaxPosition = mySyntaxPosition
     End With
@@ -360,7 +360,7 @@ Module WMIC_Aliases
       ' Input control type 6 with a textbox-only switch of ":". A typed value is joined after ":"
       ' onto "/interactive", while the bare switch is used otherwise.
       .TextboxOnlySwitch = ":"
-      .InputControlType = 6 : .AutoQuote = True
+      .InputControlType = InputControlTypeEnum.TextAndCheckBox : .AutoQuote = True
       .ConcatenateTextValueToPrevText = True
       .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
       .SyntaxPosition = mySyntaxPosition
@@ -378,7 +378,7 @@ Module WMIC_Aliases
       .DependencyPolicies = "delete^14~24"
       .ExclusiveList = "/interactive-"
       ' This is a plain flag with no value, so it has no AutoQuote or concatenation settings.
-      .InputControlType = 2
+      .InputControlType = InputControlTypeEnum.CheckBox
       .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
       .SyntaxPosition = mySyntaxPosition
     End With
@@ -392,7 +392,7 @@ Module WMIC_Aliases
       .Index = myIndex
       .DisplayName = "property list"
       .DependencyPolicies = "get^14~24"
-      .InputControlType = 1 : .AutoQuote = True
+      .InputControlType = InputControlTypeEnum.TextBox : .AutoQuote = True
       .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
       .SyntaxPosition = mySyntaxPosition
     End With
@@ -406,7 +406,7 @@ Module WMIC_Aliases
       .Index = myIndex
       .DisplayName = "return type"
       .DependencyPolicies = "get^14~24"
-      .InputControlType = 5 : .ForceTextValueColorToSwitchColor = True
+      .InputControlType = InputControlTypeEnum.TextAndComboBox : .ForceTextValueColorToSwitchColor = True
       IncrementComboIndex(True, True)
       ' The values carry their own leading slash, because this item has no Switch to supply one.
       SetComboBoxData(.ComboBoxItems, "value", "/value", IncrementComboIndex())
@@ -427,7 +427,7 @@ Module WMIC_Aliases
       .DependencyPolicies = "list^14~24"
       ' The list format value is placed without a switch, directly after the "list" verb it
       ' depends on.
-      .InputControlType = 5
+      .InputControlType = InputControlTypeEnum.TextAndComboBox
       IncrementComboIndex(True, True)
       SetComboBoxData(.ComboBoxItems, "  core set of the properties", "brief", IncrementComboIndex())
       SetComboBoxData(.ComboBoxItems, " The full set of properties. This is the default set of LIST properties", "full", IncrementComboIndex())
@@ -450,7 +450,7 @@ Module WMIC_Aliases
       ' The value is appended directly after "/translate:", so entries must not include the colon.
       .Switch = "/translate:"
       .DependencyPolicies = "get^14~24,list^14~24"
-      .InputControlType = 5
+      .InputControlType = InputControlTypeEnum.TextAndComboBox
       IncrementComboIndex(True, True)
       SetComboBoxData(.ComboBoxItems, "basic xml", "basicxml", IncrementComboIndex())
       SetComboBoxData(.ComboBoxItems, "no comma", "nocomma", IncrementComboIndex())
@@ -469,7 +469,7 @@ Module WMIC_Aliases
       .DisplayName = "refresh values after interval (seconds)"
       .Switch = "/every:"
       .DependencyPolicies = "get^14~24,list^14~24"
-      .InputControlType = 1
+      .InputControlType = InputControlTypeEnum.TextBox
       .ConcatenateTextValueToPrevText = True
       .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
       .SyntaxPosition = mySyntaxPosition
@@ -487,7 +487,7 @@ Module WMIC_Aliases
       ' This item depends on the refresh item's switch text "/every:" rather than on a verb.
       ' Changing that Switch breaks this dependency.
       .DependencyPolicies = "/every:^14~24"
-      .InputControlType = 1
+      .InputControlType = InputControlTypeEnum.TextBox
       .ConcatenateTextValueToPrevText = True
       .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
       .SyntaxPosition = mySyntaxPosition
@@ -506,7 +506,7 @@ Module WMIC_Aliases
       .DependencyPolicies = "get^14~24,list^14~24"
       ' The combo offers the built-in format names, with and without an ".xsl" suffix. The
       ' FileOpen browse type also lets the user pick a stylesheet file instead.
-      .InputControlType = 5 : .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
+      .InputControlType = InputControlTypeEnum.TextAndComboBox : .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
       IncrementComboIndex(True, True)
       SetComboBoxData(.ComboBoxItems, "CSV", "csv", IncrementComboIndex())
       SetComboBoxData(.ComboBoxItems, "HFORM", "hform", IncrementComboIndex())

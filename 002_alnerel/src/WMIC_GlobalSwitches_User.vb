@@ -34,7 +34,7 @@ Module WMIC_GlobalSwitches_User
             newitem_.Index = newItemIndex_
             newitem_.DisplayName = "domain \ user"
             newitem_.Switch = ":"
-            newitem_.InputControlType = 1
+            newitem_.InputControlType = InputControlTypeEnum.TextBox
             newitem_.BrowseDialogType = BrowseDialogTypeStruct.Users
             newitem_.IsRequired = True
             newitem_.AutoQuote = True

@@ -45,7 +45,7 @@ Module WbAdmin_Add_Device 'ok
                 ' both lists together.
                 i.SharedValuesGroupIndex = 65
 
-                i.InputControlType = 2
+                i.InputControlType = InputControlTypeEnum.CheckBox
                 i.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
                 ' A fixed 2 and 3 keep these flags at the same preview place as in the
@@ -64,7 +64,7 @@ Module WbAdmin_Add_Device 'ok
                 i.Switch = "/verbose"
                 i.SharedValuesGroupIndex = 66
 
-                i.InputControlType = 2
+                i.InputControlType = InputControlTypeEnum.CheckBox
                 i.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 i.SyntaxPosition = 3
                 ReDim Preserve .Item(j)
@@ -81,7 +81,7 @@ Module WbAdmin_Add_Device 'ok
 
                 i.Switch = "/device:"
 
-                i.InputControlType = 1 'textbox
+                i.InputControlType = InputControlTypeEnum.TextBox 'textbox
 
                 ' Device name and id are the only required items. Every other option may stay
                 ' empty.
@@ -102,7 +102,7 @@ Module WbAdmin_Add_Device 'ok
                 i.DisplayName = "UUID/ GUID / MAC Address of computer"
                 i.Switch = "/id:"
 
-                i.InputControlType = 1 'textbox
+                i.InputControlType = InputControlTypeEnum.TextBox 'textbox
                 i.IsRequired = True
                 i.AutoQuote = True
                 i.ConcatenateTextValueToPrevText = True
@@ -120,7 +120,7 @@ Module WbAdmin_Add_Device 'ok
 
                 i.Switch = "/referralserver:"
 
-                i.InputControlType = 1 'textbox
+                i.InputControlType = InputControlTypeEnum.TextBox 'textbox
 
                 i.AutoQuote = True
                 i.ConcatenateTextValueToPrevText = True
@@ -138,7 +138,7 @@ Module WbAdmin_Add_Device 'ok
 
                 i.Switch = "/bootprogram:"
 
-                i.InputControlType = 1 'textbox
+                i.InputControlType = InputControlTypeEnum.TextBox 'textbox
                 i.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 i.AutoQuote = True
                 i.ConcatenateTextValueToPrevText = True
@@ -157,7 +157,7 @@ Module WbAdmin_Add_Device 'ok
                 i.DisplayName = "WDS Client Unattend installation file Relative path"
                 i.Switch = "/wdsclientunattend:"
 
-                i.InputControlType = 1 'textbox
+                i.InputControlType = InputControlTypeEnum.TextBox 'textbox
                 i.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 i.AutoQuote = True
                 i.ConcatenateTextValueToPrevText = True
@@ -175,7 +175,7 @@ Module WbAdmin_Add_Device 'ok
                 i.DisplayName = "user having rights to join the device to domain (Domain\User /User@Domain)"
                 i.Switch = "/user:"
 
-                i.InputControlType = 1 'textbox
+                i.InputControlType = InputControlTypeEnum.TextBox 'textbox
 
                 i.AutoQuote = True
                 i.ConcatenateTextValueToPrevText = True
@@ -196,7 +196,7 @@ Module WbAdmin_Add_Device 'ok
 
                 i.Switch = "/joinrights:"
 
-                i.InputControlType = 5
+                i.InputControlType = InputControlTypeEnum.TextAndComboBox
 
 
                 'add entries to i.ComboBox item array
@@ -224,7 +224,7 @@ Module WbAdmin_Add_Device 'ok
 
                 i.Switch = "/joindomain:"
 
-                i.InputControlType = 5
+                i.InputControlType = InputControlTypeEnum.TextAndComboBox
 
 
                 'add entries to i.ComboBox item array
@@ -252,7 +252,7 @@ Module WbAdmin_Add_Device 'ok
 
                 i.Switch = "/bootimagepath:"
 
-                i.InputControlType = 1 'textbox
+                i.InputControlType = InputControlTypeEnum.TextBox 'textbox
                 i.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 i.AutoQuote = True
                 i.ConcatenateTextValueToPrevText = True
@@ -272,7 +272,7 @@ Module WbAdmin_Add_Device 'ok
                 i.DisplayName = "distinguished name of OU to create computer account  "
                 i.Switch = "/ou:"
 
-                i.InputControlType = 1 'textbox
+                i.InputControlType = InputControlTypeEnum.TextBox 'textbox
 
                 i.AutoQuote = True
                 i.ConcatenateTextValueToPrevText = True
@@ -292,7 +292,7 @@ Module WbAdmin_Add_Device 'ok
                 i.Switch = "/domain:"
 
 
-                i.InputControlType = 1 'textbox
+                i.InputControlType = InputControlTypeEnum.TextBox 'textbox
 
                 i.AutoQuote = True
                 i.ConcatenateTextValueToPrevText = True

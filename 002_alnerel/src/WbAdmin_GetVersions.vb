@@ -20,7 +20,7 @@ Module WbAdmin_GetVersions
         aMyCommandItem.Index = intIndex
         aMyCommandItem.DisplayName = "storage location containing backup  (volume /Network Share)"
         aMyCommandItem.Switch = "-backuptarget:"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -38,7 +38,7 @@ Module WbAdmin_GetVersions
         aMyCommandItem.Switch = "-machine:"
         ' Depends on the backup target option through its exact switch text "-backuptarget:".
         aMyCommandItem.DependencyPolicies = "-backuptarget:^14~24"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.ConcatenateTextValueToPrevText = True

@@ -19,7 +19,7 @@ Module WbAdmin_RestoreCatalog
         aMyCommandItem.Index = intIndex
         aMyCommandItem.DisplayName = "storage location containing backup catalog (volume /NetworkShare)"
         aMyCommandItem.Switch = "-backuptarget:"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         ' Required here, while the start-backup list leaves the same switch optional.
         aMyCommandItem.IsRequired = True
@@ -38,7 +38,7 @@ Module WbAdmin_RestoreCatalog
         aMyCommandItem.Switch = "-machine:"
         ' The text before "^" must equal the Switch above, "-backuptarget:".
         aMyCommandItem.DependencyPolicies = "-backuptarget:^14~24"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -52,7 +52,7 @@ Module WbAdmin_RestoreCatalog
         aMyCommandItem.Index = intIndex
         aMyCommandItem.DisplayName = "run command without prompts"
         aMyCommandItem.Switch = "-quiet"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = intSPs
         ReDim Preserve InitializeWbAdminRestoreCatalogData.Item(intIndex)

@@ -29,7 +29,7 @@ Module WbAdmin_StartBackup
         ' The trailing colon is part of the wbadmin syntax; the value follows it without a space,
         ' as in -backuptarget:E:.
         aMyCommandItem.Switch = "-backuptarget:"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -50,7 +50,7 @@ Module WbAdmin_StartBackup
         ' The text before "^" is the Switch of the option this one depends on, spelled exactly as
         ' in that option.
         aMyCommandItem.DependencyPolicies = "-backuptarget:^14~24"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -66,7 +66,7 @@ Module WbAdmin_StartBackup
         aMyCommandItem.DisplayName = "include allCritical system volumes"
         aMyCommandItem.Switch = "-allcritical"
         aMyCommandItem.DependencyPolicies = "-backuptarget:^14~24"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = intSPs
         ReDim Preserve InitializeWbAdminStartBackupData.Item(intIndex)
@@ -78,7 +78,7 @@ Module WbAdmin_StartBackup
         aMyCommandItem.Index = intIndex
         aMyCommandItem.DisplayName = "no error Verification after backup"
         aMyCommandItem.Switch = "-noverify"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = intSPs
         ReDim Preserve InitializeWbAdminStartBackupData.Item(intIndex)
@@ -90,7 +90,7 @@ Module WbAdmin_StartBackup
         aMyCommandItem.Index = intIndex
         aMyCommandItem.DisplayName = "remote user"
         aMyCommandItem.Switch = "-user:"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Users
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -108,7 +108,7 @@ Module WbAdmin_StartBackup
         ' Linked to the remote user option through its "-user:" switch; renaming that switch
         ' breaks the link, as it does for -noinheritacl below.
         aMyCommandItem.DependencyPolicies = "-user:^13~24"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.IsPassword = True
         aMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -124,7 +124,7 @@ Module WbAdmin_StartBackup
         aMyCommandItem.DisplayName = "Apply ACL permissions for specified user to backup folder"
         aMyCommandItem.Switch = "-noinheritacl"
         aMyCommandItem.DependencyPolicies = "-user:^14~24"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = intSPs
         ReDim Preserve InitializeWbAdminStartBackupData.Item(intIndex)
@@ -136,7 +136,7 @@ Module WbAdmin_StartBackup
         aMyCommandItem.Index = intIndex
         aMyCommandItem.DisplayName = "perform full backup using Volume Shadow Copy Service"
         aMyCommandItem.Switch = "-vssfull"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = intSPs
         ReDim Preserve InitializeWbAdminStartBackupData.Item(intIndex)
@@ -149,7 +149,7 @@ Module WbAdmin_StartBackup
         aMyCommandItem.Index = intIndex
         aMyCommandItem.DisplayName = "run command without prompts"
         aMyCommandItem.Switch = "-quiet"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = intSPs
         ReDim Preserve InitializeWbAdminStartBackupData.Item(intIndex)

@@ -21,7 +21,7 @@ Module WbAdmin_StartRecovery
         aMyCommandItem.Index = intIndex
         aMyCommandItem.DisplayName = "backup Version to recover (mm/dd/yyyy-hh:mm)"
         aMyCommandItem.Switch = "-version:"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         ' The first three options are the only ones marked required in this list.
         aMyCommandItem.IsRequired = True
         aMyCommandItem.AutoQuote = True
@@ -37,7 +37,7 @@ Module WbAdmin_StartRecovery
         aMyCommandItem.Index = intIndex
         aMyCommandItem.DisplayName = "items to recover (Volumes/Apps/Files/Folders)"
         aMyCommandItem.Switch = "-items:"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.IsRequired = True
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -53,7 +53,7 @@ Module WbAdmin_StartRecovery
         aMyCommandItem.DisplayName = "type of items to recover "
         aMyCommandItem.Switch = "-itemtype:"
         ' The value comes from the ComboBoxItems filled below, not from free text.
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         aMyCommandItem.IsRequired = True
         ' IncrementComboIndex(True, True) comes before each list of entries. The entries then take
         ' their index from IncrementComboIndex(False, False) in the order written, so reordering
@@ -76,7 +76,7 @@ Module WbAdmin_StartRecovery
         aMyCommandItem.Index = intIndex
         aMyCommandItem.DisplayName = "storage location containing backup  (volume /NetworkShare)"
         aMyCommandItem.Switch = "-backuptarget:"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -94,7 +94,7 @@ Module WbAdmin_StartRecovery
         ' Linked to the -backuptarget: option by the text before "^", which must match that
         ' option's Switch exactly.
         aMyCommandItem.DependencyPolicies = "-backuptarget:^14~24"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.ConcatenateTextValueToPrevText = True
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -108,7 +108,7 @@ Module WbAdmin_StartRecovery
         aMyCommandItem.Index = intIndex
         aMyCommandItem.DisplayName = "directory to restore to(volume /path)"
         aMyCommandItem.Switch = "-recoverytarget:"
-        aMyCommandItem.InputControlType = 1
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextBox
         aMyCommandItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         aMyCommandItem.AutoQuote = True
         aMyCommandItem.ConcatenateTextValueToPrevText = True
@@ -126,7 +126,7 @@ Module WbAdmin_StartRecovery
         ' Linked to the itemtype choice "file". -overwrite: and -notrestoreacl carry the same
         ' link, -skipbadclustercheck links to "volume" and -norollforward to "app".
         aMyCommandItem.DependencyPolicies = "-itemtype:file^14~24"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = intSPs
         ReDim Preserve InitializeWbAdminStartRecoveryData.Item(intIndex)
@@ -139,7 +139,7 @@ Module WbAdmin_StartRecovery
         aMyCommandItem.DisplayName = "action to take for pre-existing files in destination"
         aMyCommandItem.Switch = "-overwrite:"
         aMyCommandItem.DependencyPolicies = "-itemtype:file^14~24"
-        aMyCommandItem.InputControlType = 5
+        aMyCommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         Call IncrementComboIndex(True, True)
         ' The third argument is the wbadmin keyword (Skip, CreateCopy, Overwrite), and the second
         ' is descriptive text. The keyword follows the colon, as in -overwrite:CreateCopy.
@@ -159,7 +159,7 @@ Module WbAdmin_StartRecovery
         aMyCommandItem.DisplayName = "do not restore Acess Control Lists"
         aMyCommandItem.Switch = "-notrestoreacl"
         aMyCommandItem.DependencyPolicies = "-itemtype:file^14~24"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = intSPs
         ReDim Preserve InitializeWbAdminStartRecoveryData.Item(intIndex)
@@ -172,7 +172,7 @@ Module WbAdmin_StartRecovery
         aMyCommandItem.DisplayName = "skipBadClusterCheck"
         aMyCommandItem.Switch = "-skipbadclustercheck"
         aMyCommandItem.DependencyPolicies = "-itemtype:volume^14~24"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = intSPs
         ReDim Preserve InitializeWbAdminStartRecoveryData.Item(intIndex)
@@ -185,7 +185,7 @@ Module WbAdmin_StartRecovery
         aMyCommandItem.DisplayName = "Allow previous point- in- time recovery of applications "
         aMyCommandItem.Switch = "-norollforward"
         aMyCommandItem.DependencyPolicies = "-itemtype:app^14~24"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = intSPs
         ReDim Preserve InitializeWbAdminStartRecoveryData.Item(intIndex)
@@ -197,7 +197,7 @@ Module WbAdmin_StartRecovery
         aMyCommandItem.Index = intIndex
         aMyCommandItem.DisplayName = "run command without prompts"
         aMyCommandItem.Switch = "-quiet"
-        aMyCommandItem.InputControlType = 2
+        aMyCommandItem.InputControlType = InputControlTypeEnum.CheckBox
         aMyCommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aMyCommandItem.SyntaxPosition = intSPs
         ReDim Preserve InitializeWbAdminStartRecoveryData.Item(intIndex)

@@ -30,7 +30,7 @@ Module WbAdmin_StartSRecovery
         MyItem.Switch = "-version:"
         ' Value switches ending in a colon use InputControlType 1. The flag switches below, with
         ' no colon, use 2.
-        MyItem.InputControlType = 1
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         ' This is the only required item in this list.
         MyItem.IsRequired = True
         MyItem.AutoQuote = True
@@ -46,7 +46,7 @@ Module WbAdmin_StartSRecovery
         MyItem.Index = MyItemIndex
         MyItem.DisplayName = "storage location containing backup  (volume /NetworkShare)"
         MyItem.Switch = "-backuptarget:"
-        MyItem.InputControlType = 1
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         MyItem.AutoQuote = True
         MyItem.ConcatenateTextValueToPrevText = True
@@ -65,7 +65,7 @@ Module WbAdmin_StartSRecovery
         ' number, "~" and a number. Keep that layout when editing.
         MyItem.DependencyPolicies = "-backuptarget:" & "^" & "14" & _
                                                       "~" & "24"
-        MyItem.InputControlType = 1
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.AutoQuote = True
         MyItem.ConcatenateTextValueToPrevText = True
         MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -80,7 +80,7 @@ Module WbAdmin_StartSRecovery
         MyItem.Index = MyItemIndex
         MyItem.DisplayName = "restore All Volumes"
         MyItem.Switch = "-restoreallvolumes"
-        MyItem.InputControlType = 2
+        MyItem.InputControlType = InputControlTypeEnum.CheckBox
         MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyItem.SyntaxPosition = mySyntaxPosiUiton
         ReDim Preserve InitializeWbAdminStartSRecoveryData.Item(MyItemIndex)
@@ -93,7 +93,7 @@ Module WbAdmin_StartSRecovery
         MyItem.Index = MyItemIndex
         MyItem.DisplayName = "restore Disk configuration"
         MyItem.Switch = "-recreatedisks"
-        MyItem.InputControlType = 2
+        MyItem.InputControlType = InputControlTypeEnum.CheckBox
         MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyItem.SyntaxPosition = mySyntaxPosiUiton
         ReDim Preserve InitializeWbAdminStartSRecoveryData.Item(MyItemIndex)
@@ -110,7 +110,7 @@ Module WbAdmin_StartSRecovery
         ' -recreatedisks flag.
         MyItem.DependencyPolicies = "-recreatedisks" & "^" & "14" & _
                                                       "~" & "24"
-        MyItem.InputControlType = 1
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         MyItem.AutoQuote = True
         MyItem.ConcatenateTextValueToPrevText = True
@@ -126,7 +126,7 @@ Module WbAdmin_StartSRecovery
         MyItem.Index = MyItemIndex
         MyItem.DisplayName = "skipBadClusterChecking for recovery disks"
         MyItem.Switch = "-skipbadclustercheck"
-        MyItem.InputControlType = 2
+        MyItem.InputControlType = InputControlTypeEnum.CheckBox
         MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyItem.SyntaxPosition = mySyntaxPosiUiton
         ReDim Preserve InitializeWbAdminStartSRecoveryData.Item(MyItemIndex)
@@ -141,7 +141,7 @@ Module WbAdmin_StartSRecovery
         MyItem.Index = MyItemIndex
         MyItem.DisplayName = "run command without prompts"
         MyItem.Switch = "-quiet"
-        MyItem.InputControlType = 2
+        MyItem.InputControlType = InputControlTypeEnum.CheckBox
         MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyItem.SyntaxPosition = mySyntaxPosiUiton
         ReDim Preserve InitializeWbAdminStartSRecoveryData.Item(MyItemIndex)

@@ -22,7 +22,7 @@ Module WbAdmin_StartSSBackup
         MyItem.Index = MyItemIndex
         MyItem.DisplayName = "storage location to save backup  (volume / GUID-based )"
         MyItem.Switch = "-backuptarget:"
-        MyItem.InputControlType = 1
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         ' A folder dialog fills the value, which is then joined to -backuptarget: with no space.
         MyItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         MyItem.AutoQuote = True
@@ -40,7 +40,7 @@ Module WbAdmin_StartSSBackup
         MyItem.Index = MyItemIndex
         MyItem.DisplayName = "run command without prompts"
         MyItem.Switch = "-quiet"
-        MyItem.InputControlType = 2
+        MyItem.InputControlType = InputControlTypeEnum.CheckBox
         MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyItem.SyntaxPosition = mySyntaxPosiUiton
         ReDim Preserve InitializeWbAdminStartSSBackupData.Item(MyItemIndex)

@@ -28,7 +28,7 @@ Module WbAdmin_StartSSRecovery
         ' summary. Keep the spelling identical on all of them.
         MyItem.ExclusiveList = "-showsummary" & "-"
 
-        MyItem.InputControlType = 1
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.IsRequired = True
         MyItem.AutoQuote = True
         MyItem.ConcatenateTextValueToPrevText = True   ' it means performing text addings without adding space between elements  
@@ -48,7 +48,7 @@ Module WbAdmin_StartSSRecovery
         ' ExclusiveToAll marks the exclusion from this item's side. The other items mark it from
         ' theirs through ExclusiveList.
         MyItem.ExclusiveToAll = True
-        MyItem.InputControlType = 2
+        MyItem.InputControlType = InputControlTypeEnum.CheckBox
         ' This is both required and a flag, the only required item here that takes no value.
         MyItem.IsRequired = True
         MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -64,7 +64,7 @@ Module WbAdmin_StartSSRecovery
         MyItem.DisplayName = "storage location containing backup  (volume /NetworkShare)"
         MyItem.Switch = "-backuptarget:"
         MyItem.ExclusiveList = "-showsummary" & "-"
-        MyItem.InputControlType = 1
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         MyItem.AutoQuote = True
         MyItem.ConcatenateTextValueToPrevText = True
@@ -85,7 +85,7 @@ Module WbAdmin_StartSSRecovery
         MyItem.DependencyPolicies = "-backuptarget:" & "^" & "14" & _
                                       "~" & "24"
         MyItem.ExclusiveList = "-showsummary" & "-"
-        MyItem.InputControlType = 1
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.AutoQuote = True
         MyItem.ConcatenateTextValueToPrevText = True
         MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -100,7 +100,7 @@ Module WbAdmin_StartSSRecovery
         MyItem.DisplayName = "directory to restore to"
         MyItem.Switch = "-recoverytarget:"
         MyItem.ExclusiveList = "-showsummary" & "-"
-        MyItem.InputControlType = 1
+        MyItem.InputControlType = InputControlTypeEnum.TextBox
         MyItem.BrowseDialogType = BrowseDialogTypeStruct.Folder
         MyItem.AutoQuote = True
         MyItem.ConcatenateTextValueToPrevText = True
@@ -116,7 +116,7 @@ Module WbAdmin_StartSSRecovery
         MyItem.DisplayName = "perform authoritative restore of SYSVOL "
         MyItem.Switch = "-authsysvol"
         MyItem.ExclusiveList = "-showsummary" & "-"
-        MyItem.InputControlType = 2
+        MyItem.InputControlType = InputControlTypeEnum.CheckBox
         MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyItem.SyntaxPosition = mySyntaxPosiUiton
         ReDim Preserve InitializeWbAdminStartSSRecoveryData.Item(MyItemIndex)
@@ -130,7 +130,7 @@ Module WbAdmin_StartSSRecovery
         MyItem.DisplayName = "run command without prompts"
         MyItem.Switch = "-quiet"
         MyItem.ExclusiveList = "-showsummary" & "-"
-        MyItem.InputControlType = 2
+        MyItem.InputControlType = InputControlTypeEnum.CheckBox
         MyItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         MyItem.SyntaxPosition = mySyntaxPosiUiton
         ReDim Preserve InitializeWbAdminStartSSRecoveryData.Item(MyItemIndex)

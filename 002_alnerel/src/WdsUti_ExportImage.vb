@@ -44,7 +44,7 @@ Module WdsUti_ExportImage 'ok
                 ' /verbose. Keep both lists in step.
                 i.SharedValuesGroupIndex = 65
 
-                i.InputControlType = 2
+                i.InputControlType = InputControlTypeEnum.CheckBox
                 i.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
                 ' A fixed 2 and 3 put these flags at the same preview place here and in the
@@ -65,7 +65,7 @@ Module WdsUti_ExportImage 'ok
                 i.Switch = "/verbose"
                 i.SharedValuesGroupIndex = 66
 
-                i.InputControlType = 2
+                i.InputControlType = InputControlTypeEnum.CheckBox
                 i.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 i.SyntaxPosition = 3
                 ReDim Preserve .Item(j)
@@ -82,7 +82,7 @@ Module WdsUti_ExportImage 'ok
 
                 i.Switch = "/image:"
 
-                i.InputControlType = 1 'textbox
+                i.InputControlType = InputControlTypeEnum.TextBox 'textbox
 
                 ' Image name, image type and destination path are the only required items. Every
                 ' other option may stay empty.
@@ -105,7 +105,7 @@ Module WdsUti_ExportImage 'ok
                 i.Switch = "/server:"
 
                 i.SharedValuesGroupIndex = 67
-                i.InputControlType = 1 'textbox
+                i.InputControlType = InputControlTypeEnum.TextBox 'textbox
 
                 i.AutoQuote = True
                 i.ConcatenateTextValueToPrevText = True
@@ -122,7 +122,7 @@ Module WdsUti_ExportImage 'ok
                 i.DisplayName = "Image Type"
                 i.Switch = "/imagetype:"
 
-                i.InputControlType = 5
+                i.InputControlType = InputControlTypeEnum.TextAndComboBox
                 i.IsRequired = True
                 'add entries to i.ComboBox item array
                 IncrementComboIndex(True, True)
@@ -149,7 +149,7 @@ Module WdsUti_ExportImage 'ok
                 ' entries above exactly.
                 i.DependencyPolicies = "/imagetype:boot^13~2"
 
-                i.InputControlType = 5
+                i.InputControlType = InputControlTypeEnum.TextAndComboBox
                 'add entries to i.ComboBox item array
                 IncrementComboIndex(True, True)
                 SetComboBoxData(i.ComboBoxItems, "x86", "x86", IncrementComboIndex())
@@ -173,7 +173,7 @@ Module WdsUti_ExportImage 'ok
                 ' Applies only with /imagetype:install, like the second /overwrite: item.
                 i.DependencyPolicies = "/imagetype:install^12~2"
 
-                i.InputControlType = 1 'textbox
+                i.InputControlType = InputControlTypeEnum.TextBox 'textbox
 
                 i.AutoQuote = True
                 i.ConcatenateTextValueToPrevText = True
@@ -190,7 +190,7 @@ Module WdsUti_ExportImage 'ok
                 i.DisplayName = "image file name"
                 i.Switch = "/filename:"
 
-                i.InputControlType = 1 'textbox
+                i.InputControlType = InputControlTypeEnum.TextBox 'textbox
                 i.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 i.AutoQuote = True
                 i.ConcatenateTextValueToPrevText = True
@@ -209,7 +209,7 @@ Module WdsUti_ExportImage 'ok
                 ' are always added together.
                 i.Switch = "/destinationimage /filepath:"
 
-                i.InputControlType = 1 'textbox
+                i.InputControlType = InputControlTypeEnum.TextBox 'textbox
                 ' FileSave instead of FileOpen, because this path names the output file.
                 i.BrowseDialogType = BrowseDialogTypeStruct.FileSave
                 i.IsRequired = True
@@ -230,7 +230,7 @@ Module WdsUti_ExportImage 'ok
 
                 i.Switch = "/name:"
 
-                i.InputControlType = 1 'textbox
+                i.InputControlType = InputControlTypeEnum.TextBox 'textbox
 
                 i.AutoQuote = True
                 i.ConcatenateTextValueToPrevText = True
@@ -249,7 +249,7 @@ Module WdsUti_ExportImage 'ok
 
                 i.Switch = "/description:"
 
-                i.InputControlType = 1 'textbox
+                i.InputControlType = InputControlTypeEnum.TextBox 'textbox
 
                 i.AutoQuote = True
                 i.ConcatenateTextValueToPrevText = True
@@ -269,7 +269,7 @@ Module WdsUti_ExportImage 'ok
                 ' variant below adds append. Each is tied to a different image type.
                 i.Switch = "/overwrite:"
                 i.DependencyPolicies = "/imagetype:boot^13~2"
-                i.InputControlType = 5
+                i.InputControlType = InputControlTypeEnum.TextAndComboBox
                 'add entries to i.ComboBox item array
                 IncrementComboIndex(True, True)
                 SetComboBoxData(i.ComboBoxItems, "yes", "yes", IncrementComboIndex())
@@ -289,7 +289,7 @@ Module WdsUti_ExportImage 'ok
                 i.DisplayName = "overwrite"
                 i.Switch = "/overwrite:"
                 i.DependencyPolicies = "/imagetype:install^1~2"
-                i.InputControlType = 5
+                i.InputControlType = InputControlTypeEnum.TextAndComboBox
                 'add entries to i.ComboBox item array
                 IncrementComboIndex(True, True)
                 SetComboBoxData(i.ComboBoxItems, "yes", "yes", IncrementComboIndex())

@@ -35,7 +35,7 @@ Module WdsUtil_ApprAutoAddDev
         ' copy-image and RIPrep-conversion lists. Keep them matching when changing any one of
         ' them.
         y.SharedValuesGroupIndex = 65
-        y.InputControlType = 2
+        y.InputControlType = InputControlTypeEnum.CheckBox
         y.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' This is a fixed position, not syntaxPosIndex, although the counter still advanced above.
         ' The same holds for the verbose item.
@@ -54,7 +54,7 @@ Module WdsUtil_ApprAutoAddDev
         y.DisplayName = "Display verbose output"
         y.Switch = "/verbose"
         y.SharedValuesGroupIndex = 66
-        y.InputControlType = 2
+        y.InputControlType = InputControlTypeEnum.CheckBox
         y.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         y.SyntaxPosition = 3
         ReDim Preserve t.Item(intItemIndex)
@@ -69,7 +69,7 @@ Module WdsUtil_ApprAutoAddDev
         y.DisplayName = "Server name "
         y.Switch = "/server:"
         y.SharedValuesGroupIndex = 67
-        y.InputControlType = 1
+        y.InputControlType = InputControlTypeEnum.TextBox
         y.AutoQuote = True 'default value
         ' Set on every option that takes a typed or chosen value, each of whose switches ends in a
         ' colon.
@@ -87,7 +87,7 @@ Module WdsUtil_ApprAutoAddDev
         y.Index = intItemIndex
         y.DisplayName = "Request Id"
         y.Switch = "/requestid:"
-        y.InputControlType = 5
+        y.InputControlType = InputControlTypeEnum.TextAndComboBox
         y.IsRequired = True
         y.AutoQuote = True 'default value
         ' Called once before the choices of each list, ahead of the IncrementComboIndex(False,
@@ -111,7 +111,7 @@ Module WdsUtil_ApprAutoAddDev
         ' This string names the /requestid:all choice offered by the item above. Changing that
         ' choice's value or switch means changing this string too.
         y.DependencyPolicies = "/requestid:all^2~0"
-        y.InputControlType = 1
+        y.InputControlType = InputControlTypeEnum.TextBox
         y.AutoQuote = True 'default value
         y.ConcatenateTextValueToPrevText = True
         y.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -127,7 +127,7 @@ Module WdsUtil_ApprAutoAddDev
         y.Index = intItemIndex
         y.DisplayName = "OU distinguished name "
         y.Switch = "/ou:"
-        y.InputControlType = 1
+        y.InputControlType = InputControlTypeEnum.TextBox
         y.AutoQuote = True 'default value
         y.ConcatenateTextValueToPrevText = True
         y.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -143,7 +143,7 @@ Module WdsUtil_ApprAutoAddDev
         y.Index = intItemIndex
         y.DisplayName = "user having rights to join the device to domain (Domain\User /User@Domain)"
         y.Switch = "/user:"
-        y.InputControlType = 1
+        y.InputControlType = InputControlTypeEnum.TextBox
         y.AutoQuote = True 'default value
         y.ConcatenateTextValueToPrevText = True
         y.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -160,7 +160,7 @@ Module WdsUtil_ApprAutoAddDev
         y.DisplayName = "type of joining rights to be assigned to user "
         y.Switch = "/joinrights:"
         ' Unlike the request-id list, this list and the join-domain list do not set AutoQuote.
-        y.InputControlType = 5
+        y.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(y.ComboBoxItems, "administrator must reset the account before user can join computer to domain.", "JoinOnly", IncrementComboIndex(False, False))
         SetComboBoxData(y.ComboBoxItems, "give full access to the user including the right to join computer to domain", "Full", IncrementComboIndex(False, False))
@@ -178,7 +178,7 @@ Module WdsUtil_ApprAutoAddDev
         y.Index = intItemIndex
         y.DisplayName = "Join device to Domain during operating system installation"
         y.Switch = "/joindomain:"
-        y.InputControlType = 5
+        y.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(y.ComboBoxItems, "Yes", "yes", IncrementComboIndex(False, False))
         SetComboBoxData(y.ComboBoxItems, "No", "no", IncrementComboIndex(False, False))
@@ -196,7 +196,7 @@ Module WdsUtil_ApprAutoAddDev
         y.Index = intItemIndex
         y.DisplayName = "Referral Server name"
         y.Switch = "/referralserver:"
-        y.InputControlType = 1
+        y.InputControlType = InputControlTypeEnum.TextBox
         y.AutoQuote = True 'default value
         y.ConcatenateTextValueToPrevText = True
         y.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -212,7 +212,7 @@ Module WdsUtil_ApprAutoAddDev
         y.Index = intItemIndex
         y.DisplayName = "Boot Program relative path"
         y.Switch = "/bootprogram:"
-        y.InputControlType = 1
+        y.InputControlType = InputControlTypeEnum.TextBox
         y.AutoQuote = True 'default value
         y.ConcatenateTextValueToPrevText = True
         y.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -228,7 +228,7 @@ Module WdsUtil_ApprAutoAddDev
         y.Index = intItemIndex
         y.DisplayName = "WDS Client Unattend installation file Relative path"
         y.Switch = "/wdsclientunattend:"
-        y.InputControlType = 1
+        y.InputControlType = InputControlTypeEnum.TextBox
         y.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         y.AutoQuote = True 'default value
         y.ConcatenateTextValueToPrevText = True
@@ -245,7 +245,7 @@ Module WdsUtil_ApprAutoAddDev
         y.Index = intItemIndex
         y.DisplayName = "Boot Image Relative Path"
         y.Switch = "/bootimagepath:"
-        y.InputControlType = 1
+        y.InputControlType = InputControlTypeEnum.TextBox
         y.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         y.AutoQuote = True 'default value
         y.ConcatenateTextValueToPrevText = True

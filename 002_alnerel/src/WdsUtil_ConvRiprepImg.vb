@@ -27,7 +27,7 @@ Module WdsUtil_ConvRiprepImg
         y.DisplayName = "Display progress status"
         y.Switch = "/progress"
         y.SharedValuesGroupIndex = 65
-        y.InputControlType = 2
+        y.InputControlType = InputControlTypeEnum.CheckBox
         y.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' Fixed position shared with the other lists, while the counter still advances.
         y.SyntaxPosition = 2
@@ -43,7 +43,7 @@ Module WdsUtil_ConvRiprepImg
         y.DisplayName = "Display verbose output"
         y.Switch = "/verbose"
         y.SharedValuesGroupIndex = 66
-        y.InputControlType = 2
+        y.InputControlType = InputControlTypeEnum.CheckBox
         y.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         y.SyntaxPosition = 3
         ReDim Preserve t.Item(intItemIndex)
@@ -57,7 +57,7 @@ Module WdsUtil_ConvRiprepImg
         y.Index = intItemIndex
         y.DisplayName = "source RIPrep image file name"
         y.Switch = "/filepath:"
-        y.InputControlType = 1
+        y.InputControlType = InputControlTypeEnum.TextBox
         y.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         y.IsRequired = True
         y.AutoQuote = True 'default value
@@ -80,7 +80,7 @@ Module WdsUtil_ConvRiprepImg
         ' One item emits two tokens, the destination marker and its own /filepath: switch. This
         ' keeps it apart from the source /filepath: item, which must stay before it because item
         ' order sets syntax position.
-        y.InputControlType = 1
+        y.InputControlType = InputControlTypeEnum.TextBox
         y.BrowseDialogType = BrowseDialogTypeStruct.FileSave
         y.IsRequired = True
         y.AutoQuote = True 'default value
@@ -99,7 +99,7 @@ Module WdsUtil_ConvRiprepImg
         y.Index = intItemIndex
         y.DisplayName = "Destination image display name "
         y.Switch = "/name:"
-        y.InputControlType = 1
+        y.InputControlType = InputControlTypeEnum.TextBox
         y.AutoQuote = True 'default value
         y.ConcatenateTextValueToPrevText = True
         y.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -115,7 +115,7 @@ Module WdsUtil_ConvRiprepImg
         y.Index = intItemIndex
         y.DisplayName = "Destination image Description "
         y.Switch = "/description:"
-        y.InputControlType = 1
+        y.InputControlType = InputControlTypeEnum.TextBox
         y.AutoQuote = True 'default value
         y.ConcatenateTextValueToPrevText = True
         y.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -132,7 +132,7 @@ Module WdsUtil_ConvRiprepImg
         y.DisplayName = "conversion should take place on original RIPrep image "
         ' Takes no value, so no concatenation or quoting flag is set.
         y.Switch = "/inplace"
-        y.InputControlType = 2
+        y.InputControlType = InputControlTypeEnum.CheckBox
         y.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         y.SyntaxPosition = syntaxPosIndex
         ReDim Preserve t.Item(intItemIndex)
@@ -146,7 +146,7 @@ Module WdsUtil_ConvRiprepImg
         y.Index = intItemIndex
         y.DisplayName = "Overwrite existing destination file"
         y.Switch = "/overwrite:"
-        y.InputControlType = 5
+        y.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Must come before the choices below, which take their indices from the (False, False)
         ' calls.
         IncrementComboIndex(True, True)

@@ -28,7 +28,7 @@ Module WdsUtil_CopyImage
         y.Switch = "/progress"
         ' Group numbers 65, 66 and 67 match the same switches in the other two lists.
         y.SharedValuesGroupIndex = 65
-        y.InputControlType = 2
+        y.InputControlType = InputControlTypeEnum.CheckBox
         y.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         y.SyntaxPosition = 2
         ReDim Preserve t.Item(intItemIndex)
@@ -43,7 +43,7 @@ Module WdsUtil_CopyImage
         y.DisplayName = "Display verbose output"
         y.Switch = "/verbose"
         y.SharedValuesGroupIndex = 66
-        y.InputControlType = 2
+        y.InputControlType = InputControlTypeEnum.CheckBox
         y.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         y.SyntaxPosition = 3
         ReDim Preserve t.Item(intItemIndex)
@@ -57,7 +57,7 @@ Module WdsUtil_CopyImage
         y.Index = intItemIndex
         y.DisplayName = "Image name"
         y.Switch = "/image:"
-        y.InputControlType = 1
+        y.InputControlType = InputControlTypeEnum.TextBox
         y.IsRequired = True
         y.AutoQuote = True 'default value
         y.ConcatenateTextValueToPrevText = True
@@ -75,7 +75,7 @@ Module WdsUtil_CopyImage
         y.DisplayName = "Server name "
         y.Switch = "/server:"
         y.SharedValuesGroupIndex = 67
-        y.InputControlType = 1
+        y.InputControlType = InputControlTypeEnum.TextBox
         y.AutoQuote = True 'default value
         y.ConcatenateTextValueToPrevText = True
         y.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -93,7 +93,7 @@ Module WdsUtil_CopyImage
         ' The value is part of the switch, so nothing is concatenated. Required, read-only and
         ' checked are set together, so this item always carries /imagetype:Install.
         y.Switch = "/imagetype:Install"
-        y.InputControlType = 2
+        y.InputControlType = InputControlTypeEnum.CheckBox
         y.IsRequired = True
         y.IsReadOnly = True
         y.IsChecked = True
@@ -110,7 +110,7 @@ Module WdsUtil_CopyImage
         y.Index = intItemIndex
         y.DisplayName = "Image group name"
         y.Switch = "/imagegroup:"
-        y.InputControlType = 1
+        y.InputControlType = InputControlTypeEnum.TextBox
         y.AutoQuote = True 'default value
         y.ConcatenateTextValueToPrevText = True
         y.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -129,7 +129,7 @@ Module WdsUtil_CopyImage
         ' apart. This one must stay before /destinationimage /name:, and the destination one after
         ' it.
         y.Switch = "/filename:"
-        y.InputControlType = 1
+        y.InputControlType = InputControlTypeEnum.TextBox
         y.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         y.IsRequired = True
         y.AutoQuote = True 'default value
@@ -148,7 +148,7 @@ Module WdsUtil_CopyImage
         y.DisplayName = "Destination image name"
         ' One item emits both the destination marker and the /name: switch.
         y.Switch = "/destinationimage /name:"
-        y.InputControlType = 1
+        y.InputControlType = InputControlTypeEnum.TextBox
         y.IsRequired = True
         y.AutoQuote = True 'default value
         y.ConcatenateTextValueToPrevText = True
@@ -165,7 +165,7 @@ Module WdsUtil_CopyImage
         y.Index = intItemIndex
         y.DisplayName = "Destination image file name"
         y.Switch = "/filename:"
-        y.InputControlType = 1
+        y.InputControlType = InputControlTypeEnum.TextBox
         y.BrowseDialogType = BrowseDialogTypeStruct.FileSave
         y.IsRequired = True
         y.AutoQuote = True 'default value
@@ -183,7 +183,7 @@ Module WdsUtil_CopyImage
         y.Index = intItemIndex
         y.DisplayName = "Destination image Description "
         y.Switch = "/description:"
-        y.InputControlType = 1
+        y.InputControlType = InputControlTypeEnum.TextBox
         y.AutoQuote = True 'default value
         y.ConcatenateTextValueToPrevText = True
         y.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

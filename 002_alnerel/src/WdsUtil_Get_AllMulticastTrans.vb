@@ -27,7 +27,7 @@ Module WdsUtil_Get_AllMulticastTrans
         commandItem.DisplayName = "server name "
         commandItem.Switch = "/server:"
         commandItem.SharedValuesGroupIndex = 67
-        commandItem.InputControlType = 1 'TEXT
+        commandItem.InputControlType = InputControlTypeEnum.TextBox 'TEXT
         commandItem.AutoQuote = True
         commandItem.ConcatenateTextValueToPrevText = True
         commandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -42,7 +42,7 @@ Module WdsUtil_Get_AllMulticastTrans
         commandItem.Index = itemCount
         commandItem.DisplayName = "Display information about client computers"
         commandItem.Switch = "/show:clients"
-        commandItem.InputControlType = 2 'CHECKBOX
+        commandItem.InputControlType = InputControlTypeEnum.CheckBox 'CHECKBOX
         commandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         commandItem.SyntaxPosition = currentSyntaxPosition
         ReDim Preserve CommandDataList.Item(itemCount)
@@ -54,7 +54,7 @@ Module WdsUtil_Get_AllMulticastTrans
         commandItem.Index = itemCount
         commandItem.DisplayName = "Exclude deactivated transmissions"
         commandItem.Switch = "/excludedeletepending"
-        commandItem.InputControlType = 2 'CHECKBOX
+        commandItem.InputControlType = InputControlTypeEnum.CheckBox 'CHECKBOX
         commandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         commandItem.SyntaxPosition = currentSyntaxPosition
         ReDim Preserve CommandDataList.Item(itemCount)

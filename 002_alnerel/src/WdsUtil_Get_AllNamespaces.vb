@@ -26,7 +26,7 @@ Module WdsUtil_Get_AllNamespaces
         commandItem.DisplayName = "server name "
         commandItem.Switch = "/server:"
         commandItem.SharedValuesGroupIndex = 67
-        commandItem.InputControlType = 1 'TEXT
+        commandItem.InputControlType = InputControlTypeEnum.TextBox 'TEXT
         commandItem.AutoQuote = True
         commandItem.ConcatenateTextValueToPrevText = True
         commandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -43,7 +43,7 @@ Module WdsUtil_Get_AllNamespaces
         commandItem.Index = itemCount
         commandItem.DisplayName = "content provider name "
         commandItem.Switch = "/contentprovider:"
-        commandItem.InputControlType = 1 'TEXT
+        commandItem.InputControlType = InputControlTypeEnum.TextBox 'TEXT
         commandItem.AutoQuote = True
         commandItem.ConcatenateTextValueToPrevText = True
         commandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -58,7 +58,7 @@ Module WdsUtil_Get_AllNamespaces
         commandItem.Index = itemCount
         commandItem.DisplayName = "Display information about client computers"
         commandItem.Switch = "/show:clients"
-        commandItem.InputControlType = 2 'CHECKBOX
+        commandItem.InputControlType = InputControlTypeEnum.CheckBox 'CHECKBOX
         commandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         commandItem.SyntaxPosition = currentSyntaxPosition
         ReDim Preserve CommandDataList.Item(itemCount)
@@ -70,7 +70,7 @@ Module WdsUtil_Get_AllNamespaces
         commandItem.Index = itemCount
         commandItem.DisplayName = "Exclude deactivated transmissions"
         commandItem.Switch = "/excludedeletepending"
-        commandItem.InputControlType = 2 'CHECKBOX
+        commandItem.InputControlType = InputControlTypeEnum.CheckBox 'CHECKBOX
         commandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         commandItem.SyntaxPosition = currentSyntaxPosition
         ReDim Preserve CommandDataList.Item(itemCount)

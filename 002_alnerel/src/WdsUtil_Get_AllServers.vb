@@ -25,7 +25,7 @@ Module WdsUtil_Get_AllServers
         ' /progress, /verbose and /server: use group indexes 65, 66 and 67 in the other query
         ' builders here as well. Keep the same numbers when copying these items.
         commandItem.SharedValuesGroupIndex = 65
-        commandItem.InputControlType = 2 'CHECKBOX
+        commandItem.InputControlType = InputControlTypeEnum.CheckBox 'CHECKBOX
         commandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' currentSyntaxPosition is still incremented for the fixed-position items, so their
         ' counter slots go unused. With the global at 5 on entry, /show: gets 9, /detailed 10,
@@ -42,7 +42,7 @@ Module WdsUtil_Get_AllServers
         commandItem.DisplayName = "Display verbose output"
         commandItem.Switch = "/verbose"
         commandItem.SharedValuesGroupIndex = 66
-        commandItem.InputControlType = 2 'CHECKBOX
+        commandItem.InputControlType = InputControlTypeEnum.CheckBox 'CHECKBOX
         commandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         commandItem.SyntaxPosition = 3
         ReDim Preserve CommandDataList.Item(itemCount)
@@ -55,7 +55,7 @@ Module WdsUtil_Get_AllServers
         commandItem.Index = itemCount
         commandItem.DisplayName = "type of information to show"
         commandItem.Switch = "/show:"
-        commandItem.InputControlType = 5 'COMBOBOX
+        commandItem.InputControlType = InputControlTypeEnum.TextAndComboBox 'COMBOBOX
         '
         commandItem.IsRequired = True
         ' The (True, True) call comes before the entries. Each entry then takes its index from a
@@ -78,7 +78,7 @@ Module WdsUtil_Get_AllServers
         commandItem.Index = itemCount
         commandItem.DisplayName = "Return image metadata from each image"
         commandItem.Switch = "/detailed"
-        commandItem.InputControlType = 2 'CHECKBOX
+        commandItem.InputControlType = InputControlTypeEnum.CheckBox 'CHECKBOX
         commandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         commandItem.SyntaxPosition = currentSyntaxPosition
         ReDim Preserve CommandDataList.Item(itemCount)
@@ -91,7 +91,7 @@ Module WdsUtil_Get_AllServers
         commandItem.Index = itemCount
         commandItem.DisplayName = "include entire forest "
         commandItem.Switch = "/forest:"
-        commandItem.InputControlType = 5 'COMBOBOX
+        commandItem.InputControlType = InputControlTypeEnum.TextAndComboBox 'COMBOBOX
         '
         IncrementComboIndex(True, True)
         ' This uses the same index sequence as /show:. Reordering these lines changes which index

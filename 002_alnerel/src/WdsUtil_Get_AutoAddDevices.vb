@@ -22,7 +22,7 @@ Module WdsUtil_Get_AutoAddDevices
         commandItem.DisplayName = "Display progress status"
         commandItem.Switch = "/progress"
         commandItem.SharedValuesGroupIndex = 65
-        commandItem.InputControlType = 2 'CHECKBOX
+        commandItem.InputControlType = InputControlTypeEnum.CheckBox 'CHECKBOX
         commandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' The counter still advances for the fixed items. With the global at 5 on entry, /server:
         ' gets 9, /devicetype: 10 and help 11.
@@ -38,7 +38,7 @@ Module WdsUtil_Get_AutoAddDevices
         commandItem.DisplayName = "Display verbose output"
         commandItem.Switch = "/verbose"
         commandItem.SharedValuesGroupIndex = 66
-        commandItem.InputControlType = 2 'CHECKBOX
+        commandItem.InputControlType = InputControlTypeEnum.CheckBox 'CHECKBOX
         commandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         commandItem.SyntaxPosition = 3
         ReDim Preserve CommandDataList.Item(itemCount)
@@ -53,7 +53,7 @@ Module WdsUtil_Get_AutoAddDevices
         commandItem.Switch = "/server:"
         ' This uses the same group index, 67, as /server: in the other query builders here.
         commandItem.SharedValuesGroupIndex = 67
-        commandItem.InputControlType = 1 'TEXT
+        commandItem.InputControlType = InputControlTypeEnum.TextBox 'TEXT
         commandItem.AutoQuote = True
         commandItem.ConcatenateTextValueToPrevText = True
         commandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -68,7 +68,7 @@ Module WdsUtil_Get_AutoAddDevices
         commandItem.Index = itemCount
         commandItem.DisplayName = "Device Type"
         commandItem.Switch = "/devicetype:"
-        commandItem.InputControlType = 5 'COMBOBOX
+        commandItem.InputControlType = InputControlTypeEnum.TextAndComboBox 'COMBOBOX
         '
         commandItem.IsRequired = True
         ' The (True, True) call precedes the entries. Each entry takes its index from a (False,

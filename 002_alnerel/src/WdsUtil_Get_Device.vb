@@ -27,7 +27,7 @@ Module WdsUtil_Get_Device
         ' both strings here.
         commandItem.DependencyPolicies = "/id:^4~0"
         commandItem.ExclusiveList = "/id:-"
-        commandItem.InputControlType = 1 'TEXT
+        commandItem.InputControlType = InputControlTypeEnum.TextBox 'TEXT
         commandItem.IsRequired = True
         commandItem.AutoQuote = True
         commandItem.ConcatenateTextValueToPrevText = True
@@ -46,7 +46,7 @@ Module WdsUtil_Get_Device
         ' These lists mirror those on /device:, so change the two items together.
         commandItem.DependencyPolicies = "/device:^4~0"
         commandItem.ExclusiveList = "/device:-"
-        commandItem.InputControlType = 1 'TEXT
+        commandItem.InputControlType = InputControlTypeEnum.TextBox 'TEXT
         commandItem.IsRequired = True
         commandItem.AutoQuote = True
         commandItem.ConcatenateTextValueToPrevText = True
@@ -62,7 +62,7 @@ Module WdsUtil_Get_Device
         commandItem.Index = itemCount
         commandItem.DisplayName = "Domain"
         commandItem.Switch = "/domain:"
-        commandItem.InputControlType = 1 'TEXT
+        commandItem.InputControlType = InputControlTypeEnum.TextBox 'TEXT
         commandItem.AutoQuote = True
         commandItem.ConcatenateTextValueToPrevText = True
         commandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -77,7 +77,7 @@ Module WdsUtil_Get_Device
         commandItem.Index = itemCount
         commandItem.DisplayName = "search entire forest "
         commandItem.Switch = "/forest:"
-        commandItem.InputControlType = 5 'COMBOBOX
+        commandItem.InputControlType = InputControlTypeEnum.TextAndComboBox 'COMBOBOX
         '
         IncrementComboIndex(True, True)
         ' Here the display text and the value are the same string, unlike the combo boxes in the

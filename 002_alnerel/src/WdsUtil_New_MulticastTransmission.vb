@@ -31,7 +31,7 @@ Module WdsUtil_New_MulticastTransmission
         ' The values 65, 66 and 67 on /progress, /verbose and /server: are shared with the other
         ' WdsUtil_New builders, so keep them the same across all of them.
         syntax_control_item.SharedValuesGroupIndex = 65
-        syntax_control_item.InputControlType = 2
+        syntax_control_item.InputControlType = InputControlTypeEnum.CheckBox
         syntax_control_item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' This is pinned to 2, as in every builder of this family, instead of following
         ' tmpCurrentPosition.
@@ -49,7 +49,7 @@ Module WdsUtil_New_MulticastTransmission
         syntax_control_item.DisplayName = "Display verbose output"
         syntax_control_item.Switch = "/verbose"
         syntax_control_item.SharedValuesGroupIndex = 66
-        syntax_control_item.InputControlType = 2
+        syntax_control_item.InputControlType = InputControlTypeEnum.CheckBox
         syntax_control_item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' This is pinned to 3, so the raise above is not used by this item.
         syntax_control_item.SyntaxPosition = 3
@@ -63,7 +63,7 @@ Module WdsUtil_New_MulticastTransmission
         syntax_control_item.Index = tmpCount
         syntax_control_item.DisplayName = "Image name "
         syntax_control_item.Switch = "/image:"
-        syntax_control_item.InputControlType = 1
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextBox
         syntax_control_item.IsRequired = True
         syntax_control_item.AutoQuote = True
         syntax_control_item.ConcatenateTextValueToPrevText = True
@@ -80,7 +80,7 @@ Module WdsUtil_New_MulticastTransmission
         syntax_control_item.DisplayName = "Server name "
         syntax_control_item.Switch = "/server:"
         syntax_control_item.SharedValuesGroupIndex = 67
-        syntax_control_item.InputControlType = 1
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextBox
         syntax_control_item.AutoQuote = True
         syntax_control_item.ConcatenateTextValueToPrevText = True
         syntax_control_item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -95,7 +95,7 @@ Module WdsUtil_New_MulticastTransmission
         syntax_control_item.Index = tmpCount
         syntax_control_item.DisplayName = "Friendly Name"
         syntax_control_item.Switch = "/friendlyname:"
-        syntax_control_item.InputControlType = 1
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextBox
         syntax_control_item.IsRequired = True
         syntax_control_item.AutoQuote = True
         syntax_control_item.ConcatenateTextValueToPrevText = True
@@ -111,7 +111,7 @@ Module WdsUtil_New_MulticastTransmission
         syntax_control_item.Index = tmpCount
         syntax_control_item.DisplayName = "Description "
         syntax_control_item.Switch = "/description:"
-        syntax_control_item.InputControlType = 1
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextBox
         syntax_control_item.AutoQuote = True
         syntax_control_item.ConcatenateTextValueToPrevText = True
         syntax_control_item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -128,7 +128,7 @@ Module WdsUtil_New_MulticastTransmission
         ' The value install is written into the switch itself, and the item is set read-only and
         ' checked from the start.
         syntax_control_item.Switch = "/imagetype:install"
-        syntax_control_item.InputControlType = 2
+        syntax_control_item.InputControlType = InputControlTypeEnum.CheckBox
         syntax_control_item.IsReadOnly = True
         syntax_control_item.IsRequired = True
         syntax_control_item.IsChecked = True
@@ -145,7 +145,7 @@ Module WdsUtil_New_MulticastTransmission
         syntax_control_item.Index = tmpCount
         syntax_control_item.DisplayName = "Image Group name "
         syntax_control_item.Switch = "/imagegroup:"
-        syntax_control_item.InputControlType = 1
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextBox
         syntax_control_item.AutoQuote = True
         syntax_control_item.ConcatenateTextValueToPrevText = True
         syntax_control_item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -160,7 +160,7 @@ Module WdsUtil_New_MulticastTransmission
         syntax_control_item.Index = tmpCount
         syntax_control_item.DisplayName = "image file name"
         syntax_control_item.Switch = "/filename:"
-        syntax_control_item.InputControlType = 1
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextBox
         syntax_control_item.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         syntax_control_item.AutoQuote = True
         syntax_control_item.ConcatenateTextValueToPrevText = True
@@ -176,7 +176,7 @@ Module WdsUtil_New_MulticastTransmission
         syntax_control_item.Index = tmpCount
         syntax_control_item.DisplayName = "Transmission Type"
         syntax_control_item.Switch = "/transmissiontype:"
-        syntax_control_item.InputControlType = 5
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextAndComboBox
         syntax_control_item.IsRequired = True
         ' The (True, True) call comes first. Each IncrementComboIndex(False, False) below runs as
         ' an argument just before its own SetComboBoxData call, so those calls run in the order
@@ -202,7 +202,7 @@ Module WdsUtil_New_MulticastTransmission
         ' This text repeats the /transmissiontype: switch and its scheduledcast value from the
         ' item above. It must stay identical to both if either is renamed.
         syntax_control_item.DependencyPolicies = "/transmissiontype:scheduledcast^1~2"
-        syntax_control_item.InputControlType = 1
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextBox
         syntax_control_item.AutoQuote = True
         syntax_control_item.ConcatenateTextValueToPrevText = True
         syntax_control_item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -219,7 +219,7 @@ Module WdsUtil_New_MulticastTransmission
         syntax_control_item.Switch = "/clients:"
         ' This uses the same dependency text as /time:, so keep the two in step.
         syntax_control_item.DependencyPolicies = "/transmissiontype:scheduledcast^1~2"
-        syntax_control_item.InputControlType = 1
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextBox
         syntax_control_item.AutoQuote = True
         syntax_control_item.ConcatenateTextValueToPrevText = True
         syntax_control_item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -32,7 +32,7 @@ Module WdsUtil_New_Namespace
         ' The values 65, 66 and 67 here match the same three switches in the other WdsUtil_New
         ' builders, so keep them matched.
         syntax_control_item.SharedValuesGroupIndex = 65
-        syntax_control_item.InputControlType = 2
+        syntax_control_item.InputControlType = InputControlTypeEnum.CheckBox
         syntax_control_item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' This is pinned to 2, like /progress in every builder of this family.
         syntax_control_item.SyntaxPosition = 2
@@ -48,7 +48,7 @@ Module WdsUtil_New_Namespace
         syntax_control_item.DisplayName = "Display verbose output"
         syntax_control_item.Switch = "/verbose"
         syntax_control_item.SharedValuesGroupIndex = 66
-        syntax_control_item.InputControlType = 2
+        syntax_control_item.InputControlType = InputControlTypeEnum.CheckBox
         syntax_control_item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' This is pinned to 3, so the raise of tmpCurrentPosition above is not used here.
         syntax_control_item.SyntaxPosition = 3
@@ -63,7 +63,7 @@ Module WdsUtil_New_Namespace
         syntax_control_item.DisplayName = "Server name "
         syntax_control_item.Switch = "/server:"
         syntax_control_item.SharedValuesGroupIndex = 67
-        syntax_control_item.InputControlType = 1
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextBox
         syntax_control_item.AutoQuote = True
         syntax_control_item.ConcatenateTextValueToPrevText = True
         syntax_control_item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -78,7 +78,7 @@ Module WdsUtil_New_Namespace
         syntax_control_item.Index = tmpCount
         syntax_control_item.DisplayName = "Friendly Name"
         syntax_control_item.Switch = "/friendlyname:"
-        syntax_control_item.InputControlType = 1
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextBox
         syntax_control_item.IsRequired = True
         syntax_control_item.AutoQuote = True
         syntax_control_item.ConcatenateTextValueToPrevText = True
@@ -94,7 +94,7 @@ Module WdsUtil_New_Namespace
         syntax_control_item.Index = tmpCount
         syntax_control_item.DisplayName = "Description "
         syntax_control_item.Switch = "/description:"
-        syntax_control_item.InputControlType = 1
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextBox
         syntax_control_item.AutoQuote = True
         syntax_control_item.ConcatenateTextValueToPrevText = True
         syntax_control_item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -109,7 +109,7 @@ Module WdsUtil_New_Namespace
         syntax_control_item.Index = tmpCount
         syntax_control_item.DisplayName = "Namespace name"
         syntax_control_item.Switch = "/namespace:"
-        syntax_control_item.InputControlType = 1
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextBox
         syntax_control_item.IsRequired = True
         syntax_control_item.AutoQuote = True
         syntax_control_item.ConcatenateTextValueToPrevText = True
@@ -125,7 +125,7 @@ Module WdsUtil_New_Namespace
         syntax_control_item.Index = tmpCount
         syntax_control_item.DisplayName = "Content Provider name"
         syntax_control_item.Switch = "/contentprovider:"
-        syntax_control_item.InputControlType = 1
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextBox
         syntax_control_item.IsRequired = True
         syntax_control_item.AutoQuote = True
         syntax_control_item.ConcatenateTextValueToPrevText = True
@@ -141,7 +141,7 @@ Module WdsUtil_New_Namespace
         syntax_control_item.Index = tmpCount
         syntax_control_item.DisplayName = "Content Provider Configuration String"
         syntax_control_item.Switch = "/configstring:"
-        syntax_control_item.InputControlType = 1
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextBox
         syntax_control_item.AutoQuote = True
         syntax_control_item.ConcatenateTextValueToPrevText = True
         syntax_control_item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -156,7 +156,7 @@ Module WdsUtil_New_Namespace
         syntax_control_item.Index = tmpCount
         syntax_control_item.DisplayName = "Namespace Type"
         syntax_control_item.Switch = "/namespacetype:"
-        syntax_control_item.InputControlType = 5
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextAndComboBox
         syntax_control_item.IsRequired = True
         ' The (True, True) call comes before the SetComboBoxData lines. Their index arguments come
         ' from IncrementComboIndex(False, False), evaluated just before each of those calls.
@@ -181,7 +181,7 @@ Module WdsUtil_New_Namespace
         ' This repeats the /namespacetype: switch and the scheduledcast value set above, so keep
         ' it identical to both.
         syntax_control_item.DependencyPolicies = "/namespacetype:scheduledcast^1~2"
-        syntax_control_item.InputControlType = 1
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextBox
         syntax_control_item.AutoQuote = True
         syntax_control_item.ConcatenateTextValueToPrevText = True
         syntax_control_item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -198,7 +198,7 @@ Module WdsUtil_New_Namespace
         syntax_control_item.Switch = "/clients:"
         ' This uses the same dependency text as /time:, so change the two together.
         syntax_control_item.DependencyPolicies = "/namespacetype:scheduledcast^1~2"
-        syntax_control_item.InputControlType = 1
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextBox
         syntax_control_item.AutoQuote = True
         syntax_control_item.ConcatenateTextValueToPrevText = True
         syntax_control_item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

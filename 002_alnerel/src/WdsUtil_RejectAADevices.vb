@@ -30,7 +30,7 @@ Module WdsUtil_RejectAADevices
         ' The values 65, 66 and 67 on these first three switches match the other WdsUtil_New
         ' builders, so keep them matched.
         syntax_control_item.SharedValuesGroupIndex = 65
-        syntax_control_item.InputControlType = 2
+        syntax_control_item.InputControlType = InputControlTypeEnum.CheckBox
         syntax_control_item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' This is pinned to 2 rather than taking tmpCurrentPosition, as in the other builders.
         syntax_control_item.SyntaxPosition = 2
@@ -45,7 +45,7 @@ Module WdsUtil_RejectAADevices
         syntax_control_item.DisplayName = "Display verbose output"
         syntax_control_item.Switch = "/verbose"
         syntax_control_item.SharedValuesGroupIndex = 66
-        syntax_control_item.InputControlType = 2
+        syntax_control_item.InputControlType = InputControlTypeEnum.CheckBox
         syntax_control_item.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         syntax_control_item.SyntaxPosition = 3
         ReDim Preserve syntax_command_collection.Item(tmpCount)
@@ -59,7 +59,7 @@ Module WdsUtil_RejectAADevices
         syntax_control_item.DisplayName = "Server name "
         syntax_control_item.Switch = "/server:"
         syntax_control_item.SharedValuesGroupIndex = 67
-        syntax_control_item.InputControlType = 1
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextBox
         syntax_control_item.AutoQuote = True
         syntax_control_item.ConcatenateTextValueToPrevText = True
         syntax_control_item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -74,7 +74,7 @@ Module WdsUtil_RejectAADevices
         syntax_control_item.Index = tmpCount
         syntax_control_item.DisplayName = "Request Id"
         syntax_control_item.Switch = "/requestid:"
-        syntax_control_item.InputControlType = 5
+        syntax_control_item.InputControlType = InputControlTypeEnum.TextAndComboBox
         syntax_control_item.IsRequired = True
         syntax_control_item.AutoQuote = True
         ' The (True, True) call runs before the single SetComboBoxData line, which gets its index

@@ -35,7 +35,7 @@ Module WdsUtil_Remove_Namespace
         ' The same group number 65 is given to /progress in the other builders, as are 66 for
         ' /verbose and 67 for /server:. Keep them matching.
         mySubItem.SharedValuesGroupIndex = 65
-        mySubItem.InputControlType = 2
+        mySubItem.InputControlType = InputControlTypeEnum.CheckBox
         mySubItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' Fixed at 2 instead of the counter, and 3 for /verbose below. The counter still advances,
         ' so later positions keep their offsets.
@@ -54,7 +54,7 @@ Module WdsUtil_Remove_Namespace
         mySubItem.DisplayName = "Display verbose output"
         mySubItem.Switch = "/verbose"
         mySubItem.SharedValuesGroupIndex = 66
-        mySubItem.InputControlType = 2
+        mySubItem.InputControlType = InputControlTypeEnum.CheckBox
         mySubItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         mySubItem.SyntaxPosition = 3
         ReDim Preserve j.Item(index)
@@ -71,7 +71,7 @@ Module WdsUtil_Remove_Namespace
         ' The trailing colon follows the wdsutil syntax above, where the name comes straight after
         ' the switch.
         mySubItem.Switch = "/namespace:"
-        mySubItem.InputControlType = 1
+        mySubItem.InputControlType = InputControlTypeEnum.TextBox
         mySubItem.IsRequired = True
         mySubItem.AutoQuote = True
         mySubItem.ConcatenateTextValueToPrevText = True
@@ -90,7 +90,7 @@ Module WdsUtil_Remove_Namespace
         mySubItem.DisplayName = "server name"
         mySubItem.Switch = "/server:"
         mySubItem.SharedValuesGroupIndex = 67
-        mySubItem.InputControlType = 1
+        mySubItem.InputControlType = InputControlTypeEnum.TextBox
         mySubItem.AutoQuote = True
         mySubItem.ConcatenateTextValueToPrevText = True
         mySubItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -108,7 +108,7 @@ Module WdsUtil_Remove_Namespace
         mySubItem.Index = index
         mySubItem.DisplayName = "Remove immediately and terminate all clients"
         mySubItem.Switch = "/force"
-        mySubItem.InputControlType = 2
+        mySubItem.InputControlType = InputControlTypeEnum.CheckBox
         mySubItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         mySubItem.SyntaxPosition = globalNextSyntaxPosition
         ReDim Preserve j.Item(index)

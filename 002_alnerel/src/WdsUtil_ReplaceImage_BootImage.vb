@@ -36,7 +36,7 @@ Module WdsUtil_ReplaceImage_BootImage
         mySubItem.Switch = "/progress"
         ' Group numbers 65, 66 and 67 match the same switches in the other builders shown.
         mySubItem.SharedValuesGroupIndex = 65
-        mySubItem.InputControlType = 2
+        mySubItem.InputControlType = InputControlTypeEnum.CheckBox
         mySubItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' Fixed position 2, with 3 for /verbose. The counter still advances so every later item
         ' keeps its place.
@@ -53,7 +53,7 @@ Module WdsUtil_ReplaceImage_BootImage
         mySubItem.DisplayName = "Display verbose output"
         mySubItem.Switch = "/verbose"
         mySubItem.SharedValuesGroupIndex = 66
-        mySubItem.InputControlType = 2
+        mySubItem.InputControlType = InputControlTypeEnum.CheckBox
         mySubItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         mySubItem.SyntaxPosition = 3
         ReDim Preserve j.Item(index)
@@ -68,7 +68,7 @@ Module WdsUtil_ReplaceImage_BootImage
         mySubItem.Index = index
         mySubItem.DisplayName = "Image name"
         mySubItem.Switch = "/image:"
-        mySubItem.InputControlType = 1
+        mySubItem.InputControlType = InputControlTypeEnum.TextBox
         mySubItem.IsRequired = True
         mySubItem.AutoQuote = True
         mySubItem.ConcatenateTextValueToPrevText = True
@@ -87,7 +87,7 @@ Module WdsUtil_ReplaceImage_BootImage
         mySubItem.DisplayName = "server name"
         mySubItem.Switch = "/server:"
         mySubItem.SharedValuesGroupIndex = 67
-        mySubItem.InputControlType = 1
+        mySubItem.InputControlType = InputControlTypeEnum.TextBox
         mySubItem.AutoQuote = True
         mySubItem.ConcatenateTextValueToPrevText = True
         mySubItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -105,7 +105,7 @@ Module WdsUtil_ReplaceImage_BootImage
         mySubItem.Index = index
         mySubItem.DisplayName = "Image Type"
         mySubItem.Switch = "/imagetype:boot"
-        mySubItem.InputControlType = 2
+        mySubItem.InputControlType = InputControlTypeEnum.CheckBox
         mySubItem.IsReadOnly = True
         mySubItem.IsRequired = True
         mySubItem.IsChecked = True
@@ -124,7 +124,7 @@ Module WdsUtil_ReplaceImage_BootImage
         mySubItem.Index = index
         mySubItem.DisplayName = "Image Architecture"
         mySubItem.Switch = "/architecture:"
-        mySubItem.InputControlType = 5
+        mySubItem.InputControlType = InputControlTypeEnum.TextAndComboBox
 
         ' The first call, with both flags True, is made only for its effect before any entry is
         ' added. Each later call supplies the index of one entry.
@@ -150,7 +150,7 @@ Module WdsUtil_ReplaceImage_BootImage
         mySubItem.Index = index
         mySubItem.DisplayName = "image file name"
         mySubItem.Switch = "/filename:"
-        mySubItem.InputControlType = 1
+        mySubItem.InputControlType = InputControlTypeEnum.TextBox
         mySubItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen 'allows the value of the inputcontrol to be browsed and selected form disk
         mySubItem.AutoQuote = True
         mySubItem.ConcatenateTextValueToPrevText = True
@@ -170,7 +170,7 @@ Module WdsUtil_ReplaceImage_BootImage
         ' Both switches live in one item because the wdsutil syntax puts /ReplacementImage
         ' directly before /ImageFile. The entered path follows the colon.
         mySubItem.Switch = "/replacementimage /imagefile:"
-        mySubItem.InputControlType = 1
+        mySubItem.InputControlType = InputControlTypeEnum.TextBox
         mySubItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen 'allows the value of the inputcontrol to be browsed and selected form disk
         mySubItem.IsRequired = True
         mySubItem.AutoQuote = True
@@ -192,7 +192,7 @@ Module WdsUtil_ReplaceImage_BootImage
         mySubItem.Index = index
         mySubItem.DisplayName = "Image display name"
         mySubItem.Switch = "/name:"
-        mySubItem.InputControlType = 1
+        mySubItem.InputControlType = InputControlTypeEnum.TextBox
         mySubItem.AutoQuote = True
         mySubItem.ConcatenateTextValueToPrevText = True
         mySubItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -209,7 +209,7 @@ Module WdsUtil_ReplaceImage_BootImage
         mySubItem.Index = index
         mySubItem.DisplayName = "Image description"
         mySubItem.Switch = "/description:"
-        mySubItem.InputControlType = 1
+        mySubItem.InputControlType = InputControlTypeEnum.TextBox
         mySubItem.AutoQuote = True
         mySubItem.ConcatenateTextValueToPrevText = True
         mySubItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -40,7 +40,7 @@ Module WdsUtil_ReplaceImage_InstallationImage
         ' Group numbers 65, 66 and 67 are the same ones used for these switches in the other
         ' builders. Keep them in step.
         mySubItem.SharedValuesGroupIndex = 65
-        mySubItem.InputControlType = 2
+        mySubItem.InputControlType = InputControlTypeEnum.CheckBox
         mySubItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         ' Fixed at 2, with 3 for /verbose, while the counter still advances. Removing one of these
         ' items would shift every later position down by one.
@@ -57,7 +57,7 @@ Module WdsUtil_ReplaceImage_InstallationImage
         mySubItem.DisplayName = "Display verbose output"
         mySubItem.Switch = "/verbose"
         mySubItem.SharedValuesGroupIndex = 66
-        mySubItem.InputControlType = 2
+        mySubItem.InputControlType = InputControlTypeEnum.CheckBox
         mySubItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         mySubItem.SyntaxPosition = 3
         ReDim Preserve j.Item(index)
@@ -72,7 +72,7 @@ Module WdsUtil_ReplaceImage_InstallationImage
         mySubItem.Index = index
         mySubItem.DisplayName = "Image name"
         mySubItem.Switch = "/image:"
-        mySubItem.InputControlType = 1
+        mySubItem.InputControlType = InputControlTypeEnum.TextBox
         mySubItem.IsRequired = True
         mySubItem.AutoQuote = True
         mySubItem.ConcatenateTextValueToPrevText = True
@@ -91,7 +91,7 @@ Module WdsUtil_ReplaceImage_InstallationImage
         mySubItem.DisplayName = "server name"
         mySubItem.Switch = "/server:"
         mySubItem.SharedValuesGroupIndex = 67
-        mySubItem.InputControlType = 1
+        mySubItem.InputControlType = InputControlTypeEnum.TextBox
         mySubItem.AutoQuote = True
         mySubItem.ConcatenateTextValueToPrevText = True
         mySubItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -109,7 +109,7 @@ Module WdsUtil_ReplaceImage_InstallationImage
         mySubItem.Index = index
         mySubItem.DisplayName = "Image Type"
         mySubItem.Switch = "/imagetype:install"
-        mySubItem.InputControlType = 2
+        mySubItem.InputControlType = InputControlTypeEnum.CheckBox
         mySubItem.IsReadOnly = True
         mySubItem.IsRequired = True
         mySubItem.IsChecked = True
@@ -127,7 +127,7 @@ Module WdsUtil_ReplaceImage_InstallationImage
         mySubItem.Index = index
         mySubItem.DisplayName = "Image Group name "
         mySubItem.Switch = "/imagegroup:"
-        mySubItem.InputControlType = 1
+        mySubItem.InputControlType = InputControlTypeEnum.TextBox
         mySubItem.AutoQuote = True
         mySubItem.ConcatenateTextValueToPrevText = True
         mySubItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -144,7 +144,7 @@ Module WdsUtil_ReplaceImage_InstallationImage
         mySubItem.Index = index
         mySubItem.DisplayName = "image file name"
         mySubItem.Switch = "/filename:"
-        mySubItem.InputControlType = 1
+        mySubItem.InputControlType = InputControlTypeEnum.TextBox
         mySubItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen 'allows the value of the inputcontrol to be browsed and selected form disk
         mySubItem.AutoQuote = True
         mySubItem.ConcatenateTextValueToPrevText = True
@@ -164,7 +164,7 @@ Module WdsUtil_ReplaceImage_InstallationImage
         ' One item holds both switches, in the order the wdsutil syntax gives them. The chosen
         ' path follows the colon.
         mySubItem.Switch = "/replacementimage /imagefile:"
-        mySubItem.InputControlType = 1
+        mySubItem.InputControlType = InputControlTypeEnum.TextBox
         mySubItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen 'allows the value of the inputcontrol to be browsed and selected form disk
         mySubItem.IsRequired = True
         mySubItem.AutoQuote = True
@@ -187,7 +187,7 @@ Module WdsUtil_ReplaceImage_InstallationImage
         mySubItem.DisplayName = "Source Image name"
         ' Carries no IsRequired, matching the brackets around /SourceImage in the syntax above.
         mySubItem.Switch = "/sourceimage:"
-        mySubItem.InputControlType = 1
+        mySubItem.InputControlType = InputControlTypeEnum.TextBox
         mySubItem.AutoQuote = True
         mySubItem.ConcatenateTextValueToPrevText = True
         mySubItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -203,7 +203,7 @@ Module WdsUtil_ReplaceImage_InstallationImage
         mySubItem.Index = index
         mySubItem.DisplayName = "Image display name"
         mySubItem.Switch = "/name:"
-        mySubItem.InputControlType = 1
+        mySubItem.InputControlType = InputControlTypeEnum.TextBox
         mySubItem.AutoQuote = True
         mySubItem.ConcatenateTextValueToPrevText = True
         mySubItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -219,7 +219,7 @@ Module WdsUtil_ReplaceImage_InstallationImage
         mySubItem.Index = index
         mySubItem.DisplayName = "Image description"
         mySubItem.Switch = "/description:"
-        mySubItem.InputControlType = 1
+        mySubItem.InputControlType = InputControlTypeEnum.TextBox
         mySubItem.AutoQuote = True
         mySubItem.ConcatenateTextValueToPrevText = True
         mySubItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -23,7 +23,7 @@ Module Where
             .DisplayName = "Recursively Search Directory"
             .Switch = "/r"
             .BrowseDialogType = alnerel.BrowseDialogTypeStruct.Folder
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
@@ -40,7 +40,7 @@ Module Where
             .Index = index_
             .DisplayName = "Return Exit Code Only"
             .Switch = "/q"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
         End With
@@ -58,7 +58,7 @@ Module Where
             .Index = index_
             .DisplayName = "Display Matched File Name In Double Quotes"
             .Switch = "/f"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
         End With
@@ -74,7 +74,7 @@ Module Where
             .Index = index_
             .DisplayName = "Display File Size And Last Modified Date And Time"
             .Switch = "/t"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
         End With
@@ -89,7 +89,7 @@ Module Where
         With myCommandItem_1
             .Index = index_
             .DisplayName = "Search Pattern"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = alnerel.globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = nextSyntaxPosition
         End With

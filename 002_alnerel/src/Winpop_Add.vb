@@ -30,7 +30,7 @@ Module Winpop_Add
             itemTemp.index = index
             itemTemp.displayName = "Create User"
             itemTemp.switch = "/createuser"
-            itemTemp.inputControlType = 2
+            itemTemp.inputControlType = InputControlTypeEnum.CheckBox
             itemTemp.permanentBgColor = globalItemGroup_1_BackgroundColoR_
             itemTemp.syntaxPosition = syntaxPosition
             ReDim Preserve .Item(0 To index)
@@ -45,7 +45,7 @@ Module Winpop_Add
             ' Renaming that switch means updating this string.
             itemTemp.dependencyPolicies = "/createuser^13~24"
             itemTemp.isPassword = True
-            itemTemp.inputControlType = 1 ' 1 = myTextBox) '13 means TextBoxWithSharedPassword ,3 = menuItem, 2 = checkBox
+            itemTemp.inputControlType = InputControlTypeEnum.TextBox ' 1 = myTextBox) '13 means TextBoxWithSharedPassword ,3 = menuItem, 2 = checkBox
             itemTemp.permanentBgColor = globalItemGroup_1_BackgroundColoR_
             itemTemp.syntaxPosition = syntaxPosition
             ReDim Preserve .Item(0 To index)

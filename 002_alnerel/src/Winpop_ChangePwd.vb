@@ -30,7 +30,7 @@ Module Winpop_ChangePwd
             ' Overriding displayName, as Winpop_Add does, would mean updating this text.
             itemTemp.dependencyPolicies = "UserName@DomainName^13~24"
             itemTemp.isPassword = True
-            itemTemp.inputControlType = 1 ' 1 = myTextBox) '13 means TextBoxWithSharedPassword ,3 = menuItem, 2 = checkBox
+            itemTemp.inputControlType = InputControlTypeEnum.TextBox ' 1 = myTextBox) '13 means TextBoxWithSharedPassword ,3 = menuItem, 2 = checkBox
             itemTemp.permanentBgColor = globalItemGroup_1_BackgroundColoR_
             itemTemp.syntaxPosition = syntaxPosition
             ReDim Preserve .Item(0 To index)

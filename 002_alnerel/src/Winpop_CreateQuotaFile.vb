@@ -27,7 +27,7 @@ Module Winpop_CreateQuotaFile
             itemTemp.index = index
             itemTemp.displayName = "User"
             itemTemp.switch = "/user:"
-            itemTemp.inputControlType = 1 ' 1 = myTextBox) '13 means TextBoxWithSharedPassword ,3 = menuItem, 2 = checkBox
+            itemTemp.inputControlType = InputControlTypeEnum.TextBox ' 1 = myTextBox) '13 means TextBoxWithSharedPassword ,3 = menuItem, 2 = checkBox
             ' The switch ends in a colon, and this flag marks the typed value for joining to the
             ' text before it.
             itemTemp.concatenateTextValueToPrevText = True

@@ -24,7 +24,7 @@ Module Wscript
         CommandObjectHash.Item(0) = New MyCommandItem With {.Index = 0,
                 .DisplayName = "Script Name.Extension",
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen,
-                .InputControlType = 1,
+                .InputControlType = InputControlTypeEnum.TextBox,
                 .AutoQuote = True,
                 .IsRequired = True,
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_,
@@ -37,7 +37,7 @@ Module Wscript
                 .DisplayName = "Batch Mode",
                 .Switch = "//B",
                 .ExclusiveList = "//I-",
-                .InputControlType = 2,
+                .InputControlType = InputControlTypeEnum.CheckBox,
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_,
                 .SyntaxPosition = 3}
 
@@ -45,7 +45,7 @@ Module Wscript
         CommandObjectHash.Item(2) = New MyCommandItem With {.Index = 2,
                 .DisplayName = "Enable Active Debugging",
                 .Switch = "//D",
-                .InputControlType = 2,
+                .InputControlType = InputControlTypeEnum.CheckBox,
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_,
                 .SyntaxPosition = 4}
 
@@ -55,7 +55,7 @@ Module Wscript
         CommandObjectHash.Item(3) = New MyCommandItem With {.Index = 3,
                 .DisplayName = "Use Engine",
                 .Switch = "//E:",
-                .InputControlType = 1,
+                .InputControlType = InputControlTypeEnum.TextBox,
                 .ConcatenateTextValueToPrevText = True,
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_,
                 .SyntaxPosition = 5}
@@ -65,7 +65,7 @@ Module Wscript
         CommandObjectHash.Item(4) = New MyCommandItem With {.Index = 4,
                 .DisplayName = "Default Script Host",
                 .Switch = "//H:",
-                .InputControlType = 5,
+                .InputControlType = InputControlTypeEnum.TextAndComboBox,
                 .ComboBoxItems = New MyComboBoxItemsStruct With {.Count = 2,
                     .Item = New MyComboBoxItemStruct(1) {}}}
 
@@ -87,7 +87,7 @@ Module Wscript
                 .DisplayName = "Interactive Mode",
                 .Switch = "//I",
                 .ExclusiveList = "//B-",
-                .InputControlType = 2,
+                .InputControlType = InputControlTypeEnum.CheckBox,
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_,
                 .SyntaxPosition = 7}
 
@@ -95,7 +95,7 @@ Module Wscript
         CommandObjectHash.Item(6) = New MyCommandItem With {.Index = 6,
                 .DisplayName = "Execute WSF Job",
                 .Switch = "//Job:",
-                .InputControlType = 1,
+                .InputControlType = InputControlTypeEnum.TextBox,
                 .ConcatenateTextValueToPrevText = True,
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_,
                 .SyntaxPosition = 8}
@@ -107,7 +107,7 @@ Module Wscript
                 .DisplayName = "Display Logo",
                 .Switch = "//Logo",
                 .ExclusiveList = "//Nologo-",
-                .InputControlType = 2,
+                .InputControlType = InputControlTypeEnum.CheckBox,
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_,
                 .SyntaxPosition = 9}
 
@@ -116,7 +116,7 @@ Module Wscript
                 .DisplayName = "Prevent Logo",
                 .Switch = "//Nologo",
                 .ExclusiveList = "//Logo-",
-                .InputControlType = 2,
+                .InputControlType = InputControlTypeEnum.CheckBox,
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_,
                 .SyntaxPosition = 10}
 
@@ -124,7 +124,7 @@ Module Wscript
         CommandObjectHash.Item(9) = New MyCommandItem With {.Index = 9,
                 .DisplayName = "Save Current User's Options",
                 .Switch = "//S",
-                .InputControlType = 2,
+                .InputControlType = InputControlTypeEnum.CheckBox,
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_,
                 .SyntaxPosition = 11}
 
@@ -132,7 +132,7 @@ Module Wscript
         CommandObjectHash.Item(10) = New MyCommandItem With {.Index = 10,
                 .DisplayName = "Timeout (seconds)",
                 .Switch = "//T:",
-                .InputControlType = 1,
+                .InputControlType = InputControlTypeEnum.TextBox,
                 .ConcatenateTextValueToPrevText = True,
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_,
                 .SyntaxPosition = 12}
@@ -141,7 +141,7 @@ Module Wscript
         CommandObjectHash.Item(11) = New MyCommandItem With {.Index = 11,
                 .DisplayName = "Execute In Debugger",
                 .Switch = "//X",
-                .InputControlType = 2,
+                .InputControlType = InputControlTypeEnum.CheckBox,
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_,
                 .SyntaxPosition = 13}
 
@@ -149,7 +149,7 @@ Module Wscript
         ' Arguments has no switch, so only the entered text takes part.
         CommandObjectHash.Item(12) = New MyCommandItem With {.Index = 12,
                 .DisplayName = "Arguments",
-                .InputControlType = 1,
+                .InputControlType = InputControlTypeEnum.TextBox,
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_,
                 .SyntaxPosition = 14}
 

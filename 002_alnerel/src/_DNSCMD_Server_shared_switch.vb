@@ -10,7 +10,7 @@ Module _DNSCMD_Server_shared_switch
       MyCommandItem.SharedItems.Item(4).Index = 0 
       MyCommandItem.SharedItems.Item(4).DisplayName = "Server Name"
       MyCommandItem.SharedItems.Item(4).SharedValuesGroupIndex = 4
-      MyCommandItem.SharedItems.Item(4).InputControlType = 1 ' Textbox 
+      MyCommandItem.SharedItems.Item(4).InputControlType = InputControlTypeEnum.TextBox ' Textbox 
       MyCommandItem.SharedItems.Item(4).AutoQuote = true
       MyCommandItem.SharedItems.Item(4).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
       ' Position 2 puts the server name ahead of every position the lists assign, which is 4 and

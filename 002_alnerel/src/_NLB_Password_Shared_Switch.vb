@@ -14,7 +14,7 @@ Module _NLB_Password_Shared_Switch
                 ' The group index equals the slot number, which ties this switch's values to slot
                 ' 39.
                 .Item(SHARED_DATA_ITEM_INDEX).SharedValuesGroupIndex = SHARED_DATA_ITEM_INDEX
-                .Item(SHARED_DATA_ITEM_INDEX).InputControlType = 1
+                .Item(SHARED_DATA_ITEM_INDEX).InputControlType = InputControlTypeEnum.TextBox
                 .Item(SHARED_DATA_ITEM_INDEX).IsPassword = True
                 .Item(SHARED_DATA_ITEM_INDEX).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 ' Every caller shown here overwrites Index and SyntaxPosition after fetching.

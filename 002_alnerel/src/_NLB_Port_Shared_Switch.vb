@@ -14,7 +14,7 @@ Module _NLB_Port_Shared_Switch
                 ' The group index equals the slot number, which keeps it apart from the password
                 ' switch in slot 39.
                 .Item(SHARED_DATA_ITEM_INDEX).SharedValuesGroupIndex = SHARED_DATA_ITEM_INDEX
-                .Item(SHARED_DATA_ITEM_INDEX).InputControlType = 1
+                .Item(SHARED_DATA_ITEM_INDEX).InputControlType = InputControlTypeEnum.TextBox
                 .Item(SHARED_DATA_ITEM_INDEX).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .Item(SHARED_DATA_ITEM_INDEX).SyntaxPosition = 2
             End With

@@ -15,7 +15,7 @@ Module _Netsh_InterfaceName_Shared_Switch
             MyCommandItem.SharedItems.Item(SharedItemGrpTmp).DisplayName = "Interface Name"
             MyCommandItem.SharedItems.Item(SharedItemGrpTmp).Switch = "name="
             MyCommandItem.SharedItems.Item(SharedItemGrpTmp).SharedValuesGroupIndex = SharedItemGrpTmp
-            MyCommandItem.SharedItems.Item(SharedItemGrpTmp).InputControlType = 1 'TextBox
+            MyCommandItem.SharedItems.Item(SharedItemGrpTmp).InputControlType = InputControlTypeEnum.TextBox 'TextBox
 
             MyCommandItem.SharedItems.Item(SharedItemGrpTmp).BrowseDialogType = BrowseDialogTypeStruct.NicName
             MyCommandItem.SharedItems.Item(SharedItemGrpTmp).IsRequired = True

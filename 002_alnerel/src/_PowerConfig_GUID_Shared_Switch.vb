@@ -9,7 +9,7 @@ Module _PowerConfig_GUID_Shared_Switch
             MyCommandItem.SharedItems.Item(ITEM_INDEX).Index = 0
             MyCommandItem.SharedItems.Item(ITEM_INDEX).DisplayName = "GUID"
             MyCommandItem.SharedItems.Item(ITEM_INDEX).SharedValuesGroupIndex = ITEM_INDEX
-            MyCommandItem.SharedItems.Item(ITEM_INDEX).InputControlType = 1
+            MyCommandItem.SharedItems.Item(ITEM_INDEX).InputControlType = InputControlTypeEnum.TextBox
             MyCommandItem.SharedItems.Item(ITEM_INDEX).IsRequired = True
             MyCommandItem.SharedItems.Item(ITEM_INDEX).PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
             MyCommandItem.SharedItems.Item(ITEM_INDEX).SyntaxPosition = 3

@@ -10,7 +10,7 @@ Module _RSS_VolumeName_Shared_Switch
             MyCommandItem.SharedItems.Item(i).Index = 0
             MyCommandItem.SharedItems.Item(i).DisplayName = "Volume Name(s)"
             MyCommandItem.SharedItems.Item(i).SharedValuesGroupIndex = i
-            MyCommandItem.SharedItems.Item(i).InputControlType = 1
+            MyCommandItem.SharedItems.Item(i).InputControlType = InputControlTypeEnum.TextBox
             MyCommandItem.SharedItems.Item(i).IsRequired = True
             MyCommandItem.SharedItems.Item(i).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             MyCommandItem.SharedItems.Item(i).SyntaxPosition = 2

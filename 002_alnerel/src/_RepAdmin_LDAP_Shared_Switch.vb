@@ -23,7 +23,7 @@ Function InitializeRepAdminLDAPSharedSwitchData() As MyCommandItem
             ' Group index 8 matches the slot number. Position 23 is fixed rather than taken from a
             ' counter.
             .SharedValuesGroupIndex = 8
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 23
         End With

@@ -15,7 +15,7 @@ Module _Winpop_UserNameDomainName_Shared_Switch
                 .Item(index).index = 0
                 .Item(index).displayName = "UserName@DomainName"
                 .Item(index).sharedValuesGroupIndex = index
-                .Item(index).inputControlType = 1 ' 1 = myTextBox) '13 means TextBoxWithSharedPassword ,3 = menuItem, 2 = checkBox
+                .Item(index).inputControlType = InputControlTypeEnum.TextBox ' 1 = myTextBox) '13 means TextBoxWithSharedPassword ,3 = menuItem, 2 = checkBox
                 .Item(index).isRequired = True
                 .Item(index).permanentBgColor = globalItemGroup_2_BackgroundColoR_
                 ' This is a default position. Each caller sets its own syntaxPosition and index

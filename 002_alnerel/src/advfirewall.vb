@@ -30,7 +30,7 @@ Module Advfirewall_Set_AllProfiles_FirewallState
         '---
         MyT_.Index = ItemIndexCounter_
         MyT_.DisplayName = "State"
-        MyT_.InputControlType = 5
+        MyT_.InputControlType = InputControlTypeEnum.TextAndComboBox
         MyT_.IsRequired = True
         ' VB array bounds are inclusive, so (2) makes three slots, 0 to 2. The bound, Count and
         ' the number of entries written below must all agree.
@@ -80,7 +80,7 @@ Module Advfirewall_Set_AllProfiles_FirewallSettings
         '---
         MyT_.Index = ItemIndexCounter_
         MyT_.DisplayName = "Parameter"
-        MyT_.InputControlType = 5
+        MyT_.InputControlType = InputControlTypeEnum.TextAndComboBox
         MyT_.IsRequired = True
         ' Bound 4 gives five slots, one per parameter. Keep the bound, Count and the entries in
         ' step when adding one.
@@ -117,7 +117,7 @@ Module Advfirewall_Set_AllProfiles_FirewallSettings
         '---
         MyT_.Index = ItemIndexCounter_
         MyT_.DisplayName = "Setting"
-        MyT_.InputControlType = 5
+        MyT_.InputControlType = InputControlTypeEnum.TextAndComboBox
         MyT_.IsRequired = True
         ' Bound 2 gives three slots, for disable, enable and notconfigured.
         MyT_.ComboBoxItems.Item = New MyComboBoxItemStruct(2) {}
@@ -163,7 +163,7 @@ Module Advfirewall_Set_AllProfiles_FirewallPolicy
         '---
         MyT_.Index = ItemIndexCounter_
         MyT_.DisplayName = "Inbound Behavior"
-        MyT_.InputControlType = 5
+        MyT_.InputControlType = InputControlTypeEnum.TextAndComboBox
         MyT_.IsRequired = True
         ' Bound 3 gives four slots, one for each inbound choice.
         MyT_.ComboBoxItems.Item = New MyComboBoxItemStruct(3) {}
@@ -199,7 +199,7 @@ Module Advfirewall_Set_AllProfiles_FirewallPolicy
         ' the outbound choice onto the inbound one to form a single value such as
         ' blockinbound,allowoutbound instead of two separate words.
         MyT_.Switch = ","
-        MyT_.InputControlType = 5
+        MyT_.InputControlType = InputControlTypeEnum.TextAndComboBox
         MyT_.IsRequired = True
         MyT_.ComboBoxItems.Item = New MyComboBoxItemStruct(2) {}
         MyT_.ComboBoxItems.Count = 3
@@ -251,7 +251,7 @@ Module Advfirewall_Set_AllProfiles_Logging
         ' names the setting its combo value applies to.
         MyT_.Switch = "allowedconnections"
         MyT_.ExclusiveToAll = True
-        MyT_.InputControlType = 5
+        MyT_.InputControlType = InputControlTypeEnum.TextAndComboBox
         MyT_.ComboBoxItems.Item = New MyComboBoxItemStruct(2) {}
         MyT_.ComboBoxItems.Count = 3
         IncrementComboIndex(True, True)
@@ -280,7 +280,7 @@ Module Advfirewall_Set_AllProfiles_Logging
         MyT_.DisplayName = "Log Dropped Connections"
         MyT_.Switch = "droppedconnections"
         MyT_.ExclusiveToAll = True
-        MyT_.InputControlType = 5
+        MyT_.InputControlType = InputControlTypeEnum.TextAndComboBox
         MyT_.ComboBoxItems.Item = New MyComboBoxItemStruct(2) {}
         MyT_.ComboBoxItems.Count = 3
         IncrementComboIndex(True, True)
@@ -309,7 +309,7 @@ Module Advfirewall_Set_AllProfiles_Logging
         MyT_.DisplayName = "Firewall Log File name"
         MyT_.Switch = "filename"
         MyT_.ExclusiveToAll = True
-        MyT_.InputControlType = 5
+        MyT_.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' This field offers only notconfigured as a fixed choice. The save-file dialog type set
         ' here is the only other input it is given.
         MyT_.BrowseDialogType = BrowseDialogTypeStruct.FileSave
@@ -335,7 +335,7 @@ Module Advfirewall_Set_AllProfiles_Logging
         MyT_.DisplayName = "Maximum Log File Size (kilobytes)"
         MyT_.Switch = "maxfilesize"
         MyT_.ExclusiveToAll = True
-        MyT_.InputControlType = 5
+        MyT_.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Same single-entry list as the file name field, but with no browse dialog.
         MyT_.ComboBoxItems.Item = New MyComboBoxItemStruct(0) {}
         MyT_.ComboBoxItems.Count = 1
@@ -606,7 +606,7 @@ Module Advfirewall_Reset
         ' The switch ends in "=" and the value is concatenated to it, so the chosen path follows
         ' the equals sign directly with no space.
         MyT_.Switch = "export filename="
-        MyT_.InputControlType = 1
+        MyT_.InputControlType = InputControlTypeEnum.TextBox
         MyT_.BrowseDialogType = BrowseDialogTypeStruct.FileSave
         MyT_.AutoQuote = True
         MyT_.ConcatenateTextValueToPrevText = True

@@ -26,7 +26,7 @@ Module _NtfrsUtil_Server_Shared_Switch
                 .Index = 0
                 .DisplayName = "Computer"
                 .SharedValuesGroupIndex = k
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' Default position 2. Each caller below sets its own Index and SyntaxPosition on
                 ' the returned item.
@@ -102,7 +102,7 @@ Dim sItem As MyCommandItem
             sItem.Index = lindx
             sItem.DisplayName = "Quickly"
             sItem.Switch = "/quickly"
-            sItem.InputControlType = 6
+            sItem.InputControlType = InputControlTypeEnum.TextAndCheckBox
             ' Both interval switches use input type 6 with ConcatenateTextValueToPrevText set.
             ' Poll Now below uses input type 2 without it.
             sItem.ConcatenateTextValueToPrevText = True
@@ -120,7 +120,7 @@ Dim sItem As MyCommandItem
             sItem.Index = lindx
             sItem.DisplayName = "Slowly"
             sItem.Switch = "/slowly"
-            sItem.InputControlType = 6
+            sItem.InputControlType = InputControlTypeEnum.TextAndCheckBox
             sItem.ConcatenateTextValueToPrevText = True
             sItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             sItem.SyntaxPosition = sintx
@@ -136,7 +136,7 @@ Dim sItem As MyCommandItem
             sItem.Index = lindx
             sItem.DisplayName = "Poll Now"
             sItem.Switch = "/now"
-            sItem.InputControlType = 2
+            sItem.InputControlType = InputControlTypeEnum.CheckBox
             sItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             sItem.SyntaxPosition = sintx
             ReDim Preserve .Item(0 To lindx)

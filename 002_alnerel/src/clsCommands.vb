@@ -98,7 +98,7 @@ Module WdsUtil_Remove_Image_BootImage
             ' Progress, verbose and server use group numbers 65, 66 and 67 in every remove
             ' list. Keep them identical across the modules.
             .SharedValuesGroupIndex = 65
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             ' This is a fixed position rather than the counter, so this switch sits in the
             ' same place in every branch. Verbose uses 3 the same way.
@@ -113,7 +113,7 @@ Module WdsUtil_Remove_Image_BootImage
             .DisplayName = "Display verbose output"
             .Switch = "/verbose"
             .SharedValuesGroupIndex = 66
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 3
             ReDim Preserve Commands.Item(es_Index)
@@ -126,7 +126,7 @@ Module WdsUtil_Remove_Image_BootImage
             .Index = es_Index
             .DisplayName = "Image name"
             .Switch = "/image:"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             ' The switch ends in a colon, and the typed value is joined to it without a space.
             .AutoQuote = True
@@ -144,7 +144,7 @@ Module WdsUtil_Remove_Image_BootImage
             .DisplayName = "server name"
             .Switch = "/server:"
             .SharedValuesGroupIndex = 67
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -158,7 +158,7 @@ Module WdsUtil_Remove_Image_BootImage
             .Index = es_Index
             .DisplayName = "Image Type"
             .Switch = "/imagetype:boot"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             ' Read-only, required and pre-checked: the image type is fixed for this branch and
             ' cannot be left out of the command.
             .IsReadOnly = True
@@ -179,7 +179,7 @@ Module WdsUtil_Remove_Image_BootImage
             ' This policy text embeds the boot image type switch exactly as it is set on the
             ' Image Type item. If either changes, change both.
             .DependencyPolicies = "/imagetype:boot^13~2"
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             ' Required for a boot image. The three choices are x86, IA64 and x64, listed in
             ' that order.
             .IsRequired = True
@@ -205,7 +205,7 @@ Module WdsUtil_Remove_Image_BootImage
             .Index = es_Index
             .DisplayName = "image file name"
             .Switch = "/filename:"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -273,7 +273,7 @@ Module WdsUtil_Remove_Image_InstallationImage
             .DisplayName = "Display progress status"
             .Switch = "/progress"
             .SharedValuesGroupIndex = 65
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 2
             ReDim Preserve Commands.Item(es_Index)
@@ -286,7 +286,7 @@ Module WdsUtil_Remove_Image_InstallationImage
             .DisplayName = "Display verbose output"
             .Switch = "/verbose"
             .SharedValuesGroupIndex = 66
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 3
             ReDim Preserve Commands.Item(es_Index)
@@ -299,7 +299,7 @@ Module WdsUtil_Remove_Image_InstallationImage
             .Index = es_Index
             .DisplayName = "Image name"
             .Switch = "/image:"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -316,7 +316,7 @@ Module WdsUtil_Remove_Image_InstallationImage
             .DisplayName = "server name"
             .Switch = "/server:"
             .SharedValuesGroupIndex = 67
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -330,7 +330,7 @@ Module WdsUtil_Remove_Image_InstallationImage
             .Index = es_Index
             .DisplayName = "Image Type"
             .Switch = "/imagetype:install"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .IsReadOnly = True
             .IsRequired = True
             .IsChecked = True
@@ -347,7 +347,7 @@ Module WdsUtil_Remove_Image_InstallationImage
             .DisplayName = "Image Group name"
             ' Optional here, unlike in the image group list, where it is required.
             .Switch = "/imagegroup:"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -361,7 +361,7 @@ Module WdsUtil_Remove_Image_InstallationImage
             .Index = es_Index
             .DisplayName = "image file name"
             .Switch = "/filename:"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -423,7 +423,7 @@ Module WdsUtil_Remove_ImageGroup
             .DisplayName = "Display progress status"
             .Switch = "/progress"
             .SharedValuesGroupIndex = 65
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 2
             ReDim Preserve Commands.Item(es_Index)
@@ -436,7 +436,7 @@ Module WdsUtil_Remove_ImageGroup
             .DisplayName = "Display verbose output"
             .Switch = "/verbose"
             .SharedValuesGroupIndex = 66
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 3
             ReDim Preserve Commands.Item(es_Index)
@@ -449,7 +449,7 @@ Module WdsUtil_Remove_ImageGroup
             .Index = es_Index
             .DisplayName = "Image Group name"
             .Switch = "/imagegroup:"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             ' The one required value in this list. Without it, the command has no group to act
             ' on.
             .IsRequired = True
@@ -468,7 +468,7 @@ Module WdsUtil_Remove_ImageGroup
             .DisplayName = "server name"
             .Switch = "/server:"
             .SharedValuesGroupIndex = 67
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -530,7 +530,7 @@ Module WdsUtil_Remove_MtcstTrans
             .DisplayName = "Display progress status"
             .Switch = "/progress"
             .SharedValuesGroupIndex = 65
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 2
             ReDim Preserve Commands.Item(es_Index)
@@ -543,7 +543,7 @@ Module WdsUtil_Remove_MtcstTrans
             .DisplayName = "Display verbose output"
             .Switch = "/verbose"
             .SharedValuesGroupIndex = 66
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = 3
             ReDim Preserve Commands.Item(es_Index)
@@ -556,7 +556,7 @@ Module WdsUtil_Remove_MtcstTrans
             .Index = es_Index
             .DisplayName = "Image name"
             .Switch = "/image:"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -573,7 +573,7 @@ Module WdsUtil_Remove_MtcstTrans
             .DisplayName = "server name"
             .Switch = "/server:"
             .SharedValuesGroupIndex = 67
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -588,7 +588,7 @@ Module WdsUtil_Remove_MtcstTrans
             .DisplayName = "Image Type"
             ' The type is fixed to install here; this list offers no boot choice.
             .Switch = "/imagetype:install"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .IsReadOnly = True
             .IsRequired = True
             .IsChecked = True
@@ -604,7 +604,7 @@ Module WdsUtil_Remove_MtcstTrans
             .Index = es_Index
             .DisplayName = "Image Group name"
             .Switch = "/imagegroup:"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -618,7 +618,7 @@ Module WdsUtil_Remove_MtcstTrans
             .Index = es_Index
             .DisplayName = "image file name"
             .Switch = "/filename:"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -634,7 +634,7 @@ Module WdsUtil_Remove_MtcstTrans
             .DisplayName = "Remove and terminate all clients"
             ' Not marked required, so the command can be built without it.
             .Switch = "/force"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = es_SyntaxPosition
             ReDim Preserve Commands.Item(es_Index)

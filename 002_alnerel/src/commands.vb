@@ -38,7 +38,7 @@ Module ForFiles
         tmpDataItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.Folder
         ' InputControlType 1 is used here for items that take a typed value, and 2 for plain
         ' on/off switches.
-        tmpDataItem.InputControlType = 1
+        tmpDataItem.InputControlType = InputControlTypeEnum.TextBox
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
 
@@ -55,7 +55,7 @@ Module ForFiles
         tmpDataItem.Index = itemIndex
         tmpDataItem.DisplayName = "Search Mask"
         tmpDataItem.Switch = "/m"
-        tmpDataItem.InputControlType = 1
+        tmpDataItem.InputControlType = InputControlTypeEnum.TextBox
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
 
@@ -70,7 +70,7 @@ Module ForFiles
         tmpDataItem.Index = itemIndex
         tmpDataItem.DisplayName = "Search Sub-directories"
         tmpDataItem.Switch = "/s"
-        tmpDataItem.InputControlType = 2
+        tmpDataItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
 
@@ -85,7 +85,7 @@ Module ForFiles
         tmpDataItem.Index = itemIndex
         tmpDataItem.DisplayName = "Command"
         tmpDataItem.Switch = "/c"
-        tmpDataItem.InputControlType = 1
+        tmpDataItem.InputControlType = InputControlTypeEnum.TextBox
         ' The command text is quoted so that a command with spaces is passed as a single /c
         ' argument.
         tmpDataItem.AutoQuote = True
@@ -103,7 +103,7 @@ Module ForFiles
         tmpDataItem.Index = itemIndex
         tmpDataItem.DisplayName = "Date"
         tmpDataItem.Switch = "/d"
-        tmpDataItem.InputControlType = 1
+        tmpDataItem.InputControlType = InputControlTypeEnum.TextBox
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
 
@@ -162,7 +162,7 @@ Module Inuse
         tmpDataItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileOpen
         ' Both file operands are required, and both are quoted so paths with spaces survive.
         tmpDataItem.IsRequired = True
-        tmpDataItem.InputControlType = 1
+        tmpDataItem.InputControlType = InputControlTypeEnum.TextBox
         tmpDataItem.AutoQuote = True
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
@@ -179,7 +179,7 @@ Module Inuse
         tmpDataItem.DisplayName = "Destination File"
         tmpDataItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileOpen
         tmpDataItem.IsRequired = True
-        tmpDataItem.InputControlType = 1
+        tmpDataItem.InputControlType = InputControlTypeEnum.TextBox
         tmpDataItem.AutoQuote = True
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
@@ -195,7 +195,7 @@ Module Inuse
         tmpDataItem.Index = itemIndex
         tmpDataItem.DisplayName = "Suppress Confirmation Prompt"
         tmpDataItem.Switch = "/y"
-        tmpDataItem.InputControlType = 2
+        tmpDataItem.InputControlType = InputControlTypeEnum.CheckBox
         ' The group 1 colour marks a switch, unlike the group 2 colour used for the two file
         ' operands above.
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -248,7 +248,7 @@ Module _Macfile_server_Shared_Switch
             MyCommandItem.SharedItems.Item(itemIndex).DisplayName = "Computer Name"
             MyCommandItem.SharedItems.Item(itemIndex).Switch = "/server:"
             MyCommandItem.SharedItems.Item(itemIndex).SharedValuesGroupIndex = itemIndex
-            MyCommandItem.SharedItems.Item(itemIndex).InputControlType = 1
+            MyCommandItem.SharedItems.Item(itemIndex).InputControlType = InputControlTypeEnum.TextBox
             ' The switch ends in a colon and the value is joined to it, so the computer name
             ' follows "/server:" with no space.
             MyCommandItem.SharedItems.Item(itemIndex).ConcatenateTextValueToPrevText = True
@@ -289,7 +289,7 @@ Module Ftype
         tmpDataItem.DisplayName = "File Type"
         ' The file type has no switch. It is the plain first operand that the "=" item below
         ' attaches to.
-        tmpDataItem.InputControlType = 1
+        tmpDataItem.InputControlType = InputControlTypeEnum.TextBox
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
 
@@ -309,7 +309,7 @@ Module Ftype
         tmpDataItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileOpen
         ' The command string is quoted, while the file type before it is not.
         tmpDataItem.AutoQuote = True
-        tmpDataItem.InputControlType = 1
+        tmpDataItem.InputControlType = InputControlTypeEnum.TextBox
         tmpDataItem.ConcatenateSwitchToPrevText = True
         tmpDataItem.ConcatenateTextValueToPrevText = True
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
@@ -369,7 +369,7 @@ Module FindString
         tmpDataItem.Switch = "/b"
         ' Each on/off switch below uses InputControlType 2 and the group 1 colour. Their order
         ' only sets their SyntaxPosition, positions 3 to 15 for /b through /offline.
-        tmpDataItem.InputControlType = 2
+        tmpDataItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
 
@@ -384,7 +384,7 @@ Module FindString
         tmpDataItem.Index = itemIndex
         tmpDataItem.DisplayName = "Match Pattern If At End Of A Line"
         tmpDataItem.Switch = "/e"
-        tmpDataItem.InputControlType = 2
+        tmpDataItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
 
@@ -401,7 +401,7 @@ Module FindString
         ' /l and /r are separate checkboxes here, and nothing in this list stops both from being
         ' ticked.
         tmpDataItem.Switch = "/l"
-        tmpDataItem.InputControlType = 2
+        tmpDataItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
 
@@ -416,7 +416,7 @@ Module FindString
         tmpDataItem.Index = itemIndex
         tmpDataItem.DisplayName = "Use Search Strings As Regular Expressions"
         tmpDataItem.Switch = "/r"
-        tmpDataItem.InputControlType = 2
+        tmpDataItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
 
@@ -431,7 +431,7 @@ Module FindString
         tmpDataItem.Index = itemIndex
         tmpDataItem.DisplayName = "Search Current And All Sub-directories"
         tmpDataItem.Switch = "/s"
-        tmpDataItem.InputControlType = 2
+        tmpDataItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
 
@@ -446,7 +446,7 @@ Module FindString
         tmpDataItem.Index = itemIndex
         tmpDataItem.DisplayName = "Ignore Case"
         tmpDataItem.Switch = "/i"
-        tmpDataItem.InputControlType = 2
+        tmpDataItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
 
@@ -461,7 +461,7 @@ Module FindString
         tmpDataItem.Index = itemIndex
         tmpDataItem.DisplayName = "Print Lines That Match Exactly"
         tmpDataItem.Switch = "/x"
-        tmpDataItem.InputControlType = 2
+        tmpDataItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
 
@@ -476,7 +476,7 @@ Module FindString
         tmpDataItem.Index = itemIndex
         tmpDataItem.DisplayName = "Print Only Lines That Dont Contain A Match"
         tmpDataItem.Switch = "/v"
-        tmpDataItem.InputControlType = 2
+        tmpDataItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
 
@@ -491,7 +491,7 @@ Module FindString
         tmpDataItem.Index = itemIndex
         tmpDataItem.DisplayName = "Print Line Number Before Each Matching Line"
         tmpDataItem.Switch = "/n"
-        tmpDataItem.InputControlType = 2
+        tmpDataItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
 
@@ -506,7 +506,7 @@ Module FindString
         tmpDataItem.Index = itemIndex
         tmpDataItem.DisplayName = "Print Only Filename Of File Containg Match"
         tmpDataItem.Switch = "/m"
-        tmpDataItem.InputControlType = 2
+        tmpDataItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
 
@@ -521,7 +521,7 @@ Module FindString
         tmpDataItem.Index = itemIndex
         tmpDataItem.DisplayName = "Print Character Offset Before Matching Line"
         tmpDataItem.Switch = "/o"
-        tmpDataItem.InputControlType = 2
+        tmpDataItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
 
@@ -536,7 +536,7 @@ Module FindString
         tmpDataItem.Index = itemIndex
         tmpDataItem.DisplayName = "Skip Files With Non-Printable Characters"
         tmpDataItem.Switch = "/p"
-        tmpDataItem.InputControlType = 2
+        tmpDataItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
 
@@ -552,7 +552,7 @@ Module FindString
         tmpDataItem.DisplayName = "Dont Skip Files With Offline Attribute"
         ' The switch text is a full word rather than one letter, and it is stored as written.
         tmpDataItem.Switch = "/offline"
-        tmpDataItem.InputControlType = 2
+        tmpDataItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
 
@@ -569,7 +569,7 @@ Module FindString
         ' From here to /d:, every switch ends in a colon and sets ConcatenateTextValueToPrevText,
         ' so the value is written straight after the colon.
         tmpDataItem.Switch = "/a:"
-        tmpDataItem.InputControlType = 1
+        tmpDataItem.InputControlType = InputControlTypeEnum.TextBox
         tmpDataItem.ConcatenateTextValueToPrevText = True
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
@@ -587,7 +587,7 @@ Module FindString
         tmpDataItem.Switch = "/f:"
         ' Uses a file dialog but is not auto-quoted, unlike /g: and /d: below.
         tmpDataItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileOpen
-        tmpDataItem.InputControlType = 1
+        tmpDataItem.InputControlType = InputControlTypeEnum.TextBox
         tmpDataItem.ConcatenateTextValueToPrevText = True
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
@@ -603,7 +603,7 @@ Module FindString
         tmpDataItem.Index = itemIndex
         tmpDataItem.DisplayName = "Use Specified String Literaly"
         tmpDataItem.Switch = "/c:"
-        tmpDataItem.InputControlType = 1
+        tmpDataItem.InputControlType = InputControlTypeEnum.TextBox
         tmpDataItem.ConcatenateTextValueToPrevText = True
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
@@ -620,7 +620,7 @@ Module FindString
         tmpDataItem.DisplayName = "Get Search Strings From File"
         tmpDataItem.Switch = "/g:"
         tmpDataItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileOpen
-        tmpDataItem.InputControlType = 1
+        tmpDataItem.InputControlType = InputControlTypeEnum.TextBox
         tmpDataItem.AutoQuote = True
         tmpDataItem.ConcatenateTextValueToPrevText = True
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -640,7 +640,7 @@ Module FindString
         ' Opens a folder dialog, while the switch itself takes a semicolon-separated list. Any
         ' further folders are typed into the same value.
         tmpDataItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.Folder
-        tmpDataItem.InputControlType = 1
+        tmpDataItem.InputControlType = InputControlTypeEnum.TextBox
         tmpDataItem.AutoQuote = True
         tmpDataItem.ConcatenateTextValueToPrevText = True
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_1_BackgroundColoR_
@@ -659,7 +659,7 @@ Module FindString
         ' The search strings are a required operand with no switch. They must stay after every
         ' switch and before the file list.
         tmpDataItem.IsRequired = True
-        tmpDataItem.InputControlType = 1
+        tmpDataItem.InputControlType = InputControlTypeEnum.TextBox
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition
 
@@ -677,7 +677,7 @@ Module FindString
         ' intact.
         tmpDataItem.IsRequired = True
         tmpDataItem.BrowseDialogType = Declarations.BrowseDialogTypeStruct.FileOpen
-        tmpDataItem.InputControlType = 1
+        tmpDataItem.InputControlType = InputControlTypeEnum.TextBox
         tmpDataItem.AutoQuote = True
         tmpDataItem.PermanentBgColor = Declarations.globalItemGroup_2_BackgroundColoR_
         tmpDataItem.SyntaxPosition = syntaxPosition

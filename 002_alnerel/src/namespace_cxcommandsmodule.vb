@@ -145,7 +145,7 @@ Module BOOTCFG_EMS
         TmpCmmandItem.ComboBoxItems.Item(2).Switch = "EDIT"
         TmpCmmandItem.IsRequired = True
         ' Type 5 goes with every item that has a drop-down list in this file.
-        TmpCmmandItem.InputControlType = 5
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = 3
         CommandCollection.Item(ItemIndex) = TmpCmmandItem
@@ -170,7 +170,7 @@ Module BOOTCFG_EMS
         ' writes BIOSSET.
         TmpCmmandItem.ComboBoxItems.Item(4).DisplayName = "Use BIOS settings"
         TmpCmmandItem.ComboBoxItems.Item(4).Switch = "BIOSSET"
-        TmpCmmandItem.InputControlType = 5
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = SyntaxPos
         CommandCollection.Item(ItemIndex) = TmpCmmandItem
@@ -193,7 +193,7 @@ Module BOOTCFG_EMS
         TmpCmmandItem.ComboBoxItems.Item(3).Switch = "57600"
         TmpCmmandItem.ComboBoxItems.Item(4).DisplayName = "115200"
         TmpCmmandItem.ComboBoxItems.Item(4).Switch = "115200"
-        TmpCmmandItem.InputControlType = 5
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = SyntaxPos
         CommandCollection.Item(ItemIndex) = TmpCmmandItem
@@ -205,7 +205,7 @@ Module BOOTCFG_EMS
         TmpCmmandItem.DisplayName = "Boot ID"
         TmpCmmandItem.Switch = "/ID"
         ' Type 1 is used for free-text values in this file.
-        TmpCmmandItem.InputControlType = 1
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.TextBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = SyntaxPos
         CommandCollection.Item(ItemIndex) = TmpCmmandItem
@@ -307,7 +307,7 @@ Module BOOTCFG_RAW
         TmpCmmandItem.IsRequired = True
         ' The options string is auto-quoted, so a value containing spaces stays one argument.
         TmpCmmandItem.AutoQuote = True
-        TmpCmmandItem.InputControlType = 1
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.TextBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = 3
         CommandCollection.Item(ItemIndex) = TmpCmmandItem
@@ -318,7 +318,7 @@ Module BOOTCFG_RAW
         TmpCmmandItem.DisplayName = "Appended To Existing OS Options."
         TmpCmmandItem.Switch = "/A"
         ' Type 2 is used for on/off switches that take no value.
-        TmpCmmandItem.InputControlType = 2
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.CheckBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = 4
         CommandCollection.Item(ItemIndex) = TmpCmmandItem
@@ -330,7 +330,7 @@ Module BOOTCFG_RAW
         TmpCmmandItem.DisplayName = "Boot ID"
         TmpCmmandItem.Switch = "/ID"
         TmpCmmandItem.IsRequired = True
-        TmpCmmandItem.InputControlType = 1
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.TextBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = SyntaxPos
         CommandCollection.Item(ItemIndex) = TmpCmmandItem
@@ -385,7 +385,7 @@ Module BOOTCFG_RemoveSwitches
         TmpCmmandItem.Index = ItemIndex
         TmpCmmandItem.DisplayName = "Maximum RAM"
         TmpCmmandItem.Switch = "/MM"
-        TmpCmmandItem.InputControlType = 2
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.CheckBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = SyntaxPos
         CommandCollection.Item(ItemIndex) = TmpCmmandItem
@@ -396,7 +396,7 @@ Module BOOTCFG_RemoveSwitches
         TmpCmmandItem.Index = ItemIndex
         TmpCmmandItem.DisplayName = "Use Standard VGA Mode"
         TmpCmmandItem.Switch = "/BV"
-        TmpCmmandItem.InputControlType = 2
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.CheckBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = SyntaxPos
         CommandCollection.Item(ItemIndex) = TmpCmmandItem
@@ -407,7 +407,7 @@ Module BOOTCFG_RemoveSwitches
         TmpCmmandItem.Index = ItemIndex
         TmpCmmandItem.DisplayName = "Display Loaded Device Driver Names"
         TmpCmmandItem.Switch = "/SO"
-        TmpCmmandItem.InputControlType = 2
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.CheckBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = SyntaxPos
         CommandCollection.Item(ItemIndex) = TmpCmmandItem
@@ -418,7 +418,7 @@ Module BOOTCFG_RemoveSwitches
         TmpCmmandItem.Index = ItemIndex
         TmpCmmandItem.DisplayName = "Disable Windows Progress Bar"
         TmpCmmandItem.Switch = "/NG"
-        TmpCmmandItem.InputControlType = 2
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.CheckBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = SyntaxPos
         CommandCollection.Item(ItemIndex) = TmpCmmandItem
@@ -430,7 +430,7 @@ Module BOOTCFG_RemoveSwitches
         TmpCmmandItem.DisplayName = "Boot ID"
         TmpCmmandItem.Switch = "/ID"
         TmpCmmandItem.IsRequired = True
-        TmpCmmandItem.InputControlType = 1
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.TextBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = SyntaxPos
         CommandCollection.Item(ItemIndex) = TmpCmmandItem
@@ -484,7 +484,7 @@ Module BOOTCFG_Timeout
         TmpCmmandItem.Index = ItemIndex
         TmpCmmandItem.DisplayName = "Seconds"
         TmpCmmandItem.IsRequired = True
-        TmpCmmandItem.InputControlType = 1
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.TextBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = 3
         CommandCollection.Item(ItemIndex) = TmpCmmandItem
@@ -534,7 +534,7 @@ Module Cscript
         ' Required script path, picked through a file-open browse dialog and auto-quoted so
         ' paths with spaces stay one argument.
         TmpCmmandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        TmpCmmandItem.InputControlType = 1
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.TextBox
         TmpCmmandItem.AutoQuote = True
         TmpCmmandItem.IsRequired = True
         TmpCmmandItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -548,7 +548,7 @@ Module Cscript
         ' //B and //I name each other in ExclusiveList, so the two are mutually exclusive;
         ' //Logo and //Nologo are paired the same way.
         TmpCmmandItem.ExclusiveList = "//I-"
-        TmpCmmandItem.InputControlType = 2
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.CheckBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = 3
         InitializeCscriptData.Item(1) = TmpCmmandItem
@@ -557,7 +557,7 @@ Module Cscript
         TmpCmmandItem.Index = 2
         TmpCmmandItem.DisplayName = "Enable Active Debugging"
         TmpCmmandItem.Switch = "//D"
-        TmpCmmandItem.InputControlType = 2
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.CheckBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = 4
         InitializeCscriptData.Item(2) = TmpCmmandItem
@@ -566,7 +566,7 @@ Module Cscript
         TmpCmmandItem.Index = 3
         TmpCmmandItem.DisplayName = "Use Engine"
         TmpCmmandItem.Switch = "//E:"
-        TmpCmmandItem.InputControlType = 1
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.TextBox
         ' Switches ending in a colon are concatenated to their value with no space. For
         ' example, "//E:" with "VBScript" gives "//E:VBScript", and "//T:" with 30 gives
         ' "//T:30".
@@ -581,7 +581,7 @@ Module Cscript
         TmpCmmandItem.Switch = "//H:"
         ' The chosen token is concatenated to "//H:", so choosing "CScript.exe" emits
         ' "//H:CScript".
-        TmpCmmandItem.InputControlType = 5
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         TmpCmmandItem.ComboBoxItems.Count = 2
         ReDim TmpCmmandItem.ComboBoxItems.Item(TmpCmmandItem.ComboBoxItems.Count - 1)
         TmpCmmandItem.ComboBoxItems.Item(0).DisplayName = "CScript.exe"
@@ -598,7 +598,7 @@ Module Cscript
         TmpCmmandItem.DisplayName = "Interactive Mode"
         TmpCmmandItem.Switch = "//I"
         TmpCmmandItem.ExclusiveList = "//B-"
-        TmpCmmandItem.InputControlType = 2
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.CheckBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = 7
         InitializeCscriptData.Item(5) = TmpCmmandItem
@@ -607,7 +607,7 @@ Module Cscript
         TmpCmmandItem.Index = 6
         TmpCmmandItem.DisplayName = "Execute WSF Job"
         TmpCmmandItem.Switch = "//Job:"
-        TmpCmmandItem.InputControlType = 1
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.TextBox
         TmpCmmandItem.ConcatenateTextValueToPrevText = True
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = 8
@@ -618,7 +618,7 @@ Module Cscript
         TmpCmmandItem.DisplayName = "Display Logo"
         TmpCmmandItem.Switch = "//Logo"
         TmpCmmandItem.ExclusiveList = "//Nologo-"
-        TmpCmmandItem.InputControlType = 2
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.CheckBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = 9
         InitializeCscriptData.Item(7) = TmpCmmandItem
@@ -628,7 +628,7 @@ Module Cscript
         TmpCmmandItem.DisplayName = "Prevent Logo"
         TmpCmmandItem.Switch = "//Nologo"
         TmpCmmandItem.ExclusiveList = "//Logo-"
-        TmpCmmandItem.InputControlType = 2
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.CheckBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = 10
         InitializeCscriptData.Item(8) = TmpCmmandItem
@@ -637,7 +637,7 @@ Module Cscript
         TmpCmmandItem.Index = 9
         TmpCmmandItem.DisplayName = "Save Current User's Options"
         TmpCmmandItem.Switch = "//S"
-        TmpCmmandItem.InputControlType = 2
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.CheckBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = 11
         InitializeCscriptData.Item(9) = TmpCmmandItem
@@ -646,7 +646,7 @@ Module Cscript
         TmpCmmandItem.Index = 10
         TmpCmmandItem.DisplayName = "Timeout (seconds)"
         TmpCmmandItem.Switch = "//T:"
-        TmpCmmandItem.InputControlType = 1
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.TextBox
         TmpCmmandItem.ConcatenateTextValueToPrevText = True
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = 12
@@ -656,7 +656,7 @@ Module Cscript
         TmpCmmandItem.Index = 11
         TmpCmmandItem.DisplayName = "Execute In Debugger"
         TmpCmmandItem.Switch = "//X"
-        TmpCmmandItem.InputControlType = 2
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.CheckBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = 13
         InitializeCscriptData.Item(11) = TmpCmmandItem
@@ -665,7 +665,7 @@ Module Cscript
         TmpCmmandItem.Index = 12
         TmpCmmandItem.DisplayName = "Use Unicode For Redirected I/O"
         TmpCmmandItem.Switch = "//U"
-        TmpCmmandItem.InputControlType = 2
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.CheckBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = 14
         InitializeCscriptData.Item(12) = TmpCmmandItem
@@ -675,7 +675,7 @@ Module Cscript
         ' Script arguments take position 15, after every host switch and before help. This
         ' keeps host switches from being read as script arguments.
         TmpCmmandItem.DisplayName = "Arguments"
-        TmpCmmandItem.InputControlType = 1
+        TmpCmmandItem.InputControlType = InputControlTypeEnum.TextBox
         TmpCmmandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TmpCmmandItem.SyntaxPosition = 15
         InitializeCscriptData.Item(13) = TmpCmmandItem

@@ -40,7 +40,7 @@ Module NFSAdmin_Server_CreateGroup
         ' 54 for computer name, 52 for user name and 53 for password are the same in every builder
         ' in this file. Keep them matched when adding or editing an action.
         NewItem.SharedValuesGroupIndex = 54
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         NewItem.SyntaxPosition = NewData_
@@ -61,7 +61,7 @@ Module NFSAdmin_Server_CreateGroup
         NewItem.DisplayName = "user name"
         NewItem.Switch = "-u"
         NewItem.SharedValuesGroupIndex = 52
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         NewItem.SyntaxPosition = NewData_
@@ -82,7 +82,7 @@ Module NFSAdmin_Server_CreateGroup
         NewItem.DependencyPolicies = "-u^14~24"
         NewItem.IsPassword = True
         NewItem.SharedValuesGroupIndex = 53
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         NewItem.SyntaxPosition = NewData_
@@ -101,7 +101,7 @@ Module NFSAdmin_Server_CreateGroup
 
         NewItem.Index = TotalItems
         NewItem.DisplayName = "group name"
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.IsRequired = True
         ' The result is discarded, so the call stays only for its side effect. Every required item
         ' calls it with (True, True) before any IncrementComboIndex(False, False) values are
@@ -146,7 +146,7 @@ Module NFSAdmin_Server_ListLocks
         NewItem.Index = TotalItems
         NewItem.DisplayName = "Computer Name"
         NewItem.SharedValuesGroupIndex = 54
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         NewItem.SyntaxPosition = NewData_
@@ -165,7 +165,7 @@ Module NFSAdmin_Server_ListLocks
         NewItem.DisplayName = "user name"
         NewItem.Switch = "-u"
         NewItem.SharedValuesGroupIndex = 52
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         NewItem.SyntaxPosition = NewData_
@@ -185,7 +185,7 @@ Module NFSAdmin_Server_ListLocks
         NewItem.SharedValuesGroupIndex = 53
         NewItem.DependencyPolicies = "-u^14~24"
         NewItem.IsPassword = True
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         NewItem.SyntaxPosition = NewData_
@@ -225,7 +225,7 @@ Module NFSAdmin_Server_ReleaseLocks
         NewItem.Index = TotalItems
         NewItem.DisplayName = "Computer Name"
         NewItem.SharedValuesGroupIndex = 54
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         NewItem.SyntaxPosition = NewData_
@@ -244,7 +244,7 @@ Module NFSAdmin_Server_ReleaseLocks
         NewItem.DisplayName = "user name"
         NewItem.Switch = "-u"
         NewItem.SharedValuesGroupIndex = 52
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         NewItem.SyntaxPosition = NewData_
@@ -265,7 +265,7 @@ Module NFSAdmin_Server_ReleaseLocks
         NewItem.DependencyPolicies = "-u^14~24"
         NewItem.IsPassword = True
         NewItem.SharedValuesGroupIndex = 53
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         NewItem.SyntaxPosition = NewData_
@@ -283,7 +283,7 @@ Module NFSAdmin_Server_ReleaseLocks
         NewItem.Index = TotalItems
         NewItem.DisplayName = "client"
         ' Type 5 is used on the items that carry ComboBoxItems. The text inputs use type 1.
-        NewItem.InputControlType = 5
+        NewItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         NewItem.IsRequired = True
         IncrementComboIndex(True, True)
         ' The list shows "all clients" and supplies "all" as the value.
@@ -327,7 +327,7 @@ Module NFSAdmin_Server_RenameGroup
         NewItem.Index = TotalItems
         NewItem.DisplayName = "Computer Name"
         NewItem.SharedValuesGroupIndex = 54
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         NewItem.SyntaxPosition = NewData_
@@ -346,7 +346,7 @@ Module NFSAdmin_Server_RenameGroup
         NewItem.DisplayName = "user name"
         NewItem.Switch = "-u"
         NewItem.SharedValuesGroupIndex = 52
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         NewItem.SyntaxPosition = NewData_
@@ -367,7 +367,7 @@ Module NFSAdmin_Server_RenameGroup
         NewItem.DependencyPolicies = "-u^14~24"
         NewItem.IsPassword = True
         NewItem.SharedValuesGroupIndex = 53
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         NewItem.SyntaxPosition = NewData_
@@ -384,7 +384,7 @@ Module NFSAdmin_Server_RenameGroup
 
         NewItem.Index = TotalItems
         NewItem.DisplayName = "old name"
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.IsRequired = True
         IncrementComboIndex(True, True)
         NewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -402,7 +402,7 @@ Module NFSAdmin_Server_RenameGroup
 
         NewItem.Index = TotalItems
         NewItem.DisplayName = "new name"
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.IsRequired = True
         IncrementComboIndex(True, True)
         NewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -444,7 +444,7 @@ Module NFSAdmin_Server_StartStop
         NewItem.Index = TotalItems
         NewItem.DisplayName = "Computer Name"
         NewItem.SharedValuesGroupIndex = 54
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         NewItem.SyntaxPosition = NewData_
@@ -463,7 +463,7 @@ Module NFSAdmin_Server_StartStop
         NewItem.DisplayName = "user name"
         NewItem.Switch = "-u"
         NewItem.SharedValuesGroupIndex = 52
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         NewItem.SyntaxPosition = NewData_
@@ -484,7 +484,7 @@ Module NFSAdmin_Server_StartStop
         NewItem.DependencyPolicies = "-u^14~24"
         NewItem.IsPassword = True
         NewItem.SharedValuesGroupIndex = 53
-        NewItem.InputControlType = 1
+        NewItem.InputControlType = InputControlTypeEnum.TextBox
         NewItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
 
         NewItem.SyntaxPosition = NewData_
@@ -501,7 +501,7 @@ Module NFSAdmin_Server_StartStop
 
         NewItem.Index = TotalItems
         NewItem.DisplayName = "setting"
-        NewItem.InputControlType = 5
+        NewItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         NewItem.IsRequired = True
         ' This is the only item in the file with this flag. Its combo values are the action words
         ' "start" and "stop" rather than free text.

@@ -31,7 +31,7 @@ Module RepAdmin_Show_Time
 
             ' The time value field has no switch and is not marked required, unlike the password
             ' field below.
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
 
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxPosition = MySyntaxId
@@ -47,7 +47,7 @@ Module RepAdmin_Show_Time
             .Index = i
             .DisplayName = "Home server DNS name"
             .Switch = "/homeserver:"
-            .InputControlType = 6
+            .InputControlType = InputControlTypeEnum.TextAndCheckBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = MySyntaxId
@@ -66,7 +66,7 @@ Module RepAdmin_Show_Time
             ' Group numbers 5, 6 and 74 match those in the other two query lists.
             .SharedValuesGroupIndex = 5
             .ConcatenateTextValueToPrevText = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.Users
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = MySyntaxId
@@ -87,7 +87,7 @@ Module RepAdmin_Show_Time
             .SharedValuesGroupIndex = 6
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = MySyntaxId
@@ -102,7 +102,7 @@ Module RepAdmin_Show_Time
             .Index = i
             .DisplayName = "Retry failed DC binding"
             .Switch = "/retry"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .SharedValuesGroupIndex = 74
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = MySyntaxId

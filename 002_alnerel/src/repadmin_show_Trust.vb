@@ -30,7 +30,7 @@ Module RepAdmin_Show_Trust
         With cmdItem
             .Index = i
             .DisplayName = "DSA_List"
-            .InputControlType = 5
+            .InputControlType = InputControlTypeEnum.TextAndComboBox
             .AutoQuote = True
 
             ' Entries are added in the order listed. The values such as "site:", "nc:" and
@@ -70,7 +70,7 @@ Module RepAdmin_Show_Trust
             .DisplayName = "Site name"
             ' Tied to the "site:" choice in the list above.
             .DependencyPolicies = "site:^1~2"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -89,7 +89,7 @@ Module RepAdmin_Show_Trust
             .DisplayName = "NC"
             ' One field covers the "nc:", "pnc:" and "mnc:" choices.
             .DependencyPolicies = "nc:^1~2,pnc:^1~2,mnc:^1~2"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -109,7 +109,7 @@ Module RepAdmin_Show_Trust
             ' Only four FSMO choices are named here. DNM and Schema have no DN/RDN field, and this
             ' field is not marked required.
             .DependencyPolicies = "fsmo_pdc:^1~2,fsmo_rid:^1~2,fsmo_im:^1~2,fsmo_istg:^1~2"
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
 
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
@@ -127,7 +127,7 @@ Module RepAdmin_Show_Trust
             .Index = i
             .DisplayName = "Home server DNS name"
             .Switch = "/homeserver:"
-            .InputControlType = 6
+            .InputControlType = InputControlTypeEnum.TextAndCheckBox
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = MySyntaxId
@@ -146,7 +146,7 @@ Module RepAdmin_Show_Trust
             ' Group numbers 5, 6 and 74 are shared with the other two query lists.
             .SharedValuesGroupIndex = 5
             .ConcatenateTextValueToPrevText = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .BrowseDialogType = BrowseDialogTypeStruct.Users
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = MySyntaxId
@@ -167,7 +167,7 @@ Module RepAdmin_Show_Trust
             .SharedValuesGroupIndex = 6
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
-            .InputControlType = 1
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsPassword = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = MySyntaxId
@@ -182,7 +182,7 @@ Module RepAdmin_Show_Trust
             .Index = i
             .DisplayName = "Retry failed DC binding"
             .Switch = "/retry"
-            .InputControlType = 2
+            .InputControlType = InputControlTypeEnum.CheckBox
             .SharedValuesGroupIndex = 74
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxPosition = MySyntaxId

@@ -18,7 +18,7 @@ Module RSDir
         ' This entry has no switch, so it carries only the chosen path. The browse type lets that
         ' path be either a file or a folder.
         myItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen_Folder
-        myItem.InputControlType = 1
+        myItem.InputControlType = InputControlTypeEnum.TextBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = syntaxPosition
@@ -30,7 +30,7 @@ Module RSDir
         myItem.Index = i
         myItem.DisplayName = "Display Status Of All Files And Folders"
         myItem.Switch = "/s"
-        myItem.InputControlType = 2
+        myItem.InputControlType = InputControlTypeEnum.CheckBox
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = syntaxPosition
         ReDim Preserve myData.Item(i)
@@ -41,7 +41,7 @@ Module RSDir
         myItem.Index = i
         myItem.DisplayName = "Display Extended File Information"
         myItem.Switch = "/f"
-        myItem.InputControlType = 2
+        myItem.InputControlType = InputControlTypeEnum.CheckBox
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = syntaxPosition
         ReDim Preserve myData.Item(i)

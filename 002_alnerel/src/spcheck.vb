@@ -26,7 +26,7 @@ Module SPCheck
         myItem.ComboBoxItems.Item(0).DisplayName = "Spcheck.ini"
         myItem.ComboBoxItems.Item(0).Switch = "spcheck.ini"
         myItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
-        myItem.InputControlType = 5
+        myItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = syntaxPosition
@@ -47,7 +47,7 @@ Module SPCheck
         ' This follows the same layout as the ini entry, but the report is written out, so a save
         ' dialog is used.
         myItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
-        myItem.InputControlType = 5
+        myItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         myItem.AutoQuote = True
         myItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         myItem.SyntaxPosition = syntaxPosition

@@ -22,7 +22,7 @@ Module IPConfig
                 .DisplayName = "All compartments"
                 .Switch = "/allcompartments"
                 .ExemptFromExclusiveToAll = True
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .ExclusiveToAll = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' SyntaxPosition runs 2 to 16 in slot order here, so switches appear in list
@@ -33,7 +33,7 @@ Module IPConfig
                 .Index = 1
                 .DisplayName = "Display full configuration (all)"
                 .Switch = "/all"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .ExclusiveToAll = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 3
@@ -42,7 +42,7 @@ Module IPConfig
                 .Index = 2
                 .DisplayName = "Renew IPv4 address for an adapter"
                 .Switch = "/renew"
-                .InputControlType = 6
+                .InputControlType = InputControlTypeEnum.TextAndCheckBox
                 .AutoQuote = True
                 ' AutoQuote is set for adapter inputs because Windows adapter names often contain
                 ' spaces, for example Local Area Connection.
@@ -55,7 +55,7 @@ Module IPConfig
                 .Index = 3
                 .DisplayName = "Renew IPv6 address for an adapter"
                 .Switch = "/renew6"
-                .InputControlType = 6
+                .InputControlType = InputControlTypeEnum.TextAndCheckBox
                 .AutoQuote = True
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .ExclusiveToAll = True
@@ -67,7 +67,7 @@ Module IPConfig
                 .DisplayName = "Release IPv4 address for an adapter"
                 .Switch = "/release"
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
-                .InputControlType = 6
+                .InputControlType = InputControlTypeEnum.TextAndCheckBox
                 .AutoQuote = True
                 .ExclusiveToAll = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -78,7 +78,7 @@ Module IPConfig
                 .DisplayName = "Release IPv6 address for an adapter"
                 .Switch = "/release6"
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
-                .InputControlType = 6
+                .InputControlType = InputControlTypeEnum.TextAndCheckBox
                 .AutoQuote = True
                 .ExclusiveToAll = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -88,7 +88,7 @@ Module IPConfig
                 .Index = 6
                 .DisplayName = "Purge DNS resolver cache"
                 .Switch = "/flushdns"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .ExclusiveToAll = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 8
@@ -97,7 +97,7 @@ Module IPConfig
                 .Index = 7
                 .DisplayName = "Display the contents of the DNS resolver cache"
                 .Switch = "/displaydns"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .ExclusiveToAll = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 9
@@ -106,7 +106,7 @@ Module IPConfig
                 .Index = 8
                 .DisplayName = "Refresh all DHCP leases and re-register DNS names"
                 .Switch = "/registerdns"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .ExclusiveToAll = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 10
@@ -115,7 +115,7 @@ Module IPConfig
                 .Index = 9
                 .DisplayName = "Show IPv4 DHCP class IDs allowed for an adapter"
                 .Switch = "/showclassid"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .ExclusiveToAll = True
@@ -126,7 +126,7 @@ Module IPConfig
                 .Index = 10
                 .DisplayName = "Show IPv6 DHCP Class IDs allowed for an adapter"
                 .Switch = "/showclassid6"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .ExclusiveToAll = True
@@ -137,7 +137,7 @@ Module IPConfig
                 .Index = 11
                 .DisplayName = "Set IPv4 DHCP class ID for an adapter"
                 .Switch = "/setclassid"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .ExclusiveToAll = True
@@ -148,7 +148,7 @@ Module IPConfig
                 .Index = 12
                 .DisplayName = "Set IPv6 DHCP class ID for an adapter"
                 .Switch = "/setclassid6"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.NicName
                 .AutoQuote = True
                 .ExclusiveToAll = True
@@ -160,7 +160,7 @@ Module IPConfig
                 ' This entry has no Switch, so only the typed class ID is placed. It sits at
                 ' position 15, after the /setclassid6 adapter at 14.
                 .DisplayName = "IPv6 DHCP class ID"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .AutoQuote = True
                 .ExemptFromExclusiveToAll = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -209,7 +209,7 @@ Module IPXRoute_Board
                 ' Switch "=" with both concatenate flags makes the board number join the preceding
                 ' keyword with no spaces, for example board=3.
                 .Switch = "="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
                 .ConcatenateSwitchToPrevText = True
@@ -228,7 +228,7 @@ Module IPXRoute_Board
                 .Index = currentIdx
                 .DisplayName = "Clear The Source Routing Table "
                 .Switch = "clear"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = SynPos
             End With
@@ -242,7 +242,7 @@ Module IPXRoute_Board
                 .Index = currentIdx
                 .DisplayName = "Send Packets Transmitted To Unique MAC Address Not In Source Routing Table To ALL ROUTES Broadcast"
                 .Switch = "def"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = SynPos
             End With
@@ -256,7 +256,7 @@ Module IPXRoute_Board
                 .Index = currentIdx
                 .DisplayName = "Send Broadcast Packets To The ALL ROUTES Broadcast"
                 .Switch = "gbr"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = SynPos
             End With
@@ -270,7 +270,7 @@ Module IPXRoute_Board
                 .Index = currentIdx
                 .DisplayName = "Send Multicast Packets To ALL ROUTES Broadcast"
                 .Switch = "mbr"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = SynPos
             End With
@@ -286,7 +286,7 @@ Module IPXRoute_Board
                 ' The typed address is joined directly after "remove=" instead of standing as a
                 ' separate token.
                 .Switch = "remove="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = SynPos
@@ -322,7 +322,7 @@ Module IPXRoute_RipOut
                 .Index = currentIdx
                 ' Network has no Switch, so the typed value itself follows the ripout keyword.
                 .DisplayName = "Network"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = SynPos
@@ -358,7 +358,7 @@ Module IPXRoute_Servers
                 .DisplayName = "Type"
                 ' The typed server type follows "/type=" directly, with no space between them.
                 .Switch = "/type="
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = SynPos
@@ -465,7 +465,7 @@ Module MrInfo
                 .Index = currentIdx
                 .DisplayName = "Display IP Addresses In Numeric Format"
                 .Switch = "-n"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = SynPos
             End With
@@ -479,7 +479,7 @@ Module MrInfo
                 .Index = currentIdx
                 .DisplayName = "Address Of Local Interface To Send Query Out"
                 .Switch = "-i"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = SynPos
             End With
@@ -493,7 +493,7 @@ Module MrInfo
                 .Index = currentIdx
                 .DisplayName = "Timeout For IGMP Queries (seconds)"
                 .Switch = "-t"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = SynPos
             End With
@@ -507,7 +507,7 @@ Module MrInfo
                 .Index = currentIdx
                 .DisplayName = "Number Of Extra Times To Send The SNMP Queries"
                 .Switch = "-r"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = SynPos
             End With
@@ -522,7 +522,7 @@ Module MrInfo
                 ' Destination has no switch and is required. It comes after all dash options, at
                 ' position 7.
                 .DisplayName = "Address Or Name Of Destination"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = SynPos
@@ -572,7 +572,7 @@ Module NBTStatistics
                 ' nbtstat switches are case-sensitive: -a/-A, -r/-R and -s/-S are different
                 ' options, so keep the exact case when editing.
                 .Switch = "-a"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 2
             End With
@@ -580,7 +580,7 @@ Module NBTStatistics
                 .Index = 1
                 .DisplayName = "IP Address"
                 .Switch = "-A"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 3
             End With
@@ -588,7 +588,7 @@ Module NBTStatistics
                 .Index = 2
                 .DisplayName = "Show Name Cache"
                 .Switch = "-c"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 4
             End With
@@ -596,7 +596,7 @@ Module NBTStatistics
                 .Index = 3
                 .DisplayName = "Show Local Name Table"
                 .Switch = "-n"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 5
             End With
@@ -604,7 +604,7 @@ Module NBTStatistics
                 .Index = 4
                 .DisplayName = "Show Resolved Names"
                 .Switch = "-r"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 6
             End With
@@ -612,7 +612,7 @@ Module NBTStatistics
                 .Index = 5
                 .DisplayName = "Reload"
                 .Switch = "-R"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 7
             End With
@@ -620,7 +620,7 @@ Module NBTStatistics
                 .Index = 6
                 .DisplayName = "Release Refresh"
                 .Switch = "-RR"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 8
             End With
@@ -628,7 +628,7 @@ Module NBTStatistics
                 .Index = 7
                 .DisplayName = "(-s) Show Sessions By Name"
                 .Switch = "-s"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 9
             End With
@@ -636,7 +636,7 @@ Module NBTStatistics
                 .Index = 8
                 .DisplayName = "(-S) Show Sessions By IP"
                 .Switch = "-S"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 10
             End With
@@ -645,7 +645,7 @@ Module NBTStatistics
                 ' Refresh Interval has no switch. The typed number is placed alone at position 11,
                 ' after the other options.
                 .DisplayName = "Refresh Interval"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = 11
             End With

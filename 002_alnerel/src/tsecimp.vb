@@ -31,7 +31,7 @@ Module Tsecimp
                 ' ExclusiveList names the switches that cannot be used with this one. Each switch
                 ' is written with its dash and closed by a dash, so "-u-d-" holds -u and -d.
                 .ExclusiveList = "-u-d-"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = myCurrentSyntaxPosit
             End With
@@ -46,7 +46,7 @@ Module Tsecimp
                 .DisplayName = "Validate user accounts"
                 .Switch = "-u"
                 .ExclusiveList = "-v-d-"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = myCurrentSyntaxPosit
             End With
@@ -62,7 +62,7 @@ Module Tsecimp
                 .Switch = "-f"
                 ' The file option excludes only -d, so -f can be combined with -v or -u.
                 .ExclusiveList = "-d-"
-                .InputControlType = 1
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' The filter uses the description|pattern pair form of the file dialogs.
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 .FileFilterString = "XML files(*.xml)|*.xml"
@@ -82,7 +82,7 @@ Module Tsecimp
                 ' -d excludes all three others, and each of them excludes -d in turn, so display
                 ' configuration always stands alone among them.
                 .ExclusiveList = "-v-u-f-"
-                .InputControlType = 2
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxPosition = myCurrentSyntaxPosit
             End With

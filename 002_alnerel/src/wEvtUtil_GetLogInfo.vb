@@ -26,7 +26,7 @@ Module WEvtUtil_GetLogInfo
         CRSyntaxPosition = CRSyntaxPosition + 1
         CommandItem.Index = CRIndex
         CommandItem.DisplayName = "Log/log file path"
-        CommandItem.InputControlType = 1
+        CommandItem.InputControlType = InputControlTypeEnum.TextBox
         CommandItem.BrowseDialogType = BrowseDialogTypeStruct.FileOpen
         CommandItem.IsRequired = True
         CommandItem.AutoQuote = True
@@ -44,7 +44,7 @@ Module WEvtUtil_GetLogInfo
         CommandItem.Index = CRIndex
         CommandItem.DisplayName = " Log is log file path"
         CommandItem.Switch = "/lf:"
-        CommandItem.InputControlType = 5
+        CommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Called once ahead of each combo's entries. Each entry then takes its own number from
         ' IncrementComboIndex(False, False).
         IncrementComboIndex(True, True)
@@ -65,7 +65,7 @@ Module WEvtUtil_GetLogInfo
         CommandItem.DisplayName = "Remote computer"
         CommandItem.Switch = "/r:"
         CommandItem.SharedValuesGroupIndex = 54
-        CommandItem.InputControlType = 1
+        CommandItem.InputControlType = InputControlTypeEnum.TextBox
         CommandItem.AutoQuote = True
         CommandItem.ConcatenateTextValueToPrevText = True
         CommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -87,7 +87,7 @@ Module WEvtUtil_GetLogInfo
         ' The numbers 52 to 56 go to the same options in the log-info, log and publisher lists.
         ' Keep them matched when one file changes.
         CommandItem.SharedValuesGroupIndex = 52
-        CommandItem.InputControlType = 1
+        CommandItem.InputControlType = InputControlTypeEnum.TextBox
         CommandItem.AutoQuote = True
         CommandItem.ConcatenateTextValueToPrevText = True
         CommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -104,7 +104,7 @@ Module WEvtUtil_GetLogInfo
         CommandItem.Switch = "/p:"
         CommandItem.DependencyPolicies = "/u:^14~24"
         CommandItem.SharedValuesGroupIndex = 53
-        CommandItem.InputControlType = 1
+        CommandItem.InputControlType = InputControlTypeEnum.TextBox
         CommandItem.IsPassword = True
         CommandItem.ConcatenateTextValueToPrevText = True
         CommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -121,7 +121,7 @@ Module WEvtUtil_GetLogInfo
         CommandItem.Switch = "/a:"
         CommandItem.DependencyPolicies = "/r:^14~24"
         CommandItem.SharedValuesGroupIndex = 55
-        CommandItem.InputControlType = 5
+        CommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(CommandItem.ComboBoxItems, "default", "default", IncrementComboIndex(False, False))
         SetComboBoxData(CommandItem.ComboBoxItems, "Negotiate", "negotiate", IncrementComboIndex(False, False))
@@ -141,7 +141,7 @@ Module WEvtUtil_GetLogInfo
         CommandItem.DisplayName = "Display output in Unicode"
         CommandItem.Switch = "/uni:"
         CommandItem.SharedValuesGroupIndex = 56
-        CommandItem.InputControlType = 5
+        CommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(CommandItem.ComboBoxItems, "true", "true", IncrementComboIndex(False, False))
         SetComboBoxData(CommandItem.ComboBoxItems, "false", "false", IncrementComboIndex(False, False))

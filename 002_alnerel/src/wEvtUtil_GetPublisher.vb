@@ -27,7 +27,7 @@ Module WEvtUtil_GetPublisher
         CRSyntaxPosition = CRSyntaxPosition + 1
         CommandItem.Index = CRIndex
         CommandItem.DisplayName = "publisher name"
-        CommandItem.InputControlType = 1
+        CommandItem.InputControlType = InputControlTypeEnum.TextBox
         CommandItem.IsRequired = True
         CommandItem.AutoQuote = True
         CommandItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -45,7 +45,7 @@ Module WEvtUtil_GetPublisher
         CommandItem.Index = CRIndex
         CommandItem.DisplayName = "Get metadata information"
         CommandItem.Switch = "/ge:"
-        CommandItem.InputControlType = 5
+        CommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         ' Called once before the combo's own entries are added, and repeated for every combo
         ' below.
         IncrementComboIndex(True, True)
@@ -64,7 +64,7 @@ Module WEvtUtil_GetPublisher
         CommandItem.Index = CRIndex
         CommandItem.DisplayName = "Display actual message instead of the numeric message ID"
         CommandItem.Switch = "/gm:"
-        CommandItem.InputControlType = 5
+        CommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(CommandItem.ComboBoxItems, "true", "true", IncrementComboIndex(False, False))
         SetComboBoxData(CommandItem.ComboBoxItems, "false", "false", IncrementComboIndex(False, False))
@@ -82,7 +82,7 @@ Module WEvtUtil_GetPublisher
         CommandItem.Index = CRIndex
         CommandItem.DisplayName = "output format"
         CommandItem.Switch = "/format:"
-        CommandItem.InputControlType = 5
+        CommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         CommandItem.AutoQuote = True
         IncrementComboIndex(True, True)
         SetComboBoxData(CommandItem.ComboBoxItems, "XML", "xml", IncrementComboIndex(False, False))
@@ -102,7 +102,7 @@ Module WEvtUtil_GetPublisher
         CommandItem.DisplayName = "Remote computer"
         CommandItem.Switch = "/r:"
         CommandItem.SharedValuesGroupIndex = 54
-        CommandItem.InputControlType = 1
+        CommandItem.InputControlType = InputControlTypeEnum.TextBox
         CommandItem.AutoQuote = True
         CommandItem.ConcatenateTextValueToPrevText = True
         CommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -123,7 +123,7 @@ Module WEvtUtil_GetPublisher
         ' Group numbers 52 to 56 match those used for the same options in the log-info and log
         ' lists. Change them together.
         CommandItem.SharedValuesGroupIndex = 52
-        CommandItem.InputControlType = 1
+        CommandItem.InputControlType = InputControlTypeEnum.TextBox
         CommandItem.AutoQuote = True
         CommandItem.ConcatenateTextValueToPrevText = True
         CommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -140,7 +140,7 @@ Module WEvtUtil_GetPublisher
         CommandItem.Switch = "/p:"
         CommandItem.DependencyPolicies = "/u:^14~24"
         CommandItem.SharedValuesGroupIndex = 53
-        CommandItem.InputControlType = 1
+        CommandItem.InputControlType = InputControlTypeEnum.TextBox
         CommandItem.IsPassword = True
         CommandItem.ConcatenateTextValueToPrevText = True
         CommandItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -157,7 +157,7 @@ Module WEvtUtil_GetPublisher
         CommandItem.Switch = "/a:"
         CommandItem.DependencyPolicies = "/r:^14~24"
         CommandItem.SharedValuesGroupIndex = 55
-        CommandItem.InputControlType = 5
+        CommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         ' "default" is the first choice. The other three pass a capitalized label with a lowercase
         ' value.
@@ -179,7 +179,7 @@ Module WEvtUtil_GetPublisher
         CommandItem.DisplayName = "Display output in Unicode"
         CommandItem.Switch = "/uni:"
         CommandItem.SharedValuesGroupIndex = 56
-        CommandItem.InputControlType = 5
+        CommandItem.InputControlType = InputControlTypeEnum.TextAndComboBox
         IncrementComboIndex(True, True)
         SetComboBoxData(CommandItem.ComboBoxItems, "true", "true", IncrementComboIndex(False, False))
         SetComboBoxData(CommandItem.ComboBoxItems, "false", "false", IncrementComboIndex(False, False))

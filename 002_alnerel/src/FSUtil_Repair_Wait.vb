@@ -31,7 +31,7 @@ Module FSUtil_Repair_Wait
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         thisItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = thisItem
 
         thisItem = InitializeMyCommandItem()
@@ -50,7 +50,7 @@ Module FSUtil_Repair_Wait
         thisItem.ForceTextValueColorToSwitchColor = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         thisItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = thisItem
 
         Dim hlpItem As MyCommandItem
@@ -66,7 +66,7 @@ Module FSUtil_Repair_Wait
         hlpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
         hlpItem.IsHelpItem = True
         hlpItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = hlpItem
 
         thisCollection.Count = countr + 1

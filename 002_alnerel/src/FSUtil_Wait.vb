@@ -161,7 +161,7 @@ Module FSUtil_Resource_Create
         thisItem.SyntaxPosition = computedSyntaxPos
         ' Each ReDim Preserve adds one slot and keeps earlier entries, so the upper bound always
         ' equals countr.
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = thisItem
 
         Dim hlpItem As MyCommandItem
@@ -177,7 +177,7 @@ Module FSUtil_Resource_Create
         hlpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
         hlpItem.IsHelpItem = True
         hlpItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = hlpItem
 
         ' Two entries leave countr at 1, so Count is 2.
@@ -222,7 +222,7 @@ Module FSUtil_Resource_SetAutoReset
         thisItem.ForceTextValueColorToSwitchColor = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         thisItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = thisItem
 
         thisItem = InitializeMyCommandItem()
@@ -237,7 +237,7 @@ Module FSUtil_Resource_SetAutoReset
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         thisItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = thisItem
 
         Dim hlpItem As MyCommandItem
@@ -251,7 +251,7 @@ Module FSUtil_Resource_SetAutoReset
         hlpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
         hlpItem.IsHelpItem = True
         hlpItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = hlpItem
 
         ' Three entries leave countr at 2, so Count is 3.
@@ -292,7 +292,7 @@ Module FSUtil_Resource_SetLog_Growth
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         thisItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = thisItem
 
         thisItem = InitializeMyCommandItem()
@@ -311,7 +311,7 @@ Module FSUtil_Resource_SetLog_Growth
         thisItem.ForceTextValueColorToSwitchColor = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         thisItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = thisItem
 
         thisItem = InitializeMyCommandItem()
@@ -326,7 +326,7 @@ Module FSUtil_Resource_SetLog_Growth
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         thisItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = thisItem
 
         Dim hlpItem As MyCommandItem
@@ -340,7 +340,7 @@ Module FSUtil_Resource_SetLog_Growth
         hlpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
         hlpItem.IsHelpItem = True
         hlpItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = hlpItem
 
         ' Four entries leave countr at 3, so Count is 4.
@@ -380,7 +380,7 @@ Module FSUtil_Resource_SetLog_MaxExtents
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         thisItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = thisItem
 
         thisItem = InitializeMyCommandItem()
@@ -395,7 +395,7 @@ Module FSUtil_Resource_SetLog_MaxExtents
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         thisItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = thisItem
 
         Dim hlpItem As MyCommandItem
@@ -409,7 +409,7 @@ Module FSUtil_Resource_SetLog_MaxExtents
         hlpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
         hlpItem.IsHelpItem = True
         hlpItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = hlpItem
 
         ' Three entries leave countr at 2, so Count is 3.
@@ -452,7 +452,7 @@ Module FSUtil_Resource_SetLog_Mode
         thisItem.ForceTextValueColorToSwitchColor = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         thisItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = thisItem
 
         thisItem = InitializeMyCommandItem()
@@ -467,7 +467,7 @@ Module FSUtil_Resource_SetLog_Mode
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         thisItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = thisItem
 
         Dim hlpItem As MyCommandItem
@@ -481,7 +481,7 @@ Module FSUtil_Resource_SetLog_Mode
         hlpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
         hlpItem.IsHelpItem = True
         hlpItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = hlpItem
 
         ' Three entries leave countr at 2, so Count is 3.
@@ -521,7 +521,7 @@ Module FSUtil_Resource_SetLog_Shrink
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         thisItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = thisItem
 
         thisItem = InitializeMyCommandItem()
@@ -536,7 +536,7 @@ Module FSUtil_Resource_SetLog_Shrink
         thisItem.AutoQuote = True
         thisItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         thisItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = thisItem
 
         Dim hlpItem As MyCommandItem
@@ -550,7 +550,7 @@ Module FSUtil_Resource_SetLog_Shrink
         hlpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
         hlpItem.IsHelpItem = True
         hlpItem.SyntaxPosition = computedSyntaxPos
-        ReDim Preserve thisCollection.Item(CInt(countr))
+        ReDim Preserve thisCollection.Item(countr)
         thisCollection.Item(countr) = hlpItem
 
         ' Three entries leave countr at 2, so Count is 3.

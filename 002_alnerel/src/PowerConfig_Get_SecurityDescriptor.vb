@@ -39,7 +39,7 @@ Module PowerConfig_Get_SecurityDescriptor
             .DependencyPolicies = "GUID^14~13"
             .ExclusiveList = "-GUID-"
             .IsRequired = True
-            .InputControlType = CType(InputControlTypeEnum.ComboBox, InputControlTypeEnum)
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems.Count = 3
             ' Upper bound 2 gives elements 0 to 2, matching Count = 3 above; change both together.
             ReDim .ComboBoxItems.Item(2)

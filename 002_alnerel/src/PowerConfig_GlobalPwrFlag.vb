@@ -25,7 +25,7 @@ Module PowerConfig_GlobalPwrFlag
             ' that switch changes.
             .DependencyPolicies = "/option^1~2"
             .IsRequired = True
-            .InputControlType = CType(InputControlTypeEnum.ComboBox, InputControlTypeEnum)
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Uses the shared onOffCombO_ list, the same one the hibernation command uses, instead
             ' of building its own.
             .ComboBoxItems = onOffCombO_
@@ -45,7 +45,7 @@ Module PowerConfig_GlobalPwrFlag
             .DisplayName = "Flag"
             .Switch = "/option"
             .IsRequired = True
-            .InputControlType = CType(InputControlTypeEnum.ComboBox, InputControlTypeEnum)
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Count must equal the ReDim bound below plus one; adding a flag means raising both.
             .ComboBoxItems.Count = 5
             ReDim .ComboBoxItems.Item(4) ' .Item can be from 0 to 4: 5 elements.

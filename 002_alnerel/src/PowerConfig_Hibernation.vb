@@ -22,7 +22,7 @@ Module PowerConfig_Hibernation
             .Index = intMainItemIndex
             .DisplayName = "On/Off"
             .IsRequired = True
-            .InputControlType = CType(InputControlTypeEnum.ComboBox, InputControlTypeEnum)
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Same onOffCombO_ list that the global power flag On/Off item uses.
             .ComboBoxItems = onOffCombO_
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_

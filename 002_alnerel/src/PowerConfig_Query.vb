@@ -37,7 +37,7 @@ Module PowerConfig_Query
             .DisplayName = "Sub-group GUID"
             ' The name before ^ must match the DisplayName set on item 0 above.
             .DependencyPolicies = "Scheme GUID^14~24"
-            .InputControlType = CType(InputControlTypeEnum.TextBox, InputControlTypeEnum)
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = intMainItemSyntaxPosition
             ' Complete .Item() with those variables here.

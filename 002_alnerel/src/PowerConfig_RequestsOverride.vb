@@ -26,7 +26,7 @@ Module PowerConfig_RequestsOverride
             intMainItemSyntaxPosition += 1
             .Index = intMainItemIndex
             .DisplayName = "Caller type"
-            .InputControlType = CType(InputControlTypeEnum.ComboBox, InputControlTypeEnum)
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems.Count = 3
             ' Upper bound 2 gives three elements, matching Count = 3.
             ReDim .ComboBoxItems.Item(2)
@@ -50,7 +50,7 @@ Module PowerConfig_RequestsOverride
             intMainItemSyntaxPosition += 1
             .Index = intMainItemIndex
             .DisplayName = "Caller name"
-            .InputControlType = CType(InputControlTypeEnum.TextBox, InputControlTypeEnum)
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxPosition = intMainItemSyntaxPosition
             ' Complete .Item() with those variables here.
@@ -65,7 +65,7 @@ Module PowerConfig_RequestsOverride
             intMainItemSyntaxPosition += 1
             .Index = intMainItemIndex
             .DisplayName = "Request type"
-            .InputControlType = CType(InputControlTypeEnum.ComboBox, InputControlTypeEnum)
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems.Count = 3
             ' Same three-element sizing as the caller type list.
             ReDim .ComboBoxItems.Item(2)

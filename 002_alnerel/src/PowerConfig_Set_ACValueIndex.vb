@@ -33,7 +33,7 @@ Module PowerConfig_Set_ACValueIndex
         With myCommandItemItem
             .Index = intMainItemIndex
             .DisplayName = "Subgroup GUID"
-            .InputControlType = CType(InputControlTypeEnum.TextBox, InputControlTypeEnum)
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Each of the three text arguments sets AutoQuote and IsRequired itself; none inherits
             ' them from the GUID item.
             .AutoQuote = True
@@ -51,7 +51,7 @@ Module PowerConfig_Set_ACValueIndex
         With myCommandItemItem
             .Index = intMainItemIndex
             .DisplayName = "Setting GUID"
-            .InputControlType = CType(InputControlTypeEnum.TextBox, InputControlTypeEnum)
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -68,7 +68,7 @@ Module PowerConfig_Set_ACValueIndex
             .Index = intMainItemIndex
             ' Also entered as text rather than a combo, like the two GUIDs.
             .DisplayName = "Setting Index"
-            .InputControlType = CType(InputControlTypeEnum.TextBox, InputControlTypeEnum)
+            .InputControlType = InputControlTypeEnum.TextBox
             .AutoQuote = True
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -38,7 +38,7 @@ Module PowerConfig_Set_SecurityDescriptor
             .DependencyPolicies = "GUID^14~13"
             .ExclusiveList = "-GUID-"
             .IsRequired = True
-            .InputControlType = CType(InputControlTypeEnum.ComboBox, InputControlTypeEnum)
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems.Count = 3
             ' Upper bound 2 gives three elements, matching Count = 3.
             ReDim .ComboBoxItems.Item(2)
@@ -61,7 +61,7 @@ Module PowerConfig_Set_SecurityDescriptor
         With myCommandItem_Item1
             .Index = intMainItemIndex
             .DisplayName = "SDDL String"
-            .InputControlType = CType(InputControlTypeEnum.TextBox, InputControlTypeEnum)
+            .InputControlType = InputControlTypeEnum.TextBox
             ' Required free text at position 5, after the Action choice.
             .AutoQuote = True
             .IsRequired = True

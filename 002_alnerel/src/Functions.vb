@@ -4,8 +4,7 @@ Module Functions
     ''' Returns a new item with constructor defaults. Every option block starts from it.
     ''' </summary>
     Public Function InitializeMyCommandItem() As MyCommandItem
-        Dim x As New MyCommandItem
-        Return x
+        Return New MyCommandItem
     End Function
 
 End Module

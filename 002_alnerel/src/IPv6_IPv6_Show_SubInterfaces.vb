@@ -14,7 +14,6 @@ Module IPv6_IPv6_Show_SubInterfaces
         ' interface 0/7, subinterface 1/8, level 2/9, store 3/10 and help 4/11
         ' (Index/SyntaxPosition).
         Dim y As Integer = -1
-        Dim answer As MyCommandItemCollection
         Dim z As Integer = 6
 
         y = y + 1
@@ -115,8 +114,7 @@ Module IPv6_IPv6_Show_SubInterfaces
         ' Count is set once, after the last entry: y + 1 = 5.
         SubTypeCollection.Count = (y + 1)
 
-        answer = SubTypeCollection
-        Return answer
+        Return SubTypeCollection
     End Function
 
 

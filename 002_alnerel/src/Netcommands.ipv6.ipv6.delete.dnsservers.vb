@@ -5,7 +5,6 @@ Module IPv6_IPv6_Delete_DNS
     ''' </summary>
     Public Function InitializeNetshInterfaceIPv6IPv6DeleteDNSData() As MyCommandItemCollection
         Dim DeleteDNSCollection_V1 As MyCommandItemCollection = New MyCommandItemCollection
-        Dim DeleteDNSCollection_V2 As MyCommandItemCollection
         Dim AddCommand As MyCommandItem = New MyCommandItem
         Dim indeX_ As Integer = -1
         ' Starting at -1 and 6, and incrementing before each use, gives the first item index 0 and
@@ -90,11 +89,10 @@ Module IPv6_IPv6_Delete_DNS
 
         ' Count is the last index plus one, 3 + 1 = 4 for these four items.
         DeleteDNSCollection_V1.Count = indeX_ + 1
-        DeleteDNSCollection_V2 = DeleteDNSCollection_V1
 
 
 
-        Return DeleteDNSCollection_V2
+        Return DeleteDNSCollection_V1
 
     End Function
 

@@ -6,7 +6,6 @@ Module IPv6_IPv6_Delete_Neighbors
     ''' </summary>
     Public Function InitializeNetshInterfaceIPv6IPv6DeleteNeighborsData() As MyCommandItemCollection
         Dim DeleteNeighborsCollection_V1 As MyCommandItemCollection = New MyCommandItemCollection
-        Dim DeleteNeighborsCollection_V2 As MyCommandItemCollection
         Dim AddCommand As MyCommandItem = New MyCommandItem
         ' indeX_ starts at -1 and syntaxposition_ at 6 so that the first item gets index 0 and
         ' syntax position 7. Every item increments both counters before using them.
@@ -105,11 +104,10 @@ Module IPv6_IPv6_Delete_Neighbors
         ' Count is the last index plus one. With five items that is 4 + 1 = 5, so any item added
         ' after this line would not be counted.
         DeleteNeighborsCollection_V1.Count = indeX_ + 1
-        DeleteNeighborsCollection_V2 = DeleteNeighborsCollection_V1
 
 
 
-        Return DeleteNeighborsCollection_V2
+        Return DeleteNeighborsCollection_V1
 
     End Function
 

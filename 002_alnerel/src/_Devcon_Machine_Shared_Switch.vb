@@ -9,7 +9,6 @@ Module _Devcon_Machine_Shared_Switch
         Static TempMachine As Boolean
         Static firstEntry As Boolean = True
 
-        Dim myCommand As MyCommandItem
 
         '-m  {computer name or IP address}
         ' Specifies the name or IP address of a remote computer. Devcon connects to and then manages the specified computer.
@@ -39,8 +38,7 @@ Module _Devcon_Machine_Shared_Switch
             TempMachine = False
         End If
 
-        myCommand = MyCommandItem.SharedItems.Item(cnt)
-        Return myCommand
+        Return MyCommandItem.SharedItems.Item(cnt)
 
     End Function
     

@@ -9,7 +9,6 @@ Module _Devcon_Reboot_Shared_Switch
         Static TempReboot As Boolean
         Static firstEntry As Boolean = True
 
-        Dim myCommand As MyCommandItem
 
         '-r
         'Reboot after completing command. This is useful when it is automated, when rebooting is known to be safe, such as in RIP restore sequences.
@@ -37,8 +36,7 @@ Module _Devcon_Reboot_Shared_Switch
             TempReboot = False
         End If
 
-        myCommand = MyCommandItem.SharedItems.Item(cnt)
-        Return myCommand
+        Return MyCommandItem.SharedItems.Item(cnt)
 
     End Function
     

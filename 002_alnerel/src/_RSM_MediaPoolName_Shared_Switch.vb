@@ -5,7 +5,6 @@ Module _RSM_MediaPoolName_Shared_Switch
     ''' as already set.
     ''' </summary>
     Public Function InitializeRSMMediaPoolNameSharedSwitchData() As MyCommandItem
-        Dim mit As MyCommandItem
         Dim indx As Integer = 28
         ' Static keeps init across every call to this function, so the setup block runs once.
         Static init As Boolean = True
@@ -23,8 +22,7 @@ Module _RSM_MediaPoolName_Shared_Switch
             MyCommandItem.SharedItems.Item(indx).SyntaxPosition = 2
             init = False
         End If
-        mit = MyCommandItem.SharedItems.Item(indx)
-        Return mit
+        Return MyCommandItem.SharedItems.Item(indx)
     End Function
 
 End Module

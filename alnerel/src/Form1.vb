@@ -137,6 +137,37 @@ Module DiskRAID_Dissociate_Ports
         Return DiskRAIDDissociatePortsData
     End Function
 End Module
+Module DiskRAID_Dissociate_Targets
+    ''' <summary>
+    ''' Builds the leaf collection for dissociating targets. Its only item is a required free-text
+    ''' list of iSCSI target numbers with no Switch.
+    ''' </summary>
+    Function InitializeDiskRAIDDissociateTargetsData() As MyCommandItemCollection
+        Dim DiskRAIDDissociateTargetsData As MyCommandItemCollection = New MyCommandItemCollection
+        DiskRAIDDissociateTargetsData.ExtractDataOfSelectedItemOnly = False
+        DiskRAIDDissociateTargetsData.IsEndOfBranch = True 'this is true if there are no sub commands under this command
+        DiskRAIDDissociateTargetsData.CurrentlySelectedItemIndex = -1 'No selection currently
+        Dim MyCmd As MyCommandItem = New MyCommandItem
+        Dim i As Integer = -1
+        globalNextSyntaxPosition_ += 1
+        Dim tempglobalNextSyntaxPosition As Integer = globalNextSyntaxPosition_
+        'for Item #1 in the collection of MyCommandItems
+        MyCmd = InitializeMyCommandItem()
+        i += 1
+        tempglobalNextSyntaxPosition += 1
+        MyCmd.Index = i
+        MyCmd.DisplayName = "iSCSI target number(s)"
+        MyCmd.InputControlType = InputControlTypeEnum.TextBox
+        MyCmd.IsRequired = True
+        MyCmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        MyCmd.SyntaxPosition = tempglobalNextSyntaxPosition
+        ReDim Preserve DiskRAIDDissociateTargetsData.Item(i)
+        DiskRAIDDissociateTargetsData.Item(i) = MyCmd
+
+        DiskRAIDDissociateTargetsData.Count = i + 1
+        Return DiskRAIDDissociateTargetsData
+    End Function
+End Module
 Module DiskRAID_Dissociate
     ''' <summary>
     ''' Builds the branch for dissociate. It has three subcommands, each with its own child
@@ -189,36 +220,6 @@ Module DiskRAID_Dissociate
         DiskRAIDDissociateData.Count = i + 1
 
         Return DiskRAIDDissociateData
-    End Function
-
-    ''' <summary>
-    ''' Builds the leaf collection for dissociating targets. Its only item is a required free-text
-    ''' list of iSCSI target numbers with no Switch.
-    ''' </summary>
-    Private Function InitializeDiskRAIDDissociateTargetsData() As MyCommandItemCollection
-        Dim DiskRAIDDissociateTargetsData As MyCommandItemCollection = New MyCommandItemCollection
-        DiskRAIDDissociateTargetsData.ExtractDataOfSelectedItemOnly = False
-        DiskRAIDDissociateTargetsData.IsEndOfBranch = True 'this is true if there are no sub commands under this command
-        DiskRAIDDissociateTargetsData.CurrentlySelectedItemIndex = -1 'No selection currently
-        Dim MyCmd As MyCommandItem = New MyCommandItem
-        Dim i As Integer = -1
-        globalNextSyntaxPosition_ += 1
-        Dim tempglobalNextSyntaxPosition As Integer = globalNextSyntaxPosition_
-        'for Item #1 in the collection of MyCommandItems
-        MyCmd = InitializeMyCommandItem()
-        i += 1
-        tempglobalNextSyntaxPosition += 1
-        MyCmd.Index = i
-        MyCmd.DisplayName = "iSCSI target number(s)"
-        MyCmd.InputControlType = InputControlTypeEnum.TextBox
-        MyCmd.IsRequired = True
-        MyCmd.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        MyCmd.SyntaxPosition = tempglobalNextSyntaxPosition
-        ReDim Preserve DiskRAIDDissociateTargetsData.Item(i)
-        DiskRAIDDissociateTargetsData.Item(i) = MyCmd
-
-        DiskRAIDDissociateTargetsData.Count = i + 1
-        Return DiskRAIDDissociateTargetsData
     End Function
 End Module
 Module DiskRAID_Extend

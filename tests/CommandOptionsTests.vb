@@ -11,7 +11,7 @@ Public Class CommandOptionsTests
     ''' <summary>Picks the category, walks the command lists by row text and resets the options.</summary>
     Private Sub OpenCommand(ByVal category As Integer, ByVal ParamArray path() As String)
         Dim f = MainForm
-        Dim lists() As ListView = {f.CommandsListView1, f.CommandsListView2, f.CommandsListView3, f.CommandsListView4}
+        Dim lists() As ListView = {f.CommandsListView1, f.CommandsListView2, f.CommandsListView3, f.CommandsListView4, f.CommandsListView5, f.CommandsListView6}
         f.MainTabControl.SelectedIndex = 0
         VellaRen.Core_Functions.ProcessCommandsMenuSelection(category)
         For level As Integer = 0 To path.Length - 1
@@ -94,6 +94,13 @@ Public Class CommandOptionsTests
         Finally
             VellaRen.My.MySettings.Default.AutoQuotePadding = True
         End Try
+
+        ' A shared-values group first met after a higher one is seeded by its item, whose quoting
+        ' stays.
+        OpenCommand(Network, "Netsh", "DHCP", "Server", "V4", "M scope", "Dump")
+        OpenCommand(Network, "Netsh", "DHCP", "Server", "Multicast scope", "Dump")
+        TypeOption("Target multicast scope", "Sales Scope")
+        Assert.Equal("Netsh dhcp server mscope ""Sales Scope"" dump", Shown())
     End Sub
 
     <Fact>

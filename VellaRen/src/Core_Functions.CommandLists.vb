@@ -144,15 +144,19 @@ Partial Module Core_Functions
                 ' Reverse mode pushes the item's values into its group's slot.
                 MyCommandItem.SharedItems.Item(iteM_.SharedValuesGroupIndex) = CopyModifiableMyCommandItemProperties(iteM_, MyCommandItem.SharedItems.Item(iteM_.SharedValuesGroupIndex))
             Else
-                ' The first item seen for a group creates the slot and seeds it from itself. Later
-                ' members of the group take their values from the slot instead. Count becomes the
-                ' highest group index, so moving from Count 2 to index 5 also leaves slots 3 and 4
-                ' at their default values.
+                ' The first item seen for a group creates the slot if needed and seeds it from
+                ' itself, and the slot then records its group index. Later members of the group take
+                ' their values from the slot instead. Count becomes the highest group index, so
+                ' moving from Count 2 to index 5 also leaves slots 3 and 4 unseeded (group index 0)
+                ' until an item of their group comes.
                 If iteM_.SharedValuesGroupIndex > MyCommandItem.SharedItems.Count Then
                     ReDim Preserve MyCommandItem.SharedItems.Item(iteM_.SharedValuesGroupIndex)
                     MyCommandItem.SharedItems.Count = iteM_.SharedValuesGroupIndex
+                End If
+                If MyCommandItem.SharedItems.Item(iteM_.SharedValuesGroupIndex).SharedValuesGroupIndex = 0 Then
                     MyCommandItem.SharedItems.Item(iteM_.SharedValuesGroupIndex) = _
                     CopyModifiableMyCommandItemProperties(iteM_, MyCommandItem.SharedItems.Item(iteM_.SharedValuesGroupIndex))
+                    MyCommandItem.SharedItems.Item(iteM_.SharedValuesGroupIndex).SharedValuesGroupIndex = iteM_.SharedValuesGroupIndex
                 Else
                     iteM_ = CopyModifiableMyCommandItemProperties(MyCommandItem.SharedItems.Item(iteM_.SharedValuesGroupIndex), iteM_)
                 End If

@@ -144,6 +144,12 @@ Public Class CommandOptionsTests
         OptionRow("Process Matching Files In Current Folder And All Sub-folders").Checked = False
         Assert.Null(OptionRow("Processes Folders As Well"))
         Assert.Equal("Attrib", Shown())
+
+        ' Typed b, the line count reads as /b, which its own policy disables it for; it stops
+        ' switching itself off and on instead of recursing without end.
+        OpenCommand(FileFolder, "File compare")
+        TypeOption("Consecutive Lines That Must Match After Mismatch", "b")
+        Assert.StartsWith("Fc", Shown())
     End Sub
 
     <Fact>

@@ -312,13 +312,15 @@ Module Dependency_System_Functions
                         End If
                         ' A change in the disabled state recurses with this item's index, so that
                         ' policies naming this item are re-evaluated. A change in the required
-                        ' state only marks the result and does not recurse.
+                        ' state only marks the result and does not recurse. A chain of changes
+                        ' deeper than the branch has items is policies flipping each other in a
+                        ' cycle, so the recursion stops there.
                         If isstaticallydisabled_ <> globalCurrentMyCommandItemsBrancH_.Item(policyItemsIndex_).IsDisabled Then modifieditemalreadydisableD_ = True
                         If isstaticallyrequired_ <> globalCurrentMyCommandItemsBrancH_.Item(policyItemsIndex_).IsRequired Then policyprocessError_ = True
                         If modifieditemalreadydisableD_ = True Then
                             dependentmodifieD_ = True
                             recursioniteration_ = recursioniteration_ + 1
-                            ProcessSwitchDependencies(policyItemsIndex_)
+                            If recursioniteration_ <= globalCurrentMyCommandItemsBrancH_.Count Then ProcessSwitchDependencies(policyItemsIndex_)
                             recursioniteration_ = recursioniteration_ - 1
                             globalProcessItemsColorS_ = True
                         End If

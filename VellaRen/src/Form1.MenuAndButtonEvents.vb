@@ -399,7 +399,9 @@ Partial Public Class Form1
         ' History capture is switched off for script runs and is not switched back on in this
         ' handler.
         globalCaptureExecutionHistorY_ = False
-        Core_Functions.ExecuteCMD(OpenFileDialog1.FileName, False, True, False, OverwriteModeEnum.Default, "", True, False, True)
+        ' The chosen path is quoted so that spaces in it do not split it. A cancelled dialog leaves
+        ' FileName empty, and the empty string types nothing.
+        Core_Functions.ExecuteCMD(If(OpenFileDialog1.FileName = "", "", """" & OpenFileDialog1.FileName & """"), False, True, False, OverwriteModeEnum.Default, "", True, False, True)
         ' Reset clears FileName and the filter, so the next script run starts from an empty
         ' dialog.
         OpenFileDialog1.Reset()

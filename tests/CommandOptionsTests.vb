@@ -66,6 +66,17 @@ Public Class CommandOptionsTests
         TypeOption("SID:permission", "bob:F")
         Assert.Equal("Icacls C:\x.txt /grant:r bob:F", Shown())
 
+        ' An action brings its own options: reset takes only the path, and deleting a
+        ' supplemental port names its template.
+        OpenCommand(ActiveDirectory, "DFS utility", "Property", "Security Desc", "Reset")
+        Assert.Null(OptionRow("SDDL String"))
+        TypeOption("DFS Path", "\\dom\root\link")
+        Assert.Equal("Dfsutil property sd reset \\dom\root\link", Shown())
+        OpenCommand(Network, "Netsh", "Interface", "TCP", "Delete", "Suppl port")
+        ChooseOption("Template", 1)
+        TypeOption("Local Port", "80")
+        Assert.Equal("Netsh interface tcp delete supplementalport template=internet localport=80", Shown())
+
         ' A command that shows nothing until an option is set hands nothing on either.
         VellaRen.Core_Functions.ProcessCommandsMenuSelection(ActiveDirectory)
         FindRow(MainForm.CommandsListView1, "DS ACLs").Selected = True

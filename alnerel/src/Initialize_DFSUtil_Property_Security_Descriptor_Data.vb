@@ -75,7 +75,8 @@ Module Initialize_DFSUtil_Property_Security_Descriptor_Data
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SyntaxPosition = globalNextSyntaxPosition_
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Switch = "reset"
         InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).Index = myIndex
-        InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SubCommandsCollection = InitializeDFSUtilPropertySecurityDescriptorSetData()
+        ' Reset takes only the folder path, the inputs of the TTL display builder.
+        InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex).SubCommandsCollection = InitializeDFSUtilPropertyTTLDisplayData()
 
         myIndex = myIndex + 1
         ReDim Preserve InitializeDFSUtilPropertySecurityDescriptorData.Item(myIndex)

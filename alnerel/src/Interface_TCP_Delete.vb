@@ -51,7 +51,7 @@ Module Interface_TCP_Delete
         InterfaceTcpDeleteData.Item(ItemIndex).SyntaxPosition = SyntaxPosition
         InterfaceTcpDeleteData.Item(ItemIndex).Switch = "supplementalport"
         InterfaceTcpDeleteData.Item(ItemIndex).Index = ItemIndex
-        InterfaceTcpDeleteData.Item(ItemIndex).SubCommandsCollection = Interface_TCP_Delete_ChimneyPort.InitializeNetshInterfaceTCPDeleteChimneyPortData
+        InterfaceTcpDeleteData.Item(ItemIndex).SubCommandsCollection = Interface_TCP_Add_SupplementalPort.InitializeNetshInterfaceTCPAddSupplementalPortData
 
         ItemIndex += 1
         ReDim Preserve InterfaceTcpDeleteData.Item(ItemIndex)

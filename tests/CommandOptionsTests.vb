@@ -97,6 +97,21 @@ Public Class CommandOptionsTests
         TypeOption("Text String To Find", "abc")
         Assert.Equal("Find ""abc""", Shown())
 
+        ' A message, name or distinguished name of several words stays one argument.
+        OpenCommand(FileFolder, "Macintosh file", "Server")
+        TypeOption("Login Message", "Welcome to the server")
+        Assert.Equal("Macfile server /loginmessage:""Welcome to the server""", Shown())
+        OpenCommand(FileFolder, "Macintosh file", "Volume", "Add")
+        TypeOption("Volume Name", "Mac Files")
+        Assert.Equal("Macfile volume /add /name:""Mac Files""", Shown())
+        OpenCommand(FileFolder, "Macintosh file", "Directory")
+        TypeOption("Group Name", "Domain Users")
+        Assert.Equal("Macfile directory /group:""Domain Users""", Shown())
+        OpenCommand(ActiveDirectory, "NT DS utility", "Auth restore", "Restr subtree v")
+        TypeOption("Fully Distinguished Object Name", "OU=Sales Dept,DC=example,DC=com")
+        TypeOption("Version increment multiplier", "2")
+        Assert.Equal("Restore subtree ""OU=Sales Dept,DC=example,DC=com"" verinc 2", Shown())
+
         OpenCommand(FileFolder, "Directory")
         VellaRen.My.MySettings.Default.AutoQuotePadding = False
         Try

@@ -61,6 +61,7 @@ Module MacFile_Directory
             .DisplayName = "Owner Name"
             .Switch = "/owner:"
             .InputControlType = InputControlTypeEnum.TextBox
+            .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = syntaxPos
@@ -77,6 +78,7 @@ Module MacFile_Directory
             .DisplayName = "Group Name"
             .Switch = "/group:"
             .InputControlType = InputControlTypeEnum.TextBox
+            .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = syntaxPos

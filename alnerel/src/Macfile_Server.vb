@@ -50,6 +50,7 @@ Module MacFile_Server
             .DisplayName = "Login Message"
             .Switch = "/loginmessage:"
             .InputControlType = InputControlTypeEnum.TextBox
+            .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = syntaxPos

@@ -37,6 +37,7 @@ Module MacFile_Volume_Add
             ' Volume Name and Root Directory Path are the two required options.
             .IsRequired = True
             .InputControlType = InputControlTypeEnum.TextBox
+            .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = syntaxPos

@@ -35,6 +35,7 @@ Module MacFile_Volume_Remove
             ' The volume name is the only option and it is required.
             .IsRequired = True
             .InputControlType = InputControlTypeEnum.TextBox
+            .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = syntaxPos

@@ -36,6 +36,7 @@ Module MacFile_Volume_Set
             ' Volume Name is the only required option.
             .IsRequired = True
             .InputControlType = InputControlTypeEnum.TextBox
+            .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxPosition = syntaxPos

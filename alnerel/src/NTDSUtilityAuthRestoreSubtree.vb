@@ -17,6 +17,7 @@ Module NTDSUtilityAuthRestoreSubtree
 				.DisplayName = "Fully Distinguished Object Name"
 				.InputControlType = InputControlTypeEnum.TextBox
 				.IsRequired = True
+				.AutoQuote = True
 				.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 				' Fixed at 4, not taken from the shared position. This form never changes
 				' globalNextSyntaxPosition_.

@@ -17,6 +17,7 @@ Module NTDSUtilityAuthRestoreSubtreeVerInc
 				.DisplayName = "Fully Distinguished Object Name"
 				.InputControlType = InputControlTypeEnum.TextBox
 				.IsRequired = True
+				.AutoQuote = True
 				.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 				' Position 3 places the name ahead of the multiplier at 4.
 				.SyntaxPosition = 3

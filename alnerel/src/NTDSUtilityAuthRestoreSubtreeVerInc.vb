@@ -19,8 +19,9 @@ Module NTDSUtilityAuthRestoreSubtreeVerInc
 				.IsRequired = True
 				.AutoQuote = True
 				.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-				' Position 3 places the name ahead of the multiplier at 4.
-				.SyntaxPosition = 3
+				' Position 4 places the name after the Restore subtree command word at 3 and ahead of
+				' the multiplier at 5.
+				.SyntaxPosition = 4
 			End With
 			
 			'Adding Version increment multiplier item
@@ -36,7 +37,7 @@ Module NTDSUtilityAuthRestoreSubtreeVerInc
 				.InputControlType = InputControlTypeEnum.TextBox
 				.IsRequired = True
 				.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-				.SyntaxPosition = 4
+				.SyntaxPosition = 5
 			End With
 			.Count = lngItemsCount + 1
 		End With

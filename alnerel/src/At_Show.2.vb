@@ -2,8 +2,7 @@ Module At_Show
     Public Function InitializeAtShowData() As MyCommandItemCollection
 
         Dim myCommandItemCollection_ As New MyCommandItemCollection
-        ' Only slot 0 is filled. The other MAX_ITEMS slots keep their default values and the array
-        ' is not trimmed.
+        ' Only slot 0 is filled. The array is trimmed to it after the entry is copied in.
         ReDim myCommandItemCollection_.Item(MAX_ITEMS)
 
         myCommandItemCollection_.ExtractDataOfSelectedItemOnly = True
@@ -27,6 +26,9 @@ Module At_Show
             .SyntaxPosition = globalNextSyntaxPosition_
             myCommandItemCollection_.Item(index).AssignOtherInstanceToCurrent(objCommandItem)
         End With
+
+        ReDim Preserve myCommandItemCollection_.Item(index)
+        myCommandItemCollection_.Count = index + 1
 
         Return myCommandItemCollection_
 

@@ -6,7 +6,7 @@ Public Class CommandOptionsTests
 
     Private Const FileFolder As Integer = 3, ActiveDirectory As Integer = 0
     Private Const ProcessService As Integer = 9, SystemMgmt As Integer = 11
-    Private Const Network As Integer = 6, Security As Integer = 10
+    Private Const Network As Integer = 6, Security As Integer = 10, Disk As Integer = 2
 
     ''' <summary>Picks the category, walks the command lists by row text and resets the options.</summary>
     Private Sub OpenCommand(ByVal category As Integer, ByVal ParamArray path() As String)
@@ -65,6 +65,10 @@ Public Class CommandOptionsTests
         OptionRow("Replace any previouly granted explicit permissions").Checked = True
         TypeOption("SID:permission", "bob:F")
         Assert.Equal("Icacls C:\x.txt /grant:r bob:F", Shown())
+        ' A script run follows the tool's name.
+        OpenCommand(Disk, "Disk partition", "Run script file")
+        TypeOption("Script Name", "C:\s.txt")
+        Assert.Equal("Diskpart /s C:\s.txt", Shown())
 
         ' An action brings its own options: reset takes only the path, and deleting a
         ' supplemental port names its template.

@@ -4,8 +4,11 @@
 ''' </summary>
 Friend Module TestState
 
-    ''' <summary>The first row of the list whose text ends with name (case ignored).</summary>
+    ''' <summary>The row whose text is name, else the first row whose text ends with name (case ignored).</summary>
     Friend Function FindRow(ByVal list As ListView, ByVal name As String) As ListViewItem
+        For Each row As ListViewItem In list.Items
+            If String.Equals(row.Text.Trim(), name, StringComparison.OrdinalIgnoreCase) Then Return row
+        Next
         For Each row As ListViewItem In list.Items
             If row.Text.Trim().EndsWith(name, StringComparison.OrdinalIgnoreCase) Then Return row
         Next

@@ -332,6 +332,7 @@ Module DiskManagement
         thisCollection.Item(startingPos).FullName = "Disk Partition Commands"
         thisCollection.Item(startingPos).Description = "Manage disks, partitions, volumes, or virtual hard disks"
         thisCollection.Item(startingPos).SyntaxPosition = globalNextSyntaxPosition_
+        thisCollection.Item(startingPos).Switch = "Diskpart"
         thisCollection.Item(startingPos).Index = startingPos
         thisCollection.Item(startingPos).IsCommandRoot = True
         thisCollection.Item(startingPos).SubCommandsCollection = Diskpart.InitializeDiskpartData

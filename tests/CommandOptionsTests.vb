@@ -65,7 +65,14 @@ Public Class CommandOptionsTests
         OptionRow("Replace any previouly granted explicit permissions").Checked = True
         TypeOption("SID:permission", "bob:F")
         Assert.Equal("Icacls C:\x.txt /grant:r bob:F", Shown())
-        ' A script run follows the tool's name.
+        ' The binary flag of a class goes before its vendor choice; a script run follows the tool's name.
+        OpenCommand(Network, "Netsh", "DHCP", "Server", "V6", "Add", "Class")
+        TypeOption("Name", "c1")
+        TypeOption("Comment", "x")
+        TypeOption("Data", "d1")
+        ChooseOption("Is vendor", 2)
+        OptionRow("Is binary").Checked = True
+        Assert.Equal("Netsh dhcp server v6 add class c1 x d1 b 1", Shown())
         OpenCommand(Disk, "Disk partition", "Run script file")
         TypeOption("Script Name", "C:\s.txt")
         Assert.Equal("Diskpart /s C:\s.txt", Shown())

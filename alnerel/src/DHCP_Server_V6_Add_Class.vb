@@ -93,7 +93,8 @@ Module DHCP_Server_V6_Add_Class
         SetComboBoxData(command.ComboBoxItems, "Create the class as a user class (default)", "0", IncrementComboIndex(False, False))
         SetComboBoxData(command.ComboBoxItems, "Create the class as a vendor class", "1", IncrementComboIndex(False, False))
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        command.SyntaxPosition = syntaxpos
+        ' Binary comes before IsVendor in the syntax above, so the two items swap positions.
+        command.SyntaxPosition = syntaxpos + 1
         ReDim Preserve AllItems.Item(itemindex)
         AllItems.Item(itemindex) = command
 
@@ -107,7 +108,7 @@ Module DHCP_Server_V6_Add_Class
         command.Switch = "b"
         command.InputControlType = InputControlTypeEnum.CheckBox
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        command.SyntaxPosition = syntaxpos
+        command.SyntaxPosition = syntaxpos - 1
         ReDim Preserve AllItems.Item(itemindex)
         AllItems.Item(itemindex) = command
 

@@ -202,6 +202,10 @@ Public Class CommandOptionsTests
         Assert.True(OptionRow("Value Name").Font.Bold)
         TypeOption("data / pattern to search for", "abc")
         Assert.False(OptionRow("Value Name").Font.Bold)
+        ' The reserved IP of a scope's DNS configuration may be left out; the scope may not.
+        OpenCommand(Network, "Netsh", "DHCP", "Server", "V4", "Scope", "Show DNS config")
+        Assert.True(OptionRow("Target scope").Font.Bold)
+        Assert.False(OptionRow("Reserved IP").Font.Bold)
 
         ' With the dependency system off, an item keeps the required state its command gives it.
         VellaRen.My.MySettings.Default.DependencySystemEnabled = False

@@ -59,7 +59,7 @@ Module DHCP_Server_V4_Scope_Show_DNSConfig
         command.Index = itemindex
         command.DisplayName = "reserved IP"
         command.InputControlType = InputControlTypeEnum.TextBox
-        command.IsRequired = True
+        command.IsRequired = False
         command.AutoQuote = True
         command.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         command.SyntaxPosition = syntaxpos

@@ -104,6 +104,12 @@ Public Class CommandOptionsTests
         TypeOption("remote machine", "pc1")
         Assert.Equal("Reg query ""\\pc1\hklm\Software\My App""", Shown())
 
+        ' A class name joined to its switch is quoted with it.
+        OpenCommand(Network, "Netsh", "DHCP", "Server", "Delete", "Option definition")
+        TypeOption("Option Code", "5")
+        TypeOption("Vendor Class Name", "My Vendor")
+        Assert.Equal("Netsh dhcp server delete OptionDef 5 vendor=""My Vendor""", Shown())
+
         OpenCommand(FileFolder, "Find")
         TypeOption("Text String To Find", "abc")
         Assert.Equal("Find ""abc""", Shown())

@@ -83,6 +83,7 @@ Module DHCP_Server_Scope_Delete_ReservedOptionValue
             .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .ConcatenateTextValueToPrevText = True
+            .AutoQuote = True
             .SyntaxPosition = 12
         End With
 

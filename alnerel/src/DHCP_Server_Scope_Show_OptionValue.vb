@@ -59,10 +59,10 @@ Module DHCP_Server_Scope_Show_OptionValue
                     .DisplayName = "Vendor Name"
                     .Switch = "vendor="
                     .InputControlType = InputControlTypeEnum.TextBox
-                    ' The vendor entry uses the second colour group and, unlike the user entry,
-                    ' has no AutoQuote.
+                    ' The vendor entry uses the second colour group.
                     .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                     .ConcatenateTextValueToPrevText = True
+                    .AutoQuote = True
                     .SyntaxPosition = 10
                 End With
                 With .Item(4)

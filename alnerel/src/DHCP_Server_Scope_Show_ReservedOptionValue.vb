@@ -70,10 +70,10 @@ Module DHCP_Server_Scope_Show_ReservedOptionValue
                     .DisplayName = "Vendor Name"
                     .Switch = "vendor="
                     .InputControlType = InputControlTypeEnum.TextBox
-                    ' The vendor entry uses colour group 2 and, unlike the user entry, has no
-                    ' AutoQuote.
+                    ' The vendor entry uses colour group 2.
                     .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                     .ConcatenateTextValueToPrevText = True
+                    .AutoQuote = True
                     .SyntaxPosition = 11
                 End With
                 With .Item(5)

@@ -114,6 +114,7 @@ Module DHCP_Server_Server_Add_OptionDef
             .DisplayName = "Vendor Class"
             .Switch = "vendor="
             .InputControlType = InputControlTypeEnum.TextBox
+            .AutoQuote = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             ' ConcatenateTextValueToPrevText is set only on the fields whose switch ends in =,
             ' here, on Is Array and on Option Comment.
@@ -127,7 +128,7 @@ Module DHCP_Server_Server_Add_OptionDef
             .DisplayName = "Option Comment"
             .Switch = "comment="
             .InputControlType = InputControlTypeEnum.TextBox
-            ' Unlike Vendor Class, the comment is auto-quoted.
+            ' Like Vendor Class, the comment is auto-quoted.
             .AutoQuote = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_

@@ -276,6 +276,7 @@ Module NETSH_DHCP_Server_Server_Delete_OptionDef
             .Item(2).DisplayName = "Vendor Class Name"
             .Item(2).Switch = "vendor="
             .Item(2).InputControlType = alnerel.Declarations.InputControlTypeEnum.TextBox
+            .Item(2).AutoQuote = True
             .Item(2).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             ' The vendor value is joined onto the text before it, the same as in the option value
             ' branch.

@@ -88,6 +88,14 @@ Public Class CommandOptionsTests
         TypeOption("Local Port", "80")
         Assert.Equal("Netsh interface tcp delete supplementalport template=internet localport=80", Shown())
 
+        ' The log of a subscription names a local event log: there is no file to browse for.
+        OpenCommand(SystemMgmt, "WEC utility")
+        ChooseOption("Command", 4)
+        TypeOption("Subscription ID", "sub1")
+        TypeOption("Log File", "ForwardedEvents")
+        Assert.False(MainForm.BrowseButton.Visible)
+        Assert.Equal("Wecutil set-subscription sub1 /lf:ForwardedEvents", Shown())
+
         ' A command that shows nothing until an option is set hands nothing on either.
         VellaRen.Core_Functions.ProcessCommandsMenuSelection(ActiveDirectory)
         FindRow(MainForm.CommandsListView1, "DS ACLs").Selected = True

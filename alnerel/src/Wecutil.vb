@@ -521,9 +521,9 @@ Module Wecutil
         newItem.Switch = "/lf:"
         newItem.DependencyPolicies = "{0005-000002}+set-subscription{0005-000001}^1~2"
         newItem.InputControlType = InputControlTypeEnum.TextBox
-        ' The log file is an output path, so it opens a save dialog rather than the open dialog
-        ' used by the configuration files.
-        newItem.BrowseDialogType = BrowseDialogTypeStruct.FileSave
+        ' /lf: names the local event log that stores the forwarded events, not a file, so there
+        ' is nothing to browse for.
+        newItem.BrowseDialogType = BrowseDialogTypeStruct.None
         newItem.AutoQuote = True
         newItem.ConcatenateTextValueToPrevText = True
         newItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -88,6 +88,11 @@ Public Class CommandOptionsTests
         TypeOption("Local Port", "80")
         Assert.Equal("Netsh interface tcp delete supplementalport template=internet localport=80", Shown())
 
+        ' Each logging level sends its own flag: queries 0x1, notifications 0x10.
+        OpenCommand(Network, "DNS command", "Config", "Server")
+        ChooseOption("Logging level", 2)
+        Assert.Equal("Dnscmd /config /loglevel 0x1", Shown())
+
         ' The log of a subscription names a local event log: there is no file to browse for.
         OpenCommand(SystemMgmt, "WEC utility")
         ChooseOption("Command", 4)

@@ -126,7 +126,7 @@ Module DNSCMDConfigServer
         '/logipfilterlist [list]
         '/loglevel [hex number]
         '       * 0x0-Do not create log (default).
-        '       * 0x10-Log queries.
+        '       * 0x1-Log queries.
         '       * 0x10-Log notifications.
         '       * 0x20-Log updates.
         '       * 0xFE-Log non-queries.
@@ -833,8 +833,8 @@ Module DNSCMDConfigServer
         ReDim oItem.ComboBoxItems.Item(15)
         oItem.ComboBoxItems.Item(0).DisplayName = "0x0-Do not create log (default)."
         oItem.ComboBoxItems.Item(0).Switch = "0x0"
-        oItem.ComboBoxItems.Item(1).DisplayName = "0x10-Log queries."
-        oItem.ComboBoxItems.Item(1).Switch = "0x10"
+        oItem.ComboBoxItems.Item(1).DisplayName = "0x1-Log queries."
+        oItem.ComboBoxItems.Item(1).Switch = "0x1"
         oItem.ComboBoxItems.Item(2).DisplayName = "0x10-Log notifications."
         oItem.ComboBoxItems.Item(2).Switch = "0x10"
         oItem.ComboBoxItems.Item(3).DisplayName = "0x20-Log updates."

@@ -117,6 +117,15 @@ Public Class CommandOptionsTests
         TypeOption("remote machine", "pc1")
         Assert.Equal("Reg query ""\\pc1\hklm\Software\My App""", Shown())
 
+        ' Each path of reg copy is a quoting group of its own.
+        OpenCommand(SystemMgmt, "Registry", "copy")
+        ChooseOption("source root key", 1)
+        ChooseOption("destination root key", 1)
+        TypeOption("source subkey", "Software\Tools")
+        TypeOption("destination machine", "pc2")
+        TypeOption("destination subkey", "Software\My App")
+        Assert.Equal("Reg copy hklm\Software\Tools ""\\pc2\hklm\Software\My App""", Shown())
+
         ' A class name joined to its switch is quoted with it.
         OpenCommand(Network, "Netsh", "DHCP", "Server", "Delete", "Option definition")
         TypeOption("Option Code", "5")

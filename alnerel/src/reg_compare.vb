@@ -198,7 +198,7 @@ Module Reg_Compare
 
         oCommandItem.Index = itemIndex
         ' The second path repeats the first block for the other key being compared, but uses GUID
-        ' 0003-000002 and the group 2 colour.
+        ' 0003-000002, quoting group 2 and the group 2 colour, so each path is quoted on its own.
         oCommandItem.DisplayName = "machine 2" ' ung item 2 lng pag m2n ang lalabas dto
         oCommandItem.Switch = "\\" ' eto ang magiging unang laman lagi ng string
 
@@ -209,7 +209,7 @@ Module Reg_Compare
         ' item na may guid na 0003-000002
         ' nakasalalay itong item na to sa pagpili ng HKLM(1) or HKCU(2)
 
-        oCommandItem.QuotingGroup = 1
+        oCommandItem.QuotingGroup = 2
         oCommandItem.TextValueAppendage = "\" ' segundang idadagdag isusunod sa "" na TextValue
         oCommandItem.InputControlType = InputControlTypeEnum.TextBox
         oCommandItem.AppendToNextText = True ' dito mo tinitingnan kung isasama ba sa barba-barbaro
@@ -249,7 +249,7 @@ Module Reg_Compare
         ' ung pag start ng mga path ng value
         oCommandItem.ForceTextValueColorToSwitchColor = True
 
-        oCommandItem.QuotingGroup = 1
+        oCommandItem.QuotingGroup = 2
 
 
         oCommandItem.InputControlType = InputControlTypeEnum.ComboBox ' dynamic na combobox
@@ -305,7 +305,7 @@ Module Reg_Compare
         oCommandItem.Switch = "\"
         ' This must name 0003-000002 so that subkey 2 follows root key 2, not root key 1.
         oCommandItem.DependencyPolicies = "{0003-000002}^1~2"
-        oCommandItem.QuotingGroup = 1
+        oCommandItem.QuotingGroup = 2
         oCommandItem.InputControlType = InputControlTypeEnum.TextBox
         oCommandItem.IsRequired = True
         oCommandItem.AutoQuote = True

@@ -189,8 +189,8 @@ Module Reg_Copy
         itemSyntaxPosition += 1
 
         oCommandItem.Index = itemIndex
-        ' The destination path repeats the source block with GUID 0003-000002 and the group 2
-        ' colour. reg copy needs both paths.
+        ' The destination path repeats the source block with GUID 0003-000002, quoting group 2
+        ' and the group 2 colour, so each path is quoted on its own. reg copy needs both paths.
         oCommandItem.DisplayName = "destination machine" ' ung item 2 lng pag m2n ang lalabas dto
         oCommandItem.Switch = "\\" ' eto ang magiging unang laman lagi ng string
 
@@ -201,7 +201,7 @@ Module Reg_Copy
         ' item na may guid na 0003-000002
         ' nakasalalay itong item na to sa pagpili ng HKLM(1) or HKCU(2)
 
-        oCommandItem.QuotingGroup = 1
+        oCommandItem.QuotingGroup = 2
         oCommandItem.TextValueAppendage = "\" ' segundang idadagdag isusunod sa "" na TextValue
         oCommandItem.InputControlType = InputControlTypeEnum.TextBox
         oCommandItem.AppendToNextText = True ' dito mo tinitingnan kung isasama ba sa barba-barbaro
@@ -241,7 +241,7 @@ Module Reg_Copy
         ' ung pag start ng mga path ng value
         oCommandItem.ForceTextValueColorToSwitchColor = True
 
-        oCommandItem.QuotingGroup = 1
+        oCommandItem.QuotingGroup = 2
 
 
         oCommandItem.InputControlType = InputControlTypeEnum.ComboBox ' dynamic na combobox
@@ -297,7 +297,7 @@ Module Reg_Copy
         oCommandItem.Switch = "\"
         ' This must name 0003-000002 so the destination subkey follows the destination root key.
         oCommandItem.DependencyPolicies = "{0003-000002}^1~2"
-        oCommandItem.QuotingGroup = 1
+        oCommandItem.QuotingGroup = 2
         oCommandItem.InputControlType = InputControlTypeEnum.TextBox
         oCommandItem.IsRequired = True
         oCommandItem.AutoQuote = True

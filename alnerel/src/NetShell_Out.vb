@@ -232,7 +232,7 @@ Module NAP_HRA
         InitializeNetshNAPHRAData.Item(j).SyntaxPosition = m_SyntaxPosition
         InitializeNetshNAPHRAData.Item(j).Switch = "server"
         InitializeNetshNAPHRAData.Item(j).Index = j
-        InitializeNetshNAPHRAData.Item(j).SubCommandsCollection = InitializeNetshNAPHRAData()
+        InitializeNetshNAPHRAData.Item(j).ExecuteOnDBLClick = True
 
         j = j + 1
         Declarations.globalNextSyntaxPosition_ = m_SyntaxPosition
@@ -242,7 +242,7 @@ Module NAP_HRA
         InitializeNetshNAPHRAData.Item(j).SyntaxPosition = m_SyntaxPosition
         InitializeNetshNAPHRAData.Item(j).Switch = "profile"
         InitializeNetshNAPHRAData.Item(j).Index = j
-        InitializeNetshNAPHRAData.Item(j).SubCommandsCollection = InitializeNetshNAPHRAData()
+        InitializeNetshNAPHRAData.Item(j).ExecuteOnDBLClick = True
 
         j = j + 1
         Declarations.globalNextSyntaxPosition_ = m_SyntaxPosition

@@ -100,6 +100,12 @@ Public Class CommandOptionsTests
         TypeOption("Log File", "ForwardedEvents")
         Assert.False(MainForm.BrowseButton.Visible)
         Assert.Equal("Wecutil set-subscription sub1 /lf:ForwardedEvents", Shown())
+        ' The browse button of an accepted certificate chain offers chain files.
+        OpenCommand(Security, "Cert request")
+        ChooseOption("Operation", 4)
+        OptionRow("Certificate Chain File In (Base64-encoded/binary certificate chain input file)").Selected = True
+        Dim branch = VellaRen.Declarations.globalCurrentMyCommandItemsBrancH_
+        Assert.Contains("*.p7b", branch.Item(branch.CurrentlySelectedItemIndex).FileFilterString)
 
         ' A command that shows nothing until an option is set hands nothing on either.
         VellaRen.Core_Functions.ProcessCommandsMenuSelection(ActiveDirectory)

@@ -453,7 +453,7 @@ Module Certreq
                 .InputControlType = InputControlTypeEnum.TextBox
                 .BrowseDialogType = BrowseDialogTypeStruct.FileOpen
                 .AutoQuote = True
-                .FileFilterString = "INF files(*.inf)|*.inf"
+                .FileFilterString = "Certificate chain files(*.p7b;*.cer;*.crt)|*.p7b;*.cer;*.crt"
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
                 .SyntaxPosition = SyntaxPosition
             End With

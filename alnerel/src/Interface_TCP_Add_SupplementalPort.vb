@@ -1,7 +1,7 @@
 Module Interface_TCP_Add_SupplementalPort
     ''' <summary>
-    ''' Parameter list for adding or deleting a supplemental port filter: template, Local Port, Remote Port,
-    ''' then Help. Positions run 6 to 9 from the starting 5.
+    ''' Parameter list for adding or deleting a supplemental port filter: template, Local Port,
+    ''' Remote Port, then Help. Positions run 6 to 9 from the starting 5.
     ''' </summary>
     Function InitializeNetshInterfaceTCPAddSupplementalPortData() As MyCommandItemCollection
         InitializeNetshInterfaceTCPAddSupplementalPortData.ExtractDataOfSelectedItemOnly = False
